@@ -1,0 +1,53 @@
+Partial Class Frm_Caja
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Chk_Balanza As System.Windows.Forms.CheckBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Chk_RFID As System.Windows.Forms.CheckBox
+    Friend WithEvents TP_Correlativos As System.Windows.Forms.TabPage
+    Friend WithEvents Txt_NumNCPOS As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_NroNC_POS As System.Windows.Forms.Label
+    Friend WithEvents Txt_NumSerieNCPOS As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_NroSeriePOS_NC As System.Windows.Forms.Label
+    Friend WithEvents Txt_NumFactPOS As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_NroFact_POS As System.Windows.Forms.Label
+    Friend WithEvents Txt_NumSerieFactPOS As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_NroSeriePOS_Fact As System.Windows.Forms.Label
+    Friend WithEvents Txt_CodSeriePOS As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_CodSeriePOS As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Txt_NroFinalNC As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_NroNCActual As System.Windows.Forms.Label
+    Friend WithEvents Txt_NroActualNC As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Txt_NroInicialNC As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Txt_NumFinalFact As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_NroFactActual As System.Windows.Forms.Label
+    Friend WithEvents Txt_NumActualFact As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Txt_NumInicialFact As System.Windows.Forms.TextBox
+    Friend WithEvents TP_ListaPrecio As System.Windows.Forms.TabPage
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Txt_NroFinalControlFact As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_NroControlFactActual As System.Windows.Forms.Label
+    Friend WithEvents Txt_NroActualControlFact As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Txt_NroInicialControlFact As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Lbl_NroSeriePOS_ND As System.Windows.Forms.Label
+    Friend WithEvents Txt_NumSerieNDPOS As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_NroND_POS As System.Windows.Forms.Label
+    Friend WithEvents Txt_NumNDPOS As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_NroInicialND As System.Windows.Forms.TextBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Txt_NroActualND As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_NroNDActual As System.Windows.Forms.Label
+    Friend WithEvents Txt_NroFinalND As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_NC_NF As System.Windows.Forms.Label
+    Friend WithEvents Txt_NroNC_NF As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Fact_NF As System.Windows.Forms.Label
+End Class

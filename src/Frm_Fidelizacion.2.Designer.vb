@@ -1,0 +1,52 @@
+Partial Class Frm_Fidelizacion
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Chk_Bloqueado As System.Windows.Forms.CheckBox
+    Friend WithEvents BindingNavigator1 As System.Windows.Forms.BindingNavigator
+    Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel4 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Txt_NombreFidelizacion As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_nombre As System.Windows.Forms.Label
+    Friend WithEvents Btn_Buscar As System.Windows.Forms.Button
+    Friend WithEvents Txt_CodFidelizacion As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_codigo As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_Guardar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_Cancelar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Chk_Descuento As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_AcumulaPuntos As System.Windows.Forms.CheckBox
+    Friend WithEvents Rb_ConsumoEnFactura As System.Windows.Forms.RadioButton
+    Friend WithEvents GrpBx_GananciaPuntos As System.Windows.Forms.GroupBox
+    Friend WithEvents Rb_ProdSeleccionado As System.Windows.Forms.RadioButton
+    Friend WithEvents Txt_PorCadaUsdConsumo As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_MinConsumo As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Txt_MaxPuntosAGanar As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Txt_PuntosGanarPorConsumo As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Txt_UnidadesProductoSelecionado As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Txt_PuntosGanarProdSelecionado As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents GrpBx_FormaCanje As System.Windows.Forms.GroupBox
+    Friend WithEvents Chk_ProducctosPorPuntos As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_DescAdicionalPorCanje As System.Windows.Forms.CheckBox
+    Friend WithEvents Txt_MaxPorcDescCanje As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Txt_PorcDescCanje As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_MinPtosCanje As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,352 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_ListadoEstadoCuentaAnticipoCliente
+    Inherits System.Windows.Forms.Form
+
+    'Form invalida a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_ListadoEstadoCuentaAnticipoCliente))
+        Me.Data_Auditoria = New System.Windows.Forms.DataGridView()
+        Me.DateHasta = New System.Windows.Forms.DateTimePicker()
+        Me.DateDesde = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
+        Me.Btn_Aceptar = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_Salir = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_Imprimir = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.Txt_RifCliente = New System.Windows.Forms.TextBox()
+        Me.Highlighter1 = New DevComponents.DotNetBar.Validator.Highlighter()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Txt_OM = New System.Windows.Forms.TextBox()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Txt_bs = New System.Windows.Forms.TextBox()
+        Me.Cmb_Prefijo = New System.Windows.Forms.ComboBox()
+        Me.Btn_Busqueda = New System.Windows.Forms.Button()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lbl_nomcliente = New System.Windows.Forms.Label()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Mensaje = New System.Windows.Forms.StatusStrip()
+        Me.Etiqueta = New System.Windows.Forms.ToolStripStatusLabel()
+        CType(Me.Data_Auditoria, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ToolStrip1.SuspendLayout()
+        Me.Mensaje.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Data_Auditoria
+        '
+        Me.Data_Auditoria.AllowUserToAddRows = False
+        Me.Data_Auditoria.AllowUserToDeleteRows = False
+        Me.Data_Auditoria.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Data_Auditoria.BackgroundColor = System.Drawing.Color.White
+        Me.Data_Auditoria.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Data_Auditoria.Location = New System.Drawing.Point(4, 112)
+        Me.Data_Auditoria.MultiSelect = False
+        Me.Data_Auditoria.Name = "Data_Auditoria"
+        Me.Data_Auditoria.ReadOnly = True
+        Me.Data_Auditoria.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.Data_Auditoria.Size = New System.Drawing.Size(1001, 459)
+        Me.Data_Auditoria.TabIndex = 0
+        '
+        'DateHasta
+        '
+        Me.DateHasta.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.Highlighter1.SetHighlightOnFocus(Me.DateHasta, True)
+        Me.DateHasta.Location = New System.Drawing.Point(85, 86)
+        Me.DateHasta.Name = "DateHasta"
+        Me.DateHasta.Size = New System.Drawing.Size(106, 20)
+        Me.DateHasta.TabIndex = 133
+        Me.ToolTip1.SetToolTip(Me.DateHasta, "Fecha fin")
+        '
+        'DateDesde
+        '
+        Me.DateDesde.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.Highlighter1.SetHighlightOnFocus(Me.DateDesde, True)
+        Me.DateDesde.Location = New System.Drawing.Point(85, 65)
+        Me.DateDesde.Name = "DateDesde"
+        Me.DateDesde.Size = New System.Drawing.Size(106, 20)
+        Me.DateDesde.TabIndex = 132
+        Me.ToolTip1.SetToolTip(Me.DateDesde, "Fecha inicio")
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.ForeColor = System.Drawing.Color.DarkBlue
+        Me.Label2.Location = New System.Drawing.Point(21, 88)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(35, 13)
+        Me.Label2.TabIndex = 131
+        Me.Label2.Text = "Hasta"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.ForeColor = System.Drawing.Color.DarkBlue
+        Me.Label3.Location = New System.Drawing.Point(21, 68)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(38, 13)
+        Me.Label3.TabIndex = 130
+        Me.Label3.Text = "Desde"
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.BackColor = System.Drawing.Color.FromArgb(CType(CType(140, Byte), Integer), CType(CType(177, Byte), Integer), CType(CType(218, Byte), Integer))
+        Me.ToolStrip1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Btn_Aceptar, Me.ToolStripSeparator1, Me.Btn_Salir, Me.ToolStripSeparator2, Me.Btn_Imprimir, Me.ToolStripSeparator3})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(1008, 25)
+        Me.ToolStrip1.TabIndex = 137
+        Me.ToolStrip1.Text = "ToolStrip1"
+        '
+        'Btn_Aceptar
+        '
+        Me.Btn_Aceptar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Aceptar.Image = My.Resources.Resources.Aceptar
+        Me.Btn_Aceptar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Aceptar.Name = "Btn_Aceptar"
+        Me.Btn_Aceptar.Size = New System.Drawing.Size(80, 22)
+        Me.Btn_Aceptar.Text = "Consultar"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
+        '
+        'Btn_Salir
+        '
+        Me.Btn_Salir.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Salir.Image = My.Resources.Resources.Cancelar
+        Me.Btn_Salir.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Salir.Name = "Btn_Salir"
+        Me.Btn_Salir.Size = New System.Drawing.Size(77, 22)
+        Me.Btn_Salir.Text = "Cancelar"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 25)
+        '
+        'Btn_Imprimir
+        '
+        Me.Btn_Imprimir.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Imprimir.Image = My.Resources.Resources.Reimprimir
+        Me.Btn_Imprimir.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Imprimir.Name = "Btn_Imprimir"
+        Me.Btn_Imprimir.Size = New System.Drawing.Size(70, 22)
+        Me.Btn_Imprimir.Text = "Imprimir"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 25)
+        '
+        'Txt_RifCliente
+        '
+        Me.Txt_RifCliente.Location = New System.Drawing.Point(125, 39)
+        Me.Txt_RifCliente.MaxLength = 9
+        Me.Txt_RifCliente.Name = "Txt_RifCliente"
+        Me.Txt_RifCliente.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_RifCliente.TabIndex = 157
+        Me.ToolTip1.SetToolTip(Me.Txt_RifCliente, "Cantidad max 9 caracteres")
+        '
+        'Highlighter1
+        '
+        Me.Highlighter1.ContainerControl = Me
+        '
+        'Label7
+        '
+        Me.Label7.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label7.AutoSize = True
+        Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label7.ForeColor = System.Drawing.Color.DarkBlue
+        Me.Label7.Location = New System.Drawing.Point(784, 580)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(69, 13)
+        Me.Label7.TabIndex = 154
+        Me.Label7.Text = "Saldo USD"
+        '
+        'Txt_OM
+        '
+        Me.Txt_OM.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_OM.BackColor = System.Drawing.Color.White
+        Me.Txt_OM.Location = New System.Drawing.Point(856, 577)
+        Me.Txt_OM.Name = "Txt_OM"
+        Me.Txt_OM.ReadOnly = True
+        Me.Txt_OM.Size = New System.Drawing.Size(149, 20)
+        Me.Txt_OM.TabIndex = 153
+        Me.Txt_OM.Text = "0"
+        Me.Txt_OM.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label8
+        '
+        Me.Label8.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label8.AutoSize = True
+        Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label8.ForeColor = System.Drawing.Color.DarkBlue
+        Me.Label8.Location = New System.Drawing.Point(784, 601)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(61, 13)
+        Me.Label8.TabIndex = 156
+        Me.Label8.Text = "Saldo Bs."
+        '
+        'Txt_bs
+        '
+        Me.Txt_bs.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_bs.BackColor = System.Drawing.Color.White
+        Me.Txt_bs.Location = New System.Drawing.Point(856, 598)
+        Me.Txt_bs.Name = "Txt_bs"
+        Me.Txt_bs.ReadOnly = True
+        Me.Txt_bs.Size = New System.Drawing.Size(149, 20)
+        Me.Txt_bs.TabIndex = 155
+        Me.Txt_bs.Text = "0"
+        Me.Txt_bs.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Cmb_Prefijo
+        '
+        Me.Cmb_Prefijo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cmb_Prefijo.FormattingEnabled = True
+        Me.Cmb_Prefijo.Items.AddRange(New Object() {"V", "J", "G", "E", "C"})
+        Me.Cmb_Prefijo.Location = New System.Drawing.Point(85, 39)
+        Me.Cmb_Prefijo.Name = "Cmb_Prefijo"
+        Me.Cmb_Prefijo.Size = New System.Drawing.Size(38, 21)
+        Me.Cmb_Prefijo.TabIndex = 160
+        '
+        'Btn_Busqueda
+        '
+        Me.Btn_Busqueda.BackgroundImage = My.Resources.Resources.Lupa2
+        Me.Btn_Busqueda.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.Btn_Busqueda.Location = New System.Drawing.Point(246, 39)
+        Me.Btn_Busqueda.Name = "Btn_Busqueda"
+        Me.Btn_Busqueda.Size = New System.Drawing.Size(23, 20)
+        Me.Btn_Busqueda.TabIndex = 159
+        Me.Btn_Busqueda.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.ForeColor = System.Drawing.Color.DarkBlue
+        Me.Label1.Location = New System.Drawing.Point(21, 43)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(58, 13)
+        Me.Label1.TabIndex = 161
+        Me.Label1.Text = "Cedula/Rif"
+        '
+        'lbl_nomcliente
+        '
+        Me.lbl_nomcliente.AutoSize = True
+        Me.lbl_nomcliente.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lbl_nomcliente.Location = New System.Drawing.Point(275, 43)
+        Me.lbl_nomcliente.Name = "lbl_nomcliente"
+        Me.lbl_nomcliente.Size = New System.Drawing.Size(0, 13)
+        Me.lbl_nomcliente.TabIndex = 162
+        '
+        'Timer1
+        '
+        '
+        'Mensaje
+        '
+        Me.Mensaje.AutoSize = False
+        Me.Mensaje.BackColor = System.Drawing.SystemColors.MenuBar
+        Me.Mensaje.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Etiqueta})
+        Me.Mensaje.Location = New System.Drawing.Point(0, 627)
+        Me.Mensaje.Name = "Mensaje"
+        Me.Mensaje.Size = New System.Drawing.Size(1248, 17)
+        Me.Mensaje.TabIndex = 216
+        Me.Mensaje.Text = "StatusStrip2"
+        Me.Mensaje.Visible = False
+        '
+        'Etiqueta
+        '
+        Me.Etiqueta.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Etiqueta.Name = "Etiqueta"
+        Me.Etiqueta.Size = New System.Drawing.Size(119, 12)
+        Me.Etiqueta.Text = "ToolStripStatusLabel8"
+        '
+        'Frm_ListadoEstadoCuentaAnticipoCliente
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(241, Byte), Integer), CType(CType(246, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(1008, 644)
+        Me.Controls.Add(Me.Mensaje)
+        Me.Controls.Add(Me.lbl_nomcliente)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Cmb_Prefijo)
+        Me.Controls.Add(Me.Btn_Busqueda)
+        Me.Controls.Add(Me.Txt_RifCliente)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.Txt_bs)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.Txt_OM)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Controls.Add(Me.DateHasta)
+        Me.Controls.Add(Me.DateDesde)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Data_Auditoria)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximumSize = New System.Drawing.Size(1264, 683)
+        Me.MinimumSize = New System.Drawing.Size(1024, 683)
+        Me.Name = "Frm_ListadoEstadoCuentaAnticipoCliente"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Estado cuenta de anticipos por cliente"
+        CType(Me.Data_Auditoria, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        Me.Mensaje.ResumeLayout(False)
+        Me.Mensaje.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Data_Auditoria As System.Windows.Forms.DataGridView
+    Friend WithEvents DateHasta As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateDesde As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents Btn_Aceptar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_Salir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_Imprimir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Highlighter1 As DevComponents.DotNetBar.Validator.Highlighter
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Txt_OM As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Txt_bs As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_Prefijo As System.Windows.Forms.ComboBox
+    Friend WithEvents Btn_Busqueda As System.Windows.Forms.Button
+    Friend WithEvents Txt_RifCliente As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_nomcliente As System.Windows.Forms.Label
+    Friend WithEvents Mensaje As StatusStrip
+    Friend WithEvents Etiqueta As ToolStripStatusLabel
+    Friend WithEvents Timer1 As Timer
+End Class

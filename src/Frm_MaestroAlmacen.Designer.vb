@@ -1,0 +1,512 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_MaestroAlmacen
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_MaestroAlmacen))
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_Guardar = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_Cancelar = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Lbl_idSucursall = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Txt_Descripcion = New System.Windows.Forms.TextBox()
+        Me.BindingNavigator1 = New System.Windows.Forms.BindingNavigator(Me.components)
+        Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel2 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel4 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel3 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_BuscarAlmacen = New System.Windows.Forms.Button()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Txt_CodAlmacen = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Txt_Sucursal = New System.Windows.Forms.TextBox()
+        Me.Btn_BuscarSucursal = New System.Windows.Forms.Button()
+        Me.Mensaje = New System.Windows.Forms.StatusStrip()
+        Me.Etiqueta = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Chk_Ubicaciones = New System.Windows.Forms.CheckBox()
+        Me.Cbo_MetodoAsigEntrada = New System.Windows.Forms.ComboBox()
+        Me.Cbo_MetodoAsigSalida = New System.Windows.Forms.ComboBox()
+        Me.Cbo_MetodoAsigDevolucion = New System.Windows.Forms.ComboBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.GrpBox_Ubicaciones = New System.Windows.Forms.GroupBox()
+        Me.Txt_UbicacionDefault = New System.Windows.Forms.TextBox()
+        Me.Btn_BuscarUbicacion = New System.Windows.Forms.Button()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Chk_Bloqueado = New System.Windows.Forms.CheckBox()
+        Me.ToolStrip1.SuspendLayout()
+        CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BindingNavigator1.SuspendLayout()
+        Me.Mensaje.SuspendLayout()
+        Me.GrpBox_Ubicaciones.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.BackColor = System.Drawing.Color.FromArgb(CType(CType(140, Byte), Integer), CType(CType(177, Byte), Integer), CType(CType(218, Byte), Integer))
+        Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator1, Me.Btn_Guardar, Me.ToolStripSeparator2, Me.Btn_Cancelar, Me.ToolStripSeparator3})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(444, 27)
+        Me.ToolStrip1.TabIndex = 42
+        Me.ToolStrip1.Text = "ToolStrip1"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 27)
+        '
+        'Btn_Guardar
+        '
+        Me.Btn_Guardar.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Guardar.Image = My.Resources.Resources.Guardar2
+        Me.Btn_Guardar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Guardar.Name = "Btn_Guardar"
+        Me.Btn_Guardar.Size = New System.Drawing.Size(77, 24)
+        Me.Btn_Guardar.Text = "Guardar"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 27)
+        '
+        'Btn_Cancelar
+        '
+        Me.Btn_Cancelar.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Cancelar.Image = My.Resources.Resources.Cancelar
+        Me.Btn_Cancelar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Cancelar.Name = "Btn_Cancelar"
+        Me.Btn_Cancelar.Size = New System.Drawing.Size(80, 24)
+        Me.Btn_Cancelar.Text = "Cancelar"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 27)
+        '
+        'Lbl_idSucursall
+        '
+        Me.Lbl_idSucursall.AutoSize = True
+        Me.Lbl_idSucursall.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Lbl_idSucursall.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Lbl_idSucursall.Location = New System.Drawing.Point(12, 44)
+        Me.Lbl_idSucursall.Name = "Lbl_idSucursall"
+        Me.Lbl_idSucursall.Size = New System.Drawing.Size(40, 13)
+        Me.Lbl_idSucursall.TabIndex = 43
+        Me.Lbl_idSucursall.Text = "Código"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label1.Location = New System.Drawing.Point(12, 65)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(43, 13)
+        Me.Label1.TabIndex = 312
+        Me.Label1.Text = "Nombre"
+        '
+        'Txt_Descripcion
+        '
+        Me.Txt_Descripcion.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.Txt_Descripcion.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_Descripcion.Location = New System.Drawing.Point(67, 61)
+        Me.Txt_Descripcion.MaxLength = 100
+        Me.Txt_Descripcion.Name = "Txt_Descripcion"
+        Me.Txt_Descripcion.Size = New System.Drawing.Size(355, 20)
+        Me.Txt_Descripcion.TabIndex = 313
+        '
+        'BindingNavigator1
+        '
+        Me.BindingNavigator1.AddNewItem = Nothing
+        Me.BindingNavigator1.CountItem = Nothing
+        Me.BindingNavigator1.DeleteItem = Nothing
+        Me.BindingNavigator1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BindingNavigator1.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.BindingNavigator1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorSeparator2, Me.ToolStripLabel2, Me.ToolStripSeparator5, Me.ToolStripLabel4, Me.ToolStripSeparator6, Me.ToolStripLabel1, Me.ToolStripSeparator7, Me.ToolStripLabel3, Me.ToolStripSeparator8})
+        Me.BindingNavigator1.Location = New System.Drawing.Point(0, 263)
+        Me.BindingNavigator1.MoveFirstItem = Nothing
+        Me.BindingNavigator1.MoveLastItem = Nothing
+        Me.BindingNavigator1.MoveNextItem = Nothing
+        Me.BindingNavigator1.MovePreviousItem = Nothing
+        Me.BindingNavigator1.Name = "BindingNavigator1"
+        Me.BindingNavigator1.PositionItem = Nothing
+        Me.BindingNavigator1.Size = New System.Drawing.Size(444, 25)
+        Me.BindingNavigator1.TabIndex = 314
+        Me.BindingNavigator1.Text = "BindingNavigator1"
+        '
+        'BindingNavigatorSeparator2
+        '
+        Me.BindingNavigatorSeparator2.Name = "BindingNavigatorSeparator2"
+        Me.BindingNavigatorSeparator2.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel2
+        '
+        Me.ToolStripLabel2.BackColor = System.Drawing.Color.White
+        Me.ToolStripLabel2.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.ToolStripLabel2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(102, Byte), Integer))
+        Me.ToolStripLabel2.Name = "ToolStripLabel2"
+        Me.ToolStripLabel2.Size = New System.Drawing.Size(64, 22)
+        Me.ToolStripLabel2.Text = "F2:&Guardar"
+        '
+        'ToolStripSeparator5
+        '
+        Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
+        Me.ToolStripSeparator5.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel4
+        '
+        Me.ToolStripLabel4.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.ToolStripLabel4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(102, Byte), Integer))
+        Me.ToolStripLabel4.Name = "ToolStripLabel4"
+        Me.ToolStripLabel4.Size = New System.Drawing.Size(56, 22)
+        Me.ToolStripLabel4.Text = "F3:&Buscar"
+        '
+        'ToolStripSeparator6
+        '
+        Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
+        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel1
+        '
+        Me.ToolStripLabel1.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.ToolStripLabel1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(102, Byte), Integer))
+        Me.ToolStripLabel1.Name = "ToolStripLabel1"
+        Me.ToolStripLabel1.Size = New System.Drawing.Size(66, 22)
+        Me.ToolStripLabel1.Text = "F4:&Cancelar"
+        '
+        'ToolStripSeparator7
+        '
+        Me.ToolStripSeparator7.Name = "ToolStripSeparator7"
+        Me.ToolStripSeparator7.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel3
+        '
+        Me.ToolStripLabel3.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.ToolStripLabel3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(102, Byte), Integer))
+        Me.ToolStripLabel3.Name = "ToolStripLabel3"
+        Me.ToolStripLabel3.Size = New System.Drawing.Size(48, 22)
+        Me.ToolStripLabel3.Text = "Esc:&Salir"
+        '
+        'ToolStripSeparator8
+        '
+        Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
+        Me.ToolStripSeparator8.Size = New System.Drawing.Size(6, 25)
+        '
+        'Btn_BuscarAlmacen
+        '
+        Me.Btn_BuscarAlmacen.BackgroundImage = My.Resources.Resources.Lupa2
+        Me.Btn_BuscarAlmacen.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.Btn_BuscarAlmacen.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Btn_BuscarAlmacen.Location = New System.Drawing.Point(188, 40)
+        Me.Btn_BuscarAlmacen.Name = "Btn_BuscarAlmacen"
+        Me.Btn_BuscarAlmacen.Size = New System.Drawing.Size(20, 20)
+        Me.Btn_BuscarAlmacen.TabIndex = 315
+        Me.Btn_BuscarAlmacen.UseVisualStyleBackColor = True
+        '
+        'Txt_CodAlmacen
+        '
+        Me.Txt_CodAlmacen.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Txt_CodAlmacen.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.Txt_CodAlmacen.Location = New System.Drawing.Point(67, 40)
+        Me.Txt_CodAlmacen.MaxLength = 25
+        Me.Txt_CodAlmacen.Name = "Txt_CodAlmacen"
+        Me.Txt_CodAlmacen.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_CodAlmacen.TabIndex = 317
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label2.Location = New System.Drawing.Point(12, 86)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(47, 13)
+        Me.Label2.TabIndex = 320
+        Me.Label2.Text = "Sucursal"
+        '
+        'Txt_Sucursal
+        '
+        Me.Txt_Sucursal.Enabled = False
+        Me.Txt_Sucursal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_Sucursal.Location = New System.Drawing.Point(67, 82)
+        Me.Txt_Sucursal.MaxLength = 50
+        Me.Txt_Sucursal.Name = "Txt_Sucursal"
+        Me.Txt_Sucursal.Size = New System.Drawing.Size(334, 20)
+        Me.Txt_Sucursal.TabIndex = 321
+        '
+        'Btn_BuscarSucursal
+        '
+        Me.Btn_BuscarSucursal.BackgroundImage = My.Resources.Resources.Lupa2
+        Me.Btn_BuscarSucursal.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.Btn_BuscarSucursal.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Btn_BuscarSucursal.Location = New System.Drawing.Point(402, 82)
+        Me.Btn_BuscarSucursal.Name = "Btn_BuscarSucursal"
+        Me.Btn_BuscarSucursal.Size = New System.Drawing.Size(20, 20)
+        Me.Btn_BuscarSucursal.TabIndex = 322
+        Me.Btn_BuscarSucursal.UseVisualStyleBackColor = True
+        '
+        'Mensaje
+        '
+        Me.Mensaje.AutoSize = False
+        Me.Mensaje.BackColor = System.Drawing.SystemColors.MenuBar
+        Me.Mensaje.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.Mensaje.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Etiqueta})
+        Me.Mensaje.Location = New System.Drawing.Point(0, 246)
+        Me.Mensaje.Name = "Mensaje"
+        Me.Mensaje.Size = New System.Drawing.Size(444, 17)
+        Me.Mensaje.TabIndex = 323
+        Me.Mensaje.Text = "StatusStrip2"
+        Me.Mensaje.Visible = False
+        '
+        'Etiqueta
+        '
+        Me.Etiqueta.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Etiqueta.Name = "Etiqueta"
+        Me.Etiqueta.Size = New System.Drawing.Size(119, 12)
+        Me.Etiqueta.Text = "ToolStripStatusLabel8"
+        '
+        'Chk_Ubicaciones
+        '
+        Me.Chk_Ubicaciones.AutoSize = True
+        Me.Chk_Ubicaciones.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Chk_Ubicaciones.Location = New System.Drawing.Point(15, 126)
+        Me.Chk_Ubicaciones.Name = "Chk_Ubicaciones"
+        Me.Chk_Ubicaciones.Size = New System.Drawing.Size(121, 17)
+        Me.Chk_Ubicaciones.TabIndex = 324
+        Me.Chk_Ubicaciones.Text = "Activar Ubicaciones"
+        Me.Chk_Ubicaciones.UseVisualStyleBackColor = True
+        '
+        'Cbo_MetodoAsigEntrada
+        '
+        Me.Cbo_MetodoAsigEntrada.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cbo_MetodoAsigEntrada.FormattingEnabled = True
+        Me.Cbo_MetodoAsigEntrada.Location = New System.Drawing.Point(188, 83)
+        Me.Cbo_MetodoAsigEntrada.Name = "Cbo_MetodoAsigEntrada"
+        Me.Cbo_MetodoAsigEntrada.Size = New System.Drawing.Size(225, 21)
+        Me.Cbo_MetodoAsigEntrada.TabIndex = 325
+        '
+        'Cbo_MetodoAsigSalida
+        '
+        Me.Cbo_MetodoAsigSalida.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cbo_MetodoAsigSalida.FormattingEnabled = True
+        Me.Cbo_MetodoAsigSalida.Location = New System.Drawing.Point(188, 39)
+        Me.Cbo_MetodoAsigSalida.Name = "Cbo_MetodoAsigSalida"
+        Me.Cbo_MetodoAsigSalida.Size = New System.Drawing.Size(225, 21)
+        Me.Cbo_MetodoAsigSalida.TabIndex = 326
+        '
+        'Cbo_MetodoAsigDevolucion
+        '
+        Me.Cbo_MetodoAsigDevolucion.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cbo_MetodoAsigDevolucion.FormattingEnabled = True
+        Me.Cbo_MetodoAsigDevolucion.Location = New System.Drawing.Point(188, 61)
+        Me.Cbo_MetodoAsigDevolucion.Name = "Cbo_MetodoAsigDevolucion"
+        Me.Cbo_MetodoAsigDevolucion.Size = New System.Drawing.Size(225, 21)
+        Me.Cbo_MetodoAsigDevolucion.TabIndex = 327
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label3.Location = New System.Drawing.Point(3, 43)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(149, 13)
+        Me.Label3.TabIndex = 328
+        Me.Label3.Text = "Metodo de Asignacion Salidas"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label4.Location = New System.Drawing.Point(3, 65)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(179, 13)
+        Me.Label4.TabIndex = 329
+        Me.Label4.Text = "Metodo de Asignacion Devoluciones"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label5.Location = New System.Drawing.Point(3, 87)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(157, 13)
+        Me.Label5.TabIndex = 330
+        Me.Label5.Text = "Metodo de Asignacion Entradas"
+        '
+        'GrpBox_Ubicaciones
+        '
+        Me.GrpBox_Ubicaciones.Controls.Add(Me.Txt_UbicacionDefault)
+        Me.GrpBox_Ubicaciones.Controls.Add(Me.Btn_BuscarUbicacion)
+        Me.GrpBox_Ubicaciones.Controls.Add(Me.Label5)
+        Me.GrpBox_Ubicaciones.Controls.Add(Me.Label6)
+        Me.GrpBox_Ubicaciones.Controls.Add(Me.Cbo_MetodoAsigSalida)
+        Me.GrpBox_Ubicaciones.Controls.Add(Me.Label4)
+        Me.GrpBox_Ubicaciones.Controls.Add(Me.Cbo_MetodoAsigEntrada)
+        Me.GrpBox_Ubicaciones.Controls.Add(Me.Label3)
+        Me.GrpBox_Ubicaciones.Controls.Add(Me.Cbo_MetodoAsigDevolucion)
+        Me.GrpBox_Ubicaciones.Location = New System.Drawing.Point(9, 129)
+        Me.GrpBox_Ubicaciones.Name = "GrpBox_Ubicaciones"
+        Me.GrpBox_Ubicaciones.Size = New System.Drawing.Size(420, 112)
+        Me.GrpBox_Ubicaciones.TabIndex = 331
+        Me.GrpBox_Ubicaciones.TabStop = False
+        '
+        'Txt_UbicacionDefault
+        '
+        Me.Txt_UbicacionDefault.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Txt_UbicacionDefault.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.Txt_UbicacionDefault.Enabled = False
+        Me.Txt_UbicacionDefault.Location = New System.Drawing.Point(188, 17)
+        Me.Txt_UbicacionDefault.MaxLength = 25
+        Me.Txt_UbicacionDefault.Name = "Txt_UbicacionDefault"
+        Me.Txt_UbicacionDefault.Size = New System.Drawing.Size(205, 20)
+        Me.Txt_UbicacionDefault.TabIndex = 334
+        '
+        'Btn_BuscarUbicacion
+        '
+        Me.Btn_BuscarUbicacion.BackgroundImage = My.Resources.Resources.Lupa2
+        Me.Btn_BuscarUbicacion.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.Btn_BuscarUbicacion.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Btn_BuscarUbicacion.Location = New System.Drawing.Point(394, 17)
+        Me.Btn_BuscarUbicacion.Name = "Btn_BuscarUbicacion"
+        Me.Btn_BuscarUbicacion.Size = New System.Drawing.Size(20, 20)
+        Me.Btn_BuscarUbicacion.TabIndex = 333
+        Me.Btn_BuscarUbicacion.UseVisualStyleBackColor = True
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label6.Location = New System.Drawing.Point(3, 22)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(89, 13)
+        Me.Label6.TabIndex = 332
+        Me.Label6.Text = "Ubicación Default"
+        '
+        'Chk_Bloqueado
+        '
+        Me.Chk_Bloqueado.AutoSize = True
+        Me.Chk_Bloqueado.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Chk_Bloqueado.Location = New System.Drawing.Point(358, 38)
+        Me.Chk_Bloqueado.Name = "Chk_Bloqueado"
+        Me.Chk_Bloqueado.Size = New System.Drawing.Size(64, 17)
+        Me.Chk_Bloqueado.TabIndex = 332
+        Me.Chk_Bloqueado.Text = "Inactivo"
+        Me.Chk_Bloqueado.UseVisualStyleBackColor = True
+        '
+        'Frm_MaestroAlmacen
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(241, Byte), Integer), CType(CType(246, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(444, 288)
+        Me.Controls.Add(Me.Chk_Bloqueado)
+        Me.Controls.Add(Me.Mensaje)
+        Me.Controls.Add(Me.Btn_BuscarSucursal)
+        Me.Controls.Add(Me.Txt_Sucursal)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Txt_CodAlmacen)
+        Me.Controls.Add(Me.Btn_BuscarAlmacen)
+        Me.Controls.Add(Me.BindingNavigator1)
+        Me.Controls.Add(Me.Txt_Descripcion)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Lbl_idSucursall)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Controls.Add(Me.Chk_Ubicaciones)
+        Me.Controls.Add(Me.GrpBox_Ubicaciones)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MaximumSize = New System.Drawing.Size(460, 327)
+        Me.MinimumSize = New System.Drawing.Size(460, 327)
+        Me.Name = "Frm_MaestroAlmacen"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Maestro Almacenes"
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BindingNavigator1.ResumeLayout(False)
+        Me.BindingNavigator1.PerformLayout()
+        Me.Mensaje.ResumeLayout(False)
+        Me.Mensaje.PerformLayout()
+        Me.GrpBox_Ubicaciones.ResumeLayout(False)
+        Me.GrpBox_Ubicaciones.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_Guardar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_Cancelar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Lbl_idSucursall As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Descripcion As System.Windows.Forms.TextBox
+    Friend WithEvents BindingNavigator1 As System.Windows.Forms.BindingNavigator
+    Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel4 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_BuscarAlmacen As System.Windows.Forms.Button
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Txt_CodAlmacen As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Sucursal As System.Windows.Forms.TextBox
+    Friend WithEvents Btn_BuscarSucursal As System.Windows.Forms.Button
+    Friend WithEvents Mensaje As System.Windows.Forms.StatusStrip
+    Friend WithEvents Etiqueta As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Chk_Ubicaciones As System.Windows.Forms.CheckBox
+    Friend WithEvents Cbo_MetodoAsigEntrada As System.Windows.Forms.ComboBox
+    Friend WithEvents Cbo_MetodoAsigSalida As System.Windows.Forms.ComboBox
+    Friend WithEvents Cbo_MetodoAsigDevolucion As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents GrpBox_Ubicaciones As System.Windows.Forms.GroupBox
+    Friend WithEvents Txt_UbicacionDefault As System.Windows.Forms.TextBox
+    Friend WithEvents Btn_BuscarUbicacion As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Chk_Bloqueado As System.Windows.Forms.CheckBox
+
+End Class

@@ -1,0 +1,1387 @@
+Partial Class Frm_NotaCreditoDeProveedor
+    Inherits System.Windows.Forms.Form
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_NotaCreditoDeProveedor))
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Txt_Factura = New System.Windows.Forms.TextBox()
+        Me.Btn_BuscarFactura = New System.Windows.Forms.Button()
+        Me.lbl_NombreProveedor = New System.Windows.Forms.Label()
+        Me.Lbl_Almacen = New System.Windows.Forms.Label()
+        Me.Txt_CodAlmacen = New System.Windows.Forms.TextBox()
+        Me.Txt_CodProveedor = New System.Windows.Forms.TextBox()
+        Me.Btn_BucarAlmacen = New System.Windows.Forms.Button()
+        Me.Lbl_Sucursal = New System.Windows.Forms.Label()
+        Me.Txt_Referencia = New System.Windows.Forms.TextBox()
+        Me.Lbl_Referencia = New System.Windows.Forms.Label()
+        Me.Lbl_NomProvedor = New System.Windows.Forms.Label()
+        Me.Btn_Provedor = New System.Windows.Forms.Button()
+        Me.Txt_NumDocumento = New System.Windows.Forms.TextBox()
+        Me.Btn_BuscarNotaCreditoProveedor = New System.Windows.Forms.Button()
+        Me.Lbl_Codigo = New System.Windows.Forms.Label()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_Guardar = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_Cancelar = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_Preliminar = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator9 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_Anular = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_Duplicar = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_Imprimir = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
+        Me.Lbl_Estatus = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Txt_Tasa = New System.Windows.Forms.TextBox()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Cmb_Moneda = New System.Windows.Forms.ComboBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.DP_FechaContabilizacion = New System.Windows.Forms.DateTimePicker()
+        Me.Grd_Articulos = New System.Windows.Forms.DataGridView()
+        Me.Txt_comentario = New System.Windows.Forms.TextBox()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Txt_Total = New System.Windows.Forms.TextBox()
+        Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Txt_Costo = New System.Windows.Forms.TextBox()
+        Me.Txt_Cantidad = New System.Windows.Forms.TextBox()
+        Me.txt_descripcion = New System.Windows.Forms.TextBox()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.Txt_CodArticulo = New System.Windows.Forms.TextBox()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.ToolStrip3 = New System.Windows.Forms.ToolStrip()
+        Me.ToolStripSeparator18 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_Agregar = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator23 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Btn_Eliminar = New System.Windows.Forms.ToolStripButton()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.txt_TPiezas = New System.Windows.Forms.TextBox()
+        Me.Btn_BusquedaArticulo = New System.Windows.Forms.Button()
+        Me.ContextMenuPrincipal = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.MenuItemGuardar = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator13 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItemCancelar = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator14 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItemAnular = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator17 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItemDuplicar = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator19 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItemImprimir = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator20 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItemPreliminar = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator10 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItemListaSeriales = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator25 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItemListaLotes = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator27 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuItemListaUbicaciones = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator26 = New System.Windows.Forms.ToolStripSeparator()
+        Me.BindingNavigator1 = New System.Windows.Forms.BindingNavigator(Me.components)
+        Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel3 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel4 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator12 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel7 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator15 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel5 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator11 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel2 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator16 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel9 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator24 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel6 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator21 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel8 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator22 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Mensaje = New System.Windows.Forms.StatusStrip()
+        Me.Etiqueta = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Txt_Referencia2 = New System.Windows.Forms.TextBox()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Txt_DescuentoFin = New System.Windows.Forms.TextBox()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Txt_BaseImponible = New System.Windows.Forms.TextBox()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.Txt_IVA = New System.Windows.Forms.TextBox()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.Txt_SubTotal = New System.Windows.Forms.TextBox()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.Txt_Exento = New System.Windows.Forms.TextBox()
+        Me.Txt_PorcDescFin = New System.Windows.Forms.TextBox()
+        Me.DP_FechaVencimeiento = New System.Windows.Forms.DateTimePicker()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.DP_FechaRecepcion = New System.Windows.Forms.DateTimePicker()
+        Me.Txt_Existencia = New System.Windows.Forms.TextBox()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.Txt_Retencion = New System.Windows.Forms.TextBox()
+        Me.Cbo_TipoDoc = New System.Windows.Forms.ComboBox()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.ToolStrip1.SuspendLayout()
+        CType(Me.Grd_Articulos, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ToolStrip3.SuspendLayout()
+        Me.ContextMenuPrincipal.SuspendLayout()
+        CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.BindingNavigator1.SuspendLayout()
+        Me.Mensaje.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label2.Location = New System.Drawing.Point(8, 56)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(56, 13)
+        Me.Label2.TabIndex = 339
+        Me.Label2.Text = "N° Factura"
+        '
+        'Txt_Factura
+        '
+        Me.Txt_Factura.BackColor = System.Drawing.Color.Silver
+        Me.Txt_Factura.Enabled = False
+        Me.Txt_Factura.Location = New System.Drawing.Point(102, 52)
+        Me.Txt_Factura.MaxLength = 15
+        Me.Txt_Factura.Name = "Txt_Factura"
+        Me.Txt_Factura.ReadOnly = True
+        Me.Txt_Factura.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_Factura.TabIndex = 3
+        '
+        'Btn_BuscarFactura
+        '
+        Me.Btn_BuscarFactura.BackgroundImage = My.Resources.Resources.Lupa2
+        Me.Btn_BuscarFactura.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Btn_BuscarFactura.Location = New System.Drawing.Point(222, 52)
+        Me.Btn_BuscarFactura.Name = "Btn_BuscarFactura"
+        Me.Btn_BuscarFactura.Size = New System.Drawing.Size(20, 20)
+        Me.Btn_BuscarFactura.TabIndex = 4
+        Me.Btn_BuscarFactura.UseVisualStyleBackColor = True
+        '
+        'lbl_NombreProveedor
+        '
+        Me.lbl_NombreProveedor.AutoSize = True
+        Me.lbl_NombreProveedor.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_NombreProveedor.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.lbl_NombreProveedor.Location = New System.Drawing.Point(244, 77)
+        Me.lbl_NombreProveedor.Name = "lbl_NombreProveedor"
+        Me.lbl_NombreProveedor.Size = New System.Drawing.Size(0, 13)
+        Me.lbl_NombreProveedor.TabIndex = 336
+        Me.lbl_NombreProveedor.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.lbl_NombreProveedor.Visible = False
+        '
+        'Lbl_Almacen
+        '
+        Me.Lbl_Almacen.AutoSize = True
+        Me.Lbl_Almacen.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Lbl_Almacen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Lbl_Almacen.Location = New System.Drawing.Point(244, 98)
+        Me.Lbl_Almacen.Name = "Lbl_Almacen"
+        Me.Lbl_Almacen.Size = New System.Drawing.Size(0, 13)
+        Me.Lbl_Almacen.TabIndex = 335
+        Me.Lbl_Almacen.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Lbl_Almacen.Visible = False
+        '
+        'Txt_CodAlmacen
+        '
+        Me.Txt_CodAlmacen.BackColor = System.Drawing.Color.Silver
+        Me.Txt_CodAlmacen.Enabled = False
+        Me.Txt_CodAlmacen.Location = New System.Drawing.Point(102, 94)
+        Me.Txt_CodAlmacen.MaxLength = 15
+        Me.Txt_CodAlmacen.Name = "Txt_CodAlmacen"
+        Me.Txt_CodAlmacen.ReadOnly = True
+        Me.Txt_CodAlmacen.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_CodAlmacen.TabIndex = 7
+        '
+        'Txt_CodProveedor
+        '
+        Me.Txt_CodProveedor.BackColor = System.Drawing.Color.Silver
+        Me.Txt_CodProveedor.Enabled = False
+        Me.Txt_CodProveedor.Location = New System.Drawing.Point(102, 73)
+        Me.Txt_CodProveedor.MaxLength = 15
+        Me.Txt_CodProveedor.Name = "Txt_CodProveedor"
+        Me.Txt_CodProveedor.ReadOnly = True
+        Me.Txt_CodProveedor.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_CodProveedor.TabIndex = 5
+        '
+        'Btn_BucarAlmacen
+        '
+        Me.Btn_BucarAlmacen.BackgroundImage = My.Resources.Resources.Lupa2
+        Me.Btn_BucarAlmacen.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Btn_BucarAlmacen.Location = New System.Drawing.Point(222, 94)
+        Me.Btn_BucarAlmacen.Name = "Btn_BucarAlmacen"
+        Me.Btn_BucarAlmacen.Size = New System.Drawing.Size(20, 20)
+        Me.Btn_BucarAlmacen.TabIndex = 8
+        Me.Btn_BucarAlmacen.UseVisualStyleBackColor = True
+        Me.Btn_BucarAlmacen.Visible = False
+        '
+        'Lbl_Sucursal
+        '
+        Me.Lbl_Sucursal.AutoSize = True
+        Me.Lbl_Sucursal.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Lbl_Sucursal.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Lbl_Sucursal.Location = New System.Drawing.Point(8, 98)
+        Me.Lbl_Sucursal.Name = "Lbl_Sucursal"
+        Me.Lbl_Sucursal.Size = New System.Drawing.Size(47, 13)
+        Me.Lbl_Sucursal.TabIndex = 331
+        Me.Lbl_Sucursal.Text = "Almacen"
+        Me.Lbl_Sucursal.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Txt_Referencia
+        '
+        Me.Txt_Referencia.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Txt_Referencia.Location = New System.Drawing.Point(102, 115)
+        Me.Txt_Referencia.Name = "Txt_Referencia"
+        Me.Txt_Referencia.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_Referencia.TabIndex = 9
+        '
+        'Lbl_Referencia
+        '
+        Me.Lbl_Referencia.AutoSize = True
+        Me.Lbl_Referencia.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Lbl_Referencia.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Lbl_Referencia.Location = New System.Drawing.Point(8, 119)
+        Me.Lbl_Referencia.Name = "Lbl_Referencia"
+        Me.Lbl_Referencia.Size = New System.Drawing.Size(93, 13)
+        Me.Lbl_Referencia.TabIndex = 329
+        Me.Lbl_Referencia.Text = "N° Nota Cred. Ref."
+        Me.Lbl_Referencia.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Lbl_NomProvedor
+        '
+        Me.Lbl_NomProvedor.AutoSize = True
+        Me.Lbl_NomProvedor.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Lbl_NomProvedor.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Lbl_NomProvedor.Location = New System.Drawing.Point(8, 77)
+        Me.Lbl_NomProvedor.Name = "Lbl_NomProvedor"
+        Me.Lbl_NomProvedor.Size = New System.Drawing.Size(56, 13)
+        Me.Lbl_NomProvedor.TabIndex = 328
+        Me.Lbl_NomProvedor.Text = "Proveedor"
+        Me.Lbl_NomProvedor.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Btn_Provedor
+        '
+        Me.Btn_Provedor.BackgroundImage = My.Resources.Resources.Lupa2
+        Me.Btn_Provedor.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Btn_Provedor.Location = New System.Drawing.Point(222, 73)
+        Me.Btn_Provedor.Name = "Btn_Provedor"
+        Me.Btn_Provedor.Size = New System.Drawing.Size(20, 20)
+        Me.Btn_Provedor.TabIndex = 6
+        Me.Btn_Provedor.UseVisualStyleBackColor = True
+        Me.Btn_Provedor.Visible = False
+        '
+        'Txt_NumDocumento
+        '
+        Me.Txt_NumDocumento.BackColor = System.Drawing.Color.Silver
+        Me.Txt_NumDocumento.Enabled = False
+        Me.Txt_NumDocumento.Location = New System.Drawing.Point(102, 31)
+        Me.Txt_NumDocumento.MaxLength = 15
+        Me.Txt_NumDocumento.Name = "Txt_NumDocumento"
+        Me.Txt_NumDocumento.ReadOnly = True
+        Me.Txt_NumDocumento.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_NumDocumento.TabIndex = 1
+        '
+        'Btn_BuscarNotaCreditoProveedor
+        '
+        Me.Btn_BuscarNotaCreditoProveedor.BackgroundImage = My.Resources.Resources.Lupa2
+        Me.Btn_BuscarNotaCreditoProveedor.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Btn_BuscarNotaCreditoProveedor.Location = New System.Drawing.Point(222, 31)
+        Me.Btn_BuscarNotaCreditoProveedor.Name = "Btn_BuscarNotaCreditoProveedor"
+        Me.Btn_BuscarNotaCreditoProveedor.Size = New System.Drawing.Size(20, 20)
+        Me.Btn_BuscarNotaCreditoProveedor.TabIndex = 2
+        Me.Btn_BuscarNotaCreditoProveedor.UseVisualStyleBackColor = True
+        '
+        'Lbl_Codigo
+        '
+        Me.Lbl_Codigo.AutoSize = True
+        Me.Lbl_Codigo.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Lbl_Codigo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Lbl_Codigo.Location = New System.Drawing.Point(8, 35)
+        Me.Lbl_Codigo.Name = "Lbl_Codigo"
+        Me.Lbl_Codigo.Size = New System.Drawing.Size(75, 13)
+        Me.Lbl_Codigo.TabIndex = 324
+        Me.Lbl_Codigo.Text = "N° Documento"
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.BackColor = System.Drawing.Color.FromArgb(CType(CType(140, Byte), Integer), CType(CType(177, Byte), Integer), CType(CType(218, Byte), Integer))
+        Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator2, Me.Btn_Guardar, Me.ToolStripSeparator3, Me.Btn_Cancelar, Me.ToolStripSeparator4, Me.Btn_Preliminar, Me.ToolStripSeparator9, Me.Btn_Anular, Me.ToolStripSeparator5, Me.Btn_Duplicar, Me.ToolStripSeparator8, Me.Btn_Imprimir, Me.ToolStripSeparator6, Me.ToolStripLabel1, Me.Lbl_Estatus, Me.ToolStripSeparator7})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(1008, 27)
+        Me.ToolStrip1.TabIndex = 340
+        Me.ToolStrip1.Text = "ToolStrip1"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 27)
+        '
+        'Btn_Guardar
+        '
+        Me.Btn_Guardar.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Guardar.Image = My.Resources.Resources.Guardar2
+        Me.Btn_Guardar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Guardar.Name = "Btn_Guardar"
+        Me.Btn_Guardar.Size = New System.Drawing.Size(77, 24)
+        Me.Btn_Guardar.Text = "Guardar"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 27)
+        '
+        'Btn_Cancelar
+        '
+        Me.Btn_Cancelar.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Cancelar.Image = My.Resources.Resources.Cancelar
+        Me.Btn_Cancelar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Cancelar.Name = "Btn_Cancelar"
+        Me.Btn_Cancelar.Size = New System.Drawing.Size(80, 24)
+        Me.Btn_Cancelar.Text = "Cancelar"
+        '
+        'ToolStripSeparator4
+        '
+        Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
+        Me.ToolStripSeparator4.Size = New System.Drawing.Size(6, 27)
+        '
+        'Btn_Preliminar
+        '
+        Me.Btn_Preliminar.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Preliminar.Image = My.Resources.Resources.Carpeta
+        Me.Btn_Preliminar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Preliminar.Name = "Btn_Preliminar"
+        Me.Btn_Preliminar.Size = New System.Drawing.Size(89, 24)
+        Me.Btn_Preliminar.Text = "Preliminar"
+        '
+        'ToolStripSeparator9
+        '
+        Me.ToolStripSeparator9.Name = "ToolStripSeparator9"
+        Me.ToolStripSeparator9.Size = New System.Drawing.Size(6, 27)
+        '
+        'Btn_Anular
+        '
+        Me.Btn_Anular.Enabled = False
+        Me.Btn_Anular.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Anular.Image = My.Resources.Resources.Alerta2
+        Me.Btn_Anular.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Anular.Name = "Btn_Anular"
+        Me.Btn_Anular.Size = New System.Drawing.Size(68, 24)
+        Me.Btn_Anular.Text = "Anular"
+        '
+        'ToolStripSeparator5
+        '
+        Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
+        Me.ToolStripSeparator5.Size = New System.Drawing.Size(6, 27)
+        '
+        'Btn_Duplicar
+        '
+        Me.Btn_Duplicar.Enabled = False
+        Me.Btn_Duplicar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.Btn_Duplicar.Image = My.Resources.Resources.Copia
+        Me.Btn_Duplicar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Duplicar.Name = "Btn_Duplicar"
+        Me.Btn_Duplicar.Size = New System.Drawing.Size(78, 24)
+        Me.Btn_Duplicar.Text = "Duplicar"
+        '
+        'ToolStripSeparator8
+        '
+        Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
+        Me.ToolStripSeparator8.Size = New System.Drawing.Size(6, 27)
+        '
+        'Btn_Imprimir
+        '
+        Me.Btn_Imprimir.Enabled = False
+        Me.Btn_Imprimir.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Imprimir.Image = My.Resources.Resources.Reimprimir
+        Me.Btn_Imprimir.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Imprimir.Name = "Btn_Imprimir"
+        Me.Btn_Imprimir.Size = New System.Drawing.Size(74, 24)
+        Me.Btn_Imprimir.Text = "Imprimir"
+        '
+        'ToolStripSeparator6
+        '
+        Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
+        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 27)
+        '
+        'ToolStripLabel1
+        '
+        Me.ToolStripLabel1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.ToolStripLabel1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ToolStripLabel1.Name = "ToolStripLabel1"
+        Me.ToolStripLabel1.Size = New System.Drawing.Size(52, 24)
+        Me.ToolStripLabel1.Text = "Estatus: "
+        '
+        'Lbl_Estatus
+        '
+        Me.Lbl_Estatus.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.Lbl_Estatus.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Lbl_Estatus.Name = "Lbl_Estatus"
+        Me.Lbl_Estatus.Size = New System.Drawing.Size(88, 24)
+        Me.Lbl_Estatus.Text = "Nueva Entrada"
+        '
+        'ToolStripSeparator7
+        '
+        Me.ToolStripSeparator7.Name = "ToolStripSeparator7"
+        Me.ToolStripSeparator7.Size = New System.Drawing.Size(6, 27)
+        '
+        'Txt_Tasa
+        '
+        Me.Txt_Tasa.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_Tasa.BackColor = System.Drawing.Color.White
+        Me.Txt_Tasa.Location = New System.Drawing.Point(883, 97)
+        Me.Txt_Tasa.MaxLength = 15
+        Me.Txt_Tasa.Name = "Txt_Tasa"
+        Me.Txt_Tasa.Size = New System.Drawing.Size(121, 20)
+        Me.Txt_Tasa.TabIndex = 12
+        Me.Txt_Tasa.Text = "0,00"
+        Me.Txt_Tasa.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label6
+        '
+        Me.Label6.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label6.AutoSize = True
+        Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label6.Location = New System.Drawing.Point(849, 99)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(29, 13)
+        Me.Label6.TabIndex = 345
+        Me.Label6.Text = "Tasa"
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Cmb_Moneda
+        '
+        Me.Cmb_Moneda.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Cmb_Moneda.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cmb_Moneda.FormattingEnabled = True
+        Me.Cmb_Moneda.Location = New System.Drawing.Point(883, 75)
+        Me.Cmb_Moneda.Name = "Cmb_Moneda"
+        Me.Cmb_Moneda.Size = New System.Drawing.Size(121, 21)
+        Me.Cmb_Moneda.TabIndex = 11
+        '
+        'Label5
+        '
+        Me.Label5.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label5.AutoSize = True
+        Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label5.Location = New System.Drawing.Point(832, 79)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(46, 13)
+        Me.Label5.TabIndex = 343
+        Me.Label5.Text = "Moneda"
+        Me.Label5.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Label3
+        '
+        Me.Label3.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label3.Location = New System.Drawing.Point(784, 36)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(94, 13)
+        Me.Label3.TabIndex = 342
+        Me.Label3.Text = "Fecha NotaCredito"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'DP_FechaContabilizacion
+        '
+        Me.DP_FechaContabilizacion.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DP_FechaContabilizacion.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DP_FechaContabilizacion.Location = New System.Drawing.Point(883, 33)
+        Me.DP_FechaContabilizacion.Name = "DP_FechaContabilizacion"
+        Me.DP_FechaContabilizacion.Size = New System.Drawing.Size(121, 20)
+        Me.DP_FechaContabilizacion.TabIndex = 10
+        '
+        'Grd_Articulos
+        '
+        Me.Grd_Articulos.AllowUserToAddRows = False
+        Me.Grd_Articulos.AllowUserToDeleteRows = False
+        Me.Grd_Articulos.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Grd_Articulos.BackgroundColor = System.Drawing.Color.White
+        Me.Grd_Articulos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Grd_Articulos.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnKeystroke
+        Me.Grd_Articulos.Location = New System.Drawing.Point(3, 228)
+        Me.Grd_Articulos.Name = "Grd_Articulos"
+        Me.Grd_Articulos.Size = New System.Drawing.Size(1002, 274)
+        Me.Grd_Articulos.TabIndex = 347
+        '
+        'Txt_comentario
+        '
+        Me.Txt_comentario.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Txt_comentario.BackColor = System.Drawing.Color.White
+        Me.Txt_comentario.Location = New System.Drawing.Point(86, 508)
+        Me.Txt_comentario.MaxLength = 255
+        Me.Txt_comentario.Multiline = True
+        Me.Txt_comentario.Name = "Txt_comentario"
+        Me.Txt_comentario.Size = New System.Drawing.Size(284, 83)
+        Me.Txt_comentario.TabIndex = 348
+        '
+        'Label1
+        '
+        Me.Label1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label1.Location = New System.Drawing.Point(775, 638)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(29, 13)
+        Me.Label1.TabIndex = 352
+        Me.Label1.Text = "Total"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Txt_Total
+        '
+        Me.Txt_Total.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_Total.BackColor = System.Drawing.Color.White
+        Me.Txt_Total.Enabled = False
+        Me.Txt_Total.Location = New System.Drawing.Point(884, 634)
+        Me.Txt_Total.Name = "Txt_Total"
+        Me.Txt_Total.ReadOnly = True
+        Me.Txt_Total.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_Total.TabIndex = 351
+        Me.Txt_Total.Text = "0,00"
+        Me.Txt_Total.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'NotifyIcon1
+        '
+        Me.NotifyIcon1.Text = "NotifyIcon1"
+        Me.NotifyIcon1.Visible = True
+        '
+        'Label14
+        '
+        Me.Label14.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label14.AutoSize = True
+        Me.Label14.BackColor = System.Drawing.Color.Transparent
+        Me.Label14.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label14.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label14.Location = New System.Drawing.Point(747, 190)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(34, 13)
+        Me.Label14.TabIndex = 369
+        Me.Label14.Text = "Costo"
+        '
+        'Label13
+        '
+        Me.Label13.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label13.AutoSize = True
+        Me.Label13.BackColor = System.Drawing.Color.Transparent
+        Me.Label13.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label13.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label13.Location = New System.Drawing.Point(690, 190)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(49, 13)
+        Me.Label13.TabIndex = 368
+        Me.Label13.Text = "Cantidad"
+        '
+        'Txt_Costo
+        '
+        Me.Txt_Costo.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_Costo.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Txt_Costo.Location = New System.Drawing.Point(749, 206)
+        Me.Txt_Costo.Name = "Txt_Costo"
+        Me.Txt_Costo.Size = New System.Drawing.Size(74, 20)
+        Me.Txt_Costo.TabIndex = 17
+        Me.Txt_Costo.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Txt_Cantidad
+        '
+        Me.Txt_Cantidad.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_Cantidad.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Txt_Cantidad.Location = New System.Drawing.Point(692, 206)
+        Me.Txt_Cantidad.Name = "Txt_Cantidad"
+        Me.Txt_Cantidad.Size = New System.Drawing.Size(56, 20)
+        Me.Txt_Cantidad.TabIndex = 16
+        Me.Txt_Cantidad.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'txt_descripcion
+        '
+        Me.txt_descripcion.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txt_descripcion.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.txt_descripcion.Enabled = False
+        Me.txt_descripcion.Location = New System.Drawing.Point(118, 206)
+        Me.txt_descripcion.Name = "txt_descripcion"
+        Me.txt_descripcion.ReadOnly = True
+        Me.txt_descripcion.Size = New System.Drawing.Size(573, 20)
+        Me.txt_descripcion.TabIndex = 15
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label12.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label12.Location = New System.Drawing.Point(115, 190)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(61, 13)
+        Me.Label12.TabIndex = 364
+        Me.Label12.Text = "Descripción"
+        '
+        'Txt_CodArticulo
+        '
+        Me.Txt_CodArticulo.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Txt_CodArticulo.Enabled = False
+        Me.Txt_CodArticulo.Location = New System.Drawing.Point(3, 206)
+        Me.Txt_CodArticulo.Name = "Txt_CodArticulo"
+        Me.Txt_CodArticulo.ReadOnly = True
+        Me.Txt_CodArticulo.Size = New System.Drawing.Size(95, 20)
+        Me.Txt_CodArticulo.TabIndex = 13
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label11.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label11.Location = New System.Drawing.Point(0, 190)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(66, 13)
+        Me.Label11.TabIndex = 362
+        Me.Label11.Text = "Cod. Artículo"
+        '
+        'ToolStrip3
+        '
+        Me.ToolStrip3.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ToolStrip3.AutoSize = False
+        Me.ToolStrip3.Dock = System.Windows.Forms.DockStyle.None
+        Me.ToolStrip3.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ToolStrip3.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator18, Me.Btn_Agregar, Me.ToolStripSeparator23, Me.Btn_Eliminar})
+        Me.ToolStrip3.Location = New System.Drawing.Point(825, 205)
+        Me.ToolStrip3.MaximumSize = New System.Drawing.Size(180, 22)
+        Me.ToolStrip3.MinimumSize = New System.Drawing.Size(180, 22)
+        Me.ToolStrip3.Name = "ToolStrip3"
+        Me.ToolStrip3.Size = New System.Drawing.Size(180, 22)
+        Me.ToolStrip3.TabIndex = 361
+        Me.ToolStrip3.Text = "ToolStrip3"
+        '
+        'ToolStripSeparator18
+        '
+        Me.ToolStripSeparator18.Name = "ToolStripSeparator18"
+        Me.ToolStripSeparator18.Size = New System.Drawing.Size(6, 22)
+        '
+        'Btn_Agregar
+        '
+        Me.Btn_Agregar.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me.Btn_Agregar.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Btn_Agregar.Image = My.Resources.Resources.Agregar
+        Me.Btn_Agregar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Agregar.Name = "Btn_Agregar"
+        Me.Btn_Agregar.Size = New System.Drawing.Size(70, 19)
+        Me.Btn_Agregar.Text = "Agregar"
+        '
+        'ToolStripSeparator23
+        '
+        Me.ToolStripSeparator23.Name = "ToolStripSeparator23"
+        Me.ToolStripSeparator23.Size = New System.Drawing.Size(6, 22)
+        '
+        'Btn_Eliminar
+        '
+        Me.Btn_Eliminar.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me.Btn_Eliminar.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Btn_Eliminar.Image = My.Resources.Resources.Eliminar
+        Me.Btn_Eliminar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Btn_Eliminar.Name = "Btn_Eliminar"
+        Me.Btn_Eliminar.Size = New System.Drawing.Size(67, 19)
+        Me.Btn_Eliminar.Text = "Eliminar"
+        '
+        'Label4
+        '
+        Me.Label4.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label4.AutoSize = True
+        Me.Label4.BackColor = System.Drawing.Color.Transparent
+        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label4.Location = New System.Drawing.Point(8, 510)
+        Me.Label4.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(63, 13)
+        Me.Label4.TabIndex = 370
+        Me.Label4.Text = "Comentario:"
+        '
+        'Label7
+        '
+        Me.Label7.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label7.AutoSize = True
+        Me.Label7.BackColor = System.Drawing.Color.Transparent
+        Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label7.Location = New System.Drawing.Point(560, 511)
+        Me.Label7.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(63, 13)
+        Me.Label7.TabIndex = 372
+        Me.Label7.Text = "Total Piezas"
+        Me.Label7.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'txt_TPiezas
+        '
+        Me.txt_TPiezas.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txt_TPiezas.BackColor = System.Drawing.Color.White
+        Me.txt_TPiezas.Enabled = False
+        Me.txt_TPiezas.Location = New System.Drawing.Point(628, 508)
+        Me.txt_TPiezas.Name = "txt_TPiezas"
+        Me.txt_TPiezas.ReadOnly = True
+        Me.txt_TPiezas.Size = New System.Drawing.Size(120, 20)
+        Me.txt_TPiezas.TabIndex = 371
+        Me.txt_TPiezas.Text = "0,00"
+        Me.txt_TPiezas.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Btn_BusquedaArticulo
+        '
+        Me.Btn_BusquedaArticulo.BackgroundImage = My.Resources.Resources.Lupa2
+        Me.Btn_BusquedaArticulo.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Btn_BusquedaArticulo.Location = New System.Drawing.Point(98, 206)
+        Me.Btn_BusquedaArticulo.Name = "Btn_BusquedaArticulo"
+        Me.Btn_BusquedaArticulo.Size = New System.Drawing.Size(20, 20)
+        Me.Btn_BusquedaArticulo.TabIndex = 382
+        Me.Btn_BusquedaArticulo.UseVisualStyleBackColor = True
+        '
+        'ContextMenuPrincipal
+        '
+        Me.ContextMenuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemGuardar, Me.ToolStripSeparator13, Me.MenuItemCancelar, Me.ToolStripSeparator14, Me.MenuItemAnular, Me.ToolStripSeparator17, Me.MenuItemDuplicar, Me.ToolStripSeparator19, Me.MenuItemImprimir, Me.ToolStripSeparator20, Me.MenuItemPreliminar, Me.ToolStripSeparator10, Me.MenuItemListaSeriales, Me.ToolStripSeparator25, Me.MenuItemListaLotes, Me.ToolStripSeparator27, Me.MenuItemListaUbicaciones, Me.ToolStripSeparator26})
+        Me.ContextMenuPrincipal.Name = "ContextMenuStrip1"
+        Me.ContextMenuPrincipal.Size = New System.Drawing.Size(264, 256)
+        '
+        'MenuItemGuardar
+        '
+        Me.MenuItemGuardar.Image = My.Resources.Resources.Guardar2
+        Me.MenuItemGuardar.Name = "MenuItemGuardar"
+        Me.MenuItemGuardar.Size = New System.Drawing.Size(263, 22)
+        Me.MenuItemGuardar.Text = "[F2] | Guardar "
+        '
+        'ToolStripSeparator13
+        '
+        Me.ToolStripSeparator13.Name = "ToolStripSeparator13"
+        Me.ToolStripSeparator13.Size = New System.Drawing.Size(260, 6)
+        '
+        'MenuItemCancelar
+        '
+        Me.MenuItemCancelar.Image = My.Resources.Resources.Cancelar
+        Me.MenuItemCancelar.Name = "MenuItemCancelar"
+        Me.MenuItemCancelar.Size = New System.Drawing.Size(263, 22)
+        Me.MenuItemCancelar.Text = "[F3] | Cancelar"
+        '
+        'ToolStripSeparator14
+        '
+        Me.ToolStripSeparator14.Name = "ToolStripSeparator14"
+        Me.ToolStripSeparator14.Size = New System.Drawing.Size(260, 6)
+        '
+        'MenuItemAnular
+        '
+        Me.MenuItemAnular.Image = My.Resources.Resources.Alerta2
+        Me.MenuItemAnular.Name = "MenuItemAnular"
+        Me.MenuItemAnular.Size = New System.Drawing.Size(263, 22)
+        Me.MenuItemAnular.Text = "[F4] | Anular"
+        '
+        'ToolStripSeparator17
+        '
+        Me.ToolStripSeparator17.Name = "ToolStripSeparator17"
+        Me.ToolStripSeparator17.Size = New System.Drawing.Size(260, 6)
+        '
+        'MenuItemDuplicar
+        '
+        Me.MenuItemDuplicar.Image = My.Resources.Resources.Copia
+        Me.MenuItemDuplicar.Name = "MenuItemDuplicar"
+        Me.MenuItemDuplicar.Size = New System.Drawing.Size(263, 22)
+        Me.MenuItemDuplicar.Text = "[F5] | Duplicar"
+        '
+        'ToolStripSeparator19
+        '
+        Me.ToolStripSeparator19.Name = "ToolStripSeparator19"
+        Me.ToolStripSeparator19.Size = New System.Drawing.Size(260, 6)
+        '
+        'MenuItemImprimir
+        '
+        Me.MenuItemImprimir.Image = My.Resources.Resources.Reimprimir
+        Me.MenuItemImprimir.Name = "MenuItemImprimir"
+        Me.MenuItemImprimir.Size = New System.Drawing.Size(263, 22)
+        Me.MenuItemImprimir.Text = "[F6] | Imprimir"
+        '
+        'ToolStripSeparator20
+        '
+        Me.ToolStripSeparator20.Name = "ToolStripSeparator20"
+        Me.ToolStripSeparator20.Size = New System.Drawing.Size(260, 6)
+        '
+        'MenuItemPreliminar
+        '
+        Me.MenuItemPreliminar.Image = My.Resources.Resources.Carpeta
+        Me.MenuItemPreliminar.Name = "MenuItemPreliminar"
+        Me.MenuItemPreliminar.Size = New System.Drawing.Size(263, 22)
+        Me.MenuItemPreliminar.Text = "[F8] | Guardar Como Preliminar"
+        '
+        'ToolStripSeparator10
+        '
+        Me.ToolStripSeparator10.Name = "ToolStripSeparator10"
+        Me.ToolStripSeparator10.Size = New System.Drawing.Size(260, 6)
+        '
+        'MenuItemListaSeriales
+        '
+        Me.MenuItemListaSeriales.Image = My.Resources.Resources.Listado
+        Me.MenuItemListaSeriales.Name = "MenuItemListaSeriales"
+        Me.MenuItemListaSeriales.Size = New System.Drawing.Size(263, 22)
+        Me.MenuItemListaSeriales.Text = "Lista de Seriales En Documento"
+        '
+        'ToolStripSeparator25
+        '
+        Me.ToolStripSeparator25.Name = "ToolStripSeparator25"
+        Me.ToolStripSeparator25.Size = New System.Drawing.Size(260, 6)
+        '
+        'MenuItemListaLotes
+        '
+        Me.MenuItemListaLotes.Image = My.Resources.Resources.Listado
+        Me.MenuItemListaLotes.Name = "MenuItemListaLotes"
+        Me.MenuItemListaLotes.Size = New System.Drawing.Size(263, 22)
+        Me.MenuItemListaLotes.Text = "Lista de Lotes En Documento"
+        '
+        'ToolStripSeparator27
+        '
+        Me.ToolStripSeparator27.Name = "ToolStripSeparator27"
+        Me.ToolStripSeparator27.Size = New System.Drawing.Size(260, 6)
+        '
+        'MenuItemListaUbicaciones
+        '
+        Me.MenuItemListaUbicaciones.Image = My.Resources.Resources.Listado
+        Me.MenuItemListaUbicaciones.Name = "MenuItemListaUbicaciones"
+        Me.MenuItemListaUbicaciones.Size = New System.Drawing.Size(263, 22)
+        Me.MenuItemListaUbicaciones.Text = "Lista de Ubicaciones En Documento"
+        '
+        'ToolStripSeparator26
+        '
+        Me.ToolStripSeparator26.Name = "ToolStripSeparator26"
+        Me.ToolStripSeparator26.Size = New System.Drawing.Size(260, 6)
+        '
+        'BindingNavigator1
+        '
+        Me.BindingNavigator1.AddNewItem = Nothing
+        Me.BindingNavigator1.CountItem = Nothing
+        Me.BindingNavigator1.DeleteItem = Nothing
+        Me.BindingNavigator1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BindingNavigator1.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.BindingNavigator1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorSeparator2, Me.ToolStripLabel3, Me.ToolStripSeparator1, Me.ToolStripLabel4, Me.ToolStripSeparator12, Me.ToolStripLabel7, Me.ToolStripSeparator15, Me.ToolStripLabel5, Me.ToolStripSeparator11, Me.ToolStripLabel2, Me.ToolStripSeparator16, Me.ToolStripLabel9, Me.ToolStripSeparator24, Me.ToolStripLabel6, Me.ToolStripSeparator21, Me.ToolStripLabel8, Me.ToolStripSeparator22})
+        Me.BindingNavigator1.Location = New System.Drawing.Point(0, 678)
+        Me.BindingNavigator1.MoveFirstItem = Nothing
+        Me.BindingNavigator1.MoveLastItem = Nothing
+        Me.BindingNavigator1.MoveNextItem = Nothing
+        Me.BindingNavigator1.MovePreviousItem = Nothing
+        Me.BindingNavigator1.Name = "BindingNavigator1"
+        Me.BindingNavigator1.PositionItem = Nothing
+        Me.BindingNavigator1.Size = New System.Drawing.Size(1008, 25)
+        Me.BindingNavigator1.TabIndex = 1056
+        Me.BindingNavigator1.Text = "BindingNavigator1"
+        '
+        'BindingNavigatorSeparator2
+        '
+        Me.BindingNavigatorSeparator2.Name = "BindingNavigatorSeparator2"
+        Me.BindingNavigatorSeparator2.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel3
+        '
+        Me.ToolStripLabel3.BackColor = System.Drawing.Color.White
+        Me.ToolStripLabel3.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ToolStripLabel3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(102, Byte), Integer))
+        Me.ToolStripLabel3.Name = "ToolStripLabel3"
+        Me.ToolStripLabel3.Size = New System.Drawing.Size(64, 22)
+        Me.ToolStripLabel3.Text = "F2:&Guardar"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel4
+        '
+        Me.ToolStripLabel4.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ToolStripLabel4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(102, Byte), Integer))
+        Me.ToolStripLabel4.Name = "ToolStripLabel4"
+        Me.ToolStripLabel4.Size = New System.Drawing.Size(66, 22)
+        Me.ToolStripLabel4.Text = "F3:&Cancelar"
+        '
+        'ToolStripSeparator12
+        '
+        Me.ToolStripSeparator12.Name = "ToolStripSeparator12"
+        Me.ToolStripSeparator12.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel7
+        '
+        Me.ToolStripLabel7.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ToolStripLabel7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(102, Byte), Integer))
+        Me.ToolStripLabel7.Name = "ToolStripLabel7"
+        Me.ToolStripLabel7.Size = New System.Drawing.Size(57, 22)
+        Me.ToolStripLabel7.Text = "F4:&Anular"
+        '
+        'ToolStripSeparator15
+        '
+        Me.ToolStripSeparator15.Name = "ToolStripSeparator15"
+        Me.ToolStripSeparator15.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel5
+        '
+        Me.ToolStripLabel5.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ToolStripLabel5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(102, Byte), Integer))
+        Me.ToolStripLabel5.Name = "ToolStripLabel5"
+        Me.ToolStripLabel5.Size = New System.Drawing.Size(65, 22)
+        Me.ToolStripLabel5.Text = "F5:&Duplicar"
+        '
+        'ToolStripSeparator11
+        '
+        Me.ToolStripSeparator11.Name = "ToolStripSeparator11"
+        Me.ToolStripSeparator11.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel2
+        '
+        Me.ToolStripLabel2.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ToolStripLabel2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(102, Byte), Integer))
+        Me.ToolStripLabel2.Name = "ToolStripLabel2"
+        Me.ToolStripLabel2.Size = New System.Drawing.Size(66, 22)
+        Me.ToolStripLabel2.Text = "F6:&Imprimir"
+        '
+        'ToolStripSeparator16
+        '
+        Me.ToolStripSeparator16.Name = "ToolStripSeparator16"
+        Me.ToolStripSeparator16.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel9
+        '
+        Me.ToolStripLabel9.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ToolStripLabel9.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(102, Byte), Integer))
+        Me.ToolStripLabel9.Name = "ToolStripLabel9"
+        Me.ToolStripLabel9.Size = New System.Drawing.Size(82, 22)
+        Me.ToolStripLabel9.Text = "F7:&Buscar Doc."
+        '
+        'ToolStripSeparator24
+        '
+        Me.ToolStripSeparator24.Name = "ToolStripSeparator24"
+        Me.ToolStripSeparator24.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel6
+        '
+        Me.ToolStripLabel6.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ToolStripLabel6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(102, Byte), Integer))
+        Me.ToolStripLabel6.Name = "ToolStripLabel6"
+        Me.ToolStripLabel6.Size = New System.Drawing.Size(154, 22)
+        Me.ToolStripLabel6.Text = "F8:&Guardar Como Preliminar"
+        '
+        'ToolStripSeparator21
+        '
+        Me.ToolStripSeparator21.Name = "ToolStripSeparator21"
+        Me.ToolStripSeparator21.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel8
+        '
+        Me.ToolStripLabel8.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ToolStripLabel8.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(102, Byte), Integer))
+        Me.ToolStripLabel8.Name = "ToolStripLabel8"
+        Me.ToolStripLabel8.Size = New System.Drawing.Size(48, 22)
+        Me.ToolStripLabel8.Text = "Esc:&Salir"
+        '
+        'ToolStripSeparator22
+        '
+        Me.ToolStripSeparator22.Name = "ToolStripSeparator22"
+        Me.ToolStripSeparator22.Size = New System.Drawing.Size(6, 25)
+        '
+        'Mensaje
+        '
+        Me.Mensaje.AutoSize = False
+        Me.Mensaje.BackColor = System.Drawing.SystemColors.MenuBar
+        Me.Mensaje.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.Mensaje.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Etiqueta})
+        Me.Mensaje.Location = New System.Drawing.Point(0, 661)
+        Me.Mensaje.Name = "Mensaje"
+        Me.Mensaje.Size = New System.Drawing.Size(1008, 17)
+        Me.Mensaje.TabIndex = 1057
+        Me.Mensaje.Text = "StatusStrip2"
+        Me.Mensaje.Visible = False
+        '
+        'Etiqueta
+        '
+        Me.Etiqueta.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Etiqueta.Name = "Etiqueta"
+        Me.Etiqueta.Size = New System.Drawing.Size(119, 12)
+        Me.Etiqueta.Text = "ToolStripStatusLabel8"
+        '
+        'Txt_Referencia2
+        '
+        Me.Txt_Referencia2.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Txt_Referencia2.Location = New System.Drawing.Point(102, 136)
+        Me.Txt_Referencia2.Name = "Txt_Referencia2"
+        Me.Txt_Referencia2.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_Referencia2.TabIndex = 1058
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label8.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label8.Location = New System.Drawing.Point(8, 140)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(76, 13)
+        Me.Label8.TabIndex = 1059
+        Me.Label8.Text = "N° Control Ref."
+        Me.Label8.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Label9
+        '
+        Me.Label9.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label9.AutoSize = True
+        Me.Label9.BackColor = System.Drawing.Color.Transparent
+        Me.Label9.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label9.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label9.Location = New System.Drawing.Point(775, 533)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(58, 13)
+        Me.Label9.TabIndex = 1061
+        Me.Label9.Text = "Descuento"
+        Me.Label9.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Txt_DescuentoFin
+        '
+        Me.Txt_DescuentoFin.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_DescuentoFin.BackColor = System.Drawing.Color.White
+        Me.Txt_DescuentoFin.Location = New System.Drawing.Point(884, 529)
+        Me.Txt_DescuentoFin.Name = "Txt_DescuentoFin"
+        Me.Txt_DescuentoFin.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_DescuentoFin.TabIndex = 1060
+        Me.Txt_DescuentoFin.Text = "0,00"
+        Me.Txt_DescuentoFin.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label10
+        '
+        Me.Label10.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label10.AutoSize = True
+        Me.Label10.BackColor = System.Drawing.Color.Transparent
+        Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label10.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label10.Location = New System.Drawing.Point(775, 554)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(79, 13)
+        Me.Label10.TabIndex = 1063
+        Me.Label10.Text = "Base Imponible"
+        Me.Label10.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Txt_BaseImponible
+        '
+        Me.Txt_BaseImponible.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_BaseImponible.BackColor = System.Drawing.Color.White
+        Me.Txt_BaseImponible.Enabled = False
+        Me.Txt_BaseImponible.Location = New System.Drawing.Point(884, 550)
+        Me.Txt_BaseImponible.Name = "Txt_BaseImponible"
+        Me.Txt_BaseImponible.ReadOnly = True
+        Me.Txt_BaseImponible.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_BaseImponible.TabIndex = 1062
+        Me.Txt_BaseImponible.Text = "0,00"
+        Me.Txt_BaseImponible.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label15
+        '
+        Me.Label15.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label15.AutoSize = True
+        Me.Label15.BackColor = System.Drawing.Color.Transparent
+        Me.Label15.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label15.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label15.Location = New System.Drawing.Point(775, 575)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(81, 13)
+        Me.Label15.TabIndex = 1065
+        Me.Label15.Text = "Impuestos (IVA)"
+        Me.Label15.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Txt_IVA
+        '
+        Me.Txt_IVA.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_IVA.BackColor = System.Drawing.Color.White
+        Me.Txt_IVA.Enabled = False
+        Me.Txt_IVA.Location = New System.Drawing.Point(884, 571)
+        Me.Txt_IVA.Name = "Txt_IVA"
+        Me.Txt_IVA.ReadOnly = True
+        Me.Txt_IVA.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_IVA.TabIndex = 1064
+        Me.Txt_IVA.Text = "0,00"
+        Me.Txt_IVA.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label16
+        '
+        Me.Label16.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label16.AutoSize = True
+        Me.Label16.BackColor = System.Drawing.Color.Transparent
+        Me.Label16.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label16.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label16.Location = New System.Drawing.Point(775, 512)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(48, 13)
+        Me.Label16.TabIndex = 1067
+        Me.Label16.Text = "SubTotal"
+        Me.Label16.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Txt_SubTotal
+        '
+        Me.Txt_SubTotal.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_SubTotal.BackColor = System.Drawing.Color.White
+        Me.Txt_SubTotal.Enabled = False
+        Me.Txt_SubTotal.Location = New System.Drawing.Point(884, 508)
+        Me.Txt_SubTotal.Name = "Txt_SubTotal"
+        Me.Txt_SubTotal.ReadOnly = True
+        Me.Txt_SubTotal.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_SubTotal.TabIndex = 1066
+        Me.Txt_SubTotal.Text = "0,00"
+        Me.Txt_SubTotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label17
+        '
+        Me.Label17.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label17.AutoSize = True
+        Me.Label17.BackColor = System.Drawing.Color.Transparent
+        Me.Label17.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label17.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label17.Location = New System.Drawing.Point(775, 596)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(40, 13)
+        Me.Label17.TabIndex = 1069
+        Me.Label17.Text = "Exento"
+        Me.Label17.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Txt_Exento
+        '
+        Me.Txt_Exento.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_Exento.BackColor = System.Drawing.Color.White
+        Me.Txt_Exento.Enabled = False
+        Me.Txt_Exento.Location = New System.Drawing.Point(884, 592)
+        Me.Txt_Exento.Name = "Txt_Exento"
+        Me.Txt_Exento.ReadOnly = True
+        Me.Txt_Exento.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_Exento.TabIndex = 1068
+        Me.Txt_Exento.Text = "0,00"
+        Me.Txt_Exento.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Txt_PorcDescFin
+        '
+        Me.Txt_PorcDescFin.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_PorcDescFin.BackColor = System.Drawing.Color.White
+        Me.Txt_PorcDescFin.Location = New System.Drawing.Point(846, 529)
+        Me.Txt_PorcDescFin.Name = "Txt_PorcDescFin"
+        Me.Txt_PorcDescFin.Size = New System.Drawing.Size(37, 20)
+        Me.Txt_PorcDescFin.TabIndex = 1070
+        Me.Txt_PorcDescFin.Text = "0,00"
+        Me.Txt_PorcDescFin.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'DP_FechaVencimeiento
+        '
+        Me.DP_FechaVencimeiento.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DP_FechaVencimeiento.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DP_FechaVencimeiento.Location = New System.Drawing.Point(657, 35)
+        Me.DP_FechaVencimeiento.Name = "DP_FechaVencimeiento"
+        Me.DP_FechaVencimeiento.Size = New System.Drawing.Size(121, 20)
+        Me.DP_FechaVencimeiento.TabIndex = 1071
+        Me.DP_FechaVencimeiento.Visible = False
+        '
+        'Label18
+        '
+        Me.Label18.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label18.AutoSize = True
+        Me.Label18.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label18.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label18.Location = New System.Drawing.Point(556, 37)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(96, 13)
+        Me.Label18.TabIndex = 1072
+        Me.Label18.Text = "Fecha Vencimiento"
+        Me.Label18.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label18.Visible = False
+        '
+        'Label19
+        '
+        Me.Label19.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label19.AutoSize = True
+        Me.Label19.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label19.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label19.Location = New System.Drawing.Point(790, 57)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(88, 13)
+        Me.Label19.TabIndex = 1074
+        Me.Label19.Text = "Fecha Recepción"
+        Me.Label19.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'DP_FechaRecepcion
+        '
+        Me.DP_FechaRecepcion.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DP_FechaRecepcion.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DP_FechaRecepcion.Location = New System.Drawing.Point(883, 54)
+        Me.DP_FechaRecepcion.Name = "DP_FechaRecepcion"
+        Me.DP_FechaRecepcion.Size = New System.Drawing.Size(121, 20)
+        Me.DP_FechaRecepcion.TabIndex = 1073
+        '
+        'Txt_Existencia
+        '
+        Me.Txt_Existencia.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_Existencia.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Txt_Existencia.Enabled = False
+        Me.Txt_Existencia.Location = New System.Drawing.Point(691, 167)
+        Me.Txt_Existencia.Name = "Txt_Existencia"
+        Me.Txt_Existencia.ReadOnly = True
+        Me.Txt_Existencia.Size = New System.Drawing.Size(48, 20)
+        Me.Txt_Existencia.TabIndex = 1075
+        Me.Txt_Existencia.Text = "0,00"
+        Me.Txt_Existencia.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Txt_Existencia.Visible = False
+        '
+        'Label22
+        '
+        Me.Label22.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label22.AutoSize = True
+        Me.Label22.BackColor = System.Drawing.Color.Transparent
+        Me.Label22.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label22.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label22.Location = New System.Drawing.Point(775, 617)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(54, 13)
+        Me.Label22.TabIndex = 1082
+        Me.Label22.Text = "Retención"
+        Me.Label22.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Txt_Retencion
+        '
+        Me.Txt_Retencion.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Txt_Retencion.BackColor = System.Drawing.Color.White
+        Me.Txt_Retencion.Enabled = False
+        Me.Txt_Retencion.Location = New System.Drawing.Point(884, 613)
+        Me.Txt_Retencion.Name = "Txt_Retencion"
+        Me.Txt_Retencion.ReadOnly = True
+        Me.Txt_Retencion.Size = New System.Drawing.Size(120, 20)
+        Me.Txt_Retencion.TabIndex = 1081
+        Me.Txt_Retencion.Text = "0,00"
+        Me.Txt_Retencion.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Cbo_TipoDoc
+        '
+        Me.Cbo_TipoDoc.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cbo_TipoDoc.FormattingEnabled = True
+        Me.Cbo_TipoDoc.Location = New System.Drawing.Point(102, 157)
+        Me.Cbo_TipoDoc.Margin = New System.Windows.Forms.Padding(2)
+        Me.Cbo_TipoDoc.Name = "Cbo_TipoDoc"
+        Me.Cbo_TipoDoc.Size = New System.Drawing.Size(120, 21)
+        Me.Cbo_TipoDoc.TabIndex = 1084
+        '
+        'Label20
+        '
+        Me.Label20.AutoSize = True
+        Me.Label20.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label20.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label20.Location = New System.Drawing.Point(8, 161)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(26, 13)
+        Me.Label20.TabIndex = 1083
+        Me.Label20.Text = "Tipo"
+        Me.Label20.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Frm_NotaCreditoDeProveedor
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(241, Byte), Integer), CType(CType(246, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(1008, 703)
+        Me.ContextMenuStrip = Me.ContextMenuPrincipal
+        Me.Controls.Add(Me.Cbo_TipoDoc)
+        Me.Controls.Add(Me.Label20)
+        Me.Controls.Add(Me.Label22)
+        Me.Controls.Add(Me.Txt_Retencion)
+        Me.Controls.Add(Me.Txt_Existencia)
+        Me.Controls.Add(Me.Label19)
+        Me.Controls.Add(Me.DP_FechaRecepcion)
+        Me.Controls.Add(Me.Label18)
+        Me.Controls.Add(Me.DP_FechaVencimeiento)
+        Me.Controls.Add(Me.Txt_PorcDescFin)
+        Me.Controls.Add(Me.Label17)
+        Me.Controls.Add(Me.Txt_Exento)
+        Me.Controls.Add(Me.Label16)
+        Me.Controls.Add(Me.Txt_SubTotal)
+        Me.Controls.Add(Me.Label15)
+        Me.Controls.Add(Me.Txt_IVA)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.Txt_BaseImponible)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.Txt_DescuentoFin)
+        Me.Controls.Add(Me.Txt_Referencia2)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.Mensaje)
+        Me.Controls.Add(Me.BindingNavigator1)
+        Me.Controls.Add(Me.Btn_BusquedaArticulo)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.txt_TPiezas)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label14)
+        Me.Controls.Add(Me.Label13)
+        Me.Controls.Add(Me.Txt_Costo)
+        Me.Controls.Add(Me.Txt_Cantidad)
+        Me.Controls.Add(Me.txt_descripcion)
+        Me.Controls.Add(Me.Label12)
+        Me.Controls.Add(Me.Txt_CodArticulo)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.ToolStrip3)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Txt_Total)
+        Me.Controls.Add(Me.Txt_comentario)
+        Me.Controls.Add(Me.Grd_Articulos)
+        Me.Controls.Add(Me.Txt_Tasa)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.Cmb_Moneda)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.DP_FechaContabilizacion)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Txt_Factura)
+        Me.Controls.Add(Me.Btn_BuscarFactura)
+        Me.Controls.Add(Me.lbl_NombreProveedor)
+        Me.Controls.Add(Me.Lbl_Almacen)
+        Me.Controls.Add(Me.Txt_CodAlmacen)
+        Me.Controls.Add(Me.Txt_CodProveedor)
+        Me.Controls.Add(Me.Btn_BucarAlmacen)
+        Me.Controls.Add(Me.Lbl_Sucursal)
+        Me.Controls.Add(Me.Txt_Referencia)
+        Me.Controls.Add(Me.Lbl_Referencia)
+        Me.Controls.Add(Me.Lbl_NomProvedor)
+        Me.Controls.Add(Me.Btn_Provedor)
+        Me.Controls.Add(Me.Txt_NumDocumento)
+        Me.Controls.Add(Me.Btn_BuscarNotaCreditoProveedor)
+        Me.Controls.Add(Me.Lbl_Codigo)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MinimumSize = New System.Drawing.Size(1024, 542)
+        Me.Name = "Frm_NotaCreditoDeProveedor"
+        Me.Text = "Nota de Crédito de Proveedor"
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        CType(Me.Grd_Articulos, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ToolStrip3.ResumeLayout(False)
+        Me.ToolStrip3.PerformLayout()
+        Me.ContextMenuPrincipal.ResumeLayout(False)
+        CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BindingNavigator1.ResumeLayout(False)
+        Me.BindingNavigator1.PerformLayout()
+        Me.Mensaje.ResumeLayout(False)
+        Me.Mensaje.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class

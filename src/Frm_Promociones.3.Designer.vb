@@ -1,0 +1,56 @@
+Partial Class Frm_Promociones
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Chk_diasTodos As System.Windows.Forms.CheckBox
+    Friend WithEvents Txt_MensajePromo As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpBx_AplicarDesc As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpBx_AplicarListaPrecioPorPagoUSD As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpBx_PorCadaUndPagarUnd As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpBx_PorCadaUndDescUnd As System.Windows.Forms.GroupBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Cbo_TipoPromo As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Txt_PrecioMax As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_PrecioMin As System.Windows.Forms.TextBox
+    Friend WithEvents Chk_EntrePrecios As System.Windows.Forms.CheckBox
+    Friend WithEvents Grp_Bx_Default As System.Windows.Forms.GroupBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Grp_UndPrecio As System.Windows.Forms.GroupBox
+    Friend WithEvents Btn_ListasPrecios As System.Windows.Forms.Button
+    Friend WithEvents Txt_ListasPrecio As System.Windows.Forms.TextBox
+    Friend WithEvents Chk_AplicaraListasPrecio As System.Windows.Forms.CheckBox
+    Friend WithEvents Btn_BuscarGrupoPromo As System.Windows.Forms.Button
+    Friend WithEvents Txt_GrupoPromo As System.Windows.Forms.TextBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Btn_CrearEditarGrupo As System.Windows.Forms.Button
+    Friend WithEvents Rd_Diferentes As System.Windows.Forms.RadioButton
+    Friend WithEvents Rd_Iguales As System.Windows.Forms.RadioButton
+    Friend WithEvents Rd_IgualesDiferentes As System.Windows.Forms.RadioButton
+    Friend WithEvents ToolStripLabel6 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Grd_SegunUndPorcDesc As System.Windows.Forms.DataGridView
+    Friend WithEvents TlStpSegunUndPorcDesc As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabel7 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Txt_SegunUnds As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel8 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Txt_SegunUndsPorcDesc As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_EliminaSegunUndsPorcDesc As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Grd_UndPrecio As System.Windows.Forms.DataGridView
+    Friend WithEvents TlStpUndPrecio As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabel5 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Txt_CantidadUndPrecio As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel9 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+End Class

@@ -1,0 +1,56 @@
+Partial Class Frm_Promociones
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Txt_PrecioUndPrecio As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_EliminarUndPrecio As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Txt_UndRestPromo As System.Windows.Forms.TextBox
+    Friend WithEvents Rd_Stocktotal As System.Windows.Forms.RadioButton
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Rd_StockEspecifico As System.Windows.Forms.RadioButton
+    Friend WithEvents txt_CantidadEnPromo As System.Windows.Forms.TextBox
+    Friend WithEvents Chk_PorExistencia As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_AgregarUndPrecio As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Btn_AgregarSegunUndsPorcDesc As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Chk_Fidelizacion As System.Windows.Forms.CheckBox
+    Friend WithEvents Lbl_ListaPrecio As System.Windows.Forms.Label
+    Friend WithEvents Lbl_aPartirDe As System.Windows.Forms.Label
+    Friend WithEvents Txt_CantidadListaPrecioPorPagoUSD As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Unidades As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents Btn_BuscarFidelizaciones As System.Windows.Forms.Button
+    Friend WithEvents Txt_Fidelizaciones As System.Windows.Forms.TextBox
+    Friend WithEvents Rb_FidelizacionesSeleccionadas As System.Windows.Forms.RadioButton
+    Friend WithEvents Rb_TodasFidelizaciones As System.Windows.Forms.RadioButton
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TP_Condiciones As System.Windows.Forms.TabPage
+    Friend WithEvents TP_Cliente As System.Windows.Forms.TabPage
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Btn_EliminarTipoCliente As System.Windows.Forms.Button
+    Friend WithEvents Btn_BuscarTipoCliente As System.Windows.Forms.Button
+    Friend WithEvents Txt_TipoCliente As System.Windows.Forms.TextBox
+    Friend WithEvents Chk_Cumpleanos As System.Windows.Forms.CheckBox
+    Friend WithEvents GrpBox_Cumpleanos As System.Windows.Forms.GroupBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents RB_IntervaloDiasCumple As System.Windows.Forms.RadioButton
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents RB_SoloDiaCumple As System.Windows.Forms.RadioButton
+    Friend WithEvents Txt_DiasDespuesCumple As System.Windows.Forms.TextBox
+    Friend WithEvents RB_MesCumple As System.Windows.Forms.RadioButton
+    Friend WithEvents Txt_DiasAntesCumple As System.Windows.Forms.TextBox
+    Friend WithEvents RB_SemanaCumple As System.Windows.Forms.RadioButton
+    Friend WithEvents GrpBx_AplicarListaPrecioEspecial As System.Windows.Forms.GroupBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Txt_CantidadListaPrecioEspecial As System.Windows.Forms.TextBox
+    Friend WithEvents GrpBx_PorFormaPago As System.Windows.Forms.GroupBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Btn_BurcarFormaPago As System.Windows.Forms.Button
+    Friend WithEvents Txt_FormasPago As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class Frm_RifasYSorteos
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TP_Condiciones As System.Windows.Forms.TabPage
+    Friend WithEvents TP_Cliente As System.Windows.Forms.TabPage
+    Friend WithEvents Chk_Cumpleanos As System.Windows.Forms.CheckBox
+    Friend WithEvents GrpBox_Cumpleanos As System.Windows.Forms.GroupBox
+    Friend WithEvents RB_IntervaloDiasCumple As System.Windows.Forms.RadioButton
+    Friend WithEvents RB_SoloDiaCumple As System.Windows.Forms.RadioButton
+    Friend WithEvents RB_MesCumple As System.Windows.Forms.RadioButton
+    Friend WithEvents RB_SemanaCumple As System.Windows.Forms.RadioButton
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Txt_DiasDespuesCumple As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_DiasAntesCumple As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Btn_EliminarTipoCliente As System.Windows.Forms.Button
+    Friend WithEvents Btn_BuscarTipoCliente As System.Windows.Forms.Button
+    Friend WithEvents Txt_TipoCliente As System.Windows.Forms.TextBox
+    Friend WithEvents GrpBx_SorteoTipo05 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Btn_BurcarFormaPagoGrpBx_SorteoTipo05 As System.Windows.Forms.Button
+    Friend WithEvents Txt_FormasPagoGrpBx_SorteoTipo05 As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_CargaMasivaSorteoTipo02 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents GrpBx_SorteoTipo06 As System.Windows.Forms.GroupBox
+    Friend WithEvents Grd_ArticulosSorteoTipo06 As System.Windows.Forms.DataGridView
+    Friend WithEvents TlStpSorteoTipo06 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabel14 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Txt_CodArticuloSorteoTipo06 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents Btn_BuscarArtSorteoTipo06 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel15 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Txt_DescArtSorteoTipo06 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator33 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel16 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator34 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Txt_CantidadSorteoTipo06 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel17 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Cbo_ArtOpcionalSorteoTipo06 As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator37 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_AgregarArtSorteoTipo06 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_EliminaArtSorteoTipo06 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator39 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator40 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_CargaMasivaSorteoTipo06 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Txt_TotalUsdSorteoTipo06 As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents GrpBx_SorteoTipo07 As System.Windows.Forms.GroupBox
+    Friend WithEvents Txt_TotalUsdSorteoTipo07 As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,56 @@
+Partial Class Principal
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents Label11 As System.Windows.Forms.Label
+    Private WithEvents Lbl_ArticulosVendidos As System.Windows.Forms.Label
+    Private WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Private WithEvents Label14 As System.Windows.Forms.Label
+    Private WithEvents Label15 As System.Windows.Forms.Label
+    Private WithEvents Lbl_CobrosUsd As System.Windows.Forms.Label
+    Private WithEvents Lbl_TotalCobroBs As System.Windows.Forms.Label
+    Private WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Private WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+    Private WithEvents Label18 As System.Windows.Forms.Label
+    Private WithEvents Lbl_TotalVentas As System.Windows.Forms.Label
+    Private WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Private WithEvents label8 As System.Windows.Forms.Label
+    Private WithEvents Lbl_CantidadOperaciones As System.Windows.Forms.Label
+    Private WithEvents pictureBox5 As System.Windows.Forms.PictureBox
+    Private WithEvents label6 As System.Windows.Forms.Label
+    Private WithEvents label4 As System.Windows.Forms.Label
+    Private WithEvents Lbl_CodArt_Mas_Vendido As System.Windows.Forms.Label
+    Private WithEvents Lbl_PiezasDevueltas As System.Windows.Forms.Label
+    Private WithEvents pictureBox4 As System.Windows.Forms.PictureBox
+    Private WithEvents pictureBox3 As System.Windows.Forms.PictureBox
+    Private WithEvents label2 As System.Windows.Forms.Label
+    Private WithEvents Lbl_PiezasVendidas As System.Windows.Forms.Label
+    Private WithEvents pictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Timer5 As System.Windows.Forms.Timer
+    Private WithEvents Lbl_MontoFacturaMasAlta As System.Windows.Forms.Label
+    Friend WithEvents Btn_ListadoAuditoriadeStock As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents Label3 As System.Windows.Forms.Label
+    Private WithEvents Lbl_CobrosTransf_Usd As System.Windows.Forms.Label
+    Private WithEvents Label1 As Label
+    Friend WithEvents Btn_CierresCaja As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_LibrodeVentas As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_LibrodeVentasDetallado As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_ListadoSobrantes As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn_Vueltos As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents Lbl_CobrosCOP As Label
+    Private WithEvents Label12 As Label
+    Friend WithEvents Btn_GestionBoveda As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_PasesaBoveda As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem55 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_MovimientosBoveda As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem60 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem56 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_GestionVales As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_EmisionVales As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_ConciliarVales As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_Combos As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_Promociones As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_RifasYSorteos As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_OpcionesGiftCards As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_RecargaGiftCards As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Btn_ActivacionGiftCards As DevComponents.DotNetBar.ButtonItem
+End Class
