@@ -652,7 +652,7 @@ Public Class Frm_CambioDePrecio
     End Function
 #Region "Cambios de Precios"
     Private Sub CambiarPrecioPorPorcentaje()
-        Show_Progress(msg_loading, 30, )
+        Show_Progress(msg_loading, 30)
         If grd_Datos.Rows.Count > 0 Then
             ' Only rows present in the grid are read. When a filter DataView is bound, marked rows
             ' hidden by the filter are left untouched.
@@ -698,7 +698,7 @@ Public Class Frm_CambioDePrecio
         End If
     End Sub
     Private Sub CambiarPrecioPorPrecio()
-        Show_Progress(msg_loading, 30, )
+        Show_Progress(msg_loading, 30)
         ' Marca starts at "1" and turns "0" once any marked row is processed. The caller reads it
         ' afterwards to tell the user that no rows were marked.
         Marca = "1"
@@ -746,7 +746,7 @@ Public Class Frm_CambioDePrecio
         End If
     End Sub
     Private Sub CambiarPrecioPorMargenGanancia()
-        Show_Progress(msg_loading, 30, )
+        Show_Progress(msg_loading, 30)
         If grd_Datos.Rows.Count > 0 Then
             Dim rows = grd_Datos.Rows.OfType(Of DataGridViewRow) _
             .Where(Function(Row) Row.Cells("Checked").Value = True) _
@@ -793,7 +793,7 @@ Public Class Frm_CambioDePrecio
         End If
     End Sub
     Private Sub AceptarCambios()
-        Show_Progress(msg_loading, 30, )
+        Show_Progress(msg_loading, 30)
         If grd_Datos.Rows.Count > 0 Then
             For i As Integer = 0 To grd_Datos.Rows.Count - 1 Step 1
                 ' This turns marked rows into Modified rows without changing any price.
@@ -1033,7 +1033,7 @@ Public Class Frm_CambioDePrecio
     ''' </summary>
     Private Sub cmb_ListaPrecio_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cmb_ListaPrecio.SelectionChangeCommitted
         If cmb_ListaPrecio.SelectedIndex > -1 Then
-            Show_Progress(msg_loading, 30, )
+            Show_Progress(msg_loading, 30)
             BuscarArticulosAll()
             If ds_Articulos.Tables.Count > 0 Then
 

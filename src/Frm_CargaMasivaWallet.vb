@@ -343,7 +343,7 @@ Public Class Frm_CargaMasivaWallet
             If Len(Trim(DrWallet("CodWallet"))) = 0 Then
                 Dim Serial As String
                 Do
-                    Serial = GenerarSerialWallet()
+                    Serial = CodeBars.GenerarSerialWallet()
                 Loop While Ws.GetWalletVerifyExists(Serial)
                 'Graba el Código
                 DrWallet("CodWallet") = Serial

@@ -4,7 +4,7 @@ Public Class Frm_MaestroCampoAdicional5
     Dim Datos As New System.Data.DataSet
 
     Const IdAdicional As Integer = 5
-    Dim InfoCampo As New ConfigCamposAdicionales
+    Dim InfoCampo As New ConfiguracionPOS.ConfigCamposAdicionales
 
     Private Sub Frm_MaestroCampoAdicional1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try

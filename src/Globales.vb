@@ -20,6 +20,14 @@ Imports Newtonsoft
 
 Module Globales
 
+    ''' <summary>
+    ''' Kinds for a form's MensajeLocal: Advertencia (1) shows the bar on red and Exito (2) on green.
+    ''' </summary>
+    Friend Enum TipoMensaje
+        Advertencia = 1
+        Exito = 2
+    End Enum
+
     Friend TipoForm, ResultadoAuditoria As String
     Friend ModificaPermisos As Boolean
     Private ReadOnly CERRAR_SPLASH_SIGNAL As String = My.Application.Info.DirectoryPath & "\Slash_Finished.sig"
@@ -29,8 +37,8 @@ Module Globales
     Public Declare Function SetWindowLong Lib "user32" Alias "SetWindowLongA" (ByVal Wo As IntPtr, ByVal Ni As Integer, ByVal NK As Integer) As Integer
 
     Friend Ws As New Servicio.BACKOFFICEWS
-    Friend ConfigPOS As New NORVALOR.Entidades.ConfiguracionPOS
-    Friend ConfigEmpresa As New NORVALOR.Entidades.Empresa
+    Friend ConfigPOS As New ConfiguracionPOS
+    Friend ConfigEmpresa As New Empresa
 
 
     Friend Autorizado As Boolean = False

@@ -43,7 +43,7 @@ Partial Public Class Principal
                 For Each p As String In posibles
                     ' If two fields share a CodigoCampo, only the first active, linked one sets
                     ' the caption.
-                    Dim campo As ConfigCamposAdicionales = Globales.ConfigPOS.CamposAdicionales.FirstOrDefault(Function(c) c.Activo AndAlso c.VinculadoATabla AndAlso c.CodigoCampo = p)
+                    Dim campo As ConfiguracionPOS.ConfigCamposAdicionales = Globales.ConfigPOS.CamposAdicionales.FirstOrDefault(Function(c) c.Activo AndAlso c.VinculadoATabla AndAlso c.CodigoCampo = p)
                     If campo IsNot Nothing Then
                         ' Submenu items are matched by Tag, so each item's Tag must equal the
                         ' CodigoCampo of the field it opens.

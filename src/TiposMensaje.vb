@@ -1,0 +1,29 @@
+''' <summary>
+''' Message kinds the forms pass to their own MensajeLocal(Mensaje, Tipo As Integer). Each value is
+''' the number that form's Select Case turns into a colour: 1 shows the bar on red and 2 on green.
+''' </summary>
+Public Enum TIPO_MSJ
+    ALERTA = 1
+    EXITO = 2
+End Enum
+
+Public Enum TipoMsg
+    Err = 1
+    Confirm = 2
+End Enum
+
+Public Enum Tipo_Mensaje
+    Falla = 1
+    Correcto = 2
+End Enum
+
+''' <summary>
+''' Danger is red and Ok green. Warning (3) is the yellow bar some forms show; Info (4) has no case
+''' of its own, so it leaves the bar as it is.
+''' </summary>
+Public Enum TipoAlerta
+    Danger = 1
+    Ok = 2
+    Warning = 3
+    Info = 4
+End Enum
