@@ -185,7 +185,7 @@ Public Class Frm_ListaFactDescuento
         DateDesde.Focus()
         DateHasta.Focus()
         If DateDesde.Value > DateHasta.Value Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", TipoMsg.Err)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 16)
             Return False
         Else
             sFechaDesde = DateDesde.Value.ToString("yyyy-MM-dd")
