@@ -242,4 +242,13 @@ Partial Public Class Frm_ArqueoCaja
     End Sub
 
 
+    ''' <summary>
+    ''' Turns an amount in bolívars (text or number) into the currency of TasaCambio, as the
+    ''' CIERRE rows hold it: 3,650 at a rate of 36.5 gives 100, and a rate of 1 keeps the amount.
+    ''' CDec throws on an empty or non-numeric text, and a zero rate throws DivideByZeroException.
+    ''' </summary>
+    Private Function ConvertSaleAmount(texto As Object, TasaCambio As Decimal) As Decimal
+        Return CDec(texto) / TasaCambio
+    End Function
+
 End Class

@@ -206,4 +206,20 @@ Partial Public Class Frm_ArqueoCaja
     End Sub
 
 
+    ''' <summary>
+    ''' Converts a bolívar total from row 0 into the row's currency. Bs keeps the value, USD and
+    ''' EUR divide by their own rate (400 Bs at 40 give 10), and COP goes through the dollar:
+    ''' 1,000 Bs / TasaUsd 40 * TasaPesos 4000 give 100,000. A zero rate throws
+    ''' DivideByZeroException.
+    ''' </summary>
+    Private Function CalcularValor(value As Object, TasaCambio As Decimal, Moneda As String) As Decimal
+        If Moneda = "Bs" Then
+            Return CDec(value)
+        ElseIf Moneda = "COP" Then
+            Return (CDec(value) / Globales.ConfigPOS.TasaCambio.TasaUsd) * TasaCambio
+        Else
+            Return CDec(value) / TasaCambio
+        End If
+    End Function
+
 End Class

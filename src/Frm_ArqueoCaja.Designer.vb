@@ -40,6 +40,7 @@ Partial Class Frm_ArqueoCaja
         Me.Lbl_Dolares = New System.Windows.Forms.Label()
         Me.Txt_Dolares = New System.Windows.Forms.TextBox()
         Me.Label29 = New System.Windows.Forms.Label()
+        Me.Label28 = New System.Windows.Forms.Label()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.txt_nc1 = New System.Windows.Forms.TextBox()
         Me.Txt_TransferenciaUSD1 = New System.Windows.Forms.TextBox()
