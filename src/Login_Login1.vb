@@ -80,7 +80,8 @@ Public Class Login_Login1
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub Login_Login_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Me.Region = Region.FromHrgn(CreateRoundRectRgn(0, 0, Me.Width - 2, Me.Height - 2, 20, 20))
+        ' gdi32 is a Windows DLL: where it can't be had, the window keeps its square corners.
+        Try : Me.Region = Region.FromHrgn(CreateRoundRectRgn(0, 0, Me.Width - 2, Me.Height - 2, 20, 20)) : Catch : End Try
         Call CargarLogo()
         Call carga_inicial() ''Carga inicial de parametros
         Txt_Pass.Focus()

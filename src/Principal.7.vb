@@ -20,10 +20,6 @@ Imports Bunifu
 Partial Public Class Principal
     Inherits System.Windows.Forms.Form
 
-    <DllImport("user32.dll", EntryPoint:="GetLastInputInfo")>
-    Private Shared Function GetLastInputInfo(ByRef rLI As LastInput) As Boolean
-    End Function
-
 #Region "Campos Adicionales"
     Private Sub ActivarMaestrosCamposAdicionales()
         ' The parent menu shows only when at least one additional field is both active and linked
