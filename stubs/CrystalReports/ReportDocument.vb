@@ -80,7 +80,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
             If _exportOptions.ExportDestinationType <> ExportDestinationType.DiskFile OrElse destino Is Nothing OrElse String.IsNullOrEmpty(destino.DiskFileName) Then
                 Throw New InvalidOperationException("Export needs a disk file destination with a file name.")
             End If
-            File.WriteAllText(destino.DiskFileName, ToText(), Encoding.UTF8)
+            File.WriteAllText(destino.DiskFileName, ToText(), New UTF8Encoding(False))
         End Sub
 
         ''' <summary>Sends the report's content to the printer named in PrintOptions, once per copy.</summary>

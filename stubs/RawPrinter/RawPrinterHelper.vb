@@ -11,7 +11,7 @@ Public Class RawPrinterHelper
     ''' <summary>Sends the text as one raw job to the named printer: appends it to that printer's spool file.</summary>
     Public Shared Function SendStringToPrinter(ByVal szPrinterName As String, ByVal szString As String) As Boolean
         Try
-            File.AppendAllText(SpoolFile(szPrinterName), szString, Encoding.UTF8)
+            File.AppendAllText(SpoolFile(szPrinterName), szString, New UTF8Encoding(False))
             Return True
         Catch ex As Exception
             Return False
@@ -19,7 +19,7 @@ Public Class RawPrinterHelper
     End Function
 
     ''' <summary>The spool file of a printer: its name with characters a file name can't hold made "_".</summary>
-    Public Shared Function SpoolFile(ByVal printerName As String) As String
+    Private Shared Function SpoolFile(ByVal printerName As String) As String
         Dim folder As String = Environment.GetEnvironmentVariable("BELRINIA_SPOOL")
         If String.IsNullOrEmpty(folder) Then folder = Path.Combine(Path.GetTempPath(), "belrinia-spool")
         Directory.CreateDirectory(folder)

@@ -26,7 +26,7 @@ Namespace InterconectadosLib
             Directory.CreateDirectory(folder)
             File.AppendAllText(Path.Combine(folder, "sms.txt"),
                                String.Format("{0:yyyy-MM-dd HH:mm:ss}" & vbTab & "{1}" & vbTab & "{2}" & vbTab & "{3}" & Environment.NewLine, DateTime.Now, _usuario, cel, texto),
-                               Encoding.UTF8)
+                               New UTF8Encoding(False))
             _enviados += 1
             res = "Mensaje registrado"
             Return True
