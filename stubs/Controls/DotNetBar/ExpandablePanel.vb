@@ -102,11 +102,17 @@ Namespace DevComponents.DotNetBar
             MyBase.OnPaint(e)
             Dim title As Rectangle = TitleBounds
             e.Graphics.FillRectangle(SystemBrushes.ControlDark, title)
-            Dim glyph As String = If(_expanded, "-", "+")
+            Dim caption As String = If(_expanded, "- ", "+ ") & _titleText
             Using format As New StringFormat()
                 format.LineAlignment = StringAlignment.Center
-                If title.Height > title.Width Then format.FormatFlags = StringFormatFlags.DirectionVertical
-                e.Graphics.DrawString(glyph & " " & _titleText, Font, SystemBrushes.ControlLightLight, title, format)
+                If title.Height > title.Width Then
+                    ' A collapsed side strip: the caption runs down the strip.
+                    e.Graphics.TranslateTransform(title.Width, 0)
+                    e.Graphics.RotateTransform(90)
+                    title = New Rectangle(0, 0, title.Height, title.Width)
+                End If
+                e.Graphics.DrawString(caption, Font, SystemBrushes.ControlLightLight, title, format)
+                e.Graphics.ResetTransform()
             End Using
         End Sub
 
