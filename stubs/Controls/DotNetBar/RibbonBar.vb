@@ -49,6 +49,9 @@ Namespace DevComponents.DotNetBar
             Next
             strip.ImageScalingSize = imageSize
             strip.ResumeLayout()
+            ' A bar is at least as wide as its row of buttons, so none of them hides in the overflow.
+            Dim needed As Integer = strip.GetPreferredSize(Size.Empty).Width + Width - ClientSize.Width
+            If needed > Width Then Width = needed
             built = True
         End Sub
     End Class
