@@ -2,9 +2,8 @@
 ' RoundRectangleShapeDescriptor): styling only, so each property just holds the value it is given.
 Namespace DevComponents.DotNetBar
 
-    ' A colour given either directly or as a part of the colour scheme.
+    ' A colour given as a part of the colour scheme.
     Public Class ColorEx
-        Public Property Color As Color = Color.Empty
         Public Property ColorSchemePart As eColorSchemePart
     End Class
 
