@@ -1,6 +1,7 @@
 ' Stands in for DevComponents DotNetBar's ButtonItem: a button in a ribbon bar or an entry of a
-' drop-down, showing its text and image; its sub-items open as a drop-down. The colour, shape,
-' padding and popup-side members only hold their value.
+' drop-down, showing its text and image; its sub-items open as a drop-down. ImageFixedSize sizes the
+' images of a bar; the colour, style, shape, padding, popup-side and accessibility members only hold
+' their value.
 Namespace DevComponents.DotNetBar
 
     Public Class ButtonItem

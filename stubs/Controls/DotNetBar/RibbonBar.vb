@@ -13,7 +13,6 @@ Namespace DevComponents.DotNetBar
             Items = New SubItemsCollection(AddressOf ItemsChanged)
             strip.Dock = DockStyle.Fill
             strip.GripStyle = ToolStripGripStyle.Hidden
-            strip.CanOverflow = True
             Controls.Add(strip)
         End Sub
 

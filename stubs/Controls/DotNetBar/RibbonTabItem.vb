@@ -1,6 +1,6 @@
 ' Stands in for DevComponents DotNetBar's RibbonTabItem: one tab of a RibbonControl, shown as a button in
-' the ribbon's tab strip; checking or clicking it shows its Panel. Colour, font and customisation
-' members only hold their value.
+' the ribbon's tab strip (in bold with FontBold); checking or clicking it shows its Panel. Colour, style and
+' customisation members only hold their value.
 Namespace DevComponents.DotNetBar
 
     Public Class RibbonTabItem
