@@ -21,7 +21,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
     ''' are Private.
     ''' </summary>
     Public DatosNotaCreditoProveedor As New DataSet
-    Dim DatosFactProveedor As New DataSet
+    Friend DatosFactProveedor As New DataSet
     Public ds_Articulo As New DataSet
     Dim ds_DatosSucursal As New DataSet
     Dim ds_Almacen As New DataSet
