@@ -1038,6 +1038,28 @@ Partial Public Class ReportsLaunch
                     CRTar.ReportSource = CRDocument
                     CRTar.Refresh()
 
+                Case "Listado Existencias Global"
+                    CRDocument.Load(RutaArchivos & "Listado_ExistenciasGlobal.rpt")
+                    CRDocument.SetParameterValue("Compañia", "")
+                    CRDocument.SetParameterValue("Rif", "")
+                    CRDocument.SetParameterValue("Direccion", "")
+                    CRDocument.SetParameterValue("Telefono", "")
+                    CRDocument.SetParameterValue("Web", "")
+                    CRDocument.SetParameterValue("Correo", "")
+                    CRDocument.SetParameterValue("Usuario", "")
+                    CRDocument.SetParameterValue("RutaLogo", "")
+                    CRDocument.SetDataSource(Data_Reporte)
+                    CRDocument.SetParameterValue("Compañia", ConfigEmpresa.Compañia)
+                    CRDocument.SetParameterValue("Rif", ConfigEmpresa.Rif)
+                    CRDocument.SetParameterValue("Direccion", ConfigEmpresa.Direccion)
+                    CRDocument.SetParameterValue("Telefono", ConfigEmpresa.Telefono1)
+                    CRDocument.SetParameterValue("Web", ConfigEmpresa.Web)
+                    CRDocument.SetParameterValue("Correo", ConfigEmpresa.Correo)
+                    CRDocument.SetParameterValue("Usuario", Usuario)
+                    CRDocument.SetParameterValue("RutaLogo", RutaArchivos & ConfigPOS.LogoReportes)
+                    CRTar.ReportSource = CRDocument
+                    CRTar.Refresh()
+
                 Case "Listado Precios"
                     CRDocument.Load(RutaArchivos & "Listado Precios.rpt")
                     CRDocument.SetParameterValue("Compañia", "")
