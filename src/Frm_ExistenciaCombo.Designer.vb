@@ -32,16 +32,6 @@ Partial Class Frm_ExistenciaCombo
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.Btn_Buscar = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
-        Me.Label1 = New System.Windows.Forms.Label()
-        Me.Txt_CodCombo = New System.Windows.Forms.TextBox()
-        Me.Txt_NombreCombo = New System.Windows.Forms.TextBox()
-        Me.Label2 = New System.Windows.Forms.Label()
-        Me.Txt_ExistenciaActual = New System.Windows.Forms.TextBox()
-        Me.Label3 = New System.Windows.Forms.Label()
-        Me.Txt_Cantidad = New System.Windows.Forms.TextBox()
-        Me.Grd_Combos = New System.Windows.Forms.DataGridView()
-        Me.Mensaje = New System.Windows.Forms.StatusStrip()
-        Me.Etiqueta = New System.Windows.Forms.ToolStripStatusLabel()
         Me.BindingNavigator1 = New System.Windows.Forms.BindingNavigator(Me.components)
         Me.BindingNavigatorSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
@@ -52,12 +42,22 @@ Partial Class Frm_ExistenciaCombo
         Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripLabel4 = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Txt_CodCombo = New System.Windows.Forms.TextBox()
+        Me.Txt_NombreCombo = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Txt_ExistenciaActual = New System.Windows.Forms.TextBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Txt_Cantidad = New System.Windows.Forms.TextBox()
+        Me.Grd_Combos = New System.Windows.Forms.DataGridView()
+        Me.Mensaje = New System.Windows.Forms.StatusStrip()
+        Me.Etiqueta = New System.Windows.Forms.ToolStripStatusLabel()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.ToolStrip1.SuspendLayout()
-        CType(Me.Grd_Combos, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.Mensaje.SuspendLayout()
         CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BindingNavigator1.SuspendLayout()
+        CType(Me.Grd_Combos, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Mensaje.SuspendLayout()
         Me.SuspendLayout()
         '
         'ToolStrip1
@@ -118,123 +118,6 @@ Partial Class Frm_ExistenciaCombo
         Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
         Me.ToolStripSeparator4.Size = New System.Drawing.Size(6, 27)
         '
-        'Label1
-        '
-        Me.Label1.AutoSize = True
-        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
-        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Label1.Location = New System.Drawing.Point(10, 42)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(61, 13)
-        Me.Label1.TabIndex = 1
-        Me.Label1.Text = "Cod. Combo"
-        '
-        'Txt_CodCombo
-        '
-        Me.Txt_CodCombo.BackColor = System.Drawing.Color.White
-        Me.Txt_CodCombo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Txt_CodCombo.Location = New System.Drawing.Point(100, 39)
-        Me.Txt_CodCombo.MaxLength = 255
-        Me.Txt_CodCombo.Name = "Txt_CodCombo"
-        Me.Txt_CodCombo.Size = New System.Drawing.Size(134, 22)
-        Me.Txt_CodCombo.TabIndex = 2
-        '
-        'Txt_NombreCombo
-        '
-        Me.Txt_NombreCombo.BackColor = System.Drawing.Color.White
-        Me.Txt_NombreCombo.Enabled = False
-        Me.Txt_NombreCombo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Txt_NombreCombo.Location = New System.Drawing.Point(240, 39)
-        Me.Txt_NombreCombo.MaxLength = 255
-        Me.Txt_NombreCombo.Name = "Txt_NombreCombo"
-        Me.Txt_NombreCombo.ReadOnly = True
-        Me.Txt_NombreCombo.Size = New System.Drawing.Size(350, 22)
-        Me.Txt_NombreCombo.TabIndex = 3
-        '
-        'Label2
-        '
-        Me.Label2.AutoSize = True
-        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
-        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Label2.Location = New System.Drawing.Point(10, 65)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(84, 13)
-        Me.Label2.TabIndex = 4
-        Me.Label2.Text = "Existencia actual"
-        '
-        'Txt_ExistenciaActual
-        '
-        Me.Txt_ExistenciaActual.BackColor = System.Drawing.Color.White
-        Me.Txt_ExistenciaActual.Enabled = False
-        Me.Txt_ExistenciaActual.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Txt_ExistenciaActual.Location = New System.Drawing.Point(100, 62)
-        Me.Txt_ExistenciaActual.MaxLength = 255
-        Me.Txt_ExistenciaActual.Name = "Txt_ExistenciaActual"
-        Me.Txt_ExistenciaActual.ReadOnly = True
-        Me.Txt_ExistenciaActual.Size = New System.Drawing.Size(134, 22)
-        Me.Txt_ExistenciaActual.TabIndex = 5
-        Me.Txt_ExistenciaActual.Text = "0,00"
-        Me.Txt_ExistenciaActual.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        '
-        'Label3
-        '
-        Me.Label3.AutoSize = True
-        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
-        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Label3.Location = New System.Drawing.Point(10, 88)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(86, 13)
-        Me.Label3.TabIndex = 6
-        Me.Label3.Text = "Nueva existencia"
-        '
-        'Txt_Cantidad
-        '
-        Me.Txt_Cantidad.BackColor = System.Drawing.Color.White
-        Me.Txt_Cantidad.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Txt_Cantidad.Location = New System.Drawing.Point(100, 85)
-        Me.Txt_Cantidad.MaxLength = 255
-        Me.Txt_Cantidad.Name = "Txt_Cantidad"
-        Me.Txt_Cantidad.Size = New System.Drawing.Size(134, 22)
-        Me.Txt_Cantidad.TabIndex = 7
-        Me.Txt_Cantidad.Text = "0,00"
-        Me.Txt_Cantidad.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        '
-        'Grd_Combos
-        '
-        Me.Grd_Combos.AllowUserToAddRows = False
-        Me.Grd_Combos.AllowUserToDeleteRows = False
-        Me.Grd_Combos.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-            Or System.Windows.Forms.AnchorStyles.Left) _
-            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Grd_Combos.BackgroundColor = System.Drawing.Color.White
-        Me.Grd_Combos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.Grd_Combos.Location = New System.Drawing.Point(0, 115)
-        Me.Grd_Combos.MultiSelect = False
-        Me.Grd_Combos.Name = "Grd_Combos"
-        Me.Grd_Combos.ReadOnly = True
-        Me.Grd_Combos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.Grd_Combos.Size = New System.Drawing.Size(600, 288)
-        Me.Grd_Combos.TabIndex = 8
-        '
-        'Mensaje
-        '
-        Me.Mensaje.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Etiqueta})
-        Me.Mensaje.BackColor = System.Drawing.SystemColors.MenuBar
-        Me.Mensaje.ImageScalingSize = New System.Drawing.Size(20, 20)
-        Me.Mensaje.Location = New System.Drawing.Point(0, 406)
-        Me.Mensaje.Name = "Mensaje"
-        Me.Mensaje.Size = New System.Drawing.Size(600, 22)
-        Me.Mensaje.TabIndex = 9
-        Me.Mensaje.Text = "StatusStrip2"
-        Me.Mensaje.Visible = False
-        '
-        'Etiqueta
-        '
-        Me.Etiqueta.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Etiqueta.Name = "Etiqueta"
-        Me.Etiqueta.Size = New System.Drawing.Size(119, 17)
-        Me.Etiqueta.Text = "ToolStripStatusLabel8"
-        '
         'BindingNavigator1
         '
         Me.BindingNavigator1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorSeparator, Me.ToolStripLabel1, Me.ToolStripSeparator5, Me.ToolStripLabel2, Me.ToolStripSeparator6, Me.ToolStripLabel3, Me.ToolStripSeparator7, Me.ToolStripLabel4, Me.ToolStripSeparator8})
@@ -251,7 +134,7 @@ Partial Class Frm_ExistenciaCombo
         Me.BindingNavigator1.Name = "BindingNavigator1"
         Me.BindingNavigator1.PositionItem = Nothing
         Me.BindingNavigator1.Size = New System.Drawing.Size(600, 25)
-        Me.BindingNavigator1.TabIndex = 10
+        Me.BindingNavigator1.TabIndex = 1
         Me.BindingNavigator1.Text = "BindingNavigator1"
         '
         'BindingNavigatorSeparator
@@ -311,6 +194,123 @@ Partial Class Frm_ExistenciaCombo
         Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
         Me.ToolStripSeparator8.Size = New System.Drawing.Size(6, 25)
         '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label1.Location = New System.Drawing.Point(10, 42)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(61, 13)
+        Me.Label1.TabIndex = 2
+        Me.Label1.Text = "Cod. Combo"
+        '
+        'Txt_CodCombo
+        '
+        Me.Txt_CodCombo.BackColor = System.Drawing.Color.White
+        Me.Txt_CodCombo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_CodCombo.Location = New System.Drawing.Point(100, 39)
+        Me.Txt_CodCombo.MaxLength = 255
+        Me.Txt_CodCombo.Name = "Txt_CodCombo"
+        Me.Txt_CodCombo.Size = New System.Drawing.Size(134, 22)
+        Me.Txt_CodCombo.TabIndex = 3
+        '
+        'Txt_NombreCombo
+        '
+        Me.Txt_NombreCombo.BackColor = System.Drawing.Color.White
+        Me.Txt_NombreCombo.Enabled = False
+        Me.Txt_NombreCombo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_NombreCombo.Location = New System.Drawing.Point(240, 39)
+        Me.Txt_NombreCombo.MaxLength = 255
+        Me.Txt_NombreCombo.Name = "Txt_NombreCombo"
+        Me.Txt_NombreCombo.ReadOnly = True
+        Me.Txt_NombreCombo.Size = New System.Drawing.Size(350, 22)
+        Me.Txt_NombreCombo.TabIndex = 4
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label2.Location = New System.Drawing.Point(10, 65)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(84, 13)
+        Me.Label2.TabIndex = 5
+        Me.Label2.Text = "Existencia actual"
+        '
+        'Txt_ExistenciaActual
+        '
+        Me.Txt_ExistenciaActual.BackColor = System.Drawing.Color.White
+        Me.Txt_ExistenciaActual.Enabled = False
+        Me.Txt_ExistenciaActual.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_ExistenciaActual.Location = New System.Drawing.Point(100, 62)
+        Me.Txt_ExistenciaActual.MaxLength = 255
+        Me.Txt_ExistenciaActual.Name = "Txt_ExistenciaActual"
+        Me.Txt_ExistenciaActual.ReadOnly = True
+        Me.Txt_ExistenciaActual.Size = New System.Drawing.Size(134, 22)
+        Me.Txt_ExistenciaActual.TabIndex = 6
+        Me.Txt_ExistenciaActual.Text = "0,00"
+        Me.Txt_ExistenciaActual.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label3.Location = New System.Drawing.Point(10, 88)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(86, 13)
+        Me.Label3.TabIndex = 7
+        Me.Label3.Text = "Nueva existencia"
+        '
+        'Txt_Cantidad
+        '
+        Me.Txt_Cantidad.BackColor = System.Drawing.Color.White
+        Me.Txt_Cantidad.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_Cantidad.Location = New System.Drawing.Point(100, 85)
+        Me.Txt_Cantidad.MaxLength = 255
+        Me.Txt_Cantidad.Name = "Txt_Cantidad"
+        Me.Txt_Cantidad.Size = New System.Drawing.Size(134, 22)
+        Me.Txt_Cantidad.TabIndex = 8
+        Me.Txt_Cantidad.Text = "0,00"
+        Me.Txt_Cantidad.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Grd_Combos
+        '
+        Me.Grd_Combos.AllowUserToAddRows = False
+        Me.Grd_Combos.AllowUserToDeleteRows = False
+        Me.Grd_Combos.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Grd_Combos.BackgroundColor = System.Drawing.Color.White
+        Me.Grd_Combos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Grd_Combos.Location = New System.Drawing.Point(0, 115)
+        Me.Grd_Combos.MultiSelect = False
+        Me.Grd_Combos.Name = "Grd_Combos"
+        Me.Grd_Combos.ReadOnly = True
+        Me.Grd_Combos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.Grd_Combos.Size = New System.Drawing.Size(600, 288)
+        Me.Grd_Combos.TabIndex = 9
+        '
+        'Mensaje
+        '
+        Me.Mensaje.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Etiqueta})
+        Me.Mensaje.BackColor = System.Drawing.SystemColors.MenuBar
+        Me.Mensaje.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.Mensaje.Location = New System.Drawing.Point(0, 406)
+        Me.Mensaje.Name = "Mensaje"
+        Me.Mensaje.Size = New System.Drawing.Size(600, 22)
+        Me.Mensaje.TabIndex = 10
+        Me.Mensaje.Text = "StatusStrip2"
+        Me.Mensaje.Visible = False
+        '
+        'Etiqueta
+        '
+        Me.Etiqueta.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Etiqueta.Name = "Etiqueta"
+        Me.Etiqueta.Size = New System.Drawing.Size(119, 17)
+        Me.Etiqueta.Text = "ToolStripStatusLabel8"
+        '
         'Timer1
         '
         '
@@ -320,7 +320,6 @@ Partial Class Frm_ExistenciaCombo
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(241, Byte), Integer), CType(CType(246, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(600, 453)
-        Me.Controls.Add(Me.BindingNavigator1)
         Me.Controls.Add(Me.Mensaje)
         Me.Controls.Add(Me.Grd_Combos)
         Me.Controls.Add(Me.Txt_Cantidad)
@@ -330,6 +329,7 @@ Partial Class Frm_ExistenciaCombo
         Me.Controls.Add(Me.Txt_NombreCombo)
         Me.Controls.Add(Me.Txt_CodCombo)
         Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.BindingNavigator1)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.KeyPreview = True
@@ -337,12 +337,12 @@ Partial Class Frm_ExistenciaCombo
         Me.Text = "Existencia de Combos"
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()
-        CType(Me.Grd_Combos, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.Mensaje.ResumeLayout(False)
-        Me.Mensaje.PerformLayout()
         CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.BindingNavigator1.ResumeLayout(False)
         Me.BindingNavigator1.PerformLayout()
+        CType(Me.Grd_Combos, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Mensaje.ResumeLayout(False)
+        Me.Mensaje.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -355,16 +355,6 @@ Partial Class Frm_ExistenciaCombo
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Btn_Buscar As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Txt_CodCombo As System.Windows.Forms.TextBox
-    Friend WithEvents Txt_NombreCombo As System.Windows.Forms.TextBox
-    Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents Txt_ExistenciaActual As System.Windows.Forms.TextBox
-    Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents Txt_Cantidad As System.Windows.Forms.TextBox
-    Friend WithEvents Grd_Combos As System.Windows.Forms.DataGridView
-    Friend WithEvents Mensaje As System.Windows.Forms.StatusStrip
-    Friend WithEvents Etiqueta As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents BindingNavigator1 As System.Windows.Forms.BindingNavigator
     Friend WithEvents BindingNavigatorSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
@@ -375,5 +365,15 @@ Partial Class Frm_ExistenciaCombo
     Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripLabel4 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Txt_CodCombo As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_NombreCombo As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_ExistenciaActual As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Cantidad As System.Windows.Forms.TextBox
+    Friend WithEvents Grd_Combos As System.Windows.Forms.DataGridView
+    Friend WithEvents Mensaje As System.Windows.Forms.StatusStrip
+    Friend WithEvents Etiqueta As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
 End Class

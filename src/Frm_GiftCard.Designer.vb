@@ -34,6 +34,16 @@ Partial Class Frm_GiftCard
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
         Me.Btn_CargaMasiva = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator9 = New System.Windows.Forms.ToolStripSeparator()
+        Me.BindingNavigator1 = New System.Windows.Forms.BindingNavigator(Me.components)
+        Me.BindingNavigatorSeparator = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel2 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel3 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel4 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
         Me.Lbl_Tarjeta = New System.Windows.Forms.Label()
         Me.Txt_CodTarjeta = New System.Windows.Forms.TextBox()
         Me.Btn_BuscarTarjeta = New System.Windows.Forms.Button()
@@ -56,22 +66,12 @@ Partial Class Frm_GiftCard
         Me.Dt_FechaHasta = New System.Windows.Forms.DateTimePicker()
         Me.Mensaje = New System.Windows.Forms.StatusStrip()
         Me.Etiqueta = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.BindingNavigator1 = New System.Windows.Forms.BindingNavigator(Me.components)
-        Me.BindingNavigatorSeparator = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
-        Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripLabel2 = New System.Windows.Forms.ToolStripLabel()
-        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripLabel3 = New System.Windows.Forms.ToolStripLabel()
-        Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripLabel4 = New System.Windows.Forms.ToolStripLabel()
-        Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.ToolStrip1.SuspendLayout()
-        Me.GroupBox3.SuspendLayout()
-        Me.Mensaje.SuspendLayout()
         CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.BindingNavigator1.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
+        Me.Mensaje.SuspendLayout()
         Me.SuspendLayout()
         '
         'ToolStrip1
@@ -147,248 +147,6 @@ Partial Class Frm_GiftCard
         Me.ToolStripSeparator9.Name = "ToolStripSeparator9"
         Me.ToolStripSeparator9.Size = New System.Drawing.Size(6, 27)
         '
-        'Lbl_Tarjeta
-        '
-        Me.Lbl_Tarjeta.AutoSize = True
-        Me.Lbl_Tarjeta.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
-        Me.Lbl_Tarjeta.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Lbl_Tarjeta.Location = New System.Drawing.Point(10, 42)
-        Me.Lbl_Tarjeta.Name = "Lbl_Tarjeta"
-        Me.Lbl_Tarjeta.Size = New System.Drawing.Size(68, 13)
-        Me.Lbl_Tarjeta.TabIndex = 1
-        Me.Lbl_Tarjeta.Text = "Cod. GiftCard"
-        '
-        'Txt_CodTarjeta
-        '
-        Me.Txt_CodTarjeta.BackColor = System.Drawing.Color.White
-        Me.Txt_CodTarjeta.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Txt_CodTarjeta.Location = New System.Drawing.Point(100, 39)
-        Me.Txt_CodTarjeta.MaxLength = 255
-        Me.Txt_CodTarjeta.Name = "Txt_CodTarjeta"
-        Me.Txt_CodTarjeta.Size = New System.Drawing.Size(164, 22)
-        Me.Txt_CodTarjeta.TabIndex = 2
-        '
-        'Btn_BuscarTarjeta
-        '
-        Me.Btn_BuscarTarjeta.BackgroundImage = My.Resources.Resources.Lupa2
-        Me.Btn_BuscarTarjeta.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
-        Me.Btn_BuscarTarjeta.Location = New System.Drawing.Point(264, 39)
-        Me.Btn_BuscarTarjeta.Name = "Btn_BuscarTarjeta"
-        Me.Btn_BuscarTarjeta.Size = New System.Drawing.Size(21, 22)
-        Me.Btn_BuscarTarjeta.TabIndex = 3
-        Me.Btn_BuscarTarjeta.UseVisualStyleBackColor = True
-        '
-        'Btn_GeneraSerial
-        '
-        Me.Btn_GeneraSerial.FlatAppearance.BorderColor = System.Drawing.Color.Gray
-        Me.Btn_GeneraSerial.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Btn_GeneraSerial.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Btn_GeneraSerial.Location = New System.Drawing.Point(290, 40)
-        Me.Btn_GeneraSerial.Name = "Btn_GeneraSerial"
-        Me.Btn_GeneraSerial.Size = New System.Drawing.Size(62, 20)
-        Me.Btn_GeneraSerial.TabIndex = 4
-        Me.Btn_GeneraSerial.Text = "Generar"
-        Me.Btn_GeneraSerial.UseVisualStyleBackColor = True
-        '
-        'Chk_Estado
-        '
-        Me.Chk_Estado.AutoSize = True
-        Me.Chk_Estado.Checked = True
-        Me.Chk_Estado.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.Chk_Estado.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
-        Me.Chk_Estado.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Chk_Estado.Location = New System.Drawing.Point(440, 42)
-        Me.Chk_Estado.Name = "Chk_Estado"
-        Me.Chk_Estado.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.Chk_Estado.Size = New System.Drawing.Size(56, 17)
-        Me.Chk_Estado.TabIndex = 5
-        Me.Chk_Estado.Text = "Activa"
-        Me.Chk_Estado.UseVisualStyleBackColor = True
-        '
-        'Label1
-        '
-        Me.Label1.AutoSize = True
-        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
-        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Label1.Location = New System.Drawing.Point(10, 65)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(39, 13)
-        Me.Label1.TabIndex = 6
-        Me.Label1.Text = "Cliente"
-        '
-        'Txt_Cliente
-        '
-        Me.Txt_Cliente.BackColor = System.Drawing.Color.White
-        Me.Txt_Cliente.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Txt_Cliente.Location = New System.Drawing.Point(100, 62)
-        Me.Txt_Cliente.MaxLength = 255
-        Me.Txt_Cliente.Name = "Txt_Cliente"
-        Me.Txt_Cliente.Size = New System.Drawing.Size(134, 22)
-        Me.Txt_Cliente.TabIndex = 7
-        '
-        'Btn_BuscarCliente
-        '
-        Me.Btn_BuscarCliente.BackgroundImage = My.Resources.Resources.Lupa2
-        Me.Btn_BuscarCliente.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
-        Me.Btn_BuscarCliente.Location = New System.Drawing.Point(234, 62)
-        Me.Btn_BuscarCliente.Name = "Btn_BuscarCliente"
-        Me.Btn_BuscarCliente.Size = New System.Drawing.Size(21, 22)
-        Me.Btn_BuscarCliente.TabIndex = 8
-        Me.Btn_BuscarCliente.UseVisualStyleBackColor = True
-        '
-        'Lbl_Cliente
-        '
-        Me.Lbl_Cliente.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
-        Me.Lbl_Cliente.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Lbl_Cliente.Location = New System.Drawing.Point(260, 66)
-        Me.Lbl_Cliente.Name = "Lbl_Cliente"
-        Me.Lbl_Cliente.Size = New System.Drawing.Size(245, 16)
-        Me.Lbl_Cliente.TabIndex = 9
-        Me.Lbl_Cliente.Text = "Cliente"
-        Me.Lbl_Cliente.Visible = False
-        '
-        'Label2
-        '
-        Me.Label2.AutoSize = True
-        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
-        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Label2.Location = New System.Drawing.Point(10, 88)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(63, 13)
-        Me.Label2.TabIndex = 10
-        Me.Label2.Text = "Descripcion"
-        '
-        'Txt_Descripcion
-        '
-        Me.Txt_Descripcion.BackColor = System.Drawing.Color.White
-        Me.Txt_Descripcion.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Txt_Descripcion.Location = New System.Drawing.Point(100, 85)
-        Me.Txt_Descripcion.MaxLength = 255
-        Me.Txt_Descripcion.Name = "Txt_Descripcion"
-        Me.Txt_Descripcion.Size = New System.Drawing.Size(405, 22)
-        Me.Txt_Descripcion.TabIndex = 11
-        '
-        'Label5
-        '
-        Me.Label5.AutoSize = True
-        Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
-        Me.Label5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Label5.Location = New System.Drawing.Point(10, 115)
-        Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(70, 13)
-        Me.Label5.TabIndex = 12
-        Me.Label5.Text = "Saldo maximo"
-        '
-        'Txt_Saldo
-        '
-        Me.Txt_Saldo.BackColor = System.Drawing.Color.White
-        Me.Txt_Saldo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Txt_Saldo.Location = New System.Drawing.Point(100, 112)
-        Me.Txt_Saldo.MaxLength = 255
-        Me.Txt_Saldo.Name = "Txt_Saldo"
-        Me.Txt_Saldo.Size = New System.Drawing.Size(134, 22)
-        Me.Txt_Saldo.TabIndex = 13
-        Me.Txt_Saldo.Text = "0,00"
-        Me.Txt_Saldo.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        '
-        'Label6
-        '
-        Me.Label6.AutoSize = True
-        Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
-        Me.Label6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Label6.Location = New System.Drawing.Point(10, 138)
-        Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(65, 13)
-        Me.Label6.TabIndex = 14
-        Me.Label6.Text = "Saldo actual"
-        '
-        'Txt_SaldoActual
-        '
-        Me.Txt_SaldoActual.BackColor = System.Drawing.Color.White
-        Me.Txt_SaldoActual.Enabled = False
-        Me.Txt_SaldoActual.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Txt_SaldoActual.Location = New System.Drawing.Point(100, 135)
-        Me.Txt_SaldoActual.MaxLength = 255
-        Me.Txt_SaldoActual.Name = "Txt_SaldoActual"
-        Me.Txt_SaldoActual.ReadOnly = True
-        Me.Txt_SaldoActual.Size = New System.Drawing.Size(134, 22)
-        Me.Txt_SaldoActual.TabIndex = 15
-        Me.Txt_SaldoActual.Text = "0,00"
-        Me.Txt_SaldoActual.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        '
-        'GroupBox3
-        '
-        Me.GroupBox3.Controls.Add(Me.Dt_FechaHasta)
-        Me.GroupBox3.Controls.Add(Me.Label8)
-        Me.GroupBox3.Controls.Add(Me.Dt_FechaDesde)
-        Me.GroupBox3.Controls.Add(Me.Label7)
-        Me.GroupBox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
-        Me.GroupBox3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.GroupBox3.Location = New System.Drawing.Point(305, 108)
-        Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(200, 57)
-        Me.GroupBox3.TabIndex = 16
-        Me.GroupBox3.TabStop = False
-        '
-        'Label7
-        '
-        Me.Label7.AutoSize = True
-        Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
-        Me.Label7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Label7.Location = New System.Drawing.Point(8, 16)
-        Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(55, 13)
-        Me.Label7.TabIndex = 17
-        Me.Label7.Text = "Activacion"
-        '
-        'Dt_FechaDesde
-        '
-        Me.Dt_FechaDesde.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Dt_FechaDesde.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.Dt_FechaDesde.Location = New System.Drawing.Point(88, 12)
-        Me.Dt_FechaDesde.Name = "Dt_FechaDesde"
-        Me.Dt_FechaDesde.Size = New System.Drawing.Size(106, 20)
-        Me.Dt_FechaDesde.TabIndex = 18
-        '
-        'Label8
-        '
-        Me.Label8.AutoSize = True
-        Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
-        Me.Label8.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Label8.Location = New System.Drawing.Point(8, 37)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(63, 13)
-        Me.Label8.TabIndex = 19
-        Me.Label8.Text = "Vencimiento"
-        '
-        'Dt_FechaHasta
-        '
-        Me.Dt_FechaHasta.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Dt_FechaHasta.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.Dt_FechaHasta.Location = New System.Drawing.Point(88, 33)
-        Me.Dt_FechaHasta.Name = "Dt_FechaHasta"
-        Me.Dt_FechaHasta.Size = New System.Drawing.Size(106, 20)
-        Me.Dt_FechaHasta.TabIndex = 20
-        '
-        'Mensaje
-        '
-        Me.Mensaje.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Etiqueta})
-        Me.Mensaje.BackColor = System.Drawing.SystemColors.MenuBar
-        Me.Mensaje.ImageScalingSize = New System.Drawing.Size(20, 20)
-        Me.Mensaje.Location = New System.Drawing.Point(0, 174)
-        Me.Mensaje.Name = "Mensaje"
-        Me.Mensaje.Size = New System.Drawing.Size(513, 22)
-        Me.Mensaje.TabIndex = 21
-        Me.Mensaje.Text = "StatusStrip2"
-        Me.Mensaje.Visible = False
-        '
-        'Etiqueta
-        '
-        Me.Etiqueta.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Etiqueta.Name = "Etiqueta"
-        Me.Etiqueta.Size = New System.Drawing.Size(119, 17)
-        Me.Etiqueta.Text = "ToolStripStatusLabel8"
-        '
         'BindingNavigator1
         '
         Me.BindingNavigator1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorSeparator, Me.ToolStripLabel1, Me.ToolStripSeparator5, Me.ToolStripLabel2, Me.ToolStripSeparator6, Me.ToolStripLabel3, Me.ToolStripSeparator7, Me.ToolStripLabel4, Me.ToolStripSeparator8})
@@ -405,7 +163,7 @@ Partial Class Frm_GiftCard
         Me.BindingNavigator1.Name = "BindingNavigator1"
         Me.BindingNavigator1.PositionItem = Nothing
         Me.BindingNavigator1.Size = New System.Drawing.Size(513, 25)
-        Me.BindingNavigator1.TabIndex = 22
+        Me.BindingNavigator1.TabIndex = 1
         Me.BindingNavigator1.Text = "BindingNavigator1"
         '
         'BindingNavigatorSeparator
@@ -465,6 +223,248 @@ Partial Class Frm_GiftCard
         Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
         Me.ToolStripSeparator8.Size = New System.Drawing.Size(6, 25)
         '
+        'Lbl_Tarjeta
+        '
+        Me.Lbl_Tarjeta.AutoSize = True
+        Me.Lbl_Tarjeta.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Lbl_Tarjeta.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Lbl_Tarjeta.Location = New System.Drawing.Point(10, 42)
+        Me.Lbl_Tarjeta.Name = "Lbl_Tarjeta"
+        Me.Lbl_Tarjeta.Size = New System.Drawing.Size(68, 13)
+        Me.Lbl_Tarjeta.TabIndex = 2
+        Me.Lbl_Tarjeta.Text = "Cod. GiftCard"
+        '
+        'Txt_CodTarjeta
+        '
+        Me.Txt_CodTarjeta.BackColor = System.Drawing.Color.White
+        Me.Txt_CodTarjeta.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_CodTarjeta.Location = New System.Drawing.Point(100, 39)
+        Me.Txt_CodTarjeta.MaxLength = 255
+        Me.Txt_CodTarjeta.Name = "Txt_CodTarjeta"
+        Me.Txt_CodTarjeta.Size = New System.Drawing.Size(164, 22)
+        Me.Txt_CodTarjeta.TabIndex = 3
+        '
+        'Btn_BuscarTarjeta
+        '
+        Me.Btn_BuscarTarjeta.BackgroundImage = My.Resources.Resources.Lupa2
+        Me.Btn_BuscarTarjeta.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.Btn_BuscarTarjeta.Location = New System.Drawing.Point(264, 39)
+        Me.Btn_BuscarTarjeta.Name = "Btn_BuscarTarjeta"
+        Me.Btn_BuscarTarjeta.Size = New System.Drawing.Size(21, 22)
+        Me.Btn_BuscarTarjeta.TabIndex = 4
+        Me.Btn_BuscarTarjeta.UseVisualStyleBackColor = True
+        '
+        'Btn_GeneraSerial
+        '
+        Me.Btn_GeneraSerial.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.Btn_GeneraSerial.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_GeneraSerial.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Btn_GeneraSerial.Location = New System.Drawing.Point(290, 40)
+        Me.Btn_GeneraSerial.Name = "Btn_GeneraSerial"
+        Me.Btn_GeneraSerial.Size = New System.Drawing.Size(62, 20)
+        Me.Btn_GeneraSerial.TabIndex = 5
+        Me.Btn_GeneraSerial.Text = "Generar"
+        Me.Btn_GeneraSerial.UseVisualStyleBackColor = True
+        '
+        'Chk_Estado
+        '
+        Me.Chk_Estado.AutoSize = True
+        Me.Chk_Estado.Checked = True
+        Me.Chk_Estado.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.Chk_Estado.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Chk_Estado.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Chk_Estado.Location = New System.Drawing.Point(440, 42)
+        Me.Chk_Estado.Name = "Chk_Estado"
+        Me.Chk_Estado.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.Chk_Estado.Size = New System.Drawing.Size(56, 17)
+        Me.Chk_Estado.TabIndex = 6
+        Me.Chk_Estado.Text = "Activa"
+        Me.Chk_Estado.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label1.Location = New System.Drawing.Point(10, 65)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(39, 13)
+        Me.Label1.TabIndex = 7
+        Me.Label1.Text = "Cliente"
+        '
+        'Txt_Cliente
+        '
+        Me.Txt_Cliente.BackColor = System.Drawing.Color.White
+        Me.Txt_Cliente.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_Cliente.Location = New System.Drawing.Point(100, 62)
+        Me.Txt_Cliente.MaxLength = 255
+        Me.Txt_Cliente.Name = "Txt_Cliente"
+        Me.Txt_Cliente.Size = New System.Drawing.Size(134, 22)
+        Me.Txt_Cliente.TabIndex = 8
+        '
+        'Btn_BuscarCliente
+        '
+        Me.Btn_BuscarCliente.BackgroundImage = My.Resources.Resources.Lupa2
+        Me.Btn_BuscarCliente.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.Btn_BuscarCliente.Location = New System.Drawing.Point(234, 62)
+        Me.Btn_BuscarCliente.Name = "Btn_BuscarCliente"
+        Me.Btn_BuscarCliente.Size = New System.Drawing.Size(21, 22)
+        Me.Btn_BuscarCliente.TabIndex = 9
+        Me.Btn_BuscarCliente.UseVisualStyleBackColor = True
+        '
+        'Lbl_Cliente
+        '
+        Me.Lbl_Cliente.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Lbl_Cliente.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Lbl_Cliente.Location = New System.Drawing.Point(260, 66)
+        Me.Lbl_Cliente.Name = "Lbl_Cliente"
+        Me.Lbl_Cliente.Size = New System.Drawing.Size(245, 16)
+        Me.Lbl_Cliente.TabIndex = 10
+        Me.Lbl_Cliente.Text = "Cliente"
+        Me.Lbl_Cliente.Visible = False
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label2.Location = New System.Drawing.Point(10, 88)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(63, 13)
+        Me.Label2.TabIndex = 11
+        Me.Label2.Text = "Descripcion"
+        '
+        'Txt_Descripcion
+        '
+        Me.Txt_Descripcion.BackColor = System.Drawing.Color.White
+        Me.Txt_Descripcion.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_Descripcion.Location = New System.Drawing.Point(100, 85)
+        Me.Txt_Descripcion.MaxLength = 255
+        Me.Txt_Descripcion.Name = "Txt_Descripcion"
+        Me.Txt_Descripcion.Size = New System.Drawing.Size(405, 22)
+        Me.Txt_Descripcion.TabIndex = 12
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label5.Location = New System.Drawing.Point(10, 115)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(70, 13)
+        Me.Label5.TabIndex = 13
+        Me.Label5.Text = "Saldo maximo"
+        '
+        'Txt_Saldo
+        '
+        Me.Txt_Saldo.BackColor = System.Drawing.Color.White
+        Me.Txt_Saldo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_Saldo.Location = New System.Drawing.Point(100, 112)
+        Me.Txt_Saldo.MaxLength = 255
+        Me.Txt_Saldo.Name = "Txt_Saldo"
+        Me.Txt_Saldo.Size = New System.Drawing.Size(134, 22)
+        Me.Txt_Saldo.TabIndex = 14
+        Me.Txt_Saldo.Text = "0,00"
+        Me.Txt_Saldo.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label6.Location = New System.Drawing.Point(10, 138)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(65, 13)
+        Me.Label6.TabIndex = 15
+        Me.Label6.Text = "Saldo actual"
+        '
+        'Txt_SaldoActual
+        '
+        Me.Txt_SaldoActual.BackColor = System.Drawing.Color.White
+        Me.Txt_SaldoActual.Enabled = False
+        Me.Txt_SaldoActual.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_SaldoActual.Location = New System.Drawing.Point(100, 135)
+        Me.Txt_SaldoActual.MaxLength = 255
+        Me.Txt_SaldoActual.Name = "Txt_SaldoActual"
+        Me.Txt_SaldoActual.ReadOnly = True
+        Me.Txt_SaldoActual.Size = New System.Drawing.Size(134, 22)
+        Me.Txt_SaldoActual.TabIndex = 16
+        Me.Txt_SaldoActual.Text = "0,00"
+        Me.Txt_SaldoActual.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Controls.Add(Me.Dt_FechaHasta)
+        Me.GroupBox3.Controls.Add(Me.Label8)
+        Me.GroupBox3.Controls.Add(Me.Dt_FechaDesde)
+        Me.GroupBox3.Controls.Add(Me.Label7)
+        Me.GroupBox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.GroupBox3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.GroupBox3.Location = New System.Drawing.Point(305, 108)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(200, 57)
+        Me.GroupBox3.TabIndex = 17
+        Me.GroupBox3.TabStop = False
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label7.Location = New System.Drawing.Point(8, 16)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(55, 13)
+        Me.Label7.TabIndex = 18
+        Me.Label7.Text = "Activacion"
+        '
+        'Dt_FechaDesde
+        '
+        Me.Dt_FechaDesde.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Dt_FechaDesde.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.Dt_FechaDesde.Location = New System.Drawing.Point(88, 12)
+        Me.Dt_FechaDesde.Name = "Dt_FechaDesde"
+        Me.Dt_FechaDesde.Size = New System.Drawing.Size(106, 20)
+        Me.Dt_FechaDesde.TabIndex = 19
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.Label8.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.Label8.Location = New System.Drawing.Point(8, 37)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(63, 13)
+        Me.Label8.TabIndex = 20
+        Me.Label8.Text = "Vencimiento"
+        '
+        'Dt_FechaHasta
+        '
+        Me.Dt_FechaHasta.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Dt_FechaHasta.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.Dt_FechaHasta.Location = New System.Drawing.Point(88, 33)
+        Me.Dt_FechaHasta.Name = "Dt_FechaHasta"
+        Me.Dt_FechaHasta.Size = New System.Drawing.Size(106, 20)
+        Me.Dt_FechaHasta.TabIndex = 21
+        '
+        'Mensaje
+        '
+        Me.Mensaje.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Etiqueta})
+        Me.Mensaje.BackColor = System.Drawing.SystemColors.MenuBar
+        Me.Mensaje.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.Mensaje.Location = New System.Drawing.Point(0, 174)
+        Me.Mensaje.Name = "Mensaje"
+        Me.Mensaje.Size = New System.Drawing.Size(513, 22)
+        Me.Mensaje.TabIndex = 22
+        Me.Mensaje.Text = "StatusStrip2"
+        Me.Mensaje.Visible = False
+        '
+        'Etiqueta
+        '
+        Me.Etiqueta.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Etiqueta.Name = "Etiqueta"
+        Me.Etiqueta.Size = New System.Drawing.Size(119, 17)
+        Me.Etiqueta.Text = "ToolStripStatusLabel8"
+        '
         'Timer1
         '
         '
@@ -474,7 +474,6 @@ Partial Class Frm_GiftCard
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(241, Byte), Integer), CType(CType(246, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(513, 221)
-        Me.Controls.Add(Me.BindingNavigator1)
         Me.Controls.Add(Me.Mensaje)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.Txt_SaldoActual)
@@ -492,6 +491,7 @@ Partial Class Frm_GiftCard
         Me.Controls.Add(Me.Btn_BuscarTarjeta)
         Me.Controls.Add(Me.Txt_CodTarjeta)
         Me.Controls.Add(Me.Lbl_Tarjeta)
+        Me.Controls.Add(Me.BindingNavigator1)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.KeyPreview = True
@@ -503,13 +503,13 @@ Partial Class Frm_GiftCard
         Me.Text = "GiftCard"
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()
+        CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BindingNavigator1.ResumeLayout(False)
+        Me.BindingNavigator1.PerformLayout()
         Me.GroupBox3.ResumeLayout(False)
         Me.GroupBox3.PerformLayout()
         Me.Mensaje.ResumeLayout(False)
         Me.Mensaje.PerformLayout()
-        CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.BindingNavigator1.ResumeLayout(False)
-        Me.BindingNavigator1.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -524,6 +524,16 @@ Partial Class Frm_GiftCard
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Btn_CargaMasiva As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BindingNavigator1 As System.Windows.Forms.BindingNavigator
+    Friend WithEvents BindingNavigatorSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel4 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Lbl_Tarjeta As System.Windows.Forms.Label
     Friend WithEvents Txt_CodTarjeta As System.Windows.Forms.TextBox
     Friend WithEvents Btn_BuscarTarjeta As System.Windows.Forms.Button
@@ -546,15 +556,5 @@ Partial Class Frm_GiftCard
     Friend WithEvents Dt_FechaHasta As System.Windows.Forms.DateTimePicker
     Friend WithEvents Mensaje As System.Windows.Forms.StatusStrip
     Friend WithEvents Etiqueta As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents BindingNavigator1 As System.Windows.Forms.BindingNavigator
-    Friend WithEvents BindingNavigatorSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripLabel4 As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
 End Class
