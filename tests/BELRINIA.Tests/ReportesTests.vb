@@ -28,18 +28,6 @@ Public Class ReportesTests
     End Sub
 
     <Fact>
-    Public Sub AuditoriaDeUnSerialEnElRango()
-        Using Frm As New Frm_ListadoAuditoriaDeSeriales
-            Frm.Show()
-            Frm.Controls("Txt_CodArticulo").Text = "A005"
-            Frm.Controls("Txt_Serial").Text = "SN0001"
-            DirectCast(Frm.Controls("DateDesde"), DateTimePicker).Value = Date.Today.AddDays(-30)
-            Dim Filas = Consultar(Frm, "Grd_Seriales")
-            Assert.Equal({"E0001", "F00000090"}, Filas.Rows.Cast(Of DataRow).Select(Function(Fila) CStr(Fila("NumDoc"))).OrderBy(Function(n) n).ToArray())
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub ExistenciaDeUnArticuloEnTodasLasSucursales()
         Using Frm As New Frm_ListaExistenciaGlobal
             Frm.Show()

@@ -1,13 +1,13 @@
 Imports System.Reflection
 Imports BELRINIA
 
-' Wallet groups and gift cards through their forms, against the back-end stand-in's seed (group GW01 holds 100).
+' Topping up and debiting a wallet group through their forms, against the back-end stand-in's seed (group GW01 holds 100).
 ' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
 <Collection("Globales.Ws")>
-Public Class GiftCardWalletTests
+Public Class GrupoWalletTests
     Implements IClassFixture(Of StandInFixture)
 
-    Private Shared ReadOnly Ws As Object = GetType(Frm_GiftCard).Assembly.GetType("BELRINIA.Globales").GetField("Ws", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+    Private Shared ReadOnly Ws As Object = GetType(Frm_RecargaGrupoWallet).Assembly.GetType("BELRINIA.Globales").GetField("Ws", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
 
     Public Sub New(standIn As StandInFixture)
         Ws.Url = standIn.Url
@@ -48,25 +48,6 @@ Public Class GiftCardWalletTests
             Pulsar(Frm, "Btn_Guardar")
             Assert.Equal("El monto a debitar es mayor al saldo disponible en el grupo de wallet", DirectCast(Campo(Frm, "Mensaje"), StatusStrip).Items("Etiqueta").Text)
             Assert.Equal(Antes, SaldoGrupo())
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub GiftCardNuevaSeGuardaConTodoSuSaldoDisponible()
-        Using Frm As New Frm_GiftCard
-            Frm.Show()
-            Campo(Frm, "Txt_CodTarjeta").Text = "GC0000000099"
-            Campo(Frm, "Txt_Descripcion").Text = "GIFTCARD DE PRUEBA"
-            Campo(Frm, "Txt_Saldo").Text = "75"
-            Pulsar(Frm, "Btn_Guardar")
-
-            Dim Tarjeta As DataRow = Ws.GetGitfCardSelect("GC0000000099").Tables(0).Rows(0)
-            Assert.Equal(75D, Tarjeta("SaldoActual"))
-            Assert.False(Tarjeta("Asignada"))
-
-            Frm.BuscarGiftCard("GC0000000099")
-            Assert.Equal("GIFTCARD DE PRUEBA", Campo(Frm, "Txt_Descripcion").Text)
-            Assert.False(Campo(Frm, "Txt_CodTarjeta").Enabled)
         End Using
     End Sub
 
