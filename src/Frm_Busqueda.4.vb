@@ -152,7 +152,7 @@ Partial Public Class Frm_Busqueda
                     ' after the loop they hold the last ticked row. PerformClick raises Click only
                     ' while the button is visible and enabled. With nothing ticked, nothing is
                     ' added.
-                    For Each Row As DataGridViewRow In Me.Grd_Busqueda.Rows.OfType(Of DataGridViewRow)().Where(Function(Row) Row.Cells("Checked").Value = True).Select(Function(Row) Row).ToArray()
+                    For Each Row As DataGridViewRow In Me.Grd_Busqueda.Rows.OfType(Of DataGridViewRow)().Where(Function(x) x.Cells("Checked").Value = True).Select(Function(x) x).ToArray()
                         Frm_Caja.txt_IdFPago.Text = Trim(Row.Cells("CodFPago").Value)
                         Frm_Caja.txt_DescripcionFPago.Text = Trim(Row.Cells("Descripcion").Value)
                         Frm_Caja.Btn_AgregarFormaPago.PerformClick()
@@ -160,7 +160,7 @@ Partial Public Class Frm_Busqueda
                 Case "BUSCARFORMAREINTEGROCAJAS"
                     ' Same fill-then-click pattern as the payment-method loop, run once per ticked
                     ' row through Btn_AgregarFormaReintegro.
-                    For Each Row As DataGridViewRow In Me.Grd_Busqueda.Rows.OfType(Of DataGridViewRow)().Where(Function(Row) Row.Cells("Checked").Value = True).Select(Function(Row) Row).ToArray()
+                    For Each Row As DataGridViewRow In Me.Grd_Busqueda.Rows.OfType(Of DataGridViewRow)().Where(Function(x) x.Cells("Checked").Value = True).Select(Function(x) x).ToArray()
                         Frm_Caja.Txt_ID_FormaReintegro.Text = Trim(Row.Cells("CodFPago").Value)
                         Frm_Caja.Txt_Nombre_FormaReintegro.Text = Trim(Row.Cells("Descripcion").Value)
                         Frm_Caja.Btn_AgregarFormaReintegro.PerformClick()
@@ -347,7 +347,7 @@ Partial Public Class Frm_Busqueda
                     Frm_GrupoPromocion.BuscarGrupoPromocion(Trim(CodigoGrupoPromocion))
                 Case "GRUPOPROMO_ARTICULO_INCLUIR"
 
-                    For Each Row As DataGridViewRow In Me.Grd_Busqueda.Rows.OfType(Of DataGridViewRow)().Where(Function(Row) Row.Cells("Checked").Value = True).Select(Function(Row) Row).ToArray()
+                    For Each Row As DataGridViewRow In Me.Grd_Busqueda.Rows.OfType(Of DataGridViewRow)().Where(Function(x) x.Cells("Checked").Value = True).Select(Function(x) x).ToArray()
                         ' An article is added to the include list only if it is in neither the
                         ' include table nor the exclude table, so one article cannot end up on
                         ' both lists. Articles already present are skipped without a message.
@@ -362,7 +362,7 @@ Partial Public Class Frm_Busqueda
 
                 Case "GRUPOPROMO_ARTICULO_EXCLUIR"
 
-                    For Each Row As DataGridViewRow In Me.Grd_Busqueda.Rows.OfType(Of DataGridViewRow)().Where(Function(Row) Row.Cells("Checked").Value = True).Select(Function(Row) Row).ToArray()
+                    For Each Row As DataGridViewRow In Me.Grd_Busqueda.Rows.OfType(Of DataGridViewRow)().Where(Function(x) x.Cells("Checked").Value = True).Select(Function(x) x).ToArray()
                         ' Mirror of the include case: articles already excluded or already
                         ' included are skipped.
                         If Not Frm_GrupoPromocion.ExisteCodigo(Trim(Row.Cells("CodArticulo").Value), Frm_GrupoPromocion.DatosArtExcluir.Tables(0)) Then
