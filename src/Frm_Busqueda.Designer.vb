@@ -76,6 +76,7 @@ Partial Class Frm_Busqueda
         Me.Txt_Filtro.MaxLength = 100
         Me.Txt_Filtro.Name = "Txt_Filtro"
         Me.Txt_Filtro.Size = New System.Drawing.Size(200, 25)
+        Me.Txt_Filtro.TextBox.MinimumSize = New System.Drawing.Size(200, 0)
         '
         'ToolStripSeparator1
         '
