@@ -176,6 +176,14 @@ Partial Public Class Frm_Busqueda
                     DatosBusqueda = Ws.GetArticuloValeFacturasTodos()
                 Case "ARTICULO_BYALMACEN"
                     DatosBusqueda = Ws.GetArticulosPorProveedor(AlmacenBusqueda, ProveedorBusqueda)
+                Case "BUSCARARTICULOAJUSTE"
+                    DatosBusqueda = Ws.GetArticulosPorAlmacen(Frm_AjusteInventario.Txt_CodAlmacen.Text)
+                Case "BUSCAR_ARTICULO_TRASLADO_MERCANCIA"
+                    DatosBusqueda = Ws.GetArticulosPorAlmacen(Frm_TrasladoMercancia.Txt_CodAlmOrigen.Text)
+                Case "BUSCAR_ARTICULO_SOLICITUD_TRASLADO_MERCANCIA"
+                    DatosBusqueda = Ws.GetArticulosPorAlmacen(Frm_SolicitudTrasladoMercancia.Txt_CodAlmOrigen.Text)
+                Case "LISTA_DIRECCIONES_CLIENTE"
+                    DatosBusqueda = Ws.GetDireccionesClienteByCodCliente(Frm_ClienteDirecciones.CodCliente)
                 Case "ORDEN_A_ENTRADA"
                     DatosBusqueda = Ws.GetBuscarOrdenSelectAll_To_Entrada()
                 Case "FACTURA_PROVEEDOR_A_NOTA_CREDITO_PROVEEDOR"
