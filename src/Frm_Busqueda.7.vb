@@ -224,7 +224,8 @@ Partial Public Class Frm_Busqueda
         End Try
 
         Buscar()
-        Txt_Filtro.Focus()
+        ' The typing goes to the filter box as soon as the dialog shows.
+        ActiveControl = Txt_Filtro.Control
     End Sub
 
     ''' <summary>

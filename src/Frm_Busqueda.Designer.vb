@@ -121,7 +121,6 @@ Partial Class Frm_Busqueda
         Me.ClientSize = New System.Drawing.Size(750, 461)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Controls.Add(Me.Grd_Busqueda)
-        Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "Frm_Busqueda"
