@@ -1,0 +1,432 @@
+' Part of the back-end stand-in: the generic engine. Every operation is served from the store's tables by what
+' its name says (Create/Update/Insert/Save upsert, Get filters, Delete removes, GetNext numbers, Has/Verificar/
+' Valida test existence) and by its call's arguments; routes.txt covers the names and parameters that don't say
+' it. The store (a DataSet written as XML) starts from seed.txt.
+Imports System.Globalization
+Imports System.IO
+Imports System.Text.RegularExpressions
+
+Public Class Engine
+    Private ReadOnly storePath As String
+    Private ReadOnly routes As New Dictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
+    Public Store As DataSet
+
+    Private Shared ReadOnly Verbs As String() = {"CreateOrUpdate", "InsertOrUpdate", "InsertarUpdate", "CreateUpdate", "CrearUpdate", "Create", "Crear", "Update", "Insertar", "Insert", "Save", "Guardar", "Actualizar", "Delete", "Eliminar", "GetNext", "GetAll", "Get", "Consultar", "Cargar", "Buscar", "Verificar", "Verifica", "Valida", "Has", "Existe"}
+    Private Shared ReadOnly Invariant As CultureInfo = CultureInfo.InvariantCulture
+
+    Public Sub New(seedPath As String, routesPath As String, storePath As String, reset As Boolean)
+        Me.storePath = storePath
+        If File.Exists(routesPath) Then
+            For Each line In File.ReadAllLines(routesPath)
+                If line.Trim() = "" OrElse line.StartsWith("#") Then Continue For
+                Dim parts = line.Split(ControlChars.Tab)
+                Dim route As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+                For Each p In parts.Skip(1)
+                    Dim eq = p.IndexOf("="c)
+                    If eq > 0 Then route(p.Substring(0, eq).Trim()) = p.Substring(eq + 1).Trim()
+                Next
+                routes(parts(0).Trim()) = route
+            Next
+        End If
+        If reset OrElse Not File.Exists(storePath) Then
+            Store = Seed.Load(seedPath)
+            Save()
+        Else
+            Store = New DataSet()
+            Store.ReadXml(storePath, XmlReadMode.ReadSchema)
+        End If
+    End Sub
+
+    Private Sub Save()
+        Store.WriteXml(storePath, XmlWriteMode.WriteSchema)
+    End Sub
+
+    ' ---- what a method does and on which table ----
+
+    Private Shared Function Verb(name As String) As String
+        If name.StartsWith("GetNext") Then Return "next"
+        For Each v In {"Verificar", "Verifica", "Valida", "Has", "Existe"}
+            If name.StartsWith(v) Then Return "exists"
+        Next
+        For Each v In {"Delete", "Eliminar"}
+            If name.StartsWith(v) Then Return "delete"
+        Next
+        For Each v In {"Create", "Crear", "Update", "Insert", "Save", "Guardar", "Actualizar"}
+            If name.StartsWith(v) Then Return "upsert"
+        Next
+        Return "get"
+    End Function
+
+    Private Shared Function EntityOf(name As String) As String
+        Dim e = name
+        For Each v In Verbs
+            If e.StartsWith(v) AndAlso e.Length > v.Length Then e = e.Substring(v.Length) : Exit For
+        Next
+        e = e.TrimStart("_"c)
+        e = Regex.Replace(e, "(By[A-Z_].*|_Trans|SelectAll|_All|Number|Correlativo)$", "")
+        Return If(e = "", name, e)
+    End Function
+
+    Private Function RouteOf(op As Operation) As Dictionary(Of String, String)
+        Dim r As Dictionary(Of String, String) = Nothing
+        If routes.TryGetValue(op.Service & "." & op.Name, r) OrElse routes.TryGetValue(op.Name, r) Then Return r
+        Return New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+    End Function
+
+    Private Shared Function Opt(route As Dictionary(Of String, String), key As String) As String
+        Dim v As String = Nothing
+        Return If(route.TryGetValue(key, v), v, Nothing)
+    End Function
+
+    ' ---- the engine ----
+
+    Public Function Invoke(op As Operation, args As Object()) As Object
+        Dim route = RouteOf(op)
+        Dim what = If(Opt(route, "do"), Verb(op.Name))
+        Dim entity = If(Opt(route, "entity"), EntityOf(op.Name))
+        Dim map = ParamMap(route)
+        Select Case what
+            Case "upsert"
+                Dim key = Upsert(op, args, entity, route, map)
+                Save()
+                Return Success(op, route, key)
+            Case "delete"
+                Dim table = Store.Tables(entity)
+                If table IsNot Nothing Then
+                    Dim rows = Filter(table, op, args, map)
+                    If rows IsNot Nothing Then
+                        For Each r In rows : table.Rows.Remove(r) : Next
+                    End If
+                    Save()
+                End If
+                Return Success(op, route, Nothing)
+            Case "next"
+                Return Convert(NextNumber(entity, Opt(route, "key")), op.ReturnType)
+            Case "exists"
+                Dim table = Store.Tables(entity)
+                Dim rows = If(table Is Nothing, Nothing, Filter(table, op, args, map))
+                Dim found = rows IsNot Nothing AndAlso rows.Count > 0
+                Return If(op.ReturnType Is GetType(Boolean), CObj(found), Convert(If(found, "1", "0"), op.ReturnType))
+            Case Else
+                Return Query(op, args, entity, route, map)
+        End Select
+    End Function
+
+    Private Shared Function ParamMap(route As Dictionary(Of String, String)) As Dictionary(Of String, String)
+        Dim map As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        Dim spec = Opt(route, "map")
+        If spec IsNot Nothing Then
+            For Each pair In spec.Split(","c)
+                Dim kv = pair.Split(":"c)
+                map(kv(0).Trim()) = kv(1).Trim()
+            Next
+        End If
+        Return map
+    End Function
+
+    ' The rows of a table that match every argument naming one of its columns (directly, through the route's
+    ' map, or as a Desde/Hasta-style range); Nothing when a Delete would name no column at all.
+    Private Function Filter(table As DataTable, op As Operation, args As Object(), map As Dictionary(Of String, String)) As List(Of DataRow)
+        Dim tests As New List(Of Func(Of DataRow, Boolean))
+        For i As Integer = 0 To op.Parameters.Length - 1
+            Dim value = args(i)
+            If value Is Nothing OrElse TypeOf value Is DataSet OrElse TypeOf value Is DataTable OrElse TypeOf value Is Array Then Continue For
+            If TypeOf value Is String AndAlso CStr(value) = "" Then Continue For
+            Dim name = op.Parameters(i).Name
+            Dim column As String = Nothing
+            Dim cmp As String = "="
+            If map.TryGetValue(name, column) Then
+                If column = "-" Then Continue For
+                If column.StartsWith(">=") OrElse column.StartsWith("<=") Then cmp = column.Substring(0, 2) : column = column.Substring(2)
+            ElseIf table.Columns.Contains(name) Then
+                column = name
+            Else
+                Dim m = Regex.Match(name, "^(.*?)(Desde|Inicio|Inicial|Ini|Hasta|Final|Fin)(.*)$")
+                If Not m.Success Then Continue For
+                cmp = If(Regex.IsMatch(m.Groups(2).Value, "^(Hasta|Final|Fin)$"), "<=", ">=")
+                column = m.Groups(1).Value & m.Groups(3).Value
+                If column = "" OrElse Not table.Columns.Contains(column) Then column = "Fecha"
+            End If
+            If Not table.Columns.Contains(column) Then Continue For
+            Dim col = table.Columns(column)
+            Dim c = cmp
+            tests.Add(Function(r) Matches(r(col), value, c))
+        Next
+        If tests.Count = 0 AndAlso op.Parameters.Length > 0 AndAlso Verb(op.Name) = "delete" Then Return Nothing
+        Return table.Rows.Cast(Of DataRow)().Where(Function(r) tests.All(Function(t) t(r))).ToList()
+    End Function
+
+    Private Shared Function Matches(cell As Object, value As Object, cmp As String) As Boolean
+        If cell Is DBNull.Value Then Return False
+        If TypeOf cell Is Date OrElse TypeOf value Is Date Then
+            Dim a = CDate(cell).Date, b = CDate(value).Date
+            Return If(cmp = "=", a = b, If(cmp = ">=", a >= b, a <= b))
+        End If
+        If IsNumeric(cell) AndAlso IsNumeric(value) AndAlso Not TypeOf cell Is String Then
+            Dim a = System.Convert.ToDecimal(cell), b = System.Convert.ToDecimal(value)
+            Return If(cmp = "=", a = b, If(cmp = ">=", a >= b, a <= b))
+        End If
+        Dim s = String.Compare(System.Convert.ToString(cell, Invariant).Trim(), System.Convert.ToString(value, Invariant).Trim(), StringComparison.OrdinalIgnoreCase)
+        Return If(cmp = "=", s = 0, If(cmp = ">=", s >= 0, s <= 0))
+    End Function
+
+    ' ---- Get ----
+
+    Private Function Query(op As Operation, args As Object(), entity As String, route As Dictionary(Of String, String), map As Dictionary(Of String, String)) As Object
+        Dim specs = If(Opt(route, "tables"), entity).Split(";"c)
+        Dim result As New DataSet("NewDataSet")
+        For Each spec In specs
+            Dim steps = spec.Split("|"c)
+            Dim head = steps(0).Split("="c)
+            Dim resultName = head(0).Trim()
+            Dim source = Store.Tables(head(head.Length - 1).Trim())
+            Dim table As DataTable
+            If source Is Nothing Then
+                table = New DataTable(resultName)
+            Else
+                table = source.Clone()
+                table.TableName = resultName
+                For Each r In Filter(source, op, args, map)
+                    table.ImportRow(r)
+                Next
+            End If
+            For Each s In steps.Skip(1)
+                table = Apply(table, s.Trim())
+            Next
+            result.Tables.Add(table)
+        Next
+        Dim rt = op.ReturnType
+        If rt Is GetType(DataSet) Then Return result
+        If rt Is GetType(DataTable) Then
+            Dim t = result.Tables(0)
+            result.Tables.Remove(t)
+            Return t
+        End If
+        Dim first = result.Tables(0)
+        Dim colName = If(Opt(route, "col"), If(first.Columns.Count > 0, first.Columns(0).ColumnName, Nothing))
+        If rt Is GetType(String()) Then
+            Return first.Rows.Cast(Of DataRow)().Select(Function(r) System.Convert.ToString(r(colName), Invariant)).ToArray()
+        End If
+        If rt Is GetType(Boolean) Then Return first.Rows.Count > 0
+        If first.Rows.Count = 0 OrElse colName Is Nothing Then Return Convert(Nothing, rt)
+        Return Convert(first.Rows(0)(colName), rt)
+    End Function
+
+    ' One step of a result table: where:Col=Val,..  group:A,B  sum:C,D>E  count:Name  avg:C>Name  top:Col  as:Old>New,..
+    Private Shared Function Apply(table As DataTable, [step] As String) As DataTable
+        Dim colon = [step].IndexOf(":"c)
+        Dim kind = [step].Substring(0, colon)
+        Dim arg = [step].Substring(colon + 1)
+        Select Case kind
+            Case "where"
+                For Each cond In arg.Split(","c)
+                    Dim kv = cond.Split("="c)
+                    Dim col = table.Columns(kv(0))
+                    For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) Not Matches(x(col), kv(1), "=")).ToList()
+                        table.Rows.Remove(r)
+                    Next
+                Next
+                Return table
+            Case "top"
+                Dim keep = table.Rows.Cast(Of DataRow)().OrderByDescending(Function(r) If(r(arg) Is DBNull.Value, Decimal.MinValue, System.Convert.ToDecimal(r(arg)))).FirstOrDefault()
+                For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) x IsNot keep).ToList()
+                    table.Rows.Remove(r)
+                Next
+                Return table
+            Case "as"
+                For Each pair In arg.Split(","c)
+                    Dim kv = pair.Split(">"c)
+                    table.Columns(kv(0)).ColumnName = kv(1)
+                Next
+                Return table
+            Case Else
+                Return Aggregate(table, [step])
+        End Select
+    End Function
+
+    ' group/sum/count/avg steps written together, e.g. "group:NomCaja/sum:Total,TotalUsd"
+    Private Shared Function Aggregate(table As DataTable, spec As String) As DataTable
+        Dim groupCols As New List(Of String)
+        Dim outs As New List(Of Tuple(Of String, String, String)) ' kind, source, output
+        For Each part In spec.Split("/"c)
+            Dim colon = part.IndexOf(":"c)
+            Dim kind = part.Substring(0, colon)
+            For Each item In part.Substring(colon + 1).Split(","c)
+                If item = "" Then Continue For
+                Dim io = item.Split(">"c)
+                If kind = "group" Then groupCols.Add(io(0)) Else outs.Add(Tuple.Create(kind, io(0), io(io.Length - 1)))
+            Next
+        Next
+        Dim result As New DataTable(table.TableName)
+        For Each g In groupCols
+            result.Columns.Add(g, table.Columns(g).DataType)
+        Next
+        For Each o In outs
+            result.Columns.Add(o.Item3, If(o.Item1 = "count", GetType(Integer), GetType(Decimal)))
+        Next
+        Dim groups = table.Rows.Cast(Of DataRow)().GroupBy(Function(r) String.Join(ChrW(1), groupCols.Select(Function(g) System.Convert.ToString(r(g), Invariant))))
+        Dim any = False
+        For Each grp In groups
+            any = True
+            Dim row = result.NewRow()
+            For Each g In groupCols
+                row(g) = grp.First()(g)
+            Next
+            For Each o In outs
+                row(o.Item3) = Compute(o.Item1, o.Item2, grp.ToList())
+            Next
+            result.Rows.Add(row)
+        Next
+        If Not any AndAlso groupCols.Count = 0 Then
+            Dim row = result.NewRow()
+            For Each o In outs
+                row(o.Item3) = Compute(o.Item1, o.Item2, New List(Of DataRow))
+            Next
+            result.Rows.Add(row)
+        End If
+        Return result
+    End Function
+
+    Private Shared Function Compute(kind As String, source As String, rows As List(Of DataRow)) As Object
+        Dim values = rows.Where(Function(r) source = "*" OrElse r(source) IsNot DBNull.Value).ToList()
+        Select Case kind
+            Case "count" : Return If(source = "*", values.Count, values.Select(Function(r) System.Convert.ToString(r(source), Invariant)).Distinct().Count())
+            Case "avg" : Return If(values.Count = 0, 0D, values.Average(Function(r) System.Convert.ToDecimal(r(source))))
+            Case Else : Return values.Sum(Function(r) System.Convert.ToDecimal(r(source)))
+        End Select
+    End Function
+
+    ' ---- Create / Update ----
+
+    ' Stores the call's rows and returns the stored key (the document number for a new document).
+    Private Function Upsert(op As Operation, args As Object(), entity As String, route As Dictionary(Of String, String), map As Dictionary(Of String, String)) As Object
+        Dim keyCol = Opt(route, "key")
+        Dim tableData = args.Where(Function(a) TypeOf a Is DataSet OrElse TypeOf a Is DataTable).ToList()
+        If tableData.Count = 0 Then
+            Dim table = EnsureTable(entity)
+            Dim values As New List(Of KeyValuePair(Of String, Object))
+            For i As Integer = 0 To op.Parameters.Length - 1
+                Dim p = op.Parameters(i)
+                Dim column As String = Nothing
+                If Not map.TryGetValue(p.Name, column) Then column = p.Name
+                If column = "-" Then Continue For
+                If Not table.Columns.Contains(column) Then table.Columns.Add(column, If(Nullable.GetUnderlyingType(p.ParameterType), p.ParameterType))
+                values.Add(New KeyValuePair(Of String, Object)(column, If(args(i), DBNull.Value)))
+            Next
+            If keyCol Is Nothing AndAlso values.Count > 0 Then keyCol = values(0).Key
+            Dim row = FindOrAdd(table, keyCol, values.FirstOrDefault(Function(v) String.Equals(v.Key, keyCol, StringComparison.OrdinalIgnoreCase)).Value)
+            For Each v In values
+                row(v.Key) = v.Value
+            Next
+            Return If(keyCol Is Nothing, Nothing, row(keyCol))
+        End If
+
+        ' DataSet / DataTable arguments: the first table is the entity (upserted by key), the others are its
+        ' lines (stored under their own names, replacing the lines of the same document).
+        Dim sourceTables As New List(Of DataTable)
+        For Each a In tableData
+            If TypeOf a Is DataSet Then sourceTables.AddRange(CType(a, DataSet).Tables.Cast(Of DataTable)()) Else sourceTables.Add(CType(a, DataTable))
+        Next
+        Dim names = If(Opt(route, "tables"), "").Split(";"c)
+        Dim docCol = Opt(route, "doc")
+        Dim docNumber As Object = Nothing
+        Dim firstKey As Object = Nothing
+        For t As Integer = 0 To sourceTables.Count - 1
+            Dim src = sourceTables(t)
+            Dim name = If(t < names.Length AndAlso names(t) <> "", names(t), If(t = 0, entity, src.TableName))
+            Dim table = EnsureTable(name)
+            For Each c As DataColumn In src.Columns
+                If Not table.Columns.Contains(c.ColumnName) Then table.Columns.Add(c.ColumnName, c.DataType)
+            Next
+            If docCol IsNot Nothing AndAlso src.Columns.Contains(docCol) Then
+                For Each r As DataRow In src.Rows
+                    If r.RowState = DataRowState.Deleted Then Continue For
+                    Dim v = r(docCol)
+                    If v Is DBNull.Value OrElse System.Convert.ToString(v) = "" OrElse System.Convert.ToString(v) = "0" Then
+                        If docNumber Is Nothing Then docNumber = NextNumber(name, docCol)
+                        r(docCol) = System.Convert.ChangeType(docNumber, src.Columns(docCol).DataType, Invariant)
+                    End If
+                Next
+            End If
+            Dim key = If(t = 0 AndAlso keyCol IsNot Nothing AndAlso src.Columns.Contains(keyCol), keyCol, If(src.Columns.Count > 0, src.Columns(0).ColumnName, Nothing))
+            If key Is Nothing Then Continue For
+            Dim live = src.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
+            If t > 0 Then
+                Dim docs = live.Select(Function(r) System.Convert.ToString(r(key), Invariant)).Distinct().ToList()
+                For Each old In table.Rows.Cast(Of DataRow)().Where(Function(r) docs.Contains(System.Convert.ToString(r(key), Invariant))).ToList()
+                    table.Rows.Remove(old)
+                Next
+            End If
+            For Each r In live
+                Dim row = If(t = 0, FindOrAdd(table, key, r(key)), AddRow(table))
+                For Each c As DataColumn In src.Columns
+                    row(c.ColumnName) = r(c)
+                Next
+                If firstKey Is Nothing Then firstKey = r(key)
+            Next
+        Next
+        Return If(docNumber, firstKey)
+    End Function
+
+    Private Function EnsureTable(name As String) As DataTable
+        If Not Store.Tables.Contains(name) Then Store.Tables.Add(name)
+        Return Store.Tables(name)
+    End Function
+
+    Private Shared Function AddRow(table As DataTable) As DataRow
+        Dim row = table.NewRow()
+        table.Rows.Add(row)
+        Return row
+    End Function
+
+    Private Shared Function FindOrAdd(table As DataTable, keyCol As String, key As Object) As DataRow
+        If keyCol IsNot Nothing AndAlso key IsNot Nothing AndAlso key IsNot DBNull.Value Then
+            For Each r As DataRow In table.Rows
+                If Matches(r(keyCol), key, "=") Then Return r
+            Next
+        End If
+        Return AddRow(table)
+    End Function
+
+    ' One more than the largest number in the key column (first column unless named), keeping its zero padding.
+    Private Function NextNumber(entity As String, keyCol As String) As String
+        Dim table = Store.Tables(entity)
+        If table Is Nothing OrElse table.Columns.Count = 0 Then Return "1"
+        Dim col = If(keyCol IsNot Nothing AndAlso table.Columns.Contains(keyCol), table.Columns(keyCol), table.Columns(0))
+        Dim max As Long = 0
+        Dim width As Integer = 0
+        For Each r As DataRow In table.Rows
+            Dim s = System.Convert.ToString(r(col), Invariant)
+            Dim n As Long
+            If Long.TryParse(s, n) AndAlso n >= max Then max = n : width = s.Length
+        Next
+        Return (max + 1).ToString(New String("0"c, Math.Max(width, 1)))
+    End Function
+
+    ' A write's answer as its callers test it: the route's ok= value ("#" = the stored key), else "0" for a String,
+    ' the key for a String() (callers read x(0) as the document number), True for a Boolean.
+    Private Shared Function Success(op As Operation, route As Dictionary(Of String, String), key As Object) As Object
+        Dim ok = Opt(route, "ok")
+        Dim keyText = If(key Is Nothing OrElse key Is DBNull.Value, "0", System.Convert.ToString(key, Invariant))
+        If ok = "#" Then ok = keyText
+        Dim rt = op.ReturnType
+        If rt Is GetType(String()) Then Return New String() {If(ok, keyText)}
+        If rt Is GetType(Boolean) Then Return True
+        Return Convert(If(ok, "0"), rt)
+    End Function
+
+    Private Shared Function Convert(value As Object, t As Type) As Object
+        If t Is GetType(Void) Then Return Nothing
+        If value Is Nothing OrElse value Is DBNull.Value Then
+            If t Is GetType(String) Then Return ""
+            Return If(t.IsValueType, Activator.CreateInstance(t), Nothing)
+        End If
+        If t.IsInstanceOfType(value) Then Return value
+        Try
+            Return System.Convert.ChangeType(value, If(Nullable.GetUnderlyingType(t), t), Invariant)
+        Catch ex As Exception
+            Return If(t.IsValueType, Activator.CreateInstance(t), Nothing)
+        End Try
+    End Function
+
+End Class
