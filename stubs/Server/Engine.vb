@@ -141,11 +141,11 @@ Public Class Engine
             ElseIf table.Columns.Contains(name) Then
                 column = name
             Else
-                Dim m = Regex.Match(name, "^(.*?)(Desde|Inicio|Inicial|Ini|Hasta|Final|Fin)(.*)$")
+                Dim m = Regex.Match(name, "^(.*?)(Desde|Inicio|Inicial|Ini|Hasta|Final|Fin)([A-Z_].*)?$")
                 If Not m.Success Then Continue For
                 cmp = If(Regex.IsMatch(m.Groups(2).Value, "^(Hasta|Final|Fin)$"), "<=", ">=")
                 column = m.Groups(1).Value & m.Groups(3).Value
-                If column = "" OrElse Not table.Columns.Contains(column) Then column = "Fecha"
+                If (column = "" OrElse Not table.Columns.Contains(column)) AndAlso TypeOf value Is Date Then column = "Fecha"
             End If
             If Not table.Columns.Contains(column) Then Continue For
             Dim col = table.Columns(column)
@@ -314,6 +314,7 @@ Public Class Engine
                 values.Add(New KeyValuePair(Of String, Object)(column, If(args(i), DBNull.Value)))
             Next
             If keyCol Is Nothing AndAlso values.Count > 0 Then keyCol = values(0).Key
+            If keyCol = "-" Then keyCol = Nothing
             Dim row = FindOrAdd(table, keyCol, values.FirstOrDefault(Function(v) String.Equals(v.Key, keyCol, StringComparison.OrdinalIgnoreCase)).Value)
             For Each v In values
                 row(v.Key) = v.Value
@@ -348,6 +349,7 @@ Public Class Engine
                     End If
                 Next
             End If
+            If keyCol = "-" Then keyCol = Nothing
             Dim key = If(t = 0 AndAlso keyCol IsNot Nothing AndAlso src.Columns.Contains(keyCol), keyCol, If(src.Columns.Count > 0, src.Columns(0).ColumnName, Nothing))
             If key Is Nothing Then Continue For
             Dim live = src.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
