@@ -63,7 +63,7 @@ Public Class Engine
             If e.StartsWith(v) AndAlso e.Length > v.Length Then e = e.Substring(v.Length) : Exit For
         Next
         e = e.TrimStart("_"c)
-        e = Regex.Replace(e, "(By[A-Z_].*|_Trans|SelectAll|_All|Number|Correlativo)$", "")
+        e = Regex.Replace(e, "(By[A-Z_].*|_Trans|SelectAll|Select|_All|Number|Correlativo)$", "")
         Return If(e = "", name, e)
     End Function
 
@@ -83,6 +83,7 @@ Public Class Engine
     Public Function Invoke(op As Operation, args As Object()) As Object
         Dim route = RouteOf(op)
         Dim what = If(Opt(route, "do"), Verb(op.Name))
+        If what = "exists" AndAlso (op.ReturnType Is GetType(DataSet) OrElse op.ReturnType Is GetType(DataTable)) Then what = "get"
         Dim entity = If(Opt(route, "entity"), EntityOf(op.Name))
         Dim map = ParamMap(route)
         Select Case what
@@ -93,7 +94,7 @@ Public Class Engine
             Case "delete"
                 Dim table = Store.Tables(entity)
                 If table IsNot Nothing Then
-                    Dim rows = Filter(table, op, args, map)
+                    Dim rows = Filter(table, op, args, route, map)
                     If rows IsNot Nothing Then
                         For Each r In rows : table.Rows.Remove(r) : Next
                     End If
@@ -104,7 +105,7 @@ Public Class Engine
                 Return Convert(NextNumber(entity, Opt(route, "key")), op.ReturnType)
             Case "exists"
                 Dim table = Store.Tables(entity)
-                Dim rows = If(table Is Nothing, Nothing, Filter(table, op, args, map))
+                Dim rows = If(table Is Nothing, Nothing, Filter(table, op, args, route, map))
                 Dim found = rows IsNot Nothing AndAlso rows.Count > 0
                 Return If(op.ReturnType Is GetType(Boolean), CObj(found), Convert(If(found, "1", "0"), op.ReturnType))
             Case Else
@@ -125,13 +126,18 @@ Public Class Engine
     End Function
 
     ' The rows of a table that match every argument naming one of its columns (directly, through the route's
-    ' map, or as a Desde/Hasta-style range); Nothing when a Delete would name no column at all.
-    Private Function Filter(table As DataTable, op As Operation, args As Object(), map As Dictionary(Of String, String)) As List(Of DataRow)
+    ' map, or as a Desde/Hasta-style range; a ...By... method's one other argument names the first column), and
+    ' the route's where= values. "" (and the route's all= values) mean "any" where a call has several filters,
+    ' and are taken literally in a one-filter lookup. Nothing when a Delete would name no column at all.
+    Private Function Filter(table As DataTable, op As Operation, args As Object(), route As Dictionary(Of String, String), map As Dictionary(Of String, String)) As List(Of DataRow)
         Dim tests As New List(Of Func(Of DataRow, Boolean))
-        For i As Integer = 0 To op.Parameters.Length - 1
+        Dim scalars = Enumerable.Range(0, op.Parameters.Length).Where(Function(i) args(i) IsNot Nothing AndAlso Not (TypeOf args(i) Is DataSet OrElse TypeOf args(i) Is DataTable OrElse TypeOf args(i) Is Array)).ToList()
+        Dim wildcards As New List(Of String) From {""}
+        If Opt(route, "all") IsNot Nothing Then wildcards.AddRange(Opt(route, "all").Split(","c))
+        Dim unmatched As New List(Of Integer)
+        For Each i In scalars
             Dim value = args(i)
-            If value Is Nothing OrElse TypeOf value Is DataSet OrElse TypeOf value Is DataTable OrElse TypeOf value Is Array Then Continue For
-            If TypeOf value Is String AndAlso CStr(value) = "" Then Continue For
+            If scalars.Count > 1 AndAlso TypeOf value Is String AndAlso wildcards.Contains(CStr(value).Trim(), StringComparer.OrdinalIgnoreCase) Then Continue For
             Dim name = op.Parameters(i).Name
             Dim column As String = Nothing
             Dim cmp As String = "="
@@ -142,7 +148,7 @@ Public Class Engine
                 column = name
             Else
                 Dim m = Regex.Match(name, "^(.*?)(Desde|Inicio|Inicial|Ini|Hasta|Final|Fin)([A-Z_].*)?$")
-                If Not m.Success Then Continue For
+                If Not m.Success Then unmatched.Add(i) : Continue For
                 cmp = If(Regex.IsMatch(m.Groups(2).Value, "^(Hasta|Final|Fin)$"), "<=", ">=")
                 column = m.Groups(1).Value & m.Groups(3).Value
                 If (column = "" OrElse Not table.Columns.Contains(column)) AndAlso TypeOf value Is Date Then column = "Fecha"
@@ -152,6 +158,19 @@ Public Class Engine
             Dim c = cmp
             tests.Add(Function(r) Matches(r(col), value, c))
         Next
+        If unmatched.Count = 1 AndAlso op.Name.Contains("By") AndAlso table.Columns.Count > 0 Then
+            Dim col = table.Columns(0)
+            Dim value = args(unmatched(0))
+            tests.Add(Function(r) Matches(r(col), value, "="))
+        End If
+        If Opt(route, "where") IsNot Nothing Then
+            For Each cond In Opt(route, "where").Split(","c)
+                Dim kv = cond.Split("="c)
+                If Not table.Columns.Contains(kv(0)) Then Continue For
+                Dim col = table.Columns(kv(0))
+                tests.Add(Function(r) Matches(r(col), kv(1), "="))
+            Next
+        End If
         If tests.Count = 0 AndAlso op.Parameters.Length > 0 AndAlso Verb(op.Name) = "delete" Then Return Nothing
         Return table.Rows.Cast(Of DataRow)().Where(Function(r) tests.All(Function(t) t(r))).ToList()
     End Function
@@ -186,7 +205,7 @@ Public Class Engine
             Else
                 table = source.Clone()
                 table.TableName = resultName
-                For Each r In Filter(source, op, args, map)
+                For Each r In Filter(source, op, args, route, map)
                     table.ImportRow(r)
                 Next
             End If
@@ -313,13 +332,12 @@ Public Class Engine
                 If Not table.Columns.Contains(column) Then table.Columns.Add(column, If(Nullable.GetUnderlyingType(p.ParameterType), p.ParameterType))
                 values.Add(New KeyValuePair(Of String, Object)(column, If(args(i), DBNull.Value)))
             Next
-            If keyCol Is Nothing AndAlso values.Count > 0 Then keyCol = values(0).Key
-            If keyCol = "-" Then keyCol = Nothing
-            Dim row = FindOrAdd(table, keyCol, values.FirstOrDefault(Function(v) String.Equals(v.Key, keyCol, StringComparison.OrdinalIgnoreCase)).Value)
+            Dim keys = KeyColumns(keyCol, If(values.Count > 0, values(0).Key, Nothing), Function(c) values.Any(Function(v) String.Equals(v.Key, c, StringComparison.OrdinalIgnoreCase)))
+            Dim row = FindOrAdd(table, keys, Function(c) values.First(Function(v) String.Equals(v.Key, c, StringComparison.OrdinalIgnoreCase)).Value)
             For Each v In values
                 row(v.Key) = v.Value
             Next
-            Return If(keyCol Is Nothing, Nothing, row(keyCol))
+            Return If(keys.Count = 0, Nothing, row(keys(0)))
         End If
 
         ' DataSet / DataTable arguments: the first table is the entity (upserted by key), the others are its
@@ -349,9 +367,9 @@ Public Class Engine
                     End If
                 Next
             End If
-            If keyCol = "-" Then keyCol = Nothing
-            Dim key = If(t = 0 AndAlso keyCol IsNot Nothing AndAlso src.Columns.Contains(keyCol), keyCol, If(src.Columns.Count > 0, src.Columns(0).ColumnName, Nothing))
-            If key Is Nothing Then Continue For
+            If src.Columns.Count = 0 Then Continue For
+            Dim key = src.Columns(0).ColumnName
+            Dim keys = KeyColumns(If(t = 0, keyCol, Nothing), key, Function(c) src.Columns.Contains(c))
             Dim live = src.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
             If t > 0 Then
                 Dim docs = live.Select(Function(r) System.Convert.ToString(r(key), Invariant)).Distinct().ToList()
@@ -360,7 +378,7 @@ Public Class Engine
                 Next
             End If
             For Each r In live
-                Dim row = If(t = 0, FindOrAdd(table, key, r(key)), AddRow(table))
+                Dim row = If(t = 0, FindOrAdd(table, keys, Function(c) r(c)), AddRow(table))
                 For Each c As DataColumn In src.Columns
                     row(c.ColumnName) = r(c)
                 Next
@@ -381,10 +399,17 @@ Public Class Engine
         Return row
     End Function
 
-    Private Shared Function FindOrAdd(table As DataTable, keyCol As String, key As Object) As DataRow
-        If keyCol IsNot Nothing AndAlso key IsNot Nothing AndAlso key IsNot DBNull.Value Then
+    ' The route's key= columns ("A,B" composite, "-" none: always a new row) when the data has them, else the first.
+    Private Shared Function KeyColumns(routeKey As String, first As String, has As Func(Of String, Boolean)) As List(Of String)
+        If routeKey = "-" Then Return New List(Of String)
+        If routeKey IsNot Nothing AndAlso routeKey.Split(","c).All(has) Then Return routeKey.Split(","c).ToList()
+        Return If(first Is Nothing, New List(Of String), New List(Of String) From {first})
+    End Function
+
+    Private Shared Function FindOrAdd(table As DataTable, keys As List(Of String), valueOf As Func(Of String, Object)) As DataRow
+        If keys.Count > 0 AndAlso keys.All(Function(k) valueOf(k) IsNot Nothing AndAlso valueOf(k) IsNot DBNull.Value) Then
             For Each r As DataRow In table.Rows
-                If Matches(r(keyCol), key, "=") Then Return r
+                If keys.All(Function(k) Matches(r(k), valueOf(k), "=")) Then Return r
             Next
         End If
         Return AddRow(table)
@@ -406,13 +431,13 @@ Public Class Engine
     End Function
 
     ' A write's answer as its callers test it: the route's ok= value ("#" = the stored key), else "0" for a String,
-    ' the key for a String() (callers read x(0) as the document number), True for a Boolean.
+    ' {key, key} for a String() (callers test IsNumeric(x(0)) and show x(1), the document number), True for a Boolean.
     Private Shared Function Success(op As Operation, route As Dictionary(Of String, String), key As Object) As Object
         Dim ok = Opt(route, "ok")
         Dim keyText = If(key Is Nothing OrElse key Is DBNull.Value, "0", System.Convert.ToString(key, Invariant))
         If ok = "#" Then ok = keyText
         Dim rt = op.ReturnType
-        If rt Is GetType(String()) Then Return New String() {If(ok, keyText)}
+        If rt Is GetType(String()) Then Return New String() {If(ok, keyText), keyText}
         If rt Is GetType(Boolean) Then Return True
         Return Convert(If(ok, "0"), rt)
     End Function

@@ -47,9 +47,9 @@ Public Class Operation
         End If
         Dim inMap = importer.ImportMembersMapping(RequestName, RequestNamespace, inMembers.ToArray(), True)
         Dim outMap = importer.ImportMembersMapping(ResponseName, ResponseNamespace, outMembers.ToArray(), True)
-        Dim serializers = XmlSerializer.FromMappings(New XmlMapping() {inMap, outMap})
-        responseSerializer = serializers(1)
-        requestSerializer = serializers(0)
+        ' One mapping per call: two one-String mappings in the same call get the same internal key.
+        responseSerializer = XmlSerializer.FromMappings(New XmlMapping() {outMap})(0)
+        requestSerializer = XmlSerializer.FromMappings(New XmlMapping() {inMap})(0)
     End Sub
 
     Public Function ReadRequest(reader As Xml.XmlReader) As Object()
