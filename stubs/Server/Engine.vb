@@ -159,7 +159,8 @@ Public Class Engine
             tests.Add(Function(r) Matches(r(col), value, c))
         Next
         If unmatched.Count = 1 AndAlso op.Name.Contains("By") AndAlso table.Columns.Count > 0 Then
-            Dim col = table.Columns(0)
+            Dim owner = Store.Tables(table.TableName.Split("."c)(0))
+            Dim col = If(owner IsNot Nothing AndAlso owner.Columns.Count > 0 AndAlso table.Columns.Contains(owner.Columns(0).ColumnName), table.Columns(owner.Columns(0).ColumnName), table.Columns(0))
             Dim value = args(unmatched(0))
             tests.Add(Function(r) Matches(r(col), value, "="))
         End If
@@ -192,13 +193,13 @@ Public Class Engine
     ' ---- Get ----
 
     Private Function Query(op As Operation, args As Object(), entity As String, route As Dictionary(Of String, String), map As Dictionary(Of String, String)) As Object
-        Dim specs = If(Opt(route, "tables"), entity).Split(";"c)
+        Dim specs = If(Opt(route, "tables"), String.Join(";", {entity}.Concat(Store.Tables.Cast(Of DataTable)().Select(Function(t) t.TableName).Where(Function(n) n.StartsWith(entity & ".", StringComparison.OrdinalIgnoreCase)).Select(Function(n) n.Substring(entity.Length + 1) & "=" & n)))).Split(";"c)
         Dim result As New DataSet("NewDataSet")
         For Each spec In specs
             Dim steps = spec.Split("|"c)
             Dim head = steps(0).Split("="c)
-            Dim resultName = head(0).Trim()
             Dim source = Store.Tables(head(head.Length - 1).Trim())
+            Dim resultName = If(head.Length = 1 AndAlso source IsNot Nothing AndAlso source.ExtendedProperties.ContainsKey("name"), CStr(source.ExtendedProperties("name")), head(0).Trim())
             Dim table As DataTable
             If source Is Nothing Then
                 table = New DataTable(resultName)
@@ -348,12 +349,14 @@ Public Class Engine
         Next
         Dim names = If(Opt(route, "tables"), "").Split(";"c)
         Dim docCol = Opt(route, "doc")
+        If docCol Is Nothing AndAlso op.ReturnType Is GetType(String()) AndAlso sourceTables.Count > 0 AndAlso sourceTables(0).Columns.Count > 0 Then docCol = sourceTables(0).Columns(0).ColumnName
         Dim docNumber As Object = Nothing
         Dim firstKey As Object = Nothing
         For t As Integer = 0 To sourceTables.Count - 1
             Dim src = sourceTables(t)
-            Dim name = If(t < names.Length AndAlso names(t) <> "", names(t), If(t = 0, entity, src.TableName))
+            Dim name = If(t < names.Length AndAlso names(t) <> "", names(t).Split("|"c)(0).Split("="c).Last().Trim(), If(t = 0, entity, entity & "." & src.TableName))
             Dim table = EnsureTable(name)
+            If t = 0 AndAlso Not table.ExtendedProperties.ContainsKey("name") Then table.ExtendedProperties("name") = src.TableName
             For Each c As DataColumn In src.Columns
                 If Not table.Columns.Contains(c.ColumnName) Then table.Columns.Add(c.ColumnName, c.DataType)
             Next
