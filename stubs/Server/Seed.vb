@@ -1,7 +1,7 @@
 ' Part of the back-end stand-in: reads seed.txt into the store's first tables.
 '   [Table]             then a header line "Col[:Type]<TAB>..." and one tab-separated line per row;
 '   [Table] vertical    then one "Col[:Type]<TAB>value" line per column of a single row.
-' Types: String (default), Integer, Decimal, Boolean, Date. An empty value is DBNull. Dates may be written
+' Types: String (default), Integer, Decimal, Boolean, Date. An empty value is DBNull, "" the empty string. Dates may be written
 ' relative to the day the store is made: "today", "today-3", "today 10:30".
 Imports System.Globalization
 Imports System.IO
@@ -63,6 +63,7 @@ Public Module Seed
 
     Private Function Value(text As String, t As Type) As Object
         If text = "" Then Return DBNull.Value
+        If text = """""" Then Return ""
         If t Is GetType(Date) AndAlso text.StartsWith("today") Then
             Dim m = System.Text.RegularExpressions.Regex.Match(text, "^today([+-]\d+)?(?: (\d+):(\d+))?$")
             Dim d = Date.Today

@@ -73,7 +73,7 @@ Public Class SoapServer
                     Dim op = Find(reader.LocalName, reader.NamespaceURI, ctx.Request.Url.AbsolutePath)
                     Dim args = op.ReadRequest(reader)
                     Dim result = Engine.Invoke(op, args)
-                    Console.WriteLine(op.Service & "." & op.Name)
+                    Console.WriteLine(op.Service & "." & op.Name & "(" & String.Join(", ", args.Select(Function(a) If(a Is Nothing, "Nothing", a.ToString()))) & ")")
                     op.WriteResponse(writer, result)
                 End Using
             Catch ex As Exception

@@ -41,7 +41,7 @@ Public Class LoginTests
 
     <Fact>
     Public Sub LoginDevuelveElUsuarioYLaVersionDelPrograma()
-        Dim Usuario = Ws.Login("6C5E3D3333393A3977747164").Tables(0)
+        Dim Usuario = Ws.Login("6C5E3D3333393A397772").Tables(0)
         Assert.Equal("1", Usuario.Rows(0)("Id_Usuario"))
         Dim Param = Ws.GetParametrizacionSelectAll()
         Assert.Equal(GetType(Servicio.BACKOFFICEWS).Assembly.GetName().Version.ToString(), Param.Tables("Principal").Rows(0)("VersionBO"))
