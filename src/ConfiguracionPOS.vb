@@ -834,7 +834,7 @@ Public Class ConfiguracionPOS
                     Version = If(IsDBNull(Ds.Tables("Principal").Rows(0).Item("VersionBO")), "Error", Ds.Tables("Principal").Rows(0).Item("VersionBO"))
                     TipoERP = If(IsDBNull(Ds.Tables("Principal").Rows(0).Item("TipoERP")), "SAP", Ds.Tables("Principal").Rows(0).Item("TipoERP"))
                     SubTipoERP = If(IsDBNull(Ds.Tables("Principal").Rows(0).Item("SubTipoERP")), "B1", Ds.Tables("Principal").Rows(0).Item("SubTipoERP"))
-                    LogoReportes = If(IsDBNull(Ds.Tables("Principal").Rows(0).Item("CultureInfo")), "es-VE", Ds.Tables("Principal").Rows(0).Item("CultureInfo"))
+                    InfoCulturalSistema = If(IsDBNull(Ds.Tables("Principal").Rows(0).Item("CultureInfo")), "es-VE", Ds.Tables("Principal").Rows(0).Item("CultureInfo"))
                     LogoReportes = If(IsDBNull(Ds.Tables("Principal").Rows(0).Item("LogoReportes")), "Logo.Png", Ds.Tables("Principal").Rows(0).Item("LogoReportes"))
                     CodMonedaSap = If(IsDBNull(Ds.Tables("Principal").Rows(0).Item("CodMoneda")), "01", Ds.Tables("Principal").Rows(0).Item("CodMoneda"))
                     UrlConsolidado = If(IsDBNull(Ds.Tables(0).Rows(0).Item("UrlConsolidado")), Globales.Ws.Url, Ds.Tables(0).Rows(0).Item("UrlConsolidado"))
