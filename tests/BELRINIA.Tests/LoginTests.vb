@@ -1,55 +1,82 @@
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
+Imports System.Reflection
 Imports BELRINIA
 
-' The back-end stand-in (stubs/Server) on a free loopback port, with a fresh store made from its seed.
-Public Class StandInFixture
-    Implements IDisposable
-
-    Public ReadOnly Port As Integer
-    Public ReadOnly Url As String
-    Private ReadOnly server As Global.Server.SoapServer
-    Private ReadOnly storePath As String = Path.Combine(Path.GetTempPath(), "standin-" & Guid.NewGuid().ToString("N") & ".xml")
-
-    Public Sub New()
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Port = CType(probe.LocalEndpoint, IPEndPoint).Port
-        probe.Stop()
-        Dim dir = AppDomain.CurrentDomain.BaseDirectory
-        server = New Global.Server.SoapServer(GetType(Servicio.BACKOFFICEWS).Assembly.Location, Path.Combine(dir, "seed.txt"), Path.Combine(dir, "routes.txt"), storePath, True)
-        server.Start(Port)
-        Url = "http://localhost:" & Port & "/KLKPOS/BACKOFFICEWS.asmx"
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        server.Stop()
-        File.Delete(storePath)
-    End Sub
-End Class
-
-' The login job: the back office's Login answer and its settings come from the stand-in.
+' The login job (Login_Login1 -> Principal) against the back-end stand-in on a free port: the password is
+' typed and the accept button pressed.
 Public Class LoginTests
     Implements IClassFixture(Of StandInFixture)
 
-    Private ReadOnly Ws As New Servicio.BACKOFFICEWS()
+    Private ReadOnly Url As String
 
     Public Sub New(standIn As StandInFixture)
-        Ws.Url = standIn.Url
+        Url = standIn.Url
+    End Sub
+
+    Private Shared Function Miembro(Of T)(Obj As Object, Nombre As String) As T
+        Return CType(Obj.GetType().GetProperty(Nombre, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Obj), T)
+    End Function
+
+    Private Shared Function UsuarioGlobal() As String
+        Return CStr(GetType(Login_Login1).Assembly.GetType("BELRINIA.Globales").GetField("Usuario", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing))
+    End Function
+
+    ' Opens the login form, picks the stand-in as its server, types the password, presses Ingresar and lets
+    ' the answers (and any message box, whose text is returned) come in. In the test host the program's
+    ' folder (My.Application.Info) is the host's, with no config_file.xml: the server line is the one
+    ' carga_inicial makes from config_file.xml's Servidor and URL, and the missing file's message is closed.
+    Private Function Ingresar(Clave As String, ByRef Mensaje As String) As Login_Login1
+        ' As under Application.Run, the dashboard's async answers come back on this (the UI) thread.
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        Dim Texto As String = Nothing
+        Dim Cierra As New Timer With {.Interval = 200}
+        AddHandler Cierra.Tick, Sub()
+                                    For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        If TypeOf F Is Login_Login1 OrElse TypeOf F Is Principal Then Continue For
+                                        Texto = String.Join(" ", F.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) CStr(c.GetValue(F))))
+                                        F.Close()
+                                    Next
+                                End Sub
+        Cierra.Start()
+        Dim Login As New Login_Login1
+        Login.Show()
+        Application.DoEvents()
+        Dim Servidores = Miembro(Of ComboBox)(Login, "Combo_Servers")
+        Servidores.SelectedIndex = Servidores.Items.Add("PRUEBA" & Space(100) & ";" & Url)
+        Miembro(Of TextBox)(Login, "Txt_Pass").Text = Clave
+        Texto = Nothing
+        Miembro(Of Button)(Login, "Btn_Aceptar").PerformClick()
+        Dim Hasta = Date.Now.AddSeconds(5)
+        Do While Date.Now < Hasta
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Cierra.Stop()
+        Mensaje = Texto
+        Return Login
+    End Function
+
+    <Fact>
+    Public Sub ClaveCorrectaAbrePrincipalConLaEmpresa()
+        Dim Mensaje As String = Nothing
+        Dim Login = Ingresar("Belrinia26", Mensaje)
+        Dim Ventana = Application.OpenForms.OfType(Of Principal)().Single()
+        Assert.True(Ventana.Visible)
+        Assert.Contains("COMERCIAL BELRINIA C.A.", Ventana.Text)
+        Assert.Equal("1", UsuarioGlobal())
+        Assert.Equal("10", Miembro(Of Label)(Ventana, "Lbl_ArticulosVendidos").Text)
+        ' Hidden, not disposed: Principal's Disposed handler ends the process.
+        Ventana.Hide()
+        Login.Dispose()
     End Sub
 
     <Fact>
-    Public Sub LoginDevuelveElUsuarioYLaVersionDelPrograma()
-        Dim Usuario = Ws.Login("6C5E3D3333393A397772").Tables(0)
-        Assert.Equal("1", Usuario.Rows(0)("Id_Usuario"))
-        Dim Param = Ws.GetParametrizacionSelectAll()
-        Assert.Equal(GetType(Servicio.BACKOFFICEWS).Assembly.GetName().Version.ToString(), Param.Tables("Principal").Rows(0)("VersionBO"))
-    End Sub
-
-    <Fact>
-    Public Sub ClaveErradaNoDevuelveUsuario()
-        Assert.Equal(0, Ws.Login("59493E2F3D").Tables(0).Rows.Count)
+    Public Sub ClaveErradaMuestraQueNoExiste()
+        Dim Mensaje As String = Nothing
+        Dim Login = Ingresar("Otra", Mensaje)
+        Assert.Contains("no existe", Mensaje)
+        Assert.DoesNotContain(Application.OpenForms.OfType(Of Principal)(), Function(F) F.Visible)
+        Login.Dispose()
     End Sub
 
 End Class

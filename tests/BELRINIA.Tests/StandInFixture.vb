@@ -1,0 +1,33 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports BELRINIA
+
+' The back-end stand-in (stubs/Server) on a free loopback port, with a fresh store made from its seed.
+Public Class StandInFixture
+    Implements IDisposable
+
+    Public ReadOnly Url As String
+    Private ReadOnly Server As Global.Server.SoapServer
+    Private ReadOnly Almacen As String = Path.Combine(Path.GetTempPath(), "standin-" & Guid.NewGuid().ToString("N") & ".xml")
+
+    Public Sub New()
+        Dim Sonda As New TcpListener(IPAddress.Loopback, 0)
+        Sonda.Start()
+        Dim Puerto = CType(Sonda.LocalEndpoint, IPEndPoint).Port
+        Sonda.Stop()
+        Dim Dir = AppDomain.CurrentDomain.BaseDirectory
+        Server = New Global.Server.SoapServer(GetType(Servicio.BACKOFFICEWS).Assembly.Location, Path.Combine(Dir, "seed.txt"), Path.Combine(Dir, "routes.txt"), Almacen, True)
+        ' My.Application.Info is the entry assembly's: in the test host the settings row carries the host's
+        ' version, as the seed's carries BELRINIA.exe's, so the login's version check passes here too.
+        Dim Entrada = Reflection.Assembly.GetEntryAssembly()
+        If Entrada IsNot Nothing Then Server.Engine.Store.Tables("Parametrizacion").Rows(0)("VersionBO") = Entrada.GetName().Version.ToString()
+        Server.Start(Puerto)
+        Url = "http://localhost:" & Puerto & "/KLKPOS/BACKOFFICEWS.asmx"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Server.Stop()
+        File.Delete(Almacen)
+    End Sub
+End Class
