@@ -20,7 +20,7 @@ Public Class RecursosTests
             Dim Constructor = Tipo.GetConstructors().OrderBy(Function(c) c.GetParameters().Length).First()
             Dim Argumentos = Constructor.GetParameters().Select(Function(p) If(p.ParameterType.IsValueType, Activator.CreateInstance(p.ParameterType), Nothing)).ToArray()
             Try
-                DirectCast(Constructor.Invoke(Argumentos), Form).Dispose()
+                Constructor.Invoke(Argumentos)
             Catch ex As Exception
                 Dim Causa As Exception = ex.GetBaseException()
                 If TypeOf Causa Is MissingManifestResourceException OrElse If(Causa.StackTrace, "").Contains("System.Resources.") Then
