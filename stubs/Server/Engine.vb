@@ -325,18 +325,28 @@ Public Class Engine
         If tableData.Count = 0 Then
             Dim table = EnsureTable(entity)
             Dim values As New List(Of KeyValuePair(Of String, Object))
+            Dim signs As New Dictionary(Of String, Decimal)(StringComparer.OrdinalIgnoreCase)
             For i As Integer = 0 To op.Parameters.Length - 1
                 Dim p = op.Parameters(i)
                 Dim column As String = Nothing
                 If Not map.TryGetValue(p.Name, column) Then column = p.Name
                 If column = "-" Then Continue For
+                ' "+Col" / "-Col": the amount is added to / taken from the stored one instead of replacing it.
+                If column.Length > 1 AndAlso (column(0) = "+"c OrElse column(0) = "-"c) Then
+                    signs(column.Substring(1)) = If(column(0) = "+"c, 1D, -1D)
+                    column = column.Substring(1)
+                End If
                 If Not table.Columns.Contains(column) Then table.Columns.Add(column, If(Nullable.GetUnderlyingType(p.ParameterType), p.ParameterType))
                 values.Add(New KeyValuePair(Of String, Object)(column, If(args(i), DBNull.Value)))
             Next
             Dim keys = KeyColumns(keyCol, If(values.Count > 0, values(0).Key, Nothing), Function(c) values.Any(Function(v) String.Equals(v.Key, c, StringComparison.OrdinalIgnoreCase)))
             Dim row = FindOrAdd(table, keys, Function(c) values.First(Function(v) String.Equals(v.Key, c, StringComparison.OrdinalIgnoreCase)).Value)
             For Each v In values
-                row(v.Key) = v.Value
+                If signs.ContainsKey(v.Key) Then
+                    row(v.Key) = If(row(v.Key) Is DBNull.Value, 0D, System.Convert.ToDecimal(row(v.Key))) + signs(v.Key) * System.Convert.ToDecimal(v.Value)
+                Else
+                    row(v.Key) = v.Value
+                End If
             Next
             Return If(keys.Count = 0, Nothing, row(keys(0)))
         End If
