@@ -2,8 +2,13 @@ Imports System.IO
 Imports System.Reflection
 Imports BELRINIA
 
+' Mono's WinForms posts the async answers through one marshaling window: forms made by test classes running
+' in parallel on other threads would take Principal's dashboard answers away, so test classes run one by one.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' The login job (Login_Login1 -> Principal) against the back-end stand-in on a free port: the password is
 ' typed and the accept button pressed.
+<Collection("Globales.Ws")>
 Public Class LoginTests
     Implements IClassFixture(Of StandInFixture)
 
@@ -33,7 +38,7 @@ Public Class LoginTests
         AddHandler Cierra.Tick, Sub()
                                     For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                         If TypeOf F Is Login_Login1 OrElse TypeOf F Is Principal Then Continue For
-                                        Texto = String.Join(" ", F.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) CStr(c.GetValue(F))))
+                                        Texto &= String.Join(" ", F.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) CStr(c.GetValue(F))))
                                         F.Close()
                                     Next
                                 End Sub
