@@ -1,0 +1,54 @@
+Imports System.Reflection
+Imports BELRINIA
+
+' The cash count's movement lists (Frm_ListaMov) against the stand-in's seed: opening 2 holds two cash
+' payments (50.00 and 41.25) and an advance; opening 3 another cash payment.
+' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
+<Collection("Globales.Ws")>
+Public Class ArqueoTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        GetType(Frm_ListaMov).Assembly.GetType("BELRINIA.Globales").GetField("Ws", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing).Url = standIn.Url
+    End Sub
+
+    <Fact>
+    Public Sub ListaMovTotalizaLosCobrosDeUnaApertura()
+        Using Lista As New Frm_ListaMov
+            Lista.Caso = "Efectivo"
+            Lista.CodApertura = "2"
+            Lista.CodigoVendedorPOS = "1"
+            Lista.NroTurno = 1
+            Lista.TipoReporte = "Z"
+            Lista.Show()
+            Assert.Equal(2, DirectCast(Lista.Controls("Data_Movimientos"), DataGridView).Rows.Count)
+            Assert.Equal(FormatNumber(91.25D, 2), Lista.Controls("txt_Total").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EnlaceDelArqueoZAbreSusMovimientos()
+        Dim Visto As String = ""
+        Dim Total As String = ""
+        ' The list is modal: a timer of the same thread reads it once it is open and closes it.
+        Dim Reloj As New Timer With {.Interval = 50}
+        AddHandler Reloj.Tick, Sub()
+                                   Dim Lista = Application.OpenForms.OfType(Of Frm_ListaMov)().FirstOrDefault()
+                                   If Lista Is Nothing OrElse Not Lista.Visible Then Return
+                                   Reloj.Stop()
+                                   Visto = Lista.Caso & "|" & Lista.TipoReporte
+                                   Total = Lista.Controls("txt_Total").Text
+                                   Lista.Close()
+                               End Sub
+        Using Arqueo As New Frm_ArqueoCaja
+            Arqueo.CodApertura = "2"
+            Arqueo.CodigoVendedorPOS = "1"
+            Dim Enlace = DirectCast(Arqueo.Controls.Find("Lnk_Anticipo", True)(0), LinkLabel)
+            Reloj.Start()
+            GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Enlace, {New LinkLabelLinkClickedEventArgs(Enlace.Links(0))})
+        End Using
+        Assert.Equal("Anticipo|Z", Visto)
+        Assert.Equal(FormatNumber(30D, 2), Total)
+    End Sub
+
+End Class
