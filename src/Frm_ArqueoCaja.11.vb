@@ -378,7 +378,7 @@ Partial Public Class Frm_ArqueoCaja
 
     End Sub
 
-    Private Sub Lnk_VueltoMerchant_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles Lnk_VueltoPagoM.LinkClicked
+    Private Sub Lnk_VueltoMerchant_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles Lnk_VueltoMerchant.LinkClicked
         If Frm_ListaMov.Created = False Then
             Frm_ListaMov.StartPosition = FormStartPosition.CenterScreen
             Frm_ListaMov.Caso = "Vuelto_Merchant"

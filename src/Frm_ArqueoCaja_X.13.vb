@@ -26,7 +26,7 @@ Partial Public Class Frm_ArqueoCaja_X
     End Sub
 
 
-    Private Sub Lnk_VueltoMerchant_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles Lnk_VueltoPagoM.LinkClicked
+    Private Sub Lnk_VueltoMerchant_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles Lnk_VueltoMerchant.LinkClicked
         If Not Frm_ListaMov.Created Then
             Frm_ListaMov.StartPosition = FormStartPosition.CenterScreen
             ' This change list spans two payment types at once, "CARDS" in TipoCobro and "PETRO"
