@@ -76,6 +76,23 @@ Public Class InventarioComprasJobsTests
     End Sub
 
     <Fact>
+    Public Sub SolicitudDeTrasladoGuardaOrigenYDestino()
+        Dim Num As String
+        Using f As New Frm_SolicitudTrasladoMercancia
+            f.Show()
+            f.AsignarAlmacenOrigen("01", "ALMACEN PRINCIPAL")
+            f.AsignarSucursalDestino("02", "SUCURSAL ESTE")
+            f.BuscarArticulo("A003", "01")
+            f.Txt_Cantidad.Text = "4"
+            f.AgregarArticulo()
+            Num = CStr(Llamar(f, "Guardar", False))
+        End Using
+        Dim Solicitud = Globales.Ws.GetSolicitudTrasladoMercanciaById(Num)
+        Assert.Equal("02", Solicitud.Tables("HDR").Rows(0)("CodAlmDestino"))
+        Assert.Equal("A003", Solicitud.Tables("LINE").Rows(0)("CodArticulo"))
+    End Sub
+
+    <Fact>
     Public Sub ComprobanteIVARetieneElPorcentajeDelProveedor()
         Dim Num As String
         Using f As New Frm_ComprobantesIVA
