@@ -182,6 +182,8 @@ Partial Public Class Frm_Busqueda
                     DatosBusqueda = Ws.GetArticulosPorAlmacen(Frm_TrasladoMercancia.Txt_CodAlmOrigen.Text)
                 Case "BUSCAR_ARTICULO_SOLICITUD_TRASLADO_MERCANCIA"
                     DatosBusqueda = Ws.GetArticulosPorAlmacen(Frm_SolicitudTrasladoMercancia.Txt_CodAlmOrigen.Text)
+                Case "BUSCAR_SOLICITUD_TRASLADO_MERCANCIA_A_PROCESAR"
+                    DatosBusqueda = Ws.GetSolicitudesTrasladosMercanciaPorProcesarAll(ConfigPOS.Sucursal.CodSucursal)
                 Case "LISTA_DIRECCIONES_CLIENTE"
                     DatosBusqueda = Ws.GetDireccionesClienteByCodCliente(Frm_ClienteDirecciones.CodCliente)
                 Case "ORDEN_A_ENTRADA"
