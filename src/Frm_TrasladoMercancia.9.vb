@@ -40,7 +40,7 @@ Partial Public Class Frm_TrasladoMercancia
             NewRowD("CodArticulo") = ds_Articulo.Tables(0).Rows(0).Item("CodArticulo")
             NewRowD("NombreArticulo") = ds_Articulo.Tables(0).Rows(0).Item("NomArticulo")
             NewRowD("Cantidad") = CDec(Txt_Cantidad.Text)
-            NewRowD("CantDocBase") = 0D
+            NewRowD("CantDoccBase") = 0D
             ' Serialized or IMEI items are always counted in pieces with factor 1. Other items use
             ' the purchase unit and its factor.
             NewRowD("UndMed") = If(UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial")) = "SI" Or ds_Articulo.Tables(0).Rows(0).Item("HasImei"), "PZA", ds_Articulo.Tables(0).Rows(0).Item("UMCompra"))
