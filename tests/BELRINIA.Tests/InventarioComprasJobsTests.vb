@@ -92,6 +92,29 @@ Public Class InventarioComprasJobsTests
         Assert.Equal("A003", Solicitud.Tables("LINE").Rows(0)("CodArticulo"))
     End Sub
 
+    ' A request branch 02 sent this branch is found by the received-requests search, and the transfer it
+    ' becomes saves with the request as its base and a line added by hand beside the requested one.
+    <Fact>
+    Public Sub SolicitudRecibidaPasaATrasladoConLineaAgregada()
+        Using Busqueda As New Frm_Busqueda
+            Busqueda.Caso = "BUSCAR_SOLICITUD_TRASLADO_MERCANCIA_A_PROCESAR"
+            Busqueda.Show()
+            Assert.Equal("S-0005", Busqueda.DatosBusqueda.Tables(0).Rows(0)("NumDoc"))
+        End Using
+        Dim Num As String
+        Using f As New Frm_TrasladoMercancia
+            f.Show()
+            f.BuscarTrasladoFromSolicitud("S-0005")
+            f.BuscarArticulo("A002", "01")
+            f.Txt_Cantidad.Text = "3"
+            f.AgregarArticulo()
+            Num = CStr(Llamar(f, "Guardar", False, False))
+        End Using
+        Dim Traslado = Globales.Ws.GetTrasladoMercanciaById(Num)
+        Assert.Equal("S-0005", Traslado.Tables("HDR").Rows(0)("NumDocBase"))
+        Assert.Equal({"A001", "A002"}, Traslado.Tables("LINE").AsEnumerable().Select(Function(r) CStr(r("CodArticulo"))).ToArray())
+    End Sub
+
     <Fact>
     Public Sub ComprobanteIVARetieneElPorcentajeDelProveedor()
         Dim Num As String
