@@ -184,6 +184,8 @@ Partial Public Class Frm_Busqueda
                     DatosBusqueda = Ws.GetArticulosPorAlmacen(Frm_SolicitudTrasladoMercancia.Txt_CodAlmOrigen.Text)
                 Case "BUSCAR_SOLICITUD_TRASLADO_MERCANCIA_A_PROCESAR"
                     DatosBusqueda = Ws.GetSolicitudesTrasladosMercanciaPorProcesarAll(ConfigPOS.Sucursal.CodSucursal)
+                Case "BUSCAR_TRASLADO_MERCANCIA_A_RECEPCIONAR"
+                    DatosBusqueda = Ws.GetTrasladosMercanciaPorRecepcionarAll(ConfigPOS.Sucursal.CodSucursal)
                 Case "LISTA_DIRECCIONES_CLIENTE"
                     DatosBusqueda = Ws.GetDireccionesClienteByCodCliente(Frm_ClienteDirecciones.CodCliente)
                 Case "ORDEN_A_ENTRADA"
