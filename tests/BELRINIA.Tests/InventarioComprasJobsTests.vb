@@ -116,6 +116,21 @@ Public Class InventarioComprasJobsTests
     End Sub
 
     <Fact>
+    Public Sub TrasladoPorRecibirSeListaYSeConfirma()
+        Using Busqueda As New Frm_Busqueda
+            Busqueda.Caso = "BUSCAR_TRASLADO_MERCANCIA_A_RECEPCIONAR"
+            Busqueda.Show()
+            Assert.Equal("7", Busqueda.DatosBusqueda.Tables(0).Rows(0)("NumDoc"))
+        End Using
+        Using f As New Frm_RecepcionTrasladosNORVALOR
+            f.Show()
+            f.BuscarTraslado("7")
+            Assert.Equal("A004", f.Grd_Articulos.Rows(0).Cells("CodArticulo").Value)
+            Assert.Equal("7", CStr(Llamar(f, "Guardar")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ComprobanteIVARetieneElPorcentajeDelProveedor()
         Dim Num As String
         Using f As New Frm_ComprobantesIVA
