@@ -130,6 +130,35 @@ Public Class InventarioComprasJobsTests
         End Using
     End Sub
 
+    ' A goods receipt saves with the supplier's reference; a second receipt with the same reference
+    ' from that supplier is refused before saving.
+    <Fact>
+    Public Sub EntradaDeMercanciaGuardaYNoRepiteLaReferencia()
+        Dim Num As String = ""
+        For Vez As Integer = 1 To 2
+            Using f As New Frm_EntradaDeMercancia
+                f.Show()
+                Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+                Llamar(f, "AsignarProveedor")
+                Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+                Llamar(f, "AsignarAlmacen")
+                f.Txt_Referencia.Text = "FAC-778"
+                Llamar(f, "BuscarArtCodBarra", "A001")
+                f.Txt_Cantidad.Text = "12"
+                f.AgregarArticulo()
+                If Vez = 1 Then
+                    Assert.Equal("0", CStr(Llamar(f, "ValidacionesGuardar", False)))
+                    Num = CStr(Llamar(f, "Guardar", False, False, False))
+                Else
+                    Assert.Equal("1", CStr(Llamar(f, "ValidacionesGuardar", False)))
+                End If
+            End Using
+        Next
+        Dim Entrada = Globales.Ws.GetEntradaById(Num)
+        Assert.Equal("FAC-778", Entrada.Tables("HDR").Rows(0)("Referencia"))
+        Assert.Equal(12D, CDec(Entrada.Tables("LINE").Rows(0)("Cantidad")))
+    End Sub
+
     <Fact>
     Public Sub ComprobanteIVARetieneElPorcentajeDelProveedor()
         Dim Num As String
