@@ -159,6 +159,28 @@ Public Class InventarioComprasJobsTests
         Assert.Equal(12D, CDec(Entrada.Tables("LINE").Rows(0)("Cantidad")))
     End Sub
 
+    ' A supplier invoice withholds the supplier's IVA percentage (75% of 16% on 10 x 1.20 = 1.44).
+    <Fact>
+    Public Sub FacturaDeProveedorCalculaIVAYRetencion()
+        Dim Num As String
+        Using f As New Frm_FacturaDeProveedor
+            f.Show()
+            Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+            Llamar(f, "AsignarAlmacen")
+            f.Txt_Referencia.Text = "5501"
+            f.Txt_Referencia2.Text = "00-5501"
+            Llamar(f, "BuscarArtCodBarra", "A002")
+            f.Txt_Cantidad.Text = "10"
+            f.AgregarArticulo()
+            Assert.Equal("0", CStr(Llamar(f, "ValidacionesGuardar", False)))
+            Num = CStr(Llamar(f, "Guardar", False, False, False))
+        End Using
+        Dim Factura = Globales.Ws.GetFacturaProveedorById(Num).Tables("HDR").Rows(0)
+        Assert.Equal(1.92D, CDec(Factura("MontoImpuestoUsd")))
+        Assert.Equal(1.44D, Math.Round(CDec(Factura("MontoRetencionIVA_Usd")), 2))
+    End Sub
+
     <Fact>
     Public Sub ComprobanteIVARetieneElPorcentajeDelProveedor()
         Dim Num As String
