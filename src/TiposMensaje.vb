@@ -18,8 +18,8 @@ Public Enum Tipo_Mensaje
 End Enum
 
 ''' <summary>
-''' Danger is red and Ok green. Warning (3) is the yellow bar some forms show; Info (4) has no case
-''' of its own, so it leaves the bar as it is.
+''' Danger is red and Ok green. The form has no case for Warning or Info, so they leave the bar as
+''' it is; 3 is the number other forms show on yellow.
 ''' </summary>
 Public Enum TipoAlerta
     Danger = 1
