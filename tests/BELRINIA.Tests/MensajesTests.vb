@@ -3,7 +3,8 @@ Imports BELRINIA
 
 ' Customer master (Frm_Clientes): ticking "Agente de retención" for a natural person (prefix V)
 ' asks in FrmMensaje_AceptarCancelar; the answer decides whether the flag that the save sends stays
-' ticked.
+' ticked. In the Globales.Ws collection because it reads Globales.ConfigEmpresa, which the others load.
+<Collection("Globales.Ws")>
 Public Class MensajesTests
 
     ''' <summary>
@@ -23,15 +24,14 @@ Public Class MensajesTests
                 DirectCast(Dialogo.Controls.Find(Nombre, True)(0), IButtonControl).PerformClick()
             End Sub
         Reloj.Start()
-        Dim Chk As CheckBox = f.Controls.Find("Chk_AgenteRetencionIVA", True)(0)
-        GetType(CheckBox).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Chk, {EventArgs.Empty})
+        GetType(CheckBox).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.Chk_AgenteRetencionIVA, {EventArgs.Empty})
         Reloj.Stop()
         Return Mostrados
     End Function
 
     Private Shared Function ClienteNatural() As Frm_Clientes
         Dim f As New Frm_Clientes()
-        DirectCast(f.Controls.Find("Cmb_Prefijo", True)(0), ComboBox).SelectedIndex = 0 ' V
+        f.Cmb_Prefijo.SelectedIndex = 0 ' V
         Return f
     End Function
 
@@ -40,17 +40,18 @@ Public Class MensajesTests
         Using f As Frm_Clientes = ClienteNatural()
             Dim Mostrados = MarcarAgenteRetencion(f, "BtnCancelar")
             Assert.Single(Mostrados)
-            Assert.False(DirectCast(f.Controls.Find("Chk_AgenteRetencionIVA", True)(0), CheckBox).Checked)
+            Assert.False(f.Chk_AgenteRetencionIVA.Checked)
         End Using
     End Sub
 
     <Fact>
     Public Sub AceptarSinCodigoDeRetencionDeLaSucursalNoLoMarca()
+        Globales.ConfigEmpresa.CodRetencion = ""
         Using f As Frm_Clientes = ClienteNatural()
             Dim Mostrados = MarcarAgenteRetencion(f, "BtnAceptar")
             Assert.Equal({"Esta opción solo esta disponible para entes jurídicos, gubernamentales y firmas personales, ¿Desea autorizar la asinación de Agente de retención de IVA?",
                           "No posee configurado un código de retención de IVA para la sucursal"}, Mostrados)
-            Assert.False(DirectCast(f.Controls.Find("Chk_AgenteRetencionIVA", True)(0), CheckBox).Checked)
+            Assert.False(f.Chk_AgenteRetencionIVA.Checked)
         End Using
     End Sub
 
