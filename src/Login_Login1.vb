@@ -343,6 +343,7 @@ Public Class Login_Login1
                 Principal.CargarLogoPrincipal()
                 Btn_Aceptar.Enabled = True
                 Me.Hide()
+                If Me.Modal Then Me.DialogResult = DialogResult.OK ' Mono does not end ShowDialog when a modal form hides
             Else '' EL USUARIO NO EXISTE
 
                 Try
