@@ -148,7 +148,7 @@ Public Class Frm_FormasReintegro
                 ' and nothing is sent.
                 DatosFormaReintegro.Tables("HDR").Rows(0).Item("PorcRetISLR") = CDec(Txt_ISLR.Text)
                 DatosFormaReintegro.Tables("HDR").Rows(0).Item("PorcDebBanc") = CDec(Txt_PorcDBancario.Text)
-                DatosFormaReintegro.Tables("HDR").Rows(0).Item("Activo") = Chk_activo.CheckState
+                DatosFormaReintegro.Tables("HDR").Rows(0).Item("Activo") = If(Chk_activo.CheckState <> CheckState.Unchecked, 0, 1)
                 DatosFormaReintegro.Tables("HDR").Rows(0).Item("CodCtaSAP") = Txt_CodCtaSAP.Text
                 DatosFormaReintegro.Tables("HDR").Rows(0).Item("IdFPagoSAP") = IdFPagoSAP
                 DatosFormaReintegro.Tables("HDR").Rows(0).Item("TarjetaCredito") = TarjetaCredito
@@ -162,7 +162,7 @@ Public Class Frm_FormasReintegro
                 Dt_HDR.Item("CuentaSAP") = Lbl_CuentaSap.Text
                 Dt_HDR.Item("PorcRetISLR") = CDec(Txt_ISLR.Text)
                 Dt_HDR.Item("PorcDebBanc") = CDec(Txt_PorcDBancario.Text)
-                Dt_HDR.Item("Activo") = Chk_activo.CheckState
+                Dt_HDR.Item("Activo") = If(Chk_activo.CheckState <> CheckState.Unchecked, 0, 1)
                 Dt_HDR.Item("CodCtaSAP") = Txt_CodCtaSAP.Text
                 Dt_HDR.Item("IdFPagoSAP") = IdFPagoSAP
                 Dt_HDR.Item("TarjetaCredito") = TarjetaCredito
