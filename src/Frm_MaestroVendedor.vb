@@ -122,8 +122,8 @@ Public Class Frm_MaestroVendedor
             If Guardar() <> "0" Then
                 MensajeLocal("No se pudo guardar el vendedor, Contacte soporte a técnico", 1)
             Else
-                LimpiarControles()
                 CreateAuditoria(Usuario, Me.Text, "Registro/Actualizó Vendedor: " & Txt_IdVendedor.Text, Now, "Creacion/Modificacion", Usuario)
+                LimpiarControles()
                 MensajeLocal("Guardado Exitosamente", 2)
 
             End If
