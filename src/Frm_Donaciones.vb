@@ -61,8 +61,8 @@ Public Class Frm_Donaciones
         Txt_ArtServicio.Text = ""
         Chk_IncluirEnFactura.Checked = False
         Btn_duplicar.Enabled = False
-        Dt_FechaDesde.Text = Date.Now
-        Dt_FechaHasta.Text = Date.Now
+        Dt_FechaDesde.Value = Date.Now
+        Dt_FechaHasta.Value = Date.Now
         Txt_MontoDonativo.Text = FormatNumber(0, 2)
 
         ' Save and the grid expect this dataset to hold the HDR and LINE tables. Save stops with
@@ -153,13 +153,13 @@ Public Class Frm_Donaciones
             If IsDBNull(DatosCampania.Tables("HDR").Rows(0).Item("FechaInicio")) Then
                 Dt_FechaDesde.Text = ""
             Else
-                Dt_FechaDesde.Text = DatosCampania.Tables("HDR").Rows(0).Item("FechaInicio")
+                Dt_FechaDesde.Value = DatosCampania.Tables("HDR").Rows(0).Item("FechaInicio")
             End If
 
             If IsDBNull(DatosCampania.Tables("HDR").Rows(0).Item("FechaFin")) Then
                 Dt_FechaHasta.Text = ""
             Else
-                Dt_FechaHasta.Text = DatosCampania.Tables("HDR").Rows(0).Item("FechaFin")
+                Dt_FechaHasta.Value = DatosCampania.Tables("HDR").Rows(0).Item("FechaFin")
             End If
 
             ' Rebind to the newly loaded LINE table so grid edits change this dataset and not the
