@@ -1,0 +1,101 @@
+Imports BELRINIA
+
+' Jobs of the cash-register, loyalty/offers and ERP-integration areas, through their forms against the
+' back-end stand-in's seed.
+' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
+<Collection("Globales.Ws")>
+Public Class CajasOfertasErpJobsTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        Globales.Ws.Url = standIn.Url
+        Globales.Usuario = "1"
+    End Sub
+
+    <Fact>
+    Public Sub EstatusDeCajasMuestraCadaCajaConSusVentasDelDia()
+        Using f As New Frm_CajasStatus
+            f.Show()
+            Dim limite = Date.Now.AddSeconds(20)
+            While f.Grd_Cajas.Rows.Count = 0 AndAlso Date.Now < limite
+                Application.DoEvents()
+            End While
+            Assert.Equal(2, f.Grd_Cajas.Rows.Count)
+            Assert.Equal(310.25D, CDec(f.Grd_Cajas.Rows(0).Cells("Total Ventas").Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FidelizacionGuardadaSeRecarga()
+        Dim Codigo As String
+        Using f As New Frm_Fidelizacion
+            f.Show()
+            Codigo = f.Txt_CodFidelizacion.Text
+            f.Txt_NombreFidelizacion.Text = "CLUB ORO" : f.Chk_Descuento.Checked = True : f.Txt_PorcDescFidelidad.Text = "5"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_Fidelizacion
+            f.Show()
+            f.BuscarFidelizacion(Codigo)
+            Assert.Equal("CLUB ORO", f.Txt_NombreFidelizacion.Text)
+            Assert.Equal(5D, CDec(f.Txt_PorcDescFidelidad.Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CampaniaDeDonacionGuardadaSeRecargaConSusMontos()
+        Dim Codigo As String
+        Using f As New Frm_Donaciones
+            f.Show()
+            Codigo = f.Txt_Codigo.Text
+            f.Txt_Descripcion.Text = "NAVIDAD SOLIDARIA" : f.Txt_Mensaje.Text = "GRACIAS POR DONAR" : f.Txt_ArtServicio.Text = "A004"
+            f.AgregarDatosGrid(5D)
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_Donaciones
+            f.Show()
+            f.BuscarCampaniaDonaciones(Codigo)
+            Assert.Equal("NAVIDAD SOLIDARIA", f.Txt_Descripcion.Text)
+            Assert.Equal(1, f.Grd_MontosDonacion.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TipoDeCajaOperativaGuardadoSeRecarga()
+        Using f As New Frm_CajaOperativa
+            f.Show()
+            f.Txt_idcajaoperativa.Text = "T9" : f.Txt_descripcion.Text = "CAJA GASTOS MENORES" : f.txt_cuenta.Text = "1101003"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_CajaOperativa
+            f.Show()
+            f.BuscarCajaOperativa("T9")
+            Assert.Equal("CAJA GASTOS MENORES", f.Txt_descripcion.Text)
+            Assert.Equal("1101003", f.txt_cuenta.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CambioDePrecioConfirmadoSaleDeLosPendientes()
+        Dim Antes = Globales.Ws.GetNotificacionCambiosDePreciosPorConfirmar()
+        Using f As New Frm_ConfirmacionCambioPrecioSAPB1
+            f.Show()
+            CType(f.Grd_Precios.DataSource, DataTable).Rows(0)("Checked") = True
+            f.Btn_Guardar.PerformClick()
+            Assert.Equal(Antes - 1, f.Grd_Precios.Rows.Count)
+        End Using
+        Assert.Equal(Antes - 1, Globales.Ws.GetNotificacionCambiosDePreciosPorConfirmar())
+    End Sub
+
+    <Fact>
+    Public Sub DocumentosPorIntegrarSeFiltranPorTipo()
+        Using f As New Frm_ListaDocumentosPorIntegrar
+            f.Show()
+            f.Cbo_TipoDoc.SelectedValue = "FA"
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal(1, f.Grd_Datos.Rows.Count)
+            Assert.Equal("00000103", f.Grd_Datos.Rows(0).Cells("NumDoc").Value)
+        End Using
+    End Sub
+
+End Class
