@@ -142,8 +142,8 @@ Public Class Frm_ListaNotasCredito
     End Sub
 
     Private Sub LimpiarDataSet()
-        GridListadoNC.DataSource = ""
-        GrdLineasNC.DataSource = ""
+        GridListadoNC.DataSource = Nothing
+        GrdLineasNC.DataSource = Nothing
         ConsultarListado(CDate("1900-01-01"), CDate("1900-01-01"), "", "")
         DarFormato()
         '-------------------------------------------------------------------------------------------------------

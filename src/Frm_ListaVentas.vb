@@ -280,9 +280,9 @@ Public Class Frm_ListaVentas
     End Sub
 
     Private Sub LimpiarDataSet()
-        Me.gridListadoVentas.DataSource = ""
-        Me.data_linea1.DataSource = ""
-        Me.datalinea2.DataSource = ""
+        Me.gridListadoVentas.DataSource = Nothing
+        Me.data_linea1.DataSource = Nothing
+        Me.datalinea2.DataSource = Nothing
         ' The placeholder arguments return the listing table's shape with no real selection.
         ' Binding it keeps every named column present, which PrepararGrillaPrincipal and
         ' AutoAjustarColumnas need because they index columns by name and throw if one is missing.

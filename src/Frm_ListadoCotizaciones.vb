@@ -172,8 +172,8 @@ Public Class Frm_ListadoCotizaciones
     ''' dsListadoVentas.Tables(n) throws, while the grids still show the detached tables.
     ''' </summary>
     Private Sub LimpiarDataSet()
-        GridCotizaciones.DataSource = ""
-        GridDetallesCotizacion.DataSource = ""
+        GridCotizaciones.DataSource = Nothing
+        GridDetallesCotizacion.DataSource = Nothing
 
         dsListadoVentas = Globales.Ws.GetListadoCotizaciones(CDate("1900-01-01"), CDate("1900-01-01"), "00000")
 

@@ -145,8 +145,8 @@ Public Class Frm_ListadoOrdenDeEntrega
         End If
     End Sub
     Private Sub LimpiarDataSet()
-        Grd_Documentos.DataSource = ""
-        Grd_Detalles.DataSource = ""
+        Grd_Documentos.DataSource = Nothing
+        Grd_Detalles.DataSource = Nothing
         ConsultarListado("1900-01-01", "1900-01-01", "", "2")
         Call DarFormato()
 
