@@ -438,7 +438,7 @@ Public Class Frm_ListaVentas
         gridListadoVentas.Columns("Exento").HeaderText = "Exento"
         gridListadoVentas.Columns("BaseImponible").HeaderText = "Base imponible"
         gridListadoVentas.Columns("MontoImpuesto").HeaderText = "Impuesto"
-        gridListadoVentas.Columns("retencion").HeaderText = "Retención"
+        gridListadoVentas.Columns("Retencion").HeaderText = "Retención"
         gridListadoVentas.Columns("Total").HeaderText = "Total"
         gridListadoVentas.Columns("FacturaAfectada").HeaderText = "Factura afectada"
         gridListadoVentas.Columns("Aplicada").HeaderText = "Doc. Aplicado"
@@ -467,7 +467,7 @@ Public Class Frm_ListaVentas
         gridListadoVentas.Columns("Exento").DisplayIndex = 14
         gridListadoVentas.Columns("BaseImponible").DisplayIndex = 15
         gridListadoVentas.Columns("MontoImpuesto").DisplayIndex = 16
-        gridListadoVentas.Columns("retencion").DisplayIndex = 17
+        gridListadoVentas.Columns("Retencion").DisplayIndex = 17
         gridListadoVentas.Columns("Total").DisplayIndex = 18
         gridListadoVentas.Columns("FacturaAfectada").DisplayIndex = 19
         gridListadoVentas.Columns("TicketFiscalAfectada").DisplayIndex = 20
@@ -490,7 +490,7 @@ Public Class Frm_ListaVentas
         gridListadoVentas.Columns("Exento").DefaultCellStyle.FormatProvider = If(Moneda = "USD", Globalization.CultureInfo.GetCultureInfo("en-US"), VenezuelaFormat)
         gridListadoVentas.Columns("BaseImponible").DefaultCellStyle.FormatProvider = If(Moneda = "USD", Globalization.CultureInfo.GetCultureInfo("en-US"), VenezuelaFormat)
         gridListadoVentas.Columns("MontoImpuesto").DefaultCellStyle.FormatProvider = If(Moneda = "USD", Globalization.CultureInfo.GetCultureInfo("en-US"), VenezuelaFormat)
-        gridListadoVentas.Columns("retencion").DefaultCellStyle.FormatProvider = If(Moneda = "USD", Globalization.CultureInfo.GetCultureInfo("en-US"), VenezuelaFormat)
+        gridListadoVentas.Columns("Retencion").DefaultCellStyle.FormatProvider = If(Moneda = "USD", Globalization.CultureInfo.GetCultureInfo("en-US"), VenezuelaFormat)
         gridListadoVentas.Columns("Total").DefaultCellStyle.FormatProvider = If(Moneda = "USD", Globalization.CultureInfo.GetCultureInfo("en-US"), VenezuelaFormat)
         gridListadoVentas.Columns("BaseIGTF").DefaultCellStyle.FormatProvider = If(Moneda = "USD", Globalization.CultureInfo.GetCultureInfo("en-US"), VenezuelaFormat)
         gridListadoVentas.Columns("MontoIGTF").DefaultCellStyle.FormatProvider = If(Moneda = "USD", Globalization.CultureInfo.GetCultureInfo("en-US"), VenezuelaFormat)
@@ -503,7 +503,7 @@ Public Class Frm_ListaVentas
         gridListadoVentas.Columns("Exento").DefaultCellStyle.Format = "c"
         gridListadoVentas.Columns("BaseImponible").DefaultCellStyle.Format = "c"
         gridListadoVentas.Columns("MontoImpuesto").DefaultCellStyle.Format = "c"
-        gridListadoVentas.Columns("retencion").DefaultCellStyle.Format = "c"
+        gridListadoVentas.Columns("Retencion").DefaultCellStyle.Format = "c"
         gridListadoVentas.Columns("Total").DefaultCellStyle.Format = "c"
         gridListadoVentas.Columns("BaseIGTF").DefaultCellStyle.Format = "c"
         gridListadoVentas.Columns("MontoIGTF").DefaultCellStyle.Format = "c"
@@ -516,7 +516,7 @@ Public Class Frm_ListaVentas
         gridListadoVentas.Columns("Exento").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         gridListadoVentas.Columns("BaseImponible").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         gridListadoVentas.Columns("MontoImpuesto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        gridListadoVentas.Columns("retencion").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        gridListadoVentas.Columns("Retencion").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         gridListadoVentas.Columns("Total").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         gridListadoVentas.Columns("BaseIGTF").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         gridListadoVentas.Columns("MontoIGTF").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
