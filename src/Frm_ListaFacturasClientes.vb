@@ -256,10 +256,8 @@ Public Class Frm_ListaFacturasClientes
         Grd_linea.Columns("ArtUMVenta").DisplayIndex = 4
         Grd_linea.Columns("TotalCantidadXUndMed").DisplayIndex = 5
         Grd_linea.Columns("Precio").DisplayIndex = 6
-        ' "Porcdescuento" and "Montodescuento" resolve to PorcDescuento and MontoDescuento because
-        ' lookup ignores case.
-        Grd_linea.Columns("Porcdescuento").DisplayIndex = 7
-        Grd_linea.Columns("Montodescuento").DisplayIndex = 8
+        Grd_linea.Columns("PorcDescuento").DisplayIndex = 7
+        Grd_linea.Columns("MontoDescuento").DisplayIndex = 8
 
         Grd_linea.Columns("Cantidad").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         Grd_linea.Columns("TotalCantidadXUndMed").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

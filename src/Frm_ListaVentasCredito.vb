@@ -292,8 +292,7 @@ Public Class Frm_ListaVentasCredito
         Grd_VentasHDR.Columns("MontoSinAplicar").DefaultCellStyle.FormatProvider = If(Moneda = "USD", Globalization.CultureInfo.GetCultureInfo("en-US"), VenezuelaFormat)
 
         Grd_VentasHDR.Columns("Fecha").DefaultCellStyle.Format = "d"
-        ' Lookup by column name ignores case, so "hora" finds "Hora".
-        Grd_VentasHDR.Columns("hora").DefaultCellStyle.Format = "t"
+        Grd_VentasHDR.Columns("Hora").DefaultCellStyle.Format = "t"
         Grd_VentasHDR.Columns("SubTotal").DefaultCellStyle.Format = "C"
         Grd_VentasHDR.Columns("MontoDescuentoLinea").DefaultCellStyle.Format = "C"
         Grd_VentasHDR.Columns("MontoDescuentoFidel").DefaultCellStyle.Format = "C"
@@ -483,8 +482,8 @@ Public Class Frm_ListaVentasCredito
         Grd_VentasLINE.Columns("ArtUMVenta").DisplayIndex = 4
         Grd_VentasLINE.Columns("TotalCantidadXUndMed").DisplayIndex = 5
         Grd_VentasLINE.Columns("Precio").DisplayIndex = 6
-        Grd_VentasLINE.Columns("Porcdescuento").DisplayIndex = 7
-        Grd_VentasLINE.Columns("Montodescuento").DisplayIndex = 8
+        Grd_VentasLINE.Columns("PorcDescuento").DisplayIndex = 7
+        Grd_VentasLINE.Columns("MontoDescuento").DisplayIndex = 8
         Grd_VentasLINE.Columns("MontoImpuesto").DisplayIndex = 9
         Grd_VentasLINE.Columns("TotalLinea").DisplayIndex = 10
         Grd_VentasLINE.Columns("Cantidad").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

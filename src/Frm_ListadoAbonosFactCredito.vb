@@ -287,7 +287,7 @@ Public Class Frm_ListadoAbonosFactCredito
         Grd_VentasHDR.Columns("Total").DefaultCellStyle.FormatProvider = If(Moneda = "USD", CultureInfo.GetCultureInfo("en-US"), VenezuelaFormat)
         Grd_VentasHDR.Columns("MontoSinAplicar").DefaultCellStyle.FormatProvider = If(Moneda = "USD", CultureInfo.GetCultureInfo("en-US"), VenezuelaFormat)
         Grd_VentasHDR.Columns("Fecha").DefaultCellStyle.Format = "d"
-        Grd_VentasHDR.Columns("hora").DefaultCellStyle.Format = "t"
+        Grd_VentasHDR.Columns("Hora").DefaultCellStyle.Format = "t"
         Grd_VentasHDR.Columns("SubTotal").DefaultCellStyle.Format = "C"
         Grd_VentasHDR.Columns("MontoDescuentoLinea").DefaultCellStyle.Format = "C"
         Grd_VentasHDR.Columns("MontoDescuentoFidel").DefaultCellStyle.Format = "C"
