@@ -161,7 +161,7 @@ Public Class Frm_ListaFacturasClientes
         grdDatos.Columns("Exento").HeaderText = "Exento"
         ' Column lookup by name in a DataGridView ignores case, so "TOTAL" and "Total" are the
         ' same column.
-        grdDatos.Columns("TOTAL").HeaderText = "Total"
+        grdDatos.Columns("Total").HeaderText = "Total"
         grdDatos.Columns("NomCaja").HeaderText = "Caja"
 
         ' For "c", en-US formats 1234.5 as $1,234.50. The other provider supplies its own symbol
