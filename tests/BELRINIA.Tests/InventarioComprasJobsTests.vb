@@ -181,6 +181,37 @@ Public Class InventarioComprasJobsTests
         Assert.Equal(1.44D, Math.Round(CDec(Factura("MontoRetencionIVA_Usd")), 2))
     End Sub
 
+    ' Under the settings' culture (the rates are shown as the login sets it), a cash payment of one owed
+    ' document saves the payment line and the document it settles.
+    <Fact>
+    Public Sub PagoAProveedorGuardaLineaYDocumentoPagado()
+        Dim Num As String
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Globales.SetCultureInfo()
+            Threading.Thread.CurrentThread.CurrentCulture = CultureInfo.DefaultThreadCurrentCulture
+            Using f As New Frm_PagoProveedores
+                f.Show()
+                Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+                Dim Documento = f.DatosDocumentos.Tables("DOC").Rows(0)
+                Documento("Checked") = True
+                Documento("MontoAbonado") = 1159.97D
+                Documento("MontoAbonadoUSD") = 31.78D
+                Dim Efectivo = Globales.Ws.GetFormaPagoByTipo("Efectivo").Tables(0).Rows(0)
+                Assert.True(f.AgregarPago("Efectivo", Efectivo, "Bs", 1159.97D, 31.78D, 31.78D))
+                Assert.Equal("0", CStr(Llamar(f, "ValidacionesGuardar")))
+                Num = CStr(Llamar(f, "Guardar"))
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+            CultureInfo.DefaultThreadCurrentCulture = Nothing
+            CultureInfo.DefaultThreadCurrentUICulture = Nothing
+        End Try
+        Dim Pago = Globales.Ws.GetPagoProveedorById(Num)
+        Assert.Equal("FP-1001", Pago.Tables("DOC").Rows(0)("NroDoc"))
+        Assert.Equal(1159.97D, CDec(Pago.Tables("LINE").Rows(0)("Monto")))
+    End Sub
+
     <Fact>
     Public Sub ComprobanteIVARetieneElPorcentajeDelProveedor()
         Dim Num As String
