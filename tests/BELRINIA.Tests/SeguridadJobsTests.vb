@@ -1,0 +1,57 @@
+Imports BELRINIA
+
+' Users, mobile-app users and the audit listings, through their forms against the stand-in.
+<Collection("Globales.Ws")>
+Public Class SeguridadJobsTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        Globales.Ws.Url = standIn.Url
+        Globales.Usuario = "1"
+    End Sub
+
+    <Fact>
+    Public Sub UsuarioNuevoEntraConSuClaveYRecibeLosPermisosDeLaPlantilla()
+        Using f As New Frm_Usuarios
+            f.Show()
+            f.Txt_idusuario.Text = "5" : f.Txt_nombre.Text = "CAJERO UNO" : f.Txt_password1.Text = "Caja2026"
+            f.Cbo_nivel.SelectedIndex = 2
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Assert.Equal("5", Globales.Ws.Login(Encripta("Caja2026")).Tables(0).Rows(0)("Id_Usuario"))
+        Dim Modulos = Function(u As String) Globales.Ws.GetUserSecurityBackOffice(u).Tables(0).Rows.Cast(Of DataRow)().Select(Function(r) UCase(r("ID_Modulo"))).Distinct().Count()
+        Assert.Equal(Modulos("KLKPOS"), Modulos("5"))
+    End Sub
+
+    <Fact>
+    Public Sub UsuarioAppMovilGuardadoConSusPermisos()
+        Using f As New Frm_UsuariosAppMovil
+            f.Show()
+            f.Txt_idusuario.Text = "M01" : f.Txt_nombre.Text = "OPERADOR MOVIL" : f.Txt_Password.Text = "Movil2026" : f.Txt_correo.Text = "movil@localhost"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Assert.Equal("OPERADOR MOVIL", Globales.Ws.GetUsuariosAppMovilByCodigo("M01").Tables(0).Rows(0)("Nombre"))
+        Assert.NotEmpty(Globales.Ws.GetUserSecurityAppMovil("M01").Tables(0).Rows)
+    End Sub
+
+    <Fact>
+    Public Sub AuditoriaDelSistemaListaLoAuditadoHoy()
+        Globales.CreateAuditoria("1", "Prueba", "Acción de prueba", Date.Now, "Prueba", "1")
+        Using f As New Frm_AuditoriaSistema
+            f.Show()
+            f.Btn_Aceptar.PerformClick()
+            Assert.Contains(f.Data_Auditoria.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells("Accion").Value) = "Acción de prueba")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AuditoriaDeCambioDePreciosListaElArticulo()
+        Using f As New Frm_AuditoriaCambioPrecio
+            f.Show()
+            f.Txt_CodArticulo.Text = "A001" : f.CodArticulo = "A001"
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal("A001", f.Data_Auditoria.Rows(0).Cells("CodArticulo").Value)
+        End Using
+    End Sub
+
+End Class
