@@ -69,4 +69,18 @@ Public Class ConfiguracionJobsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RetencionAgregadaSeGuardaConSuTipoDeContribuyente()
+        Using f As New Frm_MaestroRetenciones
+            f.Show()
+            f.Cbo_TipoRetencion.SelectedValue = "ISLR" : f.Txt_Codigo.Text = "02" : f.Txt_Descripcion.Text = "RETENCION ISLR 2"
+            f.Txt_PorcRetencion.Text = "2" : f.Cbo_TipoContribuyente.SelectedValue = "ORDINARIO"
+            f.Btn_Agregar.PerformClick()
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Dim Retencion = Globales.Ws.GetConfiguracionRetencionesAll().Tables(0).Select("CodRetencion = '02'")(0)
+        Assert.Equal("ORDINARIO", Retencion("TipoContribuyente"))
+        Assert.Equal(2D, CDec(Retencion("Porcentaje")))
+    End Sub
+
 End Class

@@ -112,4 +112,17 @@ Public Class MaestrosJobsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ClienteNuevoSeGuardaConSuDireccionFiscal()
+        Using f As New Frm_Clientes
+            f.Show()
+            f.Txt_Rif.Text = "20000003" : f.Txt_Nombre.Text = "JOSE GARCIA" : f.Txt_Direccion.Text = "MARACAIBO"
+            f.Txt_Telefono.Text = "04141234567" : f.Txt_Correo.Text = "jose@correo.com"
+            f.Btn_guardar.PerformClick()
+        End Using
+        Dim Cliente = Globales.Ws.GetClienteEstructura("V-20000003")
+        Assert.Equal("JOSE GARCIA", Cliente.Tables("GENERAL").Rows(0)("NomCliente"))
+        Assert.Equal("FISCAL", Cliente.Tables("DIRECCIONES").Rows(0)("CodDireccion"))
+    End Sub
+
 End Class
