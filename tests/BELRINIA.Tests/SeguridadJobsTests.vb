@@ -54,4 +54,14 @@ Public Class SeguridadJobsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub NivelDeUsuarioGuardadoConSuJerarquia()
+        Using f As New Frm_NivelesUsuarios
+            f.Show()
+            f.Txt_idusuario.Text = "AUDITOR" : f.Cbo_nivel.Text = "4"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Assert.Equal(4, CInt(Globales.Ws.GetNivelUsuariosSelect("AUDITOR").Tables(0).Rows(0)("hierarchy")))
+    End Sub
+
 End Class
