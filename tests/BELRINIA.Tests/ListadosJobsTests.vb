@@ -1,0 +1,75 @@
+Imports BELRINIA
+
+' The report listings: a query fills the grid with the stand-in's rows for its filters, and Imprimir hands
+' them to the report viewer (ReportsLaunch).
+' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
+<Collection("Globales.Ws")>
+Public Class ListadosJobsTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        Globales.Ws.Url = standIn.Url
+        Globales.Usuario = "1"
+    End Sub
+
+    ' Clicks Imprimir and closes the viewer it opens; True when the viewer was given the report.
+    Private Shared Function Imprimir(Boton As ToolStripButton) As Boolean
+        Boton.PerformClick()
+        Dim Visor = Application.OpenForms.OfType(Of ReportsLaunch)().Single()
+        Dim Cargado = Visor.CRTar.ReportSource IsNot Nothing
+        Visor.Close()
+        Return Cargado
+    End Function
+
+    <Fact>
+    Public Sub VentasPorProductoDeUnArticuloSeImprimen()
+        Using f As New Frm_ListaVentasProducto
+            f.Show()
+            f.DateDesde.Value = Date.Today.AddDays(-1)
+            f.Rd_articulo.Checked = True
+            f.Txt_CodArticulo.Text = "A001"
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal({"A001"}, f.Data_Auditoria.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("CodArticulo").Value)).ToArray())
+            Assert.True(Imprimir(f.Btn_Imprimir))
+            Assert.Equal("Listado Ventas Por Producto", Globales.Reporte)
+            Assert.Equal(1, Globales.Data_Reporte.Tables(0).Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VentasDeUnClienteMuestranSusLineas()
+        Using f As New Frm_ListaFacturasClientes
+            f.Show()
+            f.DateDesde.Value = Date.Today.AddDays(-1)
+            f.txt_cedula.Text = "J-30000002"
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal(1, f.grdDatos.Rows.Count)
+            Assert.Equal(6D, f.Grd_linea.Rows.Cast(Of DataGridViewRow).Sum(Function(r) CDec(r.Cells("Cantidad").Value)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub IGTFDeTodasLasCajasSeImprime()
+        Using f As New Frm_ListadoIGTF
+            f.Show()
+            f.DateDesde.Value = Date.Today.AddDays(-1)
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal(2, f.Data_Auditoria.Rows.Count)
+            Assert.True(Imprimir(f.Btn_Imprimir))
+            Assert.Equal("IGTF", Globales.Reporte)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CotizacionesSeConsultanDosVecesConSusLineas()
+        Using f As New Frm_ListadoCotizaciones
+            f.Show()
+            f.Cbo_Caja.SelectedIndex = 0
+            f.Btn_Aceptar.PerformClick()
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal(1, f.GridCotizaciones.Rows.Count)
+            Assert.Equal("A001", f.GridDetallesCotizacion.Rows(0).Cells("CodArticulo").Value)
+        End Using
+    End Sub
+
+End Class
