@@ -98,4 +98,29 @@ Public Class CajasOfertasErpJobsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub WalletNuevaSeGuardaEnSuGrupo()
+        Using f As New Frm_Wallet
+            f.Show()
+            f.Txt_CodWallet.Text = "W0009" : f.Txt_GrpWallet.Text = "GW01" : f.Cbo_Moneda.SelectedValue = "USD" : f.Txt_Cliente.Text = "J-30000002"
+            f.Txt_Saldo.Text = "0" : f.Txt_SaldoUsd.Text = "0"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Dim Wallet = Globales.Ws.GetWalletSelect("W0009").Tables(0).Rows(0)
+        Assert.Equal("GW01", Wallet("GrpWallet"))
+        Assert.Equal("J-30000002", Wallet("CodCliente"))
+    End Sub
+
+    <Fact>
+    Public Sub RecargaDeWalletSubeSuSaldo()
+        Dim Antes = CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd"))
+        Using f As New Frm_RecargaWallet
+            f.Show()
+            f.BuscarWallet("W0001")
+            f.Txt_MontoRecarga.Text = "5"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Assert.Equal(Antes + 5D, CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd")))
+    End Sub
+
 End Class
