@@ -123,4 +123,18 @@ Public Class CajasOfertasErpJobsTests
         Assert.Equal(Antes + 5D, CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd")))
     End Sub
 
+    <Fact>
+    Public Sub VentaEnEsperaMarcadaSeElimina()
+        Using f As New Frm_EliminaVentaEnEspera
+            f.Show()
+            f.DateDesde.Value = Date.Today.AddDays(-1)
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal(2, f.Grd_Facturas.Rows.Count)
+            f.Grd_Facturas.Rows(0).Cells("Checked").Value = True
+            f.Btn_Eliminar.PerformClick()
+            Assert.Equal(1, f.Grd_Facturas.Rows.Count)
+            Assert.Equal("E0002", f.Grd_Facturas.Rows(0).Cells("NumFactura").Value)
+        End Using
+    End Sub
+
 End Class
