@@ -137,4 +137,19 @@ Public Class CajasOfertasErpJobsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub GrupoDeWalletGuardadoSeRecarga()
+        Using f As New Frm_MaestroGrupoWallet
+            f.Show()
+            f.Txt_Codigo.Text = "GW09" : f.Txt_Descripcion.Text = "GRUPO CLIENTES VIP" : f.Cbo_Moneda.SelectedValue = "USD"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_MaestroGrupoWallet
+            f.Show()
+            f.BuscarGrupoWallet("GW09")
+            Assert.Equal("GRUPO CLIENTES VIP", f.Txt_Descripcion.Text)
+            Assert.Equal("USD", f.Cbo_Moneda.SelectedValue)
+        End Using
+    End Sub
+
 End Class
