@@ -152,4 +152,19 @@ Public Class CajasOfertasErpJobsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AccesoAGrupoDeWalletConcedidoSeRecarga()
+        Using f As New Frm_AsignarGrupoWallet
+            f.Show()
+            f.BuscarUsuario("1")
+            f.grd_GrupoWallet.Rows(0).Cells("Asignar").Value = True
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_AsignarGrupoWallet
+            f.Show()
+            f.BuscarUsuario("1")
+            Assert.True(CBool(f.grd_GrupoWallet.Rows(0).Cells("Asignar").Value))
+        End Using
+    End Sub
+
 End Class
