@@ -167,4 +167,16 @@ Public Class CajasOfertasErpJobsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub NotaDeDebitoDeWalletBajaSuSaldo()
+        Dim Antes = CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd"))
+        Using f As New Frm_DebitoWallet
+            f.Show()
+            f.BuscarWallet("W0001")
+            f.Txt_MontoDebitar.Text = "2"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Assert.Equal(Antes - 2D, CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd")))
+    End Sub
+
 End Class
