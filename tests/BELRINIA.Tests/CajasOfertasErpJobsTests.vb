@@ -179,4 +179,21 @@ Public Class CajasOfertasErpJobsTests
         Assert.Equal(Antes - 2D, CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd")))
     End Sub
 
+    <Fact>
+    Public Sub ValeEmitidoRestaDelSaldoDeLaCaja()
+        Using f As New Frm_Vales
+            f.Show()
+            Dim Vale = f.Txt_codigo.Text
+            f.Cbo_NomTenedorV.SelectedIndex = 0
+            f.Cbo_moneda.SelectedIndex = 1
+            f.Txt_monto.Text = "20"
+            f.Btn_Agregar.PerformClick()
+            f.txt_cedula.Text = "12345678" : f.txt_nombre.Text = "JUAN PEREZ" : f.txt_telefono.Text = "0414-0000000"
+            f.Btn_Guardar.PerformClick()
+            Assert.Equal(1, Globales.Ws.GetValesAll(Vale, Date.Today).Tables("HDR").Rows.Count)
+        End Using
+        Dim Saldo = Globales.Ws.GetBuscarSaldoDisponible("01").Tables(0).Select("CodigoMoneda = 'USD'")(0)
+        Assert.Equal(80D, CDec(Saldo("Saldo")))
+    End Sub
+
 End Class
