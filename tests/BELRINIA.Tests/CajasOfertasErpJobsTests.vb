@@ -98,4 +98,102 @@ Public Class CajasOfertasErpJobsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub WalletNuevaSeGuardaEnSuGrupo()
+        Using f As New Frm_Wallet
+            f.Show()
+            f.Txt_CodWallet.Text = "W0009" : f.Txt_GrpWallet.Text = "GW01" : f.Cbo_Moneda.SelectedValue = "USD" : f.Txt_Cliente.Text = "J-30000002"
+            f.Txt_Saldo.Text = "0" : f.Txt_SaldoUsd.Text = "0"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Dim Wallet = Globales.Ws.GetWalletSelect("W0009").Tables(0).Rows(0)
+        Assert.Equal("GW01", Wallet("GrpWallet"))
+        Assert.Equal("J-30000002", Wallet("CodCliente"))
+    End Sub
+
+    <Fact>
+    Public Sub RecargaDeWalletSubeSuSaldo()
+        Dim Antes = CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd"))
+        Using f As New Frm_RecargaWallet
+            f.Show()
+            f.BuscarWallet("W0001")
+            f.Txt_MontoRecarga.Text = "5"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Assert.Equal(Antes + 5D, CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd")))
+    End Sub
+
+    <Fact>
+    Public Sub VentaEnEsperaMarcadaSeElimina()
+        Using f As New Frm_EliminaVentaEnEspera
+            f.Show()
+            f.DateDesde.Value = Date.Today.AddDays(-1)
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal(2, f.Grd_Facturas.Rows.Count)
+            f.Grd_Facturas.Rows(0).Cells("Checked").Value = True
+            f.Btn_Eliminar.PerformClick()
+            Assert.Equal(1, f.Grd_Facturas.Rows.Count)
+            Assert.Equal("E0002", f.Grd_Facturas.Rows(0).Cells("NumFactura").Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GrupoDeWalletGuardadoSeRecarga()
+        Using f As New Frm_MaestroGrupoWallet
+            f.Show()
+            f.Txt_Codigo.Text = "GW09" : f.Txt_Descripcion.Text = "GRUPO CLIENTES VIP" : f.Cbo_Moneda.SelectedValue = "USD"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_MaestroGrupoWallet
+            f.Show()
+            f.BuscarGrupoWallet("GW09")
+            Assert.Equal("GRUPO CLIENTES VIP", f.Txt_Descripcion.Text)
+            Assert.Equal("USD", f.Cbo_Moneda.SelectedValue)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AccesoAGrupoDeWalletConcedidoSeRecarga()
+        Using f As New Frm_AsignarGrupoWallet
+            f.Show()
+            f.BuscarUsuario("1")
+            f.grd_GrupoWallet.Rows(0).Cells("Asignar").Value = True
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_AsignarGrupoWallet
+            f.Show()
+            f.BuscarUsuario("1")
+            Assert.True(CBool(f.grd_GrupoWallet.Rows(0).Cells("Asignar").Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NotaDeDebitoDeWalletBajaSuSaldo()
+        Dim Antes = CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd"))
+        Using f As New Frm_DebitoWallet
+            f.Show()
+            f.BuscarWallet("W0001")
+            f.Txt_MontoDebitar.Text = "2"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Assert.Equal(Antes - 2D, CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd")))
+    End Sub
+
+    <Fact>
+    Public Sub ValeEmitidoRestaDelSaldoDeLaCaja()
+        Using f As New Frm_Vales
+            f.Show()
+            Dim Vale = f.Txt_codigo.Text
+            f.Cbo_NomTenedorV.SelectedIndex = 0
+            f.Cbo_moneda.SelectedIndex = 1
+            f.Txt_monto.Text = "20"
+            f.Btn_Agregar.PerformClick()
+            f.txt_cedula.Text = "12345678" : f.txt_nombre.Text = "JUAN PEREZ" : f.txt_telefono.Text = "0414-0000000"
+            f.Btn_Guardar.PerformClick()
+            Assert.Equal(1, Globales.Ws.GetValesAll(Vale, Date.Today).Tables("HDR").Rows.Count)
+        End Using
+        Dim Saldo = Globales.Ws.GetBuscarSaldoDisponible("01").Tables(0).Select("CodigoMoneda = 'USD'")(0)
+        Assert.Equal(80D, CDec(Saldo("Saldo")))
+    End Sub
+
 End Class
