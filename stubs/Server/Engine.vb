@@ -132,7 +132,7 @@ Public Class Engine
     Private Function Filter(table As DataTable, op As Operation, args As Object(), route As Dictionary(Of String, String), map As Dictionary(Of String, String)) As List(Of DataRow)
         Dim tests As New List(Of Func(Of DataRow, Boolean))
         Dim scalars = Enumerable.Range(0, op.Parameters.Length).Where(Function(i) args(i) IsNot Nothing AndAlso Not (TypeOf args(i) Is DataSet OrElse TypeOf args(i) Is DataTable OrElse TypeOf args(i) Is Array)).ToList()
-        Dim wildcards As New List(Of String) From {""}
+        Dim wildcards As New List(Of String)(If(Opt(route, "all") = "-", New String() {}, New String() {""}))
         If Opt(route, "all") IsNot Nothing Then wildcards.AddRange(Opt(route, "all").Split(","c))
         Dim unmatched As New List(Of Integer)
         For Each i In scalars
