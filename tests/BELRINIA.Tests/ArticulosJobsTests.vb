@@ -16,10 +16,14 @@ Public Class ArticulosJobsTests
         Using f As New Frm_MaestroArticulos
             f.Show()
             f.Txt_CodArticulo.Text = "A100" : f.Txt_NomArticulo.Text = "AZUCAR 1KG" : f.Txt_CodBarra.Text = "7591001000100"
-            f.Cbo_Impuesto.SelectedValue = "IVA"
-            f.Txt_Precio.Text = "73"
-            f.Txt_Precio.Focus() : f.Txt_NomArticulo.Focus()
+            f.Cbo_Impuesto.SelectedValue = "IVA" : f.Cbo_GrupoUM.SelectedValue = "UND"
+            f.Txt_UMCompra.Text = "UND" : f.Txt_FactorUMCompra.Text = "1" : f.Txt_UMVenta.Text = "UND" : f.Txt_FactorUMVenta.Text = "1"
+            ' The price box is read-only (prices come from the price-change screen); its handler records a typed price here.
+            f.DatosArticulo.Tables("ART_PRECIOS").Rows(0)("PrecioModificado") = 73D
             f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_MaestroArticulos
+            f.Show()
             f.BuscarArticulo("A100")
             Assert.Equal("AZUCAR 1KG", f.Txt_NomArticulo.Text)
             Assert.Equal(73D, CDec(f.Txt_Precio.Text))
