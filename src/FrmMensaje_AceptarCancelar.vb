@@ -5,7 +5,7 @@ Public Class FrmMensaje_AceptarCancelar
 
     ''' <summary>
     ''' Returns 1 (DialogResult.OK) for Aceptar and 2 (DialogResult.Cancel) for Cancelar, set by the
-    ''' button handlers before the dialog is disposed. Callers compare with either form.
+    ''' button handlers before the dialog is closed. Callers compare with either form.
     ''' </summary>
     Public Overloads Function Show(ByVal texto As String, ByVal MensajeEtiqueta As String) As Integer
         IdBoton = DialogResult.Cancel
@@ -19,13 +19,13 @@ Public Class FrmMensaje_AceptarCancelar
 
     Private Sub btn_aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
         IdBoton = DialogResult.OK
-        ' Disposing the dialog ends ShowDialog so Show can return.
-        nuevoMessageBox.Dispose()
+        ' Closing the dialog ends ShowDialog so Show can return.
+        nuevoMessageBox.Close()
     End Sub
 
     Private Sub btn_cancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancelar.Click
         IdBoton = DialogResult.Cancel
-        nuevoMessageBox.Dispose()
+        nuevoMessageBox.Close()
     End Sub
 
     ''' <summary>
