@@ -14,8 +14,8 @@ Public Class FrmMensaje_SoloAceptar
     End Sub
 
     Private Sub btn_aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
-        ' Disposing the dialog ends ShowDialog so Show can return.
-        nuevoMessageBox.Dispose()
+        ' Closing the dialog ends ShowDialog so Show can return.
+        nuevoMessageBox.Close()
     End Sub
 
     ''' <summary>
