@@ -30,11 +30,22 @@ Public Class Engine
         End If
         If reset OrElse Not File.Exists(storePath) Then
             Store = Seed.Load(seedPath)
+            ErpMode(Environment.GetEnvironmentVariable("BELRINIA_ERP"))
             Save()
         Else
             Store = New DataSet()
             Store.ReadXml(storePath, XmlReadMode.ReadSchema)
         End If
+    End Sub
+
+    ' BELRINIA_ERP=TIPO[/SUBTIPO] (e.g. NORVALOR, SAP/HANA, PROFIT/2K8) sets the ERP the new store's settings name.
+    Private Sub ErpMode(mode As String)
+        If String.IsNullOrEmpty(mode) Then Return
+        Dim parts = mode.Split("/"c)
+        Dim settings = Store.Tables("Parametrizacion").Rows(0)
+        settings("TipoERP") = parts(0).Trim()
+        If parts.Length > 1 Then settings("SubTipoERP") = parts(1).Trim()
+        Store.AcceptChanges()
     End Sub
 
     Private Sub Save()
@@ -233,7 +244,8 @@ Public Class Engine
     End Function
 
     ' One step of a result table: where:Col=Val,..  group:A,B  sum:C,D>E  count:Name  avg:C>Name  top:Col  as:Old>New,..
-    Private Shared Function Apply(table As DataTable, [step] As String) As DataTable
+    ' join:Col=Table.Key/Src>Out,..  (each row takes Src, as Out, from the stored row of Table whose Key is its Col)
+    Private Function Apply(table As DataTable, [step] As String) As DataTable
         Dim colon = [step].IndexOf(":"c)
         Dim kind = [step].Substring(0, colon)
         Dim arg = [step].Substring(colon + 1)
@@ -251,6 +263,23 @@ Public Class Engine
                 Dim keep = table.Rows.Cast(Of DataRow)().OrderByDescending(Function(r) If(r(arg) Is DBNull.Value, Decimal.MinValue, System.Convert.ToDecimal(r(arg)))).FirstOrDefault()
                 For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) x IsNot keep).ToList()
                     table.Rows.Remove(r)
+                Next
+                Return table
+            Case "join"
+                Dim spec = arg.Split("/"c)
+                Dim eq = spec(0).Split("="c)
+                Dim target = eq(1).Split("."c)
+                Dim other = Store.Tables(target(0))
+                For Each item In spec(1).Split(","c)
+                    Dim io = item.Split(">"c)
+                    Dim src = io(0), out = io(io.Length - 1)
+                    If Not table.Columns.Contains(out) Then table.Columns.Add(out, If(other IsNot Nothing AndAlso other.Columns.Contains(src), other.Columns(src).DataType, GetType(String)))
+                    If other Is Nothing OrElse Not other.Columns.Contains(src) Then Continue For
+                    For Each r As DataRow In table.Rows
+                        Dim local = r(eq(0))
+                        Dim match = other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "="))
+                        If match IsNot Nothing Then r(out) = match(src)
+                    Next
                 Next
                 Return table
             Case "as"
@@ -367,6 +396,7 @@ Public Class Engine
             Dim name = If(t < names.Length AndAlso names(t) <> "", names(t).Split("|"c)(0).Split("="c).Last().Trim(), If(t = 0, entity, entity & "." & src.TableName))
             Dim table = EnsureTable(name)
             If t = 0 AndAlso Not table.ExtendedProperties.ContainsKey("name") Then table.ExtendedProperties("name") = src.TableName
+            If t = 0 AndAlso Opt(route, "replace") = "table" Then table.Rows.Clear()
             For Each c As DataColumn In src.Columns
                 If Not table.Columns.Contains(c.ColumnName) Then table.Columns.Add(c.ColumnName, c.DataType)
             Next
