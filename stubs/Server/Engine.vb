@@ -245,6 +245,7 @@ Public Class Engine
 
     ' One step of a result table: where:Col=Val,..  group:A,B  sum:C,D>E  count:Name  avg:C>Name  top:Col  as:Old>New,..
     ' join:Col=Table.Key/Src>Out,..  (each row takes Src, as Out, from the stored row of Table whose Key is its Col)
+    ' copy:Src>Out,..  (each row's Src also as Out)
     Private Function Apply(table As DataTable, [step] As String) As DataTable
         Dim colon = [step].IndexOf(":"c)
         Dim kind = [step].Substring(0, colon)
@@ -279,6 +280,15 @@ Public Class Engine
                         Dim local = r(eq(0))
                         Dim match = other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "="))
                         If match IsNot Nothing Then r(out) = match(src)
+                    Next
+                Next
+                Return table
+            Case "copy"
+                For Each pair In arg.Split(","c)
+                    Dim kv = pair.Split(">"c)
+                    If Not table.Columns.Contains(kv(1)) Then table.Columns.Add(kv(1), table.Columns(kv(0)).DataType)
+                    For Each r As DataRow In table.Rows
+                        r(kv(1)) = r(kv(0))
                     Next
                 Next
                 Return table
@@ -351,12 +361,16 @@ Public Class Engine
     Private Function Upsert(op As Operation, args As Object(), entity As String, route As Dictionary(Of String, String), map As Dictionary(Of String, String)) As Object
         Dim keyCol = Opt(route, "key")
         Dim tableData = args.Where(Function(a) TypeOf a Is DataSet OrElse TypeOf a Is DataTable).ToList()
-        If tableData.Count = 0 Then
-            Dim table = EnsureTable(entity)
+        ' Plain arguments make a row of the entity; beside table data, of the route's args= table (a header sent
+        ' as arguments beside its lines).
+        Dim argsKey As Object = Nothing
+        For Each argsTable In If(tableData.Count = 0, {entity}, If(Opt(route, "args") Is Nothing, {}, {Opt(route, "args")}))
+            Dim table = EnsureTable(argsTable)
             Dim values As New List(Of KeyValuePair(Of String, Object))
             Dim signs As New Dictionary(Of String, Decimal)(StringComparer.OrdinalIgnoreCase)
             For i As Integer = 0 To op.Parameters.Length - 1
                 Dim p = op.Parameters(i)
+                If TypeOf args(i) Is DataSet OrElse TypeOf args(i) Is DataTable Then Continue For
                 Dim column As String = Nothing
                 If Not map.TryGetValue(p.Name, column) Then column = p.Name
                 If column = "-" Then Continue For
@@ -377,8 +391,9 @@ Public Class Engine
                     row(v.Key) = v.Value
                 End If
             Next
-            Return If(keys.Count = 0, Nothing, row(keys(0)))
-        End If
+            argsKey = If(keys.Count = 0, Nothing, row(keys(0)))
+        Next
+        If tableData.Count = 0 Then Return argsKey
 
         ' DataSet / DataTable arguments: the first table is the entity (upserted by key), the others are its
         ' lines (stored under their own names, replacing the lines of the same document).
@@ -428,7 +443,7 @@ Public Class Engine
                 If firstKey Is Nothing Then firstKey = r(key)
             Next
         Next
-        Return If(docNumber, firstKey)
+        Return If(docNumber, If(argsKey, firstKey))
     End Function
 
     Private Function EnsureTable(name As String) As DataTable
