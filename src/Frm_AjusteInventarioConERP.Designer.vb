@@ -404,6 +404,7 @@ Partial Class Frm_AjusteInventarioConERP
         Me.Txt_Cantidad.Name = "Txt_Cantidad"
         Me.Txt_Cantidad.Overflow = System.Windows.Forms.ToolStripItemOverflow.Never
         Me.Txt_Cantidad.Size = New System.Drawing.Size(60, 23)
+        Me.Txt_Cantidad.TextBox.MinimumSize = New System.Drawing.Size(60, 0)
         '
         'ToolStripSeparator8
         '
