@@ -35,6 +35,7 @@ Public Class Frm_ImprimeEtiquetasPeso
         FormatearGrid(Data_Auditoria)
 
         LlenarCombo()
+        LlenarListasPrecio()
         Txt_CodArticulo.Focus()
 
         Try
