@@ -269,4 +269,57 @@ Public Class InventarioComprasJobsTests
         End Try
     End Sub
 
+    ' The adjustment with SAP B1: its lines save under the header the save sends as plain arguments, and the
+    ' saved adjustment reloads as an entry with both lines.
+    <Fact>
+    Public Sub AjusteConERPGuardaYSeRecargaComoEntrada()
+        Dim Num As String
+        Using f As New Frm_AjusteInventarioConERP
+            f.Show()
+            f.cmb_AlmOrigen.SelectedValue = "01"
+            f.Cbo_tipo.SelectedItem = "Entrada"
+            f.Cbo_MotivosAj.SelectedValue = "01"
+            For Each Articulo In {"A001", "A002"}
+                f.BuscarTodosArticulos(Articulo, "01")
+                f.Txt_Cantidad.Text = "5"
+                Llamar(f, "Btn_Agregar_Click", Nothing, EventArgs.Empty)
+            Next
+            Num = f.Txt_Codigo.Text
+            Llamar(f, "Btn_Guardar_Click", Nothing, EventArgs.Empty)
+            f.BuscarAjuste(Num)
+            Assert.Equal("Entrada", f.Cbo_tipo.Text)
+            Assert.Equal(2, f.Grd_Articulos.Rows.Count)
+        End Using
+    End Sub
+
+    ' A saved purchase order is listed by the orders' reload list, and a goods receipt made from it takes
+    ' its line with the ordered quantity beside the quantity to receive.
+    <Fact>
+    Public Sub OrdenGuardadaSeListaYPasaAEntrada()
+        Dim Num As String
+        Using f As New Frm_OrdenCompra
+            f.Show()
+            Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo("P002"))
+            Llamar(f, "AsignarProveedor")
+            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+            Llamar(f, "AsignarAlmacen")
+            Llamar(f, "BuscarArtCodBarra", "A004")
+            f.Txt_Cantidad.Text = "7"
+            Llamar(f, "AgregarArticulo")
+            Num = CStr(Llamar(f, "Guardar"))
+        End Using
+        Using Lista As New Frm_BusquedaTransacciones With {.Caso = "ORDEN"}
+            Lista.Show()
+            Assert.Contains(Num, Lista.Grd_Busqueda.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("NumDoc").Value)))
+        End Using
+        Using f As New Frm_EntradaDeMercancia
+            f.Show()
+            Fijar(f, "ds_Orden", Globales.Ws.GetEntradaFromOrdenById(Num))
+            Llamar(f, "AsignarOrden")
+            Assert.Equal(Num, f.Txt_Orden.Text)
+            Assert.Equal(7D, CDec(f.Grd_Articulos.Rows(0).Cells("CantPedido").Value))
+            Assert.Equal(7D, CDec(f.Grd_Articulos.Rows(0).Cells("Cantidad").Value))
+        End Using
+    End Sub
+
 End Class
