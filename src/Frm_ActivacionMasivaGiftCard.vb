@@ -38,7 +38,7 @@ Public Class Frm_ActivacionMasivaGiftCard
 
     Private Sub LimpiarControles()
         Txt_RutaData.Text = ""
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosGiftCard.Clear()
@@ -52,7 +52,7 @@ Public Class Frm_ActivacionMasivaGiftCard
     End Sub
 
     Private Sub ReiniciarCarga()
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosGiftCard.Clear()
@@ -458,10 +458,9 @@ Public Class Frm_ActivacionMasivaGiftCard
         Dim resultado As Boolean
         Try
             Dim pRutaArchivo As String = rutaArchivo
-            ' The whole path is upper-cased and every ".CSV" in it is replaced, including one in a
-            ' folder name, e.g. "C:\datos\lote.csv" becomes "C:\DATOS\LOTE-Procesado.csv". Windows
-            ' paths are case-insensitive, so the folder still resolves.
-            Dim nuevoNombre As String = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv")
+            ' The file name is upper-cased and every ".CSV" in it is replaced; the folder keeps its
+            ' case, e.g. "C:\datos\lote.csv" becomes "C:\datos\LOTE-Procesado.csv".
+            Dim nuevoNombre As String = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv"))
 
             ' Nombre original del archivo
 

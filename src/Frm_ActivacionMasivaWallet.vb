@@ -71,7 +71,7 @@ Public Class Frm_ActivacionMasivaWallet
 
         Txt_RutaData.Text = ""
         ' Leaves the grid unbound; ReiniciarCarga rebinds it to the empty Wallet table instead.
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
 
@@ -89,7 +89,7 @@ Public Class Frm_ActivacionMasivaWallet
 
     Private Sub ReiniciarCarga()
 
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
 
 
         Btn_LeerData.Enabled = True
@@ -520,8 +520,8 @@ Public Class Frm_ActivacionMasivaWallet
     End Function
 
     ''' <summary>
-    ''' The whole path is upper-cased before the suffix is inserted. For example,
-    ''' "C:\datos\lote.csv" becomes "C:\DATOS\LOTE-Procesado.csv". A failed move is shown to the
+    ''' The file name is upper-cased before the suffix is inserted. For example,
+    ''' "C:\datos\lote.csv" becomes "C:\datos\LOTE-Procesado.csv". A failed move is shown to the
     ''' user but still returns True.
     ''' </summary>
     Public Function RenombraArchivoCSV(rutaArchivo As String) As Boolean
@@ -529,9 +529,9 @@ Public Class Frm_ActivacionMasivaWallet
             Dim nuevoNombreArchivo As String = rutaArchivo
             Dim rutaNuevoArchivo As String = rutaArchivo
             If rutaArchivo.EndsWith(".csv") Then
-                rutaNuevoArchivo = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv")
+                rutaNuevoArchivo = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv"))
             Else
-                rutaNuevoArchivo = Replace(UCase(rutaArchivo), UCase(".txt"), "-Procesado.txt")
+                rutaNuevoArchivo = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".txt"), "-Procesado.txt"))
             End If
 
             Try

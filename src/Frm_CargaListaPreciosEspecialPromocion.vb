@@ -49,7 +49,7 @@ Public Class Frm_CargaListaPreciosEspecialPromocion
     Private Sub LimpiarControles()
 
         Txt_RutaData.Text = ""
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
 
@@ -69,7 +69,7 @@ Public Class Frm_CargaListaPreciosEspecialPromocion
     ''' corrected and read again.
     ''' </summary>
     Private Sub ReiniciarCarga()
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
 
@@ -392,10 +392,10 @@ Public Class Frm_CargaListaPreciosEspecialPromocion
         Try
             ' Define la ruta del nuevo archivo CSV con el nuevo nombre
             Dim nuevoNombreCSV As String = rutaArchivo
-            ' The whole path is upper-cased before ".CSV" is replaced, so every ".CSV" in the path
-            ' changes. For example, "C:\datos\lista.csv" becomes "C:\DATOS\LISTA-Procesado.csv". A
+            ' The file name is upper-cased before ".CSV" is replaced, so every ".CSV" in the name
+            ' changes. For example, "C:\datos\lista.csv" becomes "C:\datos\LISTA-Procesado.csv". A
             ' failed move is only reported in a message box, and the function still returns True.
-            Dim nuevoNombreCSV2 As String = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv")
+            Dim nuevoNombreCSV2 As String = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv"))
             Try
                 File.Move(nuevoNombreCSV, nuevoNombreCSV2)
             Catch ex As Exception

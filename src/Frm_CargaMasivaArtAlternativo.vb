@@ -42,7 +42,7 @@ Public Class Frm_CargaMasivaArtAlternativo
 
     Private Sub LimpiarControles()
         Txt_RutaData.Text = ""
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosPlantilla.Clear()
@@ -57,7 +57,7 @@ Public Class Frm_CargaMasivaArtAlternativo
     End Sub
 
     Private Sub ReiniciarCarga()
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosPlantilla.Clear()
@@ -357,10 +357,10 @@ Public Class Frm_CargaMasivaArtAlternativo
 
         Try
             Dim rutaAnterior As String = rutaArchivo
-            ' The whole path is uppercased before ".CSV" is replaced, so "C:\datos\combo.csv"
-            ' becomes "C:\DATOS\COMBO-Procesado.csv". Any other ".csv" inside the path is replaced
-            ' too. Windows paths ignore case, so the folder still resolves.
-            Dim rutaNueva As String = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv")
+            ' The file name is uppercased before ".CSV" is replaced, so "C:\datos\combo.csv"
+            ' becomes "C:\datos\COMBO-Procesado.csv". Any other ".csv" inside the name is replaced
+            ' too.
+            Dim rutaNueva As String = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv"))
 
             Try
                 File.Move(rutaAnterior, rutaNueva)

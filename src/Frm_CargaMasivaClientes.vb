@@ -68,7 +68,7 @@ Public Class Frm_CargaMasivaClientes
     ''' </summary>
     Private Sub LimpiarControles()
         Txt_RutaData.Text = ""
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosPlantilla.Clear()
@@ -85,7 +85,7 @@ Public Class Frm_CargaMasivaClientes
     ''' Keeps the chosen path, so the same file can be read again after it is edited.
     ''' </summary>
     Private Sub ReiniciarCarga()
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosPlantilla.Clear()
@@ -905,10 +905,9 @@ Public Class Frm_CargaMasivaClientes
         Try
             ' Ruta del archivo original y nuevo
             Dim rutaOriginal As String = rutaArchivo
-            ' The whole path is uppercased and ".CSV" becomes "-Procesado.csv". For example,
-            ' "C:\Datos\clientes.csv" becomes "C:\DATOS\CLIENTES-Procesado.csv". Windows paths
-            ' ignore case, so the folder still resolves.
-            Dim rutaNueva As String = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv")
+            ' The file name is uppercased and ".CSV" becomes "-Procesado.csv". For example,
+            ' "C:\Datos\clientes.csv" becomes "C:\Datos\CLIENTES-Procesado.csv".
+            Dim rutaNueva As String = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv"))
 
             ' Renombrar el archivo
             Try

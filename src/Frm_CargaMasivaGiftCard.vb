@@ -87,7 +87,7 @@ Public Class Frm_CargaMasivaGiftCard
 
     Private Sub LimpiarControles()
         Txt_RutaData.Text = ""
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosPlantilla.Clear()
@@ -106,7 +106,7 @@ Public Class Frm_CargaMasivaGiftCard
     ''' user can correct the file and press Leer again without browsing for it.
     ''' </summary>
     Private Sub ReiniciarCarga()
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosPlantilla.Clear()
@@ -653,8 +653,8 @@ Public Class Frm_CargaMasivaGiftCard
     End Function
 
     ''' <summary>
-    ''' The first ".CSV" in the upper-cased path becomes "-Procesado.csv", so the whole new path is
-    ''' upper case. For example, "C:\Datos\cards.csv" moves to "C:\DATOS\CARDS-Procesado.csv". A
+    ''' The first ".CSV" in the upper-cased file name becomes "-Procesado.csv"; the folder keeps its
+    ''' case. For example, "C:\Datos\cards.csv" moves to "C:\Datos\CARDS-Procesado.csv". A
     ''' failed move is reported from the inner catch.
     ''' </summary>
     Public Function RenombraArchivoCSV(rutaArchivo As String) As Boolean
@@ -664,7 +664,7 @@ Public Class Frm_CargaMasivaGiftCard
             Dim archivoOriginal As String = rutaArchivo
 
             ' Ruta y nombre del archivo renombrado
-            Dim archivoRenombrado As String = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv", 1)
+            Dim archivoRenombrado As String = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv", 1))
 
             ' Renombrar el archivo
             Try

@@ -374,10 +374,9 @@ Public Class Frm_CargaMasivaGrupoPromo
         Try
             '*Renombrar el archivo que se cargo como procesado
             Dim Archivo As String = rutaArchivo
-            ' The whole path is upper-cased before ".CSV" is replaced, so "C:\Datos\lista.csv"
-            ' becomes "C:\DATOS\LISTA-Procesado.csv", and every ".CSV" in a folder name is
-            ' replaced too.
-            Dim Archivo_nuevo As String = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv")
+            ' The file name is upper-cased before ".CSV" is replaced, so "C:\Datos\lista.csv"
+            ' becomes "C:\Datos\LISTA-Procesado.csv".
+            Dim Archivo_nuevo As String = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv"))
 
             Try
                 ' Mueve y renombra el archivo

@@ -189,7 +189,7 @@ Partial Public Class Frm_CargaMasivaPedidos
             Dim rutaDest = rutaArchivo
 
             Dim extension As String = Path.GetExtension(rutaDest)
-            rutaDest = Replace(UCase(rutaArchivo), UCase($"{extension}"), $"-Procesado{extension}")
+            rutaDest = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase($"{extension}"), $"-Procesado{extension}"))
 
             ' Renombrar el archivo
             Try

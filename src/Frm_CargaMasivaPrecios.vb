@@ -37,7 +37,7 @@ Public Class Frm_CargaMasivaPrecios
     Private Sub LimpiarControles()
         Txt_RutaData.Text = ""
         ' An empty DataSource unbinds the grid from DatosPrecios.
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosPlantilla.Clear()
@@ -52,7 +52,7 @@ Public Class Frm_CargaMasivaPrecios
     End Sub
 
     Private Sub ReiniciarCarga()
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosPlantilla.Clear()
@@ -473,10 +473,10 @@ Public Class Frm_CargaMasivaPrecios
         Dim path2 As String
         Try
             path = rutaArchivo
-            ' Uppercasing lets the extension match in any case, but it also uppercases the whole
-            ' path and replaces every ".CSV" in it. For example, C:\Datos\precios.csv becomes
-            ' C:\DATOS\PRECIOS-Procesado.csv.
-            path2 = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv")
+            ' Uppercasing lets the extension match in any case, but it also uppercases the file
+            ' name and replaces every ".CSV" in it. For example, C:\Datos\precios.csv becomes
+            ' C:\Datos\PRECIOS-Procesado.csv.
+            path2 = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv"))
             NewNom = path2
 
 

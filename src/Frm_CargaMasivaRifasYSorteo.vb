@@ -47,7 +47,7 @@ Public Class Frm_CargaMasivaRifasYSorteo
 
     Private Sub LimpiarControles()
         Txt_RutaData.Text = ""
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosPlantilla.Clear()
@@ -64,7 +64,7 @@ Public Class Frm_CargaMasivaRifasYSorteo
     ''' again.
     ''' </summary>
     Private Sub ReiniciarCarga()
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosPlantilla.Clear()
@@ -460,10 +460,10 @@ Public Class Frm_CargaMasivaRifasYSorteo
         Try
 
             Dim archivoOriginal As String = rutaArchivo
-            ' The whole path is upper-cased and every ".CSV" in it is replaced, so
-            ' C:\datos\lote.csv becomes C:\DATOS\LOTE-Procesado.csv. File.Move throws if that name
+            ' The file name is upper-cased and every ".CSV" in it is replaced, so
+            ' C:\datos\lote.csv becomes C:\datos\LOTE-Procesado.csv. File.Move throws if that name
             ' already exists; the error is shown and the method still returns True.
-            Dim archivoRenombrado As String = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv")
+            Dim archivoRenombrado As String = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv"))
 
             Try
                 'Renombrando el archivo

@@ -88,7 +88,7 @@ Public Class Frm_CargaMasivaWallet
     Private Sub LimpiarControles()
         'limpiamos los controles y el grid
         Txt_RutaData.Text = ""
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
 
@@ -113,7 +113,7 @@ Public Class Frm_CargaMasivaWallet
     ''' </summary>
     Private Sub ReiniciarCarga()
         'Reiniciamos los controles para una nueva carga
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
 
@@ -740,11 +740,11 @@ Public Class Frm_CargaMasivaWallet
             Dim NombretmpArchivo As String = rutaArchivo
             Dim NombreNewArchivo As String = rutaArchivo
             If rutaArchivo.EndsWith(".csv") Then
-                ' Replace works on the upper-cased path and swaps every ".CSV" in it. For example,
+                ' Replace works on the upper-cased file name and swaps every ".CSV" in it. For example,
                 ' "carga.csv" becomes "CARGA-Procesado.csv".
-                NombreNewArchivo = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv")
+                NombreNewArchivo = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv"))
             Else
-                NombreNewArchivo = Replace(UCase(rutaArchivo), UCase(".txt"), "-Procesado.txt")
+                NombreNewArchivo = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".txt"), "-Procesado.txt"))
             End If
 
 

@@ -75,7 +75,7 @@ Public Class Frm_DebitoMasivoWallet
     End Sub
     Private Sub LimpiarControles()
         Txt_RutaData.Text = ""
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
 
@@ -100,7 +100,7 @@ Public Class Frm_DebitoMasivoWallet
     ''' </summary>
     Private Sub ReiniciarCarga()
 
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
 
@@ -539,12 +539,11 @@ Public Class Frm_DebitoMasivoWallet
             Dim nuevaRuta As String = rutaArchivo
 
             If rutaArchivo.EndsWith(".csv") Then
-                ' The whole path is upper-cased before the suffix is inserted. For example,
-                ' C:\datos\lote.csv moves to C:\DATOS\LOTE-Procesado.csv, which is the same folder
-                ' on a case-insensitive file system.
-                nuevaRuta = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv")
+                ' The file name is upper-cased before the suffix is inserted. For example,
+                ' C:\datos\lote.csv moves to C:\datos\LOTE-Procesado.csv.
+                nuevaRuta = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv"))
             Else
-                nuevaRuta = Replace(UCase(rutaArchivo), UCase(".txt"), "-Procesado.txt")
+                nuevaRuta = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".txt"), "-Procesado.txt"))
             End If
 
             ' Llamada al método para renombrar el archivo

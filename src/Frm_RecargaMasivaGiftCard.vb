@@ -40,7 +40,7 @@ Public Class Frm_RecargaMasivaGiftCard
     ''' </summary>
     Private Sub LimpiarControles()
         Txt_RutaData.Text = ""
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
 
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
@@ -55,7 +55,7 @@ Public Class Frm_RecargaMasivaGiftCard
         Timer3.Stop()
     End Sub
     Private Sub ReiniciarCarga()
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
 
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
@@ -515,7 +515,7 @@ Public Class Frm_RecargaMasivaGiftCard
             Dim rutaNueva As String
 
             ' Reemplazar ".csv" con "-Procesado.csv"
-            rutaNueva = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv")
+            rutaNueva = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv"))
 
             ' Renombrar el archivo
             Try

@@ -63,7 +63,7 @@ Public Class Frm_RecargaMasivaWallet
 
     Private Sub LimpiarControles()
         Txt_RutaData.Text = ""
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosPlantilla.Clear()
@@ -86,7 +86,7 @@ Public Class Frm_RecargaMasivaWallet
     ''' </summary>
     Private Sub ReiniciarCarga()
 
-        grd_Datos.DataSource = ""
+        grd_Datos.DataSource = Nothing
         Btn_LeerData.Enabled = True
         Btn_BuscArchivo.Enabled = True
         DatosPlantilla.Clear()
@@ -614,13 +614,12 @@ Public Class Frm_RecargaMasivaWallet
             Dim nombreNuevo As String = rutaArchivo
 
             If rutaArchivo.EndsWith(".csv") Then
-                ' The whole path is upper-cased before the suffix is added, so "C:\data\lote.csv"
-                ' becomes "C:\DATA\LOTE-Procesado.csv"; the move still lands in the same folder
-                ' because Windows paths are case-insensitive. Every ".CSV" in the path is
+                ' The file name is upper-cased before the suffix is added, so "C:\data\lote.csv"
+                ' becomes "C:\data\LOTE-Procesado.csv". Every ".CSV" in the name is
                 ' replaced, not only the extension.
-                nombreNuevo = Replace(UCase(rutaArchivo), UCase(".csv"), "-Procesado.csv")
+                nombreNuevo = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".csv"), "-Procesado.csv"))
             Else
-                nombreNuevo = Replace(UCase(rutaArchivo), UCase(".txt"), "-Procesado.txt")
+                nombreNuevo = IO.Path.Combine(IO.Path.GetDirectoryName(rutaArchivo), Replace(UCase(IO.Path.GetFileName(rutaArchivo)), UCase(".txt"), "-Procesado.txt"))
             End If
 
             Try

@@ -48,9 +48,5 @@ Partial Public Class Frm_RifasYSorteos
     Public Grupo As DataSet
     Public DatosSorteo As DataSet
     Dim DatosBusqueda As DataSet
-    ''' <summary>
-    ''' TipoSorteo is never created here, so it stays Nothing until code assigns a New List. Calling
-    ''' Add or Count before that throws a NullReferenceException.
-    ''' </summary>
-    Dim TipoSorteo As List(Of String)
+    Dim TipoSorteo As New List(Of String)
 End Class
