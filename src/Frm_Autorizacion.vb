@@ -39,29 +39,29 @@ Public Class Frm_Autorizacion
         result = Ws.Login(Encripta(Txt_con.Text))
 
         If result.Tables(0).Rows.Count = 0 Then
+            FrmMensaje_SoloAceptar.Show("Usuario incorrecto", "Información de sistema")
             Me.Close()
             Me.Dispose()
-            FrmMensaje_SoloAceptar.Show("Usuario incorrecto", "Información de sistema")
             Txt_con.Focus()
             Exit Sub
         Else
             If result.Tables(0).Rows.Count > 0 Then
                 If Verificar(Encripta(Txt_con.Text), result.Tables(0).Rows(0)("Password1")) = False Then
+                    FrmMensaje_SoloAceptar.Show("Contraseña incorrecta", "Información de sistema")
                     Me.Close()
                     Me.Dispose()
-                    FrmMensaje_SoloAceptar.Show("Contraseña incorrecta", "Información de sistema")
                     Exit Sub
                 Else
                     If result.Tables(0).Rows(0)("Bloqueado") = True Then
+                        FrmMensaje_SoloAceptar.Show("El usuario se encuentra bloqueado, por favor contacte al administrador del sistema", "Información de sistema")
                         Me.Close()
                         Me.Dispose()
-                        FrmMensaje_SoloAceptar.Show("El usuario se encuentra bloqueado, por favor contacte al administrador del sistema", "Información de sistema")
                         Exit Sub
                     Else
                         If result.Tables(0).Rows(0)("AutorizaTransFront") = False Then
+                            FrmMensaje_SoloAceptar.Show("El usuario no posee privilegios para autorizar esta transacción", "Información de sistema")
                             Me.Close()
                             Me.Dispose()
-                            FrmMensaje_SoloAceptar.Show("El usuario no posee privilegios para autorizar esta transacción", "Información de sistema")
                             Exit Sub
                         End If
                     End If
