@@ -195,8 +195,8 @@ Partial Public Class Frm_RifasYSorteos
         '------------------------ -------- ---
         TabControl1.SelectedIndex = 0
         '--- limpiar fechas---- ---- --- --- --- ----- ---
-        Dt_FechaDesde.Text = DateTime.Now
-        Dt_FechaHasta.Text = DateTime.Now
+        Dt_FechaDesde.Value = DateTime.Now
+        Dt_FechaHasta.Value = DateTime.Now
         Chk_diasTodos.Checked = False
         Chk_lunes.Checked = False
         Chk_martes.Checked = False
