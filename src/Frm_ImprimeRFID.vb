@@ -6,7 +6,10 @@ Public Class Frm_ImprimeRFID
         If ValidarDatosEscritura() Then
             myprocess.StartInfo.FileName = My.Application.Info.DirectoryPath & "\splash.exe"
             myprocess.StartInfo.Arguments = Globales.msg_loading_Stock_Whs
-            myprocess.Start()
+            Try
+                myprocess.Start()
+            Catch ex As Exception
+            End Try
 
             ' PuertoAbierto keeps the port open between clicks, so AbrirPuertoRFID only runs while
             ' it is False.
@@ -207,7 +210,10 @@ Public Class Frm_ImprimeRFID
     Private Sub EscribirEtiquetasRFID_GReader(ByVal Dt As DataTable)
         myprocess.StartInfo.FileName = My.Application.Info.DirectoryPath & "\splash.exe"
         myprocess.StartInfo.Arguments = Globales.msg_loading_Stock_Whs
-        myprocess.Start()
+        Try
+            myprocess.Start()
+        Catch ex As Exception
+        End Try
         Dim Exito As Integer = 0
 
         For Each Fila As DataRow In Dt.Rows
