@@ -117,6 +117,7 @@ Partial Public Class Frm_Fidelizacion
             Rb_ProdSeleccionado.Checked = False
 
             Txt_MaxPuntosAGanar.Text = FormatNumber(0, 2)
+            Txt_MinPtosCanje.Text = FormatNumber(0, 2)
             Txt_MaxPuntosAGanar.Enabled = True
             GrpBx_FormaCanje.Enabled = True
 
@@ -158,8 +159,6 @@ Partial Public Class Frm_Fidelizacion
             Chk_ProducctosPorPuntos.Checked = False
 
             Txt_MinConsumo.Enabled = False
-            ' The minimum redemption points are reset to zero only in this branch. The checked
-            ' branch relies on the EnabledChanged handler to reset them.
             Txt_MinPtosCanje.Text = FormatNumber(0, 2)
             Txt_PorCadaUsdConsumo.Enabled = False
             Txt_PuntosGanarPorConsumo.Enabled = False
@@ -175,25 +174,8 @@ Partial Public Class Frm_Fidelizacion
             Txt_MontUsdCashBack.Enabled = False
             Txt_PorCadaPtoCashBackUsd.Enabled = False
             Txt_MaxMontUsdCashBack.Enabled = False
-            ' This is disabled last. Its EnabledChanged handler clears the points settings once
-            ' more after the explicit resets above.
             GrpBx_AcumulacionPuntos.Enabled = False
         End If
-    End Sub
-
-    ''' <summary>
-    ''' This fires on both enabling and disabling, so any toggle of the group clears the earning
-    ''' mode, maximum points, minimum redemption points and all redemption options.
-    ''' </summary>
-    Private Sub GrpBx_AcumulacionPuntos_EnabledChanged(sender As Object, e As EventArgs) Handles GrpBx_AcumulacionPuntos.EnabledChanged
-        Rb_ConsumoEnFactura.Checked = False
-        Rb_ProdSeleccionado.Checked = False
-        Txt_MaxPuntosAGanar.Text = FormatNumber(0, 2)
-        Txt_MinPtosCanje.Text = FormatNumber(0, 2)
-        Chk_DescAdicionalPorCanje.Checked = False
-        Chk_PagoUsdPorCanje.Checked = False
-        Chk_CashBack.Checked = False
-        Chk_ProducctosPorPuntos.Checked = False
     End Sub
 
     Private Sub Rb_ConsumoEnFactura_CheckedChanged(sender As Object, e As EventArgs) Handles Rb_ConsumoEnFactura.CheckedChanged
