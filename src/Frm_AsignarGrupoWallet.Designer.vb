@@ -81,6 +81,7 @@ Partial Class Frm_AsignarGrupoWallet
         Me.tstb_Usuario.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.tstb_Usuario.Name = "tstb_Usuario"
         Me.tstb_Usuario.Size = New System.Drawing.Size(128, 27)
+        Me.tstb_Usuario.TextBox.MinimumSize = New System.Drawing.Size(128, 0)
         '
         'ToolStripSeparator13
         '

@@ -193,6 +193,7 @@ Partial Class Frm_CodigoBarras
         Me.Txt_CodBarra.MaxLength = 20
         Me.Txt_CodBarra.Name = "Txt_CodBarra"
         Me.Txt_CodBarra.Size = New System.Drawing.Size(150, 27)
+        Me.Txt_CodBarra.TextBox.MinimumSize = New System.Drawing.Size(150, 0)
         '
         'BindingNavigator1
         '
