@@ -328,7 +328,7 @@ Partial Public Class Frm_Busqueda
                 Case "SELECCIONAR_ISLR"
                     lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuh(dp)
 
-                Case "ORDEN_A_ENTRADA"
+                Case "ORDEN_A_ENTRADA", "ORDEN_A_FACTURA_PROVEEDOR"
                     lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cui(dp)
                 Case "BUSQUEDA_UBICACION_ENTRADA_MERCANCIA"
                     lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuj(dp)
@@ -468,6 +468,8 @@ Partial Public Class Frm_Busqueda
                     lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwj(dp)
                 Case "GRUPO_WALLET_LISTADO_TRANSACCIONES"
                     lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwk(dp)
+                Case "NROGUIAETIQUETA"
+                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwl(dp)
             End Select
 
 

@@ -744,6 +744,11 @@ Partial Public Class Frm_Busqueda
 
                 Case "ORDEN_A_ENTRADA"
                     Ds_GBusqueda = Ws.GetEntradaFromOrdenById(Trim(Me.Grd_Busqueda.Rows(fila).Cells("NumDoc").Value))
+                Case "ORDEN_A_FACTURA_PROVEEDOR"
+                    Ds_GBusqueda = Ws.GetOrdenById(Trim(Me.Grd_Busqueda.Rows(fila).Cells("NumDoc").Value))
+                Case "NROGUIAETIQUETA"
+                    Frm_ImprimeEtiquetasRecepcion.Txt_iddepartamento.Text = Trim(Me.Grd_Busqueda.Rows(fila).Cells("NroGuia").Value)
+                    Frm_ImprimeEtiquetasRecepcion.BuscarProducto(Frm_ImprimeEtiquetasRecepcion.Txt_iddepartamento.Text)
                 Case "BUSQUEDA_UBICACION_ENTRADA_MERCANCIA"
                     Frm_EntradaUbicaciones.Txt_CodUbicacion.Text = Trim(Me.Grd_Busqueda.Rows(fila).Cells("CodUbicacion").Value)
                 Case "BUSQUEDA_UBICACION_FACTURA_PROVEEDOR"
@@ -819,7 +824,7 @@ Partial Public Class Frm_Busqueda
                 Case "BUSCAR_TRASLADO_MERCANCIA_A_RECEPCIONAR"
                     Frm_RecepcionTrasladosNORVALOR.BuscarTraslado(Trim(Me.Grd_Busqueda.Rows(fila).Cells("NumDoc").Value))
                 Case "BUSQUEDA_UBICACION_TRASLADO_MERCANCIA_A_RECEPCIONAR"
-                    Frm_EntradaUbicaciones.Txt_CodUbicacion.Text = Trim(Me.Grd_Busqueda.Rows(fila).Cells("CodUbicacion").Value)
+                    Frm_RecepcionTrasladosMercanciaUbicaciones.Txt_CodUbicacion.Text = Trim(Me.Grd_Busqueda.Rows(fila).Cells("CodUbicacion").Value)
 
                 Case "BUSCARAJUSTEINVENTARIO_ERP"
                     Frm_AjusteInventarioConERP.BuscarAjuste(Me.Grd_Busqueda.Rows(fila).Cells("CodAjuste").Value)

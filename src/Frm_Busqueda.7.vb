@@ -30,18 +30,26 @@ Partial Public Class Frm_Busqueda
                     DatosBusqueda = Ws.GetAlmacenSAPB1All()
                 Case "BUSCARLISTAPRECIOSAP", "BUSCARLISTAPRECIOSAPMAYOR", "LISTAPRECIO", "LISTAPRECIOBASE", "LISTAPRECIOS_CLIENTE"
                     DatosBusqueda = Ws.GetListaPrecioBaseAll()
+                Case "BUSCARCLIENTESAP"
+                    DatosBusqueda = Ws.GetClienteContadoSAP(ConfigPOS.ERP.TipoConexion, ConfigPOS.ERP.UrlERP)
+                Case "BUSCAR_LISTASPRECIO_SINCRONIZACION_ERP"
+                    DatosBusqueda = Ws.GetListasPrecioBuscadorSelector()
                 Case "BUSCARCMONEDASSAP"
                     DatosBusqueda = Ws.GetMonedasSAPB1All()
                 Case "BUSCARIMPUESTOSAP"
                     DatosBusqueda = Ws.GetImpuestosSAPB1All()
                 Case "BUSQUEDADEGRUPOARTICULO_PPL", "BUSQUEDADEGRUPOARTICULO", "GRUPO ARTICULO"
                     DatosBusqueda = Ws.GetGrupoArticuloSAPB1All()
-                Case "RETENCIONES"
+                Case "RETENCIONES", "RETENCION_IVA_PROVEEDOR"
                     DatosBusqueda = Ws.GetRetencionesAll()
                 Case "BUSQUEDA_MAESTRO_ALMACEN"
                     DatosBusqueda = Ws.GetAlmacenesMaestro()
                 Case "BUSQUEDA_SUCURSALES", "BUSCAR_SUCURSAL_DESTINO_TRASLADO_MERCANCIA", "BUSCAR_SUCURSAL_DESTINO_SOLICITUD_TRASLADO_MERCANCIA"
                     DatosBusqueda = Ws.GetSucursalesDestino()
+                Case "BUSQUEDA_MAESTRO_UBICACION"
+                    DatosBusqueda = Ws.GetUbicacionesByAlmacen(Frm_MaestroUbicaciones.Txt_CodAlmacen.Text, "")
+                Case "BUSQUEDA_UBICACION_MAESTRO_ALMACEN"
+                    DatosBusqueda = Ws.GetUbicacionesByAlmacen(Frm_MaestroAlmacen.Txt_CodAlmacen.Text, "")
                 Case "BUSQUEDA_ALMACEN_UBICACION", "BUSCAR_ALMACEN_DESTINO_TRASLADO_MERCANCIA", "BUSCAR_ALMACEN_DESTINO_SOLICITUD_TRASLADO_MERCANCIA"
                     DatosBusqueda = Ws.GetAlmacenesAll()
                 Case "ALMACEN", "BUSCAR_ALMACEN_ORIGEN_TRASLADO_MERCANCIA", "BUSCAR_ALMACEN_ORIGEN_SOLICITUD_TRASLADO_MERCANCIA"
@@ -60,6 +68,19 @@ Partial Public Class Frm_Busqueda
                     DatosBusqueda = Ws.GetCajasERP()
                 Case "MOTIVOS_AjusteInv"
                     DatosBusqueda = Ws.GetMotivosAjusteALl()
+                ' These masters' service has only a ById lookup; an empty code lists them all.
+                Case "MOTIVOS_NC"
+                    DatosBusqueda = Ws.GetMotivosNCById("")
+                Case "MOTIVOS_NotaDebito"
+                    DatosBusqueda = Ws.GetMotivosNotaDebitoById("")
+                Case "MOTIVOS_Descuentos"
+                    DatosBusqueda = Ws.GetMotivosDescuentosById("")
+                Case "MOTIVOS_CambioPrecio"
+                    DatosBusqueda = Ws.GetMotivosCambioPrecioById("")
+                Case "CANAL_DE_VENTA"
+                    DatosBusqueda = Ws.GetCanalDeVentaById("")
+                Case "MEDIOS_DE_ENVIO"
+                    DatosBusqueda = Ws.GetMedioDeEnvioById("")
                 Case "BUSQUEDA_MAESTRO_TIPO_CONTRIBUYENTE"
                     DatosBusqueda = Ws.GetTipoContribuyentesAll()
                 Case "NIVEL_USUARIO"
@@ -128,6 +149,8 @@ Partial Public Class Frm_Busqueda
                     DatosBusqueda = Ws.GetFormaPagoSelectorPromocion()
                 Case "ARTICULOS_ALTERNATIVOS_COMBOS"
                     DatosBusqueda = Ws.GetArticuloAltComboBusqueda()
+                Case "COMBO", "BUSCAR_COMBO_EXISTENCIA"
+                    DatosBusqueda = Ws.ConsultarCombos()
                 Case "BUSCARSORTEO"
                     DatosBusqueda = Ws.GetConsultarSorteosHDR()
                 Case "GIFTCARD", "GIFTCARD_RECARGA"
@@ -152,6 +175,12 @@ Partial Public Class Frm_Busqueda
                     DatosBusqueda = Ws.GetTipoProveedorAll()
                 Case "PAIS_PROVEEDOR"
                     DatosBusqueda = Ws.GetPaises()
+                Case "ESTADO_PROVEEDOR"
+                    DatosBusqueda = Ws.GetEstadosByCodPias(Frm_Proveedor.Txt_Pais.Tag)
+                Case "SELECCIONAR_ISLR", "SELECCIONAR_RRMM"
+                    DatosBusqueda = Ws.GetRetencionAllByTipoRet(Frm_SelectorRetencion.TipoRetencion, "")
+                Case "NROGUIAETIQUETA"
+                    DatosBusqueda = Ws.GetNumeroGuiaEtiquetaAll()
                 Case "PAGO_PROVEEDORES"
                     DatosBusqueda = Ws.GetPagosProveedores_All()
                 Case "COMPROBANTE_IVA"
@@ -162,6 +191,10 @@ Partial Public Class Frm_Busqueda
                     DatosBusqueda = Ws.GetCajaOperativaAll()
                 Case "CAJAOPERATIVACOMPACTA"
                     DatosBusqueda = Ws.GetCajaOperativaSelectPrincipalyAbiertas()
+                Case "CAJAOPERATIVAABIERTA", "CAJAOPERATIVACERRADA"
+                    DatosBusqueda = Ws.GetAperturaCajaOperativaEgresoAll()
+                Case "CAJAOPERATIVACOMPACTAHIJAS"
+                    DatosBusqueda = Ws.GetCajaOperativaLineCompactaHija(Frm_CajaO_Compacta.Txt_AperturaCierre.Text)
                 Case "BUSCAR_MOVIMIENTOSBOVEDA"
                     DatosBusqueda = Ws.GetbuscarMovimientosBovedaHDR()
                 Case "BUSCAR_MOVIMIENTOSBOVEDAINGRESOS"
@@ -178,6 +211,30 @@ Partial Public Class Frm_Busqueda
                     DatosBusqueda = Ws.GetArticulosPorProveedor(AlmacenBusqueda, ProveedorBusqueda)
                 Case "BUSCARARTICULOAJUSTE"
                     DatosBusqueda = Ws.GetArticulosPorAlmacen(Frm_AjusteInventario.Txt_CodAlmacen.Text)
+                Case "BUSCARARTICULOAJUSTE_ERP"
+                    DatosBusqueda = Ws.GetArticulosPorAlmacen(Frm_AjusteInventarioConERP.cmb_AlmOrigen.SelectedValue)
+                ' The location and lot pickers list the warehouse of the document that opened them
+                ' and, where stock is shown, the article of their line.
+                Case "BUSQUEDA_UBICACION_AJUSTE_MERCANCIA_POSITIVO"
+                    DatosBusqueda = Ws.GetUbicacionesByAlmacen(Frm_AjusteInventario.Txt_CodAlmacen.Text, "False")
+                Case "BUSQUEDA_UBICACION_AJUSTE_MERCANCIA_NEGATIVO"
+                    DatosBusqueda = Ws.GetUbicacionesArticuloByAlmacen(Frm_AjusteUbicaciones.Lbl_CodArticulo.Text, Frm_AjusteInventario.Txt_CodAlmacen.Text, Frm_AjusteInventario.Txt_NumDocumento.Text)
+                Case "BUSCAR_LOTES_AJUSTE_NEGATIVO"
+                    DatosBusqueda = Ws.GetLotesByCodArticulo(Frm_AjusteLotesNegativo.Lbl_CodArticulo.Text, Frm_AjusteInventario.Txt_CodAlmacen.Text, Frm_AjusteInventario.Txt_NumDocumento.Text)
+                Case "BUSQUEDA_UBICACION_ENTRADA_MERCANCIA"
+                    DatosBusqueda = Ws.GetUbicacionesByAlmacen(Frm_EntradaDeMercancia.Txt_CodAlmacen.Text, "False")
+                Case "BUSQUEDA_UBICACION_FACTURA_PROVEEDOR"
+                    DatosBusqueda = Ws.GetUbicacionesByAlmacen(Frm_FacturaDeProveedor.Txt_CodAlmacen.Text, "False")
+                Case "BUSQUEDA_UBICACION_NOTA_CREDITO_PROVEEDOR_FACTURA"
+                    DatosBusqueda = Ws.GetUbicacionesFacturaProveedorByNumDoc(Frm_NotaCreditoDeProveedorUbicaciones.Lbl_CodArticulo.Text, Frm_NotaCreditoDeProveedor.Txt_Factura.Text, Frm_NotaCreditoDeProveedorUbicaciones.NroLineaDocBase)
+                Case "BUSCAR_LOTES_NOTA_CREDITO_PROVEEDOR_FACTURA"
+                    DatosBusqueda = Ws.GetLotesFacturaProveedorByNumDoc(Frm_NotaCreditoDeProveedorLotes.Lbl_CodArticulo.Text, Frm_NotaCreditoDeProveedor.Txt_Factura.Text, Frm_NotaCreditoDeProveedorLotes.NroLineaDocBase)
+                Case "BUSQUEDA_UBICACION_TRASLADO_MERCANCIA"
+                    DatosBusqueda = Ws.GetUbicacionesArticuloByAlmacen(Frm_TrasladoMercanciaUbicaciones.Lbl_CodArticulo.Text, Frm_TrasladoMercancia.Txt_CodAlmOrigen.Text, Frm_TrasladoMercancia.Txt_NumDocumento.Text)
+                Case "BUSCAR_LOTES_TRASLADO_MERCANCIA_NEGATIVO"
+                    DatosBusqueda = Ws.GetLotesByCodArticulo(Frm_TrasladoMercanciaLotesNegativo.Lbl_CodArticulo.Text, Frm_TrasladoMercancia.Txt_CodAlmOrigen.Text, Frm_TrasladoMercancia.Txt_NumDocumento.Text)
+                Case "BUSQUEDA_UBICACION_TRASLADO_MERCANCIA_A_RECEPCIONAR"
+                    DatosBusqueda = Ws.GetUbicacionesByAlmacen(Frm_RecepcionTrasladosNORVALOR.Txt_CodAlmDestino.Text, "False")
                 Case "BUSCAR_ARTICULO_TRASLADO_MERCANCIA"
                     DatosBusqueda = Ws.GetArticulosPorAlmacen(Frm_TrasladoMercancia.Txt_CodAlmOrigen.Text)
                 Case "BUSCAR_ARTICULO_SOLICITUD_TRASLADO_MERCANCIA"
@@ -188,6 +245,12 @@ Partial Public Class Frm_Busqueda
                     DatosBusqueda = Ws.GetTrasladosMercanciaPorRecepcionarAll(ConfigPOS.Sucursal.CodSucursal)
                 Case "LISTA_DIRECCIONES_CLIENTE"
                     DatosBusqueda = Ws.GetDireccionesClienteByCodCliente(Frm_ClienteDirecciones.CodCliente)
+                Case "ORDEN_A_FACTURA_PROVEEDOR"
+                    DatosBusqueda = Ws.GetBuscarOrdenSelectAll()
+                Case "BUSCAR_TRASLADO_REALIZADO_REPORTE"
+                    DatosBusqueda = Ws.GetTrasladoMercanciaSelectAll(ConfigPOS.Sucursal.CodSucursal)
+                Case "BUSCAR_TRASLADO_RECIBIDO_REPORTE"
+                    DatosBusqueda = Ws.GetBuscarTrasladoRecibidoSelectAll(ConfigPOS.Sucursal.CodSucursal)
                 Case "ORDEN_A_ENTRADA"
                     DatosBusqueda = Ws.GetBuscarOrdenSelectAll_To_Entrada()
                 Case "FACTURA_PROVEEDOR_A_NOTA_CREDITO_PROVEEDOR"

@@ -121,22 +121,22 @@ Partial Public Class Frm_Busqueda
 
         ' MOTIVOS_NotaDebito
         Friend Function cpz(dp As DataRow) As Boolean
-            Return Contiene(dp, "CodigoMotivo", "Descripcion")
+            Return Contiene(dp, "CodigoMotivo", "NombreMotivo")
         End Function
 
         ' MOTIVOS_AjusteInv
         Friend Function cqa(dp As DataRow) As Boolean
-            Return Contiene(dp, "CodMotivo", "Descripcion")
+            Return Contiene(dp, "CodMotivo", "NombreMotivo", "DescripcionMotivo")
         End Function
 
         ' MOTIVOS_Descuentos
         Friend Function cqb(dp As DataRow) As Boolean
-            Return Contiene(dp, "CodigoMotivo", "Descripcion")
+            Return Contiene(dp, "CodigoMotivo", "NombreMotivo")
         End Function
 
         ' MOTIVOS_CambioPrecio
         Friend Function cqc(dp As DataRow) As Boolean
-            Return Contiene(dp, "CodigoMotivo", "Descripcion")
+            Return Contiene(dp, "CodigoMotivo", "NombreMotivo")
         End Function
 
         ' CANAL_DE_VENTA
@@ -151,7 +151,7 @@ Partial Public Class Frm_Busqueda
 
         ' BUSQUEDA_MAESTRO_TIPO_CONTRIBUYENTE
         Friend Function cqf(dp As DataRow) As Boolean
-            Return Contiene(dp, "Codigo", "Descripcion")
+            Return Contiene(dp, "Codigo", "Nombre")
         End Function
 
         ' BUSCAR_ARTICULO_AUDITORIA_PRECIO
@@ -957,6 +957,11 @@ Partial Public Class Frm_Busqueda
         ' GRUPO_WALLET_LISTADO_TRANSACCIONES
         Friend Function cwk(dp As DataRow) As Boolean
             Return Contiene(dp, "GrpWallet", "Nombre")
+        End Function
+
+        ' NROGUIAETIQUETA
+        Friend Function cwl(dp As DataRow) As Boolean
+            Return Contiene(dp, "NroGuia")
         End Function
     End Class
 

@@ -145,9 +145,12 @@ Public Class Engine
         Dim scalars = Enumerable.Range(0, op.Parameters.Length).Where(Function(i) args(i) IsNot Nothing AndAlso Not (TypeOf args(i) Is DataSet OrElse TypeOf args(i) Is DataTable OrElse TypeOf args(i) Is Array)).ToList()
         Dim wildcards As New List(Of String)(If(Opt(route, "all") = "-", New String() {}, New String() {""}))
         If Opt(route, "all") IsNot Nothing Then wildcards.AddRange(Opt(route, "all").Split(","c))
+        ' all= listing "" makes the empty string mean "any" in a one-filter lookup too (a list asked of a ById method).
+        Dim anyAlone = wildcards.Contains("""""")
         Dim unmatched As New List(Of Integer)
         For Each i In scalars
             Dim value = args(i)
+            If TypeOf value Is String AndAlso CStr(value).Trim() = "" AndAlso anyAlone Then Continue For
             If scalars.Count > 1 AndAlso TypeOf value Is String AndAlso wildcards.Contains(CStr(value).Trim(), StringComparer.OrdinalIgnoreCase) Then Continue For
             Dim name = op.Parameters(i).Name
             Dim column As String = Nothing
