@@ -112,6 +112,10 @@ Public Class Engine
                     Save()
                 End If
                 Return Success(op, route, Nothing)
+            Case "set"
+                SetValues(op, args, entity, route, map)
+                Save()
+                Return Success(op, route, Nothing)
             Case "next"
                 Return Convert(NextNumber(entity, Opt(route, "key")), op.ReturnType)
             Case "exists"
@@ -274,11 +278,11 @@ Public Class Engine
                     Dim io = item.Split(">"c)
                     Dim src = io(0), out = io(io.Length - 1)
                     If Not table.Columns.Contains(out) Then table.Columns.Add(out, If(other IsNot Nothing AndAlso other.Columns.Contains(src), other.Columns(src).DataType, GetType(String)))
-                    If other Is Nothing OrElse Not other.Columns.Contains(src) Then Continue For
+                    Dim found = other IsNot Nothing AndAlso other.Columns.Contains(src)
                     For Each r As DataRow In table.Rows
                         Dim local = r(eq(0))
-                        Dim match = other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "="))
-                        If match IsNot Nothing Then r(out) = match(src)
+                        Dim match = If(found, other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "=")), Nothing)
+                        If match IsNot Nothing Then r(out) = match(src) Else If table.Columns(out).DataType Is GetType(String) Then r(out) = ""
                     Next
                 Next
                 Return table
@@ -386,11 +390,13 @@ Public Class Engine
         For Each a In tableData
             If TypeOf a Is DataSet Then sourceTables.AddRange(CType(a, DataSet).Tables.Cast(Of DataTable)()) Else sourceTables.Add(CType(a, DataTable))
         Next
+        If Opt(route, "unpivot") IsNot Nothing AndAlso sourceTables.Count > 0 Then sourceTables(0) = Unpivot(sourceTables(0), Opt(route, "unpivot"))
         Dim names = If(Opt(route, "tables"), "").Split(";"c)
         Dim docCol = Opt(route, "doc")
         If docCol Is Nothing AndAlso op.ReturnType Is GetType(String()) AndAlso sourceTables.Count > 0 AndAlso sourceTables(0).Columns.Count > 0 Then docCol = sourceTables(0).Columns(0).ColumnName
         Dim docNumber As Object = Nothing
         Dim firstKey As Object = Nothing
+        Dim firstKeyCol As String = Nothing
         For t As Integer = 0 To sourceTables.Count - 1
             Dim src = sourceTables(t)
             Dim name = If(t < names.Length AndAlso names(t) <> "", names(t).Split("|"c)(0).Split("="c).Last().Trim(), If(t = 0, entity, entity & "." & src.TableName))
@@ -414,6 +420,13 @@ Public Class Engine
             Dim key = src.Columns(0).ColumnName
             Dim keys = KeyColumns(If(t = 0, keyCol, Nothing), key, Function(c) src.Columns.Contains(c))
             Dim live = src.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
+            ' A line sent without its document's key (a new document's first lines) takes the one stored above.
+            If t = 0 Then firstKeyCol = key
+            If t > 0 AndAlso firstKey IsNot Nothing AndAlso String.Equals(key, firstKeyCol, StringComparison.OrdinalIgnoreCase) Then
+                For Each r In live.Where(Function(x) x(key) Is DBNull.Value)
+                    r(key) = firstKey
+                Next
+            End If
             If t > 0 Then
                 Dim docs = live.Select(Function(r) System.Convert.ToString(r(key), Invariant)).Distinct().ToList()
                 For Each old In table.Rows.Cast(Of DataRow)().Where(Function(r) docs.Contains(System.Convert.ToString(r(key), Invariant))).ToList()
@@ -429,6 +442,54 @@ Public Class Engine
             Next
         Next
         Return If(docNumber, firstKey)
+    End Function
+
+    ' unpivot=Keep,../NameCol>ValueCol: a grid sent with one column per item becomes one row per kept key and item
+    ' (the item's column name in NameCol, its cell in ValueCol).
+    Private Shared Function Unpivot(src As DataTable, spec As String) As DataTable
+        Dim parts = spec.Split("/"c)
+        Dim keep = parts(0).Split(","c)
+        Dim io = parts(1).Split(">"c)
+        Dim items = src.Columns.Cast(Of DataColumn)().Where(Function(c) Not keep.Contains(c.ColumnName, StringComparer.OrdinalIgnoreCase)).ToList()
+        Dim result As New DataTable(src.TableName)
+        For Each k In keep
+            result.Columns.Add(k, src.Columns(k).DataType)
+        Next
+        result.Columns.Add(io(0), GetType(String))
+        result.Columns.Add(io(1), If(items.Count > 0, items(0).DataType, GetType(String)))
+        For Each r As DataRow In src.Rows
+            If r.RowState = DataRowState.Deleted Then Continue For
+            For Each c In items
+                result.Rows.Add(keep.Select(Function(k) r(k)).Concat({c.ColumnName, r(c)}).ToArray())
+            Next
+        Next
+        Return result
+    End Function
+
+    ' do=set with set=Col=A*B,..: each matching row of the entity (or of each table in tables=) gets Col = A times B,
+    ' A and B being its own columns or the call's arguments (e.g. a price recomputed from a new rate).
+    Private Sub SetValues(op As Operation, args As Object(), entity As String, route As Dictionary(Of String, String), map As Dictionary(Of String, String))
+        For Each name In If(Opt(route, "tables"), entity).Split(";"c)
+            Dim table = Store.Tables(name.Trim())
+            If table Is Nothing Then Continue For
+            For Each r In Filter(table, op, args, route, map)
+                For Each assignment In Opt(route, "set").Split(","c)
+                    Dim eq = assignment.Split("="c)
+                    If Not table.Columns.Contains(eq(0)) Then Continue For
+                    Dim factors = eq(1).Split("*"c).Select(Function(f) Operand(f.Trim(), r, op, args)).ToList()
+                    If factors.Any(Function(f) f Is Nothing) Then Continue For
+                    r(eq(0)) = factors.Aggregate(1D, Function(acc, f) acc * f.Value)
+                Next
+            Next
+        Next
+    End Sub
+
+    Private Shared Function Operand(name As String, r As DataRow, op As Operation, args As Object()) As Decimal?
+        If r.Table.Columns.Contains(name) Then Return If(r(name) Is DBNull.Value, Nothing, CType(System.Convert.ToDecimal(r(name)), Decimal?))
+        For i As Integer = 0 To op.Parameters.Length - 1
+            If String.Equals(op.Parameters(i).Name, name, StringComparison.OrdinalIgnoreCase) AndAlso args(i) IsNot Nothing Then Return System.Convert.ToDecimal(args(i))
+        Next
+        Return Nothing
     End Function
 
     Private Function EnsureTable(name As String) As DataTable
