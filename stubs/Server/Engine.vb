@@ -114,10 +114,10 @@ Public Class Engine
                 Return Success(op, route, Nothing)
             Case "next"
                 Return Convert(NextNumber(entity, Opt(route, "key")), op.ReturnType)
-            Case "exists"
+            Case "exists", "absent"
                 Dim table = Store.Tables(entity)
                 Dim rows = If(table Is Nothing, Nothing, Filter(table, op, args, route, map))
-                Dim found = rows IsNot Nothing AndAlso rows.Count > 0
+                Dim found = (rows IsNot Nothing AndAlso rows.Count > 0) <> (what = "absent")
                 Return If(op.ReturnType Is GetType(Boolean), CObj(found), Convert(If(found, "1", "0"), op.ReturnType))
             Case Else
                 Return Query(op, args, entity, route, map)
@@ -245,6 +245,7 @@ Public Class Engine
 
     ' One step of a result table: where:Col=Val,..  group:A,B  sum:C,D>E  count:Name  avg:C>Name  top:Col  as:Old>New,..
     ' join:Col=Table.Key/Src>Out,..  (each row takes Src, as Out, from the stored row of Table whose Key is its Col)
+    ' add:Col=Val,..  (a column every row has with that value: True/False a Boolean, a number a Decimal, else text)
     Private Function Apply(table As DataTable, [step] As String) As DataTable
         Dim colon = [step].IndexOf(":"c)
         Dim kind = [step].Substring(0, colon)
@@ -279,6 +280,22 @@ Public Class Engine
                         Dim local = r(eq(0))
                         Dim match = other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "="))
                         If match IsNot Nothing Then r(out) = match(src)
+                    Next
+                Next
+                Return table
+            Case "add"
+                For Each pair In arg.Split(","c)
+                    Dim kv = pair.Split("="c)
+                    Dim flag As Boolean, number As Decimal
+                    Dim value As Object = kv(1)
+                    If Boolean.TryParse(kv(1), flag) Then
+                        value = flag
+                    ElseIf Decimal.TryParse(kv(1), NumberStyles.Number, Invariant, number) Then
+                        value = number
+                    End If
+                    If Not table.Columns.Contains(kv(0)) Then table.Columns.Add(kv(0), value.GetType())
+                    For Each r As DataRow In table.Rows
+                        r(kv(0)) = value
                     Next
                 Next
                 Return table
