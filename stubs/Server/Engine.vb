@@ -244,7 +244,8 @@ Public Class Engine
     End Function
 
     ' One step of a result table: where:Col=Val,..  group:A,B  sum:C,D>E  count:Name  avg:C>Name  top:Col  as:Old>New,..
-    ' join:Col=Table.Key/Src>Out,..  (each row takes Src, as Out, from the stored row of Table whose Key is its Col)
+    ' join:Col=Table.Key/Src>Out,..  (each row takes Src, as Out, from the stored row of Table whose Key is its Col;
+    '                                 a name no stored row gives reads "", as the services' joins give it)
     ' add:Col=Val,..  (a column every row has with that value: True/False a Boolean, a number a Decimal, else text)
     Private Function Apply(table As DataTable, [step] As String) As DataTable
         Dim colon = [step].IndexOf(":"c)
@@ -275,11 +276,14 @@ Public Class Engine
                     Dim io = item.Split(">"c)
                     Dim src = io(0), out = io(io.Length - 1)
                     If Not table.Columns.Contains(out) Then table.Columns.Add(out, If(other IsNot Nothing AndAlso other.Columns.Contains(src), other.Columns(src).DataType, GetType(String)))
-                    If other Is Nothing OrElse Not other.Columns.Contains(src) Then Continue For
                     For Each r As DataRow In table.Rows
                         Dim local = r(eq(0))
-                        Dim match = other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "="))
-                        If match IsNot Nothing Then r(out) = match(src)
+                        Dim match = If(other Is Nothing OrElse Not other.Columns.Contains(src), Nothing, other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "=")))
+                        If match IsNot Nothing Then
+                            r(out) = match(src)
+                        ElseIf r(out) Is DBNull.Value AndAlso table.Columns(out).DataType Is GetType(String) Then
+                            r(out) = ""
+                        End If
                     Next
                 Next
                 Return table
