@@ -118,10 +118,10 @@ Public Class Engine
                 Return Success(op, route, Nothing)
             Case "next"
                 Return Convert(NextNumber(entity, Opt(route, "key")), op.ReturnType)
-            Case "exists"
+            Case "exists", "absent"
                 Dim table = Store.Tables(entity)
                 Dim rows = If(table Is Nothing, Nothing, Filter(table, op, args, route, map))
-                Dim found = rows IsNot Nothing AndAlso rows.Count > 0
+                Dim found = (rows IsNot Nothing AndAlso rows.Count > 0) <> (what = "absent")
                 Return If(op.ReturnType Is GetType(Boolean), CObj(found), Convert(If(found, "1", "0"), op.ReturnType))
             Case Else
                 Return Query(op, args, entity, route, map)
@@ -251,7 +251,9 @@ Public Class Engine
     End Function
 
     ' One step of a result table: where:Col=Val,..  group:A,B  sum:C,D>E  count:Name  avg:C>Name  top:Col  as:Old>New,..
-    ' join:Col=Table.Key/Src>Out,..  (each row takes Src, as Out, from the stored row of Table whose Key is its Col)
+    ' join:Col=Table.Key/Src>Out,..  (each row takes Src, as Out, from the stored row of Table whose Key is its Col;
+    '                                 a name no stored row gives reads "", as the services' joins give it)
+    ' add:Col=Val,..  (a column every row has with that value: True/False a Boolean, a number a Decimal, else text)
     Private Function Apply(table As DataTable, [step] As String) As DataTable
         Dim colon = [step].IndexOf(":"c)
         Dim kind = [step].Substring(0, colon)
@@ -281,11 +283,30 @@ Public Class Engine
                     Dim io = item.Split(">"c)
                     Dim src = io(0), out = io(io.Length - 1)
                     If Not table.Columns.Contains(out) Then table.Columns.Add(out, If(other IsNot Nothing AndAlso other.Columns.Contains(src), other.Columns(src).DataType, GetType(String)))
-                    Dim found = other IsNot Nothing AndAlso other.Columns.Contains(src)
                     For Each r As DataRow In table.Rows
                         Dim local = r(eq(0))
-                        Dim match = If(found, other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "=")), Nothing)
-                        If match IsNot Nothing Then r(out) = match(src) Else If table.Columns(out).DataType Is GetType(String) Then r(out) = ""
+                        Dim match = If(other Is Nothing OrElse Not other.Columns.Contains(src), Nothing, other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "=")))
+                        If match IsNot Nothing Then
+                            r(out) = match(src)
+                        ElseIf r(out) Is DBNull.Value AndAlso table.Columns(out).DataType Is GetType(String) Then
+                            r(out) = ""
+                        End If
+                    Next
+                Next
+                Return table
+            Case "add"
+                For Each pair In arg.Split(","c)
+                    Dim kv = pair.Split("="c)
+                    Dim flag As Boolean, number As Decimal
+                    Dim value As Object = kv(1)
+                    If Boolean.TryParse(kv(1), flag) Then
+                        value = flag
+                    ElseIf Decimal.TryParse(kv(1), NumberStyles.Number, Invariant, number) Then
+                        value = number
+                    End If
+                    If Not table.Columns.Contains(kv(0)) Then table.Columns.Add(kv(0), value.GetType())
+                    For Each r As DataRow In table.Rows
+                        r(kv(0)) = value
                     Next
                 Next
                 Return table
