@@ -245,6 +245,7 @@ Public Class Engine
 
     ' One step of a result table: where:Col=Val,..  group:A,B  sum:C,D>E  count:Name  avg:C>Name  top:Col  as:Old>New,..
     ' join:Col=Table.Key/Src>Out,..  (each row takes Src, as Out, from the stored row of Table whose Key is its Col)
+    ' except:Table/A,B  (drops the rows that a stored row of Table matches in columns A and B)
     Private Function Apply(table As DataTable, [step] As String) As DataTable
         Dim colon = [step].IndexOf(":"c)
         Dim kind = [step].Substring(0, colon)
@@ -280,6 +281,15 @@ Public Class Engine
                         Dim match = other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "="))
                         If match IsNot Nothing Then r(out) = match(src)
                     Next
+                Next
+                Return table
+            Case "except"
+                Dim spec = arg.Split("/"c)
+                Dim other = Store.Tables(spec(0))
+                Dim cols = spec(1).Split(","c)
+                If other Is Nothing OrElse Not cols.All(Function(c) other.Columns.Contains(c)) Then Return table
+                For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) other.Rows.Cast(Of DataRow)().Any(Function(o) cols.All(Function(c) Matches(o(c), x(c), "=")))).ToList()
+                    table.Rows.Remove(r)
                 Next
                 Return table
             Case "as"
