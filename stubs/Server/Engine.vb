@@ -303,7 +303,7 @@ Public Class Engine
         End Select
     End Function
 
-    ' group/sum/count/avg steps written together, e.g. "group:NomCaja/sum:Total,TotalUsd"
+    ' group/sum/count/avg/first steps written together, e.g. "group:NomCaja/sum:Total,TotalUsd" (first: the group's first row's)
     Private Shared Function Aggregate(table As DataTable, spec As String) As DataTable
         Dim groupCols As New List(Of String)
         Dim outs As New List(Of Tuple(Of String, String, String)) ' kind, source, output
@@ -351,6 +351,7 @@ Public Class Engine
         Select Case kind
             Case "count" : Return If(source = "*", values.Count, values.Select(Function(r) System.Convert.ToString(r(source), Invariant)).Distinct().Count())
             Case "avg" : Return If(values.Count = 0, 0D, values.Average(Function(r) System.Convert.ToDecimal(r(source))))
+            Case "first" : Return If(values.Count = 0, 0D, System.Convert.ToDecimal(values(0)(source)))
             Case Else : Return values.Sum(Function(r) System.Convert.ToDecimal(r(source)))
         End Select
     End Function
