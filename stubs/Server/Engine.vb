@@ -246,6 +246,7 @@ Public Class Engine
     ' One step of a result table: where:Col=Val,..  group:A,B  sum:C,D>E  count:Name  avg:C>Name  top:Col  as:Old>New,..
     ' join:Col=Table.Key/Src>Out,..  (each row takes Src, as Out, from the stored row of Table whose Key is its Col)
     ' except:Table/A,B  (drops the rows that a stored row of Table matches in columns A and B)
+    ' cols:A,B,..  (only these columns, in this order, for callers that read by position)
     Private Function Apply(table As DataTable, [step] As String) As DataTable
         Dim colon = [step].IndexOf(":"c)
         Dim kind = [step].Substring(0, colon)
@@ -292,6 +293,16 @@ Public Class Engine
                     table.Rows.Remove(r)
                 Next
                 Return table
+            Case "cols"
+                Dim keep = arg.Split(","c)
+                Dim shaped As New DataTable(table.TableName)
+                For Each c In keep
+                    shaped.Columns.Add(c, If(table.Columns.Contains(c), table.Columns(c).DataType, GetType(String)))
+                Next
+                For Each r As DataRow In table.Rows
+                    shaped.Rows.Add(keep.Select(Function(c) If(table.Columns.Contains(c), r(c), DBNull.Value)).ToArray())
+                Next
+                Return shaped
             Case "as"
                 For Each pair In arg.Split(","c)
                     Dim kv = pair.Split(">"c)
