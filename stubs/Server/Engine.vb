@@ -255,6 +255,8 @@ Public Class Engine
     '                                 a name no stored row gives reads "", as the services' joins give it)
     ' add:Col=Val,..  (a column every row has with that value: True/False a Boolean, a number a Decimal, else text)
     ' copy:Src>Out,..  (each row's Src also as Out)
+    ' except:Table/A,B  (drops the rows that a stored row of Table matches in columns A and B)
+    ' cols:A,B,..  (only these columns, in this order, for callers that read by position)
     Private Function Apply(table As DataTable, [step] As String) As DataTable
         Dim colon = [step].IndexOf(":"c)
         Dim kind = [step].Substring(0, colon)
@@ -320,6 +322,25 @@ Public Class Engine
                     Next
                 Next
                 Return table
+            Case "except"
+                Dim spec = arg.Split("/"c)
+                Dim other = Store.Tables(spec(0))
+                Dim cols = spec(1).Split(","c)
+                If other Is Nothing OrElse Not cols.All(Function(c) other.Columns.Contains(c)) Then Return table
+                For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) other.Rows.Cast(Of DataRow)().Any(Function(o) cols.All(Function(c) Matches(o(c), x(c), "=")))).ToList()
+                    table.Rows.Remove(r)
+                Next
+                Return table
+            Case "cols"
+                Dim keep = arg.Split(","c)
+                Dim shaped As New DataTable(table.TableName)
+                For Each c In keep
+                    shaped.Columns.Add(c, If(table.Columns.Contains(c), table.Columns(c).DataType, GetType(String)))
+                Next
+                For Each r As DataRow In table.Rows
+                    shaped.Rows.Add(keep.Select(Function(c) If(table.Columns.Contains(c), r(c), DBNull.Value)).ToArray())
+                Next
+                Return shaped
             Case "as"
                 For Each pair In arg.Split(","c)
                     Dim kv = pair.Split(">"c)
@@ -331,7 +352,7 @@ Public Class Engine
         End Select
     End Function
 
-    ' group/sum/count/avg steps written together, e.g. "group:NomCaja/sum:Total,TotalUsd"
+    ' group/sum/count/avg/first steps written together, e.g. "group:NomCaja/sum:Total,TotalUsd" (first: the group's first row's)
     Private Shared Function Aggregate(table As DataTable, spec As String) As DataTable
         Dim groupCols As New List(Of String)
         Dim outs As New List(Of Tuple(Of String, String, String)) ' kind, source, output
@@ -379,6 +400,7 @@ Public Class Engine
         Select Case kind
             Case "count" : Return If(source = "*", values.Count, values.Select(Function(r) System.Convert.ToString(r(source), Invariant)).Distinct().Count())
             Case "avg" : Return If(values.Count = 0, 0D, values.Average(Function(r) System.Convert.ToDecimal(r(source))))
+            Case "first" : Return If(values.Count = 0, 0D, System.Convert.ToDecimal(values(0)(source)))
             Case Else : Return values.Sum(Function(r) System.Convert.ToDecimal(r(source)))
         End Select
     End Function
