@@ -279,7 +279,8 @@ Public Class Frm_ConfirmacionCambioPrecioSAPB1
     Private Sub Grd_Precios_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles Grd_Precios.CellValueChanged
         If (Grd_Precios.Columns(e.ColumnIndex).Name = "Checked") Then
             If (e.RowIndex >= 0) Then
-                Grd_Precios.Rows(e.RowIndex).Cells("Checked").Value = Grd_Precios.Item(e.ColumnIndex, e.RowIndex).Value
+                ' The cell is not set to its own value here: Mono's grid raises this event again even for an unchanged
+                ' value, so that line recursed without end (where the value is unchanged it did nothing).
             End If
         End If
     End Sub

@@ -169,6 +169,15 @@ Public Class Engine
             Dim c = cmp
             tests.Add(Function(r) Matches(r(col), value, c))
         Next
+        ' A DataTable argument (a list the caller sends) keeps the rows whose value in a column it shares is one of its.
+        For Each i In Enumerable.Range(0, op.Parameters.Length).Where(Function(k) TypeOf args(k) Is DataTable)
+            Dim list = CType(args(i), DataTable)
+            For Each lc In list.Columns.Cast(Of DataColumn)().Where(Function(c) table.Columns.Contains(c.ColumnName))
+                Dim col = table.Columns(lc.ColumnName)
+                Dim values = list.Rows.Cast(Of DataRow)().Where(Function(x) x.RowState <> DataRowState.Deleted).Select(Function(x) x(lc)).ToList()
+                tests.Add(Function(r) values.Any(Function(v) Matches(r(col), v, "=")))
+            Next
+        Next
         If unmatched.Count = 1 AndAlso op.Name.Contains("By") AndAlso table.Columns.Count > 0 Then
             Dim owner = Store.Tables(table.TableName.Split("."c)(0))
             Dim col = If(owner IsNot Nothing AndAlso owner.Columns.Count > 0 AndAlso table.Columns.Contains(owner.Columns(0).ColumnName), table.Columns(owner.Columns(0).ColumnName), table.Columns(0))
@@ -351,15 +360,19 @@ Public Class Engine
     Private Function Upsert(op As Operation, args As Object(), entity As String, route As Dictionary(Of String, String), map As Dictionary(Of String, String)) As Object
         Dim keyCol = Opt(route, "key")
         Dim tableData = args.Where(Function(a) TypeOf a Is DataSet OrElse TypeOf a Is DataTable).ToList()
-        If tableData.Count = 0 Then
-            Dim table = EnsureTable(entity)
+        ' head=Table: a call sending both values and tables keeps its values as the header row in Table, and its
+        ' tables as that header's lines.
+        Dim head = Opt(route, "head")
+        Dim headKey As Object = Nothing
+        If tableData.Count = 0 OrElse head IsNot Nothing Then
+            Dim table = EnsureTable(If(head, entity))
             Dim values As New List(Of KeyValuePair(Of String, Object))
             Dim signs As New Dictionary(Of String, Decimal)(StringComparer.OrdinalIgnoreCase)
             For i As Integer = 0 To op.Parameters.Length - 1
                 Dim p = op.Parameters(i)
                 Dim column As String = Nothing
                 If Not map.TryGetValue(p.Name, column) Then column = p.Name
-                If column = "-" Then Continue For
+                If column = "-" OrElse TypeOf args(i) Is DataSet OrElse TypeOf args(i) Is DataTable Then Continue For
                 ' "+Col" / "-Col": the amount is added to / taken from the stored one instead of replacing it.
                 If column.Length > 1 AndAlso (column(0) = "+"c OrElse column(0) = "-"c) Then
                     signs(column.Substring(1)) = If(column(0) = "+"c, 1D, -1D)
@@ -377,7 +390,8 @@ Public Class Engine
                     row(v.Key) = v.Value
                 End If
             Next
-            Return If(keys.Count = 0, Nothing, row(keys(0)))
+            headKey = If(keys.Count = 0, Nothing, row(keys(0)))
+            If tableData.Count = 0 Then Return headKey
         End If
 
         ' DataSet / DataTable arguments: the first table is the entity (upserted by key), the others are its
@@ -393,10 +407,11 @@ Public Class Engine
         Dim firstKey As Object = Nothing
         For t As Integer = 0 To sourceTables.Count - 1
             Dim src = sourceTables(t)
+            Dim isHead = t = 0 AndAlso head Is Nothing
             Dim name = If(t < names.Length AndAlso names(t) <> "", names(t).Split("|"c)(0).Split("="c).Last().Trim(), If(t = 0, entity, entity & "." & src.TableName))
             Dim table = EnsureTable(name)
-            If t = 0 AndAlso Not table.ExtendedProperties.ContainsKey("name") Then table.ExtendedProperties("name") = src.TableName
-            If t = 0 AndAlso Opt(route, "replace") = "table" Then table.Rows.Clear()
+            If isHead AndAlso Not table.ExtendedProperties.ContainsKey("name") Then table.ExtendedProperties("name") = src.TableName
+            If isHead AndAlso Opt(route, "replace") = "table" Then table.Rows.Clear()
             For Each c As DataColumn In src.Columns
                 If Not table.Columns.Contains(c.ColumnName) Then table.Columns.Add(c.ColumnName, c.DataType)
             Next
@@ -412,23 +427,23 @@ Public Class Engine
             End If
             If src.Columns.Count = 0 Then Continue For
             Dim key = src.Columns(0).ColumnName
-            Dim keys = KeyColumns(If(t = 0, keyCol, Nothing), key, Function(c) src.Columns.Contains(c))
+            Dim keys = KeyColumns(If(isHead, keyCol, Nothing), key, Function(c) src.Columns.Contains(c))
             Dim live = src.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
-            If t > 0 Then
+            If Not isHead Then
                 Dim docs = live.Select(Function(r) System.Convert.ToString(r(key), Invariant)).Distinct().ToList()
                 For Each old In table.Rows.Cast(Of DataRow)().Where(Function(r) docs.Contains(System.Convert.ToString(r(key), Invariant))).ToList()
                     table.Rows.Remove(old)
                 Next
             End If
             For Each r In live
-                Dim row = If(t = 0, FindOrAdd(table, keys, Function(c) r(c)), AddRow(table))
+                Dim row = If(isHead, FindOrAdd(table, keys, Function(c) r(c)), AddRow(table))
                 For Each c As DataColumn In src.Columns
                     row(c.ColumnName) = r(c)
                 Next
                 If firstKey Is Nothing Then firstKey = r(key)
             Next
         Next
-        Return If(docNumber, firstKey)
+        Return If(docNumber, If(headKey, firstKey))
     End Function
 
     Private Function EnsureTable(name As String) As DataTable
