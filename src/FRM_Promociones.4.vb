@@ -46,13 +46,13 @@ Partial Public Class Frm_Promociones
             If IsDBNull(DatosPromocion.Tables("HDR").Rows(0)("FechaInicio")) = True Then
                 Dt_FechaDesde.Text = ""
             Else
-                Dt_FechaDesde.Text = DatosPromocion.Tables("HDR").Rows(0)("FechaInicio")
+                Dt_FechaDesde.Value = DatosPromocion.Tables("HDR").Rows(0)("FechaInicio")
             End If
 
             If IsDBNull(DatosPromocion.Tables("HDR").Rows(0)("FechaFin")) = True Then
                 Dt_FechaHasta.Text = ""
             Else
-                Dt_FechaHasta.Text = DatosPromocion.Tables("HDR").Rows(0)("FechaFin")
+                Dt_FechaHasta.Value = DatosPromocion.Tables("HDR").Rows(0)("FechaFin")
             End If
 
             If IsDBNull(DatosPromocion.Tables("HDR").Rows(0)("HoraInicio")) = True Then

@@ -263,13 +263,13 @@ Public Class Frm_Combos
                 If IsDBNull(DatosCombo.Tables(0).Rows(0).Item("FechaInicio")) Then
                     Dt_FechaDesde.Text = ""
                 Else
-                    Dt_FechaDesde.Text = DatosCombo.Tables(0).Rows(0).Item("FechaInicio")
+                    Dt_FechaDesde.Value = DatosCombo.Tables(0).Rows(0).Item("FechaInicio")
                 End If
 
                 If IsDBNull(DatosCombo.Tables(0).Rows(0).Item("FechaFin")) Then
                     Dt_FechaHasta.Text = ""
                 Else
-                    Dt_FechaHasta.Text = DatosCombo.Tables(0).Rows(0).Item("FechaFin")
+                    Dt_FechaHasta.Value = DatosCombo.Tables(0).Rows(0).Item("FechaFin")
                 End If
 
                 If IsDBNull(DatosCombo.Tables(0).Rows(0).Item("HoraInicio")) Then

@@ -208,8 +208,8 @@ Partial Public Class Frm_Promociones
         TabControl1.SelectedIndex = 0
 
         '*** Rango Fecha y Hora  ***
-        Dt_FechaDesde.Text = Date.Now
-        Dt_FechaHasta.Text = Date.Now
+        Dt_FechaDesde.Value = Date.Now
+        Dt_FechaHasta.Value = Date.Now
         Chk_diasTodos.Checked = False
         Chk_lunes.Checked = False
         Chk_martes.Checked = False

@@ -16,6 +16,8 @@ Namespace DevComponents.DotNetBar
 
         Public Overloads Sub Show(ByVal focus As Boolean)
             takeFocus = focus
+            ' The balloon opens where its Location puts it (a plain Form would let the system place it).
+            StartPosition = FormStartPosition.Manual
             MyBase.Show()
             If AutoClose AndAlso AutoCloseTimeOut > 0 Then
                 closeTimer = New Timer()
