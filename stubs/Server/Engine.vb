@@ -169,10 +169,11 @@ Public Class Engine
             Dim c = cmp
             tests.Add(Function(r) Matches(r(col), value, c))
         Next
-        ' A DataTable argument (a list the caller sends) keeps the rows whose value in a column it shares is one of its.
+        ' A DataTable argument (a list the caller sends) keeps the rows whose value in the column its first column
+        ' names is one of the list's.
         For Each i In Enumerable.Range(0, op.Parameters.Length).Where(Function(k) TypeOf args(k) Is DataTable)
             Dim list = CType(args(i), DataTable)
-            For Each lc In list.Columns.Cast(Of DataColumn)().Where(Function(c) table.Columns.Contains(c.ColumnName))
+            For Each lc In list.Columns.Cast(Of DataColumn)().Take(1).Where(Function(c) table.Columns.Contains(c.ColumnName))
                 Dim col = table.Columns(lc.ColumnName)
                 Dim values = list.Rows.Cast(Of DataRow)().Where(Function(x) x.RowState <> DataRowState.Deleted).Select(Function(x) x(lc)).ToList()
                 tests.Add(Function(r) values.Any(Function(v) Matches(r(col), v, "=")))
