@@ -9,6 +9,7 @@ Imports System.Text.RegularExpressions
 Public Class Engine
     Private ReadOnly storePath As String
     Private ReadOnly routes As New Dictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
+    Private ReadOnly patterns As New List(Of KeyValuePair(Of Regex, Dictionary(Of String, String)))
     Public Store As DataSet
 
     Private Shared ReadOnly Verbs As String() = {"CreateOrUpdate", "InsertOrUpdate", "InsertarUpdate", "CreateUpdate", "CrearUpdate", "Create", "Crear", "Update", "Insertar", "Insert", "Save", "Guardar", "Actualizar", "Delete", "Eliminar", "GetNext", "GetAll", "Get", "Consultar", "Cargar", "Buscar", "Verificar", "Verifica", "Valida", "Has", "Existe"}
@@ -25,7 +26,12 @@ Public Class Engine
                     Dim eq = p.IndexOf("="c)
                     If eq > 0 Then route(p.Substring(0, eq).Trim()) = p.Substring(eq + 1).Trim()
                 Next
-                routes(parts(0).Trim()) = route
+                ' A name with '*' is a pattern for the methods it matches (in file order, after the exact names).
+                If parts(0).Contains("*") Then
+                    patterns.Add(New KeyValuePair(Of Regex, Dictionary(Of String, String))(New Regex("^" & Regex.Escape(parts(0).Trim()).Replace("\*", "(.*)") & "$", RegexOptions.IgnoreCase), route))
+                Else
+                    routes(parts(0).Trim()) = route
+                End If
             Next
         End If
         If reset OrElse Not File.Exists(storePath) Then
@@ -81,6 +87,15 @@ Public Class Engine
     Private Function RouteOf(op As Operation) As Dictionary(Of String, String)
         Dim r As Dictionary(Of String, String) = Nothing
         If routes.TryGetValue(op.Service & "." & op.Name, r) OrElse routes.TryGetValue(op.Name, r) Then Return r
+        ' A pattern's entity=* names the table by the part of the method's name its '*' matched.
+        For Each p In patterns
+            Dim m = p.Key.Match(op.Service & "." & op.Name)
+            If Not m.Success Then m = p.Key.Match(op.Name)
+            If Not m.Success Then Continue For
+            r = New Dictionary(Of String, String)(p.Value, StringComparer.OrdinalIgnoreCase)
+            If r.ContainsKey("entity") Then r("entity") = r("entity").Replace("*", m.Groups(m.Groups.Count - 1).Value)
+            Return r
+        Next
         Return New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     End Function
 
