@@ -9,6 +9,7 @@ Imports System.Text.RegularExpressions
 Public Class Engine
     Private ReadOnly storePath As String
     Private ReadOnly routes As New Dictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
+    Private ReadOnly patterns As New List(Of KeyValuePair(Of Regex, Dictionary(Of String, String)))
     Public Store As DataSet
 
     Private Shared ReadOnly Verbs As String() = {"CreateOrUpdate", "InsertOrUpdate", "InsertarUpdate", "CreateUpdate", "CrearUpdate", "Create", "Crear", "Update", "Insertar", "Insert", "Save", "Guardar", "Actualizar", "Delete", "Eliminar", "GetNext", "GetAll", "Get", "Consultar", "Cargar", "Buscar", "Verificar", "Verifica", "Valida", "Has", "Existe"}
@@ -25,7 +26,12 @@ Public Class Engine
                     Dim eq = p.IndexOf("="c)
                     If eq > 0 Then route(p.Substring(0, eq).Trim()) = p.Substring(eq + 1).Trim()
                 Next
-                routes(parts(0).Trim()) = route
+                ' A name with '*' is a pattern for the methods it matches (in file order, after the exact names).
+                If parts(0).Contains("*") Then
+                    patterns.Add(New KeyValuePair(Of Regex, Dictionary(Of String, String))(New Regex("^" & Regex.Escape(parts(0).Trim()).Replace("\*", "(.*)") & "$", RegexOptions.IgnoreCase), route))
+                Else
+                    routes(parts(0).Trim()) = route
+                End If
             Next
         End If
         If reset OrElse Not File.Exists(storePath) Then
@@ -81,6 +87,15 @@ Public Class Engine
     Private Function RouteOf(op As Operation) As Dictionary(Of String, String)
         Dim r As Dictionary(Of String, String) = Nothing
         If routes.TryGetValue(op.Service & "." & op.Name, r) OrElse routes.TryGetValue(op.Name, r) Then Return r
+        ' A pattern's entity=* names the table by the part of the method's name its '*' matched.
+        For Each p In patterns
+            Dim m = p.Key.Match(op.Service & "." & op.Name)
+            If Not m.Success Then m = p.Key.Match(op.Name)
+            If Not m.Success Then Continue For
+            r = New Dictionary(Of String, String)(p.Value, StringComparer.OrdinalIgnoreCase)
+            If r.ContainsKey("entity") Then r("entity") = r("entity").Replace("*", m.Groups(m.Groups.Count - 1).Value)
+            Return r
+        Next
         Return New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     End Function
 
@@ -175,6 +190,16 @@ Public Class Engine
             Dim col = table.Columns(column)
             Dim c = cmp
             tests.Add(Function(r) Matches(r(col), value, c))
+        Next
+        ' A DataTable argument (a list the caller sends) keeps the rows whose value in the column its first column
+        ' names is one of the list's.
+        For Each i In Enumerable.Range(0, op.Parameters.Length).Where(Function(k) TypeOf args(k) Is DataTable)
+            Dim list = CType(args(i), DataTable)
+            For Each lc In list.Columns.Cast(Of DataColumn)().Take(1).Where(Function(c) table.Columns.Contains(c.ColumnName))
+                Dim col = table.Columns(lc.ColumnName)
+                Dim values = list.Rows.Cast(Of DataRow)().Where(Function(x) x.RowState <> DataRowState.Deleted).Select(Function(x) x(lc)).ToList()
+                tests.Add(Function(r) values.Any(Function(v) Matches(r(col), v, "=")))
+            Next
         Next
         If unmatched.Count = 1 AndAlso op.Name.Contains("By") AndAlso table.Columns.Count > 0 Then
             Dim owner = Store.Tables(table.TableName.Split("."c)(0))
@@ -462,8 +487,10 @@ Public Class Engine
             Dim src = sourceTables(t)
             Dim name = If(t < names.Length AndAlso names(t) <> "", names(t).Split("|"c)(0).Split("="c).Last().Trim(), If(t = 0, entity, entity & "." & src.TableName))
             Dim table = EnsureTable(name)
-            If t = 0 AndAlso Not table.ExtendedProperties.ContainsKey("name") Then table.ExtendedProperties("name") = src.TableName
-            If t = 0 AndAlso Opt(route, "replace") = "table" Then table.Rows.Clear()
+            ' Beside an args= header, the sent tables are its lines (but for one stored in the header's own table).
+            Dim isHead = t = 0 AndAlso (Opt(route, "args") Is Nothing OrElse String.Equals(name, Opt(route, "args"), StringComparison.OrdinalIgnoreCase))
+            If isHead AndAlso Not table.ExtendedProperties.ContainsKey("name") Then table.ExtendedProperties("name") = src.TableName
+            If isHead AndAlso Opt(route, "replace") = "table" Then table.Rows.Clear()
             For Each c As DataColumn In src.Columns
                 If Not table.Columns.Contains(c.ColumnName) Then table.Columns.Add(c.ColumnName, c.DataType)
             Next
@@ -479,7 +506,7 @@ Public Class Engine
             End If
             If src.Columns.Count = 0 Then Continue For
             Dim key = src.Columns(0).ColumnName
-            Dim keys = KeyColumns(If(t = 0, keyCol, Nothing), key, Function(c) src.Columns.Contains(c))
+            Dim keys = KeyColumns(If(isHead, keyCol, Nothing), key, Function(c) src.Columns.Contains(c))
             Dim live = src.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
             ' A line sent without its document's key (a new document's first lines) takes the one stored above.
             If t = 0 Then firstKeyCol = key
@@ -488,14 +515,14 @@ Public Class Engine
                     r(key) = firstKey
                 Next
             End If
-            If t > 0 Then
+            If Not isHead Then
                 Dim docs = live.Select(Function(r) System.Convert.ToString(r(key), Invariant)).Distinct().ToList()
                 For Each old In table.Rows.Cast(Of DataRow)().Where(Function(r) docs.Contains(System.Convert.ToString(r(key), Invariant))).ToList()
                     table.Rows.Remove(old)
                 Next
             End If
             For Each r In live
-                Dim row = If(t = 0, FindOrAdd(table, keys, Function(c) r(c)), AddRow(table))
+                Dim row = If(isHead, FindOrAdd(table, keys, Function(c) r(c)), AddRow(table))
                 For Each c As DataColumn In src.Columns
                     row(c.ColumnName) = r(c)
                 Next
