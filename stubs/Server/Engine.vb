@@ -154,7 +154,11 @@ Public Class Engine
             Dim cmp As String = "="
             If map.TryGetValue(name, column) Then
                 If column = "-" Then Continue For
-                If column.StartsWith(">=") OrElse column.StartsWith("<=") Then cmp = column.Substring(0, 2) : column = column.Substring(2)
+                If column.StartsWith(">=") OrElse column.StartsWith("<=") Then
+                    cmp = column.Substring(0, 2) : column = column.Substring(2)
+                ElseIf column.StartsWith(">") OrElse column.StartsWith("<") Then
+                    cmp = column.Substring(0, 1) : column = column.Substring(1)
+                End If
             ElseIf table.Columns.Contains(name) Then
                 column = name
             Else
@@ -191,14 +195,14 @@ Public Class Engine
         If cell Is DBNull.Value Then Return False
         If TypeOf cell Is Date OrElse TypeOf value Is Date Then
             Dim a = CDate(cell).Date, b = CDate(value).Date
-            Return If(cmp = "=", a = b, If(cmp = ">=", a >= b, a <= b))
+            Return If(cmp = "=", a = b, If(cmp = ">=", a >= b, If(cmp = ">", a > b, If(cmp = "<", a < b, a <= b))))
         End If
         If IsNumeric(cell) AndAlso IsNumeric(value) AndAlso Not TypeOf cell Is String Then
             Dim a = System.Convert.ToDecimal(cell), b = System.Convert.ToDecimal(value)
-            Return If(cmp = "=", a = b, If(cmp = ">=", a >= b, a <= b))
+            Return If(cmp = "=", a = b, If(cmp = ">=", a >= b, If(cmp = ">", a > b, If(cmp = "<", a < b, a <= b))))
         End If
         Dim s = String.Compare(System.Convert.ToString(cell, Invariant).Trim(), System.Convert.ToString(value, Invariant).Trim(), StringComparison.OrdinalIgnoreCase)
-        Return If(cmp = "=", s = 0, If(cmp = ">=", s >= 0, s <= 0))
+        Return If(cmp = "=", s = 0, If(cmp = ">=", s >= 0, If(cmp = ">", s > 0, If(cmp = "<", s < 0, s <= 0))))
     End Function
 
     ' ---- Get ----
@@ -211,17 +215,26 @@ Public Class Engine
             Dim head = steps(0).Split("="c)
             Dim source = Store.Tables(head(head.Length - 1).Trim())
             Dim resultName = If(head.Length = 1 AndAlso source IsNot Nothing AndAlso source.ExtendedProperties.ContainsKey("name"), CStr(source.ExtendedProperties("name")), head(0).Trim())
+            ' A "map:Param:Column,.." step filters this table by its own parameter map over the route's.
+            Dim tableMap = map
+            For Each s In steps.Skip(1).Where(Function(x) x.Trim().StartsWith("map:"))
+                tableMap = New Dictionary(Of String, String)(map, StringComparer.OrdinalIgnoreCase)
+                For Each pair In s.Trim().Substring(4).Split(","c)
+                    Dim kv = pair.Split(":"c)
+                    tableMap(kv(0).Trim()) = kv(1).Trim()
+                Next
+            Next
             Dim table As DataTable
             If source Is Nothing Then
                 table = New DataTable(resultName)
             Else
                 table = source.Clone()
                 table.TableName = resultName
-                For Each r In Filter(source, op, args, route, map)
+                For Each r In Filter(source, op, args, route, tableMap)
                     table.ImportRow(r)
                 Next
             End If
-            For Each s In steps.Skip(1)
+            For Each s In steps.Skip(1).Where(Function(x) Not x.Trim().StartsWith("map:"))
                 table = Apply(table, s.Trim())
             Next
             result.Tables.Add(table)
