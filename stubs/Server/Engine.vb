@@ -478,7 +478,9 @@ Public Class Engine
                     If Not table.Columns.Contains(eq(0)) Then Continue For
                     Dim factors = eq(1).Split("*"c).Select(Function(f) Operand(f.Trim(), r, op, args)).ToList()
                     If factors.Any(Function(f) f Is Nothing) Then Continue For
-                    r(eq(0)) = factors.Aggregate(1D, Function(acc, f) acc * f.Value)
+                    ' kept to the stored value's decimals, as a numeric column keeps its scale
+                    Dim scale = If(TypeOf r(eq(0)) Is Decimal, (Decimal.GetBits(CDec(r(eq(0))))(3) >> 16) And &HFF, 2)
+                    r(eq(0)) = Math.Round(factors.Aggregate(1D, Function(acc, f) acc * f.Value), scale)
                 Next
             Next
         Next

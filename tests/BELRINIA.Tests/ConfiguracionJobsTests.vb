@@ -22,6 +22,7 @@ Public Class ConfiguracionJobsTests
         Assert.Equal(41D, CDec(Globales.Ws.GetParametrizacionSelectAll().Tables("Principal").Rows(0)("TasaDolar")))
         Dim Historico = Globales.Ws.Get_Auditoria_TasaCambio(Date.Today, Date.Today, "DOLARES").Tables(0)
         Assert.Equal(41D, CDec(Historico.Rows(0)("Tasa")))
+        Assert.Equal(41D, CDec(Globales.Ws.GetMaestroArticuloByCodigo("A001", "1").Tables("ART_PRECIOS").Rows(0)("Precio")))
     End Sub
 
     <Fact>

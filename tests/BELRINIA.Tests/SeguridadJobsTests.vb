@@ -19,6 +19,7 @@ Public Class SeguridadJobsTests
             f.Btn_Guardar.PerformClick()
         End Using
         Assert.Equal("5", Globales.Ws.Login(Encripta("Caja2026")).Tables(0).Rows(0)("Id_Usuario"))
+        Assert.Equal(3, CInt(Globales.Ws.Login(Encripta("Caja2026")).Tables(0).Rows(0)("hierarchy")))
         Dim Modulos = Function(u As String) Globales.Ws.GetUserSecurityBackOffice(u).Tables(0).Rows.Cast(Of DataRow)().Select(Function(r) UCase(r("ID_Modulo"))).Distinct().Count()
         Assert.Equal(Modulos("KLKPOS"), Modulos("5"))
     End Sub
