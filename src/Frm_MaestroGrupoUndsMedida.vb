@@ -42,8 +42,9 @@ Public Class Frm_MaestroGrupoUndsMedida
 
     Private Sub CrearComboBoxGrid()
 
-        ' This runs after every DataSource change. Removing the old column first keeps a single
-        ' ListaPreciosCombo column for DarFormato and the combo events to find.
+        ' This runs after every DataSource change. A rebind removes the old column first: left in
+        ' place, the grid binds it to CodListaPrecio and generates no CodListaPrecio column for
+        ' DarFormato. Removing it here keeps a single ListaPreciosCombo column.
         If Grd_GrpUM.Columns.Contains("ListaPreciosCombo") Then
             Grd_GrpUM.Columns.Remove("ListaPreciosCombo")
         End If
@@ -158,6 +159,7 @@ Public Class Frm_MaestroGrupoUndsMedida
 
             Call FormatearGrid(Grd_GrpUM)
 
+            Grd_GrpUM.Columns.Remove("ListaPreciosCombo")
             Grd_GrpUM.DataSource = DatosGrpUM.Tables("LINE")
             CrearComboBoxGrid()
             Call DarFormato()
@@ -316,6 +318,7 @@ Public Class Frm_MaestroGrupoUndsMedida
 
         Call FormatearGrid(Grd_GrpUM)
         DatosGrpUM = Ws.GetGrupoUndMedidaMaestroByCodigo("")
+        Grd_GrpUM.Columns.Remove("ListaPreciosCombo")
         Grd_GrpUM.DataSource = DatosGrpUM.Tables("LINE")
         CrearComboBoxGrid()
         Call DarFormato()
