@@ -2369,7 +2369,7 @@ Partial Public Class ReportsLaunch
                     ' decimals. For example, "1234.5" becomes "1,234.50" where a comma groups
                     ' thousands. An empty or non-numeric box raises an exception before the viewer
                     ' is given the report.
-                    CRDocument.SetParameterValue("TotalUSD", FormatNumber(Frm_ListadoVueltos.Txt_EUR.Text, 2))
+                    CRDocument.SetParameterValue("TotalUSD", FormatNumber(Frm_ListadoVueltos.Txt_USD.Text, 2))
                     CRDocument.SetParameterValue("TotalCOP", FormatNumber(Frm_ListadoVueltos.Txt_COP.Text, 2))
                     CRDocument.SetParameterValue("TotalBS", FormatNumber(Frm_ListadoVueltos.Txt_bs.Text, 2))
                     CRDocument.SetParameterValue("RutaLogo", RutaArchivos & ConfigPOS.LogoReportes)
