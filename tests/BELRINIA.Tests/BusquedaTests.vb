@@ -34,3 +34,47 @@ Public Class BusquedaTests
     End Sub
 
 End Class
+
+' A search its caller opens: the list comes from the stand-in, narrows as text is typed, and the pick goes
+' back to the caller (the shipping-method master's lupa; MEDIOS_DE_ENVIO had no list in Load).
+<Collection("Globales.Ws")>
+Public Class BusquedaDesdeSuMaestroTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        Globales.Ws.Url = standIn.Url
+        Globales.Usuario = "1"
+    End Sub
+
+    <Fact>
+    Public Sub MedioDeEnvioBuscadoSeCargaEnSuMaestro()
+        Dim Maestro = Global.BELRINIA.My.MyProject.Forms.Frm_MaestroMediosDeEnvio
+        Maestro.Show()
+        ' A message box the search shows (a list that could not load) is closed, so the checks below fail.
+        Dim Cierra As New Timer With {.Interval = 100}
+        AddHandler Cierra.Tick, Sub()
+                                    For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        If F IsNot Maestro AndAlso Not TypeOf F Is Frm_Busqueda Then F.Close()
+                                    Next
+                                End Sub
+        Cierra.Start()
+        Try
+            Maestro.Btn_Busqueda.PerformClick()
+            Dim Busqueda = Application.OpenForms.OfType(Of Frm_Busqueda)().Single()
+            Dim Grilla = DirectCast(Busqueda.Controls("Grd_Busqueda"), DataGridView)
+            Assert.Equal(1, Grilla.Rows.Count)
+
+            Busqueda.Txt_Filtro.Text = "tienda"
+            GetType(Frm_Busqueda).GetMethod("Buscar", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Busqueda, Nothing)
+            Assert.Equal("RETIRO EN TIENDA", Grilla.Rows(0).Cells("Descripcion").Value)
+            Busqueda.Btn_Aceptar.PerformClick()
+
+            Assert.Equal("1", Maestro.Txt_Codigo.Text)
+            Assert.Equal("RETIRO EN TIENDA", Maestro.Txt_Descripcion.Text)
+        Finally
+            Cierra.Stop()
+            Maestro.Close()
+        End Try
+    End Sub
+
+End Class
