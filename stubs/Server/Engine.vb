@@ -100,6 +100,7 @@ Public Class Engine
         Select Case what
             Case "upsert"
                 Dim key = Upsert(op, args, entity, route, map)
+                If Opt(route, "log") IsNot Nothing Then Record(op, args, Opt(route, "log"))
                 Save()
                 Return Success(op, route, key)
             Case "delete"
@@ -156,6 +157,7 @@ Public Class Engine
             Dim value = args(i)
             If TypeOf value Is String AndAlso CStr(value).Trim() = "" AndAlso anyAlone Then Continue For
             If scalars.Count > 1 AndAlso TypeOf value Is String AndAlso wildcards.Contains(CStr(value).Trim(), StringComparer.OrdinalIgnoreCase) Then Continue For
+            If scalars.Count > 1 AndAlso TypeOf value Is Date AndAlso CDate(value) = Date.MinValue Then Continue For
             Dim name = op.Parameters(i).Name
             Dim column As String = Nothing
             Dim cmp As String = "="
@@ -537,6 +539,31 @@ Public Class Engine
         Next
         Return Nothing
     End Function
+
+    ' log=Table/Col=Val,..: the write is also recorded as a new row of Table: the call's arguments under their
+    ' parameter names, and the values given ("now": the time of the call), e.g. a wallet's movements.
+    Private Sub Record(op As Operation, args As Object(), spec As String)
+        Dim parts = spec.Split("/"c)
+        Dim table = EnsureTable(parts(0))
+        Dim values As New List(Of KeyValuePair(Of String, Object))
+        For i As Integer = 0 To op.Parameters.Length - 1
+            If args(i) Is Nothing OrElse TypeOf args(i) Is DataSet OrElse TypeOf args(i) Is DataTable Then Continue For
+            values.Add(New KeyValuePair(Of String, Object)(op.Parameters(i).Name, args(i)))
+        Next
+        If parts.Length > 1 Then
+            For Each pair In parts(1).Split(","c)
+                Dim kv = pair.Split("="c)
+                values.Add(New KeyValuePair(Of String, Object)(kv(0), If(kv(1) = "now", CObj(Date.Now), kv(1))))
+            Next
+        End If
+        For Each v In values
+            If Not table.Columns.Contains(v.Key) Then table.Columns.Add(v.Key, v.Value.GetType())
+        Next
+        Dim row = AddRow(table)
+        For Each v In values
+            row(v.Key) = v.Value
+        Next
+    End Sub
 
     Private Function EnsureTable(name As String) As DataTable
         If Not Store.Tables.Contains(name) Then Store.Tables.Add(name)
