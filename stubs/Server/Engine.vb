@@ -443,7 +443,8 @@ Public Class Engine
             End If
             If src.Columns.Count = 0 Then Continue For
             Dim key = src.Columns(0).ColumnName
-            Dim keys = KeyColumns(If(isHead, keyCol, Nothing), key, Function(c) src.Columns.Contains(c))
+            ' key=* : every column is the key (a row is new unless the same row is stored).
+            Dim keys = KeyColumns(If(isHead, If(keyCol = "*", String.Join(",", src.Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName)), keyCol), Nothing), key, Function(c) src.Columns.Contains(c))
             Dim live = src.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
             If Not isHead Then
                 Dim docs = live.Select(Function(r) System.Convert.ToString(r(key), Invariant)).Distinct().ToList()
