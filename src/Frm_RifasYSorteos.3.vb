@@ -64,13 +64,13 @@ Partial Public Class Frm_RifasYSorteos
             If IsDBNull(DatosBusqueda.Tables(0).Rows(0)("FechaInicio")) Then
                 Dt_FechaDesde.Text = ""
             Else
-                Dt_FechaDesde.Text = DatosBusqueda.Tables(0).Rows(0)("FechaInicio")
+                Dt_FechaDesde.Value = DatosBusqueda.Tables(0).Rows(0)("FechaInicio")
             End If
 
             If IsDBNull(DatosBusqueda.Tables(0).Rows(0)("FechaFin")) Then
                 Dt_FechaHasta.Text = ""
             Else
-                Dt_FechaHasta.Text = DatosBusqueda.Tables(0).Rows(0)("FechaFin")
+                Dt_FechaHasta.Value = DatosBusqueda.Tables(0).Rows(0)("FechaFin")
             End If
 
             If IsDBNull(DatosBusqueda.Tables(0).Rows(0)("HoraInicio")) Then
