@@ -1,0 +1,64 @@
+Imports BELRINIA
+
+' Promotions and combos, through their forms against the back-end stand-in's seed (promotion group 0001,
+' articles A001 to A004).
+' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
+<Collection("Globales.Ws")>
+Public Class PromocionesCombosJobsTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        Globales.Ws.Url = standIn.Url
+        Globales.Usuario = "1"
+        Globales.ConfigPOS.CargarParametrizacion()
+    End Sub
+
+    <Fact>
+    Public Sub PromocionGuardadaSeRecargaConSuTipoYSuGrupo()
+        Dim Codigo As String
+        Using f As New Frm_Promociones
+            f.Show()
+            Codigo = f.Txt_Codigo.Text
+            f.Txt_Descripcion.Text = "PROMO PRUEBA" : f.Chk_lunes.Checked = True
+            f.Cbo_TipoPromo.SelectedValue = "03" : f.Txt_PorcArticuloDescuento.Text = "10"
+            f.Txt_GrupoPromo.Text = "0001" : f.Rd_IgualesDiferentes.Checked = True
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_Promociones
+            f.Show()
+            f.BuscarPromocion(Codigo)
+            Assert.Equal("PROMO PRUEBA", f.Txt_Descripcion.Text)
+            Assert.Equal("03", f.Cbo_TipoPromo.SelectedValue)
+            Assert.Equal(10D, CDec(f.Txt_PorcArticuloDescuento.Text))
+            Assert.Equal("0001", f.Txt_GrupoPromo.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ComboConDosArticulosYUnAlternativoSeRecarga()
+        ' The alternatives' dialog writes into the combo form's default instance, as the program opens them.
+        Dim Combos = BELRINIA.My.MyProject.Forms.Frm_Combos
+        Dim Alternativos = BELRINIA.My.MyProject.Forms.Frm_ComboArtAlternativo
+        Combos.Show()
+        Try
+            Dim Codigo = Combos.Txt_CodCombo.Text
+            Combos.Txt_NombreCombo.Text = "COMBO PRUEBA"
+            Combos.AgregarArticulo("A001") : Combos.AgregarArticulo("A002")
+            Alternativos.Fila = 0
+            Alternativos.Codigo = Codigo & "-A001-1"
+            Alternativos.DatosArtAlt = Combos.DatosCombo.Tables(3).Clone()
+            Alternativos.Show()
+            Alternativos.CargarDatosArticuloIncluirGrip("A003", "JABON DE TOCADOR")
+            Alternativos.Btn_Guardar.PerformClick()
+            Combos.Btn_Guardar.PerformClick()
+
+            Combos.BuscarCombo(Codigo)
+            Assert.Equal("COMBO PRUEBA", Combos.Txt_NombreCombo.Text)
+            Assert.Equal({"A001", "A002"}, Combos.DatosCombo.Tables(1).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("CodProducto"))).ToArray())
+            Assert.Equal("A003", Combos.DatosCombo.Tables(3).Rows(0)("CodArtAlt"))
+        Finally
+            Combos.Close()
+        End Try
+    End Sub
+
+End Class
