@@ -160,10 +160,8 @@ Public Class Frm_ListadoVentasFormaPago
 
 
         For i = 0 To Data_Auditoria.RowCount - 1
-            ' Reads column 5 by position, so a different column order changes what is summed. Val
-            ' stops at the first character it cannot read and gives 0 for text with no leading
-            ' number; for example, "12.50" reads as 12.5.
-            total_importe = total_importe + Val(Globales.RemCurSymbol((Data_Auditoria.Rows(i).Cells(5).Value)))
+            ' Reads column 5 by position, so a different column order changes what is summed.
+            total_importe = total_importe + CDec(Data_Auditoria.Rows(i).Cells(5).Value)
         Next
 
         txt_bi.Text = CDec(total_importe).ToString("N2")
