@@ -100,6 +100,7 @@ Partial Class Frm_ComboArtAlternativo
         Me.Txt_CodArticulo_Incluir.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.Txt_CodArticulo_Incluir.Name = "Txt_CodArticulo_Incluir"
         Me.Txt_CodArticulo_Incluir.Size = New System.Drawing.Size(140, 25)
+        Me.Txt_CodArticulo_Incluir.TextBox.MinimumSize = New System.Drawing.Size(140, 0)
         '
         'ToolStripSeparator13
         '

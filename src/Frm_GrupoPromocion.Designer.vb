@@ -288,6 +288,7 @@ Partial Class Frm_GrupoPromocion
         Me.Txt_CodArticulo_Incluir.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.Txt_CodArticulo_Incluir.Name = "Txt_CodArticulo_Incluir"
         Me.Txt_CodArticulo_Incluir.Size = New System.Drawing.Size(140, 25)
+        Me.Txt_CodArticulo_Incluir.TextBox.MinimumSize = New System.Drawing.Size(140, 0)
         '
         'ToolStripSeparator13
         '
@@ -405,6 +406,7 @@ Partial Class Frm_GrupoPromocion
         Me.Txt_CodArticulo_Excluir.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.Txt_CodArticulo_Excluir.Name = "Txt_CodArticulo_Excluir"
         Me.Txt_CodArticulo_Excluir.Size = New System.Drawing.Size(140, 25)
+        Me.Txt_CodArticulo_Excluir.TextBox.MinimumSize = New System.Drawing.Size(140, 0)
         '
         'ToolStripSeparator2
         '
