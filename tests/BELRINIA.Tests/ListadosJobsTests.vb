@@ -72,4 +72,33 @@ Public Class ListadosJobsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MovimientosDeUnaCajaSeTotalizan()
+        Using f As New Frm_ListaMovimientoCaja
+            f.Show()
+            f.DateDesde.Value = Date.Today.AddDays(-1)
+            f.Cbo_Caja.SelectedValue = "01"
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal({"CAJA 1", "CAJA 1", "CAJA 1"}, f.Data_Auditoria.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("NomCaja").Value)).ToArray())
+            Assert.True(Imprimir(f.Btn_Imprimir))
+            Assert.Equal(3, Globales.Data_Reporte.Tables(0).Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VentasPorFormaDePagoSumanSusMontosEnLaCulturaDelPrograma()
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-VE")
+        Try
+            Using f As New Frm_ListadoVentasFormaPago
+                f.Show()
+                f.DateDesde.Value = Date.Today.AddDays(-1)
+                f.Btn_Aceptar.PerformClick()
+                Assert.Equal("478,15", f.txt_bi.Text)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+        End Try
+    End Sub
+
 End Class
