@@ -97,8 +97,8 @@ Public Class Frm_Wallet
             Chk_Bloqueado.Checked = DatosWallet.Tables(0).Rows(0).Item("Bloqueado")
             Txt_Saldo.Text = FormatNumber(DatosWallet.Tables(0).Rows(0).Item("Saldo"), 2)
             Txt_SaldoUsd.Text = FormatNumber(DatosWallet.Tables(0).Rows(0).Item("SaldoUsd"), 2)
-            Dt_FechaDesde.Text = DatosWallet.Tables(0).Rows(0).Item("FechaActivacion")
-            Dt_FechaHasta.Text = DatosWallet.Tables(0).Rows(0).Item("FechaVencimiento")
+            Dt_FechaDesde.Value = DatosWallet.Tables(0).Rows(0).Item("FechaActivacion")
+            Dt_FechaHasta.Value = DatosWallet.Tables(0).Rows(0).Item("FechaVencimiento")
 
             BuscarCliente(DatosWallet.Tables(0).Rows(0).Item("CodCliente"))
 
