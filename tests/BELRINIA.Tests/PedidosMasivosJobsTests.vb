@@ -1,0 +1,56 @@
+Imports System.IO
+Imports BELRINIA
+
+' The bulk sales order loader (Frm_CargaMasivaPedidos) against the stand-in's seed: a file with two customers'
+' orders of articles A001 and A002 is read into two orders, saved, and renamed -Procesado.
+<Collection("Globales.Ws")>
+Public Class PedidosMasivosJobsTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        Globales.Ws.Url = standIn.Url
+        Globales.Usuario = "1"
+        Globales.ConfigPOS.CargarParametrizacion()
+    End Sub
+
+    <Fact>
+    Public Sub ArchivoDePedidosSeCargaSeGuardaYQuedaProcesado()
+        Dim Carpeta = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Carpeta)
+        Dim Ruta = Path.Combine(Carpeta, "pedidos.csv")
+        File.WriteAllLines(Ruta, {
+            "NumOrden;CodCliente;NombreCliente;Direccion;FechaOrden;Comentario;CodigoArticulo;CantidadOrdenada;UnidadMedida;CodigoAlmacen",
+            "1001;V-10000001;CLIENTE CONTADO;CARACAS;2026-12-15;PEDIDO UNO;A001;2;UND;01",
+            "1001;V-10000001;CLIENTE CONTADO;CARACAS;2026-12-15;PEDIDO UNO;A002;1;UND;01",
+            "1002;J-30000002;INVERSIONES EL SOL C.A.;VALENCIA;2026-12-15;PEDIDO DOS;A001;3;UND;01"})
+        ' Accepts each message the loader shows and keeps its text.
+        Dim Mostrados As New List(Of String)
+        Dim Reloj As New Timer With {.Interval = 50}
+        AddHandler Reloj.Tick,
+            Sub()
+                Dim Dialogo = Application.OpenForms.OfType(Of FrmMensaje_SoloAceptar)().FirstOrDefault(Function(x) x.Visible)
+                If Dialogo Is Nothing Then Exit Sub
+                Mostrados.Add(Dialogo.LblMensaje.Text)
+                Dialogo.BtnAceptar.PerformClick()
+            End Sub
+        Try
+            Using f As New Frm_CargaMasivaPedidos
+                f.Show()
+                f.OpenFileDialog1.FileName = Ruta
+                f.Txt_RutaData.Text = Ruta
+                Reloj.Start()
+                f.Btn_LeerData.PerformClick()
+                Assert.True(Mostrados.Count = 0, String.Join(" | ", Mostrados))
+                Assert.Equal(2, f.Grd_DatosHDR.Rows.Count)
+                f.Btn_uploadPOS.PerformClick()
+                Reloj.Stop()
+            End Using
+            Assert.Equal({"Pedidos Cargados Correctamente"}, Mostrados)
+            Assert.Single(Directory.GetFiles(Carpeta, "*-Procesado.csv"))
+        Finally
+            Reloj.Stop()
+            Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
+End Class
