@@ -1,0 +1,159 @@
+Imports System.IO
+Imports BELRINIA
+
+' The supervisor prompt, the customers' bulk load, the groups of units of measure, an article's barcodes and
+' the change-given listing, each run through its forms against the stand-in's seed.
+' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
+<Collection("Globales.Ws")>
+Public Class AutorizacionCargasJobsTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        Globales.Ws.Url = standIn.Url
+        Globales.Usuario = "1"
+        Globales.ConfigPOS.CargarParametrizacion()
+    End Sub
+
+    ''' <summary>
+    ''' Runs accion with a timer that records and accepts each message dialog (or message box, by its
+    ''' title) that opens meanwhile. Returns the messages shown.
+    ''' </summary>
+    Private Shared Function Mensajes(accion As Action) As List(Of String)
+        Dim Mostrados As New List(Of String)
+        Dim Reloj As New Timer With {.Interval = 50}
+        AddHandler Reloj.Tick,
+            Sub()
+                Dim Abiertos = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
+                Dim Dialogo = Abiertos.OfType(Of FrmMensaje_SoloAceptar)().FirstOrDefault()
+                Dim Caja = Abiertos.FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+                If Dialogo IsNot Nothing Then
+                    Mostrados.Add(Dialogo.LblMensaje.Text)
+                    Dialogo.BtnAceptar.PerformClick()
+                ElseIf Caja IsNot Nothing Then
+                    Mostrados.Add(Caja.Text)
+                    Caja.Close()
+                End If
+            End Sub
+        Reloj.Start()
+        Try
+            accion()
+        Finally
+            Reloj.Stop()
+        End Try
+        Return Mostrados
+    End Function
+
+    ''' <summary>
+    ''' Runs accion while another timer (Mono fires no timer while its own tick runs) hands paso the
+    ''' first visible form of type T, once: accion shows it modally.
+    ''' </summary>
+    Private Shared Sub EnModal(Of T As Form)(accion As Action, paso As Action(Of T))
+        Dim Hecho = False
+        Dim Reloj As New Timer With {.Interval = 50}
+        AddHandler Reloj.Tick,
+            Sub()
+                Dim Modal = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                If Hecho OrElse Modal Is Nothing Then Exit Sub
+                Hecho = True
+                paso(Modal)
+            End Sub
+        Reloj.Start()
+        Try
+            accion()
+        Finally
+            Reloj.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ClaveDeSupervisorErradaAvisaYDejaSeguir()
+        Dim Mostrados = Mensajes(Sub() EnModal(Of Frm_Autorizacion)(
+            Sub() Call New Frm_Autorizacion With {.Caso = "AutorizaUsuarios"}.ShowDialog(),
+            Sub(Prompt)
+                Prompt.Txt_con.Text = "clave-errada"
+                Prompt.Btn_Aceptar.PerformClick()
+            End Sub))
+        Assert.Equal({"Usuario incorrecto"}, Mostrados)
+        Assert.False(Globales.Autorizado)
+    End Sub
+
+    <Fact>
+    Public Sub ClientesDeUnArchivoSeCarganYElArchivoQuedaProcesado()
+        Dim Carpeta = Path.Combine(Path.GetTempPath(), "Cargas-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Carpeta)
+        Dim Archivo = Path.Combine(Carpeta, "clientes.csv")
+        File.WriteAllText(Archivo, "CodCliente;RazonSocial;Direccion;Telefono1;Telefono2;Correo;AgenteDeRetencion;CodListaDePreciosDefault;VentasACredito;LimiteDeCreditoUSD;DiasDeCredito;Bloqueado;Fidelizado;CodFidelizacion;CodTipoCliente;FechaNacimiento" & vbCrLf &
+                                  "V-20300400;CLIENTE MASIVO;Maracay;0424-1234567;;masivo@correo.com;NO;1;NO;" & FormatNumber(0, 2) & ";0;NO;NO;;1;" & New Date(1990, 1, 1).ToShortDateString() & vbCrLf)
+        Try
+            Using f As New Frm_CargaMasivaClientes
+                f.Show()
+                f.OpenFileDialog1.FileName = Archivo : f.Txt_RutaData.Text = Archivo
+                Assert.Empty(Mensajes(Sub() f.Btn_LeerData.PerformClick()))
+                Assert.Equal(1, f.grd_Datos.Rows.Count)
+                Assert.Equal({"Datos cargados Correctamente"}, Mensajes(Sub() f.Btn_uploadPOS.PerformClick()))
+            End Using
+            Assert.Equal({Path.Combine(Carpeta, "CLIENTES-Procesado.csv")}, Directory.GetFiles(Carpeta))
+        Finally
+            Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GrupoDeUnidadesGuardadoSeRecargaYSeLimpia()
+        Using f As New Frm_MaestroGrupoUndsMedida
+            f.Show()
+            f.Txt_CodGrpUM.Text = "CJ" : f.Txt_DescrpcionGrpUM.Text = "CAJAS"
+            f.BuscarUndMed("CJ12")
+            f.Btn_AgregarGrd.PerformClick()
+            Assert.Empty(Mensajes(Sub()
+                                      f.Btn_Guardar.PerformClick()
+                                      f.BuscarGrupoUM("CJ")
+                                  End Sub))
+            Assert.Equal("CAJAS", f.Txt_DescrpcionGrpUM.Text)
+            Assert.Equal({"CJ12"}, f.Grd_GrpUM.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Id_UndMd").Value)).ToArray())
+            Assert.Empty(Mensajes(Sub() f.Btn_Cancelar.PerformClick()))
+            Assert.Equal("", f.Txt_CodGrpUM.Text)
+            Assert.Equal(0, f.Grd_GrpUM.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CodigoDeBarrasAgregadoSeGuardaConElArticulo()
+        ' The barcode editor works on the master's default instance, as the program opens both.
+        Dim Maestro = Global.BELRINIA.My.MyProject.Forms.Frm_MaestroArticulos
+        Try
+            Maestro.Show()
+            Maestro.BuscarArticulo("A001")
+            EnModal(Of Frm_CodigoBarras)(
+                Sub() Maestro.Btn_CodBarras.PerformClick(),
+                Sub(Barras)
+                    Barras.Txt_CodBarra.Text = "7591001000097"
+                    Barras.Btn_Agregar.PerformClick()
+                    Barras.Btn_Guardar.PerformClick()
+                End Sub)
+            Maestro.Btn_Guardar.PerformClick()
+        Finally
+            Maestro.Close()
+        End Try
+        Assert.Contains("7591001000097", Globales.Ws.GetCodBarrasByCodArticulo("A001").Tables(0).AsEnumerable().Select(Function(r) CStr(r("CodBarra"))))
+    End Sub
+
+    <Fact>
+    Public Sub ListadoDeVueltosImprimeSuTotalEnDolares()
+        Dim f = Global.BELRINIA.My.MyProject.Forms.Frm_ListadoVueltos
+        Try
+            f.Show()
+            f.Btn_Aceptar.PerformClick()
+            f.rb_Caja.Checked = True
+            f.Btn_Imprimir.PerformClick()
+            Dim Visor = Application.OpenForms.OfType(Of ReportsLaunch)().Single()
+            Dim Cabecera = Visor.CRTar.Controls.OfType(Of TextBox)().Single().Text
+            Visor.Close()
+            Assert.NotEqual(FormatNumber(0, 2), f.Txt_USD.Text)
+            Assert.Contains("TotalUSD = " & f.Txt_USD.Text, Cabecera)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+End Class
