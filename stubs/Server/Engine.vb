@@ -9,6 +9,7 @@ Imports System.Text.RegularExpressions
 Public Class Engine
     Private ReadOnly storePath As String
     Private ReadOnly routes As New Dictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
+    Private ReadOnly patterns As New List(Of KeyValuePair(Of Regex, Dictionary(Of String, String)))
     Public Store As DataSet
 
     Private Shared ReadOnly Verbs As String() = {"CreateOrUpdate", "InsertOrUpdate", "InsertarUpdate", "CreateUpdate", "CrearUpdate", "Create", "Crear", "Update", "Insertar", "Insert", "Save", "Guardar", "Actualizar", "Delete", "Eliminar", "GetNext", "GetAll", "Get", "Consultar", "Cargar", "Buscar", "Verificar", "Verifica", "Valida", "Has", "Existe"}
@@ -25,7 +26,12 @@ Public Class Engine
                     Dim eq = p.IndexOf("="c)
                     If eq > 0 Then route(p.Substring(0, eq).Trim()) = p.Substring(eq + 1).Trim()
                 Next
-                routes(parts(0).Trim()) = route
+                ' A name with '*' is a pattern for the methods it matches (in file order, after the exact names).
+                If parts(0).Contains("*") Then
+                    patterns.Add(New KeyValuePair(Of Regex, Dictionary(Of String, String))(New Regex("^" & Regex.Escape(parts(0).Trim()).Replace("\*", "(.*)") & "$", RegexOptions.IgnoreCase), route))
+                Else
+                    routes(parts(0).Trim()) = route
+                End If
             Next
         End If
         If reset OrElse Not File.Exists(storePath) Then
@@ -81,6 +87,15 @@ Public Class Engine
     Private Function RouteOf(op As Operation) As Dictionary(Of String, String)
         Dim r As Dictionary(Of String, String) = Nothing
         If routes.TryGetValue(op.Service & "." & op.Name, r) OrElse routes.TryGetValue(op.Name, r) Then Return r
+        ' A pattern's entity=* names the table by the part of the method's name its '*' matched.
+        For Each p In patterns
+            Dim m = p.Key.Match(op.Service & "." & op.Name)
+            If Not m.Success Then m = p.Key.Match(op.Name)
+            If Not m.Success Then Continue For
+            r = New Dictionary(Of String, String)(p.Value, StringComparer.OrdinalIgnoreCase)
+            If r.ContainsKey("entity") Then r("entity") = r("entity").Replace("*", m.Groups(m.Groups.Count - 1).Value)
+            Return r
+        Next
         Return New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     End Function
 
@@ -100,6 +115,7 @@ Public Class Engine
         Select Case what
             Case "upsert"
                 Dim key = Upsert(op, args, entity, route, map)
+                If Opt(route, "log") IsNot Nothing Then Record(op, args, Opt(route, "log"))
                 Save()
                 Return Success(op, route, key)
             Case "delete"
@@ -112,12 +128,16 @@ Public Class Engine
                     Save()
                 End If
                 Return Success(op, route, Nothing)
+            Case "set"
+                SetValues(op, args, entity, route, map)
+                Save()
+                Return Success(op, route, Nothing)
             Case "next"
                 Return Convert(NextNumber(entity, Opt(route, "key")), op.ReturnType)
-            Case "exists"
+            Case "exists", "absent"
                 Dim table = Store.Tables(entity)
                 Dim rows = If(table Is Nothing, Nothing, Filter(table, op, args, route, map))
-                Dim found = rows IsNot Nothing AndAlso rows.Count > 0
+                Dim found = (rows IsNot Nothing AndAlso rows.Count > 0) <> (what = "absent")
                 Return If(op.ReturnType Is GetType(Boolean), CObj(found), Convert(If(found, "1", "0"), op.ReturnType))
             Case Else
                 Return Query(op, args, entity, route, map)
@@ -145,16 +165,24 @@ Public Class Engine
         Dim scalars = Enumerable.Range(0, op.Parameters.Length).Where(Function(i) args(i) IsNot Nothing AndAlso Not (TypeOf args(i) Is DataSet OrElse TypeOf args(i) Is DataTable OrElse TypeOf args(i) Is Array)).ToList()
         Dim wildcards As New List(Of String)(If(Opt(route, "all") = "-", New String() {}, New String() {""}))
         If Opt(route, "all") IsNot Nothing Then wildcards.AddRange(Opt(route, "all").Split(","c))
+        ' all= listing "" makes the empty string mean "any" in a one-filter lookup too (a list asked of a ById method).
+        Dim anyAlone = wildcards.Contains("""""")
         Dim unmatched As New List(Of Integer)
         For Each i In scalars
             Dim value = args(i)
+            If TypeOf value Is String AndAlso CStr(value).Trim() = "" AndAlso anyAlone Then Continue For
             If scalars.Count > 1 AndAlso TypeOf value Is String AndAlso wildcards.Contains(CStr(value).Trim(), StringComparer.OrdinalIgnoreCase) Then Continue For
+            If scalars.Count > 1 AndAlso TypeOf value Is Date AndAlso CDate(value) = Date.MinValue Then Continue For
             Dim name = op.Parameters(i).Name
             Dim column As String = Nothing
             Dim cmp As String = "="
             If map.TryGetValue(name, column) Then
                 If column = "-" Then Continue For
-                If column.StartsWith(">=") OrElse column.StartsWith("<=") Then cmp = column.Substring(0, 2) : column = column.Substring(2)
+                If column.StartsWith(">=") OrElse column.StartsWith("<=") Then
+                    cmp = column.Substring(0, 2) : column = column.Substring(2)
+                ElseIf column.StartsWith(">") OrElse column.StartsWith("<") Then
+                    cmp = column.Substring(0, 1) : column = column.Substring(1)
+                End If
             ElseIf table.Columns.Contains(name) Then
                 column = name
             Else
@@ -168,6 +196,16 @@ Public Class Engine
             Dim col = table.Columns(column)
             Dim c = cmp
             tests.Add(Function(r) Matches(r(col), value, c))
+        Next
+        ' A DataTable argument (a list the caller sends) keeps the rows whose value in the column its first column
+        ' names is one of the list's.
+        For Each i In Enumerable.Range(0, op.Parameters.Length).Where(Function(k) TypeOf args(k) Is DataTable)
+            Dim list = CType(args(i), DataTable)
+            For Each lc In list.Columns.Cast(Of DataColumn)().Take(1).Where(Function(c) table.Columns.Contains(c.ColumnName))
+                Dim col = table.Columns(lc.ColumnName)
+                Dim values = list.Rows.Cast(Of DataRow)().Where(Function(x) x.RowState <> DataRowState.Deleted).Select(Function(x) x(lc)).ToList()
+                tests.Add(Function(r) values.Any(Function(v) Matches(r(col), v, "=")))
+            Next
         Next
         If unmatched.Count = 1 AndAlso op.Name.Contains("By") AndAlso table.Columns.Count > 0 Then
             Dim owner = Store.Tables(table.TableName.Split("."c)(0))
@@ -191,14 +229,14 @@ Public Class Engine
         If cell Is DBNull.Value Then Return False
         If TypeOf cell Is Date OrElse TypeOf value Is Date Then
             Dim a = CDate(cell).Date, b = CDate(value).Date
-            Return If(cmp = "=", a = b, If(cmp = ">=", a >= b, a <= b))
+            Return If(cmp = "=", a = b, If(cmp = ">=", a >= b, If(cmp = ">", a > b, If(cmp = "<", a < b, a <= b))))
         End If
         If IsNumeric(cell) AndAlso IsNumeric(value) AndAlso Not TypeOf cell Is String Then
             Dim a = System.Convert.ToDecimal(cell), b = System.Convert.ToDecimal(value)
-            Return If(cmp = "=", a = b, If(cmp = ">=", a >= b, a <= b))
+            Return If(cmp = "=", a = b, If(cmp = ">=", a >= b, If(cmp = ">", a > b, If(cmp = "<", a < b, a <= b))))
         End If
         Dim s = String.Compare(System.Convert.ToString(cell, Invariant).Trim(), System.Convert.ToString(value, Invariant).Trim(), StringComparison.OrdinalIgnoreCase)
-        Return If(cmp = "=", s = 0, If(cmp = ">=", s >= 0, s <= 0))
+        Return If(cmp = "=", s = 0, If(cmp = ">=", s >= 0, If(cmp = ">", s > 0, If(cmp = "<", s < 0, s <= 0))))
     End Function
 
     ' ---- Get ----
@@ -211,17 +249,26 @@ Public Class Engine
             Dim head = steps(0).Split("="c)
             Dim source = Store.Tables(head(head.Length - 1).Trim())
             Dim resultName = If(head.Length = 1 AndAlso source IsNot Nothing AndAlso source.ExtendedProperties.ContainsKey("name"), CStr(source.ExtendedProperties("name")), head(0).Trim())
+            ' A "map:Param:Column,.." step filters this table by its own parameter map over the route's.
+            Dim tableMap = map
+            For Each s In steps.Skip(1).Where(Function(x) x.Trim().StartsWith("map:"))
+                tableMap = New Dictionary(Of String, String)(map, StringComparer.OrdinalIgnoreCase)
+                For Each pair In s.Trim().Substring(4).Split(","c)
+                    Dim kv = pair.Split(":"c)
+                    tableMap(kv(0).Trim()) = kv(1).Trim()
+                Next
+            Next
             Dim table As DataTable
             If source Is Nothing Then
                 table = New DataTable(resultName)
             Else
                 table = source.Clone()
                 table.TableName = resultName
-                For Each r In Filter(source, op, args, route, map)
+                For Each r In Filter(source, op, args, route, tableMap)
                     table.ImportRow(r)
                 Next
             End If
-            For Each s In steps.Skip(1)
+            For Each s In steps.Skip(1).Where(Function(x) Not x.Trim().StartsWith("map:"))
                 table = Apply(table, s.Trim())
             Next
             result.Tables.Add(table)
@@ -244,7 +291,12 @@ Public Class Engine
     End Function
 
     ' One step of a result table: where:Col=Val,..  group:A,B  sum:C,D>E  count:Name  avg:C>Name  top:Col  as:Old>New,..
-    ' join:Col=Table.Key/Src>Out,..  (each row takes Src, as Out, from the stored row of Table whose Key is its Col)
+    ' join:Col=Table.Key/Src>Out,..  (each row takes Src, as Out, from the stored row of Table whose Key is its Col;
+    '                                 a name no stored row gives reads "", as the services' joins give it)
+    ' add:Col=Val,..  (a column every row has with that value: True/False a Boolean, a number a Decimal, else text)
+    ' copy:Src>Out,..  (each row's Src also as Out)
+    ' except:Table/A,B  (drops the rows that a stored row of Table matches in columns A and B)
+    ' cols:A,B,..  (only these columns, in this order, for callers that read by position)
     Private Function Apply(table As DataTable, [step] As String) As DataTable
         Dim colon = [step].IndexOf(":"c)
         Dim kind = [step].Substring(0, colon)
@@ -274,14 +326,61 @@ Public Class Engine
                     Dim io = item.Split(">"c)
                     Dim src = io(0), out = io(io.Length - 1)
                     If Not table.Columns.Contains(out) Then table.Columns.Add(out, If(other IsNot Nothing AndAlso other.Columns.Contains(src), other.Columns(src).DataType, GetType(String)))
-                    If other Is Nothing OrElse Not other.Columns.Contains(src) Then Continue For
                     For Each r As DataRow In table.Rows
                         Dim local = r(eq(0))
-                        Dim match = other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "="))
-                        If match IsNot Nothing Then r(out) = match(src)
+                        Dim match = If(other Is Nothing OrElse Not other.Columns.Contains(src), Nothing, other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "=")))
+                        If match IsNot Nothing Then
+                            r(out) = match(src)
+                        ElseIf r(out) Is DBNull.Value AndAlso table.Columns(out).DataType Is GetType(String) Then
+                            r(out) = ""
+                        End If
                     Next
                 Next
                 Return table
+            Case "add"
+                For Each pair In arg.Split(","c)
+                    Dim kv = pair.Split("="c)
+                    Dim flag As Boolean, number As Decimal
+                    Dim value As Object = kv(1)
+                    If Boolean.TryParse(kv(1), flag) Then
+                        value = flag
+                    ElseIf Decimal.TryParse(kv(1), NumberStyles.Number, Invariant, number) Then
+                        value = number
+                    End If
+                    If Not table.Columns.Contains(kv(0)) Then table.Columns.Add(kv(0), value.GetType())
+                    For Each r As DataRow In table.Rows
+                        r(kv(0)) = value
+                    Next
+                Next
+                Return table
+            Case "copy"
+                For Each pair In arg.Split(","c)
+                    Dim kv = pair.Split(">"c)
+                    If Not table.Columns.Contains(kv(1)) Then table.Columns.Add(kv(1), table.Columns(kv(0)).DataType)
+                    For Each r As DataRow In table.Rows
+                        r(kv(1)) = r(kv(0))
+                    Next
+                Next
+                Return table
+            Case "except"
+                Dim spec = arg.Split("/"c)
+                Dim other = Store.Tables(spec(0))
+                Dim cols = spec(1).Split(","c)
+                If other Is Nothing OrElse Not cols.All(Function(c) other.Columns.Contains(c)) Then Return table
+                For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) other.Rows.Cast(Of DataRow)().Any(Function(o) cols.All(Function(c) Matches(o(c), x(c), "=")))).ToList()
+                    table.Rows.Remove(r)
+                Next
+                Return table
+            Case "cols"
+                Dim keep = arg.Split(","c)
+                Dim shaped As New DataTable(table.TableName)
+                For Each c In keep
+                    shaped.Columns.Add(c, If(table.Columns.Contains(c), table.Columns(c).DataType, GetType(String)))
+                Next
+                For Each r As DataRow In table.Rows
+                    shaped.Rows.Add(keep.Select(Function(c) If(table.Columns.Contains(c), r(c), DBNull.Value)).ToArray())
+                Next
+                Return shaped
             Case "as"
                 For Each pair In arg.Split(","c)
                     Dim kv = pair.Split(">"c)
@@ -293,7 +392,7 @@ Public Class Engine
         End Select
     End Function
 
-    ' group/sum/count/avg steps written together, e.g. "group:NomCaja/sum:Total,TotalUsd"
+    ' group/sum/count/avg/first steps written together, e.g. "group:NomCaja/sum:Total,TotalUsd" (first: the group's first row's)
     Private Shared Function Aggregate(table As DataTable, spec As String) As DataTable
         Dim groupCols As New List(Of String)
         Dim outs As New List(Of Tuple(Of String, String, String)) ' kind, source, output
@@ -341,6 +440,7 @@ Public Class Engine
         Select Case kind
             Case "count" : Return If(source = "*", values.Count, values.Select(Function(r) System.Convert.ToString(r(source), Invariant)).Distinct().Count())
             Case "avg" : Return If(values.Count = 0, 0D, values.Average(Function(r) System.Convert.ToDecimal(r(source))))
+            Case "first" : Return If(values.Count = 0, 0D, System.Convert.ToDecimal(values(0)(source)))
             Case Else : Return values.Sum(Function(r) System.Convert.ToDecimal(r(source)))
         End Select
     End Function
@@ -351,12 +451,16 @@ Public Class Engine
     Private Function Upsert(op As Operation, args As Object(), entity As String, route As Dictionary(Of String, String), map As Dictionary(Of String, String)) As Object
         Dim keyCol = Opt(route, "key")
         Dim tableData = args.Where(Function(a) TypeOf a Is DataSet OrElse TypeOf a Is DataTable).ToList()
-        If tableData.Count = 0 Then
-            Dim table = EnsureTable(entity)
+        ' Plain arguments make a row of the entity; beside table data, of the route's args= table (a header sent
+        ' as arguments beside its lines).
+        Dim argsKey As Object = Nothing
+        For Each argsTable In If(tableData.Count = 0, {entity}, If(Opt(route, "args") Is Nothing, {}, {Opt(route, "args")}))
+            Dim table = EnsureTable(argsTable)
             Dim values As New List(Of KeyValuePair(Of String, Object))
             Dim signs As New Dictionary(Of String, Decimal)(StringComparer.OrdinalIgnoreCase)
             For i As Integer = 0 To op.Parameters.Length - 1
                 Dim p = op.Parameters(i)
+                If TypeOf args(i) Is DataSet OrElse TypeOf args(i) Is DataTable Then Continue For
                 Dim column As String = Nothing
                 If Not map.TryGetValue(p.Name, column) Then column = p.Name
                 If column = "-" Then Continue For
@@ -377,8 +481,9 @@ Public Class Engine
                     row(v.Key) = v.Value
                 End If
             Next
-            Return If(keys.Count = 0, Nothing, row(keys(0)))
-        End If
+            argsKey = If(keys.Count = 0, Nothing, row(keys(0)))
+        Next
+        If tableData.Count = 0 Then Return argsKey
 
         ' DataSet / DataTable arguments: the first table is the entity (upserted by key), the others are its
         ' lines (stored under their own names, replacing the lines of the same document).
@@ -386,17 +491,21 @@ Public Class Engine
         For Each a In tableData
             If TypeOf a Is DataSet Then sourceTables.AddRange(CType(a, DataSet).Tables.Cast(Of DataTable)()) Else sourceTables.Add(CType(a, DataTable))
         Next
+        If Opt(route, "unpivot") IsNot Nothing AndAlso sourceTables.Count > 0 Then sourceTables(0) = Unpivot(sourceTables(0), Opt(route, "unpivot"))
         Dim names = If(Opt(route, "tables"), "").Split(";"c)
         Dim docCol = Opt(route, "doc")
         If docCol Is Nothing AndAlso op.ReturnType Is GetType(String()) AndAlso sourceTables.Count > 0 AndAlso sourceTables(0).Columns.Count > 0 Then docCol = sourceTables(0).Columns(0).ColumnName
         Dim docNumber As Object = Nothing
         Dim firstKey As Object = Nothing
+        Dim firstKeyCol As String = Nothing
         For t As Integer = 0 To sourceTables.Count - 1
             Dim src = sourceTables(t)
             Dim name = If(t < names.Length AndAlso names(t) <> "", names(t).Split("|"c)(0).Split("="c).Last().Trim(), If(t = 0, entity, entity & "." & src.TableName))
             Dim table = EnsureTable(name)
-            If t = 0 AndAlso Not table.ExtendedProperties.ContainsKey("name") Then table.ExtendedProperties("name") = src.TableName
-            If t = 0 AndAlso Opt(route, "replace") = "table" Then table.Rows.Clear()
+            ' Beside an args= header, the sent tables are its lines (but for one stored in the header's own table).
+            Dim isHead = t = 0 AndAlso (Opt(route, "args") Is Nothing OrElse String.Equals(name, Opt(route, "args"), StringComparison.OrdinalIgnoreCase))
+            If isHead AndAlso Not table.ExtendedProperties.ContainsKey("name") Then table.ExtendedProperties("name") = src.TableName
+            If isHead AndAlso Opt(route, "replace") = "table" Then table.Rows.Clear()
             For Each c As DataColumn In src.Columns
                 If Not table.Columns.Contains(c.ColumnName) Then table.Columns.Add(c.ColumnName, c.DataType)
             Next
@@ -412,24 +521,107 @@ Public Class Engine
             End If
             If src.Columns.Count = 0 Then Continue For
             Dim key = src.Columns(0).ColumnName
-            Dim keys = KeyColumns(If(t = 0, keyCol, Nothing), key, Function(c) src.Columns.Contains(c))
+            ' key=* : every column is the key (a row is new unless the same row is stored).
+            Dim keys = KeyColumns(If(isHead, If(keyCol = "*", String.Join(",", src.Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName)), keyCol), Nothing), key, Function(c) src.Columns.Contains(c))
             Dim live = src.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
-            If t > 0 Then
+            ' A line sent without its document's key (a new document's first lines) takes the one stored above.
+            If t = 0 Then firstKeyCol = key
+            If t > 0 AndAlso firstKey IsNot Nothing AndAlso String.Equals(key, firstKeyCol, StringComparison.OrdinalIgnoreCase) Then
+                For Each r In live.Where(Function(x) x(key) Is DBNull.Value)
+                    r(key) = firstKey
+                Next
+            End If
+            If Not isHead Then
                 Dim docs = live.Select(Function(r) System.Convert.ToString(r(key), Invariant)).Distinct().ToList()
                 For Each old In table.Rows.Cast(Of DataRow)().Where(Function(r) docs.Contains(System.Convert.ToString(r(key), Invariant))).ToList()
                     table.Rows.Remove(old)
                 Next
             End If
             For Each r In live
-                Dim row = If(t = 0, FindOrAdd(table, keys, Function(c) r(c)), AddRow(table))
+                Dim row = If(isHead, FindOrAdd(table, keys, Function(c) r(c)), AddRow(table))
                 For Each c As DataColumn In src.Columns
                     row(c.ColumnName) = r(c)
                 Next
                 If firstKey Is Nothing Then firstKey = r(key)
             Next
         Next
-        Return If(docNumber, firstKey)
+        Return If(docNumber, If(argsKey, firstKey))
     End Function
+
+    ' unpivot=Keep,../NameCol>ValueCol: a grid sent with one column per item becomes one row per kept key and item
+    ' (the item's column name in NameCol, its cell in ValueCol).
+    Private Shared Function Unpivot(src As DataTable, spec As String) As DataTable
+        Dim parts = spec.Split("/"c)
+        Dim keep = parts(0).Split(","c)
+        Dim io = parts(1).Split(">"c)
+        Dim items = src.Columns.Cast(Of DataColumn)().Where(Function(c) Not keep.Contains(c.ColumnName, StringComparer.OrdinalIgnoreCase)).ToList()
+        Dim result As New DataTable(src.TableName)
+        For Each k In keep
+            result.Columns.Add(k, src.Columns(k).DataType)
+        Next
+        result.Columns.Add(io(0), GetType(String))
+        result.Columns.Add(io(1), If(items.Count > 0, items(0).DataType, GetType(String)))
+        For Each r As DataRow In src.Rows
+            If r.RowState = DataRowState.Deleted Then Continue For
+            For Each c In items
+                result.Rows.Add(keep.Select(Function(k) r(k)).Concat({c.ColumnName, r(c)}).ToArray())
+            Next
+        Next
+        Return result
+    End Function
+
+    ' do=set with set=Col=A*B,..: each matching row of the entity (or of each table in tables=) gets Col = A times B,
+    ' A and B being its own columns or the call's arguments (e.g. a price recomputed from a new rate).
+    Private Sub SetValues(op As Operation, args As Object(), entity As String, route As Dictionary(Of String, String), map As Dictionary(Of String, String))
+        For Each name In If(Opt(route, "tables"), entity).Split(";"c)
+            Dim table = Store.Tables(name.Trim())
+            If table Is Nothing Then Continue For
+            For Each r In Filter(table, op, args, route, map)
+                For Each assignment In Opt(route, "set").Split(","c)
+                    Dim eq = assignment.Split("="c)
+                    If Not table.Columns.Contains(eq(0)) Then Continue For
+                    Dim factors = eq(1).Split("*"c).Select(Function(f) Operand(f.Trim(), r, op, args)).ToList()
+                    If factors.Any(Function(f) f Is Nothing) Then Continue For
+                    ' kept to the stored value's decimals, as a numeric column keeps its scale
+                    Dim scale = If(TypeOf r(eq(0)) Is Decimal, (Decimal.GetBits(CDec(r(eq(0))))(3) >> 16) And &HFF, 2)
+                    r(eq(0)) = Math.Round(factors.Aggregate(1D, Function(acc, f) acc * f.Value), scale)
+                Next
+            Next
+        Next
+    End Sub
+
+    Private Shared Function Operand(name As String, r As DataRow, op As Operation, args As Object()) As Decimal?
+        If r.Table.Columns.Contains(name) Then Return If(r(name) Is DBNull.Value, Nothing, CType(System.Convert.ToDecimal(r(name)), Decimal?))
+        For i As Integer = 0 To op.Parameters.Length - 1
+            If String.Equals(op.Parameters(i).Name, name, StringComparison.OrdinalIgnoreCase) AndAlso args(i) IsNot Nothing Then Return System.Convert.ToDecimal(args(i))
+        Next
+        Return Nothing
+    End Function
+
+    ' log=Table/Col=Val,..: the write is also recorded as a new row of Table: the call's arguments under their
+    ' parameter names, and the values given ("now": the time of the call), e.g. a wallet's movements.
+    Private Sub Record(op As Operation, args As Object(), spec As String)
+        Dim parts = spec.Split("/"c)
+        Dim table = EnsureTable(parts(0))
+        Dim values As New List(Of KeyValuePair(Of String, Object))
+        For i As Integer = 0 To op.Parameters.Length - 1
+            If args(i) Is Nothing OrElse TypeOf args(i) Is DataSet OrElse TypeOf args(i) Is DataTable Then Continue For
+            values.Add(New KeyValuePair(Of String, Object)(op.Parameters(i).Name, args(i)))
+        Next
+        If parts.Length > 1 Then
+            For Each pair In parts(1).Split(","c)
+                Dim kv = pair.Split("="c)
+                values.Add(New KeyValuePair(Of String, Object)(kv(0), If(kv(1) = "now", CObj(Date.Now), kv(1))))
+            Next
+        End If
+        For Each v In values
+            If Not table.Columns.Contains(v.Key) Then table.Columns.Add(v.Key, v.Value.GetType())
+        Next
+        Dim row = AddRow(table)
+        For Each v In values
+            row(v.Key) = v.Value
+        Next
+    End Sub
 
     Private Function EnsureTable(name As String) As DataTable
         If Not Store.Tables.Contains(name) Then Store.Tables.Add(name)
