@@ -1,8 +1,8 @@
 Imports System.IO
 Imports BELRINIA
 
-' The supervisor prompt, the customers' bulk load, the groups of units of measure, an article's barcodes and
-' the change-given listing, each run through its forms against the stand-in's seed.
+' The supervisor prompt, the customers' bulk load, a new raffle, the groups of units of measure, an article's
+' barcodes and the change-given listing, each run through its forms against the stand-in's seed.
 ' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
 <Collection("Globales.Ws")>
 Public Class AutorizacionCargasJobsTests
@@ -96,6 +96,15 @@ Public Class AutorizacionCargasJobsTests
         Finally
             Directory.Delete(Carpeta, True)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub RifaNuevaAbreConSuCodigoYSusTablas()
+        Using f As New Frm_RifasYSorteos
+            f.Show()
+            Assert.NotEqual("", f.Txt_Codigo.Text)
+            Assert.NotNull(f.Grd_TicketsSorteoTipo04.DataSource)
+        End Using
     End Sub
 
     <Fact>
