@@ -688,7 +688,7 @@ Public Class Frm_CambioDePrecio
                 ' percentage. For example, price 10.00 and cost 8.00 give 0.2. When the new price
                 ' is 0 the divisor becomes 1, so the value is minus the cost instead of a division
                 ' by zero.
-                Row.Cells("MargendeGanancia").Value = (Row.Cells("PrecioUSDNuevo").Value - Row.Cells("CostoUsd").Value) / IIf(Row.Cells("PrecioUSDNuevo").Value = 0, 1, Row.Cells("PrecioUSDNuevo").Value)
+                Row.Cells("MargendeGanancia").Value = (Row.Cells("PrecioUSDNuevo").Value - Row.Cells("CostoUSD").Value) / IIf(Row.Cells("PrecioUSDNuevo").Value = 0, 1, Row.Cells("PrecioUSDNuevo").Value)
                 Row.Cells("Modified").Value = True
                 ' Each processed row is unmarked and flagged Modified. Only Modified rows are
                 ' copied to ds_Datos on save or preview.
@@ -738,7 +738,7 @@ Public Class Frm_CambioDePrecio
                 Row.Cells("PrecioUSDNuevo").Value = NuevoPrecioUSD
                 Row.Cells("PMVP_USD").Value = NuevoPrecio
                 Row.Cells("PMVP").Value = NuevoPrecio * ConfigPOS.TasaCambio.TasaUsd
-                Row.Cells("MargendeGanancia").Value = (Row.Cells("PrecioUSDNuevo").Value - Row.Cells("CostoUsd").Value) / IIf(Row.Cells("PrecioUSDNuevo").Value = 0, 1, Row.Cells("PrecioUSDNuevo").Value)
+                Row.Cells("MargendeGanancia").Value = (Row.Cells("PrecioUSDNuevo").Value - Row.Cells("CostoUSD").Value) / IIf(Row.Cells("PrecioUSDNuevo").Value = 0, 1, Row.Cells("PrecioUSDNuevo").Value)
                 Row.Cells("Modified").Value = True
                 Row.Cells("Checked").Value = False
             Next
@@ -1102,7 +1102,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUsd", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
                     End If
 
                     If UCase(str) = UCase("PrecioUSDNuevo") Then
@@ -1121,7 +1121,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUsd", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
 
                     End If
 
@@ -1139,7 +1139,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUsd", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
 
                     End If
 
@@ -1157,7 +1157,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUsd", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
 
                     End If
 
@@ -1318,7 +1318,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUsd", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
                     End If
 
                     If UCase(str) = UCase("PrecioUSDNuevo") Then
@@ -1337,7 +1337,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUsd", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
 
                     End If
 
@@ -1357,7 +1357,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUsd", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
 
                     End If
 
@@ -1375,7 +1375,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUsd", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
                     End If
 
                     If UCase(str) = UCase("MargendeGanancia") Then

@@ -305,8 +305,10 @@ Public Class Engine
             Case "where"
                 For Each cond In arg.Split(","c)
                     Dim kv = cond.Split("="c)
-                    Dim col = table.Columns(kv(0))
-                    For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) Not Matches(x(col), kv(1), "=")).ToList()
+                    ' Col!=Val keeps the rows whose Col is not Val (e.g. without a master's blank starting row).
+                    Dim differs = kv(0).EndsWith("!")
+                    Dim col = table.Columns(kv(0).TrimEnd("!"c))
+                    For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) Matches(x(col), kv(1), "=") = differs).ToList()
                         table.Rows.Remove(r)
                     Next
                 Next
@@ -501,6 +503,12 @@ Public Class Engine
         For t As Integer = 0 To sourceTables.Count - 1
             Dim src = sourceTables(t)
             Dim name = If(t < names.Length AndAlso names(t) <> "", names(t).Split("|"c)(0).Split("="c).Last().Trim(), If(t = 0, entity, entity & "." & src.TableName))
+            ' A save's steps after a table's name in tables= (copy:, as:, cols:) shape the sent rows as that table keeps them.
+            If t < names.Length Then
+                For Each s In names(t).Split("|"c).Skip(1)
+                    src = Apply(src, s.Trim())
+                Next
+            End If
             Dim table = EnsureTable(name)
             ' Beside an args= header, the sent tables are its lines (but for one stored in the header's own table).
             Dim isHead = t = 0 AndAlso (Opt(route, "args") Is Nothing OrElse String.Equals(name, Opt(route, "args"), StringComparison.OrdinalIgnoreCase))
