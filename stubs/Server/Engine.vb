@@ -182,6 +182,8 @@ Public Class Engine
                     cmp = column.Substring(0, 2) : column = column.Substring(2)
                 ElseIf column.StartsWith(">") OrElse column.StartsWith("<") Then
                     cmp = column.Substring(0, 1) : column = column.Substring(1)
+                ElseIf column.StartsWith("!") Then
+                    cmp = "<>" : column = column.Substring(1)
                 End If
             ElseIf table.Columns.Contains(name) Then
                 column = name
@@ -226,6 +228,7 @@ Public Class Engine
     End Function
 
     Private Shared Function Matches(cell As Object, value As Object, cmp As String) As Boolean
+        If cmp = "<>" Then Return Not Matches(cell, value, "=")
         If cell Is DBNull.Value Then Return False
         If TypeOf cell Is Date OrElse TypeOf value Is Date Then
             Dim a = CDate(cell).Date, b = CDate(value).Date
