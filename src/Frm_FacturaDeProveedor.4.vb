@@ -293,7 +293,7 @@ Partial Public Class Frm_FacturaDeProveedor
                         ' Lot quantities for the line must add up to the line quantity exactly: 10
                         ' units split as lots of 6 and 4 passes, while 6 and 3 fails.
                         If DatosFactProveedor.Tables("LOTES").AsEnumerable().Where(Function(s) s.Field(Of String)("CodArticulo") = Linea_FacturaProveedor("CodArticulo") AndAlso
-                                                                    s.Field(Of Integer)("NumLinea") = Linea_FacturaProveedor("NroLinea")).Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> Linea_FacturaProveedor("Cantidad") Then
+                                                                    s.Field(Of Integer)("NroLineaDoc") = Linea_FacturaProveedor("NroLinea")).Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> Linea_FacturaProveedor("Cantidad") Then
 
                             MensajeLocal(String.Format("No se han cargado los Números de Lote para el articulo:{0}, Nro.Linea:{1}", Linea_FacturaProveedor("CodArticulo"), Linea_FacturaProveedor("NroLinea")), 1)
 
@@ -308,7 +308,7 @@ Partial Public Class Frm_FacturaDeProveedor
                         ' Location quantities follow the same rule as lots: their sum must equal
                         ' the line quantity.
                         If DatosFactProveedor.Tables("UBICACIONES").AsEnumerable().Where(Function(s) s.Field(Of String)("CodArticulo") = Linea_FacturaProveedor("CodArticulo") AndAlso
-                                                                                                                              s.Field(Of Integer)("NumLinea") = Linea_FacturaProveedor("NroLinea")).Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> Linea_FacturaProveedor("Cantidad") Then
+                                                                                                                              s.Field(Of Integer)("NroLineaDoc") = Linea_FacturaProveedor("NroLinea")).Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> Linea_FacturaProveedor("Cantidad") Then
 
                             MensajeLocal(String.Format("No se han cargado las Ubicaciones para el articulo:{0}, Nro.Linea:{1}", Linea_FacturaProveedor("CodArticulo"), Linea_FacturaProveedor("NroLinea")), 1)
 
