@@ -15,7 +15,7 @@ Public Class Frm_AjusteUbicaciones
     Public FactorUM As Integer = 1
     Public PermiteDecimales As Boolean = False
     Public ModoEdicion As Boolean = False
-    Public TipoAjuste As Boolean = False
+    Public TipoAjuste As String = ""
     Public DatosUbicaciones As New DataTable
     Public Shared ContinuarAgregarArticulo As Boolean = False
 
