@@ -105,6 +105,7 @@ Partial Class Frm_AjusteSerialPositivo
         Me.Txt_Serial.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.Txt_Serial.Name = "Txt_Serial"
         Me.Txt_Serial.Size = New System.Drawing.Size(200, 25)
+        Me.Txt_Serial.TextBox.MinimumSize = New System.Drawing.Size(200, 0)
         Me.Txt_Serial.Tag = "0"
         '
         'ToolStripSeparator13
@@ -131,6 +132,7 @@ Partial Class Frm_AjusteSerialPositivo
         Me.Txt_IMEI.MaxLength = 15
         Me.Txt_IMEI.Name = "Txt_IMEI"
         Me.Txt_IMEI.Size = New System.Drawing.Size(200, 25)
+        Me.Txt_IMEI.TextBox.MinimumSize = New System.Drawing.Size(200, 0)
         Me.Txt_IMEI.Tag = "1"
         '
         'ToolStripSeparator17

@@ -163,16 +163,16 @@ Public Class Frm_AjusteSerialPositivo
         Next
 
         Grd_Seriales.Columns("Serial").Visible = True
-        Grd_Seriales.Columns("Imei").Visible = True
+        Grd_Seriales.Columns("IMEI").Visible = True
 
         Grd_Seriales.Columns("Serial").HeaderText = "Serial"
-        Grd_Seriales.Columns("Imei").HeaderText = "Imei"
+        Grd_Seriales.Columns("IMEI").HeaderText = "Imei"
 
         Grd_Seriales.Columns("Serial").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        Grd_Seriales.Columns("Imei").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grd_Seriales.Columns("IMEI").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
         Grd_Seriales.Columns("Serial").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        Grd_Seriales.Columns("Imei").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        Grd_Seriales.Columns("IMEI").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
     End Sub
 

@@ -175,13 +175,13 @@ Public Class Frm_FacturaDeProveedorSerial
         Next
 
         Grd_Seriales.Columns("Serial").Visible = True
-        Grd_Seriales.Columns("Imei").Visible = True
+        Grd_Seriales.Columns("IMEI").Visible = True
         Grd_Seriales.Columns("Serial").HeaderText = "Serial"
-        Grd_Seriales.Columns("Imei").HeaderText = "Imei"
+        Grd_Seriales.Columns("IMEI").HeaderText = "Imei"
         Grd_Seriales.Columns("Serial").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        Grd_Seriales.Columns("Imei").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grd_Seriales.Columns("IMEI").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         Grd_Seriales.Columns("Serial").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        Grd_Seriales.Columns("Imei").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        Grd_Seriales.Columns("IMEI").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
     End Sub
 
     Private Sub TxtSerial_KeyDown(sender As Object, e As KeyEventArgs) Handles Txt_Serial.KeyDown
