@@ -181,6 +181,45 @@ Public Class InventarioComprasJobsTests
         Assert.Equal(1.44D, Math.Round(CDec(Factura("MontoRetencionIVA_Usd")), 2))
     End Sub
 
+    ' A perishable article (A006) on a supplier invoice takes its lots in the lot dialog and its cost in the cost
+    ' prompt (both of the invoice the dialog writes to, the form's default instance); the invoice saves with its lot.
+    <Fact>
+    Public Sub FacturaDeProveedorGuardaLineaConLote()
+        Dim f As Frm_FacturaDeProveedor = BELRINIA.My.MyProject.Forms.Frm_FacturaDeProveedor
+        Dim Num As String
+        Try
+            f.Show()
+            Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+            Llamar(f, "AsignarAlmacen")
+            f.Txt_Referencia.Text = "5507"
+            f.Txt_Referencia2.Text = "00-5507"
+            Dim Lleno As Boolean = False
+            Dim Rellena As New Timer With {.Interval = 200}
+            AddHandler Rellena.Tick, Sub()
+                                         Dim Monto = Application.OpenForms.OfType(Of Frm_Monto)().FirstOrDefault()
+                                         If Monto IsNot Nothing Then Monto.Btn_Aceptar.PerformClick() : Return
+                                         Dim Lotes = Application.OpenForms.OfType(Of Frm_FacturaDeProveedorLotes)().FirstOrDefault()
+                                         If Lotes Is Nothing OrElse Lleno Then Return
+                                         Lleno = True
+                                         Lotes.Txt_NroLote.Text = "L-0799"
+                                         Lotes.Txt_Cantidad.Text = "6"
+                                         Lotes.Btn_Agregar.PerformClick()
+                                         Lotes.BeginInvoke(New Action(Sub() Lotes.Btn_Guardar.PerformClick()))
+                                     End Sub
+            Rellena.Start()
+            f.GetType().GetMethod("BuscarArtCodBarra", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, {"A006"})
+            Rellena.Stop()
+            Assert.Equal("0", CStr(Llamar(f, "ValidacionesGuardar", False)))
+            Num = CStr(Llamar(f, "Guardar", False, False, False))
+        Finally
+            f.Dispose()
+        End Try
+        Dim Lote = Globales.Ws.GetFacturaProveedorById(Num).Tables("LOTES").Rows(0)
+        Assert.Equal("L-0799", Lote("Lote"))
+        Assert.Equal(6D, CDec(Lote("Cantidad")))
+    End Sub
+
     ' Under the settings' culture (the rates are shown as the login sets it), a cash payment of one owed
     ' document saves the payment line and the document it settles.
     <Fact>
