@@ -162,6 +162,8 @@ Public Class Engine
     ' and are taken literally in a one-filter lookup. Nothing when a Delete would name no column at all.
     Private Function Filter(table As DataTable, op As Operation, args As Object(), route As Dictionary(Of String, String), map As Dictionary(Of String, String)) As List(Of DataRow)
         Dim tests As New List(Of Func(Of DataRow, Boolean))
+        ' all=- : a string the call leaves out (Nothing) is the value "" too, so it matches no row rather than any.
+        If Opt(route, "all") = "-" Then args = args.Select(Function(a, k) If(a Is Nothing AndAlso op.Parameters(k).ParameterType Is GetType(String), CObj(""), a)).ToArray()
         Dim scalars = Enumerable.Range(0, op.Parameters.Length).Where(Function(i) args(i) IsNot Nothing AndAlso Not (TypeOf args(i) Is DataSet OrElse TypeOf args(i) Is DataTable OrElse TypeOf args(i) Is Array)).ToList()
         Dim wildcards As New List(Of String)(If(Opt(route, "all") = "-", New String() {}, New String() {""}))
         If Opt(route, "all") IsNot Nothing Then wildcards.AddRange(Opt(route, "all").Split(","c))
@@ -173,6 +175,8 @@ Public Class Engine
             If TypeOf value Is String AndAlso CStr(value).Trim() = "" AndAlso anyAlone Then Continue For
             If scalars.Count > 1 AndAlso TypeOf value Is String AndAlso wildcards.Contains(CStr(value).Trim(), StringComparer.OrdinalIgnoreCase) Then Continue For
             If scalars.Count > 1 AndAlso TypeOf value Is Date AndAlso CDate(value) = Date.MinValue Then Continue For
+            ' A number the route's all= lists means "any" too, in a one-filter call as well (e.g. a type -1 for all).
+            If (TypeOf value Is Integer OrElse TypeOf value Is Decimal) AndAlso Opt(route, "all") IsNot Nothing AndAlso wildcards.Contains(System.Convert.ToString(value, Invariant)) Then Continue For
             Dim name = op.Parameters(i).Name
             Dim column As String = Nothing
             Dim cmp As String = "="
@@ -188,9 +192,10 @@ Public Class Engine
             ElseIf table.Columns.Contains(name) Then
                 column = name
             Else
-                Dim m = Regex.Match(name, "^(.*?)(Desde|Inicio|Inicial|Ini|Hasta|Final|Fin)([A-Z_].*)?$")
+                ' A date's name ending in a bare I/F (FechaI, FechaF) is a range bound too.
+                Dim m = Regex.Match(name, "^(.*?)(Desde|Inicio|Inicial|Ini|Hasta|Final|Fin" & If(TypeOf value Is Date, "|I|F", "") & ")([A-Z_].*)?$")
                 If Not m.Success Then unmatched.Add(i) : Continue For
-                cmp = If(Regex.IsMatch(m.Groups(2).Value, "^(Hasta|Final|Fin)$"), "<=", ">=")
+                cmp = If(Regex.IsMatch(m.Groups(2).Value, "^(Hasta|Final|Fin|F)$"), "<=", ">=")
                 column = m.Groups(1).Value & m.Groups(3).Value
                 If (column = "" OrElse Not table.Columns.Contains(column)) AndAlso TypeOf value Is Date Then column = "Fecha"
             End If

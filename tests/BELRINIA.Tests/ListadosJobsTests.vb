@@ -29,10 +29,10 @@ Public Class ListadosJobsTests
             f.Rd_articulo.Checked = True
             f.Txt_CodArticulo.Text = "A001"
             f.Btn_Aceptar.PerformClick()
-            Assert.Equal({"A001"}, f.Data_Auditoria.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("CodArticulo").Value)).ToArray())
+            Assert.Equal({"A001", "A001"}, f.Data_Auditoria.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("CodArticulo").Value)).ToArray())
             Assert.True(Imprimir(f.Btn_Imprimir))
             Assert.Equal("Listado Ventas Por Producto", Globales.Reporte)
-            Assert.Equal(1, Globales.Data_Reporte.Tables(0).Rows.Count)
+            Assert.Equal(2, Globales.Data_Reporte.Tables(0).Rows.Count)
         End Using
     End Sub
 
