@@ -269,7 +269,8 @@ Public Class Frm_SolicitudReintegroRetenciones
             If e.RowIndex < 0 Then
                 Exit Sub
             End If
-            Grd_Datos.Rows(e.RowIndex).Cells("Checked").Value = Grd_Datos.Item(e.ColumnIndex, e.RowIndex).Value
+            ' The cell is not set to its own value here: Mono's grid raises this event again even for an unchanged
+            ' value, so that line recursed without end (where the value is unchanged it did nothing).
         End If
     End Sub
 
