@@ -29,13 +29,13 @@ Public Class FrmMensajeLista
 
     Private Sub btn_salir_Click(sender As System.Object, e As System.EventArgs) Handles BtnCancelar.Click
         IdBoton = 2
-        ' Disposing the modal form ends ShowDialog, so Show returns right after this.
-        nuevoMessageBox.Dispose()
+        ' Closing the modal form ends ShowDialog, so Show returns right after this.
+        nuevoMessageBox.Close()
     End Sub
 
     Private Sub btn_procesar_Click(sender As System.Object, e As System.EventArgs) Handles BtnOk.Click
         IdBoton = 1
-        nuevoMessageBox.Dispose()
+        nuevoMessageBox.Close()
     End Sub
 
     Private Sub FrmMensajeLista_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
