@@ -20,6 +20,8 @@ Public Class Frm_EliminaVentaEnEspera
 
         Try
 
+            ' Mono's check-box cell raises no CurrentCellDirtyStateChanged, so the last tick is committed here.
+            Grd_Facturas.EndEdit()
             ' Checked rows are gathered into an array first, so the list being walked no longer
             ' depends on the grid while each sale is deleted.
             Dim rows As DataGridViewRow() = Grd_Facturas.Rows.OfType(Of DataGridViewRow). _
