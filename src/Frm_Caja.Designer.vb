@@ -2236,6 +2236,7 @@ Partial Class Frm_Caja
         Me.txt_IdFPago.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.txt_IdFPago.Name = "txt_IdFPago"
         Me.txt_IdFPago.Size = New System.Drawing.Size(100, 27)
+        Me.txt_IdFPago.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'ToolStripSeparator13
         '
@@ -2275,6 +2276,7 @@ Partial Class Frm_Caja
         Me.txt_DescripcionFPago.Name = "txt_DescripcionFPago"
         Me.txt_DescripcionFPago.ReadOnly = True
         Me.txt_DescripcionFPago.Size = New System.Drawing.Size(215, 27)
+        Me.txt_DescripcionFPago.TextBox.MinimumSize = New System.Drawing.Size(215, 0)
         Me.txt_DescripcionFPago.TextBoxTextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'ToolStripSeparator21
@@ -2371,6 +2373,7 @@ Partial Class Frm_Caja
         Me.Txt_ID_FormaReintegro.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.Txt_ID_FormaReintegro.Name = "Txt_ID_FormaReintegro"
         Me.Txt_ID_FormaReintegro.Size = New System.Drawing.Size(100, 27)
+        Me.Txt_ID_FormaReintegro.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'ToolStripSeparator27
         '
@@ -2410,6 +2413,7 @@ Partial Class Frm_Caja
         Me.Txt_Nombre_FormaReintegro.Name = "Txt_Nombre_FormaReintegro"
         Me.Txt_Nombre_FormaReintegro.ReadOnly = True
         Me.Txt_Nombre_FormaReintegro.Size = New System.Drawing.Size(215, 27)
+        Me.Txt_Nombre_FormaReintegro.TextBox.MinimumSize = New System.Drawing.Size(215, 0)
         Me.Txt_Nombre_FormaReintegro.TextBoxTextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'ToolStripSeparator30
@@ -2505,6 +2509,7 @@ Partial Class Frm_Caja
         Me.txt_IdAlmacen.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.txt_IdAlmacen.Name = "txt_IdAlmacen"
         Me.txt_IdAlmacen.Size = New System.Drawing.Size(100, 27)
+        Me.txt_IdAlmacen.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'ToolStripSeparator16
         '
@@ -2544,6 +2549,7 @@ Partial Class Frm_Caja
         Me.txt_DescripcionAlm.Name = "txt_DescripcionAlm"
         Me.txt_DescripcionAlm.ReadOnly = True
         Me.txt_DescripcionAlm.Size = New System.Drawing.Size(215, 27)
+        Me.txt_DescripcionAlm.TextBox.MinimumSize = New System.Drawing.Size(215, 0)
         Me.txt_DescripcionAlm.TextBoxTextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'ToolStripSeparator17
