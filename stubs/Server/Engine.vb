@@ -272,7 +272,7 @@ Public Class Engine
                 Next
             End If
             For Each s In steps.Skip(1).Where(Function(x) Not x.Trim().StartsWith("map:"))
-                table = Apply(table, s.Trim())
+                table = If(s.Trim().StartsWith("opening:"), Opening(table, s.Trim().Substring(8), op, args, route, tableMap), Apply(table, s.Trim()))
             Next
             result.Tables.Add(table)
         Next
@@ -397,6 +397,28 @@ Public Class Engine
         End Select
     End Function
 
+    ' opening:Balance>Out=Table.Amount/Key,../Col=Val,..  each row's Out is its Balance less the signed Amount of the
+    ' stored rows of Table that match it in the Key columns and match the call's arguments (through the spec's map:,
+    ' e.g. from the range's start on): the balance before the range's first movement. Rows whose Col is one of the
+    ' values count negative (debits), the others positive.
+    Private Function Opening(table As DataTable, spec As String, op As Operation, args As Object(), route As Dictionary(Of String, String), map As Dictionary(Of String, String)) As DataTable
+        Dim parts = spec.Split("/"c)
+        Dim head = parts(0).Split("="c)
+        Dim io = head(0).Split(">"c)
+        Dim source = head(1).Split("."c)
+        Dim moves = Store.Tables(source(0))
+        Dim keys = parts(1).Split(","c)
+        Dim negCol = If(parts.Length > 2, parts(2).Split("="c)(0), Nothing)
+        Dim negatives = If(parts.Length > 2, parts(2).Split("="c)(1).Split(","c), New String() {})
+        If Not table.Columns.Contains(io(1)) Then table.Columns.Add(io(1), GetType(Decimal))
+        Dim rows = If(moves Is Nothing, New List(Of DataRow), Filter(moves, op, args, route, map))
+        For Each r As DataRow In table.Rows
+            Dim moved = rows.Where(Function(m) keys.All(Function(k) Matches(m(k), r(k), "="))).Sum(Function(m) If(m(source(1)) Is DBNull.Value, 0D, System.Convert.ToDecimal(m(source(1)))) * If(negCol IsNot Nothing AndAlso negatives.Contains(System.Convert.ToString(m(negCol)).Trim(), StringComparer.OrdinalIgnoreCase), -1D, 1D))
+            r(io(1)) = If(r(io(0)) Is DBNull.Value, 0D, System.Convert.ToDecimal(r(io(0)))) - moved
+        Next
+        Return table
+    End Function
+
     ' group/sum/count/avg/first steps written together, e.g. "group:NomCaja/sum:Total,TotalUsd" (first: the group's first row's)
     Private Shared Function Aggregate(table As DataTable, spec As String) As DataTable
         Dim groupCols As New List(Of String)
@@ -459,6 +481,7 @@ Public Class Engine
         ' Plain arguments make a row of the entity; beside table data, of the route's args= table (a header sent
         ' as arguments beside its lines).
         Dim argsKey As Object = Nothing
+        Dim written As New List(Of DataRow)
         For Each argsTable In If(tableData.Count = 0, {entity}, If(Opt(route, "args") Is Nothing, {}, {Opt(route, "args")}))
             Dim table = EnsureTable(argsTable)
             Dim values As New List(Of KeyValuePair(Of String, Object))
@@ -487,8 +510,12 @@ Public Class Engine
                 End If
             Next
             argsKey = If(keys.Count = 0, Nothing, row(keys(0)))
+            written.Add(row)
         Next
-        If tableData.Count = 0 Then Return argsKey
+        If tableData.Count = 0 Then
+            If Opt(route, "post") IsNot Nothing Then Post(op, args, Opt(route, "post"), written)
+            Return argsKey
+        End If
 
         ' DataSet / DataTable arguments: the first table is the entity (upserted by key), the others are its
         ' lines (stored under their own names, replacing the lines of the same document).
@@ -554,8 +581,10 @@ Public Class Engine
                     row(c.ColumnName) = r(c)
                 Next
                 If firstKey Is Nothing Then firstKey = r(key)
+                written.Add(row)
             Next
         Next
+        If Opt(route, "post") IsNot Nothing Then Post(op, args, Opt(route, "post"), written)
         Return If(docNumber, If(argsKey, firstKey))
     End Function
 
@@ -591,6 +620,11 @@ Public Class Engine
                 For Each assignment In Opt(route, "set").Split(","c)
                     Dim eq = assignment.Split("="c)
                     If Not table.Columns.Contains(eq(0)) Then Continue For
+                    ' Col=A (no '*'): A's value, its column's or the call's argument's, or the text A when it names neither.
+                    If Not eq(1).Contains("*") Then
+                        r(eq(0)) = If(ValueOf(eq(1).Trim(), r, op, args), eq(1).Trim())
+                        Continue For
+                    End If
                     Dim factors = eq(1).Split("*"c).Select(Function(f) Operand(f.Trim(), r, op, args)).ToList()
                     If factors.Any(Function(f) f Is Nothing) Then Continue For
                     ' kept to the stored value's decimals, as a numeric column keeps its scale
@@ -608,6 +642,44 @@ Public Class Engine
         Next
         Return Nothing
     End Function
+
+    ' A name's value for a row: its column's, else the call's argument's; Nothing when it names neither.
+    Private Shared Function ValueOf(name As String, r As DataRow, op As Operation, args As Object()) As Object
+        If r.Table.Columns.Contains(name) Then Return r(name)
+        For i As Integer = 0 To op.Parameters.Length - 1
+            If String.Equals(op.Parameters(i).Name, name, StringComparison.OrdinalIgnoreCase) AndAlso args(i) IsNot Nothing AndAlso Not (TypeOf args(i) Is DataSet OrElse TypeOf args(i) Is DataTable) Then Return args(i)
+        Next
+        Return Nothing
+    End Function
+
+    ' post=Table/Src:Key,..,Src:+Col,..;..: each row a write stored (a save's sent rows, or the row its plain arguments
+    ' wrote) that has every Src (its column, else the call's argument) adds its Src:+Col amount to (or Src:-Col takes
+    ' it from) Col of the stored rows of Table whose Key equals its Src (Key=Val: whose Key is Val), e.g. a vault
+    ' outflow's lines taking from the box's balance per currency.
+    Private Sub Post(op As Operation, args As Object(), spec As String, rows As List(Of DataRow))
+        For Each entry In spec.Split(";"c)
+            Dim parts = entry.Split("/"c)
+            Dim target = Store.Tables(parts(0).Trim())
+            If target Is Nothing Then Continue For
+            Dim pairs = parts(1).Split(","c).Select(Function(p) p.Trim()).ToList()
+            Dim fixedKeys = pairs.Where(Function(p) p.Contains("=")).Select(Function(p) p.Split("="c)).ToList()
+            Dim links = pairs.Where(Function(p) p.Contains(":")).Select(Function(p) p.Split(":"c)).ToList()
+            For Each r In rows
+                Dim values = links.Select(Function(l) ValueOf(l(0), r, op, args)).ToList()
+                If values.Any(Function(v) v Is Nothing OrElse v Is DBNull.Value) Then Continue For
+                Dim matching = target.Rows.Cast(Of DataRow)().Where(Function(t) fixedKeys.All(Function(f) target.Columns.Contains(f(0)) AndAlso Matches(t(f(0)), f(1), "=")) AndAlso
+                    Enumerable.Range(0, links.Count).All(Function(i) links(i)(1).StartsWith("+") OrElse links(i)(1).StartsWith("-") OrElse (target.Columns.Contains(links(i)(1)) AndAlso Matches(t(links(i)(1)), values(i), "=")))).ToList()
+                For Each t In matching
+                    For i As Integer = 0 To links.Count - 1
+                        Dim col = links(i)(1)
+                        If Not (col.StartsWith("+") OrElse col.StartsWith("-")) OrElse Not target.Columns.Contains(col.Substring(1)) Then Continue For
+                        Dim stored = t(col.Substring(1))
+                        t(col.Substring(1)) = If(stored Is DBNull.Value, 0D, System.Convert.ToDecimal(stored)) + If(col(0) = "+"c, 1D, -1D) * System.Convert.ToDecimal(values(i))
+                    Next
+                Next
+            Next
+        Next
+    End Sub
 
     ' log=Table/Col=Val,..: the write is also recorded as a new row of Table: the call's arguments under their
     ' parameter names, and the values given ("now": the time of the call), e.g. a wallet's movements.
