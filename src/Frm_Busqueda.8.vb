@@ -311,7 +311,7 @@ Partial Public Class Frm_Busqueda
 
         ' BUSQUEDA_GRUPO_UNIDAD_MEDIDA
         Friend Function crl(dp As DataRow) As Boolean
-            Return Contiene(dp, "Id_GrpUndMd", "Descripcion")
+            Return Contiene(dp, "Id_GrpUndMd", "NombreGrpUndMedida")
         End Function
 
         ' BUSQUEDA_UNIDAD_MEDIDA_MAESTRO_GRUPOSUM
