@@ -1504,6 +1504,9 @@ Public Class Frm_CambioDePrecio
 
         Try
             Dim x As Object = grd_Datos.Item(e.ColumnIndex, e.RowIndex).Value
+            ' Mono parses a typed value with the current culture, not the column's FormatProvider (en-US on the USD
+            ' columns): a "1.15" it refuses is written again in the current culture and the edit ended again.
+            If grd_Datos.IsCurrentCellInEditMode Then grd_Datos.EditingControl.Text = Decimal.Parse(grd_Datos.CurrentCell.EditedFormattedValue, Globalization.NumberStyles.Float, grd_Datos.CurrentCell.InheritedStyle.FormatProvider) : grd_Datos.BeginInvoke(New Action(Sub() grd_Datos.EndEdit()))
         Catch ex As FormatException
         End Try
 
