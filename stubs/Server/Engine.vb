@@ -167,9 +167,12 @@ Public Class Engine
         If Opt(route, "all") IsNot Nothing Then wildcards.AddRange(Opt(route, "all").Split(","c))
         ' all= listing "" makes the empty string mean "any" in a one-filter lookup too (a list asked of a ById method).
         Dim anyAlone = wildcards.Contains("""""")
+        ' A Boolean argument mapped to '?' (e.g. FiltrarFecha) says whether the call's dates filter: False, any date.
+        Dim anyDate = scalars.Any(Function(i) TypeOf args(i) Is Boolean AndAlso Not CBool(args(i)) AndAlso map.ContainsKey(op.Parameters(i).Name) AndAlso map(op.Parameters(i).Name) = "?")
         Dim unmatched As New List(Of Integer)
         For Each i In scalars
             Dim value = args(i)
+            If anyDate AndAlso TypeOf value Is Date Then Continue For
             If TypeOf value Is String AndAlso CStr(value).Trim() = "" AndAlso anyAlone Then Continue For
             If scalars.Count > 1 AndAlso TypeOf value Is String AndAlso wildcards.Contains(CStr(value).Trim(), StringComparer.OrdinalIgnoreCase) Then Continue For
             If scalars.Count > 1 AndAlso TypeOf value Is Date AndAlso CDate(value) = Date.MinValue Then Continue For
@@ -177,7 +180,7 @@ Public Class Engine
             Dim column As String = Nothing
             Dim cmp As String = "="
             If map.TryGetValue(name, column) Then
-                If column = "-" Then Continue For
+                If column = "-" OrElse column = "?" Then Continue For
                 If column.StartsWith(">=") OrElse column.StartsWith("<=") Then
                     cmp = column.Substring(0, 2) : column = column.Substring(2)
                 ElseIf column.StartsWith(">") OrElse column.StartsWith("<") Then
@@ -261,18 +264,28 @@ Public Class Engine
                     tableMap(kv(0).Trim()) = kv(1).Trim()
                 Next
             Next
+            ' A "filter" step: the call's arguments filter the rows there, after the steps before it (e.g. the
+            ' joins that bring a document's date or register to its lines), instead of at the source.
+            Dim late = steps.Skip(1).Any(Function(x) x.Trim() = "filter")
             Dim table As DataTable
             If source Is Nothing Then
                 table = New DataTable(resultName)
             Else
                 table = source.Clone()
                 table.TableName = resultName
-                For Each r In Filter(source, op, args, route, tableMap)
+                For Each r In If(late, source.Rows.Cast(Of DataRow)().ToList(), Filter(source, op, args, route, tableMap))
                     table.ImportRow(r)
                 Next
             End If
             For Each s In steps.Skip(1).Where(Function(x) Not x.Trim().StartsWith("map:"))
-                table = Apply(table, s.Trim())
+                If s.Trim() = "filter" Then
+                    Dim keep = Filter(table, op, args, route, tableMap)
+                    For Each r In table.Rows.Cast(Of DataRow)().Except(keep).ToList()
+                        table.Rows.Remove(r)
+                    Next
+                Else
+                    table = Apply(table, s.Trim())
+                End If
             Next
             result.Tables.Add(table)
         Next
@@ -417,13 +430,14 @@ Public Class Engine
         For Each o In outs
             result.Columns.Add(o.Item3, If(o.Item1 = "count", GetType(Integer), GetType(Decimal)))
         Next
-        Dim groups = table.Rows.Cast(Of DataRow)().GroupBy(Function(r) String.Join(ChrW(1), groupCols.Select(Function(g) System.Convert.ToString(r(g), Invariant))))
+        ' A date groups by its day (e.g. a day's sales of an article, whatever their times).
+        Dim groups = table.Rows.Cast(Of DataRow)().GroupBy(Function(r) String.Join(ChrW(1), groupCols.Select(Function(g) System.Convert.ToString(If(TypeOf r(g) Is Date, CDate(r(g)).Date, r(g)), Invariant))))
         Dim any = False
         For Each grp In groups
             any = True
             Dim row = result.NewRow()
             For Each g In groupCols
-                row(g) = grp.First()(g)
+                row(g) = If(TypeOf grp.First()(g) Is Date, CDate(grp.First()(g)).Date, grp.First()(g))
             Next
             For Each o In outs
                 row(o.Item3) = Compute(o.Item1, o.Item2, grp.ToList())
