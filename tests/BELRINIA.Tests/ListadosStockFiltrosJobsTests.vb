@@ -40,6 +40,31 @@ Public Class ListadosStockFiltrosJobsTests
     End Sub
 
     <Fact>
+    Public Sub MovimientosResumidosSumanElDiaDeCadaArticuloDelGrupo()
+        Using f As New Frm_ListaMovimientoProductoInventarioResumido
+            f.Show()
+            f.DateDesde.Value = Date.Today.AddDays(-1)
+            f.Rd_grupo.Checked = True
+            f.Cbo_GrupoArt.SelectedValue = "100"
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal({"A001:7", "A002:1"}, f.Data_Auditoria.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("CodArticulo").Value & ":" & CDec(r.Cells("Cantidad").Value)).ToArray())
+            Assert.Equal(310.25D, f.Data_Auditoria.Rows.Cast(Of DataGridViewRow).Sum(Function(r) CDec(r.Cells("TotalLinea").Value)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RecuentosDeUnOperadorCoincidenConLaExistencia()
+        Using f As New Frm_ListadoRecuentoDeInventario
+            f.Show()
+            f.DateDesde.Value = Date.Today.AddDays(-1)
+            f.Cbo_Vendedores.SelectedValue = "1"
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal({"A001", "A004"}, f.Data_Auditoria.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("CodArticulo").Value)).ToArray())
+            Assert.All(f.Data_Auditoria.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.Equal(CDec(r.Cells("Existencia").Value), CDec(r.Cells("Cantidad").Value)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RecepcionesSeReducenAlTrasladoElegido()
         Using f As New frm_Listado_Recepciones_Mercancia
             f.Show()
