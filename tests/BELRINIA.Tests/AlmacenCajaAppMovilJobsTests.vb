@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports BELRINIA
 
 ' A receipt in the warehouse that keeps bin locations, a new register with what its pickers give, and a
@@ -21,40 +20,20 @@ Public Class AlmacenCajaAppMovilJobsTests
         Busqueda.Btn_Aceptar.PerformClick()
     End Sub
 
-    Private Shared Sub Fijar(Obj As Object, Nombre As String, Valor As Object)
-        Obj.GetType().GetField(Nombre, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(Obj, Valor)
-    End Sub
-
-    ' Calls the form's method as its button does; a message box it opens is closed.
-    Private Shared Function Llamar(Obj As Form, Nombre As String, ParamArray Args As Object()) As Object
-        Dim Cierra As New Timer With {.Interval = 100}
-        AddHandler Cierra.Tick, Sub()
-                                    For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                        If F IsNot Obj Then F.Close()
-                                    Next
-                                End Sub
-        Cierra.Start()
-        Try
-            Return Obj.GetType().GetMethod(Nombre, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Obj, Args)
-        Finally
-            Cierra.Stop()
-        End Try
-    End Function
-
     <Fact>
     Public Sub EntradaEnElAlmacenDeUbicacionesGuardaSuUbicacion()
         Dim Num As String
         Using f As New Frm_EntradaDeMercancia
             f.Show()
-            Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-            Llamar(f, "AsignarProveedor")
-            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("03"))
-            Llamar(f, "AsignarAlmacen")
+            InventarioComprasJobsTests.Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+            InventarioComprasJobsTests.Llamar(f, "AsignarProveedor")
+            InventarioComprasJobsTests.Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("03"))
+            InventarioComprasJobsTests.Llamar(f, "AsignarAlmacen")
             f.Txt_Referencia.Text = "FAC-903"
-            Llamar(f, "BuscarArtCodBarra", "A001")
+            InventarioComprasJobsTests.Llamar(f, "BuscarArtCodBarra", "A001")
             f.Txt_Cantidad.Text = "5"
             f.AgregarArticulo()
-            Num = CStr(Llamar(f, "Guardar", False, False, False))
+            Num = CStr(InventarioComprasJobsTests.Llamar(f, "Guardar", False, False, False))
         End Using
         Assert.Equal("03-A1", Globales.Ws.GetEntradaById(Num).Tables("UBICACIONES").Rows(0)("CodUbicacion"))
     End Sub

@@ -17,12 +17,12 @@ Public Class InventarioComprasJobsTests
         Globales.ConfigPOS.CargarParametrizacion()
     End Sub
 
-    Private Shared Sub Fijar(Obj As Object, Nombre As String, Valor As Object)
+    Friend Shared Sub Fijar(Obj As Object, Nombre As String, Valor As Object)
         Obj.GetType().GetField(Nombre, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(Obj, Valor)
     End Sub
 
     ' Calls the form's method; a message box it opens is closed (the text it showed is not needed).
-    Private Shared Function Llamar(Obj As Form, Nombre As String, ParamArray Args As Object()) As Object
+    Friend Shared Function Llamar(Obj As Form, Nombre As String, ParamArray Args As Object()) As Object
         Dim Cierra As New Timer With {.Interval = 100}
         AddHandler Cierra.Tick, Sub()
                                     For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
