@@ -90,6 +90,9 @@ Public Class SoapServer
             writer.WriteEndDocument()
         End Using
         ctx.Response.StatusCode = status
+        ' Each answer closes its connection (Connection: close): the listener drops a kept-alive connection left idle
+        ' about 15 s, and a client reusing one just dropped gets an error or waits for an answer that never comes.
+        ctx.Response.KeepAlive = False
         ctx.Response.ContentType = "text/xml; charset=utf-8"
         ctx.Response.ContentLength64 = body.Length
         body.WriteTo(ctx.Response.OutputStream)
