@@ -119,14 +119,16 @@ Public Class Engine
                 Save()
                 Return Success(op, route, key)
             Case "delete"
-                Dim table = Store.Tables(entity)
-                If table IsNot Nothing Then
+                ' tables=A;B: the rows removed from each of these (a document and its lines), else from the entity.
+                For Each name In If(Opt(route, "tables"), entity).Split(";"c)
+                    Dim table = Store.Tables(name.Trim())
+                    If table Is Nothing Then Continue For
                     Dim rows = Filter(table, op, args, route, map)
                     If rows IsNot Nothing Then
                         For Each r In rows : table.Rows.Remove(r) : Next
                     End If
-                    Save()
-                End If
+                Next
+                Save()
                 Return Success(op, route, Nothing)
             Case "set"
                 SetValues(op, args, entity, route, map)
