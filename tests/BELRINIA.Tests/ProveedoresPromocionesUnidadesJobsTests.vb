@@ -1,0 +1,118 @@
+Imports System.IO
+Imports BELRINIA
+
+' A supplier's IVA withholding, a bulk gift-card top-up, the seed's promotions and a deleted group of units of
+' measure, each run through its forms against the stand-in's seed (withholding 01 at 75 %, card GC0000000001 of
+' J-30000002 with 20 of 50, promotions P001 and P002).
+' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
+<Collection("Globales.Ws")>
+Public Class ProveedoresPromocionesUnidadesJobsTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        Globales.Ws.Url = standIn.Url
+        Globales.Usuario = "1"
+        Globales.ConfigPOS.CargarParametrizacion()
+    End Sub
+
+    ''' <summary>
+    ''' Runs accion with a timer that records each message dialog and answers it (a message box by its Yes
+    ''' button, else by closing it). Returns the messages shown.
+    ''' </summary>
+    Private Shared Function Mensajes(accion As Action) As List(Of String)
+        Dim Mostrados As New List(Of String)
+        Dim Reloj As New Timer With {.Interval = 50}
+        AddHandler Reloj.Tick,
+            Sub()
+                Dim Abiertos = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
+                Dim Dialogo = Abiertos.OfType(Of FrmMensaje_SoloAceptar)().FirstOrDefault()
+                Dim Caja = Abiertos.FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+                If Dialogo IsNot Nothing Then
+                    Mostrados.Add(Dialogo.LblMensaje.Text)
+                    Dialogo.BtnAceptar.PerformClick()
+                ElseIf Caja IsNot Nothing Then
+                    Mostrados.Add(Caja.Text)
+                    Dim Si = Caja.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Yes")
+                    If Si IsNot Nothing Then Si.PerformClick() Else Caja.Close()
+                End If
+            End Sub
+        Reloj.Start()
+        Try
+            accion()
+        Finally
+            Reloj.Stop()
+        End Try
+        Return Mostrados
+    End Function
+
+    <Fact>
+    Public Sub ProveedorConRetencionDeIVASeRecargaConSuPorcentaje()
+        Using f As New Frm_Proveedor
+            f.Show()
+            f.Txt_CodProveedor.Text = "P011" : f.Txt_Rif.Text = "40000011"
+            f.Txt_NombreProvedor.Text = "PAPELERIA SUR" : f.Txt_Direccion.Text = "VALENCIA"
+            f.Chk_AgenteRetencionIVA.Checked = True : f.Txt_CodigoRetencionIVA.Text = "01"
+            f.Btn_Guardar.PerformClick()
+            f.BuscarProvedor("P011")
+            Assert.Equal("01", f.Txt_CodigoRetencionIVA.Text)
+            Assert.Equal(75D, CDec(f.Txt_PorcRetencionIVA.Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RecargaMasivaDeGiftCardGuardaElVencimientoDelArchivo()
+        Dim Carpeta = Path.Combine(Path.GetTempPath(), "Recargas-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Carpeta)
+        Dim Archivo = Path.Combine(Carpeta, "recargas.csv")
+        Dim Vence = Date.Today.AddDays(100)
+        File.WriteAllText(Archivo, "CodGiftCard;CodCliente;MontoRecarga;FechaVencimiento" & vbCrLf &
+                                  "GC0000000001;J-30000002;10;" & Vence.ToShortDateString() & vbCrLf)
+        Try
+            Using f As New Frm_RecargaMasivaGiftCard
+                f.Show()
+                f.OpenFileDialog1.FileName = Archivo : f.Txt_RutaData.Text = Archivo
+                Assert.Empty(Mensajes(Sub() f.Btn_LeerData.PerformClick()))
+                Assert.Equal({"Recargas procesadas Correctamente"}, Mensajes(Sub() f.Btn_uploadPOS.PerformClick()))
+            End Using
+            Using f As New Frm_GiftCard
+                f.Show()
+                f.BuscarGiftCard("GC0000000001")
+                Assert.Equal(Vence, f.Dt_FechaHasta.Value.Date)
+            End Using
+        Finally
+            Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PromocionDelSeedAbreActivaYSeListaEntreLasActivas()
+        Using f As New Frm_Promociones
+            f.Show()
+            f.BuscarPromocion("P001")
+            Assert.Equal("PROMO FIN DE SEMANA", f.Txt_Descripcion.Text)
+            Assert.False(f.Chk_estatus.Checked)
+        End Using
+        Using f As New Frm_ListadoPromocionesActivas
+            f.Show()
+            Assert.Equal({"P001", "P002"}, f.Grd_Promos.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("CodPromo").Value)).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GrupoDeUnidadesBorradoNoDejaSusLineasASuCodigo()
+        Using f As New Frm_MaestroGrupoUndsMedida
+            f.Show()
+            f.Txt_CodGrpUM.Text = "GX" : f.Txt_DescrpcionGrpUM.Text = "GRUPO X"
+            f.BuscarUndMed("CJ12")
+            f.Btn_AgregarGrd.PerformClick()
+            Mensajes(Sub() f.Btn_Guardar.PerformClick())
+            f.BuscarGrupoUM("GX")
+            Assert.Equal({"Mensaje del sistema"}, Mensajes(Sub() f.Btn_Eliminar.PerformClick()))
+        End Using
+        ' What the form's look-up of the code (BuscarGrupoUM) gets back for a new group under it.
+        Dim Grupo = Globales.Ws.GetGrupoUndMedidaMaestroByCodigo("GX")
+        Assert.Empty(Grupo.Tables("HDR").Rows)
+        Assert.Empty(Grupo.Tables("LINE").Rows)
+    End Sub
+
+End Class
