@@ -322,6 +322,7 @@ Partial Class Frm_MaestroGrupoUndsMedida
         Me.Txt_CodUndM.Name = "Txt_CodUndM"
         Me.Txt_CodUndM.ReadOnly = True
         Me.Txt_CodUndM.Size = New System.Drawing.Size(100, 25)
+        Me.Txt_CodUndM.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.Txt_CodUndM.TextBoxTextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Btn_BuscarUM
@@ -348,6 +349,7 @@ Partial Class Frm_MaestroGrupoUndsMedida
         Me.Txt_DescUndM.MaxLength = 100
         Me.Txt_DescUndM.Name = "Txt_DescUndM"
         Me.Txt_DescUndM.Size = New System.Drawing.Size(210, 25)
+        Me.Txt_DescUndM.TextBox.MinimumSize = New System.Drawing.Size(210, 0)
         Me.Txt_DescUndM.TextBoxTextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'ToolStripSeparator12
