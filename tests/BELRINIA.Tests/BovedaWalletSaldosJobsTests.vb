@@ -1,7 +1,8 @@
 Imports BELRINIA
 
 ' Balances the stand-in keeps: a cash drop approved in the vault's list, a vault outflow taking from its box's
-' balance, a wallet top-up taking from its group's pool, and a wallet's history opening at the balance before it.
+' balance, a wallet top-up taking from its group's pool, and a wallet's history and its listing opening at the balance
+' before it.
 ' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
 <Collection("Globales.Ws")>
 Public Class BovedaWalletSaldosJobsTests
@@ -87,6 +88,26 @@ Public Class BovedaWalletSaldosJobsTests
             Dim Inicial = Decimal.Parse(f.Txt_SaldoInicial.Text, Globalization.NumberStyles.Currency, Globalization.CultureInfo.GetCultureInfo("en-US"))
             Dim Actual = Decimal.Parse(f.Txt_Balance.Text, Globalization.NumberStyles.Currency, Globalization.CultureInfo.GetCultureInfo("en-US"))
             Assert.NotEqual(0D, Movido)
+            Assert.Equal(Actual, Inicial + Movido)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListadoDeTransaccionesDeWalletMuestraSuDebito()
+        Using f As New Frm_DebitoWallet
+            f.Show()
+            f.BuscarWallet("W0001")
+            f.Txt_MontoDebitar.Text = "3"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_ListadoTransaccionesWallets
+            f.Show()
+            f.Consultar("W0001", "", Date.Today, Date.Today, True, "TODAS")
+            Dim Filas = f.Grd_Wallets.Rows.Cast(Of DataGridViewRow)()
+            Dim Movido = Filas.Sum(Function(r) CDec(r.Cells("MontoTransaccion").Value) * If(CStr(r.Cells("Accion").Value) = "NOTA DE DEBITO", -1D, 1D))
+            Dim Inicial = Decimal.Parse(f.Txt_SaldoInicial.Text, Globalization.NumberStyles.Currency, Globalization.CultureInfo.GetCultureInfo("en-US"))
+            Dim Actual = Decimal.Parse(f.Txt_Balance.Text, Globalization.NumberStyles.Currency, Globalization.CultureInfo.GetCultureInfo("en-US"))
+            Assert.Contains(Filas, Function(r) CStr(r.Cells("Accion").Value) = "NOTA DE DEBITO" AndAlso CDec(r.Cells("MontoTransaccion").Value) = 3D)
             Assert.Equal(Actual, Inicial + Movido)
         End Using
     End Sub
