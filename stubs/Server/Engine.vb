@@ -316,8 +316,8 @@ Public Class Engine
     End Function
 
     ' One step of a result table: where:Col=Val,..  group:A,B  sum:C,D>E  count:Name  avg:C>Name  top:Col  as:Old>New,..
-    ' join:Col=Table.Key/Src>Out,..  (each row takes Src, as Out, from the stored row of Table whose Key is its Col;
-    '                                 a name no stored row gives reads "", as the services' joins give it)
+    ' join:Col=Table.Key/Src>Out,..[/C=V,..]  (each row takes Src, as Out, from the stored row of Table whose Key is its
+    '                                 Col (and whose C is V); a name no stored row gives reads "", as the services' joins give it)
     ' add:Col=Val,..  (a column every row has with that value: True/False a Boolean, a number a Decimal, else text)
     ' copy:Src>Out,..  (each row's Src also as Out)
     ' except:Table/A,B  (drops the rows that a stored row of Table matches in columns A and B)
@@ -349,13 +349,14 @@ Public Class Engine
                 Dim eq = spec(0).Split("="c)
                 Dim target = eq(1).Split("."c)
                 Dim other = Store.Tables(target(0))
+                Dim conds = If(spec.Length > 2, spec(2).Split(","c).Select(Function(c) c.Split("="c)).ToArray(), New String()() {})
                 For Each item In spec(1).Split(","c)
                     Dim io = item.Split(">"c)
                     Dim src = io(0), out = io(io.Length - 1)
                     If Not table.Columns.Contains(out) Then table.Columns.Add(out, If(other IsNot Nothing AndAlso other.Columns.Contains(src), other.Columns(src).DataType, GetType(String)))
                     For Each r As DataRow In table.Rows
                         Dim local = r(eq(0))
-                        Dim match = If(other Is Nothing OrElse Not other.Columns.Contains(src), Nothing, other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "=")))
+                        Dim match = If(other Is Nothing OrElse Not other.Columns.Contains(src), Nothing, other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "=") AndAlso conds.All(Function(c) Matches(x(c(0)), c(1), "="))))
                         If match IsNot Nothing Then
                             r(out) = match(src)
                         ElseIf r(out) Is DBNull.Value AndAlso table.Columns(out).DataType Is GetType(String) Then
