@@ -16,9 +16,9 @@ Public Class AutorizacionCargasJobsTests
 
     ''' <summary>
     ''' Runs accion with a timer that records and accepts each message dialog (or message box, by its
-    ''' title) that opens meanwhile. Returns the messages shown.
+    ''' title, answered Yes where Si is set, else closed) that opens meanwhile. Returns the messages shown.
     ''' </summary>
-    Private Shared Function Mensajes(accion As Action) As List(Of String)
+    Friend Shared Function Mensajes(accion As Action, Optional Si As Boolean = False) As List(Of String)
         Dim Mostrados As New List(Of String)
         Dim Reloj As New Timer With {.Interval = 50}
         AddHandler Reloj.Tick,
@@ -31,7 +31,8 @@ Public Class AutorizacionCargasJobsTests
                     Dialogo.BtnAceptar.PerformClick()
                 ElseIf Caja IsNot Nothing Then
                     Mostrados.Add(Caja.Text)
-                    Caja.Close()
+                    Dim BotonSi = Caja.Controls.OfType(Of Button)().FirstOrDefault(Function(b) Si AndAlso b.Text = "Yes")
+                    If BotonSi IsNot Nothing Then BotonSi.PerformClick() Else Caja.Close()
                 End If
             End Sub
         Reloj.Start()

@@ -15,36 +15,6 @@ Public Class ProveedoresPromocionesUnidadesJobsTests
         Globales.ConfigPOS.CargarParametrizacion()
     End Sub
 
-    ''' <summary>
-    ''' Runs accion with a timer that records each message dialog and answers it (a message box by its Yes
-    ''' button, else by closing it). Returns the messages shown.
-    ''' </summary>
-    Private Shared Function Mensajes(accion As Action) As List(Of String)
-        Dim Mostrados As New List(Of String)
-        Dim Reloj As New Timer With {.Interval = 50}
-        AddHandler Reloj.Tick,
-            Sub()
-                Dim Abiertos = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
-                Dim Dialogo = Abiertos.OfType(Of FrmMensaje_SoloAceptar)().FirstOrDefault()
-                Dim Caja = Abiertos.FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
-                If Dialogo IsNot Nothing Then
-                    Mostrados.Add(Dialogo.LblMensaje.Text)
-                    Dialogo.BtnAceptar.PerformClick()
-                ElseIf Caja IsNot Nothing Then
-                    Mostrados.Add(Caja.Text)
-                    Dim Si = Caja.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Yes")
-                    If Si IsNot Nothing Then Si.PerformClick() Else Caja.Close()
-                End If
-            End Sub
-        Reloj.Start()
-        Try
-            accion()
-        Finally
-            Reloj.Stop()
-        End Try
-        Return Mostrados
-    End Function
-
     <Fact>
     Public Sub ProveedorConRetencionDeIVASeRecargaConSuPorcentaje()
         Using f As New Frm_Proveedor
@@ -71,8 +41,8 @@ Public Class ProveedoresPromocionesUnidadesJobsTests
             Using f As New Frm_RecargaMasivaGiftCard
                 f.Show()
                 f.OpenFileDialog1.FileName = Archivo : f.Txt_RutaData.Text = Archivo
-                Assert.Empty(Mensajes(Sub() f.Btn_LeerData.PerformClick()))
-                Assert.Equal({"Recargas procesadas Correctamente"}, Mensajes(Sub() f.Btn_uploadPOS.PerformClick()))
+                Assert.Empty(AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_LeerData.PerformClick(), True))
+                Assert.Equal({"Recargas procesadas Correctamente"}, AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_uploadPOS.PerformClick(), True))
             End Using
             Using f As New Frm_GiftCard
                 f.Show()
@@ -105,9 +75,9 @@ Public Class ProveedoresPromocionesUnidadesJobsTests
             f.Txt_CodGrpUM.Text = "GX" : f.Txt_DescrpcionGrpUM.Text = "GRUPO X"
             f.BuscarUndMed("CJ12")
             f.Btn_AgregarGrd.PerformClick()
-            Mensajes(Sub() f.Btn_Guardar.PerformClick())
+            AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_Guardar.PerformClick(), True)
             f.BuscarGrupoUM("GX")
-            Assert.Equal({"Mensaje del sistema"}, Mensajes(Sub() f.Btn_Eliminar.PerformClick()))
+            Assert.Equal({"Mensaje del sistema"}, AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_Eliminar.PerformClick(), True))
         End Using
         ' What the form's look-up of the code (BuscarGrupoUM) gets back for a new group under it.
         Dim Grupo = Globales.Ws.GetGrupoUndMedidaMaestroByCodigo("GX")
