@@ -319,7 +319,7 @@ Public Class Engine
     ' join:Col=Table.Key/Src>Out,..[/C=V,..]  (each row takes Src, as Out, from the stored row of Table whose Key is its
     '                                 Col (and whose C is V); a name no stored row gives reads "", as the services' joins give it)
     ' add:Col=Val,..  (a column every row has with that value: True/False a Boolean, a number a Decimal, else text)
-    ' copy:Src>Out,..  (each row's Src also as Out)
+    ' copy:Src>Out,..[/C=V,..]  (each row's Src also as Out; with /C=V, only the rows whose C is V)
     ' except:Table/A,B  (drops the rows that a stored row of Table matches in columns A and B)
     ' cols:A,B,..  (only these columns, in this order, for callers that read by position)
     Private Function Apply(table As DataTable, [step] As String) As DataTable
@@ -382,11 +382,14 @@ Public Class Engine
                 Next
                 Return table
             Case "copy"
-                For Each pair In arg.Split(","c)
+                ' A further /C=V,.. copies only in the rows whose C is V (e.g. a wallet's amounts in its own currency).
+                Dim spec = arg.Split("/"c)
+                Dim conds = If(spec.Length > 1, spec(1).Split(","c).Select(Function(c) c.Split("="c)).ToArray(), New String()() {})
+                For Each pair In spec(0).Split(","c)
                     Dim kv = pair.Split(">"c)
                     If Not table.Columns.Contains(kv(1)) Then table.Columns.Add(kv(1), table.Columns(kv(0)).DataType)
                     For Each r As DataRow In table.Rows
-                        r(kv(1)) = r(kv(0))
+                        If conds.All(Function(c) Matches(r(c(0)), c(1), "=")) Then r(kv(1)) = r(kv(0))
                     Next
                 Next
                 Return table
@@ -679,7 +682,9 @@ Public Class Engine
     ' post=Table/Src:Key,..,Src:+Col,..;..: each row a write stored (a save's sent rows, or the row its plain arguments
     ' wrote) that has every Src (its column, else the call's argument) adds its Src:+Col amount to (or Src:-Col takes
     ' it from) Col of the stored rows of Table whose Key equals its Src (Key=Val: whose Key is Val), e.g. a vault
-    ' outflow's lines taking from the box's balance per currency.
+    ' outflow's lines taking from the box's balance per currency. A further /Log:Amount,Col=Src,.. records each
+    ' amount posted as a row of Log: the Key columns, the amount under Amount, and each Col as Src's value (its
+    ' column, else the call's argument; 'now' the time; else the text Src), e.g. a wallet's draw on its group's pool.
     Private Sub Post(op As Operation, args As Object(), spec As String, rows As List(Of DataRow))
         For Each entry In spec.Split(";"c)
             Dim parts = entry.Split("/"c)
@@ -699,9 +704,35 @@ Public Class Engine
                         If Not (col.StartsWith("+") OrElse col.StartsWith("-")) OrElse Not target.Columns.Contains(col.Substring(1)) Then Continue For
                         Dim stored = t(col.Substring(1))
                         t(col.Substring(1)) = If(stored Is DBNull.Value, 0D, System.Convert.ToDecimal(stored)) + If(col(0) = "+"c, 1D, -1D) * System.Convert.ToDecimal(values(i))
+                        If parts.Length > 2 Then PostLog(op, args, parts(2), r, links, values, values(i))
                     Next
                 Next
             Next
+        Next
+    End Sub
+
+    ' A posted amount recorded as a row of the post's Log (see Post).
+    Private Sub PostLog(op As Operation, args As Object(), spec As String, r As DataRow, links As List(Of String()), values As List(Of Object), amount As Object)
+        Dim parts = spec.Split(":"c)
+        Dim table = EnsureTable(parts(0).Trim())
+        Dim cells As New List(Of KeyValuePair(Of String, Object))
+        For i As Integer = 0 To links.Count - 1
+            If Not (links(i)(1).StartsWith("+") OrElse links(i)(1).StartsWith("-")) Then cells.Add(New KeyValuePair(Of String, Object)(links(i)(1), values(i)))
+        Next
+        For Each pair In parts(1).Split(","c)
+            Dim kv = pair.Split("="c)
+            If kv.Length = 1 Then
+                cells.Add(New KeyValuePair(Of String, Object)(kv(0).Trim(), amount))
+            Else
+                cells.Add(New KeyValuePair(Of String, Object)(kv(0).Trim(), If(kv(1) = "now", CObj(Date.Now), If(ValueOf(kv(1).Trim(), r, op, args), kv(1).Trim()))))
+            End If
+        Next
+        For Each c In cells
+            If Not table.Columns.Contains(c.Key) Then table.Columns.Add(c.Key, c.Value.GetType())
+        Next
+        Dim row = AddRow(table)
+        For Each c In cells
+            row(c.Key) = c.Value
         Next
     End Sub
 
