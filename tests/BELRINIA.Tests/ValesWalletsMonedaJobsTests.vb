@@ -1,0 +1,104 @@
+Imports System.Globalization
+Imports BELRINIA
+
+' A voucher the program issues, reconciled and closed; a wallet group's history after its wallets' top-ups; a wallet
+' in bolívares in its history and the transactions listing, each run through its forms against the stand-in's seed.
+' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
+<Collection("Globales.Ws")>
+Public Class ValesWalletsMonedaJobsTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        Globales.Ws.Url = standIn.Url
+        Globales.Usuario = "1"
+        Globales.ConfigPOS.CargarParametrizacion()
+    End Sub
+
+    Private Shared Function Cerrado(Vale As String) As Object
+        Return Globales.Ws.GetValesAConciliarAll().Tables(0).Select("NroVale = '" & Vale & "'")(0)("Cerrado")
+    End Function
+
+    <Fact>
+    Public Sub ValeEmitidoSeConciliaYSeCierra()
+        Dim Vale As String
+        Using f As New Frm_Vales
+            f.Show()
+            Vale = f.Txt_codigo.Text
+            f.Cbo_NomTenedorV.SelectedIndex = 0
+            f.Cbo_moneda.SelectedIndex = 1
+            f.Txt_monto.Text = "5"
+            f.Btn_Agregar.PerformClick()
+            f.txt_cedula.Text = "11222333" : f.txt_nombre.Text = "MARIA LOPEZ" : f.txt_telefono.Text = "0412-1112233"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_RelacionVales
+            f.Show()
+            Dim Busqueda As New DataGridView With {.DataSource = Globales.Ws.GetValesAConciliarAll().Tables(0)}
+            f.Controls.Add(Busqueda)
+            f.AgregarInfoControles(Busqueda.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = Vale))
+            f.txt_rifproveedor.Text = "J-40000001" : f.txt_proveedor.Text = "FERRETERIA CENTRAL" : f.txt_factura.Text = "F-5001"
+            f.Txt_CodArticulo.Text = "A003" : f.Txt_NomArticulo.Text = "JABON DE TOCADOR" : f.Txt_Cantidad.Text = "1" : f.Txt_Precio.Text = "29,20" : f.Txt_Iva.Text = "4,67"
+            InventarioComprasJobsTests.Llamar(f, "VerificarFacturaPorAgregar", Nothing, Nothing)
+            f.Btn_Agregar.PerformClick()
+            AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_Imprimir.PerformClick(), Si:=True)
+        End Using
+        Assert.Equal(1, Globales.Ws.GetValesfacturasAll(Vale).Tables(0).Rows.Count)
+        Assert.Equal(True, Cerrado(Vale))
+    End Sub
+
+    <Fact>
+    Public Sub HistoricoDelGrupoAbreConSuSaldoAntesDeLasRecargasDeSusWallets()
+        For Each Monto In {"20", "15"}
+            Using f As New Frm_RecargaWallet
+                f.Show()
+                f.BuscarWallet("W0001")
+                f.Txt_MontoRecarga.Text = Monto
+                f.Btn_Guardar.PerformClick()
+            End Using
+        Next
+        Using f As New Frm_HistoricoTransaccionesGrupoWallets
+            f.Txt_GrpWallet.Text = "GW01"
+            f.Show()
+            Dim Usd = CultureInfo.GetCultureInfo("en-US")
+            Dim Movido = f.Grd_Wallets.Rows.Cast(Of DataGridViewRow)().Sum(Function(r) CDec(r.Cells("MontoTransaccion").Value) * If(CStr(r.Cells("Accion").Value) = "CONSUMO", -1D, 1D))
+            Assert.Equal(100D.ToString("C2", Usd), f.Txt_SaldoInicial.Text)
+            Assert.Equal((100D + Movido).ToString("C2", Usd), f.Txt_Balance.Text)
+            Assert.Equal(-35D, Movido)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WalletEnBolivaresMuestraSusMontosEnBolivares()
+        Globales.Ws.CreateUpdateGrupoWallet("GW09", "GRUPO BOLIVARES", "Bs", 0D, "1")
+        Globales.Ws.InsertRecargaGrupoWallet("GW09", 1000D, "", "1")
+        Using f As New Frm_Wallet
+            f.Show()
+            f.Txt_CodWallet.Text = "WBS01" : f.Txt_GrpWallet.Text = "GW09" : f.Cbo_Moneda.SelectedValue = "Bs"
+            f.BuscarCliente("V-10000001")
+            f.Txt_Saldo.Text = "10"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_RecargaWallet
+            f.Show()
+            f.BuscarWallet("WBS01")
+            f.Txt_MontoRecarga.Text = "100"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_HistoricoTransaccionesWallets
+            f.Txt_CodWallet.Text = "WBS01"
+            f.Show()
+            Dim Grilla = DirectCast(f.Controls.Find("Grd_Wallets", True)(0), DataGridView)
+            Assert.Equal(100D, CDec(Grilla.Rows(0).Cells("MontoTransaccion").Value))
+            Assert.Equal(10D.ToString("C2", Globales.VenezuelaFormat), f.Txt_SaldoInicial.Text)
+            Assert.Equal(110D.ToString("C2", Globales.VenezuelaFormat), f.Txt_Balance.Text)
+        End Using
+        Using f As New Frm_ListadoTransaccionesWallets
+            f.Show()
+            f.Consultar("WBS01", "", Date.Today, Date.Today, True, "TODAS")
+            Assert.Equal(100D, CDec(f.Grd_Wallets.Rows(0).Cells("MontoTransaccion").Value))
+            Assert.Equal(10D.ToString("C2", Globales.VenezuelaFormat), f.Txt_SaldoInicial.Text)
+            Assert.Equal(110D.ToString("C2", Globales.VenezuelaFormat), f.Txt_Balance.Text)
+        End Using
+    End Sub
+
+End Class
