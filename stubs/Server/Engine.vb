@@ -321,6 +321,7 @@ Public Class Engine
     ' add:Col=Val,..  (a column every row has with that value: True/False a Boolean, a number a Decimal, else text)
     ' copy:Src>Out,..  (each row's Src also as Out)
     ' except:Table/A,B  (drops the rows that a stored row of Table matches in columns A and B)
+    ' only:Table/A,B/C=V,..  (keeps only the rows that a stored row of Table whose C is V matches in columns A and B)
     ' cols:A,B,..  (only these columns, in this order, for callers that read by position)
     Private Function Apply(table As DataTable, [step] As String) As DataTable
         Dim colon = [step].IndexOf(":"c)
@@ -396,6 +397,16 @@ Public Class Engine
                 Dim cols = spec(1).Split(","c)
                 If other Is Nothing OrElse Not cols.All(Function(c) other.Columns.Contains(c)) Then Return table
                 For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) other.Rows.Cast(Of DataRow)().Any(Function(o) cols.All(Function(c) Matches(o(c), x(c), "=")))).ToList()
+                    table.Rows.Remove(r)
+                Next
+                Return table
+            Case "only"
+                Dim spec = arg.Split("/"c)
+                Dim other = Store.Tables(spec(0))
+                Dim cols = spec(1).Split(","c)
+                Dim conds = If(spec.Length > 2, spec(2).Split(","c).Select(Function(c) c.Split("="c)).ToArray(), New String()() {})
+                Dim keys = If(other Is Nothing, New List(Of DataRow), other.Rows.Cast(Of DataRow)().Where(Function(o) conds.All(Function(c) Matches(o(c(0)), c(1), "="))).ToList())
+                For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) Not keys.Any(Function(o) cols.All(Function(c) Matches(o(c), x(c), "=")))).ToList()
                     table.Rows.Remove(r)
                 Next
                 Return table

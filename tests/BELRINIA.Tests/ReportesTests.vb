@@ -22,8 +22,8 @@ Public Class ReportesTests
             Frm.Show()
             DirectCast(Frm.Controls("DateDesde"), DateTimePicker).Value = Date.Today.AddDays(-2)
             Dim Filas = Consultar(Frm, "Data_Auditoria")
-            Assert.Equal(2, Filas.Rows.Count)
-            Assert.All(Filas.Rows.Cast(Of DataRow), Sub(Fila) Assert.Equal("F00000102", Fila("NumDoc")))
+            Assert.Equal({"00000101", "00000102", "00000103", "00000201"}, Filas.Rows.Cast(Of DataRow).Select(Function(Fila) CStr(Fila("NumDoc"))).ToArray())
+            Assert.Equal(478.15D, Filas.AsEnumerable().Sum(Function(Fila) Fila.Field(Of Decimal)("Monto")))
         End Using
     End Sub
 
