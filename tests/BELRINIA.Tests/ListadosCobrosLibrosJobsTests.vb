@@ -33,14 +33,14 @@ Public Class ListadosCobrosLibrosJobsTests
         End Using
     End Sub
 
-    ' No seed sale carries a discount, so today lists none.
+    ' No seed sale carries a discount: no discounted lines on opening, no invoice today.
     <Fact>
     Public Sub FacturasConDescuentoSoloLasQueLoLlevan()
         Using f As New Frm_ListaFactDescuento
             f.Show()
+            Assert.Equal(0, f.Grd_linea.Rows.Count)
             f.Btn_Aceptar.PerformClick()
             Assert.Equal(0, f.GrdDescuento.Rows.Count)
-            Assert.Equal(0, f.Grd_linea.Rows.Count)
         End Using
     End Sub
 
