@@ -319,6 +319,8 @@ Public Class Engine
     ' join:Col=Table.Key/Src>Out,..[/C=V,..]  (each row takes Src, as Out, from the stored row of Table whose Key is its
     '                                 Col (and whose C is V); a name no stored row gives reads "", as the services' joins give it)
     ' add:Col=Val,..  (a column every row has with that value: True/False a Boolean, a number a Decimal, else text)
+    ' default:Col=Val,..  (as add:, for the rows without a value only)  each:..  (a join giving a row per match)
+    ' names:A,B,..>Out  (the names of the True ones of Boolean columns A, B, ..)
     ' copy:Src>Out,..  (each row's Src also as Out)
     ' except:Table/A,B  (drops the rows that a stored row of Table matches in columns A and B)
     ' cols:A,B,..  (only these columns, in this order, for callers that read by position)
@@ -365,7 +367,7 @@ Public Class Engine
                     Next
                 Next
                 Return table
-            Case "add"
+            Case "add", "default"
                 For Each pair In arg.Split(","c)
                     Dim kv = pair.Split("="c)
                     Dim flag As Boolean, number As Decimal
@@ -377,8 +379,46 @@ Public Class Engine
                     End If
                     If Not table.Columns.Contains(kv(0)) Then table.Columns.Add(kv(0), value.GetType())
                     For Each r As DataRow In table.Rows
-                        r(kv(0)) = value
+                        ' default: only where the row has no value (e.g. a field the screen doesn't send)
+                        If kind = "add" OrElse r(kv(0)) Is DBNull.Value Then r(kv(0)) = value
                     Next
+                Next
+                Return table
+            Case "each"
+                ' each:Col=Table.Key/Src>Out,..[/C=V,..]: as join:, but a row for each stored row of Table that
+                ' matches (a row matching none is dropped), e.g. a promotion once for each article of its group.
+                Dim spec = arg.Split("/"c)
+                Dim eq = spec(0).Split("="c)
+                Dim target = eq(1).Split("."c)
+                Dim other = Store.Tables(target(0))
+                Dim conds = If(spec.Length > 2, spec(2).Split(","c).Select(Function(c) c.Split("="c)).ToArray(), New String()() {})
+                Dim items = spec(1).Split(","c).Select(Function(i) i.Split(">"c)).Where(Function(link) other IsNot Nothing AndAlso other.Columns.Contains(link(0))).ToList()
+                Dim result = table.Clone()
+                For Each link In items
+                    If Not result.Columns.Contains(link.Last()) Then result.Columns.Add(link.Last(), other.Columns(link(0)).DataType)
+                Next
+                If other Is Nothing Then Return result
+                For Each r As DataRow In table.Rows
+                    For Each match In other.Rows.Cast(Of DataRow)().Where(Function(x) Matches(x(target(1)), r(eq(0)), "=") AndAlso conds.All(Function(c) Matches(x(c(0)), c(1), "=")))
+                        Dim row = result.NewRow()
+                        For Each c As DataColumn In table.Columns
+                            row(c.ColumnName) = r(c)
+                        Next
+                        For Each link In items
+                            row(link.Last()) = match(link(0))
+                        Next
+                        result.Rows.Add(row)
+                    Next
+                Next
+                Return result
+            Case "names"
+                ' names:A,B,..>Out: Out lists, comma-separated, the names of the Boolean columns A, B, .. that are True
+                ' (e.g. a promotion's valid days).
+                Dim io = arg.Split(">"c)
+                Dim cols = io(0).Split(","c)
+                If Not table.Columns.Contains(io(1)) Then table.Columns.Add(io(1), GetType(String))
+                For Each r As DataRow In table.Rows
+                    r(io(1)) = String.Join(",", cols.Where(Function(c) table.Columns.Contains(c) AndAlso TypeOf r(c) Is Boolean AndAlso CBool(r(c))))
                 Next
                 Return table
             Case "copy"
@@ -552,6 +592,7 @@ Public Class Engine
         Dim docCol = Opt(route, "doc")
         If docCol Is Nothing AndAlso op.ReturnType Is GetType(String()) AndAlso sourceTables.Count > 0 AndAlso sourceTables(0).Columns.Count > 0 Then docCol = sourceTables(0).Columns(0).ColumnName
         Dim docNumber As Object = Nothing
+        Dim newDoc As Boolean = False
         Dim firstKey As Object = Nothing
         Dim firstKeyCol As String = Nothing
         For t As Integer = 0 To sourceTables.Count - 1
@@ -575,8 +616,11 @@ Public Class Engine
                 For Each r As DataRow In src.Rows
                     If r.RowState = DataRowState.Deleted Then Continue For
                     Dim v = r(docCol)
-                    If v Is DBNull.Value OrElse System.Convert.ToString(v) = "" OrElse System.Convert.ToString(v) = "0" Then
+                    ' A new document's lines take its number, whatever they were sent with (e.g. the order's, in a
+                    ' receipt made from an order).
+                    If v Is DBNull.Value OrElse System.Convert.ToString(v) = "" OrElse System.Convert.ToString(v) = "0" OrElse (t > 0 AndAlso newDoc) Then
                         If docNumber Is Nothing Then docNumber = NextNumber(name, docCol)
+                        If t = 0 Then newDoc = True
                         r(docCol) = System.Convert.ChangeType(docNumber, src.Columns(docCol).DataType, Invariant)
                     End If
                 Next

@@ -1,0 +1,117 @@
+Imports BELRINIA
+
+' A saved promotion in both active-promotion listings, a receipt made from an order keeping its own lines, the
+' SAP S/4 inventory import, and a new register shown active, through their forms against the stand-in.
+<Collection("Globales.Ws")>
+Public Class PromocionesDocumentosS4CajasJobsTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        Globales.Ws.Url = standIn.Url
+        Globales.Usuario = "1"
+        Globales.ConfigPOS.CargarParametrizacion()
+    End Sub
+
+    <Fact>
+    Public Sub PromocionGuardadaSeListaEntreLasActivasYPorArticulo()
+        Dim Codigo As String
+        Using f As New Frm_Promociones
+            f.Show()
+            Codigo = f.Txt_Codigo.Text
+            f.Txt_Descripcion.Text = "PROMO LUNES" : f.Chk_lunes.Checked = True
+            f.Cbo_TipoPromo.SelectedValue = "03" : f.Txt_PorcArticuloDescuento.Text = "10"
+            f.Txt_GrupoPromo.Text = "0001" : f.Rd_IgualesDiferentes.Checked = True
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_ListadoPromocionesActivas
+            f.Show()
+            Assert.Equal({"P001", "P002", Codigo}, f.Grd_Promos.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("CodPromo").Value)).ToArray())
+            Assert.Equal("Lunes", f.Grd_Promos.Rows(2).Cells("DiasValidos").Value)
+        End Using
+        Using f As New Frm_ListadoPromocionesActivasPorArticulo
+            f.Show()
+            Assert.Equal({"P001", "P002", Codigo}, f.Grd_Promos.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("CodPromo").Value)).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EntradaDesdeOrdenGuardaSusLineasSinTocarLasDeOtraEntrada()
+        Dim Entrada1, Orden, Entrada2 As String
+        Using f As New Frm_EntradaDeMercancia
+            f.Show()
+            InventarioComprasJobsTests.Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+            InventarioComprasJobsTests.Llamar(f, "AsignarProveedor")
+            InventarioComprasJobsTests.Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+            InventarioComprasJobsTests.Llamar(f, "AsignarAlmacen")
+            f.Txt_Referencia.Text = "FAC-321"
+            InventarioComprasJobsTests.Llamar(f, "BuscarArtCodBarra", "A001")
+            f.Txt_Cantidad.Text = "4"
+            f.AgregarArticulo()
+            Entrada1 = CStr(InventarioComprasJobsTests.Llamar(f, "Guardar", False, False, False))
+        End Using
+        Using f As New Frm_OrdenCompra
+            f.Show()
+            InventarioComprasJobsTests.Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+            InventarioComprasJobsTests.Llamar(f, "AsignarProveedor")
+            InventarioComprasJobsTests.Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+            InventarioComprasJobsTests.Llamar(f, "AsignarAlmacen")
+            InventarioComprasJobsTests.Llamar(f, "BuscarArtCodBarra", "A003")
+            f.Txt_Cantidad.Text = "2"
+            InventarioComprasJobsTests.Llamar(f, "AgregarArticulo")
+            Orden = CStr(InventarioComprasJobsTests.Llamar(f, "Guardar"))
+        End Using
+        Using f As New Frm_EntradaDeMercancia
+            f.Show()
+            InventarioComprasJobsTests.Fijar(f, "ds_Orden", Globales.Ws.GetEntradaFromOrdenById(Orden))
+            InventarioComprasJobsTests.Llamar(f, "AsignarOrden")
+            f.Txt_Referencia.Text = "FAC-322"
+            Entrada2 = CStr(InventarioComprasJobsTests.Llamar(f, "Guardar", False, True, False))
+        End Using
+        Dim Articulos = Function(Lineas As DataTable) Lineas.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("CodArticulo"))).ToArray()
+        Assert.Equal({"A001"}, Articulos(Globales.Ws.GetEntradaById(Entrada1).Tables("LINE")))
+        Assert.Equal({"A003"}, Articulos(Globales.Ws.GetEntradaById(Entrada2).Tables("LINE")))
+        Assert.Equal({"A003"}, Articulos(Globales.Ws.GetOrdenById(Orden).Tables("LINE")))
+    End Sub
+
+    <Fact>
+    Public Sub ImportacionSapS4TerminaConExito()
+        Dim f As New Frm_BajardelErpSelectSAP_S4
+        f.Show()
+        Dim Mostrados = AutorizacionCargasJobsTests.Mensajes(
+            Sub()
+                f.Btn_Guardar.PerformClick()
+                Dim limite = Date.Now.AddSeconds(20)
+                While Not f.IsDisposed AndAlso f.Visible AndAlso Date.Now < limite
+                    Application.DoEvents()
+                End While
+            End Sub)
+        If Not f.IsDisposed Then f.Close()
+        Assert.Equal({"Información"}, Mostrados)
+    End Sub
+
+    <Fact>
+    Public Sub CajaNuevaSeBuscaActiva()
+        ' The register's search picks into the form's default instance, as the program opens them.
+        Dim f = BELRINIA.My.MyProject.Forms.Frm_Caja
+        Try
+            f.Show()
+            Dim Codigo = f.Txt_CodCaja.Text
+            f.Txt_NomCaja.Text = "CAJA TRES" : f.Txt_Departamento.Text = "VIVERES" : f.Txt_SerieSap.Text = "10"
+            f.Cbo_impresora.SelectedIndex = 0 : f.cbo_submodeloImpresora.SelectedIndex = 0 : f.Cbo_Puerto.SelectedIndex = 0
+            f.txt_serial.Text = "ZPA0000003" : f.Txt_ImpresoraRecibos.Text = "RECIBOS"
+            f.cbo_factura.Text = "NO" : f.cbo_fecha.Text = "NO" : f.cbo_vendedor.Text = "NO"
+            For Each Numero In {f.Txt_CorteZ, f.Txt_CierreX, f.Txt_NumInicialFact, f.Txt_NumActualFact, f.Txt_NumFinalFact, f.Txt_NroInicialNC, f.Txt_NroActualNC, f.Txt_NroFinalNC, f.Txt_NroInicialND, f.Txt_NroActualND, f.Txt_NroFinalND}
+                Numero.Text = "00000001"
+            Next
+            f.Btn_Guardar.PerformClick()
+            f.Btn_BusCaja.PerformClick()
+            Using Busqueda = Application.OpenForms.OfType(Of Frm_Busqueda)().Single()
+                Dim Fila = Busqueda.Grd_Busqueda.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("CodCaja").Value) = Codigo)
+                Assert.True(CBool(Fila.Cells("Activa").Value))
+            End Using
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+End Class
