@@ -478,6 +478,7 @@ Public Class Frm_ClienteDirecciones
         Cbo_Pais.SelectedIndex = -1
         Cbo_Estado.SelectedIndex = -1
         Cbo_Prefijo.SelectedIndex = -1
+        Cbo_Prefijo.Enabled = True
 
         DTP_FechaNacimiento.Value = Date.Today
 

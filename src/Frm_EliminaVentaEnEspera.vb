@@ -84,7 +84,7 @@ Public Class Frm_EliminaVentaEnEspera
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
         ' Tables are already cleared when this check exits.
-        If fecha1 > fecha2 Then
+        If fecha1.Date > fecha2.Date Then
 
             MsgBox("La fecha inicial no puede ser mayor a la fecha final", MsgBoxStyle.Critical)
             Exit Sub

@@ -201,7 +201,7 @@ Public Class Frm_Empresa
                 ' ConfigEmpresa.Compañia.
                 ConfigEmpresa.CargarEmpresa()
                 Principal.CargarInicioBackOffice()
-                Principal.Text = "PUNTO DE VENTA PARA SAP B1 (BACKOFFICE) - " & ConfigEmpresa.Compañia & " - Versión: " & Login_Login1.lbl_Version.Tag
+                Principal.Text = "PUNTO DE VENTA PARA SAP B1 (BACKOFFICE) - " & ConfigEmpresa.Compañia & " - " & Login_Login1.lbl_Version.Text
 
                 Me.Close()
             Else
