@@ -17,7 +17,7 @@ Public Class MendsFechaRifVersionJobsTests
         Using f As New Frm_EliminaVentaEnEspera
             f.Show()
             f.DateHasta.Value = Date.Today
-            f.Btn_Aceptar.PerformClick()
+            Assert.Empty(AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_Aceptar.PerformClick()))
             Assert.Equal({"E0001", "E0002"}, f.Grd_Facturas.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("NumFactura").Value)).ToArray())
         End Using
     End Sub
