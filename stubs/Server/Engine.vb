@@ -329,6 +329,15 @@ Public Class Engine
         Select Case kind
             Case "where"
                 For Each cond In arg.Split(","c)
+                    ' Col<Val keeps the rows whose Col is below Val (e.g. the stock under zero).
+                    If cond.Contains("<") Then
+                        Dim lt = cond.Split("<"c)
+                        Dim below = table.Columns(lt(0))
+                        For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) Not Matches(x(below), lt(1), "<")).ToList()
+                            table.Rows.Remove(r)
+                        Next
+                        Continue For
+                    End If
                     Dim kv = cond.Split("="c)
                     ' Col!=Val keeps the rows whose Col is not Val (e.g. without a master's blank starting row).
                     Dim differs = kv(0).EndsWith("!")

@@ -33,7 +33,7 @@ Public Class ReportesTests
             Frm.Show()
             Frm.Controls("Txt_CodArticulo").Text = "A001"
             Dim Filas = Consultar(Frm, "Data_Auditoria")
-            Assert.Equal(165D, Filas.AsEnumerable().Sum(Function(Fila) Fila.Field(Of Decimal)("Existencia")))
+            Assert.Equal(150D, Filas.AsEnumerable().Sum(Function(Fila) Fila.Field(Of Decimal)("Existencia")))
         End Using
     End Sub
 
