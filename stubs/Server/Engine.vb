@@ -287,6 +287,8 @@ Public Class Engine
             For Each s In steps.Skip(1).Where(Function(x) Not x.Trim().StartsWith("map:"))
                 If s.Trim().StartsWith("opening:") Then
                     table = Opening(table, s.Trim().Substring(8), op, args, route, tableMap)
+                ElseIf s.Trim().StartsWith("rank:") Then
+                    table = Rank(table, s.Trim().Substring(5), op, args)
                 ElseIf s.Trim() = "filter" Then
                     Dim keep = Filter(table, op, args, route, tableMap)
                     For Each r In table.Rows.Cast(Of DataRow)().Except(keep).ToList()
@@ -325,6 +327,7 @@ Public Class Engine
     ' except:Table/A,B  (drops the rows that a stored row of Table matches in columns A and B)
     ' only:Table/A,B/C=V,..  (keeps only the rows that a stored row of Table whose C is V matches in columns A and B)
     ' cols:A,B,..  (only these columns, in this order, for callers that read by position)
+    ' times:A*B>Out,..  (A times B)  days:Col>Out  (the days from Col to today)
     Private Function Apply(table As DataTable, [step] As String) As DataTable
         Dim colon = [step].IndexOf(":"c)
         Dim kind = [step].Substring(0, colon)
@@ -358,8 +361,9 @@ Public Class Engine
                     Dim src = io(0), out = io(io.Length - 1)
                     If Not table.Columns.Contains(out) Then table.Columns.Add(out, If(other IsNot Nothing AndAlso other.Columns.Contains(src), other.Columns(src).DataType, GetType(String)))
                     For Each r As DataRow In table.Rows
-                        Dim local = r(eq(0))
-                        Dim match = If(other Is Nothing OrElse Not other.Columns.Contains(src), Nothing, other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Matches(x(target(1)), local, "=") AndAlso conds.All(Function(c) Matches(x(c(0)), c(1), "="))))
+                        ' A+B=Table.K+L: a row of Table whose K is the row's A and whose L its B (e.g. an article in a warehouse)
+                        Dim mine = eq(0).Split("+"c), theirs = target(1).Split("+"c)
+                        Dim match = If(other Is Nothing OrElse Not other.Columns.Contains(src), Nothing, other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Enumerable.Range(0, mine.Length).All(Function(k) Matches(x(theirs(k)), r(mine(k)), "=")) AndAlso conds.All(Function(c) Matches(x(c(0)), c(1), "="))))
                         If match IsNot Nothing Then
                             r(out) = match(src)
                         ElseIf r(out) Is DBNull.Value AndAlso table.Columns(out).DataType Is GetType(String) Then
@@ -453,6 +457,25 @@ Public Class Engine
                     table.Rows.Remove(r)
                 Next
                 Return table
+            Case "times"
+                ' times:A*B>Out,..: each row's Out is its A times its B (e.g. a quantity at its unit cost)
+                For Each pair In arg.Split(","c)
+                    Dim io = pair.Split(">"c)
+                    Dim f = io(0).Split("*"c)
+                    If Not table.Columns.Contains(io(1)) Then table.Columns.Add(io(1), GetType(Decimal))
+                    For Each r As DataRow In table.Rows
+                        If r(f(0)) IsNot DBNull.Value AndAlso r(f(1)) IsNot DBNull.Value Then r(io(1)) = System.Convert.ToDecimal(r(f(0))) * System.Convert.ToDecimal(r(f(1)))
+                    Next
+                Next
+                Return table
+            Case "days"
+                ' days:Col>Out: the whole days from the row's Col to today (e.g. since an article's last purchase)
+                Dim io = arg.Split(">"c)
+                If Not table.Columns.Contains(io(1)) Then table.Columns.Add(io(1), GetType(Decimal))
+                For Each r As DataRow In table.Rows
+                    If TypeOf r(io(0)) Is Date Then r(io(1)) = CDec((Date.Today - CDate(r(io(0))).Date).Days)
+                Next
+                Return table
             Case "cols"
                 Dim keep = arg.Split(","c)
                 Dim shaped As New DataTable(table.TableName)
@@ -490,10 +513,38 @@ Public Class Engine
         If Not table.Columns.Contains(io(1)) Then table.Columns.Add(io(1), GetType(Decimal))
         Dim rows = If(moves Is Nothing, New List(Of DataRow), Filter(moves, op, args, route, map))
         For Each r As DataRow In table.Rows
-            Dim moved = rows.Where(Function(m) keys.All(Function(k) Matches(m(k), r(k), "="))).Sum(Function(m) If(m(source(1)) Is DBNull.Value, 0D, System.Convert.ToDecimal(m(source(1)))) * If(negCol IsNot Nothing AndAlso negatives.Contains(System.Convert.ToString(m(negCol)).Trim(), StringComparer.OrdinalIgnoreCase), -1D, 1D))
+            Dim moved = rows.Where(Function(m) keys.All(Function(k) KeyMatches(m, r, k))).Sum(Function(m) If(m(source(1)) Is DBNull.Value, 0D, System.Convert.ToDecimal(m(source(1)))) * If(negCol IsNot Nothing AndAlso negatives.Contains(System.Convert.ToString(m(negCol)).Trim(), StringComparer.OrdinalIgnoreCase), -1D, 1D))
             r(io(1)) = If(r(io(0)) Is DBNull.Value, 0D, System.Convert.ToDecimal(r(io(0)))) - moved
         Next
         Return table
+    End Function
+
+    ' An opening's key: K, the movement's K equal to the row's; A>=B (>, <, <=), the movement's A against the row's B,
+    ' dates to the minute (e.g. DocDate>=DocDate: the movements from the row's own day on, or from its own sale on).
+    Private Shared Function KeyMatches(m As DataRow, r As DataRow, key As String) As Boolean
+        Dim k = Regex.Match(key, "^(.+?)(>=|<=|>|<)(.+)$")
+        If Not k.Success Then Return Matches(m(key), r(key), "=")
+        Dim a = m(k.Groups(1).Value), b = r(k.Groups(3).Value), cmp = k.Groups(2).Value
+        If Not (TypeOf a Is Date AndAlso TypeOf b Is Date) Then Return Matches(a, b, cmp)
+        Dim c = CDate(a).CompareTo(CDate(b))
+        Return If(cmp = ">=", c >= 0, If(cmp = ">", c > 0, If(cmp = "<", c < 0, c <= 0)))
+    End Function
+
+    ' rank:Col/Param=Val/Count  the rows by Col, most first (least first when the call's Param is Val), the first Count
+    ' of them when the call's Count argument is a number (e.g. a top of sales, TODOS: all).
+    Private Shared Function Rank(table As DataTable, spec As String, op As Operation, args As Object()) As DataTable
+        Dim parts = spec.Split("/"c)
+        Dim arg = Function(name As String) Enumerable.Range(0, op.Parameters.Length).Where(Function(i) String.Equals(op.Parameters(i).Name, name, StringComparison.OrdinalIgnoreCase)).Select(Function(i) System.Convert.ToString(args(i), Invariant)).FirstOrDefault()
+        Dim least = parts.Length > 1 AndAlso String.Equals(arg(parts(1).Split("="c)(0)), parts(1).Split("="c)(1), StringComparison.OrdinalIgnoreCase)
+        Dim n As Integer
+        Dim count = If(parts.Length > 2 AndAlso Integer.TryParse(arg(parts(2)), n), n, Integer.MaxValue)
+        Dim key = Function(r As DataRow) If(r(parts(0)) Is DBNull.Value, 0D, System.Convert.ToDecimal(r(parts(0))))
+        Dim rows = table.Rows.Cast(Of DataRow)()
+        Dim result = table.Clone()
+        For Each r In If(least, rows.OrderBy(key), rows.OrderByDescending(key)).Take(count).ToList()
+            result.ImportRow(r)
+        Next
+        Return result
     End Function
 
     ' group/sum/count/avg/first steps written together, e.g. "group:NomCaja/sum:Total,TotalUsd" (first: the group's first row's)
