@@ -54,13 +54,13 @@ Public Class ListadosExistenciasPreciosJobsTests
     End Sub
 
     <Fact>
-    Public Sub InsuficienciasDeHoyConSuResumenPorArticulo()
+    Public Sub InsuficienciasSoloLasVentasQueDejaronElStockBajoCero()
+        ' today's sales all had the stock (A001 126 before 00000103's 6), so none is short and the summary is empty
         Using f As New Frm_Insuficiencia
             f.Show()
             f.Btn_Aceptar.PerformClick()
-            Assert.Equal({"00000103", "00000201"}, f.gridListadoInsuficiencias.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("NumDoc").Value)).ToArray())
-            Dim Resumen = CType(f.gridListadoInsuficiencias.DataSource, DataTable).DataSet.Tables(0)
-            Assert.Equal({"A001:6", "A003:2"}, Resumen.AsEnumerable().Select(Function(r) r("CodArticulo") & ":" & CDec(r("Cantidad"))).ToArray())
+            Assert.Equal(0, f.gridListadoInsuficiencias.Rows.Count)
+            Assert.Equal(0, CType(f.gridListadoInsuficiencias.DataSource, DataTable).DataSet.Tables(0).Rows.Count)
         End Using
     End Sub
 
