@@ -842,13 +842,7 @@ Public Class Engine
                 cells.Add(New KeyValuePair(Of String, Object)(kv(0).Trim(), If(kv(1) = "now", CObj(Date.Now), If(ValueOf(kv(1).Trim(), r, op, args), kv(1).Trim()))))
             End If
         Next
-        For Each c In cells
-            If Not table.Columns.Contains(c.Key) Then table.Columns.Add(c.Key, c.Value.GetType())
-        Next
-        Dim row = AddRow(table)
-        For Each c In cells
-            row(c.Key) = c.Value
-        Next
+        AddValues(table, cells)
     End Sub
 
     ' log=Table/Col=Val,..: the write is also recorded as a new row of Table: the call's arguments under their
@@ -867,6 +861,11 @@ Public Class Engine
                 values.Add(New KeyValuePair(Of String, Object)(kv(0), If(kv(1) = "now", CObj(Date.Now), kv(1))))
             Next
         End If
+        AddValues(table, values)
+    End Sub
+
+    ' A new row of the table with these values, adding the columns it lacks.
+    Private Sub AddValues(table As DataTable, values As List(Of KeyValuePair(Of String, Object)))
         For Each v In values
             If Not table.Columns.Contains(v.Key) Then table.Columns.Add(v.Key, v.Value.GetType())
         Next

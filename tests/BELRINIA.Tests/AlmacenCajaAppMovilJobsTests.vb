@@ -25,10 +25,7 @@ Public Class AlmacenCajaAppMovilJobsTests
         Dim Num As String
         Using f As New Frm_EntradaDeMercancia
             f.Show()
-            InventarioComprasJobsTests.Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-            InventarioComprasJobsTests.Llamar(f, "AsignarProveedor")
-            InventarioComprasJobsTests.Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("03"))
-            InventarioComprasJobsTests.Llamar(f, "AsignarAlmacen")
+            InventarioComprasJobsTests.Asignar(f, "P001", "03")
             f.Txt_Referencia.Text = "FAC-903"
             InventarioComprasJobsTests.Llamar(f, "BuscarArtCodBarra", "A001")
             f.Txt_Cantidad.Text = "5"

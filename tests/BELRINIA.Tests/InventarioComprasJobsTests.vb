@@ -21,6 +21,14 @@ Public Class InventarioComprasJobsTests
         Obj.GetType().GetField(Nombre, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(Obj, Valor)
     End Sub
 
+    ' Gives a purchasing document form its supplier and warehouse, as its pickers do.
+    Friend Shared Sub Asignar(f As Form, Proveedor As String, Almacen As String)
+        Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo(Proveedor))
+        Llamar(f, "AsignarProveedor")
+        Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo(Almacen))
+        Llamar(f, "AsignarAlmacen")
+    End Sub
+
     ' Calls the form's method; a message box it opens is closed (the text it showed is not needed).
     Friend Shared Function Llamar(Obj As Form, Nombre As String, ParamArray Args As Object()) As Object
         Dim Cierra As New Timer With {.Interval = 100}
@@ -61,10 +69,7 @@ Public Class InventarioComprasJobsTests
         Dim Num As String
         Using f As New Frm_OrdenCompra
             f.Show()
-            Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-            Llamar(f, "AsignarProveedor")
-            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
-            Llamar(f, "AsignarAlmacen")
+            Asignar(f, "P001", "01")
             Llamar(f, "BuscarArtCodBarra", "A002")
             f.Txt_Cantidad.Text = "10"
             Llamar(f, "AgregarArticulo")
@@ -138,10 +143,7 @@ Public Class InventarioComprasJobsTests
         For Vez As Integer = 1 To 2
             Using f As New Frm_EntradaDeMercancia
                 f.Show()
-                Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-                Llamar(f, "AsignarProveedor")
-                Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
-                Llamar(f, "AsignarAlmacen")
+                Asignar(f, "P001", "01")
                 f.Txt_Referencia.Text = "FAC-778"
                 Llamar(f, "BuscarArtCodBarra", "A001")
                 f.Txt_Cantidad.Text = "12"
@@ -338,10 +340,7 @@ Public Class InventarioComprasJobsTests
         Dim Num As String
         Using f As New Frm_OrdenCompra
             f.Show()
-            Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo("P002"))
-            Llamar(f, "AsignarProveedor")
-            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
-            Llamar(f, "AsignarAlmacen")
+            Asignar(f, "P002", "01")
             Llamar(f, "BuscarArtCodBarra", "A004")
             f.Txt_Cantidad.Text = "7"
             Llamar(f, "AgregarArticulo")

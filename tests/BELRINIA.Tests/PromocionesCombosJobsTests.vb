@@ -13,17 +13,21 @@ Public Class PromocionesCombosJobsTests
         Globales.ConfigPOS.CargarParametrizacion()
     End Sub
 
-    <Fact>
-    Public Sub PromocionGuardadaSeRecargaConSuTipoYSuGrupo()
-        Dim Codigo As String
+    ' Saves a Monday promotion of 10 % on group 0001 through its form and gives its code.
+    Friend Shared Function GuardarPromocion(Descripcion As String) As String
         Using f As New Frm_Promociones
             f.Show()
-            Codigo = f.Txt_Codigo.Text
-            f.Txt_Descripcion.Text = "PROMO PRUEBA" : f.Chk_lunes.Checked = True
+            GuardarPromocion = f.Txt_Codigo.Text
+            f.Txt_Descripcion.Text = Descripcion : f.Chk_lunes.Checked = True
             f.Cbo_TipoPromo.SelectedValue = "03" : f.Txt_PorcArticuloDescuento.Text = "10"
             f.Txt_GrupoPromo.Text = "0001" : f.Rd_IgualesDiferentes.Checked = True
             f.Btn_Guardar.PerformClick()
         End Using
+    End Function
+
+    <Fact>
+    Public Sub PromocionGuardadaSeRecargaConSuTipoYSuGrupo()
+        Dim Codigo = GuardarPromocion("PROMO PRUEBA")
         Using f As New Frm_Promociones
             f.Show()
             f.BuscarPromocion(Codigo)

@@ -14,15 +14,7 @@ Public Class PromocionesDocumentosS4CajasJobsTests
 
     <Fact>
     Public Sub PromocionGuardadaSeListaEntreLasActivasYPorArticulo()
-        Dim Codigo As String
-        Using f As New Frm_Promociones
-            f.Show()
-            Codigo = f.Txt_Codigo.Text
-            f.Txt_Descripcion.Text = "PROMO LUNES" : f.Chk_lunes.Checked = True
-            f.Cbo_TipoPromo.SelectedValue = "03" : f.Txt_PorcArticuloDescuento.Text = "10"
-            f.Txt_GrupoPromo.Text = "0001" : f.Rd_IgualesDiferentes.Checked = True
-            f.Btn_Guardar.PerformClick()
-        End Using
+        Dim Codigo = PromocionesCombosJobsTests.GuardarPromocion("PROMO LUNES")
         Using f As New Frm_ListadoPromocionesActivas
             f.Show()
             Assert.Equal({"P001", "P002", Codigo}, f.Grd_Promos.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("CodPromo").Value)).ToArray())
@@ -39,10 +31,7 @@ Public Class PromocionesDocumentosS4CajasJobsTests
         Dim Entrada1, Orden, Entrada2 As String
         Using f As New Frm_EntradaDeMercancia
             f.Show()
-            InventarioComprasJobsTests.Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-            InventarioComprasJobsTests.Llamar(f, "AsignarProveedor")
-            InventarioComprasJobsTests.Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
-            InventarioComprasJobsTests.Llamar(f, "AsignarAlmacen")
+            InventarioComprasJobsTests.Asignar(f, "P001", "01")
             f.Txt_Referencia.Text = "FAC-321"
             InventarioComprasJobsTests.Llamar(f, "BuscarArtCodBarra", "A001")
             f.Txt_Cantidad.Text = "4"
@@ -51,10 +40,7 @@ Public Class PromocionesDocumentosS4CajasJobsTests
         End Using
         Using f As New Frm_OrdenCompra
             f.Show()
-            InventarioComprasJobsTests.Fijar(f, "ds_Proveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-            InventarioComprasJobsTests.Llamar(f, "AsignarProveedor")
-            InventarioComprasJobsTests.Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
-            InventarioComprasJobsTests.Llamar(f, "AsignarAlmacen")
+            InventarioComprasJobsTests.Asignar(f, "P001", "01")
             InventarioComprasJobsTests.Llamar(f, "BuscarArtCodBarra", "A003")
             f.Txt_Cantidad.Text = "2"
             InventarioComprasJobsTests.Llamar(f, "AgregarArticulo")
