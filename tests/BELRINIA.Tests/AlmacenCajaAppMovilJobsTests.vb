@@ -22,16 +22,7 @@ Public Class AlmacenCajaAppMovilJobsTests
 
     <Fact>
     Public Sub EntradaEnElAlmacenDeUbicacionesGuardaSuUbicacion()
-        Dim Num As String
-        Using f As New Frm_EntradaDeMercancia
-            f.Show()
-            InventarioComprasJobsTests.Asignar(f, "P001", "03")
-            f.Txt_Referencia.Text = "FAC-903"
-            InventarioComprasJobsTests.Llamar(f, "BuscarArtCodBarra", "A001")
-            f.Txt_Cantidad.Text = "5"
-            f.AgregarArticulo()
-            Num = CStr(InventarioComprasJobsTests.Llamar(f, "Guardar", False, False, False))
-        End Using
+        Dim Num = InventarioComprasJobsTests.GuardarEntrada("03", "FAC-903", "5")
         Assert.Equal("03-A1", Globales.Ws.GetEntradaById(Num).Tables("UBICACIONES").Rows(0)("CodUbicacion"))
     End Sub
 

@@ -29,6 +29,19 @@ Public Class InventarioComprasJobsTests
         Llamar(f, "AsignarAlmacen")
     End Sub
 
+    ' Saves a goods receipt of A001 from supplier P001 into the warehouse through its form and gives its number.
+    Friend Shared Function GuardarEntrada(Almacen As String, Referencia As String, Cantidad As String) As String
+        Using f As New Frm_EntradaDeMercancia
+            f.Show()
+            Asignar(f, "P001", Almacen)
+            f.Txt_Referencia.Text = Referencia
+            Llamar(f, "BuscarArtCodBarra", "A001")
+            f.Txt_Cantidad.Text = Cantidad
+            f.AgregarArticulo()
+            Return CStr(Llamar(f, "Guardar", False, False, False))
+        End Using
+    End Function
+
     ' Calls the form's method; a message box it opens is closed (the text it showed is not needed).
     Friend Shared Function Llamar(Obj As Form, Nombre As String, ParamArray Args As Object()) As Object
         Dim Cierra As New Timer With {.Interval = 100}

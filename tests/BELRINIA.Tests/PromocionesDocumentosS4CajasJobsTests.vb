@@ -29,15 +29,7 @@ Public Class PromocionesDocumentosS4CajasJobsTests
     <Fact>
     Public Sub EntradaDesdeOrdenGuardaSusLineasSinTocarLasDeOtraEntrada()
         Dim Entrada1, Orden, Entrada2 As String
-        Using f As New Frm_EntradaDeMercancia
-            f.Show()
-            InventarioComprasJobsTests.Asignar(f, "P001", "01")
-            f.Txt_Referencia.Text = "FAC-321"
-            InventarioComprasJobsTests.Llamar(f, "BuscarArtCodBarra", "A001")
-            f.Txt_Cantidad.Text = "4"
-            f.AgregarArticulo()
-            Entrada1 = CStr(InventarioComprasJobsTests.Llamar(f, "Guardar", False, False, False))
-        End Using
+        Entrada1 = InventarioComprasJobsTests.GuardarEntrada("01", "FAC-321", "4")
         Using f As New Frm_OrdenCompra
             f.Show()
             InventarioComprasJobsTests.Asignar(f, "P001", "01")
