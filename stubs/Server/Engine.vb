@@ -699,6 +699,8 @@ Public Class Engine
                     End If
                 Next
             End If
+            ' number=Col: each row sent without a Col gets its own number in the table it is stored in.
+            If Opt(route, "number") IsNot Nothing AndAlso src.Columns.Contains(Opt(route, "number")) Then Number(src, table, Opt(route, "number"))
             If src.Columns.Count = 0 Then Continue For
             Dim key = src.Columns(0).ColumnName
             ' key=* : every column is the key (a row is new unless the same row is stored).
@@ -917,6 +919,20 @@ Public Class Engine
         Next
         Return (max + 1).ToString(New String("0"c, Math.Max(width, 1)))
     End Function
+
+    ' number=Col: a save's rows sent without a Col (empty or 0) numbered one each after the largest stored or sent.
+    Private Shared Sub Number(src As DataTable, table As DataTable, col As String)
+        Dim live = src.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
+        Dim max As Long = 0
+        For Each v In live.Select(Function(r) r(col)).Concat(If(table.Columns.Contains(col), table.Rows.Cast(Of DataRow)().Select(Function(r) r(col)), Enumerable.Empty(Of Object)()))
+            Dim n As Long
+            If Long.TryParse(System.Convert.ToString(v, Invariant), n) AndAlso n > max Then max = n
+        Next
+        For Each r In live.Where(Function(x) System.Convert.ToString(x(col), Invariant) = "" OrElse System.Convert.ToString(x(col), Invariant) = "0")
+            max += 1
+            r(col) = System.Convert.ChangeType(max, src.Columns(col).DataType, Invariant)
+        Next
+    End Sub
 
     ' A write's answer as its callers test it: the route's ok= value ("#" = the stored key), else "0" for a String,
     ' {key, key} for a String() (callers test IsNumeric(x(0)) and show x(1), the document number), True for a Boolean.
