@@ -529,11 +529,15 @@ Public Class Engine
     End Function
 
     ' An opening's key: K, the movement's K equal to the row's; A>=B (>, <, <=), the movement's A against the row's B,
-    ' dates to the minute (e.g. DocDate>=DocDate: the movements from the row's own day on, or from its own sale on).
+    ' dates to the minute (e.g. DocDate>=DocDate: the movements from the row's own day on, or from its own sale on);
+    ' A+T: the movement's day A at its time of day T (e.g. DocDate+Hora, a stock movement's moment).
     Private Shared Function KeyMatches(m As DataRow, r As DataRow, key As String) As Boolean
         Dim k = Regex.Match(key, "^(.+?)(>=|<=|>|<)(.+)$")
         If Not k.Success Then Return Matches(m(key), r(key), "=")
-        Dim a = m(k.Groups(1).Value), b = r(k.Groups(3).Value), cmp = k.Groups(2).Value
+        Dim at = k.Groups(1).Value.Split("+"c)
+        Dim a = m(at(0)), b = r(k.Groups(3).Value), cmp = k.Groups(2).Value
+        Dim t As TimeSpan
+        If at.Length > 1 AndAlso TypeOf a Is Date AndAlso TimeSpan.TryParse(System.Convert.ToString(m(at(1)), Invariant), t) Then a = CDate(a).Date.Add(t)
         If Not (TypeOf a Is Date AndAlso TypeOf b Is Date) Then Return Matches(a, b, cmp)
         Dim c = CDate(a).CompareTo(CDate(b))
         Return If(cmp = ">=", c >= 0, If(cmp = ">", c > 0, If(cmp = "<", c < 0, c <= 0)))

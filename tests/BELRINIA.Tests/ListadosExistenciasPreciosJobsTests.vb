@@ -55,12 +55,13 @@ Public Class ListadosExistenciasPreciosJobsTests
 
     <Fact>
     Public Sub InsuficienciasSoloLasVentasQueDejaronElStockBajoCero()
-        ' today's sales all had the stock (A001 126 before 00000103's 6), so none is short and the summary is empty
+        ' of today's sales only 00000201 ran short: A003 1 -> -1 before transfer 3 brought 61 at 13:30 (A001 had 126 before 00000103's 6)
         Using f As New Frm_Insuficiencia
             f.Show()
             f.Btn_Aceptar.PerformClick()
-            Assert.Equal(0, f.gridListadoInsuficiencias.Rows.Count)
-            Assert.Equal(0, CType(f.gridListadoInsuficiencias.DataSource, DataTable).DataSet.Tables(0).Rows.Count)
+            Assert.Equal({"00000201:A003:1:2:-1"}, f.gridListadoInsuficiencias.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(":", r.Cells("NumDoc").Value, r.Cells("CodArticulo").Value, CDec(r.Cells("ExistenciaAnterior").Value), CDec(r.Cells("Cantidad").Value), CDec(r.Cells("InventarioNegativo").Value))).ToArray())
+            Dim Resumen = CType(f.gridListadoInsuficiencias.DataSource, DataTable).DataSet.Tables(0)
+            Assert.Equal({"A003:2:-1"}, Resumen.AsEnumerable().Select(Function(r) r("CodArticulo") & ":" & CDec(r("Cantidad")) & ":" & CDec(r("InventarioNegativo"))).ToArray())
         End Using
     End Sub
 

@@ -25,15 +25,15 @@ Public Class ListadosInventarioComprasJobsTests
     End Function
 
     ' Each article's day opens at the stock less that day's and later movements and closes after the day's:
-    ' yesterday A001's 25 bought (FP-2001) and A004's sale, today A001's 7, A002's 1 and A003's 2 sold; warehouse
-    ' 03 moved nothing.
+    ' yesterday A001's 25 bought (FP-2001) and A004's sale, today A001's 7, A002's 1 and A003's 2 sold and A003's 61
+    ' received (transfer 3); warehouse 03 moved nothing.
     <Fact>
     Public Sub LibroDeInventarioVaDeLaExistenciaInicialALaFinalDeCadaDia()
         Using f As New Frm_LibroDeInventario
             f.Show()
             f.DateDesde.Value = Date.Today.AddDays(-1)
             Aceptar(f.Btn_Aceptar)
-            Assert.Equal({"A001:102:25:0:127", "A004:41:0:1:40", "A001:127:0:7:120", "A002:81:0:1:80", "A003:62:0:2:60"}, Movimientos(f.Data_Auditoria))
+            Assert.Equal({"A001:102:25:0:127", "A004:41:0:1:40", "A001:127:0:7:120", "A002:81:0:1:80", "A003:1:61:2:60"}, Movimientos(f.Data_Auditoria))
             Assert.Equal(3504D, CDec(f.Data_Auditoria.Rows(2).Cells("CostoTotal_Fin").Value))
             f.Cmb_Alm.SelectedValue = "03"
             Aceptar(f.Btn_Aceptar)
@@ -49,7 +49,7 @@ Public Class ListadosInventarioComprasJobsTests
             f.Show()
             f.DateDesde.Value = Date.Today.AddDays(-2)
             Aceptar(f.Btn_Aceptar)
-            Assert.Equal({"A001:102:25:0:127", "A004:41:0:1:40", "A001:127:0:7:120", "A002:81:0:1:80", "A003:62:0:2:60"}, Movimientos(f.Data_Auditoria))
+            Assert.Equal({"A001:102:25:0:127", "A004:41:0:1:40", "A001:127:0:7:120", "A002:81:0:1:80", "A003:1:61:2:60"}, Movimientos(f.Data_Auditoria))
         End Using
     End Sub
 

@@ -13,7 +13,7 @@ Public Class ListadosStockFiltrosJobsTests
     End Sub
 
     <Fact>
-    Public Sub DocumentosDeStockDeHoySonLasVentasDeHoy()
+    Public Sub DocumentosDeStockDeHoySonLasVentasYElTrasladoRecibidoDeHoy()
         Using f As New Frm_ListadoAuditoriaPorDocumentoStock
             f.Show()
             f.Btn_Aceptar.PerformClick()
@@ -22,7 +22,7 @@ Public Class ListadosStockFiltrosJobsTests
                 Application.DoEvents()
             End While
             Dim Filas = f.Data_Auditoria.Rows.Cast(Of DataGridViewRow)
-            Assert.Equal({"00000102", "00000102", "00000103", "00000201"}, Filas.Select(Function(r) CStr(r.Cells("docnum").Value)).ToArray())
+            Assert.Equal({"00000102", "00000102", "00000103", "00000201", "3"}, Filas.Select(Function(r) CStr(r.Cells("docnum").Value)).ToArray())
             Assert.Equal(10D, Filas.Sum(Function(r) CDec(r.Cells("Salida").Value)))
         End Using
     End Sub
@@ -72,7 +72,7 @@ Public Class ListadosStockFiltrosJobsTests
             f.Txt_NDocumento.Text = "3"
             f.Btn_Aceptar.PerformClick()
             Assert.Equal({"A003"}, f.grd_Datos.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("CodArticulo").Value)).ToArray())
-            Assert.Equal("12", f.Txt_TotalArticulos.Text)
+            Assert.Equal("61", f.Txt_TotalArticulos.Text)
         End Using
     End Sub
 
