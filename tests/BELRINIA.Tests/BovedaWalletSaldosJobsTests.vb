@@ -63,12 +63,7 @@ Public Class BovedaWalletSaldosJobsTests
 
     <Fact>
     Public Sub RecargaDeWalletRestaDelSaldoDeSuGrupo()
-        Using f As New Frm_RecargaWallet
-            f.Show()
-            f.BuscarWallet("W0001")
-            f.Txt_MontoRecarga.Text = "5"
-            f.Btn_Guardar.PerformClick()
-        End Using
+        CierreZWalletsJobsTests.Recargar("W0001", "5")
         Assert.Equal(95D, CDec(Globales.Ws.GetGrupoWalletByCodigo("GW01").Tables(0).Rows(0)("Saldo")))
     End Sub
 

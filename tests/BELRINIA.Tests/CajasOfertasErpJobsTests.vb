@@ -114,12 +114,7 @@ Public Class CajasOfertasErpJobsTests
     <Fact>
     Public Sub RecargaDeWalletSubeSuSaldo()
         Dim Antes = CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd"))
-        Using f As New Frm_RecargaWallet
-            f.Show()
-            f.BuscarWallet("W0001")
-            f.Txt_MontoRecarga.Text = "5"
-            f.Btn_Guardar.PerformClick()
-        End Using
+        CierreZWalletsJobsTests.Recargar("W0001", "5")
         Assert.Equal(Antes + 5D, CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd")))
     End Sub
 

@@ -12,6 +12,16 @@ Public Class CierreZWalletsJobsTests
         Globales.ConfigPOS.CargarParametrizacion()
     End Sub
 
+    ' Tops the wallet up through its form.
+    Friend Shared Sub Recargar(CodWallet As String, Monto As String)
+        Using f As New Frm_RecargaWallet
+            f.Show()
+            f.BuscarWallet(CodWallet)
+            f.Txt_MontoRecarga.Text = Monto
+            f.Btn_Guardar.PerformClick()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CierreZMuestraLoEsperadoYLoDeclaradoEnElArqueoX()
         Using Arqueo As New Frm_ArqueoCaja
@@ -27,12 +37,7 @@ Public Class CierreZWalletsJobsTests
 
     <Fact>
     Public Sub HistoricoDeLaWalletListaSuRecarga()
-        Using f As New Frm_RecargaWallet
-            f.Show()
-            f.BuscarWallet("W0001")
-            f.Txt_MontoRecarga.Text = "5"
-            f.Btn_Guardar.PerformClick()
-        End Using
+        Recargar("W0001", "5")
         Using f As New Frm_HistoricoTransaccionesWallets
             f.Txt_CodWallet.Text = "W0001"
             f.Show()

@@ -11,7 +11,7 @@ Public Class ListadosCobrosLibrosJobsTests
         Globales.Usuario = "1"
     End Sub
 
-    Private Shared Function Columna(Grilla As DataGridView, Nombre As String) As String()
+    Friend Shared Function Columna(Grilla As DataGridView, Nombre As String) As String()
         Return Grilla.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(Nombre).Value)).ToArray()
     End Function
 

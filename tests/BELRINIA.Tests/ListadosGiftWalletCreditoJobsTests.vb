@@ -11,10 +11,6 @@ Public Class ListadosGiftWalletCreditoJobsTests
         Globales.Usuario = "1"
     End Sub
 
-    Private Shared Function Columna(Grilla As DataGridView, Nombre As String) As String()
-        Return Grilla.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(Nombre).Value)).ToArray()
-    End Function
-
     ' A card saved in Gift Cards is listed beside the seed's, both active, with their customer; none is blocked.
     <Fact>
     Public Sub GiftCardsListadasSonLasGuardadasDelCliente()
@@ -29,8 +25,8 @@ Public Class ListadosGiftWalletCreditoJobsTests
             f.txt_cedula.Text = "J-30000002"
             f.Cbo_Estatus.SelectedValue = "1"
             f.Btn_Aceptar.PerformClick()
-            Assert.Equal({"GC0000000001", "GC0000000077"}, Columna(f.Grd_GiftCards, "CodTarjeta"))
-            Assert.Equal({"INVERSIONES EL SOL C.A.", "INVERSIONES EL SOL C.A."}, Columna(f.Grd_GiftCards, "NomCliente"))
+            Assert.Equal({"GC0000000001", "GC0000000077"}, ListadosCobrosLibrosJobsTests.Columna(f.Grd_GiftCards, "CodTarjeta"))
+            Assert.Equal({"INVERSIONES EL SOL C.A.", "INVERSIONES EL SOL C.A."}, ListadosCobrosLibrosJobsTests.Columna(f.Grd_GiftCards, "NomCliente"))
             Assert.Equal(20D, CDec(f.Grd_GiftCards.Rows(0).Cells("SaldoActual").Value))
             f.Cbo_Estatus.SelectedValue = "0"
             f.Btn_Aceptar.PerformClick()
@@ -52,7 +48,7 @@ Public Class ListadosGiftWalletCreditoJobsTests
             Assert.Equal(0, f.Grd_Wallets.Rows.Count)
             f.txt_cedula.Text = "J-30000002"
             f.Btn_Aceptar.PerformClick()
-            Assert.Equal({"W0008"}, Columna(f.Grd_Wallets, "CodWallet"))
+            Assert.Equal({"W0008"}, ListadosCobrosLibrosJobsTests.Columna(f.Grd_Wallets, "CodWallet"))
             f.txt_cedula.Text = "V-10000001"
             f.Cbo_Estatus.SelectedValue = "0"
             f.Btn_Aceptar.PerformClick()
@@ -69,8 +65,8 @@ Public Class ListadosGiftWalletCreditoJobsTests
         Using f As New Frm_ListaVentasCredito
             f.Show()
             f.Btn_Aceptar.PerformClick()
-            Assert.Equal({"00000104"}, Columna(f.Grd_VentasHDR, "NumTicketFiscal"))
-            Assert.Equal({"A002"}, Columna(f.Grd_VentasLINE, "CodArticulo"))
+            Assert.Equal({"00000104"}, ListadosCobrosLibrosJobsTests.Columna(f.Grd_VentasHDR, "NumTicketFiscal"))
+            Assert.Equal({"A002"}, ListadosCobrosLibrosJobsTests.Columna(f.Grd_VentasLINE, "CodArticulo"))
             Assert.Equal(219D, CDec(f.Grd_VentasLINE.Rows(0).Cells("TotalLinea").Value))
             f.Cbo_Vendedores.SelectedValue = "2"
             f.Btn_Aceptar.PerformClick()
@@ -90,7 +86,7 @@ Public Class ListadosGiftWalletCreditoJobsTests
             While f.GrdLineasNC.Rows.Count = 0 AndAlso Date.Now < limite
                 Application.DoEvents()
             End While
-            Assert.Equal({"A001"}, Columna(f.GrdLineasNC, "CodArticulo"))
+            Assert.Equal({"A001"}, ListadosCobrosLibrosJobsTests.Columna(f.GrdLineasNC, "CodArticulo"))
         End Using
     End Sub
 End Class

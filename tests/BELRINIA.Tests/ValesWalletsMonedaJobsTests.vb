@@ -49,12 +49,7 @@ Public Class ValesWalletsMonedaJobsTests
     <Fact>
     Public Sub HistoricoDelGrupoAbreConSuSaldoAntesDeLasRecargasDeSusWallets()
         For Each Monto In {"20", "15"}
-            Using f As New Frm_RecargaWallet
-                f.Show()
-                f.BuscarWallet("W0001")
-                f.Txt_MontoRecarga.Text = Monto
-                f.Btn_Guardar.PerformClick()
-            End Using
+            CierreZWalletsJobsTests.Recargar("W0001", Monto)
         Next
         Using f As New Frm_HistoricoTransaccionesGrupoWallets
             f.Txt_GrpWallet.Text = "GW01"
@@ -78,12 +73,7 @@ Public Class ValesWalletsMonedaJobsTests
             f.Txt_Saldo.Text = "10"
             f.Btn_Guardar.PerformClick()
         End Using
-        Using f As New Frm_RecargaWallet
-            f.Show()
-            f.BuscarWallet("WBS01")
-            f.Txt_MontoRecarga.Text = "100"
-            f.Btn_Guardar.PerformClick()
-        End Using
+        CierreZWalletsJobsTests.Recargar("WBS01", "100")
         Using f As New Frm_HistoricoTransaccionesWallets
             f.Txt_CodWallet.Text = "WBS01"
             f.Show()
