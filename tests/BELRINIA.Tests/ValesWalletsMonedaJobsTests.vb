@@ -1,7 +1,7 @@
 Imports System.Globalization
 Imports BELRINIA
 
-' A voucher the program issues, reconciled and closed; a wallet group's history after its wallets' top-ups; a wallet
+' A voucher the program issues, reconciled and closed; a voucher line's total at its quantity; a wallet group's history after its wallets' top-ups; a wallet
 ' in bolívares in its history and the transactions listing, each run through its forms against the stand-in's seed.
 ' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
 <Collection("Globales.Ws")>
@@ -44,6 +44,21 @@ Public Class ValesWalletsMonedaJobsTests
         End Using
         Assert.Equal(1, Globales.Ws.GetValesfacturasAll(Vale).Tables(0).Rows.Count)
         Assert.Equal(True, Cerrado(Vale))
+    End Sub
+
+    <Fact>
+    Public Sub LineaDeValeTotalizaSuCantidad()
+        Using f As New Frm_RelacionVales
+            f.Show()
+            Dim Busqueda As New DataGridView With {.DataSource = Globales.Ws.GetValesAConciliarAll().Tables(0)}
+            f.Controls.Add(Busqueda)
+            f.AgregarInfoControles(Busqueda.Rows(0))
+            f.txt_rifproveedor.Text = "J-40000001" : f.txt_proveedor.Text = "FERRETERIA CENTRAL" : f.txt_factura.Text = "F-5002"
+            f.Txt_CodArticulo.Text = "A001" : f.Txt_NomArticulo.Text = "ARROZ" : f.Txt_Cantidad.Text = "2" : f.Txt_Precio.Text = CStr(36.5D) : f.Txt_Iva.Text = CStr(5.84D)
+            InventarioComprasJobsTests.Llamar(f, "VerificarFacturaPorAgregar", Nothing, Nothing)
+            f.Btn_Agregar.PerformClick()
+            Assert.Equal(84.68D, CDec(f.Txt_TotalBs.Text))
+        End Using
     End Sub
 
     <Fact>
