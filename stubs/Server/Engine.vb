@@ -467,13 +467,15 @@ Public Class Engine
                 Next
                 Return table
             Case "times"
-                ' times:A*B>Out,..: each row's Out is its A times its B (e.g. a quantity at its unit cost)
+                ' times:A*B>Out,..: each row's Out is its A times its B (e.g. a quantity at its unit cost); A-B: A less B
+                ' (e.g. the stock a void would leave)
                 For Each pair In arg.Split(","c)
                     Dim io = pair.Split(">"c)
-                    Dim f = io(0).Split("*"c)
+                    Dim f = io(0).Split("*"c, "-"c)
+                    Dim less = io(0).Contains("-")
                     If Not table.Columns.Contains(io(1)) Then table.Columns.Add(io(1), GetType(Decimal))
                     For Each r As DataRow In table.Rows
-                        If r(f(0)) IsNot DBNull.Value AndAlso r(f(1)) IsNot DBNull.Value Then r(io(1)) = System.Convert.ToDecimal(r(f(0))) * System.Convert.ToDecimal(r(f(1)))
+                        If r(f(0)) IsNot DBNull.Value AndAlso r(f(1)) IsNot DBNull.Value Then r(io(1)) = If(less, System.Convert.ToDecimal(r(f(0))) - System.Convert.ToDecimal(r(f(1))), System.Convert.ToDecimal(r(f(0))) * System.Convert.ToDecimal(r(f(1))))
                     Next
                 Next
                 Return table
@@ -671,6 +673,7 @@ Public Class Engine
         If docCol Is Nothing AndAlso op.ReturnType Is GetType(String()) AndAlso sourceTables.Count > 0 AndAlso sourceTables(0).Columns.Count > 0 Then docCol = sourceTables(0).Columns(0).ColumnName
         Dim docNumber As Object = Nothing
         Dim newDoc As Boolean = False
+        Dim voidSpec = If(Opt(route, "void"), "").Split("/"c)
         Dim firstKey As Object = Nothing
         Dim firstKeyCol As String = Nothing
         For t As Integer = 0 To sourceTables.Count - 1
@@ -695,8 +698,8 @@ Public Class Engine
                     If r.RowState = DataRowState.Deleted Then Continue For
                     Dim v = r(docCol)
                     ' A new document's lines take its number, whatever they were sent with (e.g. the order's, in a
-                    ' receipt made from an order).
-                    If v Is DBNull.Value OrElse System.Convert.ToString(v) = "" OrElse System.Convert.ToString(v) = "0" OrElse (t > 0 AndAlso newDoc) Then
+                    ' receipt made from an order); so does a void sent under the number of the document it voids.
+                    If v Is DBNull.Value OrElse System.Convert.ToString(v) = "" OrElse System.Convert.ToString(v) = "0" OrElse (t > 0 AndAlso newDoc) OrElse (isHead AndAlso IsVoid(r, voidSpec)) Then
                         If docNumber Is Nothing Then docNumber = NextNumber(name, docCol)
                         If t = 0 Then newDoc = True
                         r(docCol) = System.Convert.ChangeType(docNumber, src.Columns(docCol).DataType, Invariant)
@@ -730,11 +733,31 @@ Public Class Engine
                 Next
                 If firstKey Is Nothing Then firstKey = r(key)
                 written.Add(row)
+                If isHead AndAlso IsVoid(r, voidSpec) Then MarkVoided(table, If(docCol, key), row, voidSpec)
             Next
         Next
         If Opt(route, "post") IsNot Nothing Then Post(op, args, Opt(route, "post"), written)
         Return If(docNumber, If(argsKey, firstKey))
     End Function
+
+    ' void=Col=Val/Ref/Col=Val,..: a head sent with Col Val is a void, a new document whatever number it was sent with.
+    Private Shared Function IsVoid(r As DataRow, spec As String()) As Boolean
+        If spec.Length < 3 Then Return False
+        Dim cond = spec(0).Split("="c)
+        Return r.Table.Columns.Contains(cond(0)) AndAlso Matches(r(cond(0)), cond(1), "=")
+    End Function
+
+    ' The stored document a void names in its Ref, marked with the void= values ('#': the void's number), e.g.
+    ' annulled and closed.
+    Private Shared Sub MarkVoided(table As DataTable, keyCol As String, voidRow As DataRow, spec As String())
+        If Not table.Columns.Contains(spec(1)) OrElse System.Convert.ToString(voidRow(spec(1)), Invariant).Trim() = "" Then Return
+        For Each voided In table.Rows.Cast(Of DataRow)().Where(Function(x) x IsNot voidRow AndAlso Matches(x(keyCol), voidRow(spec(1)), "=")).ToList()
+            For Each pair In spec(2).Split(","c)
+                Dim kv = pair.Split("="c)
+                If table.Columns.Contains(kv(0)) Then voided(kv(0)) = If(kv(1) = "#", voidRow(keyCol), kv(1))
+            Next
+        Next
+    End Sub
 
     ' unpivot=Keep,../NameCol>ValueCol: a grid sent with one column per item becomes one row per kept key and item
     ' (the item's column name in NameCol, its cell in ValueCol).
