@@ -806,15 +806,22 @@ Public Class Engine
     ' outflow's lines taking from the box's balance per currency. A further /Log:Amount,Col=Src,.. records each
     ' amount posted as a row of Log: the Key columns, the amount under Amount, and each Col as Src's value (its
     ' column, else the call's argument; 'now' the time; else the text Src), e.g. a wallet's draw on its group's pool.
+    ' Table<Name posts only the rows stored in Name (e.g. a document's LOTES); Src==Val only the rows whose Src (its
+    ' column, else its document's, the first row written) is Val (e.g. an adjustment's type).
     Private Sub Post(op As Operation, args As Object(), spec As String, rows As List(Of DataRow))
         For Each entry In spec.Split(";"c)
             Dim parts = entry.Split("/"c)
-            Dim target = Store.Tables(parts(0).Trim())
+            Dim scope = parts(0).Split("<"c)
+            Dim target = Store.Tables(scope(0).Trim())
             If target Is Nothing Then Continue For
             Dim pairs = parts(1).Split(","c).Select(Function(p) p.Trim()).ToList()
-            Dim fixedKeys = pairs.Where(Function(p) p.Contains("=")).Select(Function(p) p.Split("="c)).ToList()
+            Dim conditions = pairs.Where(Function(p) p.Contains("==")).Select(Function(p) p.Split({"=="}, StringSplitOptions.None)).ToList()
+            Dim fixedKeys = pairs.Where(Function(p) p.Contains("=") AndAlso Not p.Contains("==")).Select(Function(p) p.Split("="c)).ToList()
             Dim links = pairs.Where(Function(p) p.Contains(":")).Select(Function(p) p.Split(":"c)).ToList()
+            Dim head = rows.FirstOrDefault()
             For Each r In rows
+                If scope.Length > 1 AndAlso Not (r.Table.TableName = scope(1) OrElse r.Table.TableName.EndsWith("." & scope(1))) Then Continue For
+                If Not conditions.All(Function(c) Matches(If(PostValue(c(0), r, head, op, args), DBNull.Value), c(1), "=")) Then Continue For
                 Dim values = links.Select(Function(l) ValueOf(l(0), r, op, args)).ToList()
                 If values.Any(Function(v) v Is Nothing OrElse v Is DBNull.Value) Then Continue For
                 Dim matching = target.Rows.Cast(Of DataRow)().Where(Function(t) fixedKeys.All(Function(f) target.Columns.Contains(f(0)) AndAlso Matches(t(f(0)), f(1), "=")) AndAlso
@@ -825,31 +832,40 @@ Public Class Engine
                         If Not (col.StartsWith("+") OrElse col.StartsWith("-")) OrElse Not target.Columns.Contains(col.Substring(1)) Then Continue For
                         Dim stored = t(col.Substring(1))
                         t(col.Substring(1)) = If(stored Is DBNull.Value, 0D, System.Convert.ToDecimal(stored)) + If(col(0) = "+"c, 1D, -1D) * System.Convert.ToDecimal(values(i))
-                        If parts.Length > 2 Then PostLog(op, args, parts(2), r, links, values, values(i))
+                        If parts.Length > 2 Then PostLog(op, args, parts(2), r, head, links, values, values(i))
                     Next
                 Next
             Next
         Next
     End Sub
 
-    ' A posted amount recorded as a row of the post's Log (see Post).
-    Private Sub PostLog(op As Operation, args As Object(), spec As String, r As DataRow, links As List(Of String()), values As List(Of Object), amount As Object)
+    ' A posted amount recorded as a row of the post's Log (see Post): the Key columns it has, the amount (-Amount:
+    ' negated), each Col=Src ('today' the day; 'now' the time, as HH:mm in a text column; Src its document's too).
+    Private Sub PostLog(op As Operation, args As Object(), spec As String, r As DataRow, head As DataRow, links As List(Of String()), values As List(Of Object), amount As Object)
         Dim parts = spec.Split(":"c)
         Dim table = EnsureTable(parts(0).Trim())
         Dim cells As New List(Of KeyValuePair(Of String, Object))
         For i As Integer = 0 To links.Count - 1
-            If Not (links(i)(1).StartsWith("+") OrElse links(i)(1).StartsWith("-")) Then cells.Add(New KeyValuePair(Of String, Object)(links(i)(1), values(i)))
+            If Not (links(i)(1).StartsWith("+") OrElse links(i)(1).StartsWith("-")) AndAlso (table.Columns.Count = 0 OrElse table.Columns.Contains(links(i)(1))) Then cells.Add(New KeyValuePair(Of String, Object)(links(i)(1), values(i)))
         Next
         For Each pair In parts(1).Split(","c)
-            Dim kv = pair.Split("="c)
+            Dim kv = pair.Trim().Split("="c)
             If kv.Length = 1 Then
-                cells.Add(New KeyValuePair(Of String, Object)(kv(0).Trim(), amount))
+                cells.Add(New KeyValuePair(Of String, Object)(kv(0).TrimStart("-"c), If(kv(0).StartsWith("-"), CObj(-System.Convert.ToDecimal(amount)), amount)))
+            ElseIf kv(1) = "now" AndAlso table.Columns.Contains(kv(0)) AndAlso table.Columns(kv(0)).DataType Is GetType(String) Then
+                cells.Add(New KeyValuePair(Of String, Object)(kv(0), Date.Now.ToString("HH:mm", Invariant)))
             Else
-                cells.Add(New KeyValuePair(Of String, Object)(kv(0).Trim(), If(kv(1) = "now", CObj(Date.Now), If(ValueOf(kv(1).Trim(), r, op, args), kv(1).Trim()))))
+                cells.Add(New KeyValuePair(Of String, Object)(kv(0), If(kv(1) = "now", CObj(Date.Now), If(kv(1) = "today", CObj(Date.Today), If(PostValue(kv(1), r, head, op, args), kv(1))))))
             End If
         Next
         AddValues(table, cells)
     End Sub
+
+    ' A post's value for a row: its column's, else its document's (the first row written), else the call's argument's.
+    Private Shared Function PostValue(name As String, r As DataRow, head As DataRow, op As Operation, args As Object()) As Object
+        If Not r.Table.Columns.Contains(name) AndAlso head IsNot Nothing AndAlso head.Table.Columns.Contains(name) Then Return head(name)
+        Return ValueOf(name, r, op, args)
+    End Function
 
     ' log=Table/Col=Val,..: the write is also recorded as a new row of Table: the call's arguments under their
     ' parameter names, and the values given ("now": the time of the call), e.g. a wallet's movements.
