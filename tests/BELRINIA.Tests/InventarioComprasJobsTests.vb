@@ -61,6 +61,8 @@ Public Class InventarioComprasJobsTests
     <Fact>
     Public Sub AjusteDeEntradaGuardaSuLineaConElStockFinal()
         Dim Num As String
+        ' the stock as the class's other documents left it (they move stock)
+        Dim Antes = CDec(Globales.Ws.GetArticuloExistenciaPorAlmacen("A001", "01").Tables(0).Rows(0)("Existencia"))
         Using f As New Frm_AjusteInventario
             f.Show()
             f.Cbo_TipoDoc.SelectedValue = "EMI"
@@ -74,7 +76,7 @@ Public Class InventarioComprasJobsTests
         End Using
         Dim Linea = Globales.Ws.GetAjusteInventarioById(Num).Tables("LINE").Rows(0)
         Assert.Equal("A001", Linea("CodArticulo"))
-        Assert.Equal(125D, CDec(Linea("StockFinal")))
+        Assert.Equal(Antes + 5, CDec(Linea("StockFinal")))
     End Sub
 
     <Fact>

@@ -69,6 +69,55 @@ Public Class StockDocumentosJobsTests
         Assert.Equal(Antes - 5, Existencia("A003", "01"))
     End Sub
 
+    ' A transfer received from branch 02 (transfer 7, 5 x A004) comes into its destination warehouse, 01.
+    <Fact>
+    Public Sub TrasladoRecibidoSubeElAlmacenDeDestino()
+        Dim Antes = Existencia("A004", "01")
+        Using f As New Frm_RecepcionTrasladosNORVALOR
+            f.Show()
+            f.BuscarTraslado("7")
+            Assert.Equal("7", CStr(InventarioComprasJobsTests.Llamar(f, "Guardar")))
+        End Using
+        Assert.Equal(Antes + 5, Existencia("A004", "01"))
+    End Sub
+
+    ' A lot received on a supplier invoice (6 x A006, lot L-0601) adds to that lot's balance once, from the
+    ' document's LOTES row (its line names the lot too).
+    <Fact>
+    Public Sub LoteRecibidoSubeSuSaldo()
+        Dim Lote = Function() CDec(Globales.Ws.GetLoteByCodigo("L-0601", "A006", "01", "").Tables(0).Rows(0)("Exist_Disponible"))
+        Dim Antes = Lote()
+        Dim f As Frm_FacturaDeProveedor = BELRINIA.My.MyProject.Forms.Frm_FacturaDeProveedor
+        Try
+            f.Show()
+            InventarioComprasJobsTests.Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+            InventarioComprasJobsTests.Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+            InventarioComprasJobsTests.Llamar(f, "AsignarAlmacen")
+            f.Txt_Referencia.Text = "3806"
+            f.Txt_Referencia2.Text = "00-3806"
+            Dim Lleno As Boolean = False
+            Dim Rellena As New Timer With {.Interval = 200}
+            AddHandler Rellena.Tick, Sub()
+                                         Dim Monto = Application.OpenForms.OfType(Of Frm_Monto)().FirstOrDefault()
+                                         If Monto IsNot Nothing Then Monto.Btn_Aceptar.PerformClick() : Return
+                                         Dim Lotes = Application.OpenForms.OfType(Of Frm_FacturaDeProveedorLotes)().FirstOrDefault()
+                                         If Lotes Is Nothing OrElse Lleno Then Return
+                                         Lleno = True
+                                         Lotes.Txt_NroLote.Text = "L-0601"
+                                         Lotes.Txt_Cantidad.Text = "6"
+                                         Lotes.Btn_Agregar.PerformClick()
+                                         Lotes.BeginInvoke(New Action(Sub() Lotes.Btn_Guardar.PerformClick()))
+                                     End Sub
+            Rellena.Start()
+            f.GetType().GetMethod("BuscarArtCodBarra", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {"A006"})
+            Rellena.Stop()
+            InventarioComprasJobsTests.Llamar(f, "Guardar", False, False, False)
+        Finally
+            f.Dispose()
+        End Try
+        Assert.Equal(Antes + 6, Lote())
+    End Sub
+
     ' A service (S001, ArtInv False) on a supplier invoice leaves its stock and the ledger alone.
     <Fact>
     Public Sub ServicioNoMueveStock()
