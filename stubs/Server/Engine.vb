@@ -335,11 +335,13 @@ Public Class Engine
         Select Case kind
             Case "where"
                 For Each cond In arg.Split(","c)
-                    ' Col<Val keeps the rows whose Col is below Val (e.g. the stock under zero).
-                    If cond.Contains("<") Then
-                        Dim lt = cond.Split("<"c)
-                        Dim below = table.Columns(lt(0))
-                        For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) Not Matches(x(below), lt(1), "<")).ToList()
+                    ' Col<Val keeps the rows whose Col is below Val (e.g. the stock under zero); Col<=Val, Col>=Val too,
+                    ' Val today: the day (e.g. a promotion's range holding today).
+                    Dim lt = Regex.Match(cond, "^(.+?)(<=|>=|<)(.*)$")
+                    If lt.Success Then
+                        Dim below = table.Columns(lt.Groups(1).Value)
+                        Dim bound As Object = If(lt.Groups(3).Value = "today", CObj(Date.Today), lt.Groups(3).Value)
+                        For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) Not Matches(x(below), bound, lt.Groups(2).Value)).ToList()
                             table.Rows.Remove(r)
                         Next
                         Continue For
@@ -623,7 +625,7 @@ Public Class Engine
         ' Plain arguments make a row of the entity; beside table data, of the route's args= table (a header sent
         ' as arguments beside its lines).
         Dim argsKey As Object = Nothing
-        Dim written As New List(Of DataRow)
+        Dim written As New List(Of DataRow), added As New List(Of DataRow)
         For Each argsTable In If(tableData.Count = 0, {entity}, If(Opt(route, "args") Is Nothing, {}, {Opt(route, "args")}))
             Dim table = EnsureTable(argsTable)
             Dim values As New List(Of KeyValuePair(Of String, Object))
@@ -724,15 +726,18 @@ Public Class Engine
                 Next
             End If
             For Each r In live
+                Dim count = table.Rows.Count
                 Dim row = If(isHead, FindOrAdd(table, keys, Function(c) r(c)), AddRow(table))
                 For Each c As DataColumn In src.Columns
                     row(c.ColumnName) = r(c)
                 Next
                 If firstKey Is Nothing Then firstKey = r(key)
                 written.Add(row)
+                If isHead AndAlso table.Rows.Count > count Then added.Add(row)
             Next
         Next
         If Opt(route, "post") IsNot Nothing Then Post(op, args, Opt(route, "post"), written)
+        If Opt(route, "created") IsNot Nothing Then Created(op, args, Opt(route, "created"), added)
         Return If(docNumber, If(argsKey, firstKey))
     End Function
 
@@ -849,6 +854,17 @@ Public Class Engine
             End If
         Next
         AddValues(table, cells)
+    End Sub
+
+    ' created=Log/Col=Src,..: each row a save's first table adds (none was stored under its key) is also recorded as a
+    ' row of Log, each Col as Src's value (its column, else the call's argument; 'now' the time; else the text Src),
+    ' e.g. a new wallet's opening amount.
+    Private Sub Created(op As Operation, args As Object(), spec As String, rows As List(Of DataRow))
+        Dim parts = spec.Split("/"c)
+        Dim table = EnsureTable(parts(0).Trim())
+        For Each r In rows
+            AddValues(table, parts(1).Split(","c).Select(Function(p) p.Split("="c)).Select(Function(kv) New KeyValuePair(Of String, Object)(kv(0).Trim(), If(kv(1) = "now", CObj(Date.Now), If(ValueOf(kv(1).Trim(), r, op, args), kv(1).Trim())))).ToList())
+        Next
     End Sub
 
     ' log=Table/Col=Val,..: the write is also recorded as a new row of Table: the call's arguments under their

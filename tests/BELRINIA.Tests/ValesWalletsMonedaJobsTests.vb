@@ -78,15 +78,15 @@ Public Class ValesWalletsMonedaJobsTests
             f.Txt_CodWallet.Text = "WBS01"
             f.Show()
             Dim Grilla = DirectCast(f.Controls.Find("Grd_Wallets", True)(0), DataGridView)
-            Assert.Equal(100D, CDec(Grilla.Rows(0).Cells("MontoTransaccion").Value))
-            Assert.Equal(10D.ToString("C2", Globales.VenezuelaFormat), f.Txt_SaldoInicial.Text)
+            Assert.Equal(100D, CDec(Grilla.Rows(1).Cells("MontoTransaccion").Value))
+            Assert.Equal(0D.ToString("C2", Globales.VenezuelaFormat), f.Txt_SaldoInicial.Text)
             Assert.Equal(110D.ToString("C2", Globales.VenezuelaFormat), f.Txt_Balance.Text)
         End Using
         Using f As New Frm_ListadoTransaccionesWallets
             f.Show()
             f.Consultar("WBS01", "", Date.Today, Date.Today, True, "TODAS")
-            Assert.Equal(100D, CDec(f.Grd_Wallets.Rows(0).Cells("MontoTransaccion").Value))
-            Assert.Equal(10D.ToString("C2", Globales.VenezuelaFormat), f.Txt_SaldoInicial.Text)
+            Assert.Equal(100D, CDec(f.Grd_Wallets.Rows(1).Cells("MontoTransaccion").Value))
+            Assert.Equal(0D.ToString("C2", Globales.VenezuelaFormat), f.Txt_SaldoInicial.Text)
             Assert.Equal(110D.ToString("C2", Globales.VenezuelaFormat), f.Txt_Balance.Text)
         End Using
     End Sub
