@@ -294,6 +294,9 @@ Public Class Engine
                     For Each r In table.Rows.Cast(Of DataRow)().Except(keep).ToList()
                         table.Rows.Remove(r)
                     Next
+                ElseIf s.Trim() = "none" Then
+                    ' none: no rows, the table's columns only (e.g. the bins of a receipt an order starts).
+                    table.Rows.Clear()
                 Else
                     table = Apply(table, s.Trim())
                 End If
@@ -325,6 +328,7 @@ Public Class Engine
     ' names:A,B,..>Out  (the names of the True ones of Boolean columns A, B, ..)
     ' copy:Src>Out,..[/C=V,..]  (each row's Src also as Out; with /C=V, only the rows whose C is V)
     ' except:Table/A,B  (drops the rows that a stored row of Table matches in columns A and B)
+    ' append:Table/Src>Out,..[/C=V,..]  (Table's rows (whose C is V) added, by column name, Src as Out)
     ' only:Table/A,B/C=V,..  (keeps only the rows that a stored row of Table whose C is V matches in columns A and B)
     ' cols:A,B,..  (only these columns, in this order, for callers that read by position)
     ' times:A*B>Out,..  (A times B)  days:Col>Out  (the days from Col to today)
@@ -335,11 +339,12 @@ Public Class Engine
         Select Case kind
             Case "where"
                 For Each cond In arg.Split(","c)
-                    ' Col<Val keeps the rows whose Col is below Val (e.g. the stock under zero).
-                    If cond.Contains("<") Then
-                        Dim lt = cond.Split("<"c)
+                    ' Col<Val keeps the rows whose Col is below Val (e.g. the stock under zero), Col>Val those above it.
+                    If cond.Contains("<") OrElse cond.Contains(">") Then
+                        Dim cmp = If(cond.Contains("<"), "<", ">")
+                        Dim lt = cond.Split(cmp(0))
                         Dim below = table.Columns(lt(0))
-                        For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) Not Matches(x(below), lt(1), "<")).ToList()
+                        For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) Not Matches(x(below), lt(1), cmp)).ToList()
                             table.Rows.Remove(r)
                         Next
                         Continue For
@@ -447,6 +452,22 @@ Public Class Engine
                     Next
                 Next
                 Return table
+            Case "append"
+                ' append:Table/Src>Out,..[/C=V,..]: the stored rows of Table (whose C is V) added, each under this
+                ' table's columns of the same names and Src under Out (e.g. the supplier invoices saved here).
+                Dim spec = arg.Split("/"c)
+                Dim other = Store.Tables(spec(0))
+                If other Is Nothing Then Return table
+                Dim renames = spec(1).Split(","c).Select(Function(p) p.Split(">"c)).ToDictionary(Function(p) p(1), Function(p) p(0))
+                Dim conds = If(spec.Length > 2, spec(2).Split(","c).Select(Function(c) c.Split("="c)).ToArray(), New String()() {})
+                For Each o In other.Rows.Cast(Of DataRow)().Where(Function(x) conds.All(Function(c) Matches(x(c(0)), c(1), "="))).ToList()
+                    Dim row = AddRow(table)
+                    For Each c As DataColumn In table.Columns
+                        Dim src = If(renames.ContainsKey(c.ColumnName), renames(c.ColumnName), c.ColumnName)
+                        If other.Columns.Contains(src) Then row(c) = o(src)
+                    Next
+                Next
+                Return table
             Case "except"
                 Dim spec = arg.Split("/"c)
                 Dim other = Store.Tables(spec(0))
@@ -514,7 +535,9 @@ Public Class Engine
         Dim parts = spec.Split("/"c)
         Dim head = parts(0).Split("="c)
         Dim io = head(0).Split(">"c)
-        Dim source = head(1).Split("."c)
+        ' Table.Amount: the table's name may hold a dot itself (a document's lines, e.g. PagoProveedor.DOC).
+        Dim dot = head(1).LastIndexOf("."c)
+        Dim source = {head(1).Substring(0, dot), head(1).Substring(dot + 1)}
         Dim moves = Store.Tables(source(0))
         Dim keys = parts(1).Split(","c)
         Dim negCol = If(parts.Length > 2, parts(2).Split("="c)(0), Nothing)
