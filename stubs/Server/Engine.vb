@@ -343,8 +343,8 @@ Public Class Engine
                     If cond.Contains("<") OrElse cond.Contains(">") Then
                         Dim cmp = If(cond.Contains("<"), "<", ">")
                         Dim lt = cond.Split(cmp(0))
-                        Dim below = table.Columns(lt(0))
-                        For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) Not Matches(x(below), lt(1), cmp)).ToList()
+                        Dim bound = table.Columns(lt(0))
+                        For Each r In table.Rows.Cast(Of DataRow)().Where(Function(x) Not Matches(x(bound), lt(1), cmp)).ToList()
                             table.Rows.Remove(r)
                         Next
                         Continue For
