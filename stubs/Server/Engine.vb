@@ -470,14 +470,15 @@ Public Class Engine
                 Return table
             Case "times"
                 ' times:A*B>Out,..: each row's Out is its A times its B (e.g. a quantity at its unit cost); A-B: A less B
-                ' (e.g. the stock a void would leave)
+                ' (e.g. the stock a void would leave); A+B: A plus B (e.g. a void putting back what its document took out)
                 For Each pair In arg.Split(","c)
                     Dim io = pair.Split(">"c)
-                    Dim f = io(0).Split("*"c, "-"c)
+                    Dim f = io(0).Split("*"c, "-"c, "+"c)
                     Dim less = io(0).Contains("-")
+                    Dim plus = io(0).Contains("+")
                     If Not table.Columns.Contains(io(1)) Then table.Columns.Add(io(1), GetType(Decimal))
                     For Each r As DataRow In table.Rows
-                        If r(f(0)) IsNot DBNull.Value AndAlso r(f(1)) IsNot DBNull.Value Then r(io(1)) = If(less, System.Convert.ToDecimal(r(f(0))) - System.Convert.ToDecimal(r(f(1))), System.Convert.ToDecimal(r(f(0))) * System.Convert.ToDecimal(r(f(1))))
+                        If r(f(0)) IsNot DBNull.Value AndAlso r(f(1)) IsNot DBNull.Value Then r(io(1)) = If(less, System.Convert.ToDecimal(r(f(0))) - System.Convert.ToDecimal(r(f(1))), If(plus, System.Convert.ToDecimal(r(f(0))) + System.Convert.ToDecimal(r(f(1))), System.Convert.ToDecimal(r(f(0))) * System.Convert.ToDecimal(r(f(1)))))
                     Next
                 Next
                 Return table

@@ -71,4 +71,26 @@ Public Class AnulacionDocumentosJobsTests
         Dim Egresos = Globales.Ws.GetbuscarMovimientosBovedaHDR().Tables(0)
         Assert.Equal(2, Egresos.Rows.Count)
     End Sub
+
+    ' Voiding a transfer: its stock check is served from the origin warehouse the void puts the goods back into,
+    ' so the form lets the void through and the origin's stock comes back.
+    <Fact>
+    Public Sub AnularTrasladoDevuelveElAlmacenDeOrigen()
+        Dim Existencia = Function() CDec(Globales.Ws.GetArticuloExistenciaPorAlmacen("A001", "01").Tables(0).Rows(0)("Existencia"))
+        Dim Antes = Existencia()
+        Using f As New Frm_TrasladoMercancia
+            f.Show()
+            f.AsignarAlmacenOrigen("01", "ALMACEN PRINCIPAL")
+            f.AsignarSucursalDestino("02", "SUCURSAL ESTE")
+            f.AsignarAlmacenDestino("02", "ALMACEN SUCURSAL ESTE")
+            f.BuscarArticulo("A001", "01")
+            f.Txt_Cantidad.Text = "3"
+            f.AgregarArticulo()
+            f.BuscarTraslado(CStr(Llamar(f, "Guardar", False, False)))
+            Assert.Equal(Antes - 3, Existencia())
+            Assert.Equal("0", CStr(Llamar(f, "ValidacionesAnularTraslado")))
+            Llamar(f, "AnularTraslado")
+        End Using
+        Assert.Equal(Antes, Existencia())
+    End Sub
 End Class
