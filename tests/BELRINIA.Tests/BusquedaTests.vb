@@ -77,4 +77,18 @@ Public Class BusquedaDesdeSuMaestroTests
         End Try
     End Sub
 
+    ' The transfers' search (the transfer form's lupa) lays out its columns and then keeps to the status chosen:
+    ' the seed's transfer 4 is closed, so it is listed under Cerrados and not under Abiertos, the first choice.
+    <Fact>
+    Public Sub BusquedaDeTrasladosFiltraPorEstatus()
+        Global.BELRINIA.My.MyProject.Forms.Frm_TrasladoMercancia.Txt_CodSucOrigen.Text = "01"
+        Using Busqueda As New Frm_BusquedaTransacciones With {.Caso = "BUSCAR_TRASLADO_MERCANCIA"}
+            Busqueda.Show()
+            Dim Listados = Function() DirectCast(Busqueda.Grd_Busqueda.DataSource, DataTable).AsEnumerable().Select(Function(r) CStr(r("NumDoc"))).ToList()
+            Assert.DoesNotContain("4", Listados())
+            Busqueda.Cbo_Estatus.SelectedIndex = 2
+            Assert.Contains("4", Listados())
+        End Using
+    End Sub
+
 End Class
