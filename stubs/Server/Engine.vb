@@ -547,6 +547,16 @@ Public Class Engine
         Dim negatives = If(parts.Length > 2, parts(2).Split("="c)(1).Split(","c), New String() {})
         If Not table.Columns.Contains(io(1)) Then table.Columns.Add(io(1), GetType(Decimal))
         Dim rows = If(moves Is Nothing, New List(Of DataRow), Filter(moves, op, args, route, map))
+        ' Col!=Val,..: only the rows whose Col is none of the values count (a line's Col: its document's, the row of the
+        ' table its name's head names with the same first column), e.g. the payments not voided.
+        If negCol IsNot Nothing AndAlso negCol.EndsWith("!") Then
+            negCol = negCol.TrimEnd("!"c)
+            Dim owner = Store.Tables(source(0).Split("."c)(0))
+            Dim id = owner.Columns(0).ColumnName
+            Dim docValue = Function(m As DataRow) If(moves.Columns.Contains(negCol), m(negCol), owner.Rows.Cast(Of DataRow)().Where(Function(h) Matches(h(id), m(id), "=")).Select(Function(h) h(negCol)).FirstOrDefault())
+            rows = rows.Where(Function(m) Not negatives.Contains(System.Convert.ToString(docValue(m)).Trim(), StringComparer.OrdinalIgnoreCase)).ToList()
+            negCol = Nothing
+        End If
         For Each r As DataRow In table.Rows
             Dim moved = rows.Where(Function(m) keys.All(Function(k) KeyMatches(m, r, k))).Sum(Function(m) If(m(source(1)) Is DBNull.Value, 0D, System.Convert.ToDecimal(m(source(1)))) * If(negCol IsNot Nothing AndAlso negatives.Contains(System.Convert.ToString(m(negCol)).Trim(), StringComparer.OrdinalIgnoreCase), -1D, 1D))
             r(io(1)) = If(r(io(0)) Is DBNull.Value, 0D, System.Convert.ToDecimal(r(io(0)))) - moved
@@ -818,9 +828,11 @@ Public Class Engine
                 For Each assignment In Opt(route, "set").Split(","c)
                     Dim eq = assignment.Split("="c)
                     If Not table.Columns.Contains(eq(0)) Then Continue For
-                    ' Col=A (no '*'): A's value, its column's or the call's argument's, or the text A when it names neither.
+                    ' Col=A (no '*'): the call's argument A (its new value, e.g. a void's reason), else A's column's value,
+                    ' 'now' the time, or the text A when it names neither.
                     If Not eq(1).Contains("*") Then
-                        r(eq(0)) = If(ValueOf(eq(1).Trim(), r, op, args), eq(1).Trim())
+                        Dim a = eq(1).Trim()
+                        r(eq(0)) = If(ArgOf(a, op, args), If(ValueOf(a, r, op, args), If(a = "now", CObj(Date.Now), a)))
                         Continue For
                     End If
                     Dim factors = eq(1).Split("*"c).Select(Function(f) Operand(f.Trim(), r, op, args)).ToList()
@@ -844,6 +856,11 @@ Public Class Engine
     ' A name's value for a row: its column's, else the call's argument's; Nothing when it names neither.
     Private Shared Function ValueOf(name As String, r As DataRow, op As Operation, args As Object()) As Object
         If r.Table.Columns.Contains(name) Then Return r(name)
+        Return ArgOf(name, op, args)
+    End Function
+
+    ' A name's value among the call's plain arguments; Nothing when none is named so.
+    Private Shared Function ArgOf(name As String, op As Operation, args As Object()) As Object
         For i As Integer = 0 To op.Parameters.Length - 1
             If String.Equals(op.Parameters(i).Name, name, StringComparison.OrdinalIgnoreCase) AndAlso args(i) IsNot Nothing AndAlso Not (TypeOf args(i) Is DataSet OrElse TypeOf args(i) Is DataTable) Then Return args(i)
         Next

@@ -92,4 +92,36 @@ Public Class OrdenPagosProveedorJobsTests
         End Try
     End Sub
 
+    ' A payment of part of FP-1002, annulled with a reason, shows Anulado with it, and FP-1002 is owed in full again.
+    <Fact>
+    Public Sub PagoAnuladoMuestraSuMotivoYSuDocumentoVuelveEntero()
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Globales.SetCultureInfo()
+            Threading.Thread.CurrentThread.CurrentCulture = CultureInfo.DefaultThreadCurrentCulture
+            Using f As New Frm_PagoProveedores
+                f.Show()
+                Dim P001 = Globales.Ws.GetProveedorByCodigo("P001")
+                InventarioComprasJobsTests.Llamar(f, "AsignarProveedor", P001)
+                Dim Documento = f.DatosDocumentos.Tables("DOC").Select("NroDoc = 'FP-1002'")(0)
+                Documento("Checked") = True
+                Documento("MontoAbonado") = 100D
+                Documento("MontoAbonadoUSD") = 100D / CDec(Documento("TasaUsd"))
+                f.AgregarPago("Efectivo", Globales.Ws.GetFormaPagoByTipo("Efectivo").Tables(0).Rows(0), "Bs", 100D, CDec(Documento("MontoAbonadoUSD")), CDec(Documento("MontoAbonadoUSD")))
+                Dim NroPago = CStr(InventarioComprasJobsTests.Llamar(f, "Guardar"))
+                f.AsignarInfoPago(NroPago)
+                f.Txt_MotivoAnulacion.Text = "PAGO DUPLICADO"
+                InventarioComprasJobsTests.Llamar(f, "AnularPago")
+                f.AsignarInfoPago(NroPago)
+                Assert.Equal({"Anulado", "PAGO DUPLICADO"}, {f.Lbl_Estatus.Text, f.Txt_MotivoAnulacion.Text})
+                InventarioComprasJobsTests.Llamar(f, "AsignarProveedor", P001)
+                Assert.Equal(15.89D, CDec(f.DatosDocumentos.Tables("DOC").Select("NroDoc = 'FP-1002'")(0)("MontoDeudaUSD")))
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+            CultureInfo.DefaultThreadCurrentCulture = Nothing
+            CultureInfo.DefaultThreadCurrentUICulture = Nothing
+        End Try
+    End Sub
+
 End Class
