@@ -41,15 +41,7 @@ Public Class AnulacionDocumentosJobsTests
     <Fact>
     Public Sub AnularEgresoDeBovedaDejaDeOfrecerLaOriginal()
         Using f As New Frm_MovimientosBoveda
-            f.Show()
-            f.cbo_TipoMovimiento.SelectedIndex = 0
-            f.Cbo_Motivo.SelectedIndex = 0
-            f.Cbo_NomTenedorV.SelectedIndex = 0
-            f.Cbo_moneda.SelectedIndex = 0
-            f.Txt_monto.Text = "150"
-            f.Btn_Agregar.PerformClick()
-            f.BuscarProvedor("P001")
-            f.Btn_Guardar.PerformClick()
+            BovedaWalletSaldosJobsTests.GuardarEgreso(f, "150")
             Dim Num = CStr(Globales.Ws.GetbuscarMovimientosBovedaHDR().Tables(0).Rows(0)("NroTransaccion"))
             f.BuscarMovimiento(Num, Date.Today)
             Assert.True(f.Btn_Anular.Enabled)
@@ -76,16 +68,10 @@ Public Class AnulacionDocumentosJobsTests
     ' so the form lets the void through and the origin's stock comes back.
     <Fact>
     Public Sub AnularTrasladoDevuelveElAlmacenDeOrigen()
-        Dim Existencia = Function() CDec(Globales.Ws.GetArticuloExistenciaPorAlmacen("A001", "01").Tables(0).Rows(0)("Existencia"))
+        Dim Existencia = Function() StockDocumentosJobsTests.Existencia("A001", "01")
         Dim Antes = Existencia()
         Using f As New Frm_TrasladoMercancia
-            f.Show()
-            f.AsignarAlmacenOrigen("01", "ALMACEN PRINCIPAL")
-            f.AsignarSucursalDestino("02", "SUCURSAL ESTE")
-            f.AsignarAlmacenDestino("02", "ALMACEN SUCURSAL ESTE")
-            f.BuscarArticulo("A001", "01")
-            f.Txt_Cantidad.Text = "3"
-            f.AgregarArticulo()
+            StockDocumentosJobsTests.PrepararTraslado(f, "A001", "3")
             f.BuscarTraslado(CStr(Llamar(f, "Guardar", False, False)))
             Assert.Equal(Antes - 3, Existencia())
             Assert.Equal("0", CStr(Llamar(f, "ValidacionesAnularTraslado")))

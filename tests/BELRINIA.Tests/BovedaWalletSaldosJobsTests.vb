@@ -44,18 +44,23 @@ Public Class BovedaWalletSaldosJobsTests
         End Using
     End Sub
 
+    ' Saves a vault outflow (the first type, reason, box and currency) of the amount to supplier P001 in the form.
+    Friend Shared Sub GuardarEgreso(f As Frm_MovimientosBoveda, Monto As String)
+        f.Show()
+        f.cbo_TipoMovimiento.SelectedIndex = 0
+        f.Cbo_Motivo.SelectedIndex = 0
+        f.Cbo_NomTenedorV.SelectedIndex = 0
+        f.Cbo_moneda.SelectedIndex = 0
+        f.Txt_monto.Text = Monto
+        f.Btn_Agregar.PerformClick()
+        f.BuscarProvedor("P001")
+        f.Btn_Guardar.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub EgresoDeBovedaRestaDelSaldoDeLaCaja()
         Using f As New Frm_MovimientosBoveda
-            f.Show()
-            f.cbo_TipoMovimiento.SelectedIndex = 0
-            f.Cbo_Motivo.SelectedIndex = 0
-            f.Cbo_NomTenedorV.SelectedIndex = 0
-            f.Cbo_moneda.SelectedIndex = 0
-            f.Txt_monto.Text = "250"
-            f.Btn_Agregar.PerformClick()
-            f.BuscarProvedor("P001")
-            f.Btn_Guardar.PerformClick()
+            GuardarEgreso(f, "250")
         End Using
         Dim Saldo = Globales.Ws.GetBuscarSaldoDisponible("01").Tables(0).Select("CodigoMoneda = 'Bs'")(0)
         Assert.Equal(750D, CDec(Saldo("Saldo")))

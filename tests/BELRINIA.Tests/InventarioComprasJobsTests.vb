@@ -42,6 +42,81 @@ Public Class InventarioComprasJobsTests
         End Using
     End Function
 
+    ' Saves a supplier invoice from P001 into warehouse 01 of one article through its form and gives its number.
+    Friend Shared Function GuardarFactura(Referencia As String, Articulo As String, Cantidad As String) As String
+        Using f As New Frm_FacturaDeProveedor
+            f.Show()
+            Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+            Llamar(f, "AsignarAlmacen")
+            f.Txt_Referencia.Text = Referencia
+            f.Txt_Referencia2.Text = "00-" & Referencia
+            Llamar(f, "BuscarArtCodBarra", Articulo)
+            f.Txt_Cantidad.Text = Cantidad
+            f.AgregarArticulo()
+            Assert.Equal("0", CStr(Llamar(f, "ValidacionesGuardar", False)))
+            Return CStr(Llamar(f, "Guardar", False, False, False))
+        End Using
+    End Function
+
+    ' Saves a supplier invoice from P001 into 01 of 6 x A006, a perishable article, in the lot given: it takes its
+    ' lots in the lot dialog and its cost in the cost prompt (both of the invoice the dialog writes to, the form's
+    ' default instance). Gives its number.
+    Friend Shared Function GuardarFacturaConLote(Referencia As String, Lote As String) As String
+        Dim f As Frm_FacturaDeProveedor = BELRINIA.My.MyProject.Forms.Frm_FacturaDeProveedor
+        Try
+            f.Show()
+            Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+            Llamar(f, "AsignarAlmacen")
+            f.Txt_Referencia.Text = Referencia
+            f.Txt_Referencia2.Text = "00-" & Referencia
+            Dim Lleno As Boolean = False
+            Dim Rellena As New Timer With {.Interval = 200}
+            AddHandler Rellena.Tick, Sub()
+                                         Dim Monto = Application.OpenForms.OfType(Of Frm_Monto)().FirstOrDefault()
+                                         If Monto IsNot Nothing Then Monto.Btn_Aceptar.PerformClick() : Return
+                                         Dim Lotes = Application.OpenForms.OfType(Of Frm_FacturaDeProveedorLotes)().FirstOrDefault()
+                                         If Lotes Is Nothing OrElse Lleno Then Return
+                                         Lleno = True
+                                         Lotes.Txt_NroLote.Text = Lote
+                                         Lotes.Txt_Cantidad.Text = "6"
+                                         Lotes.Btn_Agregar.PerformClick()
+                                         Lotes.BeginInvoke(New Action(Sub() Lotes.Btn_Guardar.PerformClick()))
+                                     End Sub
+            Rellena.Start()
+            f.GetType().GetMethod("BuscarArtCodBarra", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, {"A006"})
+            Rellena.Stop()
+            Assert.Equal("0", CStr(Llamar(f, "ValidacionesGuardar", False)))
+            Return CStr(Llamar(f, "Guardar", False, False, False))
+        Finally
+            f.Dispose()
+        End Try
+    End Function
+
+    ' Runs the steps under the settings' culture (the rates are shown as the login sets it), then puts it back.
+    Friend Shared Sub EnCulturaDelLogin(Pasos As Action)
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Globales.SetCultureInfo()
+            Threading.Thread.CurrentThread.CurrentCulture = CultureInfo.DefaultThreadCurrentCulture
+            Pasos()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+            CultureInfo.DefaultThreadCurrentCulture = Nothing
+            CultureInfo.DefaultThreadCurrentUICulture = Nothing
+        End Try
+    End Sub
+
+    ' Ticks an owed document in the payment form and pays Monto bolivares of it in cash (its dollars at its rate).
+    Friend Shared Sub Abonar(f As Frm_PagoProveedores, Documento As DataRow, Monto As Decimal)
+        Documento("Checked") = True
+        Documento("MontoAbonado") = Monto
+        Documento("MontoAbonadoUSD") = Monto / CDec(Documento("TasaUsd"))
+        Dim Efectivo = Globales.Ws.GetFormaPagoByTipo("Efectivo").Tables(0).Rows(0)
+        Assert.True(f.AgregarPago("Efectivo", Efectivo, "Bs", Monto, CDec(Documento("MontoAbonadoUSD")), CDec(Documento("MontoAbonadoUSD"))))
+    End Sub
+
     ' Calls the form's method; a message box it opens is closed (the text it showed is not needed).
     Friend Shared Function Llamar(Obj As Form, Nombre As String, ParamArray Args As Object()) As Object
         Dim Cierra As New Timer With {.Interval = 100}
@@ -179,59 +254,16 @@ Public Class InventarioComprasJobsTests
     ' A supplier invoice withholds the supplier's IVA percentage (75% of 16% on 10 x 1.20 = 1.44).
     <Fact>
     Public Sub FacturaDeProveedorCalculaIVAYRetencion()
-        Dim Num As String
-        Using f As New Frm_FacturaDeProveedor
-            f.Show()
-            Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
-            Llamar(f, "AsignarAlmacen")
-            f.Txt_Referencia.Text = "5501"
-            f.Txt_Referencia2.Text = "00-5501"
-            Llamar(f, "BuscarArtCodBarra", "A002")
-            f.Txt_Cantidad.Text = "10"
-            f.AgregarArticulo()
-            Assert.Equal("0", CStr(Llamar(f, "ValidacionesGuardar", False)))
-            Num = CStr(Llamar(f, "Guardar", False, False, False))
-        End Using
+        Dim Num = GuardarFactura("5501", "A002", "10")
         Dim Factura = Globales.Ws.GetFacturaProveedorById(Num).Tables("HDR").Rows(0)
         Assert.Equal(1.92D, CDec(Factura("MontoImpuestoUsd")))
         Assert.Equal(1.44D, Math.Round(CDec(Factura("MontoRetencionIVA_Usd")), 2))
     End Sub
 
-    ' A perishable article (A006) on a supplier invoice takes its lots in the lot dialog and its cost in the cost
-    ' prompt (both of the invoice the dialog writes to, the form's default instance); the invoice saves with its lot.
+    ' A perishable article (A006) on a supplier invoice: the invoice saves with its lot.
     <Fact>
     Public Sub FacturaDeProveedorGuardaLineaConLote()
-        Dim f As Frm_FacturaDeProveedor = BELRINIA.My.MyProject.Forms.Frm_FacturaDeProveedor
-        Dim Num As String
-        Try
-            f.Show()
-            Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
-            Llamar(f, "AsignarAlmacen")
-            f.Txt_Referencia.Text = "5507"
-            f.Txt_Referencia2.Text = "00-5507"
-            Dim Lleno As Boolean = False
-            Dim Rellena As New Timer With {.Interval = 200}
-            AddHandler Rellena.Tick, Sub()
-                                         Dim Monto = Application.OpenForms.OfType(Of Frm_Monto)().FirstOrDefault()
-                                         If Monto IsNot Nothing Then Monto.Btn_Aceptar.PerformClick() : Return
-                                         Dim Lotes = Application.OpenForms.OfType(Of Frm_FacturaDeProveedorLotes)().FirstOrDefault()
-                                         If Lotes Is Nothing OrElse Lleno Then Return
-                                         Lleno = True
-                                         Lotes.Txt_NroLote.Text = "L-0799"
-                                         Lotes.Txt_Cantidad.Text = "6"
-                                         Lotes.Btn_Agregar.PerformClick()
-                                         Lotes.BeginInvoke(New Action(Sub() Lotes.Btn_Guardar.PerformClick()))
-                                     End Sub
-            Rellena.Start()
-            f.GetType().GetMethod("BuscarArtCodBarra", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, {"A006"})
-            Rellena.Stop()
-            Assert.Equal("0", CStr(Llamar(f, "ValidacionesGuardar", False)))
-            Num = CStr(Llamar(f, "Guardar", False, False, False))
-        Finally
-            f.Dispose()
-        End Try
+        Dim Num = GuardarFacturaConLote("5507", "L-0799")
         Dim Lote = Globales.Ws.GetFacturaProveedorById(Num).Tables("LOTES").Rows(0)
         Assert.Equal("L-0799", Lote("Lote"))
         Assert.Equal(6D, CDec(Lote("Cantidad")))
@@ -241,28 +273,16 @@ Public Class InventarioComprasJobsTests
     ' document saves the payment line and the document it settles.
     <Fact>
     Public Sub PagoAProveedorGuardaLineaYDocumentoPagado()
-        Dim Num As String
-        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
-        Try
-            Globales.SetCultureInfo()
-            Threading.Thread.CurrentThread.CurrentCulture = CultureInfo.DefaultThreadCurrentCulture
-            Using f As New Frm_PagoProveedores
-                f.Show()
-                Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-                Dim Documento = f.DatosDocumentos.Tables("DOC").Rows(0)
-                Documento("Checked") = True
-                Documento("MontoAbonado") = 1159.97D
-                Documento("MontoAbonadoUSD") = 31.78D
-                Dim Efectivo = Globales.Ws.GetFormaPagoByTipo("Efectivo").Tables(0).Rows(0)
-                Assert.True(f.AgregarPago("Efectivo", Efectivo, "Bs", 1159.97D, 31.78D, 31.78D))
-                Assert.Equal("0", CStr(Llamar(f, "ValidacionesGuardar")))
-                Num = CStr(Llamar(f, "Guardar"))
-            End Using
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = Cultura
-            CultureInfo.DefaultThreadCurrentCulture = Nothing
-            CultureInfo.DefaultThreadCurrentUICulture = Nothing
-        End Try
+        Dim Num As String = Nothing
+        EnCulturaDelLogin(Sub()
+                              Using f As New Frm_PagoProveedores
+                                  f.Show()
+                                  Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+                                  Abonar(f, f.DatosDocumentos.Tables("DOC").Rows(0), 1159.97D)
+                                  Assert.Equal("0", CStr(Llamar(f, "ValidacionesGuardar")))
+                                  Num = CStr(Llamar(f, "Guardar"))
+                              End Using
+                          End Sub)
         Dim Pago = Globales.Ws.GetPagoProveedorById(Num)
         Assert.Equal("FP-1001", Pago.Tables("DOC").Rows(0)("NroDoc"))
         Assert.Equal(1159.97D, CDec(Pago.Tables("LINE").Rows(0)("Monto")))

@@ -29,7 +29,7 @@ Public Class PromocionesDocumentosS4CajasJobsTests
     <Fact>
     Public Sub EntradaDesdeOrdenGuardaSusLineasSinTocarLasDeOtraEntrada()
         Dim Entrada1, Orden, Entrada2 As String
-        Entrada1 = InventarioComprasJobsTests.GuardarEntrada("01", "FAC-321", "4")
+        Entrada1 = InventarioComprasJobsTests.GuardarEntrada("03", "FAC-321", "4")
         Using f As New Frm_OrdenCompra
             f.Show()
             InventarioComprasJobsTests.Asignar(f, "P001", "01")
@@ -49,6 +49,9 @@ Public Class PromocionesDocumentosS4CajasJobsTests
         Assert.Equal({"A001"}, Articulos(Globales.Ws.GetEntradaById(Entrada1).Tables("LINE")))
         Assert.Equal({"A003"}, Articulos(Globales.Ws.GetEntradaById(Entrada2).Tables("LINE")))
         Assert.Equal({"A003"}, Articulos(Globales.Ws.GetOrdenById(Orden).Tables("LINE")))
+        ' An order holds no bins: receipt 2 saves none, not receipt 1's (in 03) that shares the order's number.
+        Assert.Equal(Orden, Entrada1)
+        Assert.Empty(Globales.Ws.GetEntradaById(Entrada2).Tables("UBICACIONES").Rows)
     End Sub
 
     <Fact>

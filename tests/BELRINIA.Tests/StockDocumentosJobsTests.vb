@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 Imports BELRINIA
 
 ' Stock documents post their lines in the stand-in: the warehouse's stock, the bins and the stock ledger move
@@ -14,7 +13,7 @@ Public Class StockDocumentosJobsTests
         Globales.ConfigPOS.CargarParametrizacion()
     End Sub
 
-    Private Shared Function Existencia(Articulo As String, Almacen As String) As Decimal
+    Friend Shared Function Existencia(Articulo As String, Almacen As String) As Decimal
         Return CDec(Globales.Ws.GetArticuloExistenciaPorAlmacen(Articulo, Almacen).Tables(0).Rows(0)("Existencia"))
     End Function
 
@@ -53,17 +52,22 @@ Public Class StockDocumentosJobsTests
         Assert.Equal(4D, CDec(Movimiento("A002", "01", Num)("Salida")))
     End Sub
 
+    ' Gives a transfer form its origin 01 and its destination 02 (branch and warehouse) and a line of the article.
+    Friend Shared Sub PrepararTraslado(f As Frm_TrasladoMercancia, Articulo As String, Cantidad As String)
+        f.Show()
+        f.AsignarAlmacenOrigen("01", "ALMACEN PRINCIPAL")
+        f.AsignarSucursalDestino("02", "SUCURSAL ESTE")
+        f.AsignarAlmacenDestino("02", "ALMACEN SUCURSAL ESTE")
+        f.BuscarArticulo(Articulo, "01")
+        f.Txt_Cantidad.Text = Cantidad
+        f.AgregarArticulo()
+    End Sub
+
     <Fact>
     Public Sub TrasladoBajaElAlmacenDeOrigen()
         Dim Antes = Existencia("A003", "01")
         Using f As New Frm_TrasladoMercancia
-            f.Show()
-            f.AsignarAlmacenOrigen("01", "ALMACEN PRINCIPAL")
-            f.AsignarSucursalDestino("02", "SUCURSAL ESTE")
-            f.AsignarAlmacenDestino("02", "ALMACEN SUCURSAL ESTE")
-            f.BuscarArticulo("A003", "01")
-            f.Txt_Cantidad.Text = "5"
-            f.AgregarArticulo()
+            PrepararTraslado(f, "A003", "5")
             InventarioComprasJobsTests.Llamar(f, "Guardar", False, False)
         End Using
         Assert.Equal(Antes - 5, Existencia("A003", "01"))
@@ -87,53 +91,14 @@ Public Class StockDocumentosJobsTests
     Public Sub LoteRecibidoSubeSuSaldo()
         Dim Lote = Function() CDec(Globales.Ws.GetLoteByCodigo("L-0601", "A006", "01", "").Tables(0).Rows(0)("Exist_Disponible"))
         Dim Antes = Lote()
-        Dim f As Frm_FacturaDeProveedor = BELRINIA.My.MyProject.Forms.Frm_FacturaDeProveedor
-        Try
-            f.Show()
-            InventarioComprasJobsTests.Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-            InventarioComprasJobsTests.Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
-            InventarioComprasJobsTests.Llamar(f, "AsignarAlmacen")
-            f.Txt_Referencia.Text = "3806"
-            f.Txt_Referencia2.Text = "00-3806"
-            Dim Lleno As Boolean = False
-            Dim Rellena As New Timer With {.Interval = 200}
-            AddHandler Rellena.Tick, Sub()
-                                         Dim Monto = Application.OpenForms.OfType(Of Frm_Monto)().FirstOrDefault()
-                                         If Monto IsNot Nothing Then Monto.Btn_Aceptar.PerformClick() : Return
-                                         Dim Lotes = Application.OpenForms.OfType(Of Frm_FacturaDeProveedorLotes)().FirstOrDefault()
-                                         If Lotes Is Nothing OrElse Lleno Then Return
-                                         Lleno = True
-                                         Lotes.Txt_NroLote.Text = "L-0601"
-                                         Lotes.Txt_Cantidad.Text = "6"
-                                         Lotes.Btn_Agregar.PerformClick()
-                                         Lotes.BeginInvoke(New Action(Sub() Lotes.Btn_Guardar.PerformClick()))
-                                     End Sub
-            Rellena.Start()
-            f.GetType().GetMethod("BuscarArtCodBarra", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {"A006"})
-            Rellena.Stop()
-            InventarioComprasJobsTests.Llamar(f, "Guardar", False, False, False)
-        Finally
-            f.Dispose()
-        End Try
+        InventarioComprasJobsTests.GuardarFacturaConLote("3806", "L-0601")
         Assert.Equal(Antes + 6, Lote())
     End Sub
 
     ' A service (S001, ArtInv False) on a supplier invoice leaves its stock and the ledger alone.
     <Fact>
     Public Sub ServicioNoMueveStock()
-        Dim Num As String
-        Using f As New Frm_FacturaDeProveedor
-            f.Show()
-            InventarioComprasJobsTests.Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-            InventarioComprasJobsTests.Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
-            InventarioComprasJobsTests.Llamar(f, "AsignarAlmacen")
-            f.Txt_Referencia.Text = "3804"
-            f.Txt_Referencia2.Text = "00-3804"
-            InventarioComprasJobsTests.Llamar(f, "BuscarArtCodBarra", "S001")
-            f.Txt_Cantidad.Text = "2"
-            f.AgregarArticulo()
-            Num = CStr(InventarioComprasJobsTests.Llamar(f, "Guardar", False, False, False))
-        End Using
+        Dim Num = InventarioComprasJobsTests.GuardarFactura("3804", "S001", "2")
         Assert.Equal("S001", Globales.Ws.GetFacturaProveedorById(Num).Tables("LINE").Rows(0)("CodArticulo"))
         Assert.Equal(0D, Existencia("S001", "01"))
         Assert.Empty(Globales.Ws.GetAuditoriaStockNew("S001", Date.Today, Date.Today, "01").Tables(0).Rows)
