@@ -42,15 +42,20 @@ Public Class InventarioComprasJobsTests
         End Using
     End Function
 
+    ' Shows a supplier invoice form with supplier P001, warehouse 01 and the references.
+    Private Shared Sub PrepararFactura(f As Frm_FacturaDeProveedor, Referencia As String)
+        f.Show()
+        Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+        Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+        Llamar(f, "AsignarAlmacen")
+        f.Txt_Referencia.Text = Referencia
+        f.Txt_Referencia2.Text = "00-" & Referencia
+    End Sub
+
     ' Saves a supplier invoice from P001 into warehouse 01 of one article through its form and gives its number.
     Friend Shared Function GuardarFactura(Referencia As String, Articulo As String, Cantidad As String) As String
         Using f As New Frm_FacturaDeProveedor
-            f.Show()
-            Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
-            Llamar(f, "AsignarAlmacen")
-            f.Txt_Referencia.Text = Referencia
-            f.Txt_Referencia2.Text = "00-" & Referencia
+            PrepararFactura(f, Referencia)
             Llamar(f, "BuscarArtCodBarra", Articulo)
             f.Txt_Cantidad.Text = Cantidad
             f.AgregarArticulo()
@@ -65,12 +70,7 @@ Public Class InventarioComprasJobsTests
     Friend Shared Function GuardarFacturaConLote(Referencia As String, Lote As String) As String
         Dim f As Frm_FacturaDeProveedor = BELRINIA.My.MyProject.Forms.Frm_FacturaDeProveedor
         Try
-            f.Show()
-            Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
-            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
-            Llamar(f, "AsignarAlmacen")
-            f.Txt_Referencia.Text = Referencia
-            f.Txt_Referencia2.Text = "00-" & Referencia
+            PrepararFactura(f, Referencia)
             Dim Lleno As Boolean = False
             Dim Rellena As New Timer With {.Interval = 200}
             AddHandler Rellena.Tick, Sub()
