@@ -14,11 +14,12 @@ Public Class AnulacionDocumentosJobsTests
         Globales.ConfigPOS.CargarParametrizacion()
     End Sub
 
-    ' Voiding a receipt (sent under its own number) saves the void under the next number with its lines negated;
-    ' the receipt stays, annulled, closed and pointing at its void.
+    ' Voiding a receipt into 03 (its stock and bins checked first) saves the void under the next number with its lines
+    ' negated, which takes the stock back; the receipt stays, annulled, closed and pointing at its void.
     <Fact>
     Public Sub AnularEntradaGuardaLaAnulacionConOtroNumeroYMarcaLaOriginal()
-        Dim Num = GuardarEntrada("01", "ANU-38", "10")
+        Dim Antes = StockDocumentosJobsTests.Existencia("A001", "03")
+        Dim Num = GuardarEntrada("03", "ANU-38", "10")
         Using f As New Frm_EntradaDeMercancia
             f.Show()
             Fijar(f, "ds_Entrada", Globales.Ws.GetEntradaById(Num))
@@ -34,6 +35,7 @@ Public Class AnulacionDocumentosJobsTests
         Assert.Equal({"C", Num}, {CStr(Nueva.Tables("HDR").Rows(0)("Anulado")), CStr(Nueva.Tables("HDR").Rows(0)("NumDocReferenciaAnulacion"))})
         Assert.Equal(-10D, CDec(Nueva.Tables("LINE").Rows(0)("Cantidad")))
         Assert.Equal(10D, CDec(Globales.Ws.GetEntradaById(Num).Tables("LINE").Rows(0)("Cantidad")))
+        Assert.Equal(Antes, StockDocumentosJobsTests.Existencia("A001", "03"))
     End Sub
 
     ' Voiding a vault outflow (sent without a number, pointing back through NReferencia) marks the outflow
