@@ -126,6 +126,7 @@ Public Class Frm_BajardelERPSelectProfit2K12
                 Next
             Next
             If HasSelected = False Then
+                Me.LimpiarControles()
                 MsgBox("Debe seleccionar una opción a sincronizar, por favor verifique")
                 Return
             End If

@@ -110,6 +110,7 @@ Public Class Frm_BajardelErpSelectHANA
             Next
         Next
         If Selected = False Then
+            Me.LimpiarControles()
             MsgBox("Debe seleccionar una opción a sincronizar, por favor verifique")
             Exit Sub
         End If

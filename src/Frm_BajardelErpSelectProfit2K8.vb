@@ -114,6 +114,7 @@ Public Class Frm_BajardelErpSelectProfit2K8
         Next
 
         If Cool = False Then
+            Me.LimpiarControles()
             MsgBox("Debe seleccionar una opción a sincronizar, por favor verifique")
             Exit Sub
         End If

@@ -128,6 +128,7 @@ Public Class Frm_BajardelErpSelectSAP_R3
             Next
         Next
         If EstaCheck = False Then
+            Me.LimpiarControles()
             MsgBox("Debe seleccionar una opción a sincronizar, por favor verifique")
             Exit Sub
         End If

@@ -97,9 +97,9 @@ Public Class Frm_MaestroRepartidores
             If rpta <> "0" Then
                 MensajeLocal(rpta, 1)
             Else
-                LimpiarCampos()
                 CreateAuditoria(Usuario, Me.Text, "Registro/Actualizó Repartidor: " + Txt_Id.Text, Date.Now,
                                 "Creacion/Modificacion", Usuario)
+                LimpiarCampos()
                 MensajeLocal("Guardado Exitosamente", 2)
             End If
         End If

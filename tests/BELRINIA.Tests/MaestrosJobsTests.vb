@@ -112,6 +112,19 @@ Public Class MaestrosJobsTests
         End Using
     End Sub
 
+    ' The same for a delivery driver.
+    <Fact>
+    Public Sub RepartidorGuardadoYAuditadoConSuCodigo()
+        Using f As New Frm_MaestroRepartidores
+            f.Show()
+            Dim Codigo = f.Txt_Id.Text
+            f.txt_Nombre.Text = "LUIS MORA"
+            f.Btn_Guardar.PerformClick()
+            Dim Auditoria = Globales.Ws.GetAuditoriaSistema(Date.Today, Date.Today, "Creacion/Modificacion").Tables(0)
+            Assert.Equal("Registro/Actualizó Repartidor: " & Codigo, Auditoria.Select("Modulo = 'Maestro de Repartidores'").Last()("Accion"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ClienteNuevoSeGuardaConSuDireccionFiscal()
         Using f As New Frm_Clientes

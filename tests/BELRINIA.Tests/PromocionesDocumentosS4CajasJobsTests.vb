@@ -70,6 +70,20 @@ Public Class PromocionesDocumentosS4CajasJobsTests
         Assert.Equal({"Información"}, Mostrados)
     End Sub
 
+    ' With nothing ticked, each import refuses and leaves its boxes enabled for a new choice.
+    <Fact>
+    Public Sub ImportacionSinOpcionesSeRechazaYDejaElegir()
+        For Each f As Form In {New Frm_BajardelErpSelectHANA, New Frm_BajardelErpSelectSAP_R3, New Frm_BajardelErpSelectProfit2K8, New Frm_BajardelERPSelectProfit2K12}
+            Using f
+                f.Show()
+                Dim Mostrados = AutorizacionCargasJobsTests.Mensajes(Sub() f.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Find("Btn_Guardar", False)).Single().PerformClick())
+                ' The refusal is a MsgBox under the application's title.
+                Assert.Equal({"BELRINIA"}, Mostrados)
+                Assert.All(f.Controls.OfType(Of GroupBox)().SelectMany(Function(g) g.Controls.OfType(Of CheckBox)()), Sub(c) Assert.True(c.Enabled, f.Name & "." & c.Name))
+            End Using
+        Next
+    End Sub
+
     <Fact>
     Public Sub CajaNuevaSeBuscaActiva()
         ' The register's search picks into the form's default instance, as the program opens them.
