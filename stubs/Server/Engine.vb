@@ -875,7 +875,9 @@ Public Class Engine
     ' amount posted as a row of Log: the Key columns, the amount under Amount, and each Col as Src's value (its
     ' column, else the call's argument; 'now' the time; else the text Src), e.g. a wallet's draw on its group's pool.
     ' Table<Name posts only the rows stored in Name (e.g. a document's LOTES); Src==Val only the rows whose Src (its
-    ' column, else its document's, the first row written) is Val (e.g. an adjustment's type).
+    ' column, else its document's, the first row written) is Val (e.g. an adjustment's type). Col<Src: a row bringing
+    ' an amount in where none of Table matches makes one, with its Key values and each Col as Src's value (as a
+    ' Log's; Other.Col: that of Other's row with its Key values, e.g. a bin's name), e.g. a receipt's new lot.
     Private Sub Post(op As Operation, args As Object(), spec As String, rows As List(Of DataRow))
         For Each entry In spec.Split(";"c)
             Dim parts = entry.Split("/"c)
@@ -886,6 +888,7 @@ Public Class Engine
             Dim conditions = pairs.Where(Function(p) p.Contains("==")).Select(Function(p) p.Split({"=="}, StringSplitOptions.None)).ToList()
             Dim fixedKeys = pairs.Where(Function(p) p.Contains("=") AndAlso Not p.Contains("==")).Select(Function(p) p.Split("="c)).ToList()
             Dim links = pairs.Where(Function(p) p.Contains(":")).Select(Function(p) p.Split(":"c)).ToList()
+            Dim fresh = pairs.Where(Function(p) p.Contains("<")).Select(Function(p) p.Split("<"c)).ToList()
             Dim head = rows.FirstOrDefault()
             For Each r In rows
                 If scope.Length > 1 AndAlso Not (r.Table.TableName = scope(1) OrElse r.Table.TableName.EndsWith("." & scope(1))) Then Continue For
@@ -894,6 +897,19 @@ Public Class Engine
                 If values.Any(Function(v) v Is Nothing OrElse v Is DBNull.Value) Then Continue For
                 Dim matching = target.Rows.Cast(Of DataRow)().Where(Function(t) fixedKeys.All(Function(f) target.Columns.Contains(f(0)) AndAlso Matches(t(f(0)), f(1), "=")) AndAlso
                     Enumerable.Range(0, links.Count).All(Function(i) links(i)(1).StartsWith("+") OrElse links(i)(1).StartsWith("-") OrElse (target.Columns.Contains(links(i)(1)) AndAlso Matches(t(links(i)(1)), values(i), "=")))).ToList()
+                If matching.Count = 0 AndAlso fresh.Count > 0 AndAlso Enumerable.Range(0, links.Count).Any(Function(i) (links(i)(1).StartsWith("+") OrElse links(i)(1).StartsWith("-")) AndAlso If(links(i)(1)(0) = "+"c, 1D, -1D) * System.Convert.ToDecimal(values(i)) > 0) Then
+                    Dim made = AddRow(target)
+                    For i As Integer = 0 To links.Count - 1
+                        If target.Columns.Contains(links(i)(1)) Then made(links(i)(1)) = values(i)
+                    Next
+                    For Each f In fresh.Where(Function(x) target.Columns.Contains(x(0)))
+                        Dim other = f(1).Split("."c)
+                        Dim source = If(other.Length = 2, Store.Tables(other(0)), Nothing)
+                        Dim found = If(source Is Nothing, Nothing, source.Rows.Cast(Of DataRow)().FirstOrDefault(Function(o) Enumerable.Range(0, links.Count).All(Function(i) Not source.Columns.Contains(links(i)(1)) OrElse Matches(o(links(i)(1)), values(i), "="))))
+                        made(f(0)) = If(source IsNot Nothing, If(found Is Nothing, DBNull.Value, found(other(1))), If(PostValue(f(1), r, head, op, args), DBNull.Value))
+                    Next
+                    matching.Add(made)
+                End If
                 For Each t In matching
                     For i As Integer = 0 To links.Count - 1
                         Dim col = links(i)(1)

@@ -29,13 +29,14 @@ Public Class InventarioComprasJobsTests
         Llamar(f, "AsignarAlmacen")
     End Sub
 
-    ' Saves a goods receipt of A001 from supplier P001 into the warehouse through its form and gives its number.
-    Friend Shared Function GuardarEntrada(Almacen As String, Referencia As String, Cantidad As String) As String
+    ' Saves a goods receipt of the article (A001 unless given) from supplier P001 into the warehouse through its form
+    ' and gives its number.
+    Friend Shared Function GuardarEntrada(Almacen As String, Referencia As String, Cantidad As String, Optional Articulo As String = "A001") As String
         Using f As New Frm_EntradaDeMercancia
             f.Show()
             Asignar(f, "P001", Almacen)
             f.Txt_Referencia.Text = Referencia
-            Llamar(f, "BuscarArtCodBarra", "A001")
+            Llamar(f, "BuscarArtCodBarra", Articulo)
             f.Txt_Cantidad.Text = Cantidad
             f.AgregarArticulo()
             Return CStr(Llamar(f, "Guardar", False, False, False))
