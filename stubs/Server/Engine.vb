@@ -331,7 +331,7 @@ Public Class Engine
     ' append:Table/Src>Out,..[/C=V,..]  (Table's rows (whose C is V) added, by column name, Src as Out)
     ' only:Table/A,B/C=V,..  (keeps only the rows that a stored row of Table whose C is V matches in columns A and B)
     ' cols:A,B,..  (only these columns, in this order, for callers that read by position)
-    ' times:A*B>Out,..  (A times B)  days:Col>Out  (the days from Col to today)
+    ' times:A*B>Out,..  (A times B; A-B, A+B, A/B)  days:Col>Out  (the days from Col to today)
     Private Function Apply(table As DataTable, [step] As String) As DataTable
         Dim colon = [step].IndexOf(":"c)
         Dim kind = [step].Substring(0, colon)
@@ -490,15 +490,17 @@ Public Class Engine
                 Return table
             Case "times"
                 ' times:A*B>Out,..: each row's Out is its A times its B (e.g. a quantity at its unit cost); A-B: A less B
-                ' (e.g. the stock a void would leave); A+B: A plus B (e.g. a void putting back what its document took out)
+                ' (e.g. the stock a void would leave); A+B: A plus B (e.g. a void putting back what its document took out);
+                ' A/B: A over B (e.g. a line's amount per unit)
                 For Each pair In arg.Split(","c)
                     Dim io = pair.Split(">"c)
-                    Dim f = io(0).Split("*"c, "-"c, "+"c)
+                    Dim f = io(0).Split("*"c, "-"c, "+"c, "/"c)
                     Dim less = io(0).Contains("-")
                     Dim plus = io(0).Contains("+")
+                    Dim per = io(0).Contains("/")
                     If Not table.Columns.Contains(io(1)) Then table.Columns.Add(io(1), GetType(Decimal))
                     For Each r As DataRow In table.Rows
-                        If r(f(0)) IsNot DBNull.Value AndAlso r(f(1)) IsNot DBNull.Value Then r(io(1)) = If(less, System.Convert.ToDecimal(r(f(0))) - System.Convert.ToDecimal(r(f(1))), If(plus, System.Convert.ToDecimal(r(f(0))) + System.Convert.ToDecimal(r(f(1))), System.Convert.ToDecimal(r(f(0))) * System.Convert.ToDecimal(r(f(1)))))
+                        If r(f(0)) IsNot DBNull.Value AndAlso r(f(1)) IsNot DBNull.Value Then r(io(1)) = If(less, System.Convert.ToDecimal(r(f(0))) - System.Convert.ToDecimal(r(f(1))), If(plus, System.Convert.ToDecimal(r(f(0))) + System.Convert.ToDecimal(r(f(1))), If(per, System.Convert.ToDecimal(r(f(0))) / System.Convert.ToDecimal(r(f(1))), System.Convert.ToDecimal(r(f(0))) * System.Convert.ToDecimal(r(f(1))))))
                     Next
                 Next
                 Return table
