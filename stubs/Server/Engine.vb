@@ -322,7 +322,8 @@ Public Class Engine
 
     ' One step of a result table: where:Col=Val,..  group:A,B  sum:C,D>E  count:Name  avg:C>Name  top:Col  as:Old>New,..
     ' join:Col=Table.Key/Src>Out,..[/C=V,..]  (each row takes Src, as Out, from the stored row of Table whose Key is its
-    '                                 Col (and whose C is V); a name no stored row gives reads "", as the services' joins give it)
+    '                                 Col (and whose C is V; C>V, C<V..: above, below it); a name no stored row gives reads "", as the services' joins give it)
+    ' last:..  (as join:, from the last stored of the matching rows, e.g. an article's latest stock entry)
     ' add:Col=Val,..  (a column every row has with that value: True/False a Boolean, a number a Decimal, else text)
     ' default:Col=Val,..  (as add:, for the rows without a value only)  each:..  (a join giving a row per match)
     ' names:A,B,..>Out  (the names of the True ones of Boolean columns A, B, ..)
@@ -365,12 +366,13 @@ Public Class Engine
                     table.Rows.Remove(r)
                 Next
                 Return table
-            Case "join"
+            Case "join", "last"
                 Dim spec = arg.Split("/"c)
                 Dim eq = spec(0).Split("="c)
                 Dim target = eq(1).Split("."c)
                 Dim other = Store.Tables(target(0))
-                Dim conds = If(spec.Length > 2, spec(2).Split(","c).Select(Function(c) c.Split("="c)).ToArray(), New String()() {})
+                ' C>V (<, >=, <=): only Table's rows whose C is above (below) V, e.g. a ledger's entries (Entrada>0)
+                Dim conds = If(spec.Length > 2, spec(2).Split(","c).Select(Function(c) Regex.Match(c, "^(.+?)(<=|>=|<|>|=)(.*)$")).Select(Function(m) {m.Groups(1).Value, m.Groups(3).Value, m.Groups(2).Value}).ToArray(), New String()() {})
                 For Each item In spec(1).Split(","c)
                     Dim io = item.Split(">"c)
                     Dim src = io(0), out = io(io.Length - 1)
@@ -378,7 +380,8 @@ Public Class Engine
                     For Each r As DataRow In table.Rows
                         ' A+B=Table.K+L: a row of Table whose K is the row's A and whose L its B (e.g. an article in a warehouse)
                         Dim mine = eq(0).Split("+"c), theirs = target(1).Split("+"c)
-                        Dim match = If(other Is Nothing OrElse Not other.Columns.Contains(src), Nothing, other.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) Enumerable.Range(0, mine.Length).All(Function(k) Matches(x(theirs(k)), r(mine(k)), "=")) AndAlso conds.All(Function(c) Matches(x(c(0)), c(1), "="))))
+                        Dim found = Function(x As DataRow) Enumerable.Range(0, mine.Length).All(Function(k) Matches(x(theirs(k)), r(mine(k)), "=")) AndAlso conds.All(Function(c) Matches(x(c(0)), c(1), c(2)))
+                        Dim match = If(other Is Nothing OrElse Not other.Columns.Contains(src), Nothing, If(kind = "last", other.Rows.Cast(Of DataRow)().LastOrDefault(found), other.Rows.Cast(Of DataRow)().FirstOrDefault(found)))
                         If match IsNot Nothing Then
                             r(out) = match(src)
                         ElseIf r(out) Is DBNull.Value AndAlso table.Columns(out).DataType Is GetType(String) Then
