@@ -43,7 +43,7 @@ Public Class InventarioComprasJobsTests
     End Function
 
     ' Shows a supplier invoice form with supplier P001, warehouse 01 and the references.
-    Private Shared Sub PrepararFactura(f As Frm_FacturaDeProveedor, Referencia As String)
+    Friend Shared Sub PrepararFactura(f As Frm_FacturaDeProveedor, Referencia As String)
         f.Show()
         Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
         Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))

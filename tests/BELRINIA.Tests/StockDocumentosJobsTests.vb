@@ -18,7 +18,7 @@ Public Class StockDocumentosJobsTests
     End Function
 
     ' The stock ledger's row of a document for an article (today's, in the warehouse).
-    Private Shared Function Movimiento(Articulo As String, Almacen As String, Num As String) As DataRow
+    Friend Shared Function Movimiento(Articulo As String, Almacen As String, Num As String) As DataRow
         Return Globales.Ws.GetAuditoriaStockNew(Articulo, Date.Today, Date.Today, Almacen).Tables(0).AsEnumerable().Single(Function(r) CStr(r("DocNum")) = Num)
     End Function
 
