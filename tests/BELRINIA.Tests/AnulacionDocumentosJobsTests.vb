@@ -14,12 +14,8 @@ Public Class AnulacionDocumentosJobsTests
         Globales.ConfigPOS.CargarParametrizacion()
     End Sub
 
-    ' Voiding a receipt into 03 (its stock and bins checked first) saves the void under the next number with its lines
-    ' negated, which takes the stock back; the receipt stays, annulled, closed and pointing at its void.
-    <Fact>
-    Public Sub AnularEntradaGuardaLaAnulacionConOtroNumeroYMarcaLaOriginal()
-        Dim Antes = StockDocumentosJobsTests.Existencia("A001", "03")
-        Dim Num = GuardarEntrada("03", "ANU-38", "10")
+    ' Voids receipt Num through its form, its stock, lot and bin checks passing first.
+    Friend Shared Sub AnularEntrada(Num As String)
         Using f As New Frm_EntradaDeMercancia
             f.Show()
             Fijar(f, "ds_Entrada", Globales.Ws.GetEntradaById(Num))
@@ -27,6 +23,15 @@ Public Class AnulacionDocumentosJobsTests
             Assert.Equal("0", CStr(Llamar(f, "ValidacionesAnularEntrada")))
             Llamar(f, "AnularEntrada")
         End Using
+    End Sub
+
+    ' Voiding a receipt into 03 (its stock and bins checked first) saves the void under the next number with its lines
+    ' negated, which takes the stock back; the receipt stays, annulled, closed and pointing at its void.
+    <Fact>
+    Public Sub AnularEntradaGuardaLaAnulacionConOtroNumeroYMarcaLaOriginal()
+        Dim Antes = StockDocumentosJobsTests.Existencia("A001", "03")
+        Dim Num = GuardarEntrada("03", "ANU-38", "10")
+        AnularEntrada(Num)
         Dim Original = Globales.Ws.GetEntradaById(Num).Tables("HDR").Rows(0)
         Dim Anulacion = CStr(Original("NumDocTargetAnulacion"))
         Assert.Equal({"Y", "C"}, {CStr(Original("Anulado")), CStr(Original("DocStatus"))})

@@ -16,12 +16,7 @@ Public Class AnulacionLibroJobsTests
     <Fact>
     Public Sub AnulacionDeEntradaSeAsientaComoSalida()
         Dim Num = GuardarEntrada("03", "ANU-4301", "10")
-        Using f As New Frm_EntradaDeMercancia
-            f.Show()
-            Fijar(f, "ds_Entrada", Globales.Ws.GetEntradaById(Num))
-            Llamar(f, "AsignarEntrada")
-            Llamar(f, "AnularEntrada")
-        End Using
+        AnulacionDocumentosJobsTests.AnularEntrada(Num)
         Dim Mov = StockDocumentosJobsTests.Movimiento("A001", "03", CStr(Globales.Ws.GetEntradaById(Num).Tables("HDR").Rows(0)("NumDocTargetAnulacion")))
         Assert.Equal({0D, 10D, -10D}, {CDec(Mov("Entrada")), CDec(Mov("Salida")), CDec(Mov("Cantidad"))})
     End Sub

@@ -44,13 +44,7 @@ Public Class LotesUbicacionesNuevasJobsTests
         Dim Antes = EnUbicacion()
         Dim Num = GuardarEntrada("03", "UB-4207", "5", "A002")
         Assert.Equal(Antes + 5, EnUbicacion())
-        Using f As New Frm_EntradaDeMercancia
-            f.Show()
-            Fijar(f, "ds_Entrada", Globales.Ws.GetEntradaById(Num))
-            Llamar(f, "AsignarEntrada")
-            Assert.Equal("0", CStr(Llamar(f, "ValidacionesAnularEntrada")))
-            Llamar(f, "AnularEntrada")
-        End Using
+        AnulacionDocumentosJobsTests.AnularEntrada(Num)
         Assert.Equal(Antes, EnUbicacion())
     End Sub
 End Class
