@@ -46,14 +46,14 @@ Public Class ComprasListadosSolicitudJobsTests
         End Using
     End Sub
 
-    ' An invoice of 7 x A002 from P001 is listed as a purchase (FA, which the form totals) by its number, article,
+    ' An invoice of 7 x A002 from P001 is listed as a purchase (FA, which the form totals) by its reference, article,
     ' supplier and quantity beside FP-1001.
     <Fact>
     Public Sub FacturaGuardadaSeListaEnComprasPorArticulo()
-        Dim Num = GuardarFactura("4201", "A002", "7")
+        GuardarFactura("4201", "A002", "7")
         Dim Lineas = ComprasPorArticulo()
         Assert.Contains("FA:FP-1001:S001:P001:3", Lineas)
-        Assert.Contains("FA:" & Num & ":A002:P001:7", Lineas)
+        Assert.Contains("FA:4201:A002:P001:7", Lineas)
     End Sub
 
     ' The same invoice (7 x 43.80 plus 16% IVA: 355.656) is listed by its reference and total beside FP-1001.
@@ -69,7 +69,7 @@ Public Class ComprasListadosSolicitudJobsTests
     <Fact>
     Public Sub FacturaAnuladaSaleDeAmbosListados()
         Dim Num = GuardarFactura("4203", "A003", "2")
-        Assert.Contains("FA:" & Num & ":A003:P001:2", ComprasPorArticulo())
+        Assert.Contains("FA:4203:A003:P001:2", ComprasPorArticulo())
         Assert.Contains(ComprasPorProveedor(), Function(l) l.StartsWith("4203:"))
         Using f As New Frm_FacturaDeProveedor
             f.Show()
