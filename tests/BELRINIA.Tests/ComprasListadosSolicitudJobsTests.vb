@@ -34,11 +34,17 @@ Public Class ComprasListadosSolicitudJobsTests
         End Using
     End Function
 
-    ' A receipt of 10 x A001 into 01 raises the Stock Actual of the request's line (A001 from 01).
+    ' A receipt of 10 x A001 into 01 raises the Stock Actual of the request's line (A001 from 01), in the received
+    ' request and in the transfer made from it.
     <Fact>
     Public Sub TrasladoDesdeSolicitudDaLaExistenciaDelOrigen()
         Dim Antes = StockDocumentosJobsTests.Existencia("A001", "01")
         GuardarEntrada("01", "SOL-42", "10")
+        Using f As New Frm_SolicitudTrasladoMercanciaRecibidas
+            f.Show()
+            f.BuscarSolicitudTraslado("S-0005")
+            Assert.Equal(Antes + 10, CDec(f.Grd_Articulos.Rows(0).Cells("Existencia").Value))
+        End Using
         Using f As New Frm_TrasladoMercancia
             f.Show()
             f.BuscarTrasladoFromSolicitud("S-0005")
