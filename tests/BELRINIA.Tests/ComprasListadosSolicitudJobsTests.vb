@@ -71,7 +71,8 @@ Public Class ComprasListadosSolicitudJobsTests
         Assert.Contains("4202:P001:355.66", Facturas)
     End Sub
 
-    ' Once voided, an invoice of 2 x A003 leaves both listings (nor is its void listed).
+    ' Once voided, an invoice of 2 x A003 leaves Compras por artículo; Compras por proveedor (TODOS, issue 47) lists it
+    ' once (not its void).
     <Fact>
     Public Sub FacturaAnuladaSaleDeAmbosListados()
         Dim Num = GuardarFactura("4203", "A003", "2")
@@ -85,6 +86,6 @@ Public Class ComprasListadosSolicitudJobsTests
             Llamar(f, "AnularFacturaProveedor")
         End Using
         Assert.DoesNotContain(ComprasPorArticulo(), Function(l) l.Contains(":A003:"))
-        Assert.DoesNotContain(ComprasPorProveedor(), Function(l) l.StartsWith("4203:"))
+        Assert.Single(ComprasPorProveedor(), Function(l) l.StartsWith("4203:"))
     End Sub
 End Class
