@@ -294,6 +294,13 @@ Public Class Engine
                     For Each r In table.Rows.Cast(Of DataRow)().Except(keep).ToList()
                         table.Rows.Remove(r)
                     Next
+                ElseIf s.Trim().StartsWith("arg:") Then
+                    ' arg:Param,..: as add:, a column Param holding the call's argument (e.g. the currency a listing is
+                    ' asked in, for a copy:'s /Param=Val).
+                    For Each name In s.Trim().Substring(4).Split(","c)
+                        Dim i = Array.FindIndex(op.Parameters, Function(p) String.Equals(p.Name, name, StringComparison.OrdinalIgnoreCase))
+                        table = Apply(table, "add:" & name & "=" & System.Convert.ToString(args(i), Invariant))
+                    Next
                 ElseIf s.Trim() = "none" Then
                     ' none: no rows, the table's columns only (e.g. the bins of a receipt an order starts).
                     table.Rows.Clear()
