@@ -234,75 +234,76 @@ Public Class Frm_Autorizacion
                     Exit Sub
                 End If
             Case "CORTE Z"
-                Me.Close()
                 If Ws.HasAccessFRONT(result.Tables(0).Rows(0)("Id_Usuario"), "FRONT_CerrarCaja") = False Then
                     FrmMensaje_SoloAceptar.Show("No posee privilegios para acceder a esta ventana", "Información de sistema")
                     Autorizado = False
                 Else
                     Autorizado = True
                 End If
+                Me.Close()
                 Me.Dispose()
                 Exit Sub
             Case "CORTE X"
-                Me.Close()
                 If Ws.HasAccessFRONT(result.Tables(0).Rows(0)("Id_Usuario"), "FRONT_CerrarCaja_X") = False Then
                     FrmMensaje_SoloAceptar.Show("No posee privilegios para acceder a esta ventana", "Información de sistema")
                     Autorizado = False
                 Else
                     Autorizado = True
                 End If
+                Me.Close()
                 Me.Dispose()
                 Exit Sub
             Case "CERRAR_SIN_ARQUEAR"
-                Me.Close()
                 If Ws.HasAccessFRONT(result.Tables(0).Rows(0)("Id_Usuario"), "FRONT_CerrarTurnoSinArquear") = False Then
                     FrmMensaje_SoloAceptar.Show("No posee privilegios para realizar esta acción", "Información de sistema")
                     Autorizado = False
                 Else
                     Autorizado = True
                 End If
+                Me.Close()
                 Me.Dispose()
                 Exit Sub
             Case "CERRAR_EN_NEGATIVO"
-                Me.Close()
                 If Ws.HasAccessFRONT(result.Tables(0).Rows(0)("Id_Usuario"), "FRONT_CerrarCajaEnNegativo") = False Then
                     FrmMensaje_SoloAceptar.Show("No posee privilegios para realizar esta acción", "Información de sistema")
                     Autorizado = False
                 Else
                     Autorizado = True
                 End If
+                Me.Close()
                 Me.Dispose()
                 Exit Sub
             Case "CIERRE CAJA CONTINGENCIA"
-                Me.Close()
                 If UCase(result.Tables(0).Rows(0)("Nivel")) <> "ADMINISTRADOR" Then
                     Autorizado = False
-                    Me.Dispose()
                     FrmMensaje_SoloAceptar.Show("El usuario no posee privilegios para autorizar esta transacción", "Información de sistema")
+                    Me.Close()
+                    Me.Dispose()
                     Exit Sub
                 Else
                     Autorizado = True
+                    Me.Close()
                     Me.Dispose()
                     Exit Sub
                 End If
             Case "CAMBIAR AGENTE RETENCION"
-                Me.Close()
                 If Ws.HasAccessFRONT(result.Tables(0).Rows(0)("Id_Usuario"), "FRONT_CambioAgenteRetencion") = False Then
                     FrmMensaje_SoloAceptar.Show("No posee privilegios para modificar esta opción", "Información de sistema")
                     Autorizado = False
                 Else
                     Autorizado = True
                 End If
+                Me.Close()
                 Me.Dispose()
                 Exit Sub
             Case "Borrar articulo EtiquetaGuia"
-                Me.Close()
                 If Ws.HasAccess(result.Tables(0).Rows(0)("Id_Usuario"), "BELRINIA_Borrar_ArticuloGuia") = False Then
                     FrmMensaje_SoloAceptar.Show("No posee privilegios para modificar esta opción", "Información de sistema")
                     Autorizado = False
                 Else
                     Autorizado = True
                 End If
+                Me.Close()
                 Me.Dispose()
                 Exit Sub
             Case Else

@@ -48,7 +48,7 @@ Public Class AutorizacionCargasJobsTests
     ''' Runs accion while another timer (Mono fires no timer while its own tick runs) hands paso the
     ''' first visible form of type T, once: accion shows it modally.
     ''' </summary>
-    Private Shared Sub EnModal(Of T As Form)(accion As Action, paso As Action(Of T))
+    Friend Shared Sub EnModal(Of T As Form)(accion As Action, paso As Action(Of T))
         Dim Hecho = False
         Dim Reloj As New Timer With {.Interval = 50}
         AddHandler Reloj.Tick,

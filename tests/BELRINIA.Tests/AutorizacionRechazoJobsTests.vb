@@ -1,0 +1,35 @@
+Imports BELRINIA
+
+' Issue 48: the supervisor prompt's refusal shows its message before the prompt closes, through the prompt
+' against the stand-in's seed.
+<Collection("Globales.Ws")>
+Public Class AutorizacionRechazoJobsTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        Globales.Ws.Url = standIn.Url
+        Globales.Usuario = "1"
+        Globales.ConfigPOS.CargarParametrizacion()
+    End Sub
+
+    ' A supervisor made in Usuarios gets no front rights: its password in the negative close's prompt is refused
+    ' with the message shown, and the close is not authorised. (Closed before its message, the prompt showed
+    ' none and its modal loop never ended: this test hung.)
+    <Fact>
+    Public Sub CierreEnNegativoConClaveSinPrivilegioAvisaYNoAutoriza()
+        Using f As New Frm_Usuarios
+            f.Show()
+            f.Txt_idusuario.Text = "6" : f.Txt_nombre.Text = "SUPERVISOR SEIS" : f.Txt_password1.Text = "Seis2026"
+            f.Cbo_nivel.SelectedIndex = 1
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Dim Mostrados = AutorizacionCargasJobsTests.Mensajes(Sub() AutorizacionCargasJobsTests.EnModal(Of Frm_Autorizacion)(
+            Sub() Call New Frm_Autorizacion With {.Caso = "CERRAR_EN_NEGATIVO"}.ShowDialog(),
+            Sub(Prompt)
+                Prompt.Txt_con.Text = "Seis2026"
+                Prompt.Btn_Aceptar.PerformClick()
+            End Sub))
+        Assert.Equal({"No posee privilegios para realizar esta acción"}, Mostrados)
+        Assert.False(Globales.Autorizado)
+    End Sub
+End Class
