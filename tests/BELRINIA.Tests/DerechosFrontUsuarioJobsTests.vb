@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports BELRINIA
 
 ' The seed's user 1 holds the front (POS) rights the back office checks with HasAccessFRONT, so its own
-' jobs ask for no supervisor: here, making a company customer a withholding agent in Frm_Clientes.
+' jobs ask for no supervisor: here, making a company customer a withholding agent in Frm_Clientes, and saving it.
 <Collection("Globales.Ws")>
 Public Class DerechosFrontUsuarioJobsTests
     Implements IClassFixture(Of StandInFixture)
@@ -35,7 +35,11 @@ Public Class DerechosFrontUsuarioJobsTests
             Assert.Empty(Pedidas)
             Assert.True(f.Chk_AgenteRetencionIVA.Checked)
             Assert.Equal("01", f.Txt_CodigoRetencionIVA.Text)
+            ' Saved with an account of a bank in the seed's list (GetBancoAll), which the save checks.
+            f.Txt_CuentaBanco.Text = "01340000000000000001"
+            f.Btn_guardar.PerformClick()
         End Using
+        Assert.Equal("SI", Globales.Ws.GetClienteEstructura("J-30000002").Tables("GENERAL").Rows(0)("Agente"))
     End Sub
 
 End Class
