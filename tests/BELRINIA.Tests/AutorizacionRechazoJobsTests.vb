@@ -32,4 +32,17 @@ Public Class AutorizacionRechazoJobsTests
         Assert.Equal({"No posee privilegios para realizar esta acción"}, Mostrados)
         Assert.False(Globales.Autorizado)
     End Sub
+
+    ' The seed's user 1 holds the front right to close a count in negative: its password authorises the close.
+    <Fact>
+    Public Sub CierreEnNegativoConClaveDelAdministradorAutoriza()
+        Dim Mostrados = AutorizacionCargasJobsTests.Mensajes(Sub() AutorizacionCargasJobsTests.EnModal(Of Frm_Autorizacion)(
+            Sub() Call New Frm_Autorizacion With {.Caso = "CERRAR_EN_NEGATIVO"}.ShowDialog(),
+            Sub(Prompt)
+                Prompt.Txt_con.Text = "Belrinia26"
+                Prompt.Btn_Aceptar.PerformClick()
+            End Sub))
+        Assert.Empty(Mostrados)
+        Assert.True(Globales.Autorizado)
+    End Sub
 End Class
