@@ -39,7 +39,9 @@ Public Class DerechosFrontUsuarioJobsTests
             f.Txt_CuentaBanco.Text = "01340000000000000001"
             f.Btn_guardar.PerformClick()
         End Using
-        Assert.Equal("SI", Globales.Ws.GetClienteEstructura("J-30000002").Tables("GENERAL").Rows(0)("Agente"))
+        Dim Cliente = Globales.Ws.GetClienteEstructura("J-30000002").Tables("GENERAL").Rows(0)
+        Assert.Equal("SI", Cliente("Agente"))
+        Assert.Equal("compras@elsol.example", Cliente("Correo"))
     End Sub
 
 End Class
