@@ -12,6 +12,16 @@ Public Class AutorizacionRechazoJobsTests
         Globales.ConfigPOS.CargarParametrizacion()
     End Sub
 
+    ' The negative close's prompt, given a password: the messages it shows.
+    Private Shared Function CerrarEnNegativo(Clave As String) As List(Of String)
+        Return AutorizacionCargasJobsTests.Mensajes(Sub() AutorizacionCargasJobsTests.EnModal(Of Frm_Autorizacion)(
+            Sub() Call New Frm_Autorizacion With {.Caso = "CERRAR_EN_NEGATIVO"}.ShowDialog(),
+            Sub(Prompt)
+                Prompt.Txt_con.Text = Clave
+                Prompt.Btn_Aceptar.PerformClick()
+            End Sub))
+    End Function
+
     ' A supervisor made in Usuarios gets no front rights: its password in the negative close's prompt is refused
     ' with the message shown, and the close is not authorised. (Closed before its message, the prompt showed
     ' none and its modal loop never ended: this test hung.)
@@ -23,12 +33,7 @@ Public Class AutorizacionRechazoJobsTests
             f.Cbo_nivel.SelectedIndex = 1
             f.Btn_Guardar.PerformClick()
         End Using
-        Dim Mostrados = AutorizacionCargasJobsTests.Mensajes(Sub() AutorizacionCargasJobsTests.EnModal(Of Frm_Autorizacion)(
-            Sub() Call New Frm_Autorizacion With {.Caso = "CERRAR_EN_NEGATIVO"}.ShowDialog(),
-            Sub(Prompt)
-                Prompt.Txt_con.Text = "Seis2026"
-                Prompt.Btn_Aceptar.PerformClick()
-            End Sub))
+        Dim Mostrados = CerrarEnNegativo("Seis2026")
         Assert.Equal({"No posee privilegios para realizar esta acción"}, Mostrados)
         Assert.False(Globales.Autorizado)
     End Sub
@@ -36,12 +41,7 @@ Public Class AutorizacionRechazoJobsTests
     ' The seed's user 1 holds the front right to close a count in negative: its password authorises the close.
     <Fact>
     Public Sub CierreEnNegativoConClaveDelAdministradorAutoriza()
-        Dim Mostrados = AutorizacionCargasJobsTests.Mensajes(Sub() AutorizacionCargasJobsTests.EnModal(Of Frm_Autorizacion)(
-            Sub() Call New Frm_Autorizacion With {.Caso = "CERRAR_EN_NEGATIVO"}.ShowDialog(),
-            Sub(Prompt)
-                Prompt.Txt_con.Text = "Belrinia26"
-                Prompt.Btn_Aceptar.PerformClick()
-            End Sub))
+        Dim Mostrados = CerrarEnNegativo("Belrinia26")
         Assert.Empty(Mostrados)
         Assert.True(Globales.Autorizado)
     End Sub

@@ -34,6 +34,17 @@ Public Class ComprasListadosSolicitudJobsTests
         End Using
     End Function
 
+    ' Voids a saved supplier invoice through its form, as its Anular does.
+    Friend Shared Sub AnularFactura(Num As String)
+        Using f As New Frm_FacturaDeProveedor
+            f.Show()
+            Fijar(f, "DatosFactProveedor", Globales.Ws.GetFacturaProveedorById(Num))
+            Llamar(f, "AsignarFacturaProveedor")
+            Assert.Equal("0", CStr(Llamar(f, "ValidacionesAnularFacturaProveedor")))
+            Llamar(f, "AnularFacturaProveedor")
+        End Using
+    End Sub
+
     ' A receipt of 10 x A001 into 01 raises the Stock Actual of the request's line (A001 from 01), in the received
     ' request and in the transfer made from it.
     <Fact>
@@ -78,13 +89,7 @@ Public Class ComprasListadosSolicitudJobsTests
         Dim Num = GuardarFactura("4203", "A003", "2")
         Assert.Contains("FA:4203:A003:P001:2", ComprasPorArticulo())
         Assert.Contains(ComprasPorProveedor(), Function(l) l.StartsWith("4203:"))
-        Using f As New Frm_FacturaDeProveedor
-            f.Show()
-            Fijar(f, "DatosFactProveedor", Globales.Ws.GetFacturaProveedorById(Num))
-            Llamar(f, "AsignarFacturaProveedor")
-            Assert.Equal("0", CStr(Llamar(f, "ValidacionesAnularFacturaProveedor")))
-            Llamar(f, "AnularFacturaProveedor")
-        End Using
+        AnularFactura(Num)
         Assert.DoesNotContain(ComprasPorArticulo(), Function(l) l.Contains(":A003:"))
         Assert.Single(ComprasPorProveedor(), Function(l) l.StartsWith("4203:"))
     End Sub

@@ -39,13 +39,7 @@ Public Class ComprasProveedorFiltrosJobsTests
     <Fact>
     Public Sub AnuladasListaLaFacturaAnuladaYProcesadasLasDemas()
         Dim Num = GuardarFactura("4701", "A003", "2")
-        Using f As New Frm_FacturaDeProveedor
-            f.Show()
-            Fijar(f, "DatosFactProveedor", Globales.Ws.GetFacturaProveedorById(Num))
-            Llamar(f, "AsignarFacturaProveedor")
-            Assert.Equal("0", CStr(Llamar(f, "ValidacionesAnularFacturaProveedor")))
-            Llamar(f, "AnularFacturaProveedor")
-        End Using
+        ComprasListadosSolicitudJobsTests.AnularFactura(Num)
         Assert.Equal({"4701"}, Referencias("Y", "", True))
         Dim Procesadas = Referencias("N", "")
         Assert.Contains("FP-1001", Procesadas)
