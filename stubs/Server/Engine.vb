@@ -737,6 +737,12 @@ Public Class Engine
             Dim isHead = t = 0 AndAlso (Opt(route, "args") Is Nothing OrElse String.Equals(name, Opt(route, "args"), StringComparison.OrdinalIgnoreCase))
             If isHead AndAlso Not table.ExtendedProperties.ContainsKey("name") Then table.ExtendedProperties("name") = src.TableName
             If isHead AndAlso Opt(route, "replace") = "table" Then table.Rows.Clear()
+            ' replace=match: only the stored rows the call's plain arguments match (e.g. a voucher's lines, by its number).
+            If isHead AndAlso Opt(route, "replace") = "match" Then
+                For Each old In Filter(table, op, args, route, map)
+                    table.Rows.Remove(old)
+                Next
+            End If
             For Each c As DataColumn In src.Columns
                 If Not table.Columns.Contains(c.ColumnName) Then table.Columns.Add(c.ColumnName, c.DataType)
             Next
