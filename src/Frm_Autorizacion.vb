@@ -85,9 +85,9 @@ Public Class Frm_Autorizacion
             Case "CambioIGTFCaja"
                 If UCase(result.Tables(0).Rows(0)("Nivel")) <> "ADMINISTRADOR" Then
                     Autorizado = False
+                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Me.Close()
                     Me.Dispose()
-                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Exit Sub
                 Else
                     Autorizado = True
@@ -98,9 +98,9 @@ Public Class Frm_Autorizacion
             Case "CambioIGTFEmpresa"
                 If UCase(result.Tables(0).Rows(0)("Nivel")) <> "ADMINISTRADOR" Then
                     Autorizado = False
+                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Me.Close()
                     Me.Dispose()
-                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Exit Sub
                 Else
                     Autorizado = True
@@ -110,9 +110,9 @@ Public Class Frm_Autorizacion
             Case "TimeLocked"
                 If UCase(result.Tables(0).Rows(0)("Nivel")) <> "ADMINISTRADOR" Then
                     Autorizado = False
+                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Me.Close()
                     Me.Dispose()
-                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Exit Sub
                 Else
                     Autorizado = True
@@ -123,9 +123,9 @@ Public Class Frm_Autorizacion
             Case "HabilitarCaracteristicasParametrizacion"
                 If UCase(result.Tables(0).Rows(0)("Nivel")) <> "ADMINISTRADOR" Then
                     Autorizado = False
+                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Me.Close()
                     Me.Dispose()
-                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Exit Sub
                 Else
                     Autorizado = True
@@ -136,9 +136,9 @@ Public Class Frm_Autorizacion
             Case "HabilitarConfiguracionERP"
                 If UCase(result.Tables(0).Rows(0)("Nivel")) <> "ADMINISTRADOR" Then
                     Autorizado = False
+                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Me.Close()
                     Me.Dispose()
-                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Exit Sub
                 Else
                     If Ws.HasAccess(result.Tables(0).Rows(0)("Id_Usuario"), "BELRINIA_ConfiguracionERP") Then
@@ -167,9 +167,9 @@ Public Class Frm_Autorizacion
             Case "CambioCorrelativoPOS"
                 If UCase(result.Tables(0).Rows(0)("Nivel")) <> "ADMINISTRADOR" Then
                     Autorizado = False
+                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Me.Close()
                     Me.Dispose()
-                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Exit Sub
                 Else
                     Autorizado = True
@@ -224,9 +224,9 @@ Public Class Frm_Autorizacion
             Case "BORRAR VALE FACTURA"
                 If UCase(result.Tables(0).Rows(0)("Nivel")) <> "ADMINISTRADOR" Then
                     Autorizado = False
+                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Me.Close()
                     Me.Dispose()
-                    MsgBox("El usuario no posee privilegios para autorizar esta transacción", MsgBoxStyle.Critical)
                     Exit Sub
                 Else
                     Autorizado = True
