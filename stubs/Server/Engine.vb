@@ -787,8 +787,25 @@ Public Class Engine
         Next
         If Opt(route, "post") IsNot Nothing Then Post(op, args, Opt(route, "post"), written)
         If Opt(route, "created") IsNot Nothing Then Created(op, args, Opt(route, "created"), added)
+        If Opt(route, "mark") IsNot Nothing AndAlso written.Count > 0 Then Mark(Opt(route, "mark"), written.Where(Function(r) r.Table Is written(0).Table).ToList())
         Return If(docNumber, If(argsKey, firstKey))
     End Function
+
+    ' mark=Table/Key,../Col=Val,..: each head a save stored sets each Col to Val in Table's rows whose Key columns hold
+    ' its values, e.g. a received transfer closing the transfer it receives.
+    Private Sub Mark(spec As String, heads As List(Of DataRow))
+        Dim parts = spec.Split("/"c)
+        Dim target = Store.Tables(parts(0))
+        Dim keys = parts(1).Split(","c)
+        If target Is Nothing OrElse Not keys.All(Function(k) target.Columns.Contains(k)) Then Return
+        For Each h In heads.Where(Function(x) keys.All(Function(k) x.Table.Columns.Contains(k)))
+            For Each t In target.Rows.Cast(Of DataRow)().Where(Function(x) keys.All(Function(k) Matches(x(k), h(k), "="))).ToList()
+                For Each kv In parts(2).Split(","c).Select(Function(p) p.Split("="c))
+                    t(kv(0)) = kv(1)
+                Next
+            Next
+        Next
+    End Sub
 
     ' void=Col=Val/Ref/Col=Val,..: a head sent with Col Val is a void, a new document whatever number it was sent with.
     Private Shared Function IsVoid(r As DataRow, spec As String()) As Boolean
