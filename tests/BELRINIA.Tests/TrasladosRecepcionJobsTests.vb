@@ -1,7 +1,8 @@
 Imports BELRINIA
 
 ' Recepción de Mercancía offers a transfer saved here to this branch beside the seed's transfer 7; receiving it
-' brings its goods into the destination warehouse and takes it off the list (issue 54).
+' brings its goods into the destination warehouse (A003, which 03 held none of, too) and takes it off the list
+' (issue 54).
 <Collection("Globales.Ws")>
 Public Class TrasladosRecepcionJobsTests
     Implements IClassFixture(Of StandInFixture)
@@ -32,6 +33,9 @@ Public Class TrasladosRecepcionJobsTests
             f.BuscarArticulo("A001", "01")
             f.Txt_Cantidad.Text = "4"
             f.AgregarArticulo()
+            f.BuscarArticulo("A003", "01")
+            f.Txt_Cantidad.Text = "2"
+            f.AgregarArticulo()
             Num = CStr(InventarioComprasJobsTests.Llamar(f, "Guardar", False, False))
         End Using
         Assert.Equal({"7", Num}, PorRecibir())
@@ -43,6 +47,7 @@ Public Class TrasladosRecepcionJobsTests
             Assert.Equal(Num, CStr(InventarioComprasJobsTests.Llamar(f, "Guardar")))
         End Using
         Assert.Equal(Antes + 4, StockDocumentosJobsTests.Existencia("A001", "03"))
+        Assert.Equal(2D, StockDocumentosJobsTests.Existencia("A003", "03"))
         Assert.Equal({"7"}, PorRecibir())
     End Sub
 End Class
