@@ -80,7 +80,7 @@ Partial Public Class Frm_Busqueda
                     Frm_CtaMerchant.Lbl_Descripcion.Text = Trim(Me.Grd_Busqueda.Rows(fila).Cells("DescripcionCuenta").Value)
                 Case "BUSCARCUENTABANCARIAMERCHANT"
                     Frm_CtaMerchant.txt_cuentaBancaria.Text = Trim(Me.Grd_Busqueda.Rows(fila).Cells("CodigoBanco").Value)
-                    Frm_CtaMerchant.Label3.Text = Trim(Me.Grd_Busqueda.Rows(fila).Cells("NombreBanco").Value)
+                    Frm_CtaMerchant.Lbl_CuentaBanco.Text = Trim(Me.Grd_Busqueda.Rows(fila).Cells("NombreBanco").Value)
                 Case "BUSCARTARJETAMERCHANT"
                     Frm_CtaMerchant.Txt_tarjeta.Text = Trim(Me.Grd_Busqueda.Rows(fila).Cells("CodigoTarjeta").Value)
                     Frm_CtaMerchant.Lbl_tarjeta.Text = Trim(Me.Grd_Busqueda.Rows(fila).Cells("NombreTarjeta").Value)

@@ -457,9 +457,9 @@ Public Class Frm_CtaMerchant
             ' The caja name is shown only when the caja code is not null.
             If IsDBNull(DatosBusqueda.Tables(0).Rows(0).Item("CodigoCajaProfit")) Then lbl_caja.Text = "" Else lbl_caja.Text = DatosBusqueda.Tables(0).Rows(0).Item("NombreCajaProfit")
 
-            ' Both the bank box and the bank-account box are filled from CodigoBancoProfit.
-            If IsDBNull(DatosBusqueda.Tables(0).Rows(0).Item("CodigoBancoProfit")) Then txt_banco.Text = "" Else txt_banco.Text = DatosBusqueda.Tables(0).Rows(0).Item("CodigoBancoProfit")
-            If IsDBNull(DatosBusqueda.Tables(0).Rows(0).Item("CodigoBancoProfit")) Then lbl_banco.Text = "" Else lbl_banco.Text = DatosBusqueda.Tables(0).Rows(0).Item("NombreBancoProfit")
+            ' The bank box is filled from CodigoBancoFPagoProfit, the bank Save sends.
+            If IsDBNull(DatosBusqueda.Tables(0).Rows(0).Item("CodigoBancoFPagoProfit")) Then txt_banco.Text = "" Else txt_banco.Text = DatosBusqueda.Tables(0).Rows(0).Item("CodigoBancoFPagoProfit")
+            If IsDBNull(DatosBusqueda.Tables(0).Rows(0).Item("CodigoBancoFPagoProfit")) Then lbl_banco.Text = "" Else lbl_banco.Text = DatosBusqueda.Tables(0).Rows(0).Item("NombreBancoFPagoProfit")
 
 
             If IsDBNull(DatosBusqueda.Tables(0).Rows(0).Item("FormaPagoProfit")) Then Cbo_FormaPagoERP.SelectedIndex = -1 Else Cbo_FormaPagoERP.SelectedValue = DatosBusqueda.Tables(0).Rows(0).Item("FormaPagoProfit")
