@@ -261,7 +261,6 @@ label01:
             ' The flag is cleared so an approval given here does not carry over to a later check.
             Autorizado = False
             Me.Hide()
-            Me.Close()
             Frm_ArqueoCaja.CodApertura = CodApertura
             Frm_ArqueoCaja.CodCaja = CodCaja
             Frm_ArqueoCaja.CodigoVendedorPOS = CodigoVendedorPOS
@@ -271,6 +270,7 @@ label01:
             ' This flag makes the final closing form run as a previous-day close.
             Frm_ArqueoCaja.CerrarDiaAnterior = True
             Frm_ArqueoCaja.ShowDialog()
+            Me.Close()
         Else
             Me.Close()
         End If

@@ -12,15 +12,21 @@ Public Class CierresPendientesJobsTests
         Globales.ConfigPOS.CargarParametrizacion()
     End Sub
 
-    ' Runs accion answering each message dialog: Cancelar to the closing question, else Aceptar; closes the reports.
-    Private Shared Sub Responder(accion As Action)
+    ' Runs accion answering each message dialog with Aceptar, but the closing question with Cancelar unless cerrar;
+    ' counts an X form opened as a dialog, closes the reports and a Z count opened as a dialog, and returns whether one was.
+    Friend Shared Function Responder(accion As Action, Optional cerrar As Boolean = False) As Boolean
+        Dim ZMostrado = False
         Dim Reloj As New Timer With {.Interval = 50}
         AddHandler Reloj.Tick,
             Sub()
+                Dim Z = Application.OpenForms.OfType(Of Frm_ArqueoCaja)().FirstOrDefault(Function(x) x.Visible AndAlso x.Modal)
+                If Z IsNot Nothing Then ZMostrado = True : Z.Close() : Exit Sub
+                Dim Arqueo = Application.OpenForms.OfType(Of Frm_ArqueoCaja_X)().FirstOrDefault(Function(f) f.Visible AndAlso f.Modal AndAlso f.Tag Is Nothing)
+                If Arqueo IsNot Nothing Then Arqueo.Tag = "" : Declarar(Arqueo) : Arqueo.BeginInvoke(Sub() Arqueo.Btn_cierreX.PerformClick()) : Exit Sub
                 Dim Dialogo As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(
                     Function(x) x.Visible AndAlso (TypeOf x Is FrmMensaje_AceptarCancelar OrElse TypeOf x Is FrmMensaje_SoloAceptar))
                 If Dialogo Is Nothing Then Exit Sub
-                Dim No = Dialogo.Controls.Find("LblMensaje", True)(0).Text = "¿Desea realizar el cierre de la caja?"
+                Dim No = Not cerrar AndAlso Dialogo.Controls.Find("LblMensaje", True)(0).Text = "¿Desea realizar el cierre de la caja?"
                 DirectCast(Dialogo.Controls.Find(If(No, "BtnCancelar", "BtnAceptar"), True)(0), IButtonControl).PerformClick()
             End Sub
         Reloj.Start()
@@ -28,6 +34,16 @@ Public Class CierresPendientesJobsTests
         Reloj.Stop()
         For Each r In Application.OpenForms.OfType(Of ReportsLaunch)().ToList()
             r.Close()
+        Next
+        Return ZMostrado
+    End Function
+
+    ' Declares CAJA 2's opening 3 in its X form: 50 cash, 58,40 pago móvil.
+    Private Shared Sub Declarar(X As Frm_ArqueoCaja_X)
+        For Each Declarado In {("Txt_Efectivo1", 50D), ("Txt_PagoMovil1", 58.4D)}
+            Dim Caja = X.Controls.Find(Declarado.Item1, True)(0)
+            Caja.Text = FormatNumber(Declarado.Item2, 2)
+            GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Caja, {EventArgs.Empty})
         Next
     End Sub
 
@@ -43,12 +59,8 @@ Public Class CierresPendientesJobsTests
     Public Sub ArqueoXHechoSeOfreceParaCerrarYSaleAlCerrar()
         Using X As New Frm_ArqueoCaja_X With {.CodApertura = "3", .CodCaja = "02", .CodigoVendedorPOS = "1", .NombreVendedorPOS = "ADMINISTRADOR", .NroTurno = 1}
             X.Show()
-            For Each Declarado In {("Txt_Efectivo1", 50D), ("Txt_PagoMovil1", 58.4D)}
-                Dim Caja = X.Controls.Find(Declarado.Item1, True)(0)
-                Caja.Text = FormatNumber(Declarado.Item2, 2)
-                GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Caja, {EventArgs.Empty})
-            Next
-            Responder(Sub() DirectCast(X.Controls.Find("Btn_cierreX", True)(0), Button).PerformClick())
+            Declarar(X)
+            Responder(Sub() X.Btn_cierreX.PerformClick())
         End Using
         Assert.Contains("3 CAJA 2 ADMINISTRADOR", Listadas())
         Using Z As New Frm_ArqueoCaja With {.CodApertura = "3", .CodCaja = "02", .CodigoVendedorPOS = "1", .NombreVendedorPOS = "ADMINISTRADOR", .NroTurno = 1}
@@ -56,6 +68,28 @@ Public Class CierresPendientesJobsTests
             Responder(Sub() DirectCast(Z.Controls.Find("Btn_Guardar", True)(0), Button).PerformClick())
         End Using
         Assert.Equal({"2 CAJA 1 ADMINISTRADOR"}, Listadas())
+    End Sub
+
+End Class
+
+' Arquear Caja's list as the program opens the X count (a dialog): Aceptar to the closing question after CAJA 2's X count
+' opens that shift's Z count (under Mono the X form used to close first, and the Z count then closed as it opened).
+<Collection("Globales.Ws")>
+Public Class CierreZTrasArqueoXJobsTests
+    Implements IClassFixture(Of StandInFixture)
+
+    Public Sub New(standIn As StandInFixture)
+        Globales.Ws.Url = standIn.Url
+        Globales.Usuario = "1"
+        Globales.ConfigPOS.CargarParametrizacion()
+    End Sub
+
+    <Fact>
+    Public Sub SiAlCierreTrasElArqueoXAbreElCierreZ()
+        Using Pendientes As New Frm_ArqueosX_Pendientes
+            Pendientes.Show()
+            Assert.True(CierresPendientesJobsTests.Responder(Sub() Pendientes.Btn_EjecutarCierre.PerformClick(), True))
+        End Using
     End Sub
 
 End Class
