@@ -25,4 +25,14 @@ Public Class ArqueoXJobsTests
         End Using
     End Sub
 
+    ' Arquear Caja's list, as the program opens the X count (a dialog): Aceptar to the closing question after the count
+    ' opens that shift's Z count (under Mono the X form used to close first, and the Z count then closed as it opened).
+    <Fact>
+    Public Sub SiAlCierreTrasElArqueoXAbreElCierreZ()
+        Using Pendientes As New Frm_ArqueosX_Pendientes
+            Pendientes.Show()
+            Assert.True(CierresPendientesJobsTests.Responder(Sub() Pendientes.Btn_EjecutarCierre.PerformClick(), True))
+        End Using
+    End Sub
+
 End Class

@@ -71,25 +71,3 @@ Public Class CierresPendientesJobsTests
     End Sub
 
 End Class
-
-' Arquear Caja's list as the program opens the X count (a dialog): Aceptar to the closing question after CAJA 2's X count
-' opens that shift's Z count (under Mono the X form used to close first, and the Z count then closed as it opened).
-<Collection("Globales.Ws")>
-Public Class CierreZTrasArqueoXJobsTests
-    Implements IClassFixture(Of StandInFixture)
-
-    Public Sub New(standIn As StandInFixture)
-        Globales.Ws.Url = standIn.Url
-        Globales.Usuario = "1"
-        Globales.ConfigPOS.CargarParametrizacion()
-    End Sub
-
-    <Fact>
-    Public Sub SiAlCierreTrasElArqueoXAbreElCierreZ()
-        Using Pendientes As New Frm_ArqueosX_Pendientes
-            Pendientes.Show()
-            Assert.True(CierresPendientesJobsTests.Responder(Sub() Pendientes.Btn_EjecutarCierre.PerformClick(), True))
-        End Using
-    End Sub
-
-End Class
