@@ -85,6 +85,19 @@ Partial Public Class Frm_ArqueoCaja_X
     End Sub
 
     ''' <summary>
+    ''' Also runs when the index is changed from code, but only while Loaded is False.
+    ''' SelectionChangeCommitted covers the user's own choices.
+    ''' </summary>
+    Private Sub Cmb_Moneda_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmb_Moneda.SelectedIndexChanged
+        If Not Loaded AndAlso DataArqueo.Tables.Count > 0 AndAlso DataArqueo.Tables("CIERRE").Rows.Count > 0 Then
+            CambiarMontos()
+            SumaArqueoTeorico()
+            SumaArqueo()
+            SumaTeoricoImpresora()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' This single handler serves expected, counted and difference fields alike, and it reads only
     ''' the hovered control's own text.
     ''' </summary>

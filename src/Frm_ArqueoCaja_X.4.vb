@@ -158,11 +158,11 @@ Partial Public Class Frm_ArqueoCaja_X
 
     Private Sub PopulateCierreRow(RowCIERRE As DataRow, TasaCambio As Decimal, Fecha As Date)
         ' Every numeric field goes through CDec, which parses text with the current culture and
-        ' throws on an empty or non-numeric string. One blank box stops the method midway and
+        ' throws on an empty or non-numeric string, and is divided by TasaCambio (1 for the Bs row). One blank box stops the method midway and
         ' leaves the row half filled. Callers add the row only after this returns, so a failed row
         ' never reaches the CIERRE table.
         Dim conversor = Function(valor As Object) As Decimal
-                            Return CDec(valor)
+                            Return CDec(valor) / TasaCambio
                         End Function
         ' NroCierre comes from the label text, so the label must be filled before the row is
         ' built.

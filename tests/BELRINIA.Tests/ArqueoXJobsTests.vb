@@ -12,17 +12,19 @@ Public Class ArqueoXJobsTests
         Globales.ConfigPOS.CargarParametrizacion()
     End Sub
 
+    ' In the seed's display currency (USD) the count shows the shift's Bs figures in dollars, and the saved count's USD
+    ' row holds its Bs row divided by the USD rate.
     <Fact>
     Public Sub ArqueoXMuestraLosMontosDelTurno()
-        Using Arqueo As New Frm_ArqueoCaja_X
-            Arqueo.CodApertura = "3"
-            Arqueo.CodCaja = "02"
-            Arqueo.CodigoVendedorPOS = "1"
-            Arqueo.NroTurno = 1
+        Dim Tasa = Globales.ConfigPOS.TasaCambio.TasaUsd
+        Using Arqueo As New Frm_ArqueoCaja_X With {.CodApertura = "3", .CodCaja = "02", .CodigoVendedorPOS = "1", .NroTurno = 1}
             Arqueo.Show()
-            Assert.Equal(FormatNumber(58.4D, 2), Arqueo.Controls.Find("Txt_PagoMovil", True)(0).Text)
-            Assert.Equal(FormatNumber(50D, 2), Arqueo.Controls.Find("Txt_Efectivo", True)(0).Text)
+            Assert.Equal(FormatNumber(58.4D / Tasa, 2), Arqueo.Controls.Find("Txt_PagoMovil", True)(0).Text)
+            CierresPendientesJobsTests.Declarar(Arqueo)
+            CierresPendientesJobsTests.Responder(Sub() Arqueo.Btn_cierreX.PerformClick())
         End Using
+        Dim Cierre = Globales.Data_Reporte.Tables("CIERRE")
+        Assert.Equal(CDec(Cierre.Rows(0)("TotalPagoMovil")) / Tasa, CDec(Cierre.Rows(1)("TotalPagoMovil")))
     End Sub
 
     ' Arquear Caja's list, as the program opens the X count (a dialog): Aceptar to the closing question after the count

@@ -38,8 +38,8 @@ Public Class CierresPendientesJobsTests
         Return ZMostrado
     End Function
 
-    ' Declares CAJA 2's opening 3 in its X form: 50 cash, 58,40 pago móvil.
-    Private Shared Sub Declarar(X As Frm_ArqueoCaja_X)
+    ' Declares CAJA 2's opening 3 in its X form, in the display currency: 50 cash, 58,40 pago móvil.
+    Friend Shared Sub Declarar(X As Frm_ArqueoCaja_X)
         For Each Declarado In {("Txt_Efectivo1", 50D), ("Txt_PagoMovil1", 58.4D)}
             Dim Caja = X.Controls.Find(Declarado.Item1, True)(0)
             Caja.Text = FormatNumber(Declarado.Item2, 2)
