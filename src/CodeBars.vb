@@ -115,7 +115,7 @@ Public Class CodeBars
         Next
 
         For i = 1 To Longitud 'Numero de Caracteres
-            CadenaInt = AlphaCharacters.Next(0, AlphaCadena.Count)
+            CadenaInt = ObtenerIndiceAleatorio(AlphaCadena.Count)
             sb.Append(Chr(AlphaCadena(CadenaInt)))
         Next
 
@@ -243,7 +243,7 @@ Public Class CodeBars
             formatoBase.Replace(formatoBase.ToString().Substring(0, codigoInicio.Length), codigoInicio, 0, codigoInicio.Length)
 
             ' Agregar el código del artículo
-            Dim codigoArticuloTexto As String = codigoArticulo.ToString().PadRight(config.LongCodArt, "0"c)
+            Dim codigoArticuloTexto As String = codigoArticulo.ToString().PadLeft(config.LongCodArt, "0"c)
             If codigoArticuloTexto.Length > config.LongCodArt Then
                 Throw New Exception("El código de artículo excede la longitud permitida.")
             End If
