@@ -19,7 +19,7 @@ Public Class Config_Servers
         FormatearGrid(Tabla_Servers)
         Try
             ' Creates the settings file before reading it, so ReadXml can find it on first run.
-            If My.Computer.FileSystem.FileExists("config_file.xml") = False Then
+            If My.Computer.FileSystem.FileExists(config_file) = False Then
                 Create_config_file()
             End If
             'Leer archivo 
@@ -154,10 +154,10 @@ Public Class Config_Servers
                 Btn_Nuevo.Text = "Cancelar"
                 Btn_Eliminar.Enabled = False
             ElseIf Btn_Modificar.Text = "Guardar Cambios" Then
-                ' The grid row index is used directly as the table row index, so this assumes the
-                ' grid shows the table rows in table order.
-                servers.Tables(0).Rows(Tabla_Servers.CurrentRow.Index)(0) = Txt_Server.Text
-                servers.Tables(0).Rows(Tabla_Servers.CurrentRow.Index)(1) = Txt_URL.Text
+                ' The table row is taken from the grid row's bound item, so it matches even when
+                ' the grid is sorted.
+                CType(Tabla_Servers.CurrentRow.DataBoundItem, DataRowView).Row(0) = Txt_Server.Text
+                CType(Tabla_Servers.CurrentRow.DataBoundItem, DataRowView).Row(1) = Txt_URL.Text
                 Txt_Server.ReadOnly = True
                 Txt_URL.ReadOnly = True
                 Txt_Server.Text = ""
@@ -182,7 +182,7 @@ Public Class Config_Servers
             ' The grid does not allow user-added rows, so RowCount counts only real entries and
             ' this check always keeps at least one server.
             If Tabla_Servers.RowCount > 1 Then
-                servers.Tables(0).Rows.RemoveAt(Tabla_Servers.CurrentRow.Index)
+                servers.Tables(0).Rows.Remove(CType(Tabla_Servers.CurrentRow.DataBoundItem, DataRowView).Row)
                 Txt_Server.Text = ""
                 Txt_URL.Text = ""
                 Tabla_Servers.Focus()
