@@ -5,12 +5,13 @@ Public Class FrmMensaje_TresOpciones
 
     ''' <summary>
     ''' Returns 1 for Si, 2 for No and 3 for Cancelar, set by the button handlers before the dialog
-    ''' is disposed.
+    ''' is disposed. Closing without a button returns 3.
     ''' </summary>
     Public Overloads Function Show(ByVal texto As String, ByVal MensajeEtiqueta As String) As Integer
         nuevoMessageBox = New FrmMensaje_TresOpciones
         nuevoMessageBox.LblMensaje.Text = texto
         nuevoMessageBox.Label2.Text = MensajeEtiqueta
+        IdBoton = 3
         nuevoMessageBox.ShowDialog()
 
         Return IdBoton
