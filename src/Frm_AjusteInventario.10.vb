@@ -156,6 +156,7 @@ Partial Public Class Frm_AjusteInventario
                 Frm_Monto1.txt_filtro.Focus()
                 'Visualizar Formulario
                 Frm_Monto1.ShowDialog()
+                Frm_Monto1.Dispose()
             ElseIf RowSelect.Cells("StockFinal").Selected Then
 
                 Dim LineaArr As DataRow = DatosAjuste.Tables("LINE").Select(String.Format("NroLinea='{0}'", RowSelect.Cells("NroLinea").Value)).First
@@ -175,6 +176,7 @@ Partial Public Class Frm_AjusteInventario
                 Frm_Monto1.txt_filtro.Focus()
                 'Visualizar Formulario
                 Frm_Monto1.ShowDialog()
+                Frm_Monto1.Dispose()
 
             ElseIf RowSelect.Cells("CantSeriales").Selected Then
                 ' For articles that are neither serialized nor IMEI, this cell does nothing.
@@ -253,6 +255,7 @@ Partial Public Class Frm_AjusteInventario
 
                 Frm_MedidaPeso.BringToFront()
                 Frm_MedidaPeso.ShowDialog()
+                Frm_MedidaPeso.Dispose()
                 ' The unit change alters the conversion factor, so final stock is recalculated.
                 CalcularStockFinal()
             End If
