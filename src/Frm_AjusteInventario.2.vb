@@ -106,7 +106,8 @@ Partial Public Class Frm_AjusteInventario
                 Call LlenarMotivos()
             End If
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
 
         End Try
 
