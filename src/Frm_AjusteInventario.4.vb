@@ -297,8 +297,11 @@ Partial Public Class Frm_AjusteInventario
     ''' </summary>
     Public Sub BuscarAjuste(Codigo As String)
         LimpiarControles()
-        DatosAjuste = Ws.GetAjusteInventarioById(Codigo)
-        If DatosAjuste.Tables.Count > 0 AndAlso DatosAjuste.Tables("HDR").Rows.Count > 0 Then
+        Dim DatosBuscados As DataSet = Ws.GetAjusteInventarioById(Codigo)
+        If DatosBuscados.Tables.Count > 0 AndAlso DatosBuscados.Tables("HDR").Rows.Count > 0 Then
+            DatosAjuste = DatosBuscados
+            Grd_Articulos.DataSource = DatosAjuste.Tables("LINE")
+            DarFormato()
             With DatosAjuste.Tables("HDR")
                 If IsDBNull(.Rows(0)("NumDoc")) Then
                     Txt_NumDocumento.Text = ""
