@@ -312,6 +312,7 @@ Partial Public Class Frm_AjusteInventario
         }
         FormularioSeriales.BringToFront()
         FormularioSeriales.ShowDialog()
+        FormularioSeriales.Dispose()
     End Sub
 
     Private Sub MenuItemListaLotes_Click(sender As Object, e As EventArgs) Handles MenuItemListaLotes.Click
@@ -323,6 +324,7 @@ Partial Public Class Frm_AjusteInventario
         }
         FormularioLotes.BringToFront()
         FormularioLotes.ShowDialog()
+        FormularioLotes.Dispose()
     End Sub
 
     Private Sub MenuItemListaUbicaciones_Click(sender As Object, e As EventArgs) Handles MenuItemListaUbicaciones.Click
@@ -334,6 +336,7 @@ Partial Public Class Frm_AjusteInventario
         }
         FormularioUbicaciones.BringToFront()
         FormularioUbicaciones.ShowDialog()
+        FormularioUbicaciones.Dispose()
     End Sub
 
 
