@@ -150,9 +150,8 @@ Partial Public Class Frm_AjusteInventario
                     ' When the file has both StockFinal and Cantidad columns, StockFinal wins and
                     ' Cantidad is ignored.
                     If Not Decimal.TryParse(rowCSV("StockFinal").ToString(), cant) Then Continue For
-                    ' A target of zero or less is skipped, so a file cannot set an article's stock
-                    ' to zero.
-                    If cant <= 0 Then Continue For
+                    ' A negative target is skipped; a target of zero writes off the remaining stock.
+                    If cant < 0 Then Continue For
                 Else
                     If Not Decimal.TryParse(rowCSV("Cantidad").ToString(), cant) OrElse cant <= 0 Then Continue For
                 End If
@@ -197,7 +196,8 @@ Partial Public Class Frm_AjusteInventario
                         ' Existing stock of 8 with a target of 5 gives a variation of -3; EMI
                         ' keeps -3 and any other type turns it into 3.
                         Dim varicion As Decimal = cant - existActual
-                        cant = varicion * If(UCase(Cbo_TipoDoc.SelectedValue) = "EMI", 1, -1)
+                        Dim factorFinal As Decimal = If(UCase(rowArtInfo("Serial").ToString()) = "SI" OrElse rowArtInfo("HasImei") = True, 1D, CDec(rowArtInfo("FactorUMCompra")))
+                        cant = varicion * If(UCase(Cbo_TipoDoc.SelectedValue) = "EMI", 1, -1) / factorFinal
                     End If
 
                     dec_Total = cant * dec_Costo
