@@ -265,7 +265,7 @@ Partial Public Class Frm_AjusteInventario
             Exit Sub
         End If
 
-        Dim Frm As New Frm_Busqueda
+        Using Frm As New Frm_Busqueda
         With Frm
             .StartPosition = FormStartPosition.CenterScreen
             .Caso = "BUSCARARTICULOAJUSTE"
@@ -275,6 +275,7 @@ Partial Public Class Frm_AjusteInventario
             ' The search form opens modally, so this handler waits until the dialog is closed.
             .ShowDialog()
         End With
+        End Using
 
     End Sub
 
