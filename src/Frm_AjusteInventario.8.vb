@@ -224,7 +224,7 @@ Partial Public Class Frm_AjusteInventario
         End If
         ' The text must convert to a number. Anything below one millionth is rejected, including
         ' zero, negatives and 0.0000005.
-        If CType(Txt_Cantidad.Text, Decimal) = 0 Or CType(CType(Txt_Cantidad.Text, Decimal), Double) < 0.000001 Then
+        If Not IsNumeric(Txt_Cantidad.Text) OrElse (CType(Txt_Cantidad.Text, Decimal) = 0 Or CType(CType(Txt_Cantidad.Text, Decimal), Double) < 0.000001) Then
             MensajeLocal("La cantidad a ingresar debe ser mayor a cero", 1)
             Txt_Cantidad.Focus()
             resp = "1"
@@ -241,7 +241,7 @@ Partial Public Class Frm_AjusteInventario
                 ' Exits compare the quantity in stock units with current stock. For example, 2
                 ' units at a factor of 12 is 24, which is refused when stock is 20. This relies on
                 ' ds_Articulo holding the article from the last lookup.
-                If CType(Txt_Cantidad.Text, Decimal) * ds_Articulo.Tables(0).Rows(0)("FactorUMCompra") > ds_Articulo.Tables(0).Rows(0)("Existencia") Then
+                If ds_Articulo.Tables.Count = 0 OrElse ds_Articulo.Tables(0).Rows.Count = 0 OrElse CType(Txt_Cantidad.Text, Decimal) * ds_Articulo.Tables(0).Rows(0)("FactorUMCompra") > If(IsDBNull(ds_Articulo.Tables(0).Rows(0)("Existencia")), 0D, ds_Articulo.Tables(0).Rows(0)("Existencia")) Then
                     MensajeLocal("La cantidad es mayor a la existencia actual", 1)
                     Txt_Cantidad.Focus()
                     resp = "1"
@@ -256,7 +256,7 @@ Partial Public Class Frm_AjusteInventario
         End If
         ' The exchange rate follows the same rule as the quantity: it must be at least one
         ' millionth.
-        If CType(Txt_Tasa.Text, Decimal) = 0 Or CType(CType(Txt_Tasa.Text, Decimal), Double) < 0.000001 Then
+        If Not IsNumeric(Txt_Tasa.Text) OrElse (CType(Txt_Tasa.Text, Decimal) = 0 Or CType(CType(Txt_Tasa.Text, Decimal), Double) < 0.000001) Then
             MensajeLocal("La tasa de cambio no puede ser cero", 1)
             Txt_Tasa.Focus()
             resp = "1"
