@@ -103,9 +103,9 @@ Public Class Frm_AjusteInventarioConERP
     Public Sub BuscarAjuste(CodAjuste As String)
 
         Datos = Ws.GetAjusteInventarioLineSelectRowNewERP(CodAjuste)
-        Cbo_tipo.Items.Clear()
 
         If Datos.Tables(1).Rows.Count > 0 Then
+            Cbo_tipo.Items.Clear()
 
             '-----------------------------------------------------------------------------'
             'EDITAR ENCABEZADO
@@ -465,9 +465,12 @@ Public Class Frm_AjusteInventarioConERP
             ' the service and is shown as is.
             If IsNumeric(resultado) Then
                 Txt_Codigo.Text = resultado
+                For Each filaAjuste As DataRow In Datos.Tables(1).Rows
+                    If filaAjuste.RowState <> DataRowState.Deleted Then filaAjuste("CodAjuste") = resultado
+                Next
                 Dim resultadoReport As String
-                ' The PDF name uses the CodAjuste stored in the first line row, not the code just
-                ' returned.
+                ' The PDF name uses the CodAjuste stored in the first line row, which now holds the
+                ' code just returned.
                 resultadoReport = ConsolidarReportes()
                 If resultadoReport = "0" Then
                     EnviarCorreoAjuste()
@@ -494,6 +497,7 @@ Public Class Frm_AjusteInventarioConERP
             End If
         Catch ex As Exception
             Dim Exception = ex.Message.ToString
+            MessageBox.Show("Error guardando ajuste de inventario: " & Exception)
         End Try
 
     End Sub
@@ -619,16 +623,17 @@ Public Class Frm_AjusteInventarioConERP
         Dim Dato As String
 
         Dim Dts As DataSet = New DataSet
+        Dim SMTPCorreo As SmtpClient = Nothing
+        Dim CorreoMensaje As MailMessage = Nothing
+        Dim datosadjunto As Attachment = Nothing  'creación del adjunto PDF
         Try
             Dato = Today.Day & Today.Month & Today.Year
-            Dim SMTPCorreo As SmtpClient = New SmtpClient()
-            Dim CorreoMensaje As MailMessage = New MailMessage()
+            SMTPCorreo = New SmtpClient()
 
             Dim Msg As String = "Se ha generado un Ajuste de Inventario de Tipo: " & Datos.Tables(1).Rows(0)("TipoAjuste") & " con el Codigo: " & Datos.Tables(1).Rows(0)("CodAjuste") & " " & "en la Sucursal indicada."
 
             Dim primeraruta2 As String = rutaArchivosPDF & "AjusteDeInventario " & Datos.Tables(1).Rows(0)("CodAjuste") & " " & "Almacen" & " " & Datos.Tables(1).Rows(0)("CodigoAlmacen") & " " & ".pdf"
 
-            Dim datosadjunto As Attachment  'creación del adjunto PDF
             ' The attachment opens the exported PDF, so it throws if the export did not write it.
             datosadjunto = New Attachment(primeraruta2)
 
@@ -669,6 +674,10 @@ Public Class Frm_AjusteInventarioConERP
 
         Catch ex As Exception
             Return False
+        Finally
+            If CorreoMensaje IsNot Nothing Then CorreoMensaje.Dispose()
+            If datosadjunto IsNot Nothing Then datosadjunto.Dispose()
+            If SMTPCorreo IsNot Nothing Then SMTPCorreo.Dispose()
         End Try
 
         Return True
@@ -681,6 +690,9 @@ Public Class Frm_AjusteInventarioConERP
     Private Function ConsolidarReportes() As String
         Dim resultado As String
         Try
+            If CRDocument IsNot Nothing Then
+                CRDocument.Dispose()
+            End If
             CRDocument = New ReportDocument()
             CRDocument.Load(rutaArchivos & "AjusteDeInventario.rpt")
             CRDocument.SetParameterValue("Compañia", "")
@@ -723,6 +735,7 @@ Public Class Frm_AjusteInventarioConERP
             resultado = "0"
         Catch ex As Exception
             resultado = "1"
+            MessageBox.Show("Error al generar el archivo PDF del ajuste: " & ex.Message)
         End Try
         Return resultado
     End Function
