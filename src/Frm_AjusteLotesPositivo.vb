@@ -271,7 +271,7 @@ Public Class Frm_AjusteLotesPositivo
                 Dim rowCurrente As DataGridViewRow
                 Try
                     ' If there is no usable current row, the first row is used.
-                    rowCurrente = Grd_Lotes.CurrentRow
+                    rowCurrente = If(Grd_Lotes.CurrentRow, Grd_Lotes.Rows(0))
 
                 Catch ex As Exception
                     rowCurrente = Grd_Lotes.Rows(0)
