@@ -228,8 +228,8 @@ Public Class Frm_AjusteSerialPositivo
                     Exit Sub
                 End If
 
-                ' Only rows of other items count here, because this item's rows are replaced on
-                ' save.
+                ' Only rows of other items or other lines count here, because this line's rows are
+                ' replaced on save.
                 If ComprobarSerialAgregadoDocumento(Txt_Serial.Text, Lbl_CodArticulo.Text) Then
                     LimpiarControles()
                     MensajeLocal("El serial ya le pertenece a un Artículo en el documento", 1)
@@ -259,7 +259,7 @@ Public Class Frm_AjusteSerialPositivo
                         ' A pending adjustment with the current document number is allowed, so
                         ' reopening this same document does not block its own serials. Only the
                         ' first returned row is compared.
-                        If TablaSerialAjuste.Tables(0).Rows(0)("NumDoc") <> Frm_AjusteInventario.Txt_NumDocumento.Text Then
+                        If Trim(TablaSerialAjuste.Tables(0).Rows(0)("NumDoc")) <> Trim(Frm_AjusteInventario.Txt_NumDocumento.Text) Then
                             MensajeLocal("El serial ya está ingresado en el Ajuste de Inventario preliminar: " & TablaSerialAjuste.Tables(0).Rows(0)("NumDoc"), 1)
                             Exit Sub
                         End If
@@ -367,7 +367,7 @@ Public Class Frm_AjusteSerialPositivo
 
     Private Function ComprobarSerialAgregadoDocumento(ByVal Serial As String, CodArticulo As String) As Boolean
 
-        Dim Result As Boolean = Frm_AjusteInventario.DatosAjuste.Tables("SERIAL").Select(String.Format("Serial = '{0}' and CodArticulo <>'{1}'", Replace(Serial, "'", "''"), Replace(CodArticulo, "'", "''"))).Length > 0
+        Dim Result As Boolean = Frm_AjusteInventario.DatosAjuste.Tables("SERIAL").Select(String.Format("Serial = '{0}' and (CodArticulo <>'{1}' or NroLineaDoc <> {2})", Replace(Serial, "'", "''"), Replace(CodArticulo, "'", "''"), NroLineaDoc)).Length > 0
 
         Return Result
 
@@ -383,7 +383,7 @@ Public Class Frm_AjusteSerialPositivo
 
     Private Function ComprobarIMEIAgregadoDocumento(ByVal IMEI As String, CodArticulo As String) As Boolean
 
-        Dim Result As Boolean = Frm_AjusteInventario.DatosAjuste.Tables("SERIAL").Select(String.Format("IMEI = '{0}' and CodArticulo <>'{1}'", Replace(IMEI, "'", "''"), Replace(CodArticulo, "'", "''"))).Length > 0
+        Dim Result As Boolean = Frm_AjusteInventario.DatosAjuste.Tables("SERIAL").Select(String.Format("IMEI = '{0}' and (CodArticulo <>'{1}' or NroLineaDoc <> {2})", Replace(IMEI, "'", "''"), Replace(CodArticulo, "'", "''"), NroLineaDoc)).Length > 0
 
         Return Result
 
