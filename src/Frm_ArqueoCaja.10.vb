@@ -20,13 +20,15 @@ Partial Public Class Frm_ArqueoCaja
 
             Dim SumaTeoricos As Decimal = 0
             Dim SumaFisicos As Decimal = 0
+            Dim TeoricosLeidos As Boolean = True
 
             Try
                 ' The expected total adds only fields tagged "T" whose upper-cased name is in
                 ' ListaTxt_TeoricosArqueable. Any failure, such as a TextBox in Panel1 with no Tag
-                ' or a text CDec cannot read, leaves SumaTeoricos at 0 because the catch is empty.
+                ' or a text CDec cannot read, leaves SumaTeoricos at 0 and marks it as not read.
                 SumaTeoricos = Me.Panel1.Controls.OfType(Of TextBox)().Where(Function(T) (T.Tag.ToString() = "T") And ListaTxt_TeoricosArqueable.Contains(UCase(T.Name))).Sum(Function(T) CDec(T.Text))
             Catch ex As Exception
+                TeoricosLeidos = False
             End Try
             Try
                 ' The counted total adds only enabled fields tagged "A", so disabled payment
@@ -37,9 +39,9 @@ Partial Public Class Frm_ArqueoCaja
             End Try
 
             ' Both totals are compared after rounding to two decimals, so 0.004 counts as zero.
-            ' When both are zero, the negative-difference approval is skipped and the closing goes
-            ' ahead.
-            If Not (FormatNumber(SumaFisicos, 2) = 0 And FormatNumber(SumaTeoricos, 2) = 0) Then
+            ' When both are zero and the expected total was read, the negative-difference approval
+            ' is skipped and the closing goes ahead.
+            If Not TeoricosLeidos OrElse Not (FormatNumber(SumaFisicos, 2) = 0 And FormatNumber(SumaTeoricos, 2) = 0) Then
 
                 ' The negative case is detected only by the exact label text "Negativo", so that
                 ' text must not be changed without changing this check.
@@ -53,8 +55,10 @@ Partial Public Class Frm_ArqueoCaja
                             My.Forms.Frm_Autorizacion.ShowDialog()
                             My.Forms.Frm_Autorizacion.TopMost = True
                         Else
-                            My.Forms.Frm_Autorizacion.BringToFront()
+                            My.Forms.Frm_Autorizacion.Hide()
                             My.Forms.Frm_Autorizacion.Caso = "CERRAR_EN_NEGATIVO"
+                            Autorizado = False
+                            My.Forms.Frm_Autorizacion.ShowDialog()
                             My.Forms.Frm_Autorizacion.TopMost = True
                         End If
 
