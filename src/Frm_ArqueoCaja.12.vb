@@ -294,13 +294,14 @@ Partial Public Class Frm_ArqueoCaja
                 Me.Txt_IGTF2.Location = New System.Drawing.Point(Me.Txt_IGTF2.Left + 1500, Me.Txt_IGTF2.Top)
                 Me.Lbl_IGTF.Location = New System.Drawing.Point(Me.Lbl_IGTF.Left, Me.Lbl_IGTF.Top - 50)
                 Me.Lnk_IGTF.Location = New System.Drawing.Point(Me.Lnk_IGTF.Left, Me.Lnk_IGTF.Top - 50)
-                ' The other-withholding row sits below the tax row. With both the peso and tax
-                ' rows gone, it moves up 50.
-                Me.Txt_OtrasRetenciones.Location = New System.Drawing.Point(Me.Txt_OtrasRetenciones.Left, Me.Txt_OtrasRetenciones.Top - 50)
-                Me.Txt_OtrasRetenciones1.Location = New System.Drawing.Point(Me.Txt_OtrasRetenciones1.Left, Me.Txt_OtrasRetenciones1.Top - 50)
-                Me.Txt_OtrasRetenciones2.Location = New System.Drawing.Point(Me.Txt_OtrasRetenciones2.Left, Me.Txt_OtrasRetenciones2.Top - 50)
-                Me.Lbl_OtrasRetenciones.Location = New System.Drawing.Point(Me.Lbl_OtrasRetenciones.Left, Me.Lbl_OtrasRetenciones.Top - 50)
-                Me.Lnk_OtrasRetenciones.Location = New System.Drawing.Point(Me.Lnk_OtrasRetenciones.Left, Me.Lnk_OtrasRetenciones.Top - 50)
+                ' The other-withholding row sits below the tax row. With the peso and tax rows
+                ' gone it moves up 50, and 75 when the advance row is also gone.
+                Dim DesplazamientoRetenciones As Integer = If(Globales.ConfigPOS.Modulos.ManejaSaldoAfavor = True, 50, 75)
+                Me.Txt_OtrasRetenciones.Location = New System.Drawing.Point(Me.Txt_OtrasRetenciones.Left, Me.Txt_OtrasRetenciones.Top - DesplazamientoRetenciones)
+                Me.Txt_OtrasRetenciones1.Location = New System.Drawing.Point(Me.Txt_OtrasRetenciones1.Left, Me.Txt_OtrasRetenciones1.Top - DesplazamientoRetenciones)
+                Me.Txt_OtrasRetenciones2.Location = New System.Drawing.Point(Me.Txt_OtrasRetenciones2.Left, Me.Txt_OtrasRetenciones2.Top - DesplazamientoRetenciones)
+                Me.Lbl_OtrasRetenciones.Location = New System.Drawing.Point(Me.Lbl_OtrasRetenciones.Left, Me.Lbl_OtrasRetenciones.Top - DesplazamientoRetenciones)
+                Me.Lnk_OtrasRetenciones.Location = New System.Drawing.Point(Me.Lnk_OtrasRetenciones.Left, Me.Lnk_OtrasRetenciones.Top - DesplazamientoRetenciones)
             Else
                 If Globales.ConfigPOS.Modulos.ManejaSaldoAfavor = True Then
                     ' The tax row is kept. With advance payments on, only the peso row is gone
@@ -387,15 +388,16 @@ Partial Public Class Frm_ArqueoCaja
                 Me.Txt_IGTF1.Location = New System.Drawing.Point(Me.Txt_IGTF1.Left + 1700, Me.Txt_IGTF1.Top)
                 Me.Txt_IGTF2.Location = New System.Drawing.Point(Me.Txt_IGTF2.Left + 1500, Me.Txt_IGTF2.Top)
                 ' The tax row is hidden while the peso row stays. The other-withholding row
-                ' moves up 25 for the one missing row.
+                ' moves up 25 for each missing row above it: tax, and advance when it is off.
                 Me.Lbl_IGTF.Location = New System.Drawing.Point(Me.Lbl_IGTF.Left, Me.Lbl_IGTF.Top - 25)
                 Me.Lnk_IGTF.Location = New System.Drawing.Point(Me.Lnk_IGTF.Left, Me.Lnk_IGTF.Top - 25)
                 '*** Otra Retencion 
-                Me.Txt_OtrasRetenciones.Location = New System.Drawing.Point(Me.Txt_OtrasRetenciones.Left, Me.Txt_OtrasRetenciones.Top - 25)
-                Me.Txt_OtrasRetenciones1.Location = New System.Drawing.Point(Me.Txt_OtrasRetenciones1.Left, Me.Txt_OtrasRetenciones1.Top - 25)
-                Me.Txt_OtrasRetenciones2.Location = New System.Drawing.Point(Me.Txt_OtrasRetenciones2.Left, Me.Txt_OtrasRetenciones2.Top - 25)
-                Me.Lbl_OtrasRetenciones.Location = New System.Drawing.Point(Me.Lbl_OtrasRetenciones.Left, Me.Lbl_OtrasRetenciones.Top - 25)
-                Me.Lnk_OtrasRetenciones.Location = New System.Drawing.Point(Me.Lnk_OtrasRetenciones.Left, Me.Lnk_OtrasRetenciones.Top - 25)
+                Dim DesplazamientoRetenciones As Integer = If(Globales.ConfigPOS.Modulos.ManejaSaldoAfavor = True, 25, 50)
+                Me.Txt_OtrasRetenciones.Location = New System.Drawing.Point(Me.Txt_OtrasRetenciones.Left, Me.Txt_OtrasRetenciones.Top - DesplazamientoRetenciones)
+                Me.Txt_OtrasRetenciones1.Location = New System.Drawing.Point(Me.Txt_OtrasRetenciones1.Left, Me.Txt_OtrasRetenciones1.Top - DesplazamientoRetenciones)
+                Me.Txt_OtrasRetenciones2.Location = New System.Drawing.Point(Me.Txt_OtrasRetenciones2.Left, Me.Txt_OtrasRetenciones2.Top - DesplazamientoRetenciones)
+                Me.Lbl_OtrasRetenciones.Location = New System.Drawing.Point(Me.Lbl_OtrasRetenciones.Left, Me.Lbl_OtrasRetenciones.Top - DesplazamientoRetenciones)
+                Me.Lnk_OtrasRetenciones.Location = New System.Drawing.Point(Me.Lnk_OtrasRetenciones.Left, Me.Lnk_OtrasRetenciones.Top - DesplazamientoRetenciones)
             Else
                 ' The tax row is kept. It moves only when the advance row above it was
                 ' removed. With advance payments on, no row above is gone, so it keeps its
