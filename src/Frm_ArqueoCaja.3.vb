@@ -31,8 +31,8 @@ Partial Class Frm_ArqueoCaja
                     Globales.Autorizado = False
                     ' When the authorisation form is not yet created it is shown modally, so the
                     ' check of Globales.Autorizado below waits for the supervisor's answer. When
-                    ' it already exists it is only brought forward and not waited on, so the flag
-                    ' is read as it stands at that moment.
+                    ' it already exists it is hidden and shown modally again, so the check waits
+                    ' for the answer as well.
                     If Not Frm_Autorizacion.Created Then
                         Frm_Autorizacion.StartPosition = FormStartPosition.CenterScreen
                         Frm_Autorizacion.Caso = "CIERRE CAJA CONTINGENCIA"
@@ -40,8 +40,9 @@ Partial Class Frm_ArqueoCaja
                         Frm_Autorizacion.TopMost = True
                     Else
                         Frm_Autorizacion.StartPosition = FormStartPosition.CenterScreen
-                        Frm_Autorizacion.BringToFront()
                         Frm_Autorizacion.Caso = "CIERRE CAJA CONTINGENCIA"
+                        Frm_Autorizacion.Hide()
+                        Frm_Autorizacion.ShowDialog()
                         Frm_Autorizacion.TopMost = True
                     End If
                     If Globales.Autorizado Then
@@ -162,8 +163,8 @@ Partial Class Frm_ArqueoCaja
             End If
 
 
-            ' Set only when every step above completes. If any step throws, the empty catch ends
-            ' Load and this line and the focus timer are skipped.
+            ' Set only when every step above completes. If any step throws, the catch shows the
+            ' error and ends Load, and this line and the focus timer are skipped.
             Loaded = True
 
             ' Focus is set again 100 ms after Load finishes, and Timer2_Tick stops the timer after
@@ -173,6 +174,7 @@ Partial Class Frm_ArqueoCaja
             Timer2.Start()
 
         Catch ex As Exception
+            FrmMensaje_SoloAceptar.Show(ex.Message, Globales.msg_app_error)
         End Try
     End Sub
     ''' <summary>
