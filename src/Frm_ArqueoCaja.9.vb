@@ -37,7 +37,7 @@ Partial Public Class Frm_ArqueoCaja
 
     End Sub
     ''' <summary>
-    ''' Any exception ends the routine silently at that point. Fields written before it keep their
+    ''' Any exception ends the routine at that point and shows its message. Fields written before it keep their
     ''' new values and the rest keep their old ones.
     ''' </summary>
     Private Sub SumaArqueo()
@@ -67,15 +67,15 @@ Partial Public Class Frm_ArqueoCaja
 
             Dim Resta As Decimal = 0
 
-            ' The same change amount is added to both the theoretical and counted totals, so their
+            ' The same change amount is subtracted from both the theoretical and counted totals, so their
             ' comparison below gives the same result.
             If Globales.ConfigPOS.RestarVueltosArqueo = True Then
 
                 Resta = CDec(Txt_VueltoPagoMovil.Text) + CDec(Txt_VueltoMerchant.Text) + CDec(Txt_VueltoTransferencia.Text) +
                                                  CDec(Txt_VueltoTransferenciaOM.Text)
-                Txt_TotalArqueoTeorico.Text = FormatNumber(CDec(Txt_SubTotalArqueoT.Text) - CDec(Txt_MontoApertura.Text) + Resta, 2)
+                Txt_TotalArqueoTeorico.Text = FormatNumber(CDec(Txt_SubTotalArqueoT.Text) - CDec(Txt_MontoApertura.Text) - Resta, 2)
 
-                Txt_TotalArqueo1.Text = FormatNumber(CDec(Txt_SubTotalArqueo1.Text) - CDec(Txt_MontoApertura.Text) + Resta, 2)
+                Txt_TotalArqueo1.Text = FormatNumber(CDec(Txt_SubTotalArqueo1.Text) - CDec(Txt_MontoApertura.Text) - Resta, 2)
 
                 ' -1 digits makes FormatNumber use the regional default number of decimals instead
                 ' of 2.
@@ -109,7 +109,7 @@ Partial Public Class Frm_ArqueoCaja
             End If
 
             ' Only the table count is checked. "CIERRE" must exist, and rows 1 to 3 are indexed
-            ' unchecked, so fewer than four rows throws into the silent Catch.
+            ' unchecked, so fewer than four rows throws into the Catch.
             If DataArqueo.Tables.Count > 0 Then
                 If DataArqueo.Tables("CIERRE").Rows.Count > 0 Then
                     ' Row 0 always holds bolívars. Each branch converts the on-screen totals to Bs
@@ -155,7 +155,7 @@ Partial Public Class Frm_ArqueoCaja
 
                     ElseIf cmb_Moneda.Text = "COP" Then
                         ' COP to Bs goes through the dollar rate: 40,000 × 36 / 4,000 = 360. A
-                        ' TasaPesos of zero throws DivideByZeroException, and the Catch swallows
+                        ' TasaPesos of zero throws DivideByZeroException, and the Catch reports
                         ' it.
                         DataArqueo.Tables("CIERRE").Rows(0)("Total") = CDec(Txt_TotalArqueoTeorico.Text) * Globales.ConfigPOS.TasaCambio.TasaUsd / Globales.ConfigPOS.TasaCambio.TasaPesos
                         DataArqueo.Tables("CIERRE").Rows(0)("Total1") = CDec(Txt_TotalArqueo1.Text) * Globales.ConfigPOS.TasaCambio.TasaUsd / Globales.ConfigPOS.TasaCambio.TasaPesos
@@ -186,7 +186,7 @@ Partial Public Class Frm_ArqueoCaja
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
