@@ -28,7 +28,11 @@ Partial Public Class Frm_ArqueoCaja_X
             ' The euro field is skipped when it is disabled. Debit card is the next field that is
             ' always focused.
             If Txt_Euros1.Enabled = False Then
-                Txt_TarjDebito1.Focus()
+                If ConfigPOS.Interfaces.VisibleCOP AndAlso Txt_Pesos1.Enabled Then
+                    Txt_Pesos1.Focus()
+                Else
+                    Txt_TarjDebito1.Focus()
+                End If
             Else
                 Txt_Euros1.Focus()
             End If
