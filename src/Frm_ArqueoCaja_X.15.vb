@@ -38,7 +38,7 @@ Partial Public Class Frm_ArqueoCaja_X
         If Txt_Efectivo.Text.Length > 0 And Txt_Efectivo1.Text.Length > 0 Then Txt_Efectivo2.Text = FormatNumber(CDec(Txt_Efectivo1.Text) - CDec(Txt_Efectivo.Text), 2)
         If Txt_Dolares.Text.Length > 0 And Txt_Dolares1.Text.Length > 0 Then Txt_Dolares2.Text = FormatNumber(CDec(Txt_Dolares1.Text) - CDec(Txt_Dolares.Text))
         If Txt_Euros.Text.Length > 0 And Txt_Euros1.Text.Length > 0 Then Txt_Euros2.Text = FormatNumber(CDec(Txt_Euros1.Text) - CDec(Txt_Euros.Text), 2)
-        If Txt_Pesos.Text.Length > 0 And Txt_Pesos1.Text.Length > 0 Then Txt_Pesos2.Text = CDec(Txt_Pesos1.Text) - CDec(Txt_Pesos.Text)
+        If Txt_Pesos.Text.Length > 0 And Txt_Pesos1.Text.Length > 0 Then Txt_Pesos2.Text = FormatNumber(CDec(Txt_Pesos1.Text) - CDec(Txt_Pesos.Text), 2)
         If Txt_TarjCredito.Text.Length > 0 And Txt_TarjCredito1.Text.Length > 0 Then Txt_TarjCredito2.Text = FormatNumber(CDec(Txt_TarjCredito1.Text) - CDec(Txt_TarjCredito.Text), 2)
         If Txt_TarjetaUSD.Text.Length > 0 And Txt_TarjetaUSD1.Text.Length > 0 Then Txt_TarjetaUSD2.Text = FormatNumber(CDec(Txt_TarjetaUSD1.Text) - CDec(Txt_TarjetaUSD.Text), 2)
         If Txt_Transferencia.Text.Length > 0 And Txt_Transferencia1.Text.Length > 0 Then Txt_Transferencia2.Text = FormatNumber(CDec(Txt_Transferencia1.Text) - CDec(Txt_Transferencia.Text), 2)
