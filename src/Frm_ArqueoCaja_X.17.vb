@@ -191,6 +191,7 @@ Partial Public Class Frm_ArqueoCaja_X
             ' completed.
             Loaded = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Me.ResumeLayout(False)
         Me.PerformLayout()
