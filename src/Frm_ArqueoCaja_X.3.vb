@@ -53,10 +53,11 @@ Partial Public Class Frm_ArqueoCaja_X
     Private Sub Btn_Calculadora_Click(sender As Object, e As EventArgs) Handles Btn_Calculadora.Click
         ' A failure to launch the calculator is ignored.
         Try
-            Dim Process As New System.Diagnostics.Process()
-            Process.StartInfo.FileName = "calc.exe"
-            Process.StartInfo.Arguments = ""
-            Process.Start()
+            Using Process As New System.Diagnostics.Process()
+                Process.StartInfo.FileName = "calc.exe"
+                Process.StartInfo.Arguments = ""
+                Process.Start()
+            End Using
         Catch
         End Try
     End Sub
@@ -90,9 +91,9 @@ Partial Public Class Frm_ArqueoCaja_X
                 Else
                     Exit Sub
                 End If
-                ' ShowDialog blocks only when the authorization form is created here. If it
-                ' already exists, it is brought forward without waiting, and the check below reads
-                ' Globales.Autorizado as it stands.
+                ' ShowDialog blocks in both cases. If the authorization form already exists, it is
+                ' hidden and shown again as a dialog after the flag is cleared, so the check below
+                ' waits for it.
                 If Not Frm_Autorizacion.Created Then
                     Frm_Autorizacion.StartPosition = FormStartPosition.CenterScreen
                     Frm_Autorizacion.Caso = "CERRAR_SIN_ARQUEAR"
@@ -100,9 +101,11 @@ Partial Public Class Frm_ArqueoCaja_X
                     Frm_Autorizacion.ShowDialog()
                     Frm_Autorizacion.TopMost = True
                 Else
-                    Frm_Autorizacion.BringToFront()
+                    Frm_Autorizacion.Hide()
                     Frm_Autorizacion.Caso = "CERRAR_SIN_ARQUEAR"
                     Frm_Autorizacion.lbl_Permiso.Text = "CERRAR CAJA SIN ARQUEAR"
+                    Globales.Autorizado = False
+                    Frm_Autorizacion.ShowDialog()
                     Frm_Autorizacion.TopMost = True
                 End If
                 If Not Globales.Autorizado Then Exit Sub
@@ -186,6 +189,7 @@ Partial Public Class Frm_ArqueoCaja_X
     End Sub
 
     Private Function CerrarX() As Boolean
+        Dim _Guardado As Boolean = False
         Try
             ' The service returns "0" on success. Any other string is error text and is shown to
             ' the user.
@@ -196,16 +200,19 @@ Partial Public Class Frm_ArqueoCaja_X
             End If
             ' NroCierreX and the audit entry are recorded before the correlative update, so both
             ' remain even if that update fails.
+            _Guardado = True
             NroCierreX = Lbl_NumCierre.Text
             Call CreateAuditoria(Usuario, "Arqueo de caja", "Guardo Arqueo X de Caja: " & Me.CodApertura, Date.Now, "Cierre de caja X", Me.NombreAutorizado)
             _Resultado = ws.UpdateCorrelativoCorteX(Lbl_NumCierre.Text, CodCaja)
             If _Resultado <> "0" Then
                 FrmMensaje_SoloAceptar.Show(String.Format("Error arqueando caja, por favor verifique:{0}{1}", vbNewLine, _Resultado), msg_app_error)
-                Return False
+                Return True
             End If
         Catch ex As Exception
-            ' An exception returns False without a message. The caller then re-enables the button.
-            Return False
+            ' An exception shows the error and returns True only if the closing was already saved,
+            ' so the caller re-enables the button only when nothing was saved.
+            FrmMensaje_SoloAceptar.Show(String.Format("Error arqueando caja, por favor verifique:{0}{1}", vbNewLine, ex.Message), msg_app_error)
+            Return _Guardado
         End Try
         Try
             Call CerrarSplashRobusto()
