@@ -13,7 +13,8 @@ Partial Public Class Frm_ArqueoCaja_X
                 ' NroCierreX is not set here; only the label shows the starting number.
                 Lbl_NumCierre.Text = "00000001"
             End If
-        Catch
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
     End Sub
 #End Region
