@@ -110,6 +110,7 @@ Partial Public Class Frm_ArqueoCaja_X
                     End If
                     If IsDBNull(DataMontos.Tables("Montos").Rows(0).Item("MontoRetenido")) Then
                         Txt_Retenciones.Text = FormatNumber(0, 2, , , )
+                        txt_ret1.Text = FormatNumber(0, 2, , , )
                     Else
                         Txt_Retenciones.Text = FormatNumber(DataMontos.Tables("Montos").Rows(0).Item("MontoRetenido"), 2, , , )
                         txt_ret1.Text = FormatNumber(DataMontos.Tables("Montos").Rows(0).Item("MontoRetenido"), 2, , , )
