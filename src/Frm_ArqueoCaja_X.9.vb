@@ -8,11 +8,17 @@ Partial Public Class Frm_ArqueoCaja_X
     ''' For example, 500.00 + 120.00 - 20.00 = 600.00.
     ''' </summary>
     Private Sub SumaTeoricoImpresora()
-        ' Only two rows are read here. "Bs" uses row 0, and any other currency, including EUR and
-        ' COP, reads row 1.
+        ' CIERRE rows are indexed by currency: 0 Bs, 1 USD, 2 EUR, 3 COP. Any other text falls
+        ' back to row 1.
         Dim Mdn As Integer = 0
         If cmb_Moneda.Text = "Bs" Then
             Mdn = 0
+        ElseIf cmb_Moneda.Text = "USD" Then
+            Mdn = 1
+        ElseIf cmb_Moneda.Text = "EUR" Then
+            Mdn = 2
+        ElseIf cmb_Moneda.Text = "COP" Then
+            Mdn = 3
         Else
             Mdn = 1
         End If
