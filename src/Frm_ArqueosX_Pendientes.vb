@@ -74,7 +74,7 @@ Public Class Frm_ArqueosX_Pendientes
     Private Sub EjecurarArqueo()
         Try
             ' RequiereArqueo hides the column but is still read here. Any exception in this method
-            ' ends it without a message.
+            ' ends it and is shown by the MsgBox below.
             If Not Grd_ArqueosPendientes.CurrentRow.Cells("RequiereArqueo").Value Then
                 MensajeLocal("El turno no ha sido marcado para arquear.", 1)
                 Exit Sub
@@ -121,6 +121,7 @@ Public Class Frm_ArqueosX_Pendientes
             Btn_Consultar.PerformClick()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
