@@ -1,6 +1,7 @@
 Public Class Frm_AsignarGrupoWallet
 
     Private GruposWalletDataSet As New DataSet
+    Private asignadosAntesDeOrdenar As New HashSet(Of String)
 
     Private Sub tsb_BusquedaUsuario_Click(sender As Object, e As EventArgs) Handles tsb_BusquedaUsuario.Click
         Dim frm_B As New Frm_Busqueda With {.StartPosition = FormStartPosition.CenterScreen,
@@ -82,6 +83,23 @@ Public Class Frm_AsignarGrupoWallet
         grd_GrupoWallet.Columns("Nombre").ReadOnly = True
         grd_GrupoWallet.Columns("Moneda").ReadOnly = True
         grd_GrupoWallet.Columns("Saldo").ReadOnly = True
+    End Sub
+
+    ' Sorting a bound column rebuilds the rows, so the ticks are kept by group when a header is
+    ' pressed, before the sort, and written back after it.
+    Private Sub grd_GrupoWallet_MouseDown(sender As Object, e As MouseEventArgs) Handles grd_GrupoWallet.MouseDown
+        If grd_GrupoWallet.HitTest(e.X, e.Y).Type <> DataGridViewHitTestType.ColumnHeader Then Exit Sub
+        grd_GrupoWallet.EndEdit()
+        asignadosAntesDeOrdenar.Clear()
+        For Each row As DataGridViewRow In grd_GrupoWallet.Rows
+            If True.Equals(row.Cells("Asignar").Value) Then asignadosAntesDeOrdenar.Add(row.Cells("GrpWallet").Value.ToString())
+        Next
+    End Sub
+
+    Private Sub grd_GrupoWallet_Sorted(sender As Object, e As EventArgs) Handles grd_GrupoWallet.Sorted
+        For Each row As DataGridViewRow In grd_GrupoWallet.Rows
+            row.Cells("Asignar").Value = asignadosAntesDeOrdenar.Contains(row.Cells("GrpWallet").Value.ToString())
+        Next
     End Sub
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
