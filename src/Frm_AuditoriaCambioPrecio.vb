@@ -54,6 +54,7 @@ Public Class Frm_AuditoriaCambioPrecio
             ' the table.
             cmb_ListaPrecio.SelectedValue = ConfigPOS.ListaPrecio.CodListaPrecioSap
         Catch ex As Exception
+            MsgBox(ex.Message, , "Error de Inicialización")
 
         End Try
     End Sub
