@@ -44,10 +44,6 @@ Public Class Frm_AuditoriaSistema
         DarFormato()
     End Sub
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
-        If datos.Tables.Count > 0 Then
-            datos.Tables.Clear()
-        End If
-
         fecha1 = Me.DateDesde.Value
         fecha2 = Me.DateHasta.Value
         fechadesde = fecha1
@@ -55,6 +51,10 @@ Public Class Frm_AuditoriaSistema
         If fecha1 > fecha2 Then
             MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
             Exit Sub
+        End If
+
+        If datos.Tables.Count > 0 Then
+            datos.Tables.Clear()
         End If
         If cbo_nombre.Text = "TODAS" Then
             datos = Ws.GetAuditoriaSistema(fechadesde, fechahasta, "TODAS")
