@@ -729,6 +729,9 @@ Partial Public Class Frm_BajardelErpSelect
                         DtTmuestra.Tables(0).ImportRow(Data.Tables(0).Rows(i))
                         If i Mod 1000 = 0 Or i = Data.Tables(0).Rows.Count - 1 Then
                             Resultado = Ws_Local.SincronizarBarrasSAPB1All(DtTmuestra)
+                            If Resultado <> "SUCCESSFULL" Then
+                                Throw New Exception(Resultado)
+                            End If
                             DtTmuestra.Tables(0).Clear()
                             dif = ((Data.Tables(0).Rows.Count - (i + 1)) / Data.Tables(0).Rows.Count) * 100
                             porcien = 100 - dif
