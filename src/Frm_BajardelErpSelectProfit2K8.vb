@@ -588,6 +588,11 @@ Public Class Frm_BajardelErpSelectProfit2K8
     ''' the Close below does not trigger the FormClosing prompt.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.ToString)
+            Call LimpiarControles()
+            Exit Sub
+        End If
         MsgBox("Sincronización finalizada")
         Me.Close()
     End Sub
@@ -612,7 +617,7 @@ Public Class Frm_BajardelErpSelectProfit2K8
                 For Each control As CheckBox In ctl.Controls.OfType(Of CheckBox)
                     If control.Name <> chk_seleccionar.Name Then
                         ' Select-all skips disabled boxes, so it cannot change the selection of a
-                        ' running sync. Unselect-all below clears disabled boxes too.
+                        ' running sync. Unselect-all below skips them as well.
                         If control.Enabled Then
                             control.Checked = True
                         End If
@@ -622,7 +627,7 @@ Public Class Frm_BajardelErpSelectProfit2K8
         Else
             For Each ctl As GroupBox In Controls.OfType(Of GroupBox)
                 For Each control As CheckBox In ctl.Controls.OfType(Of CheckBox)
-                    If control.Name <> "chk_seleccionar" Then
+                    If control.Name <> "chk_seleccionar" AndAlso control.Enabled Then
                         control.Checked = False
                     End If
                 Next
