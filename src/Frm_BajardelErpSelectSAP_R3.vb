@@ -194,8 +194,8 @@ Public Class Frm_BajardelErpSelectSAP_R3
                             End If
                         End If
                     Next
-                    If ListasPrecio.EndsWith(",") Then
-                        ListasPrecio = Mid(ListasPrecio, 1, ListasPrecio.Length - 2)
+                    If ListasPrecio.EndsWith("','") Then
+                        ListasPrecio = Mid(ListasPrecio, 1, ListasPrecio.Length - 3)
                     End If
                 Else
                     ' When the selector returns no table or no rows, the configured
@@ -758,6 +758,9 @@ Public Class Frm_BajardelErpSelectSAP_R3
                         ListaBarras.Tables(0).ImportRow(Data.Tables(0).Rows(i))
                         If i Mod 1000 = 0 Or i = Data.Tables(0).Rows.Count - 1 Then
                             Resultado = Ws_Local.SincronizarBarrasSAPR3(ListaBarras.Tables(0))
+                            If Resultado <> "0" Then
+                                Throw New Exception(Resultado)
+                            End If
                             ListaBarras.Tables(0).Clear()
                             dif = ((Data.Tables(0).Rows.Count - (i + 1)) / (Data.Tables(0).Rows.Count)) * 100
                             porcien = 100 - dif
@@ -805,7 +808,7 @@ Public Class Frm_BajardelErpSelectSAP_R3
             For Each item In groupBoxes
                 checkBoxes = item.Controls.OfType(Of CheckBox)()
                 For Each item2 As CheckBox In checkBoxes
-                    If item2.Name <> "chk_seleccionar" Then
+                    If item2.Name <> "chk_seleccionar" AndAlso item2.Enabled = True Then
                         item2.Checked = False
                     End If
                 Next
