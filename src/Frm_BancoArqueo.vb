@@ -85,9 +85,8 @@ Public Class Frm_BancoArqueo
                     Frm_Monto.Label4.Text = ""
                     Frm_Monto.Lbl_Codigo.Text = ""
                     Frm_Monto.Lbl_Descripcion.Text = ""
-                    ' Zero decimals, so 1234.56 is prefilled as a rounded whole number such as
-                    ' 1,235.
-                    Frm_Monto.txt_filtro.Text = FormatNumber(CDec(Grd_Bancos.Rows(Indice).Cells("Total").Value), 0)
+                    ' Two decimals, so 1234.56 is prefilled with its cents, such as 1,234.56.
+                    Frm_Monto.txt_filtro.Text = FormatNumber(CDec(Grd_Bancos.Rows(Indice).Cells("Total").Value), 2)
                     Frm_Monto.txt_filtro.Enabled = True
                     Frm_Monto.Fila = Indice
                     Frm_Monto.BringToFront()
@@ -97,8 +96,8 @@ Public Class Frm_BancoArqueo
                     ' The dialog is modal here, so SumarTotales below runs only after it closes.
                     Frm_Monto.ShowDialog()
                 Else
-                    ' This branch sets up the existing instance without ShowDialog, so
-                    ' SumarTotales runs without waiting for input.
+                    ' This branch sets up the existing instance and shows it modally, so
+                    ' SumarTotales runs only after it closes.
                     Frm_Monto.BringToFront()
                     Frm_Monto.TopMost = True
                     Frm_Monto.Text = "Ingrese Monto"
@@ -110,11 +109,12 @@ Public Class Frm_BancoArqueo
                     Frm_Monto.Label4.Text = ""
                     Frm_Monto.Lbl_Codigo.Text = ""
                     Frm_Monto.Lbl_Descripcion.Text = ""
-                    Frm_Monto.txt_filtro.Text = FormatNumber(CDec(Grd_Bancos.Rows(Indice).Cells("Total").Value), 0)
+                    Frm_Monto.txt_filtro.Text = FormatNumber(CDec(Grd_Bancos.Rows(Indice).Cells("Total").Value), 2)
                     Frm_Monto.txt_filtro.Enabled = True
                     Frm_Monto.Fila = Indice
                     Frm_Monto.txt_filtro.SelectAll()
                     Frm_Monto.txt_filtro.Focus()
+                    Frm_Monto.ShowDialog()
                 End If
             End If
 
@@ -134,7 +134,7 @@ Public Class Frm_BancoArqueo
         ' another type. An empty table sums to 0.
         Total = (From row In Dt_TransaccionesBanco Select row.Field(Of Decimal)("Total")).Sum
 
-        ' Two decimals here, while the edit dialog prefills with none.
+        ' Two decimals here, as the edit dialog prefills with.
         Txt_Total.Text = FormatNumber(Total, 2)
 
     End Sub
