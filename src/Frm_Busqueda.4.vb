@@ -774,7 +774,7 @@ Partial Public Class Frm_Busqueda
                 Case "BUSQUEDA_UBICACION_NOTA_CREDITO_PROVEEDOR_FACTURA"
                     Frm_NotaCreditoDeProveedorUbicaciones.Txt_CodUbicacion.Text = Trim(Me.Grd_Busqueda.Rows(fila).Cells("CodUbicacion").Value)
                     Frm_NotaCreditoDeProveedorUbicaciones.Txt_Existencia.Text = FormatNumber(Me.Grd_Busqueda.Rows(fila).Cells("Existencia").Value, ConfigPOS.Interfaces.NumDecimalesCantidad)
-                    Frm_NotaCreditoDeProveedorLotes.Txt_Cantidad.Focus()
+                    Frm_NotaCreditoDeProveedorUbicaciones.Txt_Cantidad.Focus()
 
                 Case "BUSCARARTICULOAJUSTE"
                     Frm_AjusteInventario.BuscarArticulo(Me.Grd_Busqueda.Rows(fila).Cells("CodArticulo").Value, Me.Grd_Busqueda.Rows(fila).Cells("CodigoAlmacen").Value)
