@@ -18,6 +18,7 @@ Partial Public Class Frm_Busqueda
             Case UCase("BUSCAR_LISTASPRECIO_SINCRONIZACION_ERP")
             Case UCase("BUSCARFPAGOCAJAS")
             Case UCase("BUSCARFORMAREINTEGROCAJAS")
+            Case UCase("ARTICULOS_ALTERNATIVOS_COMBOS")
             Case UCase("BUSCAR_FIDELIZACIONES_SELECTOR_SORTEO")
             Case UCase("TIPO_CLIENTE_SELECTOR_SORTEO")
             Case UCase("BUSCAR_FORMAPAGO_SELECTOR_SORTEO")
@@ -66,7 +67,8 @@ Partial Public Class Frm_Busqueda
                     ' Moving the current cell away and back makes the grid redraw the focused cell
                     ' with its new value. The direction keeps the index in range: rightward from
                     ' the first column, leftward from the last. This needs at least two columns.
-                    If sender.CurrentCell.ColumnIndex = 0 Then
+                    If sender.CurrentCell Is Nothing Then
+                    ElseIf sender.CurrentCell.ColumnIndex = 0 Then
                         ' sender is late-bound, and sender(column, row) resolves to the grid's
                         ' default Item indexer.
                         sender.CurrentCell = sender(sender.CurrentCell.ColumnIndex + 1, sender.CurrentCell.RowIndex)
