@@ -50,8 +50,18 @@ Public Class Frm_BusquedaArtEtiquetas
 
 #Region "Formulario"
     Private Sub Frm_Busqueda_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
-        ' Any failure here is swallowed, and the form opens with whatever was loaded so far.
+        ' Any failure here is reported, and the form opens with whatever was loaded so far.
         Try
+            ' FiltrarPesables is set before the initial load. That load always asks with "2",
+            ' and the "1" for weighed items applies from the first Consultar on.
+            Select Case Caso
+                Case "ARTICULOETIQUETA_PESO" 'Peso
+                    Chk_SeleccionLote.Visible = False
+                    FiltrarPesables = "1"
+                Case Else
+                    FiltrarPesables = "2" 'Todos
+            End Select
+
             Txt_FiltroDataset.Enabled = False
             Txt_Filtro.Focus()
 
@@ -64,18 +74,8 @@ Public Class Frm_BusquedaArtEtiquetas
             DatosBusqueda = Ws.GetArticuloTodosBusquedaEtiqueta("XNWIONIWNOIEFNIONASDINWE", "2")
             Grd_Busqueda.DataSource = DatosBusqueda.Tables(0)
             DarFormato()
-
-            ' FiltrarPesables is set only after the initial load. That load always asks with "2",
-            ' and the "1" for weighed items applies from the first Consultar on.
-            Select Case Caso
-                Case "ARTICULOETIQUETA_PESO" 'Peso
-                    Chk_SeleccionLote.Visible = False
-                    FiltrarPesables = "1"
-                Case Else
-                    FiltrarPesables = "2" 'Todos
-            End Select
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Globales.msg_app_error)
         End Try
     End Sub
 
@@ -304,8 +304,8 @@ Public Class Frm_BusquedaArtEtiquetas
 
     Private Sub CargarListado(ByVal sender As System.Object, ByVal E As Servicio.GetArticuloTodosBusquedaEtiquetaCompletedEventArgs)
         Try
-            ' E.Result throws if the asynchronous call failed. The Catch then leaves the grid and
-            ' splash as they were.
+            ' E.Result throws if the asynchronous call failed. The Catch then closes the splash,
+            ' shows the error and leaves the grid as it was.
             DatosBusqueda = E.Result
 
             Try
@@ -322,6 +322,11 @@ Public Class Frm_BusquedaArtEtiquetas
             ' Buscar rebinds the grid to a new table, so the columns are formatted again.
             DarFormato()
         Catch ex As Exception
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Globales.msg_app_error)
         End Try
         Txt_FiltroDataset.Focus()
         ' This runs outside the Try, so the handler is detached even when E.Result throws.
@@ -738,6 +743,7 @@ Public Class Frm_BusquedaArtEtiquetas
 
             End If
 
+            DarFormato()
             Grd_Busqueda.Update()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Globales.msg_app_error)
