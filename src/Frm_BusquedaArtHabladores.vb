@@ -248,8 +248,8 @@ Public Class Frm_BusquedaArtHabladores
     End Sub
     Private Sub CargarListado(sender As Object, E As Servicio.GetArticuloTodosBusquedaEtiquetaCompletedEventArgs)
         Try
-            ' If the call failed, reading Result throws into the empty catch and the grid keeps
-            ' its previous data.
+            ' If the call failed, reading Result throws into the catch, which closes the splash and
+            ' shows the error, and the grid keeps its previous data.
             DatosBusqueda = E.Result
 
             Try
@@ -265,7 +265,11 @@ Public Class Frm_BusquedaArtHabladores
             Buscar()
             DarFormato()
         Catch ex As Exception
-
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
+            MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
 
         ' These lines sit outside the Try, so the handler is removed even when reading the result
@@ -422,7 +426,9 @@ Public Class Frm_BusquedaArtHabladores
     Private Sub Chk_SeleccionLote_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_SeleccionLote.CheckedChanged
 
         If Chk_SeleccionLote.Checked = True Then
-            DarFormato()
+            If (DatosBusqueda IsNot Nothing) AndAlso DatosBusqueda.Tables.Count > 0 Then
+                DarFormato()
+            End If
             Return
         End If
 
@@ -439,7 +445,9 @@ Public Class Frm_BusquedaArtHabladores
             End If
         End If
 
-        DarFormato()
+        If (DatosBusqueda IsNot Nothing) AndAlso DatosBusqueda.Tables.Count > 0 Then
+            DarFormato()
+        End If
 
     End Sub
 
