@@ -240,6 +240,10 @@ Public Class Frm_BusquedaArtRFID
             Buscar()
             DarFormato()
         Catch ex As Exception
+            Try
+                CerrarSplashRobusto()
+            Catch : End Try
+            MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
         Txt_FiltroDataset.Focus()
         RemoveHandler Ws.GetArticuloTodosBusquedaEtiquetaCompleted, AddressOf CargarListado
@@ -510,6 +514,7 @@ Public Class Frm_BusquedaArtRFID
                 Grd_Busqueda.DataSource = DatosBusqueda.Tables(0).Clone()
             End If
             Grd_Busqueda.Update()
+            DarFormato()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
