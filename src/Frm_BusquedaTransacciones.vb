@@ -51,7 +51,7 @@ Public Class Frm_BusquedaTransacciones
     ''' applies the initial filter.
     ''' </summary>
     Private Sub Frm_BusquedaTransacciones_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Exceptions during setup are swallowed here. A column name missing from the returned
+        ' Exceptions during setup are reported here. A column name missing from the returned
         ' table stops the setup at that line, and Loaded then stays False, so later status changes
         ' do not search.
         Try
@@ -311,6 +311,7 @@ Public Class Frm_BusquedaTransacciones
             Call Buscar()
             Loaded = True
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
 
     End Sub
@@ -484,6 +485,9 @@ Public Class Frm_BusquedaTransacciones
     End Sub
 
     Private Sub Grd_Busqueda_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grd_Busqueda.CellDoubleClick
+        If e.RowIndex < 0 Then
+            Exit Sub
+        End If
         Select Case UCase(Caso)
             ' For any Caso other than this one, a double-click accepts the row just like Aceptar.
             Case "XXXXXXX"
