@@ -48,7 +48,7 @@ Partial Public Class Frm_Caja
 
     Private Sub LimpiarControles()
 
-        ' Any exception ends the reset silently, leaving the remaining controls as they were.
+        ' Any exception ends the reset and is shown to the user, leaving the remaining controls as they were.
         Try
             Txt_CodCaja.Text = ""
             Txt_NomCaja.Text = ""
@@ -118,7 +118,7 @@ Partial Public Class Frm_Caja
             Next
 
             ' CInt drops leading zeros, so code "000000005" gives series "C5". A non-numeric code
-            ' throws here, and the empty Catch then skips every step below, including the reset of
+            ' throws here, and the Catch then reports it and skips every step below, including the reset of
             ' DatosCaja.
             Txt_CodSeriePOS.Text = "C" & CInt(Txt_CodCaja.Text)
             Txt_NumSerieFactPOS.Text = "1"
@@ -161,13 +161,14 @@ Partial Public Class Frm_Caja
 
             '22/09/2021 CAMBIE DE LUGAR ESTA FUNCION
             DatosCaja.Clear()
-            ' Clear empties the dataset the grids were bound to in Load, and only then is the
-            ' reference replaced with a fresh empty structure from the service. The grids are not
-            ' rebound here.
-            DatosCaja = Ws.GetInfoCajaByCodigo("000000000")
+            ' Clear empties the dataset the grids were bound to in Load, and then the fresh empty
+            ' structure from the service is merged into that same dataset, so the grids stay
+            ' bound to it.
+            DatosCaja.Merge(Ws.GetInfoCajaByCodigo("000000000"))
 
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, msg_soft, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
