@@ -169,10 +169,11 @@ Partial Public Class Frm_Caja
 
                     If IsDBNull(DatosCaja.Tables("General").Rows(0).Item("Merchant")) Then
                         Chk_MerchantCaja.Checked = False
+                        Chk_MerchantCaja.Enabled = True
                     Else
                         Chk_MerchantCaja.Checked = DatosCaja.Tables("General").Rows(0).Item("Merchant")
-                        ' Any stored value, True or False, locks this box. The null branch leaves
-                        ' Enabled as it was.
+                        ' Any stored value, True or False, locks this box. The null branch makes
+                        ' it editable again.
                         Chk_MerchantCaja.Enabled = False
                     End If
 
@@ -299,8 +300,8 @@ Partial Public Class Frm_Caja
 
                     If IsDBNull(DatosCaja.Tables("Correlativos").Rows(0).Item("NumSerieFactPOS")) Then
                         ' When a POS numbering value is null, the field gets a starting default
-                        ' and stays editable. When a value is stored, it is locked. The null
-                        ' branch never re-enables a field that an earlier load locked. Defaults:
+                        ' and keeps its lock: Load and LimpiarControles lock it and only an
+                        ' authorised label click unlocks it. A stored value locks it. Defaults:
                         ' series number "1", document number "00000001".
                         Txt_NumSerieFactPOS.Text = "1"
                     Else
