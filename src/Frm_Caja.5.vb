@@ -24,12 +24,12 @@ Partial Public Class Frm_Caja
     End Sub
 #Region "Grilla Almacen"
     Private Sub Grd_Almacen_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles Grd_Almacen.CellValidating
-        ' The new value is written straight into the DataTable by row index. This assumes grid row
-        ' N is table row N, which holds only while the grid is not sorted or filtered.
+        ' The new value is written into the DataRow bound to the grid row, so sorting or deleted
+        ' rows in the table do not shift it onto another warehouse.
         If e.RowIndex >= 0 AndAlso e.ColumnIndex = Grd_Almacen.Columns("AlmacenPredeterminado").Index Then
             Dim valor As Boolean
             If Boolean.TryParse(e.FormattedValue.ToString(), valor) Then
-                DatosCaja.Tables("Almacenes").Rows(e.RowIndex)("AlmacenPredeterminado") = valor
+                DirectCast(Grd_Almacen.Rows(e.RowIndex).DataBoundItem, DataRowView).Row("AlmacenPredeterminado") = valor
                 Grd_Almacen.CurrentCell.Value = valor
                 ' Marks the cell dirty so the grid commits the edit instead of keeping it pending.
                 Grd_Almacen.NotifyCurrentCellDirty(True)
