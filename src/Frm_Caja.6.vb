@@ -278,9 +278,9 @@ Partial Public Class Frm_Caja
                 DatosCaja.Tables("General").Rows.Item(0).Item("ValidarFechaN") = cbo_fecha.Text
                 DatosCaja.Tables("General").Rows.Item(0).Item("SolicitarVendedor") = cbo_vendedor.Text
                 DatosCaja.Tables("General").Rows.Item(0).Item("IGTF") = Chk_IGTF.Checked
-                ' SelectedValue is stored as it comes, so an empty voucher printer selection is
-                ' written as Nothing. This is unlike the validation above, which treats it as "".
-                DatosCaja.Tables("General").Rows.Item(0).Item("ImpresoraVoucher") = Cbo_ImpresoraVoucher.SelectedValue
+                ' An empty voucher printer selection is written as DBNull. This is unlike the
+                ' validation above, which treats it as "".
+                DatosCaja.Tables("General").Rows.Item(0).Item("ImpresoraVoucher") = If(Cbo_ImpresoraVoucher.SelectedValue, DBNull.Value)
                 DatosCaja.Tables("General").Rows.Item(0).Item("CodCajaERP") = txt_CodCajaERP.Text
                 DatosCaja.Tables("General").Rows.Item(0).Item("Merchant") = Chk_MerchantCaja.Checked
                 DatosCaja.Tables("General").Rows.Item(0).Item("TipoProceso") = Cbo_Tipo_Proceso.Text
@@ -291,7 +291,7 @@ Partial Public Class Frm_Caja
                 DatosCaja.Tables("General").Rows.Item(0).Item("RFID") = Chk_RFID.Checked
                 ' The scale model is stored even when the scale checkbox is off, because the scale
                 ' checks run only while it is ticked.
-                DatosCaja.Tables("General").Rows.Item(0).Item("CodModeloBalanza") = Cbo_ModeloBalanza.SelectedValue
+                DatosCaja.Tables("General").Rows.Item(0).Item("CodModeloBalanza") = If(Cbo_ModeloBalanza.SelectedValue, DBNull.Value)
                 DatosCaja.Tables("General").Rows.Item(0).Item("CasheaMegasoft") = Chk_CasheaMegaSoft.Checked
                 DatosCaja.Tables("General").Rows.Item(0).Item("PasarelaPago") = Chk_PasarelaPago.Checked
                 DatosCaja.Tables("General").Rows.Item(0).Item("TipoPasarelaPago") = TipoPasarelaPagoSeleccionada
@@ -319,7 +319,7 @@ Partial Public Class Frm_Caja
                 rowG("ValidarFechaN") = cbo_fecha.Text
                 rowG("SolicitarVendedor") = cbo_vendedor.Text
                 rowG("IGTF") = Chk_IGTF.Checked
-                rowG("ImpresoraVoucher") = Cbo_ImpresoraVoucher.SelectedValue
+                rowG("ImpresoraVoucher") = If(Cbo_ImpresoraVoucher.SelectedValue, DBNull.Value)
                 rowG("CodCajaERP") = txt_CodCajaERP.Text
                 rowG("Merchant") = Chk_MerchantCaja.Checked
                 rowG("TipoProceso") = Cbo_Tipo_Proceso.Text
@@ -328,7 +328,7 @@ Partial Public Class Frm_Caja
                 rowG("BalanzaConectada") = Chk_Balanza.Checked
                 rowG("PuertoBalanza") = Cbo_PuertoBalanza.Text
                 rowG("RFID") = Chk_RFID.Checked
-                rowG("CodModeloBalanza") = Cbo_ModeloBalanza.SelectedValue
+                rowG("CodModeloBalanza") = If(Cbo_ModeloBalanza.SelectedValue, DBNull.Value)
                 rowG("CasheaMegasoft") = Chk_CasheaMegaSoft.Checked
                 rowG("PasarelaPago") = Chk_PasarelaPago.Checked
                 rowG("TipoPasarelaPago") = TipoPasarelaPagoSeleccionada
