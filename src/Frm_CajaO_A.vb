@@ -165,7 +165,7 @@ Public Class Frm_CajaO_A
 
         ' Sumar adds the pending transfer into txt_transferido. Zeroing the field right after
         ' stops a second Sumar from adding it again, which is why transfer is always sent as 0.
-        If txt_transferencia.Text > 0 Then
+        If ValorDecimal(txt_transferencia.Text) > 0 Then
             Sumar()
         End If
 
@@ -255,7 +255,7 @@ Public Class Frm_CajaO_A
             Else
                 ' Item 11 minus item 12 is the stored balance. Sumar at the end of this method
                 ' recomputes it when all fields convert.
-                Txt_saldototal.Text = CStr(DatosBusqueda.Tables(0).Rows(0).Item(11) - DatosBusqueda.Tables(0).Rows(0).Item(12))
+                Txt_saldototal.Text = CStr(DatosBusqueda.Tables(0).Rows(0).Item(11) - If(IsDBNull(DatosBusqueda.Tables(0).Rows(0).Item(12)), 0, DatosBusqueda.Tables(0).Rows(0).Item(12)))
             End If
 
             If IsDBNull(DatosBusqueda.Tables(0).Rows(0).Item(12)) = True Then
@@ -348,8 +348,8 @@ Public Class Frm_CajaO_A
     End Sub
 
     ''' <summary>
-    ''' Recomputes the totals. txt_transferido accumulates, because every call adds the current
-    ''' txt_transferencia to it.
+    ''' Recomputes the totals. txt_transferido accumulates, because every call moves the current
+    ''' txt_transferencia into it.
     ''' </summary>
     Sub Sumar()
         Try
@@ -358,14 +358,20 @@ Public Class Frm_CajaO_A
                 Txt_montoapertura.Text = 0
             End If
 
-            txt_transferido.Text = CDec(txt_transferido.Text) + CDec(txt_transferencia.Text)
-            Txt_totalapertura.Text = CDec(Txt_montoapertura.Text) + CDec(Txt_saldoanterior.Text)
+            txt_transferido.Text = ValorDecimal(txt_transferido.Text) + ValorDecimal(txt_transferencia.Text)
+            txt_transferencia.Text = 0
+            Txt_totalapertura.Text = CDec(Txt_montoapertura.Text) + ValorDecimal(Txt_saldoanterior.Text)
             ' Example: amount 500 plus previous balance 200 gives a total of 700. With 150 in
             ' expenses and 100 transferred, the balance is 700 - 150 + 100 = 650.
-            Txt_saldototal.Text = CDec(Txt_totalapertura.Text) - CDec(Txt_montorestante.Text) + CDec(txt_transferido.Text)
+            Txt_saldototal.Text = ValorDecimal(Txt_totalapertura.Text) - ValorDecimal(Txt_montorestante.Text) + ValorDecimal(txt_transferido.Text)
         Catch
         End Try
     End Sub
+
+    Private Function ValorDecimal(ByVal Texto As String) As Decimal
+        If Texto = "" Then Return 0
+        Return CDec(Texto)
+    End Function
 
     Sub SaldoAnterior(ByVal Codigo As String)
 
