@@ -4,6 +4,7 @@ Public Class Frm_CajaO_Compacta
     Public DatosLinea As New DataSet
     Private Correlativo As String
     Private MontoResta As Decimal = 0
+    Private TransferidoBase As Decimal = 0
     Private Cuenta As String = ""
     Private Contra As String = ""
     Public DatosTranf1 As New DataSet
@@ -33,8 +34,8 @@ Public Class Frm_CajaO_Compacta
         Txt_Origen.Text = ""
     End Sub
     Sub Sumar()
-        ' Any empty or non-numeric field makes CDec throw; the catch then stops the sum there, so
-        ' fields already assigned keep their new values and the rest keep the old ones.
+        ' Empty fields count as zero. A non-numeric field makes CDec throw; the catch then shows a
+        ' message and the sum assigns none of its results.
         Try
 
             If TipoCajaOperativa = True Then
@@ -42,26 +43,36 @@ Public Class Frm_CajaO_Compacta
                 ' Assigning this text raises Txt_montoapertura_TextChanged, which recomputes the
                 ' totals before the lines below.
                 If Txt_montoapertura.Text = "" Then Txt_montoapertura.Text = 0
-                ' Each call adds txt_transferencia into txt_transferido again, so repeated calls
-                ' accumulate: transferido 100 and transferencia 50 give 150 on the first call and
-                ' 200 on the second.
-                txt_transferido.Text = CDec(txt_transferido.Text) + CDec(txt_transferencia.Text)
-                Txt_totalapertura.Text = CDec(Txt_montoapertura.Text) + CDec(Txt_saldoanterior.Text)
+                ' The transferred total is the loaded amount plus txt_transferencia, so repeated
+                ' calls give the same result: transferido 100 and transferencia 50 give 150 each time.
+                Dim Transferido As Decimal = TransferidoBase + ValorMonto(txt_transferencia.Text)
+                Dim Total As Decimal = ValorMonto(Txt_montoapertura.Text) + ValorMonto(Txt_saldoanterior.Text)
 
                 ' Example: apertura 500 plus anterior 200 gives total 700; minus debitos 150 plus
                 ' transferido 100 gives saldo 650.
-                Txt_saldo.Text = (CDec(Txt_totalapertura.Text) - CDec(Txt_debitos.Text)) + CDec(txt_transferido.Text)
+                Dim Saldo As Decimal = (Total - ValorMonto(Txt_debitos.Text)) + Transferido
+                txt_transferido.Text = Transferido
+                Txt_totalapertura.Text = Total
+                Txt_saldo.Text = Saldo
             Else
                 If Txt_montoapertura.Text = "" Then Txt_montoapertura.Text = 0
-                txt_transferido.Text = CDec(txt_transferido.Text) + CDec(txt_transferencia.Text)
-                Txt_totalapertura.Text = CDec(Txt_montoapertura.Text) + CDec(Txt_saldoanterior.Text)
+                Dim Transferido As Decimal = TransferidoBase + ValorMonto(txt_transferencia.Text)
+                Dim Total As Decimal = ValorMonto(Txt_montoapertura.Text) + ValorMonto(Txt_saldoanterior.Text)
 
-                Txt_saldo.Text = (CDec(Txt_totalapertura.Text) - CDec(Txt_debitos.Text)) + CDec(txt_transferido.Text)
+                Dim Saldo As Decimal = (Total - ValorMonto(Txt_debitos.Text)) + Transferido
+                txt_transferido.Text = Transferido
+                Txt_totalapertura.Text = Total
+                Txt_saldo.Text = Saldo
             End If
         Catch
+            MensajeLocal("Monto no válido", 1)
         End Try
 
     End Sub
+    Private Function ValorMonto(Texto As String) As Decimal
+        If Texto = "" Then Return 0
+        Return CDec(Texto)
+    End Function
     Public Sub BuscarAperturaCajaOperativa(Codigo As String)
         ' Only the first returned row is read, and fields are taken by position: 0
         ' apertura/cierre, 1 description, 2 box code, 3 date, 4 opening amount, 5 previous
@@ -116,7 +127,7 @@ Public Class Frm_CajaO_Compacta
                 ' Saldo is column 11 minus column 12, and column 12 is also shown as debits. Sumar
                 ' at the end recomputes Txt_saldo, so this value remains only if Sumar stops
                 ' early.
-                Txt_saldo.Text = DatosBusqueda.Tables(0).Rows(0)(11) - DatosBusqueda.Tables(0).Rows(0)(12)
+                Txt_saldo.Text = DatosBusqueda.Tables(0).Rows(0)(11) - If(IsDBNull(DatosBusqueda.Tables(0).Rows(0)(12)), 0, DatosBusqueda.Tables(0).Rows(0)(12))
             End If
 
             If IsDBNull(DatosBusqueda.Tables(0).Rows(0)(12)) = True Then
@@ -133,8 +144,10 @@ Public Class Frm_CajaO_Compacta
 
             If IsDBNull(DatosBusqueda.Tables(0).Rows(0)(15)) = True Then
                 txt_transferido.Text = ""
+                TransferidoBase = 0
             Else
                 txt_transferido.Text = DatosBusqueda.Tables(0).Rows(0)(15)
+                TransferidoBase = DatosBusqueda.Tables(0).Rows(0)(15)
             End If
 
             If IsDBNull(DatosBusqueda.Tables(0).Rows(0)(2)) = True Then
@@ -433,9 +446,9 @@ Public Class Frm_CajaO_Compacta
     End Sub
 
     Private Sub Btn_Imprimir_Click(sender As Object, e As EventArgs) Handles Btn_Imprimir.Click
-        ' This check counts grid rows, while Imprimir reads DatosLinea. After Load the grid shows
-        ' Data_Linea_Hija, so the two counts can differ.
-        If Grd_Busqueda.RowCount > 0 Then
+        ' This check counts the DatosLinea rows that Imprimir reads, not the grid rows: after Load
+        ' the grid shows Data_Linea_Hija, so the two counts can differ.
+        If DatosLinea.Tables(0).Rows.Count > 0 Then
             CodigoCierre = ""
             TituloReporte = "RESUMEN"
             Imprimir()
@@ -508,7 +521,11 @@ Public Class Frm_CajaO_Compacta
 
 
         Catch ex As Exception
-
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
+            MensajeLocal(ex.Message, 1)
         End Try
     End Sub
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
