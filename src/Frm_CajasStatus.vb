@@ -8,6 +8,11 @@ Public Class Frm_CajasStatus
     Dim DataCajas As New DataSet
 
     ''' <summary>
+    ''' State object of the most recent request; only its completion is handled.
+    ''' </summary>
+    Dim TokenConsulta As Object
+
+    ''' <summary>
     ''' Must run after the grid is bound, because it walks the rows and columns that binding
     ''' creates. Any exception is swallowed, so columns after the failing one keep their earlier
     ''' style.
@@ -137,10 +142,12 @@ Public Class Frm_CajasStatus
     Private Sub ConsultarStatusCajaAsincrono()
         ' Each request gets a new state object, so a reload while another call is pending does not
         ' reuse its state.
-        Ws.GetCajas_TotalesyEstatusAsync(Dt.Value, Chk_Detallado.Checked, Guid.NewGuid())
+        TokenConsulta = Guid.NewGuid()
+        Ws.GetCajas_TotalesyEstatusAsync(Dt.Value, Chk_Detallado.Checked, TokenConsulta)
 
         ' The handler is removed at the end of every completion path, so repeated loads don't pile
         ' up subscriptions.
+        RemoveHandler Ws.GetCajas_TotalesyEstatusCompleted, AddressOf ConsultarStatusCaja
         AddHandler Ws.GetCajas_TotalesyEstatusCompleted, AddressOf ConsultarStatusCaja
     End Sub
 
@@ -148,6 +155,8 @@ Public Class Frm_CajasStatus
     ''' This may run off the UI thread, so all grid and message work goes through Invoke.
     ''' </summary>
     Private Sub ConsultarStatusCaja(sender As Object, E As Servicio.GetCajas_TotalesyEstatusCompletedEventArgs)
+        If Not Object.Equals(E.UserState, TokenConsulta) Then Return
+
         If E.Error IsNot Nothing Then
             RemoveHandler Ws.GetCajas_TotalesyEstatusCompleted, AddressOf ConsultarStatusCaja
             CerrarSplashRobusto()
