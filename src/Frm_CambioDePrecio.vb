@@ -205,6 +205,7 @@ Public Class Frm_CambioDePrecio
             chk_Todas.Enabled = False
             chk_Todas.Checked = False
             DarFormato()
+            MarcarDesmarcarTodas()
         End If
     End Sub
     ''' <summary>
@@ -226,7 +227,7 @@ Public Class Frm_CambioDePrecio
     End Sub
     Private Sub btn_CPPrecio_Click(sender As Object, e As EventArgs) Handles Btn_CPPrecio.Click
         ' A currency must be picked because the typed price is read as Bs or USD.
-        If cmb_Moneda.SelectedIndex <> -1 Then
+        If cmb_Moneda.SelectedIndex > 0 Then
             CambiarPrecioPorPrecio()
             If Marca = "1" Then
                 MsgBox("Debe seleccionar al menos un grupo de artículos para hacer el cambio masivo")
@@ -295,6 +296,7 @@ Public Class Frm_CambioDePrecio
             Frm.Text = "Buscar Departamento"
             Frm.Lbl_Buscar.Text = "Codigo/Descripción"
             Frm.ShowDialog()
+            Frm.Dispose()
 
             ' When the dialog leaves Ds_GBusqueda empty, ds_Departamento keeps what the preceding
             ' Ws call returned. AsignarDepartamento then uses its first row if it has one.
@@ -334,6 +336,7 @@ Public Class Frm_CambioDePrecio
             Frm.Text = "Buscar Grupos"
             Frm.Lbl_Buscar.Text = "Codigo/Descripción"
             Frm.ShowDialog()
+            Frm.Dispose()
 
             If Ds_GBusqueda.Tables.Count > 0 Then
                 If Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
@@ -368,6 +371,7 @@ Public Class Frm_CambioDePrecio
             Frm.Text = "Buscar SubGrupo"
             Frm.Lbl_Buscar.Text = "Codigo/Descripción"
             Frm.ShowDialog()
+            Frm.Dispose()
 
             If Ds_GBusqueda.Tables.Count > 0 Then
                 If Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
@@ -400,6 +404,7 @@ Public Class Frm_CambioDePrecio
             Frm.Text = "Buscar Marca"
             Frm.Lbl_Buscar.Text = "Codigo/Descripción"
             Frm.ShowDialog()
+            Frm.Dispose()
 
             If Ds_GBusqueda.Tables.Count > 0 Then
                 If Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
@@ -694,8 +699,8 @@ Public Class Frm_CambioDePrecio
                 ' copied to ds_Datos on save or preview.
                 Row.Cells("Checked").Value = False
             Next
-            CerrarSplashRobusto()
         End If
+        CerrarSplashRobusto()
     End Sub
     Private Sub CambiarPrecioPorPrecio()
         Show_Progress(msg_loading, 30)
@@ -720,8 +725,8 @@ Public Class Frm_CambioDePrecio
             ElseIf cmb_Moneda.Text = "USD" Then
                 NuevoPrecio = CDec(Txt_Precio.Text)
             Else
-                ' The empty first item of cmb_Moneda passes the caller's SelectedIndex check but
-                ' ends here without changing any row.
+                ' Any other currency text ends here without changing any row.
+                CerrarSplashRobusto()
                 Return
             End If
             For Each Row As DataGridViewRow In rows
@@ -865,8 +870,10 @@ Public Class Frm_CambioDePrecio
                 End If
             End If
             If Ent = "0" Then
-                ' The result of Update_PreciosSAPARTICULOS does not change the returned "0".
+                ' Update_PreciosSAPARTICULOS follows the same "0" success convention.
                 Ent = Ws.Update_PreciosSAPARTICULOS(ds_Datos)
+            End If
+            If Ent = "0" Then
                 MsgBox("El cambio de precio fue realizado exitosamente")
                 Return "0"
             Else
@@ -1224,7 +1231,7 @@ Public Class Frm_CambioDePrecio
                     e.KeyChar = chosenDecimalSeparator(0)
                     ' On an empty or fully selected cell, a leading zero and the separator are
                     ' sent in place of the key, so the value starts as "0" plus the separator.
-                    If box.TextLength = 0 OrElse box.SelectionLength = box.TextLength OrElse (box.TextLength = 1 AndAlso (box.Text.Contains("-"))) OrElse (box.TextLength = 1 AndAlso (Me.Text.Contains("+"))) Then
+                    If box.TextLength = 0 OrElse box.SelectionLength = box.TextLength OrElse (box.TextLength = 1 AndAlso (box.Text.Contains("-"))) OrElse (box.TextLength = 1 AndAlso (box.Text.Contains("+"))) Then
                         SendKeys.Send("{0}")
                         SendKeys.Send("{" & chosenDecimalSeparator & "}")
                         e.Handled = True
