@@ -10,6 +10,7 @@ Public Class Frm_CantidadEtiquetasLote
 
     Public Function Show() As Integer
 
+        IdBoton = 2
         NewFrm = New Frm_CantidadEtiquetasLote
         NewFrm.StartPosition = FormStartPosition.CenterScreen
         NewFrm.ShowDialog()
