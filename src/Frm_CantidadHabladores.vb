@@ -7,6 +7,7 @@ Public Class Frm_CantidadHabladores
     ''' cancelled. The result is read from the Shared IdBoton once the dialog closes.
     ''' </summary>
     Public Function Show() As Integer
+        IdBoton = 2
         NewFrm = New Frm_CantidadHabladores
         NewFrm.StartPosition = FormStartPosition.CenterScreen
         NewFrm.ShowDialog()
