@@ -163,6 +163,7 @@ Public Class Frm_CargaMasivaArtAlternativo
                 FormatearGrid(grd_Datos)
                 DarFormato()
                 Btn_LeerData.Enabled = False
+                Btn_BuscArchivo.Enabled = False
                 Try
                     CerrarSplashRobusto()
                 Catch ex As Exception
@@ -348,6 +349,7 @@ Public Class Frm_CargaMasivaArtAlternativo
             Return True
 
         Catch ex As Exception
+            MsgBox("Error al escribir el archivo: " & ex.Message)
             Return False
         End Try
 
