@@ -330,6 +330,7 @@ Public Class Frm_CargaMasivaClientes
             Catch
                 ' Ignorar errores al cerrar el splash
             End Try
+            Me.ReiniciarCarga()
         End Try
 
     End Sub
@@ -583,9 +584,9 @@ Public Class Frm_CargaMasivaClientes
                         Return String.Format("No se ha ingresado una fecha de Nacimiento válida para el cliente en la línea de archivo:{0}", (DatosPlantilla.Tables(0).Rows.IndexOf(DrPlantilla) + 2))
                     Else
                         Try
-                            ' A non-blank date is checked only when CodTipoCliente is not "#". A
-                            ' value CDate cannot parse, including "#", throws and is caught below.
-                            If Len(Trim(DrPlantilla("FechaNacimiento").ToString)) > 0 AndAlso UCase(Trim(DrPlantilla("CodTipoCliente"))) <> "#" Then
+                            ' A non-blank date is checked only when it is not "#". Any other
+                            ' value CDate cannot parse throws and is caught below.
+                            If Len(Trim(DrPlantilla("FechaNacimiento").ToString)) > 0 AndAlso UCase(Trim(DrPlantilla("FechaNacimiento"))) <> "#" Then
                                 If Not TypeOf CObj(CDate(DrPlantilla("FechaNacimiento"))) Is DateTime Then
                                     Return String.Format("No se ha ingresado una fecha de Nacimiento válida para el cliente en la línea de archivo:{0}", (DatosPlantilla.Tables(0).Rows.IndexOf(DrPlantilla) + 2))
                                 End If
