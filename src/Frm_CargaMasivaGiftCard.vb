@@ -147,8 +147,8 @@ Public Class Frm_CargaMasivaGiftCard
 
                 ' Validación de extensión de archivo
                 Dim extension As String = Path.GetExtension(archivoCSV)
-                ' Case-sensitive comparison: a file ending in ".CSV" is rejected here.
-                If extension <> ".csv" Then
+                ' Case-insensitive comparison: a file ending in ".CSV" is accepted here.
+                If Not String.Equals(extension, ".csv", StringComparison.OrdinalIgnoreCase) Then
                     Throw New ArgumentException($"La extensión {extension} del archivo no está permitida.")
                 End If
 
@@ -427,7 +427,7 @@ Public Class Frm_CargaMasivaGiftCard
             Try
                 ' Any value CDec cannot convert under the current culture falls into the catch and
                 ' gets the invalid-amount message.
-                If CDec(DrPlantilla.Item("Saldo")) = 0 Then
+                If CDec(DrPlantilla.Item("Saldo")) <= 0 Then
                     Return "No se ha ingresado un monto válido para la GiftCard, el monto debe ser mayor a cero"
                 End If
             Catch ex As Exception
@@ -618,6 +618,9 @@ Public Class Frm_CargaMasivaGiftCard
         ' generated card codes.
         If EscribirDatosCSV(Txt_RutaData.Text, DatosGiftCard.Tables(0)) Then
             RenombraArchivoCSV(Txt_RutaData.Text)
+        Else
+            MsgBox("Error al escribir el archivo: no se pudieron guardar los códigos de las gift cards cargadas", vbCritical)
+            Exit Sub
         End If
 
         LimpiarControles()
