@@ -256,8 +256,8 @@ Partial Public Class Frm_CargaMasivaPedidos
 
     ''' <summary>
     ''' Returns the first candidate that is neither pending in the service nor already in this
-    ''' batch, stepping with Globales.IncDecFunc. If an exception occurs, the last candidate tried
-    ''' is returned.
+    ''' batch, stepping with Globales.IncDecFunc. If an exception occurs, it is passed on to the
+    ''' caller.
     ''' </summary>
     Private Function ObtenerNumPedidoCliente(numPedido As String) As String
         Try
@@ -270,7 +270,7 @@ Partial Public Class Frm_CargaMasivaPedidos
                 Dim existeEnCarga As Boolean = False
                 If Not existeEnEspera AndAlso DatosFacturasDeCredito IsNot Nothing Then
                     ' The batch match is an exact, case-sensitive string comparison.
-                    existeEnCarga = DatosFacturasDeCredito.AsEnumerable().Any(Function(row) row("NumPedido").ToString() = numPedido)
+                    existeEnCarga = DatosFacturasDeCredito.AsEnumerable().Any(Function(row) row("NumFactura").ToString() = numPedido)
                 End If
                 If Not existeEnEspera AndAlso Not existeEnCarga Then
                     Exit Do
@@ -279,7 +279,7 @@ Partial Public Class Frm_CargaMasivaPedidos
             Loop
 
         Catch ex As Exception
-
+            Throw
         End Try
         Return numPedido
     End Function
