@@ -162,9 +162,9 @@ Partial Public Class Frm_CargaMasivaPedidos
                 ' pay tax on price minus discount, e.g. 2 units at 10.00 USD with a 0.50 discount
                 ' at 16% give (20.00 - 1.00) * 0.16 = 3.04 USD.
                 If DatosArticulos.Tables(0).Rows(0)("PorcImpuesto") = 0 Then
-                    _Exento = FormatNumber(((_PrecioEnUsd * Cantidad) * ConfigPOS.TasaCambio.TasaUsd), 2)
+                    _Exento = FormatNumber(((_PrecioEnUsd * DatosArticulos.Tables(0).Rows(0)("FactorUM") * Cantidad) * ConfigPOS.TasaCambio.TasaUsd), 2)
                 Else
-                    _ImpuestoProducto = ((_PrecioEnUsd * Cantidad) - (_MontoDesDetal * Cantidad)) * (DatosArticulos.Tables(0).Rows(0)("PorcImpuesto") / 100)
+                    _ImpuestoProducto = (((_PrecioEnUsd * Cantidad) - (_MontoDesDetal * Cantidad)) * DatosArticulos.Tables(0).Rows(0)("FactorUM")) * (DatosArticulos.Tables(0).Rows(0)("PorcImpuesto") / 100)
                     ' The USD tax stays unrounded, while the Bs tax is rounded to 2 decimals from
                     ' it.
                     _ImpuestoProductoBs = FormatNumber(_ImpuestoProducto * ConfigPOS.TasaCambio.TasaUsd, 2)
@@ -190,7 +190,7 @@ Partial Public Class Frm_CargaMasivaPedidos
                     ' the per-unit values.
                     R("Precio") = (_PrecioEnBs * DatosArticulos.Tables(0).Rows(0)("FactorUM"))
                     R("PorcDescuento") = _PorcenDescAuto
-                    R("MontoDescuento") = _MontoDesDetalBs * Cantidad
+                    R("MontoDescuento") = _MontoDesDetalBs * (Cantidad * DatosArticulos.Tables(0).Rows(0)("FactorUM"))
                     R("TotalLinea") = ((_PrecioEnBs * DatosArticulos.Tables(0).Rows(0)("FactorUM")) * Cantidad)
                     R("Exento") = _Exento
                     R("CodigoAlmacen") = Almacen.CodigoAlmacen
@@ -222,7 +222,7 @@ Partial Public Class Frm_CargaMasivaPedidos
                     R("CantidadMaximaExistencia") = CantidadMaximaExistencia
                     R("TotalLineaUSD") = (_PrecioEnUsd * DatosArticulos.Tables(0).Rows(0)("FactorUM")) * Cantidad
                     R("IvaUSD") = _ImpuestoProducto
-                    R("DescuentoUSD") = _MontoDesDetal * Cantidad
+                    R("DescuentoUSD") = _MontoDesDetal * (Cantidad * DatosArticulos.Tables(0).Rows(0)("FactorUM"))
                     R("Serial") = ""
                     R("Imei") = ""
                     R("CostoBs") = 0
