@@ -160,7 +160,11 @@ Partial Public Class Frm_CargaMasivaPedidos
 
                 ' This refetch replaces DatosArticulos, so the unit and factor below are written
                 ' onto the newly priced row.
-                DatosArticulos = Globales.Ws.GetArticuloConsultaPrecioByListaPrecio(DatosArticulos.Tables(0).Rows(0).Item("CodArticulo"), cod_ListaPrecio)
+                Dim ds_ArtLista As DataSet = Globales.Ws.GetArticuloConsultaPrecioByListaPrecio(DatosArticulos.Tables(0).Rows(0).Item("CodArticulo"), cod_ListaPrecio)
+                If ds_ArtLista.Tables(0).Rows.Count = 0 Then
+                    Return String.Format("El articulo {0} no se encuentra en la lista de precios {1}", DatosArticulos.Tables(0).Rows(0).Item("CodArticulo"), cod_ListaPrecio)
+                End If
+                DatosArticulos = ds_ArtLista
 
             End If
 
