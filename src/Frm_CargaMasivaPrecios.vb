@@ -96,8 +96,8 @@ Public Class Frm_CargaMasivaPrecios
                 Throw New ArgumentNullException()
             End If
             Dim extension As String = IO.Path.GetExtension(rutaArchivo)
-            ' The comparison is case-sensitive, so ".CSV" is rejected.
-            If extension <> ".csv" Then
+            ' The comparison ignores case, so ".CSV" is accepted.
+            If Not String.Equals(extension, ".csv", StringComparison.OrdinalIgnoreCase) Then
                 Throw New ArgumentException("La extensión " & extension & " del archivo no está permitida.")
             End If
 
@@ -132,19 +132,6 @@ Public Class Frm_CargaMasivaPrecios
 
             Msj = ValidarDatos()
 
-            For Each row As DataRow In DatosPlantilla.Tables(0).Rows
-                Dim NewRow As DataRow = DatosPrecios.Tables("Articulos").NewRow()
-
-                NewRow.Item("CodArticulo") = row.Item("CodArticulo")
-                NewRow.Item("Descripcion") = row.Item("Descripcion")
-                ' This copy runs before Msj is checked. A price CDec cannot convert, including
-                ' DBNull, therefore ends in the outer Catch with the conversion message. CDec
-                ' reads the text with the current culture's decimal separator.
-                NewRow.Item("PrecioUSD") = CDec(row.Item("PrecioUSD"))
-
-                DatosPrecios.Tables("Articulos").Rows.Add(NewRow)
-            Next
-
             If Msj <> "0" Then
                 Try
                     Globales.CerrarSplashRobusto()
@@ -158,6 +145,19 @@ Public Class Frm_CargaMasivaPrecios
 
                 Exit Sub
             End If
+
+            For Each row As DataRow In DatosPlantilla.Tables(0).Rows
+                Dim NewRow As DataRow = DatosPrecios.Tables("Articulos").NewRow()
+
+                NewRow.Item("CodArticulo") = row.Item("CodArticulo")
+                NewRow.Item("Descripcion") = row.Item("Descripcion")
+                ' This copy runs after Msj is checked. A price CDec cannot convert therefore
+                ' ends in the outer Catch with the conversion message. CDec
+                ' reads the text with the current culture's decimal separator.
+                NewRow.Item("PrecioUSD") = CDec(row.Item("PrecioUSD"))
+
+                DatosPrecios.Tables("Articulos").Rows.Add(NewRow)
+            Next
             grd_Datos.DataSource = DatosPrecios.Tables("Articulos")
             grd_Datos.AllowUserToAddRows = False
 
@@ -178,6 +178,7 @@ Public Class Frm_CargaMasivaPrecios
 
             End Try
 
+            DatosPrecios.Clear()
             MessageBox.Show(ex.Message)
             Try
                 Globales.CerrarSplashRobusto()
@@ -297,10 +298,11 @@ Public Class Frm_CargaMasivaPrecios
                     End If
 
                     ' The code may match either CodArticulo or CodBarra. The first match supplies
-                    ' the description.
+                    ' the article code and the description.
                     Dim Registros() As Data.DataRow = dsCodigos.Tables(0).Select("CodArticulo = '" & Replace(CStr(Registro.Item("CodArticulo")), "'", "''") & "' or CodBarra = '" & Replace(CStr(Registro.Item("CodArticulo")), "'", "''") & "'")
 
                     If Registros.Length > 0 Then
+                        Registro.Item("CodArticulo") = CStr(Registros(0).Item("CodArticulo"))
                         Registro.Item("Descripcion") = Registros(0).Item("NomArticulo")
                     Else
                         Return $"El Codigo de articulo ""{Registro.Item("CodArticulo")}"" no se encuentra registrado en el sistema, línea del archivo nro: {DatosPlantilla.Tables(0).Rows.IndexOf(Registro) + 2}"
@@ -310,9 +312,9 @@ Public Class Frm_CargaMasivaPrecios
                 End Try
             End If
 
-            ' Only a missing field is DBNull. An empty field after ';' is "" and passes this
-            ' check.
-            If IsDBNull(Registro.Item("PrecioUSD")) Then
+            ' Only a missing field is DBNull. An empty field after ';' is "" and is caught by
+            ' the blank check.
+            If IsDBNull(Registro.Item("PrecioUSD")) OrElse String.IsNullOrWhiteSpace(CStr(Registro.Item("PrecioUSD"))) Then
                 Return $"No se ha ingresado un precio para el Codigo de articulo ""{Registro.Item("CodArticulo")}"" en la línea del archivo nro: {DatosPlantilla.Tables(0).Rows.IndexOf(Registro) + 2}"
             End If
         Next
@@ -330,9 +332,9 @@ Public Class Frm_CargaMasivaPrecios
 
         Try
             For Each regPOS As Data.DataRow In DatosPrecios.Tables(0).Rows
-                ' Only CodArticulo is matched here, while ValidarDatos also accepts CodBarra. A
-                ' row keyed by barcode therefore goes to the GetArticuloConsultaPrecio lookup
-                ' below. Quotes are doubled so the code is safe inside the Select expression.
+                ' Only CodArticulo is matched here; ValidarDatos has already replaced a barcode
+                ' with its article code. Quotes are doubled so the code is safe inside the Select
+                ' expression.
                 Dim registros() As Data.DataRow = ds_Articulos.Tables(0).Select($"CodArticulo = '{Replace(CStr(regPOS.Item("CodArticulo")), "'", "''")}'")
                 Dim NPrecioBs, NPrecioUSD, PrecioUsd As Decimal
 
@@ -463,6 +465,7 @@ Public Class Frm_CargaMasivaPrecios
             End Using
             Return True
         Catch ex As Exception
+            MsgBox("Error al escribir el archivo: " & ex.Message)
             Return False
         End Try
     End Function
