@@ -103,8 +103,8 @@ Public Class Frm_CargaMasivaRifasYSorteo
                 End If
 
                 extensionArchivo = System.IO.Path.GetExtension(rutaArchivo)
-                ' The comparison is case-sensitive, so a file ending in .CSV is rejected.
-                If extensionArchivo <> ".csv" Then
+                ' The comparison ignores case, so a file ending in .CSV is accepted.
+                If Not String.Equals(extensionArchivo, ".csv", StringComparison.OrdinalIgnoreCase) Then
                     Throw New ArgumentException("La extensión " & extensionArchivo & " del archivo no está permitida.")
                 End If
 
@@ -148,8 +148,9 @@ Public Class Frm_CargaMasivaRifasYSorteo
                 Dim Resultado As String = ValidarDatos()
 
 
-                ' Rows are copied before Resultado is checked; on a validation error
-                ' ReiniciarCarga clears them again below.
+                ' Rows are copied only when Resultado is "0"; on a validation error
+                ' ReiniciarCarga clears the read data below.
+                If Resultado = "0" Then
                 For Each row As DataRow In DatosPlantilla.Tables(0).Rows
                     'Añadir una nueva fila al DataTable de DatosArticulos con los datos calculados
                     Dim nuevaFila As DataRow = DatosArticulos.Tables("Articulos").NewRow()
@@ -159,6 +160,7 @@ Public Class Frm_CargaMasivaRifasYSorteo
                     nuevaFila("NoOpcional") = row("NoOpcional")
                     DatosArticulos.Tables("Articulos").Rows.Add(nuevaFila)
                 Next
+                End If
 
                 'Si Hubiera Registros Con Error, se muestra Mensaje y se limpian los datos para nueva Carga
                 If Resultado <> "0" Then
@@ -330,12 +332,13 @@ Public Class Frm_CargaMasivaRifasYSorteo
                         Else
                             ' Single quotes are doubled so the code can sit inside a Select filter
                             ' literal: O'RING becomes 'O''RING'. Either CodArticulo or CodBarra
-                            ' may match, so a barcode is accepted. The file value is kept as typed
-                            ' and is not replaced by the matched article code.
+                            ' may match, so a barcode is accepted. The file value is replaced
+                            ' by the matched article code.
                             Dim codigoFiltro As String = Replace(CStr(row("CodArticulo")), "'", "''")
                             Dim filasTabla1 As DataRow() = Resultado.Tables(0).Select($"CodArticulo = '{codigoFiltro}' or CodBarra = '{codigoFiltro}'")
                             If filasTabla1.Length > 0 Then
                                 row("Descripcion") = filasTabla1(0)("NomArticulo")
+                                row("CodArticulo") = filasTabla1(0)("CodArticulo")
                             Else
                                 'El codigo ingresado no existe en el ws-resultado entonces se sale con error
                                 Return $"El Codigo de articulo ""{row("CodArticulo")}"" no se encuentra registrado en el sistema, línea del archivo nro: {DatosPlantilla.Tables(0).Rows.IndexOf(row) + 2}"
