@@ -121,7 +121,7 @@ Public Class Frm_CierresPendientes
             Btn_Consultar.PerformClick()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 #Region "MENSAJE DE ADVERTENCIA"
