@@ -215,6 +215,9 @@ Public Class Frm_ClienteDirecciones
             End If
 
         Catch ex As Exception
+            If DrDireccion IsNot Nothing Then
+                FrmMensaje_SoloAceptar.Show("No se pudieron cargar todos los datos de la dirección: " & ex.Message, "Información del Sistema")
+            End If
         Finally
             ' Reset in Finally so a failed load does not leave the cascading combos switched off.
             CargandoBuscador = False
@@ -395,6 +398,7 @@ Public Class Frm_ClienteDirecciones
         Busqueda.TopMost = True
         Busqueda.Txt_Filtro.Focus()
         Busqueda.ShowDialog()
+        Busqueda.Dispose()
 
     End Sub
 
@@ -477,6 +481,8 @@ Public Class Frm_ClienteDirecciones
         ' service call.
         Cbo_Pais.SelectedIndex = -1
         Cbo_Estado.SelectedIndex = -1
+        Cbo_Condado.DataSource = Nothing
+        Cbo_Distrito.DataSource = Nothing
         Cbo_Prefijo.SelectedIndex = -1
         Cbo_Prefijo.Enabled = True
 
