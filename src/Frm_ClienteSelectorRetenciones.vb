@@ -230,9 +230,7 @@ Public Class Frm_ClienteSelectorRetenciones
             ' LIKE filter below.
             If Filtro.Contains("*") Or Filtro.Contains("%") Or Filtro.Contains("[") Or Filtro.Contains("]") Then
                 Filtro = EscapeLikeValueWildcards(Filtro)
-            End If
-
-            If Filtro.Contains("\'") Then
+            ElseIf Filtro.Contains("'") Then
                 Filtro = EscapeLikeValueWildcards(Filtro)
             End If
 
@@ -290,7 +288,8 @@ Public Class Frm_ClienteSelectorRetenciones
                 ' Moving the current cell off and back ends any edit in it, so a checkbox being
                 ' edited repaints with the new value. Column 0 moves right first, the last column
                 ' moves left first, so the step never leaves the grid.
-                If sender.CurrentCell.ColumnIndex = 0 Then
+                If sender.CurrentCell Is Nothing Then
+                ElseIf sender.CurrentCell.ColumnIndex = 0 Then
                     sender.CurrentCell = sender(sender.CurrentCell.ColumnIndex + 1, sender.CurrentCell.RowIndex)
                     sender.CurrentCell = sender(sender.CurrentCell.ColumnIndex - 1, sender.CurrentCell.RowIndex)
                 ElseIf sender.CurrentCell.ColumnIndex = sender.Columns.Count - 1 Then
@@ -323,6 +322,9 @@ Public Class Frm_ClienteSelectorRetenciones
 
         Dim DatosRetencionesCopy As DataSet = New DataSet
 
+        ' Binding the whole table again lets the loops below see checked rows the filter hides.
+        Grd_Busqueda.DataSource = DatosBusqueda.Tables(0)
+
         Select Case Caso
             Case "ISLR"
                 Try
@@ -343,9 +345,8 @@ Public Class Frm_ClienteSelectorRetenciones
                     ' Added.
                     Frm_Clientes.DatosRetencionesCliente.AcceptChanges()
 
-                    ' Grd_Busqueda.Rows holds only the rows the current filter shows. A checked
-                    ' row hidden by the filter is not written back, and its withholding is lost
-                    ' from the calling form.
+                    ' The filter was cleared above, so Grd_Busqueda.Rows holds every row and a
+                    ' checked row hidden by the filter is written back too.
                     For Each Row As DataGridViewRow In (From r As DataGridViewRow In Grd_Busqueda.Rows.OfType(Of DataGridViewRow)() Where r.Cells("Checked").Value = True Select r).ToArray
 
                         Dim newRow As DataRow = Frm_Clientes.DatosRetencionesCliente.Tables(0).NewRow()
