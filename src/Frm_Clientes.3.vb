@@ -61,7 +61,7 @@ Partial Public Class Frm_Clientes
             If IsDBNull(DatosCliente.Tables(0).Rows(0)("CodCliente")) Then
                 Lbl_IdCliente.Text = ""
             Else
-                Lbl_IdCliente.Text = DatosCliente.Tables(0).Rows(0)("RifCliente")
+                Lbl_IdCliente.Text = DatosCliente.Tables(0).Rows(0)("CodCliente")
             End If
 
             If IsDBNull(DatosCliente.Tables(0).Rows(0)("RifCliente")) Then
