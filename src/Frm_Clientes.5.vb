@@ -341,6 +341,7 @@ VerificarAcceso:
         Catch ex As Exception
             Try : CerrarSplashRobusto() : Catch : End Try
             Txt_Nombre.Text = ""
+            FrmMensaje_SoloAceptar.Show("Error al validar la cédula, por favor verifique", "Información del Sistema")
             Txt_Nombre.Focus()
         End Try
     End Sub
