@@ -732,7 +732,7 @@ Partial Class Frm_Clientes
         Me.Label12.AutoSize = True
         Me.Label12.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label12.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(59, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.Label12.Location = New System.Drawing.Point(10, 213)
+        Me.Label12.Location = New System.Drawing.Point(7, 182)
         Me.Label12.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(102, 15)
@@ -880,6 +880,7 @@ Partial Class Frm_Clientes
         Me.GrpBx_InfoCliente.Controls.Add(Me.Cmb_Prefijo)
         Me.GrpBx_InfoCliente.Controls.Add(Me.Lbl_IdCliente)
         Me.GrpBx_InfoCliente.Controls.Add(Me.Txt_TelefonoLocal)
+        Me.GrpBx_InfoCliente.Controls.Add(Me.Label12)
         Me.GrpBx_InfoCliente.Location = New System.Drawing.Point(5, 52)
         Me.GrpBx_InfoCliente.Name = "GrpBx_InfoCliente"
         Me.GrpBx_InfoCliente.Size = New System.Drawing.Size(556, 447)
