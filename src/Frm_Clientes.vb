@@ -27,7 +27,7 @@ Partial Public Class Frm_Clientes
     Dim ListaPrefijos As New List(Of String) From {"V", "J", "G", "E", "C"}
 
     'Validar Teléfono 
-    Dim Rx_Tlf As New Regex("/^([+]58)?((4[\d]{2})([ ,\-,\/]){0,1}([\d, ]{6,9}))|(((0[\d]{1,4}))([ ,\-,\/]){0,1}([\d, ]{5,10}))$/")
+    Dim Rx_Tlf As New Regex("^([+]58)?((4[\d]{2})([ ,\-,\/]){0,1}([\d, ]{6,9}))|(((0[\d]{1,4}))([ ,\-,\/]){0,1}([\d, ]{5,10}))$")
 
     ''' <summary>
     ''' InitializeComponent has to run first, because every control field below is Nothing until it
