@@ -103,7 +103,8 @@ Public Class Frm_CodigoBarras
             Return "0"
         Catch ex As Exception
             ' Any failure, including the catalogue lookup, returns "1", so the add is refused
-            ' without a status message.
+            ' and the error is shown in the status strip.
+            MensajeLocal("No se pudo validar el código de barra: " + ex.Message, 1)
             Return "1"
         End Try
     End Function
