@@ -421,10 +421,10 @@ Public Class Frm_Combos
                 Dim CodAlmacen As String = Globales.ConfigPOS.ConfigAlmacenes.Where(Function(a) a.Principal = True).First.CodigoAlmacen
 
                 ' AndAlso binds tighter than OrElse, so this reads as (serial-or-IMEI AndAlso not
-                ' present AndAlso not grouping) OrElse not present. A new line is added whenever
-                ' the article is not yet in table 1; otherwise the quantity of the existing line
-                ' goes up.
-                If (DatosArticulos.Tables(0).Rows(0).Item("Serial").toupper = "SI" Or DatosArticulos.Tables(0).Rows(0).Item("HasImei") = True) AndAlso Not Existe(DatosArticulos.Tables(0).Rows(0).Item("CodArticulo")) AndAlso Not Globales.ConfigPOS.AgruparArtSerializados OrElse Not Existe(DatosArticulos.Tables(0).Rows(0).Item("CodArticulo")) Then
+                ' grouping) OrElse not present. A new line is added for each serialized article
+                ' when grouping is off, or whenever the article is not yet in table 1; otherwise
+                ' the quantity of the existing line goes up.
+                If (DatosArticulos.Tables(0).Rows(0).Item("Serial").toupper = "SI" Or DatosArticulos.Tables(0).Rows(0).Item("HasImei") = True) AndAlso Not Globales.ConfigPOS.AgruparArtSerializados OrElse Not Existe(DatosArticulos.Tables(0).Rows(0).Item("CodArticulo")) Then
 
                     Dim NewRow As DataRow
                     NewRow = DatosCombo.Tables(1).NewRow
@@ -489,7 +489,7 @@ Public Class Frm_Combos
             End If
 
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
         End Try
     End Sub
 
@@ -776,6 +776,7 @@ Public Class Frm_Combos
                 Frm.txt_filtro.SelectAll()
                 Frm.txt_filtro.Focus()
                 Frm.ShowDialog()
+                Frm.Dispose()
             End If
 
 
@@ -801,6 +802,7 @@ Public Class Frm_Combos
             Frm.txt_filtro.SelectAll()
             Frm.txt_filtro.Focus()
             Frm.ShowDialog()
+            Frm.Dispose()
 
         ElseIf Fila.Cells("PrecioComboDolares").Selected = True Then
 
@@ -823,6 +825,7 @@ Public Class Frm_Combos
             Frm.txt_filtro.SelectAll()
             Frm.txt_filtro.Focus()
             Frm.ShowDialog()
+            Frm.Dispose()
         ElseIf Fila.Cells("PrecioventaBolivares").Selected = True Then
             Dim RowArticulo() As DataRow
             RowArticulo = DatosCombo.Tables(1).Select(String.Format("NroLinea='{0}'", Fila.Cells("NroLinea").Value))
@@ -843,6 +846,7 @@ Public Class Frm_Combos
             Frm.txt_filtro.SelectAll()
             Frm.txt_filtro.Focus()
             Frm.ShowDialog()
+            Frm.Dispose()
         ElseIf Fila.Cells("PrecioventaDolares").Selected = True Then
             Dim RowArticulo() As DataRow
             RowArticulo = DatosCombo.Tables(1).Select(String.Format("NroLinea='{0}'", Fila.Cells("NroLinea").Value))
@@ -863,6 +867,7 @@ Public Class Frm_Combos
             Frm.txt_filtro.SelectAll()
             Frm.txt_filtro.Focus()
             Frm.ShowDialog()
+            Frm.Dispose()
 
         ElseIf Fila.Cells("SubTotalBolivares").Selected = True Then
             Dim RowArticulo() As DataRow
@@ -884,6 +889,7 @@ Public Class Frm_Combos
             Frm.txt_filtro.SelectAll()
             Frm.txt_filtro.Focus()
             Frm.ShowDialog()
+            Frm.Dispose()
 
         ElseIf Fila.Cells("SubTotalDolares").Selected = True Then
             Dim RowArticulo() As DataRow
@@ -905,6 +911,7 @@ Public Class Frm_Combos
             Frm.txt_filtro.SelectAll()
             Frm.txt_filtro.Focus()
             Frm.ShowDialog()
+            Frm.Dispose()
 
         ElseIf Fila.Cells("TotalBs").Selected = True Then
             Dim RowArticulo() As DataRow
@@ -926,6 +933,7 @@ Public Class Frm_Combos
             Frm.txt_filtro.SelectAll()
             Frm.txt_filtro.Focus()
             Frm.ShowDialog()
+            Frm.Dispose()
         ElseIf Fila.Cells("TotalUsd").Selected = True Then
             Dim RowArticulo() As DataRow
             RowArticulo = DatosCombo.Tables(1).Select(String.Format("NroLinea='{0}'", Fila.Cells("NroLinea").Value))
@@ -946,6 +954,7 @@ Public Class Frm_Combos
             Frm.txt_filtro.SelectAll()
             Frm.txt_filtro.Focus()
             Frm.ShowDialog()
+            Frm.Dispose()
         End If
     End Sub
 
