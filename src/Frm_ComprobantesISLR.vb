@@ -298,6 +298,11 @@ Public Class Frm_ComprobantesISLR
             Frm_Motivo.Txt_Motivo.Focus()
         End If
 
+        If Trim(Txt_MotivoAnulacion.Text).Length = 0 Then
+            MensajeLocal("Debe indicar el motivo de anulación", 1)
+            Exit Sub
+        End If
+
         AnularOrdenCompra()
     End Sub
     Private Sub AnularOrdenCompra()
@@ -477,6 +482,11 @@ Public Class Frm_ComprobantesISLR
             End If
 
         Catch ex As Exception
+            MensajeLocal(String.Format("Error al cargar comprobante. {0}", ex.Message), 1)
+            Try
+                LimpiarControles()
+            Catch
+            End Try
         End Try
     End Sub
     'Buscar provedor con documentos pendiente por recibir
@@ -808,7 +818,10 @@ Public Class Frm_ComprobantesISLR
             TotalizarLineas()
 
         Catch ex As Exception
-
+            MensajeLocal(String.Format("Error al cargar el desglose del documento. {0}", ex.Message), 1)
+            If True.Equals(Grd_Documentos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) Then
+                Grd_Documentos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
+            End If
         End Try
     End Sub
     ''' <summary>
