@@ -290,6 +290,9 @@ Public Class Frm_ComprobantesIVA
             Frm_Motivo.BringToFront() 'Ma frente
             Frm_Motivo.Txt_Motivo.Focus()
         End If
+        If Trim(Txt_MotivoAnulacion.Text).Length = 0 Then
+            Exit Sub
+        End If
         AnularOrdenCompra()
     End Sub
     Private Sub AnularOrdenCompra()
@@ -353,13 +356,14 @@ Public Class Frm_ComprobantesIVA
     End Sub
     ''' <summary>
     ''' Loads a saved voucher by number and puts the form into read-only view. If the header comes
-    ''' back empty, nothing on the form changes. Any exception is swallowed, and the fields already
-    ''' set keep their values.
+    ''' back empty, nothing on the form changes. Any exception is shown to the user, and the form
+    ''' is brought back to an empty new voucher.
     ''' </summary>
     Public Sub AsignarInfoComprobante(NroComprobante As String)
         Try
-            Me.DatosComprobantes = Ws.GetComprobanteRetencionIVA(NroComprobante)
-            If (Me.DatosComprobantes.Tables("HDR").Rows.Count > 0) Then
+            Dim Ds_Comprobante As DataSet = Ws.GetComprobanteRetencionIVA(NroComprobante)
+            If (Ds_Comprobante.Tables("HDR").Rows.Count > 0) Then
+                Me.DatosComprobantes = Ds_Comprobante
                 ConfigurarVistaGrillas(True)
                 If IsDBNull(DatosComprobantes.Tables("HDR").Rows(0).Item("NroComprobante")) Then
                     Txt_NumDocumento.Text = ""
@@ -469,7 +473,11 @@ Public Class Frm_ComprobantesIVA
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Try
+                LimpiarControles()
+            Catch
+            End Try
         End Try
     End Sub
 
@@ -483,11 +491,11 @@ Public Class Frm_ComprobantesIVA
         End If
     End Sub
     ''' <summary>
-    ''' ds_Proveedor starts as the full list from the service. It is replaced only when the search
+    ''' ds_Proveedor starts empty. It is filled only when the search
     ''' dialog left rows in Ds_GBusqueda.
     ''' </summary>
     Private Sub BuscarProveedor(ByRef ds_Proveedor As DataSet)
-        ds_Proveedor = Ws.GetProveedorByCodigo("")
+        ds_Proveedor = New DataSet
         Dim NewLook As BELRINIA.Frm_Busqueda = New BELRINIA.Frm_Busqueda()
         NewLook.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         NewLook.Caso = "PROVEEDOR"
@@ -794,6 +802,10 @@ Public Class Frm_ComprobantesIVA
                 TotalizarLineas()
 
             Catch ex As Exception
+                MensajeLocal(ex.Message, 1)
+                If True.Equals(Grd_Documentos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) Then
+                    Grd_Documentos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
+                End If
             End Try
         End If
     End Sub
