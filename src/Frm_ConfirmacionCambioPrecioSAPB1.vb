@@ -145,7 +145,8 @@ Public Class Frm_ConfirmacionCambioPrecioSAPB1
 
             ' Moving the current cell off and back ends any pending edit in it, so that cell also
             ' shows the bulk value.
-            If (sender.CurrentCell.ColumnIndex = 0) Then
+            If (Grd_Precios.CurrentCell Is Nothing) Then
+            ElseIf (sender.CurrentCell.ColumnIndex = 0) Then
                 sender.CurrentCell = sender(sender.CurrentCell.ColumnIndex + 1, sender.CurrentCell.RowIndex)
                 sender.CurrentCell = sender(sender.CurrentCell.ColumnIndex - 1, sender.CurrentCell.RowIndex)
             ElseIf (sender.CurrentCell.ColumnIndex = sender.Columns.Count - 1) Then
@@ -268,8 +269,6 @@ Public Class Frm_ConfirmacionCambioPrecioSAPB1
 
         If (Grd_Precios.Columns(e.ColumnIndex).Name = "Checked") Then
             If (e.RowIndex >= 0) Then
-                Dim Value = Grd_Precios.Item("Checked", e.RowIndex).Value
-                Grd_Precios.Item("Checked", e.RowIndex).Value = Not Value
                 Grd_Precios.EndEdit()
             End If
         End If
