@@ -55,10 +55,10 @@ Public Class Frm_CtaMerchant
             Exit Sub
         End If
 
-        ' This test compares TipoERP exactly as stored, while the R3 test above ignores case. Any
+        ' Like the R3 test above, this test ignores case. Any
         ' ERP other than R3 or PROFIT also loses the ERP payment-method combo, so Save sends an
         ' empty CodFoPa.
-        If ConfigPOS.TipoERP <> "PROFIT" Then
+        If UCase(ConfigPOS.TipoERP) <> "PROFIT" Then
 
             txt_cuentaBancaria.Visible = False
             Lbl_CuentaBanco.Visible = False
@@ -317,7 +317,7 @@ Public Class Frm_CtaMerchant
         End If
 
         ' PROFIT also requires a bank account and a card code from the lookups.
-        If ConfigPOS.TipoERP = "PROFIT" Then
+        If UCase(ConfigPOS.TipoERP) = "PROFIT" Then
             If txt_cuentaBancaria.Text = "" Then
                 MensajeLocal("Debe ingresar una cuenta bancaria", 1)
                 btn_cuentaBancaria.Focus()
@@ -377,9 +377,21 @@ Public Class Frm_CtaMerchant
             TipoTarjeta = Cbo_TipoTarjeta.SelectedValue
         End If
 
+        If Not IsNumeric(Txt_ISLR.Text) Then
+            MensajeLocal("Debe ingresar un porcentaje válido", 1)
+            Txt_ISLR.Focus()
+            Exit Sub
+        End If
+
+        If Not IsNumeric(Txt_PorcDebitoBancario.Text) Then
+            MensajeLocal("Debe ingresar un porcentaje válido", 1)
+            Txt_PorcDebitoBancario.Focus()
+            Exit Sub
+        End If
+
         ' Percentages go through CDec under the current culture, which matches the "0,00" defaults
-        ' and the comma key handler. An empty or non-numeric box throws here before the service is
-        ' called.
+        ' and the comma key handler. An empty or non-numeric box stops the save above, before the
+        ' service is called.
         Resultado = Ws.CreateUpdateCuentaMerchant(Txt_codigo.Text, Txt_nombre.Text, Txt_CodAfiliacion.Text, CodBanco, Txt_CodCtaSAP.Text, CodMoneda, txt_cuentaBancaria.Text, Txt_tarjeta.Text, txt_caja.Text, txt_banco.Text, CodFoPa, CodTFPM, TipoTarjeta, CDec(Txt_ISLR.Text), CDec(Txt_PorcDebitoBancario.Text))
 
         ' The service returns "0" on success. Any other string is shown to the user as the error
