@@ -171,9 +171,10 @@ Public Class Frm_DebitoWallet
             Exit Sub
         End If
 
-        ' CDec parses with the current culture, so text that is not a number raises an exception
+        ' The amount is parsed with the current culture, and text that is not a number is refused
         ' here.
-        If CDec(Txt_MontoDebitar.Text) <= 0 Then
+        Dim MontoDebitar As Decimal
+        If Not Decimal.TryParse(Txt_MontoDebitar.Text, NumberStyles.Any, CultureInfo.CurrentCulture, MontoDebitar) OrElse MontoDebitar <= 0 Then
             MensajeLocal("El monto a debitar debe ser mayor a cero", 1)
             Exit Sub
         End If
@@ -217,19 +218,21 @@ Public Class Frm_DebitoWallet
     End Sub
 
     Private Sub Btn_CargaMasiva_Click(sender As Object, e As EventArgs) Handles Btn_CargaMasiva.Click
-        Dim Ventana As New Frm_DebitoMasivoWallet
-        Ventana.StartPosition = FormStartPosition.CenterScreen
-        Ventana.ShowDialog()
+        Using Ventana As New Frm_DebitoMasivoWallet
+            Ventana.StartPosition = FormStartPosition.CenterScreen
+            Ventana.ShowDialog()
+        End Using
     End Sub
 
     Private Sub Btn_BuscarTarjeta_Click(sender As Object, e As EventArgs) Handles Btn_BuscarTarjeta.Click
-        Dim f As New Frm_Busqueda
+        Using f As New Frm_Busqueda
 
-        f.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        f.Caso = "WALLET_DEBITO"
-        f.Text = "Buscar Wallet"
-        f.Txt_Filtro.Focus()
-        f.ShowDialog()
+            f.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+            f.Caso = "WALLET_DEBITO"
+            f.Text = "Buscar Wallet"
+            f.Txt_Filtro.Focus()
+            f.ShowDialog()
+        End Using
     End Sub
 
     Private Sub Txt_MontoDebitar_KeyDown(sender As Object, e As KeyEventArgs) Handles Txt_MontoDebitar.KeyDown
