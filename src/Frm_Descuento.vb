@@ -38,7 +38,7 @@ Public Class Frm_Descuento
         Try
             ' Typing clamps the percentage at 100, but 100 itself is refused here, so the highest
             ' value that can be saved is below 100. If the text is not numeric, CDec throws, the
-            ' empty Catch swallows it and the dialog stays open.
+            ' Catch shows the error and the dialog stays open.
             If CDec(Txt_Porcentaje.Text) >= 100 Then
                 FrmMensaje_SoloAceptar.Show("El descuento que se desea aplicar es mayor al permitido", "Informacion del Sistema")
                 Exit Sub
@@ -59,7 +59,7 @@ Public Class Frm_Descuento
             Me.Dispose()
 
         Catch ex As Exception
-
+            FrmMensaje_SoloAceptar.Show(ex.Message, "Informacion del Sistema")
         End Try
     End Sub
 
