@@ -221,7 +221,7 @@ Public Class Frm_Donaciones
                     DatosCampania.Tables("HDR").Rows(0).Item("FechaFin") = Dt_FechaHasta.Text
                     DatosCampania.Tables("HDR").Rows(0).Item("IncluirEnFactura") = Chk_IncluirEnFactura.Checked
                     DatosCampania.Tables("HDR").Rows(0).Item("CodArtServicio") = Txt_ArtServicio.Text
-                    DatosCampania.Tables("HDR").Rows(0).Item("FechaCreacion") = Date.Today
+                    If IsDBNull(DatosCampania.Tables("HDR").Rows(0).Item("FechaCreacion")) Then DatosCampania.Tables("HDR").Rows(0).Item("FechaCreacion") = Date.Today
                     DatosCampania.Tables("HDR").Rows(0).Item("FechaModificacion") = Date.Today
                     DatosCampania.Tables("HDR").Rows(0).Item("Usuario") = Usuario
                 Else
@@ -259,6 +259,7 @@ Public Class Frm_Donaciones
                 MensajeLocal(msg_app_save_error, 1)
             End If
         Catch ex As Exception
+            MensajeLocal(msg_app_save_error, 1)
         End Try
     End Sub
 
@@ -273,6 +274,7 @@ Public Class Frm_Donaciones
                 Txt_Mensaje.Text = ""
 
                 If DatosCampania.Tables.Count > 0 Then
+                    If DatosCampania.Tables("HDR").Rows.Count > 0 Then DatosCampania.Tables("HDR").Rows(0).Item("FechaCreacion") = Date.Today
                     If DatosCampania.Tables("LINE").Rows.Count > 0 Then
                         For i As Integer = 0 To DatosCampania.Tables("LINE").Rows.Count - 1
                             ' Every line takes the new code. Save then writes the same code into
