@@ -52,12 +52,12 @@ Public Class Frm_Empresa
                 End If
                 ' llenamos los campos si retorna valores   
                 txt_rif.Text = DatosEmpresa.Tables(0).Rows(0).Item("Rif") 'Rif  
-                txt_razonsocial.Text = DatosEmpresa.Tables(0).Rows(0).Item("RazonSocial")  'Razon social  
-                txt_direccion.Text = DatosEmpresa.Tables(0).Rows(0).Item("Direccion") 'Direccion  
-                MsTxt_Telephone.Text = DatosEmpresa.Tables(0).Rows(0).Item("Telefono") ' telefono  
-                msk_cel.Text = DatosEmpresa.Tables(0).Rows(0).Item("Telefono1") ' Fax  
-                txt_correo.Text = DatosEmpresa.Tables(0).Rows(0).Item("Correo") ' Correo  
-                txt_pagina.Text = DatosEmpresa.Tables(0).Rows(0).Item("PaginaWeb") ' Pagina web
+                txt_razonsocial.Text = DatosEmpresa.Tables(0).Rows(0).Item("RazonSocial").ToString()  'Razon social  
+                txt_direccion.Text = DatosEmpresa.Tables(0).Rows(0).Item("Direccion").ToString() 'Direccion  
+                MsTxt_Telephone.Text = DatosEmpresa.Tables(0).Rows(0).Item("Telefono").ToString() ' telefono  
+                msk_cel.Text = DatosEmpresa.Tables(0).Rows(0).Item("Telefono1").ToString() ' Fax  
+                txt_correo.Text = DatosEmpresa.Tables(0).Rows(0).Item("Correo").ToString() ' Correo  
+                txt_pagina.Text = DatosEmpresa.Tables(0).Rows(0).Item("PaginaWeb").ToString() ' Pagina web
                 If IsDBNull(DatosEmpresa.Tables(0).Rows(0).Item("IGTF")) Then
                     Chk_IGTF.Checked = False
                 Else
