@@ -171,7 +171,7 @@ Partial Public Class Frm_EntradaDeMercancia
                 Dim gRow As DataGridViewRow
                 Try
                     ' If the current row can't be read, the first row is used instead.
-                    gRow = Grd_Articulos.CurrentRow
+                    gRow = If(Grd_Articulos.CurrentRow, Grd_Articulos.Rows(0))
                 Catch ex As Exception
                     gRow = Grd_Articulos.Rows(0)
                 End Try
@@ -402,7 +402,7 @@ Partial Public Class Frm_EntradaDeMercancia
                 e.KeyChar = decSep(0)
                 If txt.TextLength = 0 OrElse
                     txt.SelectionLength = txt.TextLength OrElse
-                    (txt.TextLength = 1 AndAlso (txt.Text.Contains("-") OrElse Text.Contains("+"))) Then
+                    (txt.TextLength = 1 AndAlso (txt.Text.Contains("-") OrElse txt.Text.Contains("+"))) Then
                     'If the user is writing a decimal separator as the first character, or
                     'it is replacing all the text, or he is adding it to a single minus or
                     'plus sign then add a "0" before the separator.
