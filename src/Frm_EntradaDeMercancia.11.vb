@@ -47,7 +47,7 @@ Partial Public Class Frm_EntradaDeMercancia
                 Regs = Nothing
 
                 ' First needs a LINE row whose NroLinea matches. If none exists, it throws and the
-                ' empty Catch ends the method with no dialog shown.
+                ' Catch shows the error message and ends the method with no dialog shown.
                 Regs = (From Renglon As DataRow In ds_Entrada.Tables("LINE").Select(String.Format("NroLinea='{0}'", GrdRow.Cells("NroLinea").Value)) Select Renglon).First
 
                 Dim Frm As New Frm_Monto
@@ -72,6 +72,7 @@ Partial Public Class Frm_EntradaDeMercancia
                 Frm.txt_filtro.SelectAll()
                 Frm.txt_filtro.Focus()
                 Frm.ShowDialog()
+                Frm.Dispose()
 
                 ' Pinto las columnas especiales, para identificar los articulos que requieren informacion como ubicaciones, Seriales y lotes
                 PintarCeldasEspeciales()
@@ -176,6 +177,7 @@ Partial Public Class Frm_EntradaDeMercancia
                                 Frm.txt_filtro.SelectAll()
                                 Frm.txt_filtro.Focus()
                                 Frm.ShowDialog()
+                                Frm.Dispose()
 
                             Else
 
@@ -207,6 +209,7 @@ Partial Public Class Frm_EntradaDeMercancia
                                     Frm.Fila = ds_Entrada.Tables("LINE").Rows.IndexOf(Regs)
                                     Frm.BringToFront()
                                     Frm.ShowDialog()
+                                    Frm.Dispose()
 
                                 End If
 
@@ -219,7 +222,7 @@ Partial Public Class Frm_EntradaDeMercancia
 
             End If
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
         End Try
 
     End Sub
