@@ -341,6 +341,7 @@ Partial Public Class Frm_EntradaDeMercancia
             MsgBox("No existe ninguna información para imprimir", MsgBoxStyle.Critical)
         Else
             Show_Progress(msg_loading, 30)
+            Try
 
             ' Data_Reporte and Reporte are globals read by ReportsLaunch, so they must be set
             ' before the window is shown.
@@ -358,12 +359,14 @@ Partial Public Class Frm_EntradaDeMercancia
                 ReportsLaunch.Show()
             End If
 
+            Finally
             ' An error while closing the splash is ignored so that it is not reported as a print
             ' failure.
             Try
                 Globales.CerrarSplashRobusto()
             Catch ex As Exception
 
+            End Try
             End Try
 
         End If
