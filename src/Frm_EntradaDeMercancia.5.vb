@@ -103,7 +103,7 @@ Partial Public Class Frm_EntradaDeMercancia
             End If
 
             ' "Bs" shows TotalBs. Every other currency shows TotalOM.
-            If ds_Entrada.Tables("HDR").Rows(0).Item("Moneda") = "Bs" Then
+            If Not IsDBNull(ds_Entrada.Tables("HDR").Rows(0).Item("Moneda")) AndAlso ds_Entrada.Tables("HDR").Rows(0).Item("Moneda") = "Bs" Then
                 If IsDBNull(ds_Entrada.Tables("HDR").Rows(0).Item("TotalBs")) Then
                     Txt_total.Text = ""
                 Else
@@ -332,7 +332,7 @@ Partial Public Class Frm_EntradaDeMercancia
 
             ' Same total rule as for a loaded receipt: "Bs" uses TotalBs, every other currency
             ' uses TotalOM.
-            If ds_Orden.Tables("HDR").Rows(0).Item("Moneda") = "Bs" Then
+            If Not IsDBNull(ds_Orden.Tables("HDR").Rows(0).Item("Moneda")) AndAlso ds_Orden.Tables("HDR").Rows(0).Item("Moneda") = "Bs" Then
                 If IsDBNull(ds_Orden.Tables("HDR").Rows(0).Item("TotalBs")) Then
                     Txt_total.Text = ""
                 Else
