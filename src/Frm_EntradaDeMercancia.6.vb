@@ -35,14 +35,19 @@ Partial Public Class Frm_EntradaDeMercancia
                 End If
 
                 If ds_Entrada.Tables("LINE").Rows.Count > 0 Then
+                    If ds_Entrada.Tables("LINE").Select("FactorUM = 0").Length > 0 Then
+                        e.SuppressKeyPress = True
+                        MensajeLocal("El factor de unidad de medida de una línea no puede ser cero", 1)
+                        Exit Sub
+                    End If
                     ' In USD the foreign cost CostoOM is the source and the Bs fields are derived
                     ' from it. Otherwise CostoBs is the source and the OM fields are derived.
                     ' Example in USD: CostoOM 10 at rate 36.5 gives CostoBs 365.
                     If Cmb_Moneda.Text = "USD" Then
                         For Each Dr_LINEAS As Object In ds_Entrada.Tables("LINE").Rows
                             Dr_LINEAS.Item("CostoBs") = Dr_LINEAS.Item("CostoOM") * CDec(sender.Text)
-                            ' A FactorUM of zero throws here. Rows already processed keep their
-                            ' new values, and TotalizarLineas is not reached.
+                            ' A FactorUM of zero is rejected before the loop starts, so no row
+                            ' is left half recalculated.
                             Dr_LINEAS.Item("Costo_UM") = Dr_LINEAS.Item("CostoBs") / Dr_LINEAS.Item("FactorUM")
 
                             ' The three rates are percentages added to 1. With 5, 16 and 0,
@@ -68,9 +73,10 @@ Partial Public Class Frm_EntradaDeMercancia
                 ' rate.
                 TotalizarLineas()
             Catch ex As Exception
-                ' Any conversion or calculation error only swallows the Enter key. No message is
-                ' shown.
+                ' Any conversion or calculation error swallows the Enter key and shows the error
+                ' message.
                 e.SuppressKeyPress = True
+                MensajeLocal(ex.Message, 1)
 
             End Try
 
@@ -103,6 +109,10 @@ Partial Public Class Frm_EntradaDeMercancia
             End If
 
             If ds_Entrada.Tables("LINE").Rows.Count > 0 Then
+                If ds_Entrada.Tables("LINE").Select("FactorUM = 0").Length > 0 Then
+                    MensajeLocal("El factor de unidad de medida de una línea no puede ser cero", 1)
+                    Exit Sub
+                End If
                 If Cmb_Moneda.Text = "USD" Then
                     For Each Dr_LINEAS As Object In ds_Entrada.Tables("LINE").Rows
                         Dr_LINEAS.Item("CostoBs") = Dr_LINEAS.Item("CostoOM") * CDec(sender.Text)
@@ -127,6 +137,8 @@ Partial Public Class Frm_EntradaDeMercancia
 
             TotalizarLineas()
         Catch ex As Exception
+            MensajeLocal(ex.Message, 1)
+            sender.focus()
 
         End Try
     End Sub
@@ -238,6 +250,7 @@ Partial Public Class Frm_EntradaDeMercancia
                 }
         FormMtoSeriales.BringToFront()
         FormMtoSeriales.ShowDialog()
+        FormMtoSeriales.Dispose()
 
     End Sub
 
