@@ -190,7 +190,8 @@ Partial Public Class Frm_EntradaDeMercancia
                     If perecedero AndAlso dtCSV.Columns.Contains("FechaVencimiento") Then
                         Dim FechaTexto As String = row("FechaVencimiento").ToString().Trim()
                         If Not String.IsNullOrEmpty(FechaTexto) Then
-                            DateTime.TryParse(FechaTexto, FechVence)
+                            Dim FechaLeida As Date
+                            If DateTime.TryParse(FechaTexto, FechaLeida) Then FechVence = FechaLeida
                         End If
                     End If
 
@@ -262,7 +263,7 @@ Partial Public Class Frm_EntradaDeMercancia
                     Dim lote As String = "N/A"
                     If dtCSV.Columns.Contains("Lote") Then lote = row("Lote").ToString().Trim()
                     newRow("Lote") = If(String.IsNullOrEmpty(lote), "N/A", lote)
-                    newRow("Serializado") = If(UCase(drw_Articulo("Serial")) = "SI", True, False)
+                    newRow("Serializado") = If(serializadoVal = "SI", True, False)
                     newRow("IMEI") = drw_Articulo("HasImei")
                     newRow("CantSeriales") = If(serializado, Cantidad, 0)
                     newRow("CodAlmacen") = Txt_CodAlmacen.Text
