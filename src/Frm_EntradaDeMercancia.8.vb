@@ -264,6 +264,7 @@ Partial Public Class Frm_EntradaDeMercancia
         Formulario.Text = "Buscar Articulo"
         Formulario.Lbl_Buscar.Text = "Código/Nombre"
         Formulario.ShowDialog()
+        Formulario.Dispose()
 
         If Ds_GBusqueda.Tables.Count > 0 AndAlso Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
             ' A copy is taken because Ds_GBusqueda is reset just below. Keeping a reference
