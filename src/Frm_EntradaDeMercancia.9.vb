@@ -64,8 +64,8 @@ Partial Public Class Frm_EntradaDeMercancia
                 Txt_Cantidad.Text = FormatNumber(0, 0)
             End If
             'verificar si es un articulo serilizado o si tiene imei
-            If Not IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("Serial")) And Not IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("HasImei")) Then
-                If UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial")) = "SI" Or ds_Articulo.Tables(0).Rows(0).Item("HasImei") Then
+            If Not IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("Serial")) Or Not IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("HasImei")) Then
+                If (Not IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("Serial")) AndAlso UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial")) = "SI") Or (Not IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("HasImei")) AndAlso ds_Articulo.Tables(0).Rows(0).Item("HasImei")) Then
                     ' An item with serial, IMEI or lot entry may appear only once in the document,
                     ' so this is checked before the dialog opens.
                     If ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text) Then
@@ -75,8 +75,8 @@ Partial Public Class Frm_EntradaDeMercancia
                     End If
                     Frm_EntradaSerial.Lbl_CodArticulo.Text = Txt_CodArticulo.Text
                     Frm_EntradaSerial.Lbl_NomArticulo.Text = txt_descripcion.Text
-                    Frm_EntradaSerial.Art_Serilizado = If(UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial")) = "SI", True, False)
-                    Frm_EntradaSerial.Art_IMEI = ds_Articulo.Tables(0).Rows(0).Item("HasImei")
+                    Frm_EntradaSerial.Art_Serilizado = If(Not IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("Serial")) AndAlso UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial")) = "SI", True, False)
+                    Frm_EntradaSerial.Art_IMEI = Not IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("HasImei")) AndAlso ds_Articulo.Tables(0).Rows(0).Item("HasImei")
                     Dim DatosSerial As New DataTable
                     ' Clone copies only the columns, so the dialog starts with an empty table
                     ' shaped like SERIAL.
@@ -185,9 +185,9 @@ Partial Public Class Frm_EntradaDeMercancia
             Return "1"
         End If
 
-        ' CDec fails on non-numeric text. Any value below 0.000001 is rejected, which includes
+        ' Non-numeric text is rejected before CDec. Any value below 0.000001 is rejected, which includes
         ' zero and negatives.
-        If (CDec(Txt_Cantidad.Text) = 0) Or (CDec(Txt_Cantidad.Text) < 0.000001) Then
+        If Not IsNumeric(Txt_Cantidad.Text) OrElse (CDec(Txt_Cantidad.Text) = 0) OrElse (CDec(Txt_Cantidad.Text) < 0.000001) Then
             MensajeLocal("La cantidad a ingresar debe ser mayor a cero", 1)
             Txt_Cantidad.Focus()
             Return "1"
@@ -212,7 +212,7 @@ Partial Public Class Frm_EntradaDeMercancia
             Return "1"
         End If
 
-        If (CDec(Txt_Tasa.Text) = 0) Or (CDec(Txt_Tasa.Text) < 0.000001) Then
+        If Not IsNumeric(Txt_Tasa.Text) OrElse (CDec(Txt_Tasa.Text) = 0) OrElse (CDec(Txt_Tasa.Text) < 0.000001) Then
             MensajeLocal("La tasa de cambio no puede ser cero", 1)
             Txt_Tasa.Focus()
             Return "1"
@@ -228,7 +228,7 @@ Partial Public Class Frm_EntradaDeMercancia
         If Cmb_Moneda.Text = "USD" Then
             ' Costs are compared as strings formatted to 2 decimals, so 10.004 and 10.00 count as
             ' equal and need no authorization.
-            If FormatNumber(Txt_Costo.Text, 2) <> FormatNumber(ds_Articulo.Tables(0).Rows(0).Item("CostoUSD"), 2) Then
+            If FormatNumber(Txt_Costo.Text, 2) <> FormatNumber(If(IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("CostoUSD")), 0, ds_Articulo.Tables(0).Rows(0).Item("CostoUSD")), 2) Then
                 ' Users with this permission change the cost without the authorization dialog.
                 If Not ws.HasAccess(Usuario, "BELRINIA_CambiarCostoEntradaMercancia") Then
                     Frm_Autorizacion.Caso = "CambiarCostoEntradaMercancia"
@@ -245,7 +245,7 @@ Partial Public Class Frm_EntradaDeMercancia
                 End If
             End If
         Else
-            If FormatNumber(Txt_Costo.Text, 2) <> FormatNumber(ds_Articulo.Tables(0).Rows(0).Item("CostoBs"), 2) Then
+            If FormatNumber(Txt_Costo.Text, 2) <> FormatNumber(If(IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("CostoBs")), 0, ds_Articulo.Tables(0).Rows(0).Item("CostoBs")), 2) Then
                 If Not ws.HasAccess(Usuario, "BELRINIA_CambiarCostoEntradaMercancia") Then
                     Frm_Autorizacion.Caso = "CambiarCostoEntradaMercancia"
                     Frm_Autorizacion.StartPosition = FormStartPosition.CenterScreen
