@@ -79,9 +79,9 @@ Public Class Frm_EntradaLotes
                 Next
 
                 dl("Lote") = lote
-                ' Quantity is read back from the displayed total, so it carries the rounding of
-                ' NumDecimalesCantidad (1.234 with 2 decimals is stored as 1.23).
-                dl("Cantidad") = CDec(Txt_CantidadTotal.Text)
+                ' Quantity is the sum of the stored lot quantities, without the display rounding of
+                ' NumDecimalesCantidad.
+                dl("Cantidad") = DatosLotes.AsEnumerable.Sum(Function(b) b.Field(Of Decimal)("Cantidad"))
                 ' E.g. 10 units with FactorUM 12 give 120.
                 dl("CantidadXUndMed") = dl("Cantidad") * CDec(dl("FactorUM"))
 
