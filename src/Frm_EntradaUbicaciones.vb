@@ -170,14 +170,14 @@ Public Class Frm_EntradaUbicaciones
                 Exit Sub
             End If
 
-            ' The limit is the sum of Cantidad over LINE rows whose NroLinea equals NroLineaDoc.
+            ' In edit mode, the limit is the sum of Cantidad over LINE rows whose NroLinea equals NroLineaDoc.
             ' With a limit of 10 and 6 already assigned, entering 5 gives 11 and is rejected,
             ' while entering 4 gives exactly 10 and is accepted.
             Dim Cantidad As Decimal = Frm_EntradaDeMercancia.ds_Entrada.Tables("LINE").AsEnumerable.Where(Function(b) b.Field(Of Integer)("NroLinea") = NroLineaDoc).Sum(Function(a) a.Field(Of Decimal)("Cantidad"))
 
             Dim CantidadAsignada As Decimal = DatosUbicaciones.AsEnumerable.Sum(Function(a) a.Field(Of Decimal)("Cantidad"))
 
-            If CantidadAsignada + CDec(Txt_Cantidad.Text) > Cantidad Then
+            If ModoEdicion AndAlso CantidadAsignada + CDec(Txt_Cantidad.Text) > Cantidad Then
                 MensajeLocal("La cantidad supera a la cantidad a asignar", 1)
                 Exit Sub
             End If
