@@ -117,9 +117,10 @@ Partial Public Class Frm_FacturaDeProveedor
                                     If dtCSV.Columns.Contains("Lote") Then LoteValue = row("Lote").ToString().Trim()
 
                                     If dtCSV.Columns.Contains("FechaVencimiento") Then
-                                        ' If the text does not parse, TryParse sets ExpValue to
-                                        ' Date.MinValue instead of keeping the default date.
-                                        Date.TryParse(row("FechaVencimiento").ToString(), ExpValue)
+                                        ' If the text does not parse, ExpValue keeps the default
+                                        ' date.
+                                        Dim fechaLeida As Date
+                                        If Date.TryParse(row("FechaVencimiento").ToString(), fechaLeida) Then ExpValue = fechaLeida
                                     End If
                                 End If
                                 ' A blank Lote cell falls back to N/A.
