@@ -98,6 +98,7 @@ Partial Public Class Frm_FacturaDeProveedor
             .Lbl_Buscar.Text = "Código/Nombre"
             .ShowDialog()
         End With
+        Frm.Dispose()
 
         If Ds_GBusqueda.Tables.Count > 0 Then
             If Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
@@ -376,11 +377,17 @@ Partial Public Class Frm_FacturaDeProveedor
         End If
 
         'Verificamos si se la articulo tiene costo distinto al actual mayor al porcentaje configurado
-        If Cmb_Moneda.Text = "USD" Then
+        If ds_Articulo.Tables.Count = 0 OrElse ds_Articulo.Tables(0).Rows.Count = 0 Then
+            ' The code box can still hold an article that the last search did not load.
+            MensajeLocal("Debe ingresar un artículo", 1)
+
+            ValidarArticuloAgregar = "1"
+            Exit Function
+        ElseIf Cmb_Moneda.Text = "USD" Then
             ' Only a cost above the threshold warns, and the warning never blocks: the function
             ' still returns "0". A lower cost, or a rise within the percentage, passes silently.
             ' Both sides are rounded to 2 decimals before the comparison.
-            If FormatNumber(Txt_Costo.Text, 2) <> FormatNumber(ds_Articulo.Tables(0).Rows(0).Item("CostoUSD"), 2) Then
+            If Not IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("CostoUSD")) AndAlso FormatNumber(Txt_Costo.Text, 2) <> FormatNumber(ds_Articulo.Tables(0).Rows(0).Item("CostoUSD"), 2) Then
                 ' Example: last cost 100.00 with a configured 10 gives a threshold of 110.00, so
                 ' 110.00 passes and 110.01 shows the message.
                 Dim CostoDUp As Decimal = ((CDbl(FormatNumber(ds_Articulo.Tables(0).Rows(0).Item("CostoUSD"), 2)) * (1 + (ConfigPOS.PorcNotifDifUltimoCostoCompra / 100))))
@@ -389,7 +396,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 End If
             End If
         Else
-            If FormatNumber(Txt_Costo.Text, 2) <> FormatNumber(ds_Articulo.Tables(0).Rows(0).Item("CostoBs"), 2) Then
+            If Not IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("CostoBs")) AndAlso FormatNumber(Txt_Costo.Text, 2) <> FormatNumber(ds_Articulo.Tables(0).Rows(0).Item("CostoBs"), 2) Then
                 Dim CostoDUp As Decimal = ((CDbl(FormatNumber(ds_Articulo.Tables(0).Rows(0).Item("CostoBs"), 2)) * (1 + (ConfigPOS.PorcNotifDifUltimoCostoCompra / 100))))
                 If CDec(FormatNumber(CDec(Txt_Costo.Text), 2)) > CDec(FormatNumber(CostoDUp, 2)) Then
                     MsgBox(String.Format("El nuevo costo excede el costo actual en mas de un {0}%", FormatNumber(ConfigPOS.PorcNotifDifUltimoCostoCompra, 2)), vbInformation)
