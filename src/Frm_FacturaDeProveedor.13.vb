@@ -201,7 +201,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
                 ' If there is no usable current row, the first row is deleted.
                 Try
-                    rRow = Grd_Articulos.CurrentRow
+                    rRow = If(Grd_Articulos.CurrentRow, Grd_Articulos.Rows(0))
                 Catch ex As Exception
                     rRow = Grd_Articulos.Rows(0)
                 End Try
