@@ -56,9 +56,9 @@ Partial Public Class Frm_FacturaDeProveedor
                     If ReteRenta.Tables.Count > 0 Then
                         If ReteRenta.Tables(0).Rows.Count > 0 Then
                             Dim montoRenta As Decimal = 0
-                            ' Every LINE row carrying this code is summed here, not only the rows
-                            ' flagged AplicaISLR.
-                            Dim itemsRenta = DatosFactProveedor.Tables("LINE").AsEnumerable.Where(Function(row) row.Field(Of String)("CodRetISLR") = thisCode)
+                            ' Only the LINE rows carrying this code and flagged AplicaISLR are
+                            ' summed here.
+                            Dim itemsRenta = DatosFactProveedor.Tables("LINE").AsEnumerable.Where(Function(row) row.Field(Of Boolean)("AplicaISLR") = True AndAlso row.Field(Of String)("CodRetISLR") = thisCode)
                             ' The net line amount is Precio rounded to 4 places, times Cantidad
                             ' rounded to 3, minus both discounts each rounded to 2. For example,
                             ' 10.5 × 2 − (1.00 + 0.50) = 19.50.
@@ -92,7 +92,7 @@ Partial Public Class Frm_FacturaDeProveedor
                     If ReteRRMM.Tables.Count > 0 Then
                         If ReteRRMM.Tables(0).Rows.Count > 0 Then
                             Dim montoRRMM As Decimal = 0
-                            Dim itemsRRMM = DatosFactProveedor.Tables("LINE").AsEnumerable.Where(Function(row) row.Field(Of String)("CodRetRRMM") = thisCode)
+                            Dim itemsRRMM = DatosFactProveedor.Tables("LINE").AsEnumerable.Where(Function(row) row.Field(Of Boolean)("AplicaRRMM") = True AndAlso row.Field(Of String)("CodRetRRMM") = thisCode)
                             ' The municipal withholding has no taxable-base percentage, minimum or
                             ' subtrahend. Porcentaje applies straight to the net line amounts.
                             montoRRMM = itemsRRMM.Sum(Function(c) Math.Round(c.Field(Of Decimal)("Precio"), 4) * Math.Round(c.Field(Of Decimal)("Cantidad"), 3) - (Math.Round(c.Field(Of Decimal)("MontoDescuento"), 2) + Math.Round(c.Field(Of Decimal)("MontoDescuentoFin"), 2)))
