@@ -59,6 +59,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 NuevoMonto.txt_filtro.SelectAll()
                 NuevoMonto.txt_filtro.Focus()
                 NuevoMonto.ShowDialog()
+                NuevoMonto.Dispose()
 
                 ' A new quantity can change how many serials, lots or locations the line needs, so
                 ' the markers are recomputed.
@@ -141,6 +142,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 NuevoMonto.txt_filtro.SelectAll()
                 NuevoMonto.txt_filtro.Focus()
                 NuevoMonto.ShowDialog()
+                NuevoMonto.Dispose()
             ElseIf GrdRow.Cells("CodImpuesto").Selected Then
                 Dim DtRowLinea As DataRow = DatosFactProveedor.Tables("LINE").Select(String.Format("NroLinea='{0}'", GrdRow.Cells("NroLinea").Value)).First
 
@@ -159,6 +161,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
                 NuevoSelector.BringToFront()
                 NuevoSelector.ShowDialog()
+                NuevoSelector.Dispose()
             ElseIf GrdRow.Cells("Mganancia").Selected Then
                 Dim MGanancia As Decimal = 0
 
@@ -185,6 +188,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 NuevoMonto.txt_filtro.SelectAll()
                 NuevoMonto.txt_filtro.Focus()
                 NuevoMonto.ShowDialog()
+                NuevoMonto.Dispose()
             ElseIf GrdRow.Cells("PorcDescuento").Selected Or GrdRow.Cells("MontoDescuento").Selected Or GrdRow.Cells("MontoDescuentoUsd").Selected Then
                 Dim Descuento As Decimal = 0
                 ' The amount box shows the discount in the invoice currency. The dialog still
@@ -222,6 +226,7 @@ Partial Public Class Frm_FacturaDeProveedor
                     NuevoDescuento.Txt_Monto.Focus()
                 End If
                 NuevoDescuento.ShowDialog()
+                NuevoDescuento.Dispose()
             ElseIf GrdRow.Cells("UndMed").Selected Then
                 ' Serialized and IMEI items never get a unit-of-measure change. The click is
                 ' ignored with no message.
@@ -243,6 +248,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
                 NuevoSelector.BringToFront()
                 NuevoSelector.ShowDialog()
+                NuevoSelector.Dispose()
             ElseIf GrdRow.Cells("CodRetISLR").Selected Then
 
                 ' Income tax withholding applies only when the supplier is flagged for it and has
