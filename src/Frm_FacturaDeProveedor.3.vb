@@ -59,6 +59,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 Return "0"
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Información del Sistema", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return ex.Message
         End Try
     End Function
