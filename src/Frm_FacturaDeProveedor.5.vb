@@ -241,6 +241,7 @@ Partial Public Class Frm_FacturaDeProveedor
                             Ws.InsertOrUpdateTransaccionPOS("6004", "U", 2, "CodArticulo;CodigoListaPrecio", Key)
                         Next
                     Catch ex As Exception
+                        ResultadoWs = ex.Message
 
                     End Try
                 End If
@@ -249,6 +250,8 @@ Partial Public Class Frm_FacturaDeProveedor
 
             If ResultadoWs = "0" Then
                 ResultadoWs = Ws.Update_PreciosSAPARTICULOSMG(DatosFactProveedor)
+            End If
+            If ResultadoWs = "0" Then
                 MsgBox("El cambio de precio fue realizado exitosamente")
                 Return "0"
             Else
