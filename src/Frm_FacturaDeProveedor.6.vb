@@ -299,9 +299,10 @@ Partial Public Class Frm_FacturaDeProveedor
     End Function
 
     Private Sub AnularFacturaProveedor()
-        ' Read the original number before the next line overwrites NumDoc with the new one. It is
+        ' Read the original number before NumDoc is overwritten with the new one. It is
         ' stored below as NumDocReferenciaAnulacion and quoted in the comment.
         Dim Nro_Doc As String = CStr(DatosFactProveedor.Tables("HDR").Rows(0).Item("NumDoc"))
+        Correlativos()
         DatosFactProveedor.Tables("HDR").Rows(0).Item("NumDoc") = Txt_NumDocumento.Text
         DatosFactProveedor.Tables("HDR").Rows(0).Item("FechaCreacion") = Date.Today
         DatosFactProveedor.Tables("HDR").Rows(0).Item("FechaModificacion") = Date.Today
@@ -444,6 +445,7 @@ Partial Public Class Frm_FacturaDeProveedor
             My.Forms.ReportsLaunch.Show()
         Else
             My.Forms.ReportsLaunch.Close()
+            My.Forms.ReportsLaunch.MonedaReporte = MonedaReporte
             My.Forms.ReportsLaunch.Show()
         End If
         ' A failure while closing the progress splash is ignored so it cannot stop the report.
