@@ -384,7 +384,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
             ' The header total is taken in the order's currency: Total for "Bs", TotalUsd for any
             ' other currency.
-            If ds_Orden.Tables("HDR").Rows(0).Item("Moneda") = "Bs" Then
+            If Not IsDBNull(ds_Orden.Tables("HDR").Rows(0).Item("Moneda")) AndAlso ds_Orden.Tables("HDR").Rows(0).Item("Moneda") = "Bs" Then
                 If IsDBNull(ds_Orden.Tables("HDR").Rows(0).Item("Total")) Then
                     Txt_Total.Text = ""
                 Else
