@@ -94,6 +94,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 ' If a line fails partway, the lines already repriced keep their new values, and
                 ' the Enter key is swallowed.
                 e.SuppressKeyPress = True
+                MensajeLocal(ex.Message, 1)
             End Try
 
         End If
@@ -132,7 +133,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
             TotalizarLineas()
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
         End Try
     End Sub
     Private Sub Txt_PorcDescFin_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Txt_PorcDescFin.KeyDown
@@ -183,6 +184,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
             Catch ex As Exception
                 e.SuppressKeyPress = True
+                MensajeLocal(ex.Message, 1)
             End Try
 
         End If
@@ -233,7 +235,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
 
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
         End Try
     End Sub
 
