@@ -84,9 +84,10 @@ Partial Public Class Frm_FacturaDeProveedor
                 TotalizarLineas()
 
             Catch ex As Exception
-                ' Any error, such as non-numeric text, ends silently and the Enter key is not
+                ' Any error, such as non-numeric text, is reported and the Enter key is not
                 ' passed on.
                 e.SuppressKeyPress = True
+                MensajeLocal("El monto de descuento no es válido", 1)
             End Try
 
         End If
@@ -99,7 +100,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
     ''' <summary>
     ''' This repeats the Enter logic for when focus leaves the box. Both handlers must change
-    ''' together. Errors are swallowed here.
+    ''' together. Errors are reported with a message here.
     ''' </summary>
     Private Sub Txt_DescuentoFin_Leave(sender As Object, e As EventArgs) Handles Txt_DescuentoFin.Leave
 
@@ -158,7 +159,7 @@ Partial Public Class Frm_FacturaDeProveedor
             TotalizarLineas()
 
         Catch ex As Exception
-
+            MensajeLocal("El monto de descuento no es válido", 1)
         End Try
 
     End Sub
@@ -280,6 +281,7 @@ Partial Public Class Frm_FacturaDeProveedor
         }
         FormSeriales.BringToFront()
         FormSeriales.ShowDialog()
+        FormSeriales.Dispose()
     End Sub
 
     Private Sub MenuItemListaLotes_Click(sender As Object, e As EventArgs) Handles MenuItemListaLotes.Click
@@ -291,6 +293,7 @@ Partial Public Class Frm_FacturaDeProveedor
         }
         FormLotes.BringToFront()
         FormLotes.ShowDialog()
+        FormLotes.Dispose()
     End Sub
 
     Private Sub MenuItemListaUbicaciones_Click(sender As Object, e As EventArgs) Handles MenuItemListaUbicaciones.Click
@@ -302,6 +305,7 @@ Partial Public Class Frm_FacturaDeProveedor
         }
         Form.BringToFront()
         Form.ShowDialog()
+        Form.Dispose()
     End Sub
 
     Private Sub MenuItemExportarPlantilla_Click(sender As Object, e As EventArgs) Handles MenuItemExportarPlantilla.Click
