@@ -251,7 +251,7 @@ Public Class Frm_FacturaDeProveedorSerial
                     If DtsResultadoSerial.Tables(0).Rows.Count > 0 Then
                         ' A match is a conflict only when it belongs to a different preliminary
                         ' invoice, so re-editing this invoice's own serials is allowed.
-                        If DtsResultadoSerial.Tables(0).Rows(0).Item("NumDoc") <> Frm_FacturaDeProveedor.Txt_NumDocumento.Text Then
+                        If Trim(DtsResultadoSerial.Tables(0).Rows(0).Item("NumDoc")) <> Trim(Frm_FacturaDeProveedor.Txt_NumDocumento.Text) Then
                             MensajeLocal("El serial ya está ingresado en la FacturaDeProveedor de mercancía preliminar: " & DtsResultadoSerial.Tables(0).Rows(0).Item("NumDoc"), 1)
                             Exit Sub
                         End If
