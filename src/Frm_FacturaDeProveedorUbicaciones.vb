@@ -168,13 +168,13 @@ Public Class Frm_FacturaDeProveedorUbicaciones
                 Exit Sub
             End If
 
-            ' The cap is the Cantidad of the invoice line numbered NroLineaDoc. For example, with
+            ' In edit mode, the cap is the Cantidad of the invoice line numbered NroLineaDoc. For example, with
             ' a line of 10 and 6 already allocated, adding 5 is rejected (11 > 10) and adding 4 is
             ' accepted.
             Dim MontoAsignado As Decimal = Frm_FacturaDeProveedor.DatosFactProveedor.Tables("LINE").AsEnumerable().Where(Function(b) b.Field(Of Integer)("NroLinea") = NroLineaDoc).Sum(Function(b) b.Field(Of [Decimal])("Cantidad"))
             Dim TotalCantidadUbicacion As Decimal = DatosUbicaciones.AsEnumerable().Sum(Function(b) b.Field(Of [Decimal])("Cantidad"))
 
-            If TotalCantidadUbicacion + CDec(Txt_Cantidad.Text) > MontoAsignado Then
+            If ModoEdicion AndAlso TotalCantidadUbicacion + CDec(Txt_Cantidad.Text) > MontoAsignado Then
                 Call MensajeLocal("La cantidad supera a la cantidad a asignar", 1)
                 Exit Sub
             End If
