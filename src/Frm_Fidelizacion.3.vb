@@ -345,7 +345,7 @@ Partial Public Class Frm_Fidelizacion
                         Txt_PtosParaNivel.SelectAll()
                         Exit Sub
 
-                    ElseIf CDec(Txt_PtosParaNivel.Text) = 0 Then
+                    ElseIf CDec(Txt_PtosParaNivel.Text) <= 0 Then
                         MensajeLocal("Debe ingresar un cantidad de puntos mayor a cero", 1)
                         Txt_PtosParaNivel.Focus()
                         Txt_PtosParaNivel.SelectAll()
@@ -400,7 +400,7 @@ Partial Public Class Frm_Fidelizacion
                 End If
 
                 'Valida que los puntos a acumular de niveles superiores no sean menores a la nueva fidelizacion
-                If Fidelizacion.Tables(0).Select(String.Format("NivelJerarquia > {0} and Bloqueado = {1} and PtosParaNivel < '{2}'", Cbo_Nivel.SelectedValue, False, CDec(Txt_PtosParaNivel.Text))).Length > 0 Then
+                If Fidelizacion.Tables(0).Select(String.Format("NivelJerarquia > {0} and Bloqueado = {1} and PtosParaNivel < '{2}' and Codigo <> '{3}'", Cbo_Nivel.SelectedValue, False, CDec(Txt_PtosParaNivel.Text), Txt_CodFidelizacion.Text.Replace("'", "''"))).Length > 0 Then
                     MensajeLocal("Los puntos a acumalar para el nivel seleccionado no pueden ser mayor a de un nivel de fidelizacion mayor", 1)
                     Txt_PtosParaNivel.Focus()
                     Txt_PtosParaNivel.SelectAll()
@@ -408,7 +408,7 @@ Partial Public Class Frm_Fidelizacion
                 End If
 
                 'Valida que los puntos a acumular de niveles inferiores no sean mayores a la nueva fidelizacion
-                If Fidelizacion.Tables(0).Select(String.Format("NivelJerarquia < {0} and Bloqueado = {1} and PtosParaNivel > '{2}'", Cbo_Nivel.SelectedValue, False, CDec(Txt_PtosParaNivel.Text))).Length > 0 Then
+                If Fidelizacion.Tables(0).Select(String.Format("NivelJerarquia < {0} and Bloqueado = {1} and PtosParaNivel > '{2}' and Codigo <> '{3}'", Cbo_Nivel.SelectedValue, False, CDec(Txt_PtosParaNivel.Text), Txt_CodFidelizacion.Text.Replace("'", "''"))).Length > 0 Then
                     MensajeLocal("Los puntos a acumalar para el nivel seleccionado no pueden ser menor a de un nivel de fidelizacion menor", 1)
                     Txt_PtosParaNivel.Focus()
                     Txt_PtosParaNivel.SelectAll()
@@ -417,7 +417,8 @@ Partial Public Class Frm_Fidelizacion
 
 
             Catch ex As Exception
-
+                MensajeLocal(ex.Message, 1)
+                Exit Sub
             End Try
 
         End If
