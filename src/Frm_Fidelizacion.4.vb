@@ -20,6 +20,7 @@ Partial Public Class Frm_Fidelizacion
         Frm.Txt_Filtro.Focus()
         ' The search window is modal, and this line blocks until it closes.
         Frm.ShowDialog()
+        Frm.Dispose()
     End Sub
 
     ''' <summary>
