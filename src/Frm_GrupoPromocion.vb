@@ -219,7 +219,7 @@ Public Class Frm_GrupoPromocion
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         ' Any exception in this handler, including a failed web-service call, is caught at the end
-        ' and no message is shown.
+        ' and the save error message is shown.
         Try
             'datos generales de la promocion
             If Txt_Descripcion.Text = "" Then
@@ -291,7 +291,7 @@ Public Class Frm_GrupoPromocion
             End If
 
         Catch ex As Exception
-
+            MensajeLocal(msg_app_save_error, 1)
         End Try
     End Sub
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
