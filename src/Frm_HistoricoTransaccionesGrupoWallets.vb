@@ -85,7 +85,7 @@ Public Class Frm_HistoricoTransaccionesGrupoWallets
             FechaFin = Me.DateHasta.Value
 
             If FechaInicio > FechaFin Then
-                Call MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 16)
+                Call MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
                 Exit Sub
             End If
 
