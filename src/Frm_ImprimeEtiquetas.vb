@@ -33,9 +33,10 @@ Public Class Frm_ImprimeEtiquetas
         Try
             ' The logo is optional. If loading fails, the error is ignored and base64 stays
             ' Nothing.
-            Dim Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath + "\" + "LogoZPL.Png")
-            Dim format As ImageFormat = ImageFormat.Png
-            base64 = ImageToBase64(Image, format)
+            Using Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath + "\" + "LogoZPL.Png")
+                Dim format As ImageFormat = ImageFormat.Png
+                base64 = ImageToBase64(Image, format)
+            End Using
         Catch ex As Exception
 
         End Try
@@ -457,6 +458,8 @@ Public Class Frm_ImprimeEtiquetas
         Else
             MensajeLocal("El código de articulo ingresado no existe", 1)
             _CodigoArticulo = ""
+            Txt_descripcion.Text = ""
+            Txt_CodBarra.Text = ""
             Txt_CodArticulo.Text = ""
             Txt_CodArticulo.Focus()
         End If
@@ -560,12 +563,11 @@ Public Class Frm_ImprimeEtiquetas
                 Exit Sub
             End If
 
-            ' The grid row index is used directly as the Tabla1 index. This holds while the grid
-            ' shows Tabla1 rows in their own order.
+            ' The grid row is mapped to its Tabla1 row through the bound DataRowView, so the
+            ' order shown in the grid does not matter.
             Dim index As Integer = Data_Auditoria.CurrentCell.RowIndex
-            ' Rows here were never accepted, so Delete removes them from Rows at once, and the
-            ' indexes stay aligned with the grid.
-            Tabla1.Rows(index).Delete()
+            ' Rows here were never accepted, so Delete removes them from Rows at once.
+            CType(Data_Auditoria.Rows(index).DataBoundItem, DataRowView).Row.Delete()
             Data_Auditoria.Refresh()
         Catch
         End Try
