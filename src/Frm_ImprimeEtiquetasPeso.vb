@@ -41,9 +41,10 @@ Public Class Frm_ImprimeEtiquetasPeso
         Try
             ' The logo is optional. A missing or unreadable file leaves base64 empty and printing
             ' goes on.
-            Dim image1 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\LogoZPL.Png")
-            Dim format1 As ImageFormat = ImageFormat.Png
-            base64 = ImageToBase64(image1, format1)
+            Using image1 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\LogoZPL.Png")
+                Dim format1 As ImageFormat = ImageFormat.Png
+                base64 = ImageToBase64(image1, format1)
+            End Using
         Catch ex As Exception
 
         End Try
