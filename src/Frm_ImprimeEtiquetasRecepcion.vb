@@ -522,9 +522,10 @@ Public Class Frm_ImprimeEtiquetasRecepcion
         llenarcombo()
         Txt_iddepartamento.Focus()
         Try
-            Dim image As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\LogoZPL.Png")
-            Dim format As ImageFormat = ImageFormat.Png
-            base64 = ImageToBase64(image, format)
+            Using image As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\LogoZPL.Png")
+                Dim format As ImageFormat = ImageFormat.Png
+                base64 = ImageToBase64(image, format)
+            End Using
         Catch ex As Exception
         End Try
 
