@@ -34,9 +34,10 @@ Public Class Frm_ImprimeHablador
         Try
             ' A missing or unreadable logo file is ignored and labels still print. In that case
             ' base64 stays unset.
-            Dim Logo As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\LogoZPL.Png")
-            Dim format As System.Drawing.Imaging.ImageFormat = System.Drawing.Imaging.ImageFormat.Png
-            base64 = ImageToBase64(Logo, format)
+            Using Logo As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\LogoZPL.Png")
+                Dim format As System.Drawing.Imaging.ImageFormat = System.Drawing.Imaging.ImageFormat.Png
+                base64 = ImageToBase64(Logo, format)
+            End Using
         Catch ex As Exception
         End Try
 
@@ -286,11 +287,11 @@ Public Class Frm_ImprimeHablador
                 Exit Sub
             End If
 
-            ' The grid row index is used as the table index. This holds while the grid shows
-            ' Tabla1 in its own order. Rows added here are in the Added state, so Delete removes
+            ' The table row is taken from the current grid row's bound item, so the grid's sort
+            ' order does not matter. Rows added here are in the Added state, so Delete removes
             ' them outright.
-            Dim Fila As Integer = Data_Auditoria.CurrentCell.RowIndex
-            Tabla1.Rows(Fila).Delete()
+            Dim Fila As DataRowView = CType(Data_Auditoria.CurrentRow.DataBoundItem, DataRowView)
+            Fila.Row.Delete()
             Data_Auditoria.Refresh()
         Catch
         End Try
@@ -318,16 +319,16 @@ Public Class Frm_ImprimeHablador
             ' First throws when no warehouse is marked Principal. The outer Catch shows the error
             ' and the grid is still cleared.
             Dim Almacen As String = ConfigPOS.ConfigAlmacenes.Where(Function(Alm) Alm.Principal).First.CodigoAlmacen
-            Dim PrintDialog1 As New PrintDialog()
-            Dim PrintDocument As New System.Drawing.Printing.PrintDocument()
-            PrintDialog1.Document = PrintDocument
-            ' Cancelling the dialog leaves through Exit Sub. LimpiarControles at the end is then
-            ' skipped and the queued rows stay in the grid.
-            If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                Impresora = PrintDialog1.PrinterSettings.PrinterName
-            Else
-                Exit Sub
-            End If
+            Using PrintDialog1 As New PrintDialog(), PrintDocument As New System.Drawing.Printing.PrintDocument()
+                PrintDialog1.Document = PrintDocument
+                ' Cancelling the dialog leaves through Exit Sub. LimpiarControles at the end is then
+                ' skipped and the queued rows stay in the grid.
+                If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                    Impresora = PrintDialog1.PrinterSettings.PrinterName
+                Else
+                    Exit Sub
+                End If
+            End Using
 
             ' Each distinct format code appears once, in the order it was first added. Each code
             ' gets its own report batch with its own layout and printer type.
@@ -598,6 +599,7 @@ Public Class Frm_ImprimeHablador
                             Next
 
                         Catch ex As Exception
+                            MsgBox("Articulo " & R.Item("Articulo").ToString & ": " & ex.ToString)
                         End Try
                     End If
                 Next
