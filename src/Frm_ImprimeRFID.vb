@@ -18,6 +18,10 @@ Public Class Frm_ImprimeRFID
                 If PuertoAbierto Then
                     PuertoAbierto = True
                 Else
+                    Try
+                        CerrarSplashRobusto() ' ← cerrar de inmediato
+                    Catch ex As Exception
+                    End Try
                     Exit Sub
                 End If
             End If
@@ -220,12 +224,12 @@ Public Class Frm_ImprimeRFID
             Dim Tid As String = Fila("TID").ToString()
             Dim ErrorMsg As String = ""
 
-            If RFID.EscribirEtiquetas(Txt_CodBarra.Text, Tid, Txt_Password.Text, ErrorMsg) Then
+            If RFID.EscribirEtiquetas(Trim(Txt_CodBarra.Text), Tid, Txt_Password.Text, ErrorMsg) Then
                 Exito += 1
                 Lbl_CardNumEscritas.Text = String.Format("Etiquetas Escritas: {0}", Exito)
                 ' EPC is overwritten with the barcode so the result list shows the value now on
                 ' the tag.
-                Fila("EPC") = Txt_CodBarra.Text
+                Fila("EPC") = Trim(Txt_CodBarra.Text)
                 Fila("Estatus") = "Escrita"
                 Fila("Error") = ""
             Else
