@@ -113,6 +113,7 @@ Public Class Frm_Insuficiencia
         If dsListadoInsuficiencias.Tables.Count > 0 Then
             dsListadoInsuficiencias.Tables.Clear()
         End If
+        gridListadoInsuficiencias.DataSource = Nothing
 
     End Sub
 
@@ -124,7 +125,7 @@ Public Class Frm_Insuficiencia
         DateHasta.Focus()
 
         If Me.DateDesde.Value > Me.DateHasta.Value Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 16)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
             Return False
         Else
 
@@ -179,6 +180,11 @@ Public Class Frm_Insuficiencia
 
     End Sub
 
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Me.Mensaje.Visible = False
+        Timer1.Stop()
+    End Sub
+
     '.....................................
 
     Private Function ConsultarVentas() As Boolean
@@ -206,6 +212,7 @@ Public Class Frm_Insuficiencia
             Return True
 
         Catch ex As Exception
+            MensajeLocal(ex.Message, 1)
             Return False
         End Try
 
@@ -268,9 +275,9 @@ Public Class Frm_Insuficiencia
 
     Private Sub rdo_articulo_Click(sender As Object, e As EventArgs) Handles rdo_articulo.Click
 
+        Txt_CodArticulo.Enabled = True
         Txt_CodArticulo.Focus()
         Txt_CodArticulo.SelectAll()
-        Txt_CodArticulo.Enabled = True
 
     End Sub
 
