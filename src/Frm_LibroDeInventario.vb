@@ -103,8 +103,6 @@ Public Class Frm_LibroDeInventario
     End Sub
 
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
-        If datos.Tables.Count > 0 Then datos.Tables.Clear()
-
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
 
@@ -117,6 +115,8 @@ Public Class Frm_LibroDeInventario
             MensajeLocal("Debe seleccionar un almacen", Tipo_Mensaje.Falla)
             Return
         End If
+
+        If datos.Tables.Count > 0 Then datos.Tables.Clear()
 
 
         Show_Progress("Cargando libro de inventario", 30)
@@ -226,7 +226,7 @@ Public Class Frm_LibroDeInventario
    ByVal E As Servicio.GetLibrodeInventarioCompletedEventArgs)
         Try
             ' Result throws if the call failed or was cancelled. The rest of this block is then
-            ' skipped, and the grid and Data_Reporte keep what they had.
+            ' skipped, the grid is emptied and a failure message is shown.
             datos = E.Result
             Try
                 CerrarSplashRobusto()
@@ -239,6 +239,8 @@ Public Class Frm_LibroDeInventario
             Call DarFormato()
             datos.GetChanges()
         Catch ex As Exception
+            Data_Auditoria.DataSource = Nothing
+            MensajeLocal("No se pudo cargar el libro de inventario", Tipo_Mensaje.Falla)
         End Try
 
         Btn_Aceptar.Enabled = True
@@ -255,7 +257,7 @@ Public Class Frm_LibroDeInventario
     Private Sub Frm_LibroDeInventario_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         Try
 
-            If (Loaded) Then
+            If (Loaded) AndAlso datos.Tables.Count > 0 Then
                 DarFormato()
             End If
         Catch ex As Exception
