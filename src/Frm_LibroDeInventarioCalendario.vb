@@ -231,8 +231,8 @@ Public Class Frm_LibroDeInventarioCalendario
     End Sub
     Private Sub CargarLibrodeInventario(ByVal sender As Object, ByVal E As Servicio.GetLibrodeInventarioByParametrosCompletedEventArgs)
         Try
-            ' E.Result throws if the call failed or was cancelled. The empty Catch then leaves the
-            ' grid bound as it was.
+            ' E.Result throws if the call failed or was cancelled. The Catch then unbinds the grid
+            ' and shows the error.
             datos = E.Result
             Try
                 CerrarSplashRobusto()
@@ -243,6 +243,8 @@ Public Class Frm_LibroDeInventarioCalendario
             DarFormato()
             datos.GetChanges()
         Catch ex As Exception
+            Data_Auditoria.DataSource = Nothing
+            MensajeLocal("No se pudo cargar el libro de inventario: " & ex.Message, 1)
         End Try
         ' This runs even when reading E.Result throws, so a failed or cancelled call still frees
         ' the button.
@@ -258,7 +260,7 @@ Public Class Frm_LibroDeInventarioCalendario
     Dim Loaded As Boolean = False
     Private Sub Frm_LibroDeInventarioCalendario_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         Try
-            If Loaded = True Then DarFormato()
+            If Loaded = True AndAlso datos.Tables.Count > 0 Then DarFormato()
         Catch ex As Exception
 
         End Try
