@@ -11,8 +11,11 @@ Public Class Frm_LibroVentas
         Else
             Show_Progress(msg_loading, 30)
             Data_Reporte = Nothing
-            Reporte = "Libro ventas FormaLibre"
-            Reporte = "Libro ventas"
+            If ConfigPOS.FormatoFacturacion = "1" Then
+                Reporte = "Libro ventas"
+            Else
+                Reporte = "Libro ventas FormaLibre"
+            End If
             ' Copy gives the report its own data. Later clears of datos by Consultar or Cancelar
             ' leave the report's data intact.
             Data_Reporte = datos.Copy
