@@ -62,6 +62,7 @@ Public Class Frm_LibroVentasCalendario
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
         Dim timeoutActual = Ws.Timeout
         If datos.Tables.Count > 0 Then datos.Tables.Clear()
+        Data_Auditoria.DataSource = Nothing
 
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
@@ -116,6 +117,8 @@ Public Class Frm_LibroVentasCalendario
                 ' The full exception text is shown, and the grid may be left bound with only some
                 ' columns set.
                 MsgBox(ex.ToString)
+            Finally
+                Ws.Timeout = timeoutActual
             End Try
             Try
                 CerrarSplashRobusto()
