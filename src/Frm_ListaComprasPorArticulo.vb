@@ -127,9 +127,6 @@ Public Class Frm_ListaComprasPorArticulo
         DarFormato()
     End Sub
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
-        If datos.Tables.Count > 0 Then
-            datos.Tables.Clear()
-        End If
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
         fechadesde = fecha1
@@ -170,6 +167,9 @@ Public Class Frm_ListaComprasPorArticulo
             vIdCategoria = If(IsNothing(Cbo_Categoria.SelectedValue), "", Cbo_Categoria.SelectedValue)
         Else
             vCodArticulo = Trim(Txt_CodArticulo.Text)
+        End If
+        If datos.Tables.Count > 0 Then
+            datos.Tables.Clear()
         End If
         datos = Ws.GetListadoComprasPorArticulo(fechadesde, fechahasta, Moneda, vCodArticulo, vIdGrupo, vIdCategoria)
         Data_Auditoria.DataSource = datos.Tables(0)
@@ -428,6 +428,7 @@ Public Class Frm_ListaComprasPorArticulo
         If Rd_grupo.Checked Then
             Txt_CodArticulo.Enabled = False
             Cbo_GrupoArt.Enabled = True
+            Cbo_Categoria.Enabled = True
             Txt_CodArticulo.Text = ""
             CodArticulo = ""
             Btn_Busqueda.Enabled = False
