@@ -7,6 +7,7 @@ Public Class Frm_ListaExistencia
     Dim datos As New DataSet
     Dim TipoInv As String
     Dim CodigoAlmacen As String
+    Dim SolicitudActual As Guid
     Private Sub Btn_Imprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Imprimir.Click
 
         If Data_Auditoria.Rows.Count = 0 Then
@@ -83,16 +84,19 @@ Public Class Frm_ListaExistencia
 
     Private Sub CargarListadoExistenciaAsincrono()
         CodigoAlmacen = Cmb_Alm.SelectedValue
-        Ws.GetListadoExistenciaAsync(TipoInv, CodigoAlmacen, Guid.NewGuid())
+        RemoveHandler Ws.GetListadoExistenciaCompleted, AddressOf CargarListadoExistencia
+        SolicitudActual = Guid.NewGuid()
+        Ws.GetListadoExistenciaAsync(TipoInv, CodigoAlmacen, SolicitudActual)
         ' The handler is attached for each request and detached at the end of
         ' CargarListadoExistencia, so a completion runs it only once.
         AddHandler Ws.GetListadoExistenciaCompleted, AddressOf CargarListadoExistencia
     End Sub
 
     Private Sub CargarListadoExistencia(sender As Object, E As Servicio.GetListadoExistenciaCompletedEventArgs)
+        If Not SolicitudActual.Equals(E.UserState) Then Exit Sub
         Try
-            ' Result throws when the call failed, and the empty Catch then leaves the previous
-            ' rows in the grid.
+            ' Result throws when the call failed, and the Catch then leaves the previous
+            ' rows in the grid and shows the error.
             datos = E.Result
 
             'Cerrar Splash  
@@ -108,7 +112,11 @@ Public Class Frm_ListaExistencia
             Buscar()
             DarFormato()
         Catch ex As Exception
-
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
+            MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
 
         Txt_Filtro.Focus()
