@@ -226,7 +226,7 @@ Public Class Frm_ListaFactDescuento
         GrdDescuento.Columns("CodCliente").Visible = True
         GrdDescuento.Columns("NomCliente").Visible = True
         GrdDescuento.Columns("SubTotal").Visible = True
-
+        GrdDescuento.Columns("PorcentajeDescuento").Visible = True
         GrdDescuento.Columns("MontoDescuentoArt").Visible = True
         GrdDescuento.Columns("MontoDescuentoFidel").Visible = True
         GrdDescuento.Columns("MontoDescuento").Visible = True
