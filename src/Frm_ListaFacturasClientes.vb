@@ -387,7 +387,7 @@ Public Class Frm_ListaFacturasClientes
             End Try
 
             If DatosFacturaLinea.Tables.Count > 0 Then
-                DatosFacturaLinea.Tables.Clear()
+                DatosFacturaLinea.Clear()
             End If
             ' Any Tipo other than FACTURA, in any case, is fetched as "NC".
             If UCase(grdDatos.Rows(Row).Cells("Tipo").Value) = "FACTURA" Then
