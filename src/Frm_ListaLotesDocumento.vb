@@ -32,8 +32,13 @@ Public Class Frm_ListaLotesDocumento
 
                 Dim TablaTempArt As New DataTable()
                 ' The filter text becomes "ArtLote = True", so only lot-tracked lines are listed.
-                ' CopyToDataTable throws if no line matches, which leaves both grids unformatted.
-                TablaTempArt = DatosDocumento.Tables("LINE").Select(String.Format("ArtLote = {0}", True)).CopyToDataTable
+                ' If no line matches, an empty copy of the LINE schema is bound instead.
+                Dim FilasLote As DataRow() = DatosDocumento.Tables("LINE").Select(String.Format("ArtLote = {0}", True))
+                If FilasLote.Length > 0 Then
+                    TablaTempArt = FilasLote.CopyToDataTable
+                Else
+                    TablaTempArt = DatosDocumento.Tables("LINE").Clone
+                End If
                 TablaTempArt.TableName = "LINE"
                 Grd_Articulos.DataSource = TablaTempArt
                 FormatearGrid(Grd_Articulos)
@@ -76,6 +81,7 @@ Public Class Frm_ListaLotesDocumento
                 MiVista.RowFilter = Filtro
 
                 Grd_Lotes.DataSource = MiVista
+                DarFormatoSeriales()
                 Grd_Lotes.Update()
 
             Catch vacio As Exception
