@@ -40,7 +40,9 @@ Public Class Frm_ListaMotivosMerma
             Dim imageBytes As Byte() = Convert.FromBase64String(base64String)
 
             Using ms As New MemoryStream(imageBytes, 0, imageBytes.Length)
-                Return Image.FromStream(ms, True)
+                Using decoded As Image = Image.FromStream(ms, True)
+                    Return New Bitmap(decoded)
+                End Using
             End Using
         Catch ex As FormatException
             LogException("Cadena Base64 inválida: " & ex.Message)
@@ -68,6 +70,9 @@ Public Class Frm_ListaMotivosMerma
         Show_Progress(msg_loading, 30)
         Data_Reporte = Nothing
         Reporte = "Listado_Motivos_De_Merma"
+        If My.Forms.ReportsLaunch.Created Then
+            My.Forms.ReportsLaunch.Close()
+        End If
         ' ReportsLaunch.Articulo receives CodArticulo when the article box has text. Otherwise it
         ' gets the group's displayed text.
         If Txt_CodArticulo.Text <> "" Then
@@ -184,9 +189,8 @@ Public Class Frm_ListaMotivosMerma
 
         Try
             For Each row As DataRow In datos.Tables(0).Rows
-                ' A DBNull in Imagen throws on this cast, and the outer catch ends the loop.
-                ' Remaining rows then keep an empty picture cell.
-                Dim base64String As String = row("Imagen")
+                ' A DBNull in Imagen is treated as an empty string, so the row gets the placeholder.
+                Dim base64String As String = If(IsDBNull(row("Imagen")), "", CStr(row("Imagen")))
                 Dim image As Image = Base64ToImage(base64String)
                 If image IsNot Nothing Then
                     row("ImagenMerma") = image
@@ -198,7 +202,14 @@ Public Class Frm_ListaMotivosMerma
 
         End Try
 
+        Dim tablaAnterior As DataTable = TryCast(Data_Auditoria.DataSource, DataTable)
         Data_Auditoria.DataSource = datos.Tables(0)
+        If tablaAnterior IsNot Nothing AndAlso tablaAnterior IsNot datos.Tables(0) AndAlso tablaAnterior.Columns.Contains("ImagenMerma") Then
+            For Each fila As DataRow In tablaAnterior.Rows
+                Dim img As Image = TryCast(fila("ImagenMerma"), Image)
+                If img IsNot Nothing Then img.Dispose()
+            Next
+        End If
 
         DarFormato()
 
