@@ -174,10 +174,6 @@ Public Class Frm_ListaMovimientoCaja
     End Sub
 
     Private Sub Btn_Aceptar_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Aceptar.Click
-        If datos.Tables.Count > 0 Then
-            datos.Tables.Clear()
-        End If
-
         If Cbo_Caja.Text = "" Then
             MensajeLocal("Debe seleccionar una caja", 1)
             Return
@@ -190,6 +186,10 @@ Public Class Frm_ListaMovimientoCaja
         If fecha1 > fecha2 Then
             MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
             Return
+        End If
+
+        If datos.Tables.Count > 0 Then
+            datos.Tables.Clear()
         End If
 
         Moneda = cmb_Moneda.Text
