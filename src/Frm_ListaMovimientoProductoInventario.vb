@@ -151,6 +151,7 @@ Public Class Frm_ListaMovimientoProductoInventario
 
         If datos.Tables.Count > 0 Then
             datos.Tables.Clear()
+            Data_Auditoria.DataSource = Nothing
         End If
 
         ' Text is empty after Btn_Salir clears the combo, which forces a new register choice.
@@ -404,6 +405,7 @@ Public Class Frm_ListaMovimientoProductoInventario
         If Rd_grupo.Checked = True Then
             Txt_CodArticulo.Enabled = False
             Cbo_GrupoArt.Enabled = True
+            Cbo_Categoria.Enabled = True
             ' The code box and CodArticulo are cleared so the print label and the article check
             ' cannot use a stale article.
             Txt_CodArticulo.Text = ""
