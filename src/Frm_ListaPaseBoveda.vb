@@ -59,8 +59,8 @@ Public Class Frm_ListaPaseBoveda
                 MOTIVO = ""
 
                 ' ShowDialog blocks until the reason form closes, so the update below sees what
-                ' that form leaves in MOTIVO. When the form already exists nothing blocks, and the
-                ' update runs at once with MOTIVO as it stands.
+                ' that form leaves in MOTIVO. When the form already exists it is brought forward
+                ' and nothing is sent until the reject action is run again.
                 If Not Frm_Motivo.Created Then
                     Frm_Motivo.StartPosition = FormStartPosition.CenterScreen
                     Frm_Motivo.Caso = "RECHAZAR_PASE_BOVEDA"
@@ -72,6 +72,7 @@ Public Class Frm_ListaPaseBoveda
                     Frm_Motivo.Caso = "RECHAZAR_PASE_BOVEDA"
                     Frm_Motivo.BringToFront()
                     Frm_Motivo.Txt_Motivo.Focus()
+                    Return
                 End If
 
                 'PASO 2: ACTUALIZAR ESTATUS DEL PASE A "RECHAZADO"
@@ -86,7 +87,7 @@ Public Class Frm_ListaPaseBoveda
 
 
             Catch err As Exception
-
+                FrmMensaje_SoloAceptar.Show(err.Message, "Informacion del Sistema")
             End Try
 
             ' Runs after any outcome, including a cancelled or failed update.
@@ -357,7 +358,7 @@ Public Class Frm_ListaPaseBoveda
                 End If
 
             Catch err As Exception
-
+                FrmMensaje_SoloAceptar.Show(err.Message, "Informacion del Sistema")
             End Try
 
             totalizar()
