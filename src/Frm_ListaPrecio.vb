@@ -22,6 +22,7 @@ Public Class Frm_ListaPrecio
 
     Dim ListasDePrecio As New DataSet
     Dim CodListaPrecio As String
+    Dim IdConsulta As Guid
 
 
     Private Sub Btn_Imprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Imprimir.Click
@@ -98,10 +99,14 @@ Public Class Frm_ListaPrecio
         CodListaPrecio = Cmb_List.SelectedValue
         If Not IsNothing(CodListaPrecio) Then
             ' Guid.NewGuid is the call's user state, different on every request.
-            Ws.GetListadoPreciosAsync(CodigoAlmacen, CodListaPrecio, Guid.NewGuid)
+            IdConsulta = Guid.NewGuid
+            Ws.GetListadoPreciosAsync(CodigoAlmacen, CodListaPrecio, IdConsulta)
             ' Paired with the RemoveHandler in CargarLisatadoPrecio, so the handler is attached
             ' only while a request is pending.
+            RemoveHandler Ws.GetListadoPreciosCompleted, AddressOf CargarLisatadoPrecio
             AddHandler Ws.GetListadoPreciosCompleted, AddressOf CargarLisatadoPrecio
+        Else
+            Try : CerrarSplashRobusto() : Catch : End Try
         End If
 
     End Sub
@@ -111,8 +116,11 @@ Public Class Frm_ListaPrecio
     ''' the thread that started the call, here the UI thread.
     ''' </summary>
     Private Sub CargarLisatadoPrecio(sender As Object, E As BELRINIA.Servicio.GetListadoPreciosCompletedEventArgs)
+        ' Replies to requests replaced by a later Consultar are skipped; the handler stays attached
+        ' for the latest one.
+        If Not IdConsulta.Equals(E.UserState) Then Exit Sub
         Try
-            ' E.Result raises the call's error if it failed. The empty Catch then leaves the
+            ' E.Result raises the call's error if it failed. The Catch then leaves the
             ' previous data bound.
             datos = E.Result
             Try : CerrarSplashRobusto() : Catch : End Try
@@ -122,7 +130,8 @@ Public Class Frm_ListaPrecio
             ' Buscar replaces the DataSource, so formatting is applied again after it.
             DarFormato()
         Catch ex As Exception
-
+            Try : CerrarSplashRobusto() : Catch : End Try
+            MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
         Txt_Filtro.Focus()
         ' Detached whether or not loading succeeded, so the next Consultar attaches it fresh.
@@ -341,8 +350,7 @@ Public Class Frm_ListaPrecio
                 CampoValor = Me.Txt_Filtro.Text
                 If CampoValor.Contains("*") Or CampoValor.Contains("%") Or CampoValor.Contains("[") Or CampoValor.Contains("]") Then
                     CampoValor = EscapeLikeValueWildcards(CampoValor)
-                End If
-                If CampoValor.Contains("'") Then
+                ElseIf CampoValor.Contains("'") Then
                     CampoValor = EscapeLikeValueWildcards(CampoValor)
                 End If
                 If Len(WhereStr) > 0 Then
