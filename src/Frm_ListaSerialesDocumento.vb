@@ -60,6 +60,7 @@ Public Class Frm_ListaSerialesDocumento
                 Filtro = String.Format("NroLineaDoc = {0}", Row.Cells("NroLinea").Value)
                 VistaSeriales.RowFilter = Filtro
                 Grd_Seriales.DataSource = VistaSeriales
+                DarFormatoSeriales()
                 Grd_Seriales.Update()
             Catch ex As Exception
             End Try
