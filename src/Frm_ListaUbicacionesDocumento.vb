@@ -24,8 +24,9 @@ Public Class Frm_ListaUbicacionesDocumento
 
             Dim dtt As New DataTable
             ' The filter reads "RequiereUbicacion = True". CopyToDataTable throws when no line
-            ' matches, and Load has no handler around it.
-            dtt = DatosDocumento.Tables("LINE").Select(String.Format("RequiereUbicacion = {0}", True)).CopyToDataTable()
+            ' matches, so an empty copy of the LINE schema is used then.
+            Dim filas As DataRow() = DatosDocumento.Tables("LINE").Select(String.Format("RequiereUbicacion = {0}", True))
+            If filas.Length > 0 Then dtt = filas.CopyToDataTable() Else dtt = DatosDocumento.Tables("LINE").Clone
             dtt.TableName = "LINE"
             Grd_Articulos.DataSource = dtt
             FormatearGrid(Grd_Articulos)
@@ -62,6 +63,7 @@ Public Class Frm_ListaUbicacionesDocumento
                 Filtro = String.Format("NroLineaDoc = {0}", row.Cells("NroLinea").Value)
                 view.RowFilter = Filtro
                 Grd_Ubicaciones.DataSource = view
+                DarFormatoUbicaciones()
                 Grd_Ubicaciones.Update()
             Catch ex As Exception
 
