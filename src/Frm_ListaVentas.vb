@@ -364,7 +364,11 @@ Public Class Frm_ListaVentas
             AddHandler Ws.ConsultarVentasGeneralesCompleted, AddressOf CargarListado
             'Fin CAAS-34
         Catch ex As Exception
-
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -372,13 +376,13 @@ Public Class Frm_ListaVentas
         Try
             ' Reading Result rethrows an error from the service call. The outer Catch then skips
             ' every grid and total update below.
-            dsListadoVentas = E.Result
             Try
                 ' The splash opened by Btn_Aceptar_Click is closed before binding. This way it
                 ' does not stay up while the totals are computed.
                 CerrarSplashRobusto()
             Catch
             End Try
+            dsListadoVentas = E.Result
             gridListadoVentas.DataSource = dsListadoVentas.Tables("ListadoVentas")
 
             PrepararGrillaPrincipal()
@@ -390,7 +394,9 @@ Public Class Frm_ListaVentas
             PosicionarCursorEnGrilla()
             AutoAjustarColumnas()
         Catch ex As Exception
-
+            If E.Error IsNot Nothing Then
+                MsgBox(E.Error.Message, MsgBoxStyle.Critical)
+            End If
         End Try
         'CAAS-34
         RemoveHandler Ws.ConsultarVentasGeneralesCompleted, AddressOf CargarListado
@@ -605,12 +611,12 @@ Public Class Frm_ListaVentas
 
     Private Sub ObtenerFacturaMasAlta()
         Try
-            ' Max on an empty table throws. The Catch then leaves the box with its previous text.
-            Dim MarginMax As Decimal = (From drFila In dsListadoVentas.Tables("ListadoVentas") Select drFila.Field(Of Decimal)("Total")).Max
+            ' An empty table gives 0, so the box does not keep the previous query's value.
+            Dim MarginMax As Decimal = (From drFila In dsListadoVentas.Tables("ListadoVentas") Select drFila.Field(Of Decimal)("Total")).DefaultIfEmpty(0D).Max
             If Moneda = "USD" Then
                 Me.Txt_MontoMasAlto.Text = MarginMax.ToString("C2", Globalization.CultureInfo.GetCultureInfo("en-US"))
             Else
-                Me.Txt_MontoMasAlto.Text = MarginMax.ToString("C2")
+                Me.Txt_MontoMasAlto.Text = MarginMax.ToString("C2", VenezuelaFormat)
             End If
             Me.Txt_MontoMasAlto.TextAlign = HorizontalAlignment.Right
         Catch ex As Exception
