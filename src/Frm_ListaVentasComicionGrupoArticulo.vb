@@ -132,8 +132,9 @@ Public Class Frm_ListaVentasComicionGrupoArticulo
         DateHasta.Value = Date.Today
         FechaDesde = New DateTime(1990, 1, 1)
         FechaHasta = New DateTime(1990, 1, 1)
-        ' Only str_Moneda is refreshed here. Moneda keeps its value from the last load or query.
+        ' Both currency fields are refreshed from the combo here.
         str_Moneda = Me.cmb_Moneda.Text
+        Moneda = Me.cmb_Moneda.Text
         cmb_vendedor.SelectedIndex = 0
 
         ' Consultar replaces Datos anyway. Clearing it first empties the old rows if the service
