@@ -308,6 +308,7 @@ Public Class Frm_ListaVentasComicionPorMarca
         FechaDesde = New Date(1990, 1, 1)
         FechaHasta = New Date(1990, 1, 1)
         str_Moneda = cmb_Moneda.Text
+        Moneda = cmb_Moneda.Text
         cmb_vendedor.SelectedIndex = 0
         Datos.Clear()
         Consultar()
