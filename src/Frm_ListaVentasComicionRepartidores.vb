@@ -10,9 +10,8 @@ Public Class Frm_ListaVentasComicionRepartidores
             MsgBox("No existe ninguna información para imprimir", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        ' The period is built from the pickers as they read at print time, which may differ from
-        ' the dates of the last query.
-        str_Periodo = "Desde " + DateDesde.Text + " Hasta " + DateHasta.Text
+        ' The period is built from the dates of the last query, so it matches the data printed.
+        str_Periodo = "Desde " + FechaDesde.ToShortDateString() + " Hasta " + FechaHasta.ToShortDateString()
 
         Show_Progress(msg_loading, 30)
 
