@@ -342,6 +342,7 @@ Public Class Frm_ListaVentasComicionVendedores
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
                 Me.Etiqueta.ForeColor = Color.White
+                Timer1.Stop()
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
@@ -350,6 +351,7 @@ Public Class Frm_ListaVentasComicionVendedores
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
                 Me.Etiqueta.ForeColor = Color.White
+                Timer1.Stop()
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
