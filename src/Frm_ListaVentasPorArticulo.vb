@@ -162,9 +162,6 @@ Public Class Frm_ListaVentasPorArticulo
     Private Sub Btn_Aceptar_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Aceptar.Click
 
         Dim CodCaja As String
-        If datos.Tables.Count > 0 Then
-            datos.Tables.Clear()
-        End If
         If Cbo_Caja.Text = "" Then
             MensajeLocal("Debe seleccionar una caja", 1)
             Exit Sub
@@ -217,6 +214,9 @@ Public Class Frm_ListaVentasPorArticulo
                 CodArticulo = Trim(Txt_CodArticulo.Text)
             End If
 
+            If datos.Tables.Count > 0 Then
+                datos.Tables.Clear()
+            End If
             datos = Ws.GetListadoVentasPorArticulo(CodCaja, fechadesde, fechahasta, Moneda, CodArticulo, CodGrupoArt, CodCategoria)
             Data_Auditoria.DataSource = datos.Tables(0)
             DarFormato()
