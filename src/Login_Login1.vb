@@ -149,7 +149,7 @@ Public Class Login_Login1
 
 
         Try
-            If My.Computer.FileSystem.FileExists("config_file.xml") = False Then
+            If My.Computer.FileSystem.FileExists(config_file) = False Then
                 Call Create_config_file()
             End If
 
