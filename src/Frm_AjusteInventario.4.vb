@@ -290,6 +290,7 @@ Partial Public Class Frm_AjusteInventario
             .Txt_Filtro.Focus()
             .ShowDialog()
         End With
+        Frm_B.Dispose()
     End Sub
     ''' <summary>
     ''' Clearing first keeps fields of the previously shown document from leaking into this one. If
@@ -456,6 +457,7 @@ Partial Public Class Frm_AjusteInventario
             .Lbl_Buscar.Text = "Código/Nombre"
             .ShowDialog()
         End With
+        Frm_B.Dispose()
         ' The shared search result is copied before Reset, so later searches do not see this
         ' selection.
         If Ds_GBusqueda.Tables.Count > 0 AndAlso Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
