@@ -290,7 +290,7 @@ Public Class Frm_AjusteLotesNegativo
             If Grd_Lotes.Rows.Count > 0 Then
                 Dim dr As DataGridViewRow, Fila As DataRow
                 Try
-                    dr = Grd_Lotes.CurrentRow
+                    dr = If(Grd_Lotes.CurrentRow, Grd_Lotes.Rows(0))
                 Catch ex As Exception
                     dr = Grd_Lotes.Rows(0)
                 End Try
