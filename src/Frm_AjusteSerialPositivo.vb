@@ -398,7 +398,7 @@ Public Class Frm_AjusteSerialPositivo
                 Dim LineaSeleccionada As DataGridViewRow
 
                 Try
-                    LineaSeleccionada = Grd_Seriales.CurrentRow
+                    LineaSeleccionada = If(Grd_Seriales.CurrentRow, Grd_Seriales.Rows(0))
                 Catch ex As Exception
                     LineaSeleccionada = Grd_Seriales.Rows(0)
                 End Try
