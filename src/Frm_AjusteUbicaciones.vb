@@ -327,7 +327,7 @@ Public Class Frm_AjusteUbicaciones
 
                 Try
 
-                    RowCurrent = Grd_Ubicacion.CurrentRow
+                    RowCurrent = If(Grd_Ubicacion.CurrentRow, Grd_Ubicacion.Rows(0))
 
                 Catch ex As Exception
 
