@@ -155,6 +155,42 @@ Public Class InventarioComprasJobsTests
         Assert.Equal(Antes + 5, CDec(Linea("StockFinal")))
     End Sub
 
+    ' An exit adjustment imported from a stock-target file: a target of 0 takes the article's whole stock out.
+    <Fact>
+    Public Sub AjusteImportadoConStockFinalCeroSacaTodaLaExistencia()
+        Using f As New Frm_AjusteInventario
+            f.Show()
+            f.Cbo_TipoDoc.SelectedValue = "SPI"
+            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+            Llamar(f, "AsignarAlmacen")
+            Dim Antes = CDec(Globales.Ws.GetArticuloExistenciaPorAlmacen("A003", "01").Tables(0).Rows(0)("Existencia"))
+            Dim Archivo As New DataTable
+            Archivo.Columns.Add("CodArticulo")
+            Archivo.Columns.Add("StockFinal")
+            Archivo.Rows.Add("A003", "0")
+            Llamar(f, "ProcesarCargaMasivaAjuste", Archivo)
+            Dim Linea = f.DatosAjuste.Tables("LINE").Rows.Cast(Of DataRow)().Single()
+            Assert.Equal("A003", Linea("CodArticulo"))
+            Assert.Equal(Antes, CDec(Linea("Cantidad")))
+            Assert.Equal(0D, CDec(Linea("StockFinal")))
+        End Using
+    End Sub
+
+    ' A quantity typed as text is refused with the form's message instead of stopping the add.
+    <Fact>
+    Public Sub AjusteRechazaCantidadNoNumerica()
+        Using f As New Frm_AjusteInventario
+            f.Show()
+            f.Cbo_TipoDoc.SelectedValue = "EMI"
+            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+            Llamar(f, "AsignarAlmacen")
+            f.BuscarArticulo("A001", "01")
+            f.Txt_Cantidad.Text = "cinco"
+            Assert.Equal("1", f.ValidarArticuloAgregar())
+            Assert.Equal("La cantidad a ingresar debe ser mayor a cero", f.Etiqueta.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub OrdenDeCompraGuardaProveedorYTotal()
         Dim Num As String
