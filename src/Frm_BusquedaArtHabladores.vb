@@ -633,6 +633,7 @@ Public Class Frm_BusquedaArtHabladores
                 End If
 
                 Grd_Busqueda.Update()
+                DarFormato()
             End If
 
 
