@@ -747,8 +747,8 @@ Public Class Frm_CambioDePrecio
                 Row.Cells("Modified").Value = True
                 Row.Cells("Checked").Value = False
             Next
-            CerrarSplashRobusto()
         End If
+        CerrarSplashRobusto()
     End Sub
     Private Sub CambiarPrecioPorMargenGanancia()
         Show_Progress(msg_loading, 30)
@@ -794,8 +794,8 @@ Public Class Frm_CambioDePrecio
                 Row.Cells("Modified").Value = True
                 Row.Cells("Checked").Value = False
             Next
-            CerrarSplashRobusto()
         End If
+        CerrarSplashRobusto()
     End Sub
     Private Sub AceptarCambios()
         Show_Progress(msg_loading, 30)
