@@ -75,6 +75,20 @@ Public Class CajasOfertasErpJobsTests
         End Using
     End Sub
 
+    ' Opening an operating box (Frm_CajaO_A): a transfer typed beside an opening of 500 counts once in the
+    ' transferred total and the balance, though Sumar runs on each leave of the amount field and on saving.
+    <Fact>
+    Public Sub AperturaDeCajaOperativaCuentaLaTransferenciaUnaVez()
+        Using f As New Frm_CajaO_A
+            f.Show()
+            f.Txt_montoapertura.Text = "500" : f.txt_transferencia.Text = "50"
+            f.Sumar()
+            f.Sumar()
+            Assert.Equal(50D, CDec(f.txt_transferido.Text))
+            Assert.Equal(550D, CDec(f.Txt_saldototal.Text))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CambioDePrecioConfirmadoSaleDeLosPendientes()
         Dim Antes = Globales.Ws.GetNotificacionCambiosDePreciosPorConfirmar()
