@@ -382,6 +382,18 @@ Public Class InventarioComprasJobsTests
         End Try
     End Sub
 
+    ' The shelf-talker article search (Frm_ImprimeHablador's): ticking and unticking "Seleccionar por Lote"
+    ' before any Consultar leaves the search open with its grid still empty.
+    <Fact>
+    Public Sub BusquedaDeHabladoresSeleccionPorLoteAntesDeConsultar()
+        Using f As New Frm_BusquedaArtHabladores
+            f.Show()
+            f.Chk_SeleccionLote.Checked = True
+            f.Chk_SeleccionLote.Checked = False
+            Assert.Equal(0, f.Grd_Busqueda.Columns.Count)
+        End Using
+    End Sub
+
     ' The adjustment with SAP B1: its lines save under the header the save sends as plain arguments, and the
     ' saved adjustment reloads as an entry with both lines.
     <Fact>
