@@ -288,6 +288,19 @@ Public Class InventarioComprasJobsTests
         Assert.Equal(12D, CDec(Entrada.Tables("LINE").Rows(0)("Cantidad")))
     End Sub
 
+    ' A goods receipt refuses, with a message, a line whose quantity box holds text that is not a number.
+    <Fact>
+    Public Sub EntradaDeMercanciaRechazaUnaCantidadNoNumerica()
+        Using f As New Frm_EntradaDeMercancia
+            f.Show()
+            Asignar(f, "P001", "01")
+            Llamar(f, "BuscarArtCodBarra", "A001")
+            f.Txt_Cantidad.Text = "diez"
+            Assert.Equal("1", f.ValidarArticuloAgregar())
+            Assert.Equal(0, f.ds_Entrada.Tables("LINE").Rows.Count)
+        End Using
+    End Sub
+
     ' A supplier invoice withholds the supplier's IVA percentage (75% of 16% on 10 x 1.20 = 1.44).
     <Fact>
     Public Sub FacturaDeProveedorCalculaIVAYRetencion()
@@ -337,6 +350,20 @@ Public Class InventarioComprasJobsTests
         Dim Comprobante = Globales.Ws.GetComprobanteRetencionIVA(Num)
         Assert.Equal("P001", Comprobante.Tables("HDR").Rows(0)("Id_Proveedor"))
         Assert.Equal(120D, CDec(Comprobante.Tables("LINE").Rows(0)("MontoRentecion")))
+    End Sub
+
+    ' Searching a voucher number that does not exist while a new voucher is built keeps its lines.
+    <Fact>
+    Public Sub ComprobanteIVABuscadoInexistenteConservaLasLineas()
+        Dim Num As String
+        Using f As New Frm_ComprobantesIVA
+            f.Show()
+            Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+            f.Grd_Documentos.Rows(0).Cells("Checked").Value = True
+            f.AsignarInfoComprobante("NO-EXISTE")
+            Num = CStr(Llamar(f, "Guardar"))
+        End Using
+        Assert.NotEqual(0, Globales.Ws.GetComprobanteRetencionIVA(Num).Tables("LINE").Rows.Count)
     End Sub
 
     <Fact>
