@@ -42,8 +42,8 @@ Partial Public Class Frm_EntradaDeMercancia
             Row.Item("UndMedPedido") = ""
             ' Serialized or IMEI items are always counted in pieces with factor 1. Other items use
             ' the purchase unit and its factor.
-            Row.Item("UndMed") = If(UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial")) = "SI" Or ds_Articulo.Tables(0).Rows(0).Item("HasImei"), "PZA", ds_Articulo.Tables(0).Rows(0).Item("UMCompra"))
-            Row.Item("FactorUM") = If(UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial")) = "SI" Or ds_Articulo.Tables(0).Rows(0).Item("HasImei"), 1, ds_Articulo.Tables(0).Rows(0).Item("FactorUMCompra"))
+            Row.Item("UndMed") = If(UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial").ToString()) = "SI" Or True.Equals(ds_Articulo.Tables(0).Rows(0).Item("HasImei")), "PZA", ds_Articulo.Tables(0).Rows(0).Item("UMCompra"))
+            Row.Item("FactorUM") = If(UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial").ToString()) = "SI" Or True.Equals(ds_Articulo.Tables(0).Rows(0).Item("HasImei")), 1, ds_Articulo.Tables(0).Rows(0).Item("FactorUMCompra"))
             ' For example, quantity 2 with FactorUM 12 gives 24 in the purchase unit, and Costo_UM
             ' is the cost divided by 12.
             Row.Item("CantidadXUndMed") = CType(Txt_Cantidad.Text, Decimal) * Row.Item("FactorUM")
@@ -52,9 +52,9 @@ Partial Public Class Frm_EntradaDeMercancia
             Row.Item("ArtLote") = ds_Articulo.Tables(0).Rows(0).Item("Perecedero")
             Row.Item("FechaExpiracion") = New DateTime(2999, 1, 30)
             Row.Item("Lote") = "N/A"
-            Row.Item("Serializado") = If(UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial")) = "SI", True, False)
-            Row.Item("IMEI") = ds_Articulo.Tables(0).Rows(0).Item("HasImei")
-            Row.Item("CantSeriales") = If(UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial")) = "SI" Or ds_Articulo.Tables(0).Rows(0).Item("HasImei"), CType(Txt_Cantidad.Text, Decimal), 0)
+            Row.Item("Serializado") = If(UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial").ToString()) = "SI", True, False)
+            Row.Item("IMEI") = True.Equals(ds_Articulo.Tables(0).Rows(0).Item("HasImei"))
+            Row.Item("CantSeriales") = If(UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial").ToString()) = "SI" Or True.Equals(ds_Articulo.Tables(0).Rows(0).Item("HasImei")), CType(Txt_Cantidad.Text, Decimal), 0)
             Row.Item("CodAlmacen") = Txt_CodAlmacen.Text
             Row.Item("NomAlmacen") = Lbl_Almacen.Text
             Row.Item("RequiereUbicacion") = Almacen.UbicacionesActivas
@@ -153,7 +153,7 @@ Partial Public Class Frm_EntradaDeMercancia
             Row_UBIC.Item("Cantidad") = CType(Txt_Cantidad.Text, Decimal)
             ' The factor follows the same rule as FactorUM in AgregarArticulo, so the location
             ' quantity matches the line.
-            Row_UBIC.Item("CantidadXUndMed") = CType(Txt_Cantidad.Text, Decimal) * If(UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial")) = "SI" Or ds_Articulo.Tables(0).Rows(0).Item("HasImei"), 1, ds_Articulo.Tables(0).Rows(0).Item("FactorUMCompra"))
+            Row_UBIC.Item("CantidadXUndMed") = CType(Txt_Cantidad.Text, Decimal) * If(UCase(ds_Articulo.Tables(0).Rows(0).Item("Serial").ToString()) = "SI" Or True.Equals(ds_Articulo.Tables(0).Rows(0).Item("HasImei")), 1, ds_Articulo.Tables(0).Rows(0).Item("FactorUMCompra"))
             ds_Entrada.Tables("UBICACIONES").Rows.Add(Row_UBIC)
             ds_Entrada.GetChanges()
 
