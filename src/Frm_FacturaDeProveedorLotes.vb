@@ -88,9 +88,9 @@ Public Class Frm_FacturaDeProveedorLotes
                     End If
                 Next
                 RowLine.Item("Lote") = Lote
-                ' Parses the total back from the text FormatNumber wrote, under the same current
-                ' culture.
-                RowLine.Item("Cantidad") = CDec(Txt_CantidadTotal.Text)
+                ' The sum of the lot quantities, without the display rounding of
+                ' NumDecimalesCantidad.
+                RowLine.Item("Cantidad") = DatosLotes.AsEnumerable().Sum(Function(b) b.Field(Of Decimal)("Cantidad"))
                 ' Uses the LINE row's own FactorUM, not this form's field. For example, 12 with
                 ' factor 6 gives 72.
                 RowLine.Item("CantidadXUndMed") = RowLine.Item("Cantidad") * CDec(RowLine.Item("FactorUM"))
