@@ -263,7 +263,7 @@ Public Class Frm_EntradaSerial
                         ' A preliminary receipt with this same document number does not block, so
                         ' serials already saved for this document can be entered again. Only the
                         ' first returned row is compared.
-                        If DataSet2.Tables(0).Rows(0)("NumDoc") <> Frm_EntradaDeMercancia.Txt_NumDocumento.Text Then
+                        If Trim(DataSet2.Tables(0).Rows(0)("NumDoc")) <> Trim(Frm_EntradaDeMercancia.Txt_NumDocumento.Text) Then
                             MensajeLocal("El serial ya está ingresado en la entrada de mercancía preliminar: " & DataSet2.Tables(0).Rows(0)("NumDoc"), 1)
                             Exit Sub
                         End If
