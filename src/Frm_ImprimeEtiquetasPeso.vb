@@ -752,11 +752,11 @@ Public Class Frm_ImprimeEtiquetasPeso
     Private Sub Btn_Del_Click(sender As Object, e As EventArgs) Handles Btn_Del.Click
         Try
             If Data_Auditoria.Rows.Count = 0 Then Exit Sub
-            ' The grid row index is used as the Tabla1 index. That holds only while the grid shows
-            ' rows in table order.
+            ' The grid row is mapped to its Tabla1 row through the bound DataRowView, so the
+            ' order shown in the grid does not matter.
             Dim Fila As Integer = Data_Auditoria.CurrentCell.RowIndex
             ' Delete on a row added in this session removes it from Tabla1 at once.
-            Tabla1.Rows(Fila).Delete()
+            CType(Data_Auditoria.Rows(Fila).DataBoundItem, DataRowView).Row.Delete()
             Data_Auditoria.Refresh()
         Catch
         End Try
