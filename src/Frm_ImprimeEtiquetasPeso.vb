@@ -588,6 +588,8 @@ Public Class Frm_ImprimeEtiquetasPeso
         Else
             MensajeLocal("El código de articulo ingresado no existe", 1)
             _CodigoArticulo = ""
+            Txt_descripcion.Text = ""
+            Txt_CodBarra.Text = ""
             Txt_CodArticulo.Text = ""
             Txt_CodArticulo.Focus()
         End If
