@@ -167,6 +167,8 @@ Public Class Frm_ImprimeHablador
             ' A failed lookup clears the code so a stale article cannot be added.
             MensajeLocal("El código de articulo ingresado no existe", 1)
             _CodigoArticulo = ""
+            Txt_descripcion.Text = ""
+            Txt_CodBarra.Text = ""
             Txt_CodArticulo.Text = ""
             Txt_CodArticulo.Focus()
             Exit Sub
