@@ -319,6 +319,24 @@ Public Class InventarioComprasJobsTests
         Assert.Equal(6D, CDec(Lote("Cantidad")))
     End Sub
 
+    ' A supplier invoice loaded from a CSV with a perishable article (A006) whose expiry date is left blank: the
+    ' line and its lot keep the default expiry date (30/01/2999), not the minimum date.
+    <Fact>
+    Public Sub FacturaDeProveedorCargaCSVSinVencimientoUsaLaFechaPorDefecto()
+        Using f As New Frm_FacturaDeProveedor
+            PrepararFactura(f, "5511")
+            Dim Csv As New DataTable
+            For Each Columna In {"CodArticulo", "Cantidad", "Lote", "FechaVencimiento"}
+                Csv.Columns.Add(Columna)
+            Next
+            Csv.Rows.Add("A006", "4", "L-0811", "")
+            Llamar(f, "ProcesarCargaMasivaFactura", Csv)
+            Dim Datos = CType(f.GetType().GetField("DatosFactProveedor", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f), DataSet)
+            Assert.Equal(New Date(2999, 1, 30), CDate(Datos.Tables("LINE").Rows(0)("FechaExpiracion")))
+            Assert.Equal(New Date(2999, 1, 30), CDate(Datos.Tables("LOTES").Rows(0)("FechaExpiracion")))
+        End Using
+    End Sub
+
     ' Under the settings' culture (the rates are shown as the login sets it), a cash payment of one owed
     ' document saves the payment line and the document it settles.
     <Fact>
