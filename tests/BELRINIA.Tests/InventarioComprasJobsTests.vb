@@ -439,6 +439,25 @@ Public Class InventarioComprasJobsTests
         End Using
     End Sub
 
+    ' Two articles queued for labels, the list sorted by its description: removing the row shown first (ARROZ,
+    ' A002) removes that article and leaves HARINA (A001).
+    <Fact>
+    Public Sub EtiquetaQuitadaDeLaListaOrdenadaEsLaSeleccionada()
+        Using f As New Frm_ImprimeEtiquetas
+            f.Show()
+            For Each Articulo In {"A001", "A002"}
+                Llamar(f, "BuscarProducto", Articulo)
+                f.Txt_cantidad.Text = "1"
+                f.Agregar()
+            Next
+            f.Data_Auditoria.Sort(f.Data_Auditoria.Columns("Nombre"), System.ComponentModel.ListSortDirection.Ascending)
+            Assert.Equal("A002", f.Data_Auditoria.Rows(0).Cells("Articulo").Value)
+            f.Data_Auditoria.CurrentCell = f.Data_Auditoria.Rows(0).Cells("Nombre")
+            f.Btn_Del.PerformClick()
+            Assert.Equal({"A001"}, f.Data_Auditoria.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Articulo").Value)).ToArray())
+        End Using
+    End Sub
+
     ' The adjustment with SAP B1: its lines save under the header the save sends as plain arguments, and the
     ' saved adjustment reloads as an entry with both lines.
     <Fact>
