@@ -319,6 +319,21 @@ Public Class InventarioComprasJobsTests
         Assert.Equal(6D, CDec(Lote("Cantidad")))
     End Sub
 
+    ' On a supplier invoice, a search that found nothing (as the article search leaves it) while the code box still
+    ' shows the previous article: Agregar adds no line and asks for an article.
+    <Fact>
+    Public Sub FacturaDeProveedorAgregarTrasBusquedaVaciaPideArticulo()
+        Using f As New Frm_FacturaDeProveedor
+            PrepararFactura(f, "5512")
+            Llamar(f, "BuscarArtCodBarra", "A002")
+            f.Txt_Cantidad.Text = "3"
+            Fijar(f, "ds_Articulo", Globales.Ws.GetArticuloAByCodBusqueda("0x0x0"))
+            f.Btn_Agregar.PerformClick()
+            Assert.Equal("Debe ingresar un artículo", f.Etiqueta.Text)
+            Assert.Equal(0, f.Grd_Articulos.Rows.Count)
+        End Using
+    End Sub
+
     ' A supplier invoice loaded from a CSV with a perishable article (A006) whose expiry date is left blank: the
     ' line and its lot keep the default expiry date (30/01/2999), not the minimum date.
     <Fact>
