@@ -107,8 +107,6 @@ Public Class Frm_LibroDeInventarioCalendario
 
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
 
-        If datos.Tables.Count > 0 Then datos.Tables.Clear()
-
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
 
@@ -122,6 +120,8 @@ Public Class Frm_LibroDeInventarioCalendario
             MensajeLocal("Debe seleccionar un almacen", 1)
             Exit Sub
         End If
+
+        If datos.Tables.Count > 0 Then datos.Tables.Clear()
 
         Show_Progress("Cargando libro de inventario", 30)
 
