@@ -325,7 +325,7 @@ Public Class Frm_ListaVentas
         ' Equal dates are accepted, giving a one-day range. The strings below keep only
         ' yyyy-MM-dd, so any time part of the pickers is dropped.
         If DateDesde.Value > DateHasta.Value Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 16)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
             Return False
         Else
             sFechaDesde = DateDesde.Value.ToString("yyyy-MM-dd")
