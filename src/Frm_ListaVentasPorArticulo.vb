@@ -172,7 +172,7 @@ Public Class Frm_ListaVentasPorArticulo
             fechadesde = fecha1
             fechahasta = fecha2
             If fecha1 > fecha2 Then
-                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 16)
+                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
                 Exit Sub
             End If
 
