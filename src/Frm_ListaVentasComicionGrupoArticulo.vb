@@ -22,7 +22,7 @@ Public Class Frm_ListaVentasComicionGrupoArticulo
             Exit Sub
         End If
 
-        str_Periodo = "Desde " + DateDesde.Text + " Hasta " + DateHasta.Text
+        str_Periodo = "Desde " + FechaDesde.ToShortDateString() + " Hasta " + FechaHasta.ToShortDateString()
         Call Show_Progress(msg_loading, 30)
         Data_Reporte = Nothing
         ' Reporte and Data_Reporte must be set before ReportsLaunch is shown.
