@@ -320,7 +320,7 @@ Public Class Frm_ListaVentasComicionPorMarca
     Private Sub Btn_Imprimir_Click(sender As Object, e As EventArgs) Handles Btn_Imprimir.Click
         If Data_Auditoria.Rows.Count Then
 
-            str_Periodo = "Desde " & DateDesde.Text & " Hasta " & DateHasta.Text
+            str_Periodo = "Desde " & FechaDesde.ToShortDateString() & " Hasta " & FechaHasta.ToShortDateString()
             Show_Progress(msg_loading, 30)
             Data_Reporte = Nothing
             Reporte = "Reporte_Comisiones_Por_Marca"
