@@ -13,9 +13,8 @@ Public Class Frm_ListaVentasComicionVendedores
     Private Sub Btn_Imprimir_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Imprimir.Click
         ' Nothing is printed when the grid has no rows.
         If Me.Data_Auditoria.Rows.Count = 0 Then MsgBox("No existe ninguna información para imprimir", vbCritical) : Exit Sub
-        ' The period text comes from the pickers as they read now, which may differ from the range
-        ' last queried.
-        str_Periodo = "Desde " + Me.DateDesde.Text + " Hasta " + Me.DateHasta.Text
+        ' The period is built from the dates of the last query, so it matches the data printed.
+        str_Periodo = "Desde " + FechaDesde.ToShortDateString() + " Hasta " + FechaHasta.ToShortDateString()
         'Mostramos splash 
         Call Show_Progress(msg_loading, 30)
 
