@@ -405,6 +405,7 @@ Public Class Frm_ListaVentasComicionGrupoArticulo
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
+                Timer1.Stop()
                 Timer1.Enabled = True
                 ' Errors stay visible for 10 seconds and successes for 5. Timer1_Tick hides the
                 ' strip and stops the timer, so each message fires only once.
@@ -415,6 +416,7 @@ Public Class Frm_ListaVentasComicionGrupoArticulo
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
+                Timer1.Stop()
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
