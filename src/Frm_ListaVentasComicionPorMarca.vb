@@ -284,6 +284,7 @@ Public Class Frm_ListaVentasComicionPorMarca
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
+                Timer1.Stop()
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
@@ -292,6 +293,7 @@ Public Class Frm_ListaVentasComicionPorMarca
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
+                Timer1.Stop()
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
