@@ -330,6 +330,7 @@ Public Class Frm_ListaVentasComicionRepartidores
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
+                Timer1.Stop()
                 Timer1.Enabled = True
                 ' Errors stay visible for 10 seconds and informative messages for 5. The Tick
                 ' handler hides the bar and stops the timer, so each message shows once.
@@ -340,6 +341,7 @@ Public Class Frm_ListaVentasComicionRepartidores
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
+                Timer1.Stop()
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
