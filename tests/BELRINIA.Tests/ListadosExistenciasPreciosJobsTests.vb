@@ -65,6 +65,17 @@ Public Class ListadosExistenciasPreciosJobsTests
         End Using
     End Sub
 
+    ' A start date after the end date is refused with the red message in the status bar.
+    <Fact>
+    Public Sub InsuficienciasConDesdeMayorQueHastaMuestranElAviso()
+        Using f As New Frm_Insuficiencia
+            f.Show()
+            f.DateHasta.Value = Date.Today.AddDays(-1)
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal("La fecha inicial no puede ser mayor a la fecha final", f.Etiqueta.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub StockNegativoSeReduceAlGrupoElegido()
         Using f As New frm_ListadoArticulosStockNegativo
