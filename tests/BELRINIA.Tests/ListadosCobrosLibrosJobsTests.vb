@@ -44,6 +44,35 @@ Public Class ListadosCobrosLibrosJobsTests
         End Using
     End Sub
 
+    ' The discounted-invoice listing shows the discount percentage column it formats.
+    <Fact>
+    Public Sub FacturasConDescuentoMuestranElPorcentaje()
+        Using f As New Frm_ListaFactDescuento
+            f.Show()
+            f.Btn_Aceptar.PerformClick()
+            Assert.True(f.GrdDescuento.Columns("PorcentajeDescuento").Visible)
+        End Using
+    End Sub
+
+    ' Under free-format billing (format "2") the sales book prints with the free-format report.
+    <Fact>
+    Public Sub LibroDeVentasEnFormaLibreSeImprimeConSuReporte()
+        Dim Antes = Globales.ConfigPOS.FormatoFacturacion
+        Globales.ConfigPOS.FormatoFacturacion = "2"
+        Try
+            Using f As New Frm_LibroVentas
+                f.Show()
+                f.DateDesde.Value = Date.Today.AddDays(-1)
+                f.Btn_Aceptar.PerformClick()
+                f.Btn_Imprimir.PerformClick()
+                Application.OpenForms.OfType(Of ReportsLaunch)().Single().Close()
+                Assert.Equal("Libro ventas FormaLibre", Globales.Reporte)
+            End Using
+        Finally
+            Globales.ConfigPOS.FormatoFacturacion = Antes
+        End Try
+    End Sub
+
     ' Yesterday and today: the four sales with their register's fiscal printer.
     <Fact>
     Public Sub LibroDeVentasSonLasVentasDelRango()
