@@ -103,7 +103,7 @@ Partial Public Class Frm_ArqueoCaja
                 Label2.Text = "Negativo"
                 Label2.ForeColor = Color.Red
             Else
-                Txt_cierre.Text = FormatNumber(CDec(Txt_TotalArqueoTeorico.Text) - CDec(Txt_TotalArqueo2.Text), 2)
+                Txt_cierre.Text = FormatNumber(CDec(Txt_TotalArqueoTeorico.Text) + CDec(Txt_TotalArqueo2.Text), 2)
                 Label2.Text = "Positivo"
                 Label2.ForeColor = Color.Green
             End If
