@@ -47,15 +47,15 @@ Partial Public Class Frm_ArqueoCaja_X
             Dim VueltoTotal As Decimal = 0
 
             ' When enabled, change given back through mobile payment, merchant and transfers is
-            ' added to both the expected total and column 1, so it creates no difference on its
+            ' subtracted from both the expected total and column 1, so it creates no difference on its
             ' own.
             If Globales.ConfigPOS.RestarVueltosArqueo Then
                 VueltoTotal = CDec(Txt_VueltoPagoMovil.Text) + CDec(Txt_VueltoMerchant.Text) + CDec(Txt_VueltoTransferencia.Text) + CDec(Txt_VueltoTransferenciaOM.Text)
 
-                ' E.g. a subtotal of 1,000, an opening of 100 and change of 20 give 920.
-                Txt_TotalArqueoTeorico.Text = FormatNumber(CDec(Txt_SubTotalArqueoT.Text) - CDec(Txt_MontoApertura.Text) + VueltoTotal, 2)
+                ' E.g. a subtotal of 1,000, an opening of 100 and change of 20 give 880.
+                Txt_TotalArqueoTeorico.Text = FormatNumber(CDec(Txt_SubTotalArqueoT.Text) - CDec(Txt_MontoApertura.Text) - VueltoTotal, 2)
 
-                Txt_TotalArqueo1.Text = FormatNumber(CDec(Txt_SubTotalArqueo1.Text) - CDec(Txt_MontoApertura.Text) + VueltoTotal, 2)
+                Txt_TotalArqueo1.Text = FormatNumber(CDec(Txt_SubTotalArqueo1.Text) - CDec(Txt_MontoApertura.Text) - VueltoTotal, 2)
             Else
                 Txt_TotalArqueoTeorico.Text = FormatNumber(CDec(Txt_SubTotalArqueoT.Text) - CDec(Txt_MontoApertura.Text), 2)
                 Txt_TotalArqueo1.Text = FormatNumber(CDec(Txt_SubTotalArqueo1.Text) - CDec(Txt_MontoApertura.Text), 2)
