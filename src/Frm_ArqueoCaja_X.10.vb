@@ -6,7 +6,7 @@ Partial Public Class Frm_ArqueoCaja_X
     Inherits System.Windows.Forms.Form
 
     Private Sub SumaArqueo()
-        ' An empty text box, a failed conversion or an absent row ends the method with no message.
+        ' An empty text box, a failed conversion or an absent row ends the method with its message.
         ' Fields already written keep their new values.
         Try
             ' This is the CIERRE row index, in the order Bs, USD, EUR, COP. Unknown text falls
@@ -160,7 +160,7 @@ Partial Public Class Frm_ArqueoCaja_X
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
