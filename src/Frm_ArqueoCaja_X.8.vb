@@ -201,7 +201,7 @@ Partial Public Class Frm_ArqueoCaja_X
                     Txt_Efectivo2.Text = FormatNumber(Txt_Efectivo1.Text - Txt_Efectivo.Text, 2, , , )
                     Txt_Dolares2.Text = FormatNumber(Txt_Dolares1.Text - Txt_Dolares.Text, 2, , , )
                     Txt_Euros2.Text = FormatNumber(Txt_Euros1.Text - Txt_Euros.Text, 2, , , )
-                    Txt_Pesos2.Text = Txt_Pesos1.Text - Txt_Pesos.Text
+                    Txt_Pesos2.Text = FormatNumber(Txt_Pesos1.Text - Txt_Pesos.Text, 2, , , )
                 End If
                 ' The same total is copied into all three refund boxes.
                 If DataMontos.Tables("Reintegros").Rows.Count > 0 Then
