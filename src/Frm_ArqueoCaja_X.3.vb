@@ -126,9 +126,11 @@ Partial Public Class Frm_ArqueoCaja_X
                             Frm_Autorizacion.ShowDialog()
                             Frm_Autorizacion.TopMost = True
                         Else
-                            Frm_Autorizacion.BringToFront()
+                            Frm_Autorizacion.Hide()
                             Frm_Autorizacion.Caso = "CERRAR_EN_NEGATIVO"
                             Frm_Autorizacion.lbl_Permiso.Text = "CERRAR CAJA EN NEGATIVO"
+                            Globales.Autorizado = False
+                            Frm_Autorizacion.ShowDialog()
                             Frm_Autorizacion.TopMost = True
                         End If
                         If Not Globales.Autorizado Then Exit Sub
@@ -258,7 +260,9 @@ label01:
                 Else
                     Frm_Autorizacion.Caso = "CORTE Z"
                     Frm_Autorizacion.lbl_Permiso.Text = "EJECUTAR CORTE Z"
-                    Frm_Autorizacion.BringToFront()
+                    Frm_Autorizacion.Hide()
+                    Autorizado = False
+                    Frm_Autorizacion.ShowDialog()
                     Frm_Autorizacion.TopMost = True
                 End If
                 If Not Autorizado Then
