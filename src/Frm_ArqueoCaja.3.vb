@@ -109,6 +109,7 @@ Partial Class Frm_ArqueoCaja
             info.Arguments = ""
             process.StartInfo = info
             process.Start()
+            process.Dispose()
         Catch
         End Try
     End Sub
