@@ -2,7 +2,7 @@ Partial Public Class Frm_ArqueoCaja
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Lookup failures are swallowed, so the label keeps its previous text.
+    ''' A lookup failure is shown, and the label keeps its previous text.
     ''' </summary>
     Sub Correlativo()
         Try
@@ -13,7 +13,8 @@ Partial Public Class Frm_ArqueoCaja
                 ' No counter row yet, so the first closing number is shown.
                 Lbl_NumCierre.Text = "00000001"
             End If
-        Catch
+        Catch ex As Exception
+            FrmMensaje_SoloAceptar.Show(ex.Message, Globales.msg_app_error)
         End Try
     End Sub
 
