@@ -51,4 +51,24 @@ Public Class ArqueoTests
         Assert.Equal(FormatNumber(30D, 2), Total)
     End Sub
 
+    ' With "restar vueltos" on, the Z count's expected total is its subtotal less the opening float and less the change
+    ' given (opening 2 gave 2.00 by pago móvil and 3.00 by OM transfer), not plus it.
+    <Fact>
+    Public Sub ArqueoZRestaLosVueltosDelTotalTeorico()
+        Globales.ConfigPOS.CargarParametrizacion()
+        Dim Antes = Globales.ConfigPOS.RestarVueltosArqueo
+        Globales.ConfigPOS.RestarVueltosArqueo = True
+        Try
+            Using Arqueo As New Frm_ArqueoCaja With {.CodApertura = "2", .CodCaja = "01", .CodigoVendedorPOS = "1", .NroTurno = 1}
+                Arqueo.Show()
+                Dim Monto = Function(Nombre As String) CDec(Arqueo.Controls.Find(Nombre, True)(0).Text)
+                Dim Vueltos = Monto("Txt_VueltoPagoMovil") + Monto("Txt_VueltoMerchant") + Monto("Txt_VueltoTransferencia") + Monto("Txt_VueltoTransferenciaOM")
+                Assert.NotEqual(0D, Vueltos)
+                Assert.Equal(FormatNumber(Monto("Txt_SubTotalArqueoT") - Monto("Txt_MontoApertura") - Vueltos, 2), Arqueo.Controls.Find("Txt_TotalArqueoTeorico", True)(0).Text)
+            End Using
+        Finally
+            Globales.ConfigPOS.RestarVueltosArqueo = Antes
+        End Try
+    End Sub
+
 End Class
