@@ -37,4 +37,17 @@ Public Class ArqueoXJobsTests
         End Using
     End Sub
 
+    ' Choosing EUR as the display currency shows the printer (X) closing total in euros: the shift's 58.40 Bs cash sale
+    ' over the euro rate, not over the dollar rate.
+    <Fact>
+    Public Sub ArqueoXEnEurosMuestraElTotalDeImpresoraEnEuros()
+        Using Arqueo As New Frm_ArqueoCaja_X With {.CodApertura = "3", .CodCaja = "02", .CodigoVendedorPOS = "1", .NroTurno = 1}
+            Arqueo.Show()
+            Dim Moneda = DirectCast(Arqueo.Controls.Find("cmb_Moneda", True)(0), ComboBox)
+            Moneda.SelectedIndex = 2
+            GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Moneda, {EventArgs.Empty})
+            Assert.Equal(FormatNumber(58.4D / Globales.ConfigPOS.TasaCambio.TasaEuro, 2), Arqueo.Controls.Find("Txt_TotalCierreX_Fisico", True)(0).Text)
+        End Using
+    End Sub
+
 End Class
