@@ -99,6 +99,26 @@ Public Class AutorizacionCargasJobsTests
         End Try
     End Sub
 
+    ' A birth date given as the keep-stored marker "#" (a new client: the default date) with an ordinary client type.
+    <Fact>
+    Public Sub ClienteConFechaMarcadaConAlmohadillaSeLee()
+        Dim Carpeta = Path.Combine(Path.GetTempPath(), "Cargas-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Carpeta)
+        Dim Archivo = Path.Combine(Carpeta, "clientes.csv")
+        File.WriteAllText(Archivo, "CodCliente;RazonSocial;Direccion;Telefono1;Telefono2;Correo;AgenteDeRetencion;CodListaDePreciosDefault;VentasACredito;LimiteDeCreditoUSD;DiasDeCredito;Bloqueado;Fidelizado;CodFidelizacion;CodTipoCliente;FechaNacimiento" & vbCrLf &
+                                  "V-20300401;CLIENTE ALMOHADILLA;Maracay;0424-1234567;;alm@correo.com;NO;1;NO;" & FormatNumber(0, 2) & ";0;NO;NO;;1;#" & vbCrLf)
+        Try
+            Using f As New Frm_CargaMasivaClientes
+                f.Show()
+                f.OpenFileDialog1.FileName = Archivo : f.Txt_RutaData.Text = Archivo
+                Assert.Empty(Mensajes(Sub() f.Btn_LeerData.PerformClick()))
+                Assert.Equal(1, f.grd_Datos.Rows.Count)
+            End Using
+        Finally
+            Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub RifaNuevaAbreConSuCodigoYSusTablas()
         Using f As New Frm_RifasYSorteos
