@@ -138,4 +138,19 @@ Public Class MaestrosJobsTests
         Assert.Equal("FISCAL", Cliente.Tables("DIRECCIONES").Rows(0)("CodDireccion"))
     End Sub
 
+    ' The client's ISLR selector: a withholding ticked, then hidden by a search before ticking another, is kept.
+    <Fact>
+    Public Sub RetencionMarcadaYOcultaPorLaBusquedaSeConserva()
+        Frm_Clientes.DatosRetencionesCliente = Globales.Ws.GetRetencionAllByCodCliente("", "")
+        Using f As New Frm_ClienteSelectorRetenciones With {.Caso = "ISLR"}
+            f.Show()
+            f.Grd_Busqueda.Rows(0).Cells("Checked").Value = True
+            f.Txt_Filtro.Text = "SERVICIOS"
+            f.Grd_Busqueda.Rows(0).Cells("Checked").Value = True
+            f.Btn_Aceptar.PerformClick()
+        End Using
+        Dim Codigos = Frm_Clientes.DatosRetencionesCliente.Tables(0).AsEnumerable().Select(Function(r) CStr(r("CodRetencion"))).OrderBy(Function(c) c).ToArray()
+        Assert.Equal({"ISLR01", "ISLR02"}, Codigos)
+    End Sub
+
 End Class
