@@ -165,6 +165,7 @@ Public Class Frm_CargaMasivaPrecios
             DarFormato()
 
             Btn_LeerData.Enabled = False
+            Btn_BuscArchivo.Enabled = False
             Try
                 Globales.CerrarSplashRobusto()
             Catch ex As Exception
