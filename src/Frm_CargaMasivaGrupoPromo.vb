@@ -171,6 +171,7 @@ Public Class Frm_CargaMasivaGrupoPromo
             DarFormato()
 
             Btn_LeerData.Enabled = False
+            Btn_BuscArchivo.Enabled = False
             Try
                 Globales.CerrarSplashRobusto()
 
