@@ -186,6 +186,7 @@ Public Class Frm_CargaMasivaRifasYSorteo
                 ' Rows are appended to DatosArticulos, never replaced, so reading again without
                 ' Cancelar would duplicate every article.
                 Btn_LeerData.Enabled = False
+                Btn_BuscArchivo.Enabled = False
 
                 Try
                     CerrarSplashRobusto()
