@@ -238,6 +238,7 @@ Public Class Frm_CargaMasivaGiftCard
                 ' LimpiarControles or ReiniciarCarga clears it, because a second read would append
                 ' every row again.
                 Btn_LeerData.Enabled = False
+                Btn_BuscArchivo.Enabled = False
                 Try
                     Call CerrarSplashRobusto()
                 Catch ex3 As Exception
