@@ -366,6 +366,7 @@ Public Class Frm_CargaMasivaGrupoPromo
             Return True
 
         Catch ex As Exception
+            MsgBox("Error al escribir el archivo: " & ex.Message)
             Return False
 
         End Try
