@@ -452,7 +452,7 @@ Public Class Frm_CargaMasivaRifasYSorteo
             Return True
 
         Catch ex As Exception
-
+            MsgBox("Error al escribir el archivo: " & ex.Message)
             Return False
 
         End Try
