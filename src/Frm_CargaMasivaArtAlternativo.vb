@@ -99,8 +99,8 @@ Public Class Frm_CargaMasivaArtAlternativo
 
                 ' Verificar la extensión del archivo
                 Dim extension As String = Path.GetExtension(rutaArchivo)
-                ' The comparison is case-sensitive: "DATOS.CSV" is rejected.
-                If extension <> ".csv" Then
+                ' The comparison ignores case: "DATOS.CSV" is accepted.
+                If Not String.Equals(extension, ".csv", StringComparison.OrdinalIgnoreCase) Then
                     Throw New ArgumentException("La extensión " & extension & " del archivo no está permitida.")
                 End If
 
