@@ -100,8 +100,8 @@ Public Class Frm_CargaMasivaGrupoPromo
             End If
 
             Dim fileExtension = System.IO.Path.GetExtension(filepath)
-            ' The comparison is case-sensitive, so a file ending in ".CSV" is rejected.
-            If fileExtension <> ".csv" Then
+            ' The comparison ignores case, so a file ending in ".CSV" is accepted.
+            If Not String.Equals(fileExtension, ".csv", StringComparison.OrdinalIgnoreCase) Then
                 Throw New ArgumentException("La extensión " & fileExtension & " del archivo no está permitida.")
             End If
 
