@@ -97,9 +97,9 @@ Public Class Frm_ActivacionMasivaGiftCard
                 End If
                 Dim extension As String = Path.GetExtension(rutaArchivo)
 
-                ' The comparison is case-sensitive, so a file whose name ends in ".CSV" or ".Csv"
-                ' is rejected with this message.
-                If extension <> ".csv" Then
+                ' The comparison ignores case, so a file whose name ends in ".CSV" or ".Csv" is
+                ' accepted.
+                If Not String.Equals(extension, ".csv", StringComparison.OrdinalIgnoreCase) Then
                     Throw New ArgumentException("La extensión " & extension & " del archivo no está permitida.")
                 End If
                 ' A fresh DataSet replaces the previous one, so columns from an earlier file never
