@@ -99,9 +99,9 @@ Public Class Frm_RecargaMasivaGiftCard
                 End If
 
                 Dim extension As String = Path.GetExtension(rutaArchivo)
-                ' The comparison is case-sensitive, so a file ending in ".CSV" is rejected here
-                ' even though the open dialog lists it.
-                If extension <> ".csv" Then
+                ' The comparison ignores case, so a file ending in ".CSV", which the open dialog
+                ' lists, is accepted here.
+                If Not String.Equals(extension, ".csv", StringComparison.OrdinalIgnoreCase) Then
                     Throw New ArgumentException("La extensión " & extension & " del archivo no está permitida.")
                 End If
 
