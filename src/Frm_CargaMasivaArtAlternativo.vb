@@ -290,6 +290,7 @@ Public Class Frm_CargaMasivaArtAlternativo
                     Dim FilasConsulta() As DataRow = Ds_ConsultaArticulos.Tables(0).Select("CodArticulo = '" & Replace(fila("CodArticulo"), "'", "''") & "' or CodBarra = '" & Replace(fila("CodArticulo"), "'", "''") & "'")
                     If FilasConsulta.Length > 0 Then
                         fila("Descripcion") = FilasConsulta(0)("NomArticulo")
+                        fila("CodArticulo") = FilasConsulta(0)("CodArticulo")
                     Else
                         Return String.Format("El Codigo de articulo ""{0}"" no se encuentra registrado en el sistema, línea del archivo nro: {1}", fila("CodArticulo"), DatosPlantilla.Tables(0).Rows.IndexOf(fila) + 2)
                     End If
