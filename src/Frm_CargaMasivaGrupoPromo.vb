@@ -306,6 +306,7 @@ Public Class Frm_CargaMasivaGrupoPromo
                 Dim ArtFound As DataRow() = ArticulosValidar.Tables(0).Select("CodArticulo = '" & Replace(CStr(drw("CodArticulo")), "'", "''") & "' or CodBarra = '" & Replace(CStr(drw("CodArticulo")), "'", "''") & "'")
                 If ArtFound.Length > 0 Then
                     drw("Descripcion") = ArtFound(0)("NomArticulo")
+                    drw("CodArticulo") = ArtFound(0)("CodArticulo")
                 Else
                     Return $"El Codigo de articulo ""{drw("CodArticulo")}"" no se encuentra registrado en el sistema, línea del archivo nro: {DatosPlantilla.Tables(0).Rows.IndexOf(drw) + 2}"
                 End If
