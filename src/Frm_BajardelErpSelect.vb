@@ -1236,7 +1236,7 @@ Partial Public Class Frm_BajardelErpSelect
         Else
             For Each da As System.Windows.Forms.GroupBox In Me.Controls.OfType(Of System.Windows.Forms.GroupBox)()
                 For Each X As System.Windows.Forms.CheckBox In da.Controls.OfType(Of System.Windows.Forms.CheckBox)()
-                    If X.Name <> "chk_seleccionar" Then
+                    If X.Name <> "chk_seleccionar" AndAlso X.Enabled Then
                         X.Checked = False
                     End If
                 Next
@@ -1249,8 +1249,13 @@ Partial Public Class Frm_BajardelErpSelect
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
-        ' Shown after success, cancellation and errors alike. IsBusy is already False here, so the
-        ' Close below does not prompt.
+        ' Shown after success and cancellation alike; an error is shown instead and the form stays
+        ' open. IsBusy is already False here, so the Close below does not prompt.
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.ToString)
+            LimpiarControles()
+            Exit Sub
+        End If
         MsgBox("Sincronización finalizada")
         Me.Close()
     End Sub
