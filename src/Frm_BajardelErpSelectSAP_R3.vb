@@ -823,7 +823,12 @@ Public Class Frm_BajardelErpSelectSAP_R3
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ' This runs after a normal finish and after a cancel alike, and closes the form either
-        ' way.
+        ' way. An error is shown instead, and the form stays open.
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.ToString)
+            LimpiarControles()
+            Exit Sub
+        End If
         MsgBox("Sincronización finalizada")
         Me.Close()
     End Sub
