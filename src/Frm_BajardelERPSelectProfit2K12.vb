@@ -583,8 +583,7 @@ Public Class Frm_BajardelERPSelectProfit2K12
     End Sub
 
     Private Sub chk_seleccionar_CheckedChanged(sender As Object, e As EventArgs) Handles chk_seleccionar.CheckedChanged
-        ' Checking selects only the boxes that are enabled. Unchecking clears every box, including
-        ' disabled ones.
+        ' Checking selects only the boxes that are enabled, and unchecking clears only those too.
         If chk_seleccionar.Checked Then
 
             Dim opcionesDatos As IEnumerable(Of GroupBox) = Me.Controls.OfType(Of GroupBox)()
@@ -603,7 +602,7 @@ Public Class Frm_BajardelERPSelectProfit2K12
             For Each childControl As GroupBox In opcionesDatos
                 Dim CheckBoxs As IEnumerable(Of CheckBox) = childControl.Controls.OfType(Of CheckBox)()
                 For Each chkBox As CheckBox In CheckBoxs
-                    If chkBox.Name <> "chk_seleccionar" Then
+                    If chkBox.Name <> "chk_seleccionar" AndAlso chkBox.Enabled = True Then
                         chkBox.Checked = False
                     End If
                 Next
@@ -617,9 +616,14 @@ Public Class Frm_BajardelERPSelectProfit2K12
 
     ''' <summary>
     ''' This runs on cancellation as well as on normal completion, so the same message is shown and
-    ''' the form closes in both cases.
+    ''' the form closes in both cases. An error is shown instead, and the form stays open.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.ToString)
+            LimpiarControles()
+            Exit Sub
+        End If
         MsgBox("Sincronización finalizada")
         Me.Close()
     End Sub
