@@ -462,7 +462,10 @@ Public Class Frm_BajardelErpSelectHANA
 
                         Ds_Temp.Tables(0).ImportRow(Ds.Tables(0).Rows.Item(i))
                         If (i Mod 1000 = 0 Or i = Ds.Tables(0).Rows.Count - 1) Then
-                            Ws_Local.SincronizarBarrasSAPB1All(Ds_Temp)
+                            Resultado = Ws_Local.SincronizarBarrasSAPB1All(Ds_Temp)
+                            If Resultado <> "SUCCESSFULL" Then
+                                Throw New Exception(Resultado)
+                            End If
                             Ds_Temp.Tables(0).Clear()
 
                             dif = (Ds.Tables(0).Rows.Count() - (i + 1)) / Ds.Tables(0).Rows.Count() * 100
@@ -841,7 +844,7 @@ Public Class Frm_BajardelErpSelectHANA
                 For Each Chk As CheckBox In GBox.Controls.OfType(Of CheckBox)()
                     If Chk.Name <> "chk_seleccionar" Then
                         ' Select-all skips disabled boxes, so it changes nothing during a run.
-                        ' Clearing below unchecks disabled boxes too.
+                        ' Clearing below skips them as well.
                         If Chk.Enabled = True Then
                             Chk.Checked = True
                         End If
@@ -852,7 +855,7 @@ Public Class Frm_BajardelErpSelectHANA
         Else
             For Each GBox As GroupBox In Me.Controls.OfType(Of GroupBox)()
                 For Each Chk As CheckBox In GBox.Controls.OfType(Of CheckBox)()
-                    If Chk.Name <> "chk_seleccionar" Then
+                    If Chk.Name <> "chk_seleccionar" AndAlso Chk.Enabled = True Then
                         Chk.Checked = False
                     End If
                 Next
@@ -865,8 +868,13 @@ Public Class Frm_BajardelErpSelectHANA
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
-        ' The same message is shown for completed, cancelled and failed runs; e.Cancelled and
-        ' e.Error are not read. The form then closes.
+        ' The same message is shown for completed and cancelled runs; e.Cancelled is not read. The
+        ' form then closes. A failed run shows its error instead, and the form stays open.
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.ToString)
+            LimpiarControles()
+            Exit Sub
+        End If
         MsgBox("Sincronización finalizada")
         Me.Close()
     End Sub
