@@ -50,4 +50,28 @@ Public Class ArqueoXJobsTests
         End Using
     End Sub
 
+    ' A bank total with cents, opened from the X count's bank list and accepted as the amount dialog prefills it, keeps
+    ' its cents (the dialog was prefilled with the total rounded to a whole number).
+    <Fact>
+    Public Sub MontoBancarioAceptadoConservaSusCentimos()
+        Dim Transacciones As New DataTable
+        Transacciones.Columns.Add("FormaPago", GetType(String))
+        Transacciones.Columns.Add("Total", GetType(Decimal))
+        Transacciones.Rows.Add("Transferencia", 1234.56D)
+        ' The default instance, as the X count opens it and the amount dialog writes back to it.
+        Dim Bancos = BELRINIA.My.MyProject.Forms.Frm_BancoArqueo
+        Bancos.Dt_TransaccionesBanco = Transacciones
+        Try
+            Bancos.Show()
+            Bancos.Grd_Bancos.CurrentCell = Bancos.Grd_Bancos.Rows(0).Cells("Total")
+            AutorizacionCargasJobsTests.EnModal(Of Frm_Monto)(
+                Sub() GetType(Frm_BancoArqueo).GetMethod("ModificarCeldaSeleccionada", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Bancos, Nothing),
+                Sub(Monto) Monto.Btn_Aceptar.PerformClick())
+            Assert.Equal(1234.56D, CDec(Transacciones.Rows(0)("Total")))
+            Assert.Equal(FormatNumber(1234.56D, 2), Bancos.Txt_Total.Text)
+        Finally
+            Bancos.Close()
+        End Try
+    End Sub
+
 End Class
