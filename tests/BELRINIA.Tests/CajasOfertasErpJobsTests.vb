@@ -176,6 +176,30 @@ Public Class CajasOfertasErpJobsTests
         End Using
     End Sub
 
+    ' A group ticked and then the list sorted by a header click is saved ticked (the sort rebuilt the bound rows, the
+    ' unbound ticks were lost, and the save revoked the group).
+    <Fact>
+    Public Sub AccesoMarcadoSeGuardaTrasOrdenarLaLista()
+        Using f As New Frm_AsignarGrupoWallet
+            f.Show()
+            f.BuscarUsuario("W2")
+            f.grd_GrupoWallet.Rows(0).Cells("Asignar").Value = True
+            ' A left click on the Nombre header, as the mouse gives it to the grid.
+            Dim Cabecera = f.grd_GrupoWallet.GetCellDisplayRectangle(f.grd_GrupoWallet.Columns("Nombre").Index, -1, False)
+            Dim Clic As New MouseEventArgs(MouseButtons.Left, 1, Cabecera.Left + 5, Cabecera.Top + 5, 0)
+            For Each Paso In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+                GetType(DataGridView).GetMethod(Paso, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.grd_GrupoWallet, {Clic})
+            Next
+            Assert.Equal("Nombre", f.grd_GrupoWallet.SortedColumn.Name)
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Using f As New Frm_AsignarGrupoWallet
+            f.Show()
+            f.BuscarUsuario("W2")
+            Assert.True(CBool(f.grd_GrupoWallet.Rows(0).Cells("Asignar").Value))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub NotaDeDebitoDeWalletBajaSuSaldo()
         Dim Antes = CDec(Globales.Ws.GetWalletSelect("W0001").Tables(0).Rows(0)("SaldoUsd"))
