@@ -45,6 +45,22 @@ Public Class SeguridadJobsTests
         End Using
     End Sub
 
+    ' A range refused for its dates leaves the rows listed before it to print (the results were cleared before the
+    ' date check, and the report got a data set with no tables).
+    <Fact>
+    Public Sub AuditoriaDelSistemaImprimeLoListadoTrasUnRangoRechazado()
+        Globales.CreateAuditoria("1", "Prueba", "Acción impresa", Date.Now, "Prueba", "1")
+        Using f As New Frm_AuditoriaSistema
+            f.Show()
+            f.Btn_Aceptar.PerformClick()
+            f.DateHasta.Value = Date.Today.AddDays(-1)
+            f.Btn_Aceptar.PerformClick()
+            f.Btn_Imprimir.PerformClick()
+            Application.OpenForms.OfType(Of ReportsLaunch)().Single().Close()
+            Assert.Contains(Globales.Data_Reporte.Tables(0).Rows.Cast(Of DataRow)(), Function(r) CStr(r("Accion")) = "Acción impresa")
+        End Using
+    End Sub
+
     <Fact>
     Public Sub AuditoriaDeCambioDePreciosListaElArticulo()
         Using f As New Frm_AuditoriaCambioPrecio
