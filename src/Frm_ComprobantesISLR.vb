@@ -366,15 +366,16 @@ Public Class Frm_ComprobantesISLR
         oFrm.ShowDialog()
     End Sub
     ''' <summary>
-    ''' This replaces DatosComprobantes with the voucher read from the service. The screen changes
+    ''' This replaces DatosComprobantes with the voucher read from the service, and the screen changes,
     ''' only when a header row comes back.
     ''' </summary>
     Public Sub AsignarInfoComprobante(NroComprobante As String)
 
         Try
             'Buscar informacion del comprobante
-            DatosComprobantes = Ws.GetComprobanteRetencionISLR(NroComprobante)
-            If DatosComprobantes.Tables("HDR").Rows.Count > 0 Then
+            Dim Ds_Comprobante As DataSet = Ws.GetComprobanteRetencionISLR(NroComprobante)
+            If Ds_Comprobante.Tables("HDR").Rows.Count > 0 Then
+                DatosComprobantes = Ds_Comprobante
                 ' The documents grid is hidden, because a saved voucher cannot take more
                 ' documents.
                 ConfigurarVistaGrillas(True)
