@@ -500,11 +500,11 @@ Public Class Frm_ComprobantesISLR
         End If
     End Sub
     ''' <summary>
-    ''' ds_Proveedor is ByRef. It starts as the service's list for an empty code and is replaced
+    ''' ds_Proveedor is ByRef. It starts empty and is filled
     ''' only when the search form left rows in Ds_GBusqueda.
     ''' </summary>
     Private Sub BuscarProveedor(ByRef ds_Proveedor As DataSet)
-        ds_Proveedor = Ws.GetProveedorByCodigo("")
+        ds_Proveedor = New DataSet
         Dim oFrm As New Frm_Busqueda
         oFrm.StartPosition = FormStartPosition.CenterScreen
         oFrm.Caso = "PROVEEDOR"
