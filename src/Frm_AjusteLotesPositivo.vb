@@ -77,8 +77,9 @@ Public Class Frm_AjusteLotesPositivo
                 Next
 
                 rL.Item("Lote") = ListLotes
-                ' CDec parses the text FormatNumber wrote, both in the current culture.
-                rL.Item("Cantidad") = CDec(Txt_CantidadTotal.Text)
+                ' The sum of the lot quantities, without the display rounding of
+                ' NumDecimalesCantidad.
+                rL.Item("Cantidad") = DatosLotes.AsEnumerable().Sum(Function(b) b.Field(Of Decimal)("Cantidad"))
                 ' Quantity in base units is the line quantity times the line's factor. For
                 ' example, 3 × 12 = 36.
                 rL.Item("CantidadXUndMed") = rL.Item("Cantidad") * CDec(rL.Item("FactorUM"))
