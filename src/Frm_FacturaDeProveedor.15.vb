@@ -202,7 +202,7 @@ Partial Public Class Frm_FacturaDeProveedor
                     ' is dropped.
                     If editingTextBox.TextLength = 0 OrElse
                editingTextBox.SelectionLength = editingTextBox.TextLength OrElse
-               editingTextBox.TextLength = 1 AndAlso (editingTextBox.Text.Contains("-") OrElse Text.Contains("+")) Then
+               editingTextBox.TextLength = 1 AndAlso (editingTextBox.Text.Contains("-") OrElse editingTextBox.Text.Contains("+")) Then
                         SendKeys.Send("{0}")
                         SendKeys.Send("{" & decimalSeparator & "}")
                         e.Handled = True
