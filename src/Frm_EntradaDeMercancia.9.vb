@@ -224,6 +224,11 @@ Partial Public Class Frm_EntradaDeMercancia
             Return "1"
         End If
 
+        If ds_Articulo.Tables.Count = 0 OrElse ds_Articulo.Tables(0).Rows.Count = 0 Then
+            ' The code box can still hold an article that the last search did not load.
+            MensajeLocal("Debe ingresar un artículo", 1)
+            Return "1"
+        End If
 
         If Cmb_Moneda.Text = "USD" Then
             ' Costs are compared as strings formatted to 2 decimals, so 10.004 and 10.00 count as
