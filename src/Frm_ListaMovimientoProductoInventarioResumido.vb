@@ -168,7 +168,7 @@ Public Class Frm_ListaMovimientoProductoInventarioResumido
         fechadesde = fecha1
         fechahasta = fecha2
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 16)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
             Return
         End If
 
@@ -380,8 +380,8 @@ Public Class Frm_ListaMovimientoProductoInventarioResumido
     End Sub
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
-        ' Only Tipo 1 (red, 10 s) and Tipo 2 (green, 5 s) show anything. Any other value, such as
-        ' the 16 used for the date check, leaves the status strip unchanged.
+        ' Only Tipo 1 (red, 10 s) and Tipo 2 (green, 5 s) show anything. Any other value leaves
+        ' the status strip unchanged.
         Select Case Tipo
             Case 1
                 Me.Mensaje.Visible = True
