@@ -173,7 +173,7 @@ Public Class Frm_ListaNotasCredito
         ' The full values are compared, and both start as Date.Today, so an equal start and end
         ' date passes.
         If (DateDesde.Value > DateHasta.Value) Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 16)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
             Return False
         Else
             sFechaDesde = DateDesde.Value.ToString("yyyy-MM-dd")
@@ -430,6 +430,11 @@ Public Class Frm_ListaNotasCredito
                 Timer1.Interval = 5000
                 Timer1.Start()
         End Select
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Me.Mensaje.Visible = False
+        Timer1.Stop()
     End Sub
 
     Private Sub cbo_nombre_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbo_nombre.KeyDown
