@@ -301,6 +301,22 @@ Public Class InventarioComprasJobsTests
         End Using
     End Sub
 
+    ' On a goods receipt, a search that found nothing (as the article search leaves it) while the code box still
+    ' shows the previous article: Agregar adds no line and asks for an article.
+    <Fact>
+    Public Sub EntradaDeMercanciaAgregarTrasBusquedaVaciaPideArticulo()
+        Using f As New Frm_EntradaDeMercancia
+            f.Show()
+            Asignar(f, "P001", "01")
+            Llamar(f, "BuscarArtCodBarra", "A001")
+            f.Txt_Cantidad.Text = "3"
+            Fijar(f, "ds_Articulo", Globales.Ws.GetArticuloAByCodBusqueda("0x0x0"))
+            f.Btn_Agregar.PerformClick()
+            Assert.Equal("Debe ingresar un artículo", f.Etiqueta.Text)
+            Assert.Equal(0, f.ds_Entrada.Tables("LINE").Rows.Count)
+        End Using
+    End Sub
+
     ' A supplier invoice withholds the supplier's IVA percentage (75% of 16% on 10 x 1.20 = 1.44).
     <Fact>
     Public Sub FacturaDeProveedorCalculaIVAYRetencion()
