@@ -187,6 +187,13 @@ Public Class Engine
             Dim cmp As String = "="
             If map.TryGetValue(name, column) Then
                 If column = "-" OrElse column = "?" Then Continue For
+                ' ~A/B,..: a text search, the value found (in any case) in column A or B (e.g. an article's code or name).
+                If column.StartsWith("~") Then
+                    Dim cols = column.Substring(1).Split("/"c).Where(Function(n) table.Columns.Contains(n)).Select(Function(n) table.Columns(n)).ToList()
+                    Dim text = CStr(value).Trim()
+                    tests.Add(Function(r) cols.Any(Function(k) System.Convert.ToString(r(k), Invariant).IndexOf(text, StringComparison.OrdinalIgnoreCase) >= 0))
+                    Continue For
+                End If
                 If column.StartsWith(">=") OrElse column.StartsWith("<=") Then
                     cmp = column.Substring(0, 2) : column = column.Substring(2)
                 ElseIf column.StartsWith(">") OrElse column.StartsWith("<") Then
