@@ -470,6 +470,26 @@ Public Class InventarioComprasJobsTests
         End Using
     End Sub
 
+    ' The labels' article search (Frm_ImprimeEtiquetas'): it opens without an error, and Consultar with "1kg" lists
+    ' the seed's articles whose name holds it.
+    <Fact>
+    Public Sub BusquedaDeEtiquetasConsultaLosArticulosDelFiltro()
+        Using f As New Frm_BusquedaArtEtiquetas With {.Caso = "ARTICULOETIQUETA"}
+            Dim Errores = AutorizacionCargasJobsTests.Mensajes(
+                Sub()
+                    f.Show()
+                    f.Txt_Filtro.Text = "1kg"
+                    f.Btn_Consultar.PerformClick()
+                    Dim Limite = Date.Now.AddSeconds(20)
+                    While f.Grd_Busqueda.Rows.Count = 0 AndAlso Date.Now < Limite
+                        Application.DoEvents()
+                    End While
+                End Sub)
+            Assert.Empty(Errores)
+            Assert.Equal({"A001", "A002", "A004"}, f.Grd_Busqueda.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("CodArticulo").Value)).ToArray())
+        End Using
+    End Sub
+
     ' Two articles queued for labels, the list sorted by its description: removing the row shown first (ARROZ,
     ' A002) removes that article and leaves HARINA (A001).
     <Fact>
