@@ -94,7 +94,9 @@ Public Class Frm_ArqueosX_Pendientes
                 Else
                     'foco
                     My.Forms.Frm_Autorizacion.Caso = "CORTE X"
-                    My.Forms.Frm_Autorizacion.BringToFront()
+                    My.Forms.Frm_Autorizacion.Hide()
+                    Autorizado = False
+                    My.Forms.Frm_Autorizacion.ShowDialog()
                     My.Forms.Frm_Autorizacion.TopMost = True
                 End If
                 If Autorizado Then
