@@ -92,7 +92,9 @@ Public Class Frm_CierresPendientes
                     Frm_Autorizacion.TopMost = True
                 Else
                     Frm_Autorizacion.Caso = "CORTE Z"
-                    Frm_Autorizacion.BringToFront()
+                    Frm_Autorizacion.Hide()
+                    Autorizado = False
+                    Frm_Autorizacion.ShowDialog()
                     Frm_Autorizacion.TopMost = True
                 End If
                 ' Leaves without opening the count form unless Autorizado is true once the
