@@ -75,6 +75,7 @@ Public Class Frm_LibroVentas
         If datos.Tables.Count > 0 Then
             datos.Tables.Clear()
         End If
+        Data_Auditoria.DataSource = Nothing
 
         fechadesde = DateDesde.Value
         fechahasta = DateHasta.Value
