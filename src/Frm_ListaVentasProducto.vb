@@ -14,10 +14,10 @@ Public Class Frm_ListaVentasProducto
         Data_Reporte = Nothing
         Reporte = "Listado Ventas Por Producto"
 
-        ' With a code typed, the report shows CodArticulo. Otherwise it shows the group's display
+        ' With a code typed, the report shows that code. Otherwise it shows the group's display
         ' text, which is empty after article mode has cleared the group selection.
         If Txt_CodArticulo.Text <> "" Then
-            ReportsLaunch.Articulo = CodArticulo
+            ReportsLaunch.Articulo = Trim(Txt_CodArticulo.Text)
         Else
             ReportsLaunch.Articulo = Cbo_GrupoArt.Text
         End If
@@ -30,7 +30,9 @@ Public Class Frm_ListaVentasProducto
         If Not ReportsLaunch.Created Then
             ReportsLaunch.Show()
         Else
+            Dim ArticuloReporte = ReportsLaunch.Articulo
             ReportsLaunch.Close()
+            ReportsLaunch.Articulo = ArticuloReporte
             ReportsLaunch.Show()
         End If
 
@@ -163,13 +165,6 @@ Public Class Frm_ListaVentasProducto
 
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
 
-        ' This clears even when a check below exits early. The grid keeps showing its old table,
-        ' but datos holds no table until the next successful query, and that is what printing
-        ' copies.
-        If datos.Tables.Count > 0 Then
-            datos.Tables.Clear()
-        End If
-
         If Cbo_Caja.Text = "" Then
             MensajeLocal("Debe seleccionar una caja", 1)
             Exit Sub
@@ -228,6 +223,12 @@ Public Class Frm_ListaVentasProducto
             ArticuloValue = Trim(Txt_CodArticulo.Text)
         End If
 
+        ' Cleared only once every check has passed, so a rejected search leaves datos matching
+        ' the grid, and printing still copies what is shown.
+        If datos.Tables.Count > 0 Then
+            datos.Tables.Clear()
+        End If
+
         datos = Ws.GetListadoVentasPorProducto(CajaValue, fechadesde, fechahasta, Moneda, ArticuloValue, GrupoArticuloValue, CategoriaValue)
 
         ' DarFormato must run after each rebind, and Totalizar must follow this line because it
@@ -263,7 +264,7 @@ Public Class Frm_ListaVentasProducto
         Data_Auditoria.Columns("MontoImpuesto").Visible = True
         Data_Auditoria.Columns("TotalLinea").Visible = True
         Data_Auditoria.Columns("TipoDoc").Visible = True
-        Data_Auditoria.Columns("NomMarca").Visible = True
+        Data_Auditoria.Columns("NomMarca").Visible = False
         Data_Auditoria.Columns("NomGrpArticulo").Visible = True
 
         If ConfigPOS.Interfaces.ReporteInvPorMarca Then
