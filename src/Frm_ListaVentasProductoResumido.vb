@@ -171,10 +171,6 @@ Public Class Frm_ListaVentasProductoResumido
     End Sub
 
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
-        If datos.Tables.Count > 0 Then
-            datos.Tables.Clear()
-        End If
-
         Dim Caja$
 
         If Cbo_Caja.Text = "" Then
@@ -230,6 +226,10 @@ Public Class Frm_ListaVentasProductoResumido
         End If
 
 
+        If datos.Tables.Count > 0 Then
+            datos.Tables.Clear()
+        End If
+
         datos = Ws.GetListadoVentasPorProductoResumido(Caja, fechadesde, fechahasta, Moneda, CodArticulo, GrupoArt, Categoria)
         Data_Auditoria.DataSource = datos.Tables(0)
         DarFormato()
@@ -261,7 +261,7 @@ Public Class Frm_ListaVentasProductoResumido
         Data_Auditoria.Columns("MontoImpuesto").Visible = True
         Data_Auditoria.Columns("TotalLinea").Visible = True
         Data_Auditoria.Columns("TipoDoc").Visible = True
-        Data_Auditoria.Columns("NomMarca").Visible = True
+        Data_Auditoria.Columns("NomMarca").Visible = False
         Data_Auditoria.Columns("NomGrpArticulo").Visible = True
 
         If ConfigPOS.Interfaces.ReporteInvPorMarca Then
