@@ -22,9 +22,8 @@ Public Class Frm_ListaVentasVendedores
             Exit Sub
         End If
 
-        ' Built from the picker text, which can differ from the dates of the last query if the
-        ' pickers changed without pressing Consultar.
-        str_Periodo = "Desde " & DateDesde.Text & " Hasta " & DateHasta.Text
+        ' Built from the dates of the last query, not from the picker text.
+        str_Periodo = "Desde " & FechaDesde.ToShortDateString() & " Hasta " & FechaHasta.ToShortDateString()
 
 
         Call Show_Progress(msg_loading, 30)
