@@ -174,9 +174,6 @@ Public Class Frm_ListaVentasXHora
     End Sub
 
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
-        If Me.datos.Tables.Count > 0 Then
-            Me.datos.Tables.Clear()
-        End If
         fecha1 = Me.DateDesde.Value
 
         fecha2 = Me.DateHasta.Value
@@ -200,6 +197,10 @@ Public Class Frm_ListaVentasXHora
         ElseIf xTipo > 0 Then
             MsgBox("La hora inicial no puede ser mayor a la hora final", MsgBoxStyle.Critical)
             Exit Sub
+        End If
+
+        If Me.datos.Tables.Count > 0 Then
+            Me.datos.Tables.Clear()
         End If
 
         ' Moneda is captured only when querying. DarFormato and totalizar read this field, so
