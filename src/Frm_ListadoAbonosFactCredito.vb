@@ -182,14 +182,14 @@ Public Class Frm_ListadoAbonosFactCredito
             fecha1 = DateDesde.Value
             fecha2 = DateHasta.Value
 
-            ' These are assigned before the range check. A rejected range still replaces the dates
-            ' that Btn_Imprimir sends.
-            fechadesde = fecha1
-            fechahasta = fecha2
+            ' These are assigned after the range check. A rejected range keeps the dates that
+            ' Btn_Imprimir sends.
             If fecha1 > fecha2 Then
                 MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
                 Exit Sub
             End If
+            fechadesde = fecha1
+            fechahasta = fecha2
             Moneda = cmb_Moneda.Text
             Cedula = txt_cedula.Text
             Codcaja = Cbo_Caja.SelectedValue
@@ -397,9 +397,12 @@ Public Class Frm_ListadoAbonosFactCredito
     Private Sub Grd_VentasHDR_SelectionChanged(sender As Object, e As EventArgs) Handles Grd_VentasHDR.SelectionChanged
         Try
             Dim Fila As Integer
-            ' CurrentCell is Nothing when the grid has no current row. The bare Catch below
-            ' swallows that error and any error from the service or from DarFormatoLinea, and the
-            ' line grid then keeps its previous rows.
+            ' CurrentCell is Nothing when the grid has no current row; the line grid is then
+            ' emptied. Any error from the service or from DarFormatoLinea also empties it and is shown.
+            If Grd_VentasHDR.CurrentCell Is Nothing Then
+                LimpiarLineas()
+                Exit Sub
+            End If
             Fila = Grd_VentasHDR.CurrentCell.RowIndex
             If DatosLinea.Tables.Count > 0 Then
                 DatosLinea.Tables.Clear()
@@ -411,9 +414,17 @@ Public Class Frm_ListadoAbonosFactCredito
             Grd_VentasLINE.DataSource = DatosLinea.Tables(0)
             FormatearGrid(Grd_VentasLINE)
             DarFormatoLinea()
-        Catch
-
+        Catch ex As Exception
+            LimpiarLineas()
+            MsgBox("Error: " + ex.Message)
         End Try
+    End Sub
+
+    Private Sub LimpiarLineas()
+        Dim tabla As DataTable = TryCast(Grd_VentasLINE.DataSource, DataTable)
+        If tabla IsNot Nothing Then
+            tabla.Rows.Clear()
+        End If
     End Sub
     ''' <summary>
     ''' Every named column must exist in the detail table. Otherwise this throws, uncaught from Load
