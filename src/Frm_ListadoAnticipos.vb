@@ -114,9 +114,6 @@ Public Class Frm_ListadoAnticipos
     End Sub
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
 
-        If datos.Tables.Count > 0 Then
-            datos.Tables.Clear()
-        End If
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
 
@@ -159,6 +156,10 @@ Public Class Frm_ListadoAnticipos
 
         Dim caja As String
         caja = ObtenerCajaSeleccionada()
+
+        If datos.Tables.Count > 0 Then
+            datos.Tables.Clear()
+        End If
 
         If Rd_cliente.Checked = True Then
             datos = Ws.GetListadoAnticiposPorCliente(fecha1, fecha2, cliente)
@@ -326,8 +327,8 @@ Public Class Frm_ListadoAnticipos
                     Dim RifCliente As String = dts_cliente.Tables(0).Rows(0)("RifCliente")
                     ' Splits the "X-number" form. "V-12345678" gives "12345678" in the box and "V"
                     ' as the prefix.
-                    Txt_RifCliente.Text = rif.Substring(2)
-                    Cmb_Prefijo.Text = rif.Substring(0, 1)
+                    Txt_RifCliente.Text = RifCliente.Substring(2)
+                    Cmb_Prefijo.Text = RifCliente.Substring(0, 1)
 
                 End If
                 If IsDBNull(dts_cliente.Tables(0).Rows(0)("NomCliente")) Then
