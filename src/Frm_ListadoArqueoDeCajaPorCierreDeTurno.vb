@@ -158,19 +158,18 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurno
 
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
         Try
-            ' The previous results are dropped before validation, so an invalid date range still
-            ' leaves DatosCabecera empty.
-            If DatosCabecera.Tables.Count > 0 Then
-                DatosCabecera.Tables.Clear()
-                DatosCabecera.Clear()
-            End If
-
-
             FechaInicio = DateDesde.Value
             FechaFinal = DateHasta.Value
             If FechaInicio > FechaFinal Then
                 MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
                 Exit Sub
+            End If
+
+            ' The previous results are dropped only after validation, so an invalid date range
+            ' leaves DatosCabecera matching the grid.
+            If DatosCabecera.Tables.Count > 0 Then
+                DatosCabecera.Tables.Clear()
+                DatosCabecera.Clear()
             End If
             ' A blank shift box is sent as an empty string.
             NumTurno = If(String.IsNullOrWhiteSpace(Txt_Turno.Text), "", Txt_Turno.Text).Trim
@@ -189,7 +188,7 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurno
         End Try
     End Sub
     ''' <summary>
-    ''' Errors are swallowed here. On failure the grid keeps whatever it showed before. The
+    ''' Errors are shown in a message. On failure the grid is emptied. The
     ''' parameters hide the fields of the same names, and those fields are left unchanged.
     ''' </summary>
     Private Sub Consultar(FechaDesde As Date, FechaHasta As Date, CodCajero As String, CodCaja As String, Moneda As String, NumTurno As String, PorFechaCierre As Boolean)
@@ -206,7 +205,8 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurno
             PosicionarCursorEnGrilla()
 
         Catch ex As Exception
-
+            MsgBox("Error: " + ex.Message)
+            Grd_Cierres.DataSource = Nothing
         End Try
     End Sub
     Private Sub PosicionarCursorEnGrilla()
@@ -218,7 +218,7 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurno
     Private Sub DarFormato()
         ' Every column is hidden first and only the listed ones are shown again. Each named column
         ' must exist in the returned table. A missing name gives Nothing and an exception, which
-        ' Consultar swallows, and formatting then stops partway.
+        ' Consultar reports before emptying the grid.
         Dim CantidadColumnas As Integer = Grd_Cierres.ColumnCount - 1
         For i = 0 To CantidadColumnas
 
@@ -407,10 +407,10 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurno
     Private Sub Grd_Promos_SelectionChanged(sender As Object, e As EventArgs) Handles Grd_Cierres.SelectionChanged
 
         Dim _Dt As New DataTable()
-        ' The clone is made before the Try so the Catch can bind an empty table with the same
-        ' columns. This lets DarFormatoLinea still find every column it names.
-        _Dt = DatosCabecera.Tables(1).Clone
+        ' The clone is made first inside the Try so the Catch can bind an empty table with the
+        ' same columns. This lets DarFormatoLinea still find every column it names.
         Try
+            _Dt = DatosCabecera.Tables(1).Clone
             Dim w As Integer = Grd_Cierres.CurrentCell.RowIndex
             _Dt.Clear()
             ' A row matches only on all three keys. CopyToDataTable throws when no row matches,
