@@ -90,8 +90,7 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurnoAgrupado
 
     Private Sub Consultar(ByVal FechaDesde As Date, ByVal FechaHasta As Date, ByVal PorFechaCierre As Boolean)
         Try
-            ' Any exception is swallowed; a failed service call leaves DatosCabecera and the grid
-            ' showing the previous result.
+            ' A failed service call empties the grid and reports the error to the user.
             DatosCabecera = Ws.GetListadoCierreDeTurnoFormaPagoAgrupado(FechaDesde, FechaHasta, PorFechaCierre)
 
             ' Only the first table is shown; DarFormato expects every column it names to be in it.
@@ -104,7 +103,9 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurnoAgrupado
             PosicionarCursorEnGrilla()
 
         Catch ex As Exception
-
+            Grd_Cierres.DataSource = Nothing
+            If DatosCabecera Is Nothing Then DatosCabecera = New DataSet
+            MsgBox("Error: " & ex.Message)
         End Try
     End Sub
 
