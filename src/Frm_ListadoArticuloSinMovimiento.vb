@@ -92,6 +92,7 @@ Public Class Frm_ListadoArticuloSinMovimiento
     Dim fechahasta As Date
     Dim fecha1 As Date
     Dim fecha2 As Date
+    Dim UltimaConsulta As Guid
 
     Private Sub Btn_Aceptar_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Aceptar.Click
 
@@ -139,10 +140,12 @@ Public Class Frm_ListadoArticuloSinMovimiento
         Categoria = If(IsNothing(Cbo_Categoria.SelectedValue), "", Cbo_Categoria.SelectedValue)
 
         ' A fresh Guid gives every pending call its own user state, so a second query can start
-        ' while an earlier one is still running.
-        Ws.GetArticulosSinMovimientoAsync(fecha1, fecha2, GrupoArt, Categoria, Guid.NewGuid)
-        ' The handler is removed again in CargarReporte once the result arrives, so each query
-        ' stays subscribed only until its own completion.
+        ' while an earlier one is still running; only the latest one's result is shown.
+        UltimaConsulta = Guid.NewGuid
+        Ws.GetArticulosSinMovimientoAsync(fecha1, fecha2, GrupoArt, Categoria, UltimaConsulta)
+        ' The handler is removed again in CargarReporte once the latest result arrives, and is
+        ' attached only once while queries are pending.
+        RemoveHandler Ws.GetArticulosSinMovimientoCompleted, AddressOf CargarReporte
         AddHandler Ws.GetArticulosSinMovimientoCompleted, AddressOf CargarReporte
     End Sub
 
@@ -151,6 +154,19 @@ Public Class Frm_ListadoArticuloSinMovimiento
     ''' splash directly.
     ''' </summary>
     Private Sub CargarReporte(sender As Object, E As Servicio.GetArticulosSinMovimientoCompletedEventArgs)
+        ' Results of an earlier query replaced by a newer one are ignored.
+        If Not UltimaConsulta.Equals(E.UserState) Then Exit Sub
+
+        If E.Error IsNot Nothing Then
+            RemoveHandler Ws.GetArticulosSinMovimientoCompleted, AddressOf CargarReporte
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
+            MessageBox.Show("Se a producido un error: " & E.Error.ToString, "Información del Sistema", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
         datos = E.Result
 
         Try
