@@ -10,6 +10,7 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
     Public str_Periodo As String
     Private AnchoColumnasGrillaPrincipal As Integer
     Private Loaded As Boolean = False
+    Private GuidConsultaActual As Guid
 
     Private Sub Btn_Imprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Imprimir.Click
         If Data_Auditoria.Rows.Count = 0 Then MsgBox("No existe ninguna información para imprimir", MsgBoxStyle.Critical) : Exit Sub
@@ -135,12 +136,26 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
     Private Sub CargarListadoAuditoriaPorDocumentosStockAsincrono()
         Dim GuidConsulta As New Guid
         GuidConsulta = Guid.NewGuid()
+        GuidConsultaActual = GuidConsulta
         Ws.GetAuditoriaPorDocumentosStockAsync(Txt_NumDoc.Text, ObjType, TipoDoc, TipoDocCancel, fecha1, fecha2, GuidConsulta)
 
+        RemoveHandler Ws.GetAuditoriaPorDocumentosStockCompleted, AddressOf CargarListadoAuditoriaPorDocumentosStock
         AddHandler Ws.GetAuditoriaPorDocumentosStockCompleted, AddressOf CargarListadoAuditoriaPorDocumentosStock
     End Sub
 
     Private Sub CargarListadoAuditoriaPorDocumentosStock(sender As Object, E As Servicio.GetAuditoriaPorDocumentosStockCompletedEventArgs)
+
+        If Not GuidConsultaActual.Equals(E.UserState) Then Exit Sub
+
+        If E.Error IsNot Nothing Then
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
+            RemoveHandler Ws.GetAuditoriaPorDocumentosStockCompleted, AddressOf CargarListadoAuditoriaPorDocumentosStock
+            MsgBox(E.Error.Message)
+            Exit Sub
+        End If
 
         datos = E.Result
         Try
