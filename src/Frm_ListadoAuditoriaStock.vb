@@ -7,6 +7,7 @@ Public Class Frm_ListadoAuditoriaStock
     Private fecha2 As Date
     Private CodigoAlmacen As String
     Private Almacenes As New DataSet
+    Private consultaActual As Guid
 
 #Region "Variables"
     Public str_Periodo As String
@@ -86,8 +87,6 @@ Public Class Frm_ListadoAuditoriaStock
         Txt_existencia.Text = 0
     End Sub
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
-        ' Earlier result tables are cleared before a new query fills datos.
-        If datos.Tables.Count > 0 Then datos.Tables.Clear()
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
         ' The query stops when the start date is after the end date.
@@ -103,16 +102,23 @@ Public Class Frm_ListadoAuditoriaStock
         CodigoAlmacen = Cmb_Alm.SelectedValue
         ' The completion handler is attached per query and removed at the end of
         ' CargarListadoAuditoriaStock, so repeated queries do not stack handlers.
-        Ws.GetAuditoriaStockNewAsync(Txt_CodArticulo.Text, fecha1, fecha2, CodigoAlmacen, Guid.NewGuid)
+        consultaActual = Guid.NewGuid
+        RemoveHandler Ws.GetAuditoriaStockNewCompleted, AddressOf CargarListadoAuditoriaStock
         AddHandler Ws.GetAuditoriaStockNewCompleted, AddressOf CargarListadoAuditoriaStock
+        Ws.GetAuditoriaStockNewAsync(Txt_CodArticulo.Text, fecha1, fecha2, CodigoAlmacen, consultaActual)
     End Sub
 
     ''' <summary>
-    ''' On any failure only the splash is closed, and the grid and totals stay as they were.
+    ''' On any failure the splash is closed and the error is shown, and the grid and totals stay as they were.
     ''' </summary>
     Private Sub CargarListadoAuditoriaStock(sender As Object, E As Servicio.GetAuditoriaStockNewCompletedEventArgs)
+        ' Results of a query that is no longer the latest one are ignored.
+        If Not consultaActual.Equals(E.UserState) Then Exit Sub
         Try
-            datos = E.Result
+            Dim resultado = E.Result
+            ' Earlier result tables are cleared before the new result fills datos.
+            If datos.Tables.Count > 0 Then datos.Tables.Clear()
+            datos = resultado
             Try
                 CerrarSplashRobusto()
             Catch
@@ -128,6 +134,7 @@ Public Class Frm_ListadoAuditoriaStock
                 CerrarSplashRobusto()
             Catch
             End Try
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         RemoveHandler Ws.GetAuditoriaStockNewCompleted, AddressOf CargarListadoAuditoriaStock
     End Sub
