@@ -130,7 +130,6 @@ Public Class Frm_ListadoCostoGanancias
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
 
         Try
-            If datos.Tables.Count > 0 Then datos.Tables.Clear()
             If Me.Rb_FechaEspec.Checked = False And Me.Rb_FechaTodas.Checked = False Then
                 MensajeLocal("Debe seleccionar un rango de fechas", 1)
                 Exit Sub
@@ -171,12 +170,15 @@ Public Class Frm_ListadoCostoGanancias
             End If
 
             ' Select Case True runs the first branch whose radio is checked.
+            Dim resultado As DataSet = Nothing
             Select Case True
                 Case Me.Rb_FechaTodas.Checked
-                    datos = Ws.GetReporteCostoGanancia(Moneda, CodArticulo, GrupoArticulo, Categoria)
+                    resultado = Ws.GetReporteCostoGanancia(Moneda, CodArticulo, GrupoArticulo, Categoria)
                 Case Me.Rb_FechaEspec.Checked
-                    datos = Ws.GetReporteCostoGananciaByFecha(fecha1, fecha2, Moneda, CodArticulo, GrupoArticulo, Categoria)
+                    resultado = Ws.GetReporteCostoGananciaByFecha(fecha1, fecha2, Moneda, CodArticulo, GrupoArticulo, Categoria)
             End Select
+            If datos.Tables.Count > 0 Then datos.Tables.Clear()
+            datos = resultado
             Me.Data_Auditoria.DataSource = datos.Tables(0)
             DarFormato()
 
@@ -203,6 +205,7 @@ Public Class Frm_ListadoCostoGanancias
         Data_Auditoria.Columns("MontoDescuento").Visible = True
         Data_Auditoria.Columns("TotalLinea").Visible = True
         Data_Auditoria.Columns("MargendeGanancia").Visible = True
+        Data_Auditoria.Columns("GananciaBrutaPorUnd").Visible = True
         Data_Auditoria.Columns("GananciaBruta").Visible = True
 
         Data_Auditoria.Columns("Fecha").HeaderText = "Fecha"
