@@ -11,6 +11,9 @@ Public Class Frm_ListadoCotizaciones
     ''' they hold Date's default value.
     ''' </summary>
     Dim fechadesde, fechahasta As Date
+    ' Till code of the last query, read again by Btn_Imprimir_Click. Until a query runs it is
+    ' the empty code for all tills.
+    Dim CajaConsulta As String = ""
     Dim Loaded As Boolean = False
     Public Moneda As String
     Private Sub Btn_Imprimir_Click(sender As Object, e As EventArgs) Handles Btn_Imprimir.Click
@@ -23,29 +26,31 @@ Public Class Frm_ListadoCotizaciones
         End If
 
         Globales.Show_Progress(msg_loading, 30)
-
-        ' Cleared first so that, if the service call throws, the report data is Nothing rather
-        ' than the previous report's data.
-        Globales.Data_Reporte = Nothing
-        ' The till code is read from the combo at print time, so it can differ from the till of
-        ' the last query. The "TODAS" row is sent as an empty code.
-        Dim Caja As String = If(Cbo_Caja.SelectedValue = "TODAS", "", Cbo_Caja.SelectedValue)
-
-        Globales.Reporte = "Listado Cotizaciones"
-        Globales.Data_Reporte = Globales.Ws.GetListadoCotizacionesReporte(fechadesde, fechahasta, Caja)
-
-        ' Closing disposes the default instance, so the next Show creates a fresh form that reads
-        ' the current Globales.Reporte and Data_Reporte.
-        If Not ReportsLaunch.Created Then
-            ReportsLaunch.Show()
-        Else
-            ReportsLaunch.Close()
-            ReportsLaunch.Show()
-        End If
-        ' The report is already open, so any error while closing the progress splash is ignored.
         Try
-            CerrarSplashRobusto()
-        Catch
+            ' Cleared first so that, if the service call throws, the report data is Nothing rather
+            ' than the previous report's data.
+            Globales.Data_Reporte = Nothing
+            ' The till code is the one of the last query, like the date range. The "TODAS" row was
+            ' stored as an empty code.
+            Dim Caja As String = CajaConsulta
+
+            Globales.Reporte = "Listado Cotizaciones"
+            Globales.Data_Reporte = Globales.Ws.GetListadoCotizacionesReporte(fechadesde, fechahasta, Caja)
+
+            ' Closing disposes the default instance, so the next Show creates a fresh form that reads
+            ' the current Globales.Reporte and Data_Reporte.
+            If Not ReportsLaunch.Created Then
+                ReportsLaunch.Show()
+            Else
+                ReportsLaunch.Close()
+                ReportsLaunch.Show()
+            End If
+        Finally
+            ' Any error while closing the progress splash is ignored.
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
         End Try
     End Sub
     Private Sub Frm_Auditoria_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
@@ -153,9 +158,10 @@ Public Class Frm_ListadoCotizaciones
         fechahasta = Me.DateHasta.Value
 
         Dim Caja As String = If(Cbo_Caja.SelectedValue = "TODAS", "", Cbo_Caja.SelectedValue)
+        CajaConsulta = Caja
 
 
-        ' On failure nothing else runs and no message is shown.
+        ' On failure nothing else runs; ConsultarVentas shows the error.
         Dim Exito As Boolean = ConsultarVentas(fechadesde, fechahasta, Caja)
 
         If Exito Then
@@ -205,6 +211,7 @@ Public Class Frm_ListadoCotizaciones
             dsListadoVentas = Globales.Ws.GetListadoCotizaciones(fechadesde, fechahasta, CodCaja)
             Return True
         Catch ex As Exception
+            MensajeLocal(ex.Message, 1)
             Return False
         End Try
     End Function
@@ -312,7 +319,7 @@ Public Class Frm_ListadoCotizaciones
     End Sub
     ''' <summary>
     ''' Reads Tables(0), not the Tables(1) shown in the grid. An empty table makes Max throw, and
-    ''' that error, like a null Total, is swallowed and leaves the text unchanged.
+    ''' that error, like a null Total, is swallowed and clears the text.
     ''' </summary>
     Private Sub ObtenerFacturaMasAlta()
 
@@ -324,6 +331,7 @@ Public Class Frm_ListadoCotizaciones
             Me.Txt_TotalMasAlto.Text = Max.ToString("C2")
             Me.Txt_TotalMasAlto.TextAlign = HorizontalAlignment.Right
         Catch ex As Exception
+            Me.Txt_TotalMasAlto.Text = ""
         End Try
     End Sub
 
@@ -407,7 +415,7 @@ Public Class Frm_ListadoCotizaciones
 #Region "Detalles"
     ''' <summary>
     ''' Fires on every selection change, including while the grid is rebound and CurrentCell is
-    ''' Nothing. Any error is swallowed and the detail grid keeps its previous lines. The line query
+    ''' Nothing. Any error is swallowed and the detail grid's lines are cleared. The line query
     ''' uses cells 1, 14 and 18 of the selected row.
     ''' </summary>
     Private Sub gridConsultaVentas(sender As Object, e As EventArgs) Handles GridCotizaciones.SelectionChanged
@@ -425,6 +433,8 @@ Public Class Frm_ListadoCotizaciones
             Me.GridDetallesCotizacion.DataSource = Ds.Tables(0)
             darformatoLinea()
         Catch ex As Exception
+            Dim Lineas As DataTable = TryCast(GridDetallesCotizacion.DataSource, DataTable)
+            If Lineas IsNot Nothing Then Lineas.Rows.Clear()
         End Try
     End Sub
 
