@@ -108,6 +108,7 @@ Public Class Frm_ListadoCuentasCobrar
             Cbo_Vendedor.ValueMember = Trim(ds2.Tables(0).Columns("CodigoVendedor").ColumnName.ToString)
             Cbo_Vendedor.SelectedIndex = 0
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
     End Sub
     Private Sub LimpiarControles()
@@ -119,11 +120,11 @@ Public Class Frm_ListadoCuentasCobrar
         Rb_FechaTodas.Checked = False
         Rd_Caja.Checked = True
         Rd_cliente.Checked = False
-        cbo_caja.SelectedIndex = 0
+        If cbo_caja.Items.Count > 0 Then cbo_caja.SelectedIndex = 0
         Cmb_Prefijo.SelectedIndex = -1
         cbo_caja.Enabled = True
-        Cmb_Prefijo.Enabled = True
-        Txt_RifCliente.Enabled = True
+        Cmb_Prefijo.Enabled = False
+        Txt_RifCliente.Enabled = False
         Btn_Busqueda.Enabled = False
         Txt_RifCliente.Text = ""
         Txt_Total.Text = FormatNumber(0, 2)
@@ -140,11 +141,6 @@ Public Class Frm_ListadoCuentasCobrar
     End Sub
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
         Try
-            ' Drops the previous result before the new query, so a failed validation leaves the
-            ' old DataSet with no tables.
-            If datos.Tables.Count > 0 Then
-                datos.Tables.Clear()
-            End If
 
             'Validaciones de componentes.
             If Rb_FechaEspec.Checked = False And Rb_FechaTodas.Checked = False Then
@@ -189,6 +185,11 @@ Public Class Frm_ListadoCuentasCobrar
                 ' "-".
                 Dim rifCompleto As String = Cmb_Prefijo.Text + "-" + Txt_RifCliente.Text
 
+                ' Drops the previous result just before the new query.
+                If datos.Tables.Count > 0 Then
+                    datos.Tables.Clear()
+                End If
+
                 ' Select Case True runs the first case that is True. The checks above leave
                 ' exactly one of each radio pair checked, so exactly one call runs.
                 Select Case True
@@ -218,6 +219,7 @@ Public Class Frm_ListadoCuentasCobrar
 
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
     End Sub
     Private Sub DarFormato()
@@ -465,7 +467,7 @@ Public Class Frm_ListadoCuentasCobrar
     Private Sub Rd_Caja_CheckedChanged(sender As Object, e As EventArgs) Handles Rd_Caja.CheckedChanged
         If Rd_Caja.Checked = True Then
             cbo_caja.Enabled = True
-            cbo_caja.SelectedIndex = 0
+            If cbo_caja.Items.Count > 0 Then cbo_caja.SelectedIndex = 0
             Cmb_Prefijo.Enabled = False
             Txt_RifCliente.Enabled = False
             Btn_Busqueda.Enabled = False
@@ -524,6 +526,7 @@ Public Class Frm_ListadoCuentasCobrar
     Private Sub Cbo_Vendedor_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Cbo_Vendedor.SelectedIndexChanged
         If (loaded) Then
             AplicarFiltros()
+            total()
         End If
     End Sub
 
