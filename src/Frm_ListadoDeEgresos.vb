@@ -150,16 +150,15 @@ Public Class Frm_ListadoDeEgresos
     End Sub
 
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
-        If datosListado.Tables.Count > 0 Then
-            datosListado.Tables.Clear()
-        End If
-
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
 
         If fecha1 > fecha2 Then
             MsgBox("La fecha inicial no puede ser mayor a la fecha final", MsgBoxStyle.Critical) ' indica que el valor Inicial es Mayo al valor Final'
             Exit Sub
+        End If
+        If datosListado.Tables.Count > 0 Then
+            datosListado.Tables.Clear()
         End If
         Dim tenedorvalor As String
         tenedorvalor = Cbo_NomTenedorV.SelectedValue
