@@ -136,16 +136,16 @@ Public Class Frm_ListadoDeIngresos
 
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
 
-        If datosListado.Tables.Count > 0 Then
-            datosListado.Tables.Clear()
-        End If
-
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
 
         If fecha1 > fecha2 Then
             MsgBox("La fecha inicial no puede ser mayor a la fecha final", MsgBoxStyle.Critical)
             Exit Sub
+        End If
+
+        If datosListado.Tables.Count > 0 Then
+            datosListado.Tables.Clear()
         End If
         ' The currency is kept here so the line grid follows the currency of the last query, even
         ' if the combo changes afterwards.
@@ -301,7 +301,7 @@ Public Class Frm_ListadoDeIngresos
                     Dim IndiceFila As Integer
 
                     ' CurrentCell can be Nothing during rebinding. The Catch below absorbs the
-                    ' error that follows.
+                    ' error that follows and empties the line grid.
                     IndiceFila = grdDatos.CurrentCell.RowIndex
 
                     If datosLine.Tables.Count > 0 Then
@@ -319,7 +319,10 @@ Public Class Frm_ListadoDeIngresos
                 End If
             End If
         Catch
-
+            Dim tablaLinea As DataTable = TryCast(Grd_linea.DataSource, DataTable)
+            If tablaLinea IsNot Nothing Then
+                tablaLinea.Rows.Clear()
+            End If
         End Try
     End Sub
     ''' <summary>
