@@ -177,8 +177,9 @@ Public Class Frm_ListadoDeVentasvscompras
     Private Sub Btn_Salir_Click(sender As Object, e As EventArgs) Handles Btn_Salir.Click
         DateDesde.Value = Date.Today
         DateHasta.Value = Date.Today
-        ' Totals are not recomputed here. Only the grid is reloaded.
+        ' The grid is reloaded and the totals are recomputed from it.
         CargarDatos("1900-01-01", "1900-01-01")
+        Totalizar()
     End Sub
 
     Private Sub Btn_Imprimir_Click(sender As Object, e As EventArgs) Handles Btn_Imprimir.Click
