@@ -185,11 +185,12 @@ Public Class Frm_ListadoEntradas
     End Sub
 
     ''' <summary>
-    ''' KeyPress fires before the key reaches Text, so the query uses the text as it was before this
-    ''' key.
+    ''' KeyPress fires before the key reaches Text, so the query is posted to run once this key
+    ''' has reached Text.
     ''' </summary>
     Private Sub Txt_usuario_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Txt_usuario.KeyPress
-        If datos.Tables.Count > 0 Then
+        Me.BeginInvoke(New MethodInvoker(Sub()
+        If Rd_usuario.Checked = True AndAlso datos.Tables.Count > 0 Then
             datos.Tables.Clear()
         End If
 
@@ -202,6 +203,7 @@ Public Class Frm_ListadoEntradas
             Data_Auditoria.DataSource = datos.Tables(0)
         End If
         DarFormatoGrid()
+                                         End Sub))
     End Sub
 
     ''' <summary>
