@@ -111,6 +111,7 @@ Public Class Frm_ListadoFacturasPlazoVencido
 
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
 
     End Sub
@@ -161,10 +162,6 @@ Public Class Frm_ListadoFacturasPlazoVencido
 
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
         Try
-            If datos.Tables.Count > 0 Then
-                datos.Tables.Clear()
-            End If
-
             If Rb_FechaEspec.Checked = False And Rb_FechaTodas.Checked = False Then
                 MensajeLocal("Debe seleccionar un rango de fechas", 1)
                 Exit Sub
@@ -183,6 +180,10 @@ Public Class Frm_ListadoFacturasPlazoVencido
                 End If
             End If
 
+            If datos.Tables.Count > 0 Then
+                datos.Tables.Clear()
+            End If
+
             Dim cliente As String
             cliente = ""
 
@@ -197,7 +198,7 @@ Public Class Frm_ListadoFacturasPlazoVencido
 
             ' Order matters. Consultar rebinds the raw table, DarFormato needs its columns,
             ' AplicarFiltros reapplies the salesperson filter, and total sums the rows left
-            ' visible. Any exception here is swallowed without a message.
+            ' visible. Any exception here is reported with a message.
             Consultar(cliente, Rb_FechaEspec.Checked, fechadesde, fechahasta)
 
             DarFormato()
@@ -207,6 +208,7 @@ Public Class Frm_ListadoFacturasPlazoVencido
             total()
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
     End Sub
 
@@ -541,14 +543,10 @@ Public Class Frm_ListadoFacturasPlazoVencido
             If Cbo_Vendedor.SelectedIndex > 0 Then
                 Dim dato_buscado As String = CStr(Cbo_Vendedor.SelectedValue)
 
-                ' The value goes inside a quoted RowFilter literal, so values containing wildcard
-                ' characters or a quote are passed through EscapeLikeValueWildcards first.
-                If dato_buscado.Contains("*") Or dato_buscado.Contains("%") Or dato_buscado.Contains("[") Or dato_buscado.Contains("]") Then
-                    dato_buscado = EscapeLikeValueWildcards(dato_buscado)
-                End If
-
+                ' The value goes inside a quoted RowFilter literal compared by equality, so only
+                ' quotes are doubled.
                 If dato_buscado.Contains("'") Then
-                    dato_buscado = EscapeLikeValueWildcards(dato_buscado)
+                    dato_buscado = dato_buscado.Replace("'", "''")
                 End If
 
                 cadenaFiltro += String.Format(" CodigoVendedorSAP = '{0}'", dato_buscado)
@@ -570,6 +568,11 @@ Public Class Frm_ListadoFacturasPlazoVencido
 
         If loaded Then
             AplicarFiltros()
+            Try
+                total()
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)
+            End Try
         End If
 
     End Sub
