@@ -125,14 +125,12 @@ Public Class Frm_ListadoFormaPagoOM
         Txt_COP.Text = "0,00"
         Txt_bs.Text = "0,00"
         ' Clears the grid back to the column layout, the same way the load query does.
-        datos = Globales.Ws.ConsultarPagosOtrasMonedas(CDate("2019-01-01"), CDate("2019-01-01"), "", "", "", "")
+        datos = Globales.Ws.ConsultarPagosOtrasMonedas(CDate("1900-01-01"), CDate("1900-01-01"), "", "", "", "")
         Data_Auditoria.DataSource = datos.Tables(1)
         DarFormato()
     End Sub
 
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
-        If (datos.Tables.Count > 0) Then datos.Tables.Clear()
-
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
 
@@ -140,6 +138,8 @@ Public Class Frm_ListadoFormaPagoOM
             MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
             Exit Sub
         End If
+
+        If (datos.Tables.Count > 0) Then datos.Tables.Clear()
 
 
         Dim itemP As String = ObtenerCajaSeleccionada()
