@@ -106,7 +106,7 @@ Public Class Frm_ListadoIGTF
         txt_COP.Text = "0,00"
         Txt_USD.Text = "0,00"
         Txt_bs.Text = "0,00"
-        datos = Ws.Get_ReportePagosIGTF("2019-01-01", "2019-01-01", "", "")
+        datos = Ws.Get_ReportePagosIGTF("1900-01-01", "1900-01-01", "", "")
 
         Data_Auditoria.DataSource = datos.Tables(0)
         DarFormato()
