@@ -113,7 +113,7 @@ Public Class Frm_ListadoIGTFAgrupado
         Txt_USD.Text = "0,00"
         Txt_bs.Text = "0,00"
 
-        datos = Ws.Get_ReportePagosIGTFAgrupadoFormapago(CDate("2019-01-01"), CDate("2019-01-01"), "")
+        datos = Ws.Get_ReportePagosIGTFAgrupadoFormapago(CDate("1900-01-01"), CDate("1900-01-01"), "")
 
         Data_Auditoria.DataSource = datos.Tables(0)
         DarFormato()
