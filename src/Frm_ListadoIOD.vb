@@ -8,6 +8,7 @@ Public Class Frm_ListadoIOD
     Private Sub Btn_Imprimir_Click(sender As Object, e As EventArgs) Handles Btn_Imprimir.Click
 
         Show_Progress(msg_loading, 30)
+        Try
 
         If datos.Tables.Count > 0 Then
             datos.Tables.Clear()
@@ -40,9 +41,13 @@ Public Class Frm_ListadoIOD
         ' An open viewer is closed and shown again rather than reused, so it appears again after
         ' the data above are replaced.
         If Not ReportsLaunch.Created Then ReportsLaunch.Show() Else : ReportsLaunch.Close() : ReportsLaunch.Show()
-        Try : CerrarSplashRobusto() : Catch : End Try
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        Finally
+            Try : CerrarSplashRobusto() : Catch : End Try
 
-        Try : CerrarSplashRobusto() : Catch : End Try
+            Try : CerrarSplashRobusto() : Catch : End Try
+        End Try
 
     End Sub
 
