@@ -102,12 +102,6 @@ Public Class Frm_ListadoMovimientoSustanciasControladas
     End Sub
 
     Private Sub Btn_Aceptar_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Aceptar.Click
-        ' The tables are cleared before validation, so a rejected query still leaves datos empty
-        ' and the Resize handler stops reformatting.
-        If datos.Tables.Count > 0 Then
-            datos.Tables.Clear()
-        End If
-
         FechaInicio = DateDesde.Value
         FechaFinal = DateHasta.Value
 
@@ -119,6 +113,11 @@ Public Class Frm_ListadoMovimientoSustanciasControladas
         If IsNothing(Cbo_GrpArticulo.SelectedValue) Then
             MensajeLocal("Debe seleccionar un almacen", 1)
             Exit Sub
+        End If
+
+        ' The tables are cleared only after validation, so a rejected query keeps the previous data.
+        If datos.Tables.Count > 0 Then
+            datos.Tables.Clear()
         End If
 
         Show_Progress("Cargando reporte", 30)
@@ -227,7 +226,7 @@ Public Class Frm_ListadoMovimientoSustanciasControladas
             DarFormato()
             datos.GetChanges()
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
 
         End Try
 
