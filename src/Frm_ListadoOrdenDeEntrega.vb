@@ -78,7 +78,7 @@ Public Class Frm_ListadoOrdenDeEntrega
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -161,7 +161,7 @@ Public Class Frm_ListadoOrdenDeEntrega
         End If
     End Sub
     ''' <summary>
-    ''' Synchronous; errors are swallowed, and DsOrdenEntrega then keeps its previous value.
+    ''' Synchronous; errors are shown in a message, and DsOrdenEntrega then keeps its previous value.
     ''' </summary>
     Private Sub ConsultarListado(sFechaDesde As Date, sFechaHasta As Date, CodCaja As String, Estatus As String)
         Try
@@ -170,6 +170,7 @@ Public Class Frm_ListadoOrdenDeEntrega
 
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub ConsultarListadoAsincrono(sFechaDesde As Date, sFechaHasta As Date, CodCaja As String, Estatus As String)
@@ -181,6 +182,11 @@ Public Class Frm_ListadoOrdenDeEntrega
             AddHandler Ws.GetListadoOrdenEntregaGeneralCompleted, AddressOf CargarListado
 
         Catch ex As Exception
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub CargarListado(sender As Object, E As BELRINIA.Servicio.GetListadoOrdenEntregaGeneralCompletedEventArgs)
@@ -197,6 +203,11 @@ Public Class Frm_ListadoOrdenDeEntrega
             Call DarFormato()
             Call PosicionarCursorEnGrilla()
         Catch ex As Exception
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         ' Outside the Try, so the handler is detached even when the result could not be read.
         RemoveHandler Ws.GetListadoOrdenEntregaGeneralCompleted, AddressOf CargarListado
@@ -206,6 +217,7 @@ Public Class Frm_ListadoOrdenDeEntrega
         ' All columns are hidden and only the listed ones shown, so extra columns from the service
         ' stay hidden; each listed name must exist in HDR, or the indexer throws.
         Me.Grd_Documentos.DataSource = Me.DsOrdenEntrega.Tables("HDR")
+        If Me.DsOrdenEntrega.Tables("HDR") Is Nothing Then Exit Sub
 
         For i = 0 To Grd_Documentos.ColumnCount - 1 Step 1
             Grd_Documentos.Columns(i).Visible = False
