@@ -163,6 +163,11 @@ Public Class Frm_ListadoPromocionesActivas
             DarFormatoLinea()
 
         Catch ex As Exception
+            If Grd_Promos.CurrentCell IsNot Nothing Then
+                Grd_PromosDetalle.DataSource = Nothing
+                MensajeLocal("Error: " & ex.Message, 1)
+                Exit Sub
+            End If
             Try
                 Call FormatearGrid(Grd_PromosDetalle)
                 DatosLinea = Ws.GetListadoPromocionesActivasDetalle("", "")
