@@ -63,14 +63,14 @@ Public Class Frm_ListadoPromocionesActivasPorArticulo
 
         Try
 
-            If DatosCabecera.Tables.Count > 0 Then
-                DatosCabecera.Tables.Clear()
-                DatosCabecera.Clear()
-            End If
-
             If String.IsNullOrWhiteSpace(Txt_CodArticulo.Text.Trim) Then
                 MensajeLocal("Debe indicar un codigo de articulo", 1)
                 Exit Sub
+            End If
+
+            If DatosCabecera.Tables.Count > 0 Then
+                DatosCabecera.Tables.Clear()
+                DatosCabecera.Clear()
             End If
 
             CodArticulo = Txt_CodArticulo.Text.Trim
