@@ -102,18 +102,13 @@ Public Class Frm_ListadoRecuentoDeInventario
     Private Sub Btn_Salir_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Salir.Click
         DateDesde.Value = Date.Today
         DateHasta.Value = Date.Today
+        Cbo_CondicionPago.SelectedIndex = 0
         datos = Ws.GetListadoRecuentoDeInventario(CDate("01-01-1900"), CDate("01-01-1900"), "0", "")
         Data_Auditoria.DataSource = datos.Tables(0)
         DarFormato()
     End Sub
 
     Private Sub Btn_Aceptar_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Aceptar.Click
-        If datos.Tables.Count > 0 Then
-            ' This clears the shared dataset before the range check, so a rejected range still
-            ' leaves datos without tables.
-            datos.Tables.Clear()
-        End If
-
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
 
@@ -123,6 +118,12 @@ Public Class Frm_ListadoRecuentoDeInventario
         If fecha1 > fecha2 Then
             MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
             Exit Sub
+        End If
+
+        If datos.Tables.Count > 0 Then
+            ' This clears the shared dataset after the range check, so a rejected range keeps
+            ' the tables of datos.
+            datos.Tables.Clear()
         End If
         ' With no selection the query falls back to the detailed type "0".
         TipoCondicionPago = If(IsNothing(Cbo_CondicionPago.SelectedValue), "0", Cbo_CondicionPago.SelectedValue)
