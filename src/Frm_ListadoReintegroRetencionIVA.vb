@@ -104,7 +104,7 @@ Public Class Frm_ListadoReintegroRetencionIVA
 
 
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
         End Try
     End Sub
 
@@ -113,8 +113,8 @@ Public Class Frm_ListadoReintegroRetencionIVA
 
         DateDesde.Value = Date.Today
         DateHasta.Value = Date.Today
-        Cbo_Caja.SelectedIndex = 0
-        Cbo_Estatus.SelectedIndex = 0
+        If Cbo_Caja.Items.Count > 0 Then Cbo_Caja.SelectedIndex = 0
+        If Cbo_Estatus.Items.Count > 0 Then Cbo_Estatus.SelectedIndex = 0
 
         Txt_NroLote.Text = ""
 
@@ -132,10 +132,6 @@ Public Class Frm_ListadoReintegroRetencionIVA
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
 
         Try
-            ' Previous results are dropped before validation.
-            If datos.Tables.Count > 0 Then
-                datos.Tables.Clear()
-            End If
             fechadesde = DateDesde.Value
             fechahasta = DateHasta.Value
             ' Equal dates are allowed and query a single day.
@@ -151,10 +147,16 @@ Public Class Frm_ListadoReintegroRetencionIVA
                 Exit Sub
             End If
 
-            datos = Ws.GetReporteReintegroRetencionIVA(Cbo_Caja.SelectedValue, fechadesde, fechahasta, Cbo_Estatus.SelectedValue, Txt_NroLote.Text)
+            ' Previous results are dropped only once the new query has returned.
+            Dim resultado As DataSet = Ws.GetReporteReintegroRetencionIVA(Cbo_Caja.SelectedValue, fechadesde, fechahasta, Cbo_Estatus.SelectedValue, Txt_NroLote.Text)
+            If datos.Tables.Count > 0 Then
+                datos.Tables.Clear()
+            End If
+            datos = resultado
             Grd_Datos.DataSource = datos.Tables(0)
             DarFormato()
         Catch ex As Exception
+            MensajeLocal(ex.Message, 1)
             Exit Sub
         End Try
     End Sub
