@@ -92,6 +92,7 @@ Public Class Frm_ListadoRespuestaMerchant
         Catch ex As Exception
             ' Failures end here and are not rethrown, so callers still go on to DarFormato and
             ' focus the grid.
+            Data_Auditoria.DataSource = Nothing
             MsgBox("Error al realizar la consulta: " & ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
