@@ -209,6 +209,7 @@ Public Class Frm_ListadoSerialesDisponible
 
         ' The splash is closed in CargarListadoSeriales when the result arrives.
         Show_Progress(msg_loading, 30)
+        Btn_Aceptar.Enabled = False
         CargarListadoSerialesAsincrono()
         Txt_Filtro.Enabled = True
     End Sub
@@ -250,7 +251,14 @@ Public Class Frm_ListadoSerialesDisponible
             Buscar()
             DarFormato()
         Catch ex As Exception
+            Try
+                CerrarSplashRobusto()
+            Catch ex2 As Exception
+
+            End Try
+            MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
+        Btn_Aceptar.Enabled = True
         Txt_Filtro.Focus()
         RemoveHandler ws.GetReporteDisponibilidadSerialArticuloCompleted, AddressOf CargarListadoSeriales
     End Sub
