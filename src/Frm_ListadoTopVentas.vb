@@ -153,6 +153,12 @@ Public Class Frm_ListadoTopVentas
             ' This re-enables the button that Btn_Aceptar_Click disabled before the query.
             Btn_Aceptar.Enabled = True
         Catch ex As Exception
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
+            Btn_Aceptar.Enabled = True
+            MsgBox(If(E.Error IsNot Nothing, E.Error.Message, ex.Message), MsgBoxStyle.Critical, msg_app_error)
         End Try
         ' This runs even if binding failed, so the next query starts with a single handler.
         RemoveHandler Ws.GetListadoReporteTopVentasCompleted, AddressOf CargarListado
@@ -379,12 +385,9 @@ Public Class Frm_ListadoTopVentas
             Dim Texto As String
             Texto = Txt_Descripcion.Text
             ' *, %, [ and ] are wildcards in a RowFilter LIKE and must be escaped before going
-            ' into the pattern.
-            If Texto.Contains("*") Or Texto.Contains("%") Or Texto.Contains("[") Or Texto.Contains("]") Then
-                Texto = EscapeLikeValueWildcards(Texto)
-            End If
-            ' A single quote would end the string literal in the filter expression.
-            If Texto.Contains("'") Then
+            ' into the pattern, and a single quote would end the string literal; one pass of
+            ' EscapeLikeValueWildcards does both.
+            If Texto.Contains("*") Or Texto.Contains("%") Or Texto.Contains("[") Or Texto.Contains("]") Or Texto.Contains("'") Then
                 Texto = EscapeLikeValueWildcards(Texto)
             End If
 
