@@ -420,6 +420,7 @@ Public Class Frm_ListadoTransaccionesWallets
         Busqueda.Text = "Buscar Grupo de Wallets"
         Busqueda.Txt_Filtro.Focus()
         Busqueda.ShowDialog()
+        Busqueda.Dispose()
 
     End Sub
 
