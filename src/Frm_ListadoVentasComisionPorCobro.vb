@@ -26,8 +26,7 @@ Public Class Frm_ListadoVentasComisionPorCobro
         Dim System As New DataSet
 
         ' The report is fetched again from the service with the filters saved by the last valid
-        ' Consultar, not with what the controls show now. Moneda may also have been changed since
-        ' then by a row selection.
+        ' Consultar, not with what the controls show now.
         System = Globales.Ws.GetReporteComisionPorCobroCabecera(fechadesde, fechahasta, CodVendedor, Moneda)
 
 
@@ -291,12 +290,12 @@ Public Class Frm_ListadoVentasComisionPorCobro
         Dim TotalComision As Decimal = 0
         Dim TotalComisionGenerada As Decimal = 0
 
-        ' No Distinct is applied, whatever the names say: every row is added, so two rows carrying
-        ' TotalFactura 100 add up to 200. Field(Of Decimal) throws on a null cell, and that
+        ' Document totals and total commissions are taken once per document (Tipo, NumDocPOS,
+        ' CodApertura), while receipt amounts add every row. Field(Of Decimal) throws on a null cell, and that
         ' exception ends in the message box of BuscarReistros.
-        Dim DistintosTotales = From S In DatosCabecera.Tables(0) Select SumaTotalDocumento = S.Field(Of Decimal)("TotalFactura")
+        Dim DistintosTotales = From S In DatosCabecera.Tables(0) Group S By Tipo = S.Field(Of Object)("Tipo"), NumDocPOS = S.Field(Of Object)("NumDocPOS"), CodApertura = S.Field(Of Object)("CodApertura") Into G = Group Select SumaTotalDocumento = G.First().Field(Of Decimal)("TotalFactura")
         Dim DistintosTotalesMontoCobro = From S In DatosCabecera.Tables(0) Select SumaMontoCobro = S.Field(Of Decimal)("Totalabonado")
-        Dim DistintosTotalesComisiones = From S In DatosCabecera.Tables(0) Select SumaComisiones = S.Field(Of Decimal)("Comision_total")
+        Dim DistintosTotalesComisiones = From S In DatosCabecera.Tables(0) Group S By Tipo = S.Field(Of Object)("Tipo"), NumDocPOS = S.Field(Of Object)("NumDocPOS"), CodApertura = S.Field(Of Object)("CodApertura") Into G = Group Select SumaComisiones = G.First().Field(Of Decimal)("Comision_total")
         Dim DistintosTotalesComisionesGenerada = From S In DatosCabecera.Tables(0) Select SumaComisionGenerada = S.Field(Of Decimal)("comision")
 
         TotalDoc = DistintosTotales.Sum()
@@ -375,13 +374,12 @@ Public Class Frm_ListadoVentasComisionPorCobro
 
     Private Sub Grd_VentasHDR_SelectionChanged(sender As Object, e As EventArgs) Handles Grd_VentasHDR.SelectionChanged
 
-        ' This overwrites Moneda with the combo's current text even when no new Consultar has run.
+        ' Moneda keeps the currency of the last valid Consultar; the combo is read only if none is set.
         ' DarFormato, DarFormatoLinea and printing all read Moneda.
-        Moneda = cmb_Moneda.Text
+        If String.IsNullOrEmpty(Moneda) Then Moneda = cmb_Moneda.Text
 
         Try
-            ' With no current cell this throws. The empty Catch below then leaves the line grid
-            ' showing the previous lines.
+            ' With no current cell this throws. The Catch below then empties the line grid.
             Dim i As Integer = Grd_VentasHDR.CurrentCell.RowIndex
 
             If DatosLinea.Tables.Count > 0 Then
@@ -397,8 +395,10 @@ Public Class Frm_ListadoVentasComisionPorCobro
 
             DarFormatoLinea()
 
-        Catch
-
+        Catch ex As Exception
+            Dim Lineas As DataTable = TryCast(Grd_VentasLINE.DataSource, DataTable)
+            If Lineas IsNot Nothing Then Lineas.Rows.Clear()
+            If Grd_VentasHDR.CurrentCell IsNot Nothing Then MsgBox("Error: " & ex.Message)
         End Try
     End Sub
     Sub DarFormatoLinea()
