@@ -119,10 +119,6 @@ Public Class Frm_ListadoVentasFormaPago
     Dim fechahasta As Date
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
 
-        If datos.Tables.Count > 0 Then
-            datos.Tables.Clear()
-        End If
-
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
 
@@ -132,6 +128,10 @@ Public Class Frm_ListadoVentasFormaPago
         If fecha1 > fecha2 Then
             MsgBox("La fecha inicial no puede ser mayor a la fecha final", MsgBoxStyle.Critical)
             Exit Sub
+        End If
+
+        If datos.Tables.Count > 0 Then
+            datos.Tables.Clear()
         End If
 
         Dim cajaSeleccionada As String = ObtenerCajaSeleccionada()
