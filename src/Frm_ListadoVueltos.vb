@@ -138,7 +138,7 @@ Public Class Frm_ListadoVueltos
         Txt_bs.Text = "0,00"
 
         ' Reloads the column layout after clearing, so DarFormato can run again.
-        datos = Ws.GetReporteVueltos("2019-01-01", "2019-01-01", "", "")
+        datos = Ws.GetReporteVueltos("1900-01-01", "1900-01-01", "", "")
 
         Data_Auditoria.DataSource = datos.Tables(0)
         DarFormato()
