@@ -101,6 +101,7 @@ Public Class Frm_ListadoVueltosEfectivoDecimal
         ' Re-queries with a fixed date so the grid gets its columns back after the clear above,
         ' before DarFormato runs.
         datos = Ws.GetReporteVueltosEfectivoDecimal(CDate("2019-01-01"), CDate("2019-01-01"), "")
+        datos.Tables(0).Rows.Clear()
         Data_Auditoria.DataSource = datos.Tables(0)
         DarFormato()
     End Sub
