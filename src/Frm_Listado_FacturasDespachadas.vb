@@ -20,9 +20,9 @@ Public Class Frm_Listado_FacturasDespachadas
         Rb_FechaEspec.Checked = True
         Rb_FechaTodas.Checked = False
 
-        ' Needs at least one item in the combo. LlenarCombo must run first, and index 0 is the
-        ' "TODAS" row it inserts.
-        cbo_caja.SelectedIndex = 0
+        ' Selects index 0 only when the combo has items. LlenarCombo must run first, and index 0
+        ' is the "TODAS" row it inserts.
+        If cbo_caja.Items.Count > 0 Then cbo_caja.SelectedIndex = 0
 
         ' The date strings convert implicitly to Date. This load uses a fixed 1900-01-01 range and
         ' an empty till code rather than the on-screen filters, so the first grid shown does not
@@ -273,7 +273,7 @@ Public Class Frm_Listado_FacturasDespachadas
 
 
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
         End Try
 
     End Sub
@@ -286,6 +286,9 @@ Public Class Frm_Listado_FacturasDespachadas
 
             DateDesde.Value = Date.Today
             DateHasta.Value = Date.Today
+        Else
+            DateDesde.Enabled = True
+            DateHasta.Enabled = True
         End If
     End Sub
 
@@ -313,12 +316,25 @@ Public Class Frm_Listado_FacturasDespachadas
         ' can differ from the grid if the filters changed after the last query.
         If Rb_FechaEspec.Checked = True Then
             If FechaDesde > FechaHasta Then
+                Try
+                    CerrarSplashRobusto()
+                Catch
+                End Try
                 MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
                 Exit Sub
             End If
         End If
 
-        Data_Reporte = Ws.GetReporteListadoFacturasDespachadas(Rb_FechaEspec.Checked, FechaDesde, FechaHasta, CodCaja)
+        Try
+            Data_Reporte = Ws.GetReporteListadoFacturasDespachadas(Rb_FechaEspec.Checked, FechaDesde, FechaHasta, CodCaja)
+        Catch ex As Exception
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
+            MensajeLocal(ex.Message, 1)
+            Exit Sub
+        End Try
 
         ' An already open window is closed and shown again, so it loads again rather than keeping
         ' the previous report.
@@ -382,7 +398,7 @@ Public Class Frm_Listado_FacturasDespachadas
             cbo_caja.SelectedIndex = 0
 
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
         End Try
 
 
@@ -416,7 +432,7 @@ Public Class Frm_Listado_FacturasDespachadas
             End If
 
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
         End Try
 
     End Sub
