@@ -13,6 +13,7 @@ Public Class Frm_Listado_FacturasPorDespachar
             Exit Sub
         End If
         Show_Progress(msg_loading, 30)
+        Try
         Data_Reporte = Nothing
         Reporte = "Listado_FacturasSinDespachar"
 
@@ -49,9 +50,11 @@ Public Class Frm_Listado_FacturasPorDespachar
             ReportsLaunch.Show()
         End If
 
-        Try
-            CerrarSplashRobusto()
-        Catch
+        Finally
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
         End Try
 
 
@@ -120,7 +123,7 @@ Public Class Frm_Listado_FacturasPorDespachar
             cbo_caja.ValueMember = Trim(ds.Tables(0).Columns("CodCaja").ColumnName.ToString)
             cbo_caja.SelectedIndex = 0
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -134,7 +137,7 @@ Public Class Frm_Listado_FacturasPorDespachar
         DateHasta.Value = DateTime.Today
         Rb_FechaEspec.Checked = True
         Rb_FechaTodas.Checked = False
-        cbo_caja.SelectedIndex = 0
+        If cbo_caja.Items.Count > 0 Then cbo_caja.SelectedIndex = 0
         ' The date filter is on and the range is 1900-01-01 to itself, so the grids are bound and
         ' get their columns (DarFormato needs them) without using today's range.
         ConsultarFacturas(True, CDate("1900-01-01"), CDate("1900-01-01"), "")
@@ -205,7 +208,7 @@ Public Class Frm_Listado_FacturasPorDespachar
             Grd_Facturas.Focus()
             Grd_Facturas.Select()
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
         End Try
     End Sub
 
