@@ -148,7 +148,11 @@ Public Class frm_Listado_Recepciones_Mercancia
                 ReportsLaunch.Close() : ReportsLaunch.Show()
             End If
         Catch ex As Exception
-            Throw New Exception("Error in LlenarGrupos: " + ex.Message)
+            Try
+                Globales.CerrarSplashRobusto()
+            Catch
+            End Try
+            MsgBox("Error in LlenarGrupos: " + ex.Message, 16)
         End Try
         ' This is kept apart from the try above, and its errors are ignored, so a failure closing
         ' the splash never reaches the user.
