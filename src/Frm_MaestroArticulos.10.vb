@@ -191,6 +191,7 @@ Partial Public Class Frm_MaestroArticulos
             .Lbl_Buscar.Text = "Codigo/Nombre"
             .ShowDialog()
         End With
+        _Servidor.Dispose()
 
         If Ds_GBusqueda.Tables.Count > 0 Then
             If Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
@@ -295,6 +296,7 @@ Partial Public Class Frm_MaestroArticulos
 
         frm.Txt_Filtro.Focus()
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub Chk_Garantia_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_Garantia.CheckedChanged
