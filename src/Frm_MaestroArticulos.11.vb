@@ -61,6 +61,7 @@ Partial Public Class Frm_MaestroArticulos
                 FrmTmp.txt_filtro.SelectAll()
                 FrmTmp.txt_filtro.Focus()
                 FrmTmp.ShowDialog()
+                FrmTmp.Dispose()
             ElseIf Registro.Cells("StockMax").Selected Then
                 Dim FrmTmp As New Frm_Monto With {
                    .Caso = "STOCK_MAXIMO_MAESTRA_ART",
@@ -80,6 +81,7 @@ Partial Public Class Frm_MaestroArticulos
                 FrmTmp.txt_filtro.SelectAll()
                 FrmTmp.txt_filtro.Focus()
                 FrmTmp.ShowDialog()
+                FrmTmp.Dispose()
             End If
         Catch ex As Exception
 
