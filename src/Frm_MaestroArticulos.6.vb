@@ -95,7 +95,7 @@ Partial Public Class Frm_MaestroArticulos
                 If Not Chk_Serializado.Checked = UAArticuloBD And Not Globales.Ws.VerificaExistenciaCero(DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("CodArticulo")) Then 'Ya no es serializado
                     MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Serializado)", 1)
                     Me.Txt_UMVenta.Focus()
-                    Me.Chk_Serializado.Checked = True
+                    Me.Chk_Serializado.Checked = UAArticuloBD
                     Return "1"
                 End If
             End If
@@ -106,7 +106,7 @@ Partial Public Class Frm_MaestroArticulos
                 If Me.Chk_Imei.Checked <> DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("HasImei") And Not Globales.Ws.VerificaExistenciaCero(DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("CodArticulo")) Then
                     MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (IMEI)", 1)
                     Me.Txt_UMVenta.Focus()
-                    Me.Chk_Imei.Checked = True
+                    Me.Chk_Imei.Checked = CBool(DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("HasImei"))
                     Return "1"
                 End If
             End If
