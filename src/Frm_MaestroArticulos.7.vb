@@ -174,7 +174,7 @@ Partial Public Class Frm_MaestroArticulos
                 DatosArticulo.Tables("MAESTRO_ART").Rows(0)("Tipo_Dist") = 1
                 ' Inventory items get 0, all others 1.
                 DatosArticulo.Tables("MAESTRO_ART").Rows(0)("CantVent_Aut") = If(Chk_ArtInventario.Checked = True, 0, 1)
-                DatosArticulo.Tables("MAESTRO_ART").Rows(0)("FechaCreacion") = Date.Today
+                If IsDBNull(DatosArticulo.Tables("MAESTRO_ART").Rows(0)("FechaCreacion")) Then DatosArticulo.Tables("MAESTRO_ART").Rows(0)("FechaCreacion") = Date.Today
                 DatosArticulo.Tables("MAESTRO_ART").Rows(0)("FechaModificacion") = Date.Today
                 DatosArticulo.Tables("MAESTRO_ART").Rows(0)("Usuario") = Globales.Usuario
                 DatosArticulo.Tables("MAESTRO_ART").Rows(0)("PrecioUsd") = precioUSD
@@ -317,8 +317,8 @@ Partial Public Class Frm_MaestroArticulos
             End If
 
             ' The log entry and the form reset happen only when the service returns "0". If a
-            ' create fails, the new row stays in MAESTRO_ART, so the next attempt sees a row there
-            ' and takes the update path with Accion "U".
+            ' create fails, the new row is removed from MAESTRO_ART, so the next attempt takes the
+            ' create path again with Accion "A".
             If Ws.CreateUpdateArticulosKLKPOS(DatosArticulo, ds_Barras) = "0" Then
 
                 Ws.InsertOrUpdateTransaccionPOS("4", Accion, 1, "CodArticulo", Txt_CodArticulo.Text)
@@ -326,6 +326,7 @@ Partial Public Class Frm_MaestroArticulos
                 MensajeLocal("Registro agregado satisfactoriamente", 2)
                 LimpiarControles()
             Else
+                If Accion = "A" Then DatosArticulo.Tables("MAESTRO_ART").Rows.Clear()
                 MensajeLocal("Error al guardar el artículo", 1)
             End If
 
