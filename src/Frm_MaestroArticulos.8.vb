@@ -255,9 +255,9 @@ Partial Public Class Frm_MaestroArticulos
 
             Return "0"
         Catch ex As Exception
-            ' Any service or data error is reported as taken, so the generate loop simply tries
-            ' another code.
-            Return "1"
+            ' Any service or data error is shown and ends the generate loop.
+            MensajeLocal(ex.Message, 1)
+            Return "0"
         End Try
     End Function
 
@@ -268,7 +268,12 @@ Partial Public Class Frm_MaestroArticulos
         If e.KeyCode = Keys.Enter Then  'Enviar TAb
             e.Handled = True
             ' Local price divided by the USD rate, kept at 6 decimals until focus leaves.
-            Txt_PrecioUsd.Text = FormatNumber(CDec(Txt_Precio.Text) / ConfigPOS.TasaCambio.TasaUsd, 6)
+            Try
+                Txt_PrecioUsd.Text = FormatNumber(CDec(Txt_Precio.Text) / ConfigPOS.TasaCambio.TasaUsd, 6)
+            Catch ex As Exception
+                Txt_Precio.Text = FormatNumber(0, 2)
+                Txt_PrecioUsd.Text = FormatNumber(0, 2)
+            End Try
             Txt_Precio.Focus()
         End If
 
@@ -302,15 +307,16 @@ Partial Public Class Frm_MaestroArticulos
             If filaEditada.Length > 0 Then
                 Dim filaActual As DataRow = filaEditada(0)
                 ' Both textboxes can hold 6 decimals, so values are compared at 2 decimals. If
-                ' either the local or the USD price equals the stored Precio or PrecioUSD, nothing
-                ' is marked and the textboxes keep their unrounded text.
-                If Math.Round(filaActual("Precio"), 2) = Math.Round(precio, 2) OrElse
-                   Math.Round(filaActual("PrecioUSD"), 2) = Math.Round(precioUsd, 2) Then
+                ' either the local or the USD price equals the current PrecioModificado or
+                ' PrecioUSDModificado, nothing is marked and the textboxes keep their unrounded text.
+                If Math.Round(filaActual("PrecioModificado"), 2) = Math.Round(precio, 2) OrElse
+                   Math.Round(filaActual("PrecioUSDModificado"), 2) = Math.Round(precioUsd, 2) Then
                     Return
                 End If
 
                 filaActual("PrecioModificado") = precio
                 filaActual("PrecioUSDModificado") = precioUsd
+                filaActual("Modificado") = True
 
                 'ESTO SE AGREGÓ PARA ACTUALIZAR LOS PRECIOS HIJOS RELACIONADOS
                 Dim actualizados As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
@@ -336,7 +342,12 @@ Partial Public Class Frm_MaestroArticulos
         If e.KeyCode = Keys.Enter Then 'Enviar Tab
             e.Handled = True
             ' USD price multiplied by the rate. For example, 100 at 36.5 gives 3,650.000000.
-            Txt_Precio.Text = FormatNumber(CDec(Txt_PrecioUsd.Text) * ConfigPOS.TasaCambio.TasaUsd, 6)
+            Try
+                Txt_Precio.Text = FormatNumber(CDec(Txt_PrecioUsd.Text) * ConfigPOS.TasaCambio.TasaUsd, 6)
+            Catch ex As Exception
+                Txt_Precio.Text = FormatNumber(0, 2)
+                Txt_PrecioUsd.Text = FormatNumber(0, 2)
+            End Try
             Txt_PrecioUsd.Focus()
         End If
 
@@ -366,8 +377,8 @@ Partial Public Class Frm_MaestroArticulos
 
             If filaEditada.Length > 0 Then
                 Dim filaActual As DataRow = filaEditada(0)
-                If Math.Round(filaActual("Precio"), 2) = Math.Round(precio, 2) OrElse
-                   Math.Round(filaActual("PrecioUSD"), 2) = Math.Round(precioUsd, 2) Then
+                If Math.Round(filaActual("PrecioModificado"), 2) = Math.Round(precio, 2) OrElse
+                   Math.Round(filaActual("PrecioUSDModificado"), 2) = Math.Round(precioUsd, 2) Then
                     Return
                 End If
 
