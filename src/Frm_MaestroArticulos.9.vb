@@ -475,8 +475,8 @@ Partial Public Class Frm_MaestroArticulos
         Else
             If DatosArticulo.Tables.Count > 0 AndAlso DatosArticulo.Tables("MAESTRO_ART").Rows.Count > 0 Then
                 Try
-                    ' The comparison here reads Chk_Serializado, not Chk_Perecedero.
-                    If Chk_Serializado.Checked <> DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("Perecedero") And TieneExistencia = False Then
+                    ' The comparison here reads Chk_Perecedero against the stored lot flag.
+                    If Chk_Perecedero.Checked <> DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("Perecedero") And TieneExistencia = False Then
                         MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Por Lote)", 1)
                         Chk_Perecedero.Checked = True
                         Exit Sub
@@ -525,6 +525,7 @@ Partial Public Class Frm_MaestroArticulos
 
             BuscarCodigosAlternos.Txt_Filtro.Focus()
             BuscarCodigosAlternos.ShowDialog()
+            BuscarCodigosAlternos.Dispose()
         End If
     End Sub
 End Class
