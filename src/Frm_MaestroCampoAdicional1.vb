@@ -33,7 +33,7 @@ Public Class Frm_MaestroCampoAdicional1
             .StartPosition = FormStartPosition.CenterScreen,
             .Caso = "ADICIONAL 1",
             .IdAdicional = 1,
-            .Text = $"Buscar {If(Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 1")}"
+            .Text = $"Buscar {If(InfoCampo IsNot Nothing AndAlso Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 1")}"
         }
         ModalBusqueda.Lbl_Buscar.Text = "Codigo/Descripción"
         ModalBusqueda.ShowDialog()
