@@ -42,6 +42,7 @@ Public Class Frm_MaestroCampoAdicional10
         }
         Buscar.Lbl_Buscar.Text = "Codigo/Descripción"
         Buscar.ShowDialog()
+        Buscar.Dispose()
 
         If Globales.Ds_GBusqueda.Tables.Count > 0 Then
             If Globales.Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
