@@ -13,7 +13,7 @@ Public Class Frm_MaestroCampoAdicional2
         ' Any failure here keeps the designer title.
         Try
             ' Obtenemos la configuraciòn de este campo para cambiar el titulo del window si es configurado con otro nombre.
-            InfoCampo = Globales.ConfigPOS.CamposAdicionales.Where(Function(c) c.CodigoCampo = "Adicional02").FirstOrDefault()
+            InfoCampo = If(Globales.ConfigPOS.CamposAdicionales.Where(Function(c) c.CodigoCampo = "Adicional02").FirstOrDefault(), New ConfiguracionPOS.ConfigCamposAdicionales)
 
             ' Validar si tiene un nombre personalizado, si es diferente de vacio entonces cambiamos el titulo del formulario por el nombre personalizado
             If Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado) Then
