@@ -41,7 +41,7 @@ Public Class Frm_MaestroCampoAdicional3
 
         Busqueda.Caso = "ADICIONAL 3"
         Busqueda.IdAdicional = 3
-        Busqueda.Text = String.Format("Buscar {0}", If(Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 3"))
+        Busqueda.Text = String.Format("Buscar {0}", If(InfoCampo IsNot Nothing AndAlso Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 3"))
         Busqueda.Lbl_Buscar.Text = "Codigo/Descripción"
         Busqueda.ShowDialog()
         Dim Ds_aux As DataSet
