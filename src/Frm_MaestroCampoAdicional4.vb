@@ -14,6 +14,7 @@ Public Class Frm_MaestroCampoAdicional4
         Try
             ' Obtener informacion de configuracion para personalizar nombre
             InfoCampo = Globales.ConfigPOS.CamposAdicionales.Where(Function(c) c.CodigoCampo = "Adicional04").FirstOrDefault()
+            If InfoCampo Is Nothing Then InfoCampo = New ConfiguracionPOS.ConfigCamposAdicionales
 
             If Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado) Then
                 Me.Text = String.Format("Maestro {0}", InfoCampo.NombrePersonalizado)
