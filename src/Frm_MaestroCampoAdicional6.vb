@@ -39,7 +39,7 @@ Public Class Frm_MaestroCampoAdicional6
         frm.StartPosition = FormStartPosition.CenterScreen
         frm.Caso = "ADICIONAL 6"
         frm.IdAdicional = IdAdicional
-        frm.Text = String.Format("Buscar {0}", If(Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 6"))
+        frm.Text = String.Format("Buscar {0}", If(InfoCampo IsNot Nothing AndAlso Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 6"))
         frm.Lbl_Buscar.Text = "Codigo/Descripción"
         frm.ShowDialog()
 
