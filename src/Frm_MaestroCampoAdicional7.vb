@@ -32,9 +32,10 @@ Public Class Frm_MaestroCampoAdicional7
         Form.StartPosition = FormStartPosition.CenterScreen
         Form.Caso = "ADICIONAL 7"
         Form.IdAdicional = 7
-        Form.Text = String.Format("Buscar {0}", If(Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 7"))
+        Form.Text = String.Format("Buscar {0}", If(InfoCampo IsNot Nothing AndAlso Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 7"))
         Form.Lbl_Buscar.Text = "Codigo/Descripción"
         Form.ShowDialog()
+        Form.Dispose()
 
         'Si selecciono algun dato
         If Ds_GBusqueda.Tables.Count > 0 Then
