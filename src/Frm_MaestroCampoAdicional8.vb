@@ -35,7 +35,7 @@ Public Class Frm_MaestroCampoAdicional8
         f.StartPosition = FormStartPosition.CenterScreen
         f.Caso = "ADICIONAL 8"
         f.IdAdicional = IdAdicional
-        f.Text = String.Format("Buscar {0}", If(Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 8"))
+        f.Text = String.Format("Buscar {0}", If(InfoCampo IsNot Nothing AndAlso Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 8"))
         f.Lbl_Buscar.Text = "Codigo/Descripción"
         f.ShowDialog()
         If Ds_GBusqueda.Tables.Count > 0 AndAlso Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
