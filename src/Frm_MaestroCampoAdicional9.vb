@@ -5,7 +5,7 @@ Public Class Frm_MaestroCampoAdicional9
 
     Private Sub Frm_MaestroCampoAdicional1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            InfoCampo = Globales.ConfigPOS.CamposAdicionales.Where(Function(c) c.CodigoCampo = "Adicional09").FirstOrDefault
+            InfoCampo = If(Globales.ConfigPOS.CamposAdicionales.Where(Function(c) c.CodigoCampo = "Adicional09").FirstOrDefault, InfoCampo)
             If Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado) Then
                 Me.Text = String.Format("Maestro {0}", InfoCampo.NombrePersonalizado)
             End If
@@ -142,7 +142,7 @@ Public Class Frm_MaestroCampoAdicional9
                 Me.Mensaje.BackColor = System.Drawing.Color.Red
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = System.Drawing.Color.White
-                Timer1.Enabled = True
+                Timer1.Stop()
                 ' Errors stay visible 10 seconds and successes 5; restarting the timer gives each
                 ' new message its full time.
                 Timer1.Interval = 10000
@@ -152,7 +152,7 @@ Public Class Frm_MaestroCampoAdicional9
                 Me.Mensaje.BackColor = System.Drawing.Color.Green
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = System.Drawing.Color.White
-                Timer1.Enabled = True
+                Timer1.Stop()
                 Timer1.Interval = 5000
                 Timer1.Start()
         End Select
