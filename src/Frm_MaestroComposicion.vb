@@ -61,6 +61,7 @@ Public Class Frm_MaestroComposicion
         FORMULARIOBUSQUEDA.Lbl_Buscar.Text = "Código/Descripción"
         FORMULARIOBUSQUEDA.Txt_Filtro.Focus()
         FORMULARIOBUSQUEDA.ShowDialog()
+        FORMULARIOBUSQUEDA.Dispose()
     End Sub
 
     Sub BuscarComposicion(ByVal codigo As String)
