@@ -10,9 +10,12 @@ Public Class Frm_MaestroDepartamento
     Private Function Guardar(ByVal CodDepartamento As String, ByVal Descripcion As String) As String
         Try
             Dim str_Resultado As String
-            ' A code equal to the next free one means a new department. Any other code came from
-            ' the search, so the save is a rename of an existing department.
-            If Txt_Codigo.Text = Correlativo() Then
+            ' No name loaded by the search means a new department. If its code was taken meanwhile
+            ' by another department, it is saved under the next free code instead of overwriting it.
+            ' Otherwise the code came from the search, so the save is a rename of an existing department.
+            If String.IsNullOrEmpty(str_Departamento) Then
+                Dim ds_Existe As DataSet = Ws.GetDepartamentoSelect(CodDepartamento)
+                If ds_Existe.Tables.Count > 0 AndAlso ds_Existe.Tables(0).Rows.Count > 0 Then CodDepartamento = Correlativo()
                 str_Resultado = Ws.CreateUpdateDepartamento(CodDepartamento, Descripcion, Date.Today, Date.Today, Usuario)
             Else
                 str_Resultado = Ws.CreateUpdateDepartamento(CodDepartamento, Descripcion, Date.Today, Date.Today, Usuario)
