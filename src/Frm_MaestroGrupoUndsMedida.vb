@@ -215,7 +215,7 @@ Public Class Frm_MaestroGrupoUndsMedida
 
 
             'Actualizando tabla HDR --------------------------------------
-            If DatosGrpUM.Tables("HDR").Rows.Count > 0 Then
+            If DatosGrpUM.Tables("HDR").Rows.Count > 0 AndAlso DatosGrpUM.Tables("HDR").Rows(0)("Id_GrpUndMd").ToString().Trim() = Txt_CodGrpUM.Text.Trim() Then
 
                 DatosGrpUM.Tables("HDR").Rows(0)("Id_GrpUndMd") = Txt_CodGrpUM.Text
                 DatosGrpUM.Tables("HDR").Rows(0)("NombreGrpUndMedida") = Txt_DescrpcionGrpUM.Text
@@ -224,6 +224,7 @@ Public Class Frm_MaestroGrupoUndsMedida
                 DatosGrpUM.Tables("HDR").Rows(0)("Usuario") = Usuario
             Else
 
+                DatosGrpUM.Tables("HDR").Rows.Clear()
                 Dim row As DataRow = DatosGrpUM.Tables("HDR").NewRow()
 
                 row("Id_GrpUndMd") = Txt_CodGrpUM.Text
@@ -235,6 +236,11 @@ Public Class Frm_MaestroGrupoUndsMedida
                 DatosGrpUM.Tables("HDR").Rows.Add(row)
 
             End If
+            For Each lineRow As DataRow In DatosGrpUM.Tables("LINE").Rows
+                If lineRow.RowState <> DataRowState.Deleted Then
+                    lineRow("Id_GrpUndMd") = Txt_CodGrpUM.Text.Trim()
+                End If
+            Next
             ' After this call every row is Unchanged and deleted rows are gone. The service
             ' therefore receives the group exactly as it stands on screen, with no row states to
             ' rely on.
@@ -312,6 +318,7 @@ Public Class Frm_MaestroGrupoUndsMedida
     Public Sub LimpiarControles()
         Txt_CodGrpUM.Text = ""
         Txt_DescrpcionGrpUM.Text = ""
+        Chk_Bloquedo.Checked = False
         Btn_Eliminar.Enabled = False
 
         '-------------
@@ -464,7 +471,7 @@ Public Class Frm_MaestroGrupoUndsMedida
             End If
 
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
         End Try
     End Sub
 
