@@ -178,7 +178,6 @@ Public Class Frm_MaestroGrupoWallet
             LimpiarControles()
         Else
             MensajeLocal(msg_app_save_error, 1)
-            LimpiarControles()
         End If
     End Sub
 
