@@ -27,18 +27,24 @@ Public Class Frm_MaestroListaPrecio
                     ' This runs after Guardar has saved the list. Create or update is decided by
                     ' whether price rows already exist for this code, not by whether the list
                     ' itself existed.
-                    If ValidarInsertaOActualiza() = "Actualiza" Then
-                        ActualizarPreciosListaPrecio(Txt_Codigo.Text, txt_NomListaBase.Text, CDec(txt_Factor.Text))
+                    Dim tipo As String = ValidarInsertaOActualiza()
+                    Dim resultado As String = "1"
+                    If tipo = "Actualiza" Then
+                        resultado = ActualizarPreciosListaPrecio(Txt_Codigo.Text, txt_NomListaBase.Text, CDec(txt_Factor.Text))
                         Ws.InsertOrUpdateTransaccionPOS("6", "U", 1, "CodigoListaPrecio", Txt_Codigo.Text)
-                    ElseIf ValidarInsertaOActualiza() = "Crea" Then
-                        CrearPreciosListaPrecio(Txt_Codigo.Text, txt_NomListaBase.Text, CDec(txt_Factor.Text))
+                    ElseIf tipo = "Crea" Then
+                        resultado = CrearPreciosListaPrecio(Txt_Codigo.Text, txt_NomListaBase.Text, CDec(txt_Factor.Text))
                         Ws.InsertOrUpdateTransaccionPOS("6", "A", 1, "CodigoListaPrecio", Txt_Codigo.Text)
                     End If
 
-                    MessageBox.Show($"La lista de precios '{txt_NomLista.Text}' ha sido creada exitosamente.",
+                    If resultado = "0" Then
+                        MessageBox.Show($"La lista de precios '{txt_NomLista.Text}' ha sido creada exitosamente.",
                                 "Información del Sistema", MessageBoxButtons.OK,
                                 MessageBoxIcon.Information)
-                    Cancelar()
+                        Cancelar()
+                    Else
+                        MsgBox("Error al crear/editar los precios de la lista")
+                    End If
                 Else
                     MsgBox("Error al crear/editar la lista de precios")
                 End If
@@ -149,9 +155,9 @@ Public Class Frm_MaestroListaPrecio
                     If IsDBNull(ds_Lista.Tables(0).Rows(0).Item("Factor")) Then
                         txt_Factor.Text = ""
                     Else
-                        ' The factor is shown with 2 decimals, so a stored 1.2345 appears as 1.23.
-                        ' That rounded value is what a later save sends.
-                        txt_Factor.Text = FormatNumber(ds_Lista.Tables(0).Rows(0).Item("Factor"), 2)
+                        ' The factor is shown with 4 decimals, matching its stored precision.
+                        ' That value is what a later save sends.
+                        txt_Factor.Text = FormatNumber(ds_Lista.Tables(0).Rows(0).Item("Factor"), 4)
                     End If
 
                     If IsDBNull(ds_Lista.Tables(0).Rows(0).Item("Bloqueado")) Then
@@ -228,6 +234,7 @@ Public Class Frm_MaestroListaPrecio
             txt_NomListaBase.Text = ""
             txt_Factor.Text = FormatNumber(1, 2)
             chk_Activo.Checked = False
+            Chk_PermiteVenta.Checked = False
             cmb_Moneda.SelectedIndex = -1
 
         Catch ex As Exception
