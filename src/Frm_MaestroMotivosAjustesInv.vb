@@ -222,7 +222,7 @@ Public Class Frm_MaestroMotivosAjustesInv
             End If
 
             txt_Nombre.Focus()
-            Btn_Eliminar.Enabled = False
+            Btn_Eliminar.Enabled = True
 
         Else
             txt_Nombre.Focus()
