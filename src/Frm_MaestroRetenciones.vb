@@ -271,7 +271,7 @@ Public Class Frm_MaestroRetenciones
     End Sub
 
     ''' <summary>
-    ''' Validates in the order code, duplicate, description, type, taxpayer type, rate. The first
+    ''' Validates in the order code, duplicate, description, type, taxpayer type, rate, base percentage. The first
     ''' failure shows a message and stops. The row goes only into the in-memory table. Nothing is
     ''' persisted until Guardar.
     ''' </summary>
@@ -306,7 +306,7 @@ Public Class Frm_MaestroRetenciones
             End If
             ' The taxpayer type is required only for ISLR.
             If Me.Cbo_TipoRetencion.SelectedValue = "ISLR" Then
-                If IsNothing(Me.Cbo_TipoContribuyente.SelectedValue) Then
+                If IsNothing(Me.Cbo_TipoContribuyente.SelectedValue) OrElse Trim(Convert.ToString(Me.Cbo_TipoContribuyente.SelectedValue)).Length = 0 Then
 
                     MensajeLocal("Debe seleccionar un tipo de contribuyente", 1)
                     Cbo_TipoContribuyente.Focus()
@@ -325,6 +325,13 @@ Public Class Frm_MaestroRetenciones
                 MensajeLocal("La tasa ingresada no puede ser mayor o igual a 100%", 1)
                 Txt_PorcRetencion.Focus()
                 Txt_PorcRetencion.SelectAll()
+                Exit Sub
+            End If
+
+            If CDec(Txt_PorcBaseImponible.Text) < 0.000001D OrElse CDec(Txt_PorcBaseImponible.Text) > 100 Then
+                MensajeLocal("La porcentaje de base imponible debe estar entre 0,000001% y 100%", 1)
+                Txt_PorcBaseImponible.Focus()
+                Txt_PorcBaseImponible.SelectAll()
                 Exit Sub
             End If
 
@@ -541,6 +548,7 @@ Public Class Frm_MaestroRetenciones
                 VentanaLocal.Fila = DatosRetenciones.Tables(0).Rows.IndexOf(Fila_Temp)
                 VentanaLocal.BringToFront()
                 VentanaLocal.ShowDialog()
+                VentanaLocal.Dispose()
 
             ElseIf fila_datagrid.Cells("Porcentaje").Selected Then
                 Dim Fila_Temp = DatosRetenciones.Tables(0).Select(String.Format("CodRetencion='{0}'", Convert.ToString(fila_datagrid.Cells("CodRetencion").Value).Replace("'", "''"))).First
@@ -562,6 +570,7 @@ Public Class Frm_MaestroRetenciones
                 VentanaLocal.txt_filtro.SelectAll()
                 VentanaLocal.txt_filtro.Focus()
                 VentanaLocal.ShowDialog()
+                VentanaLocal.Dispose()
 
             ElseIf fila_datagrid.Cells("BaseMinima").Selected Then
                 ' The double negative reads: open the dialog only when Tipo is not null and is
@@ -584,6 +593,7 @@ Public Class Frm_MaestroRetenciones
                     VentanaLocal.txt_filtro.SelectAll()
                     VentanaLocal.txt_filtro.Focus()
                     VentanaLocal.ShowDialog()
+                    VentanaLocal.Dispose()
                 End If
 
 
@@ -607,6 +617,7 @@ Public Class Frm_MaestroRetenciones
                     VentanaLocal.txt_filtro.SelectAll()
                     VentanaLocal.txt_filtro.Focus()
                     VentanaLocal.ShowDialog()
+                    VentanaLocal.Dispose()
                 End If
             ElseIf fila_datagrid.Cells("PorcBaseImponible").Selected Then
                 If Not (CBool(IsDBNull(fila_datagrid.Cells("Tipo").Value)) OrElse Not (fila_datagrid.Cells("Tipo").Value = "ISLR" Or fila_datagrid.Cells("Tipo").Value = "RRMM")) Then
@@ -627,6 +638,7 @@ Public Class Frm_MaestroRetenciones
                     VentanaLocal.txt_filtro.SelectAll()
                     VentanaLocal.txt_filtro.Focus()
                     VentanaLocal.ShowDialog()
+                    VentanaLocal.Dispose()
                 End If
 
             End If
