@@ -111,7 +111,7 @@ Public Class Frm_MaestroTipoContribuyente
                 Me.LimpiarControles()
             Else
                 MensajeLocal(msg_app_save_error, 1)
-                Me.LimpiarControles()
+                Txt_Descripcion.Focus()
             End If
         End If
     End Sub
