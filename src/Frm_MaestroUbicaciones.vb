@@ -74,6 +74,9 @@ Public Class Frm_MaestroUbicaciones
         Busqueda.Lbl_Buscar.Text = "Código/Nombre"
         Busqueda.Txt_Filtro.Focus()
         Busqueda.ShowDialog()
+        If Txt_CodUbicacion.Enabled AndAlso Txt_CodUbicacion.Text.Length > 0 Then
+            Lbl_CodUbicacion.Text = String.Format("{0}-{1}", Txt_CodAlmacen.Text, Txt_CodUbicacion.Text)
+        End If
     End Sub
 
     Private Sub Btn_BuscarUbicacion_Click(sender As Object, e As EventArgs) Handles Btn_BuscarUbicacion.Click
