@@ -910,7 +910,7 @@ Public Class Frm_Monto
                 '============================MARGEN DE GANANCIA======================
             Case "MGANANCIA_FACTURA_PROVEEDOR"
                 ' Zero and negative margins are rejected, along with anything below 0.000001.
-                If CDec(txt_filtro.Text) < 0.000001 Then
+                If Len(Trim(txt_filtro.Text)) = 0 OrElse CDec(txt_filtro.Text) < 0.000001 Then
                     MensajeLocal("Debe ingresar el Margen de Ganancia", 1)
                     txt_filtro.Focus()
                     Exit Sub
