@@ -873,6 +873,11 @@ Public Class Frm_MovimientosBoveda
 
         DatosSaldo = Ws.GetBuscarSaldoDisponible(Cbo_CodTenedorV.Text)
 
+        Lbl_MontoBolivar.Text = "0,00"
+        Lbl_MontoDolar.Text = "0,00"
+        Lbl_MontoEuro.Text = "0,00"
+        Lbl_MontoPeso.Text = "0,00"
+
         If DatosSaldo.Tables(0).Rows.Count > 0 Then
             For i = 0 To DatosSaldo.Tables(0).Rows.Count - 1
 
@@ -1055,6 +1060,11 @@ Public Class Frm_MovimientosBoveda
     ''' </summary>
     Private Function CrearActualizarProveedor(rif As String) As String
 
+        If Not DatosProveedor.Tables.Contains("GENERAL") Then
+            DatosProveedor = Ws.GetProveedorByCodigo(Txt_CodProveedor.Text)
+            If DatosProveedor.Tables("GENERAL").Rows.Count > 0 Then AccionProveedor = "U" Else AccionProveedor = "A"
+        End If
+
         If DatosProveedor.Tables("GENERAL").Rows.Count > 0 Then
             DatosProveedor.Tables("GENERAL").Rows(0).Item("NombreProveedor") = txt_nombre.Text
             DatosProveedor.Tables("GENERAL").Rows(0).Item("Rif") = rif
@@ -1096,8 +1106,10 @@ Public Class Frm_MovimientosBoveda
         End If
 
         Dim RespuestaCrearAct As String = Ws.CreateOrUpdate_Proveedor(DatosProveedor)
-        ' Runs whatever the supplier save returned.
-        Ws.InsertOrUpdateTransaccionPOS("2001", AccionProveedor, 1, "Id_Proveedor", Txt_CodProveedor.Text)
+        ' Runs only when the supplier save returned "0".
+        If RespuestaCrearAct = "0" Then
+            Ws.InsertOrUpdateTransaccionPOS("2001", AccionProveedor, 1, "Id_Proveedor", Txt_CodProveedor.Text)
+        End If
 
         Return RespuestaCrearAct
     End Function
