@@ -311,13 +311,13 @@ Public Class Frm_MovimientosBovedaIngresos
             For i = DatosIngreso.Tables("LINE").Rows.Count - 1 To 0 Step -1
                 Try
                     If Not DatosIngreso.Tables("LINE").Rows(i).RowState = DataRowState.Deleted Then
-                        If DatosIngreso.Tables("LINE").Rows(i)("CodTipoMoneda0") = Aux Then
+                        If DatosIngreso.Tables("LINE").Rows(i)("CodTipoMoneda") = Aux Then
                             DatosIngreso.Tables("LINE").Rows.RemoveAt(i)
                             Exit For
                         End If
                     End If
-                Catch
-
+                Catch ex As Exception
+                    MensajeLocal(ex.Message, 1)
                 End Try
             Next
             DatosIngreso.GetChanges()
@@ -814,8 +814,12 @@ Public Class Frm_MovimientosBovedaIngresos
         Cbo_CodTenedorV.SelectedIndex = Cbo_NomTenedorV.SelectedIndex
 
         DatosSaldo = Globales.Ws.GetBuscarSaldoDisponible(Cbo_CodTenedorV.Text)
-        ' Only currencies present in the result update their label. The others keep whatever they
-        ' showed before, until LimpiarControles resets them to 0,00.
+        ' Every label is reset to 0,00 first, so only currencies present in the result show a
+        ' balance.
+        Lbl_MontoBolivar.Text = "0,00"
+        Lbl_MontoDolar.Text = "0,00"
+        Lbl_MontoEuro.Text = "0,00"
+        Lbl_MontoPeso.Text = "0,00"
         If DatosSaldo.Tables(0).Rows.Count > 0 Then
             For i = 0 To DatosSaldo.Tables(0).Rows.Count - 1
                 If DatosSaldo.Tables(0).Rows(i)("CodigoMoneda") = "USD" Then
@@ -866,6 +870,7 @@ Public Class Frm_MovimientosBovedaIngresos
         ' one void. Load, LimpiarControles and BuscarMovimiento also clear it.
         If Autorizado Then
             Autorizado = False
+            Dim Original As DataSet = DatosIngreso.Copy
             Correlativos()
 
             ' The new document points back to the original through NReferencia and is marked "C".
@@ -901,6 +906,10 @@ Public Class Frm_MovimientosBovedaIngresos
                 Correlativos()
                 MensajeLocal(msg_success, 2)
             Else
+                DatosIngreso = Original
+                Data_Auditoria.DataSource = DatosIngreso.Tables("LINE")
+                DarFormato()
+                Txt_codigo.Text = Trim(DatosIngreso.Tables(0).Rows(0)("NroTransaccion"))
                 MensajeLocal("Error guardando datos", 1)
                 MsgBox(resp(1))
             End If
