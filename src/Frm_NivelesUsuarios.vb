@@ -189,7 +189,7 @@ Public Class Frm_NivelesUsuarios
     Public Sub BuscarUsuario(Id_Usuario As String)
         DatosBusqueda = Globales.Ws.GetNivelUsuariosSelect(Id_Usuario)
 
-        If DatosBusqueda.Tables(0).Rows.Count > 0 Then
+        If DatosBusqueda.Tables.Count > 0 AndAlso DatosBusqueda.Tables(0).Rows.Count > 0 Then
 
             UsuarioExistente = True
 
