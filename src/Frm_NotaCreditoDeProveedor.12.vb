@@ -59,7 +59,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                             ' Price 10.50, quantity 2 and discounts 1.00 give 20.00. At
                             ' PorcBaseImponible 100 and Porcentaje 2 this yields 0.40.
                             Dim MontoBaseImp As Decimal = (From row In DatosFactProveedor.Tables("LINE")
-                                                           Where row.Field(Of String)("CodRetISLR") = codRet
+                                                           Where row.Field(Of Boolean)("AplicaISLR") AndAlso row.Field(Of String)("CodRetISLR") = codRet
                                                            Select (Math.Round(row.Field(Of Decimal)("Precio"), 4) * Math.Round(row.Field(Of Decimal)("Cantidad"), 3)) - (Math.Round(row.Field(Of Decimal)("MontoDescuento"), 2) + Math.Round(row.Field(Of Decimal)("MontoDescuentoFin"), 2))).Sum() * (DataRetencion.Tables(0).Rows(0)("PorcBaseImponible") / 100)
 
                             MontoRet = MontoBaseImp * (DataRetencion.Tables(0).Rows(0)("Porcentaje") / 100)
@@ -111,7 +111,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
 
 
                             MontoBaseImp = (From row In DatosFactProveedor.Tables("LINE")
-                                            Where row.Field(Of String)("CodRetRRMM") = codRet
+                                            Where row.Field(Of Boolean)("AplicaRRMM") AndAlso row.Field(Of String)("CodRetRRMM") = codRet
                                             Select (Math.Round(row.Field(Of Decimal)("Precio"), 4) * Math.Round(row.Field(Of Decimal)("Cantidad"), 3)) - (Math.Round(row.Field(Of Decimal)("MontoDescuento"), 2) + Math.Round(row.Field(Of Decimal)("MontoDescuentoFin"), 2))).Sum()
 
                             ' The municipal withholding uses the full line base with no base
@@ -238,7 +238,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                 ' On empty or fully selected text, a leading zero is sent before the separator.
                 ' Typing "." into an empty cell gives "0," under a comma culture. The original key
                 ' is then discarded.
-                If SearchText.TextLength = 0 OrElse SearchText.SelectionLength = SearchText.TextLength OrElse (SearchText.TextLength = 1 AndAlso (SearchText.Text.Contains("-") OrElse Text.Contains("+"))) Then
+                If SearchText.TextLength = 0 OrElse SearchText.SelectionLength = SearchText.TextLength OrElse (SearchText.TextLength = 1 AndAlso (SearchText.Text.Contains("-") OrElse SearchText.Text.Contains("+"))) Then
                     SendKeys.Send("{0}")
                     SendKeys.Send("{" & nds & "}")
                     e.Handled = True
@@ -264,7 +264,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
 
         ' A key typed over a full selection clears the text first, so the checks below see an
         ' empty value.
-        If IsDeletePressed And SearchText.SelectionLength = SearchText.TextLength Then
+        If IsDeletePressed AndAlso Not Char.IsControl(e.KeyChar) AndAlso SearchText.SelectionLength = SearchText.TextLength Then
             ' Borra el Texto por completo, no necesitamos validar nada más
             SearchText.Text = String.Empty
         End If
