@@ -10,7 +10,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
     ''' <summary>
     ''' Opens the editor that matches the selected cell of the current row. Branches are tested in
     ''' order, so if several cells are selected the first matching column wins. Any exception,
-    ''' including a LINE row not being found, ends the edit silently in the empty Catch.
+    ''' including a LINE row not being found, ends the edit in the Catch, which shows its message.
     ''' </summary>
     Private Sub ModificarCeldaSeleccionada()
         ' With no rows there is no current cell to read.
@@ -251,7 +251,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                 TotalizarLineas()
             End If
         Catch ex As Exception
-
+            FrmMensaje_SoloAceptar.Show(ex.Message, "Informacion del Sistema")
         End Try
 
     End Sub
