@@ -82,7 +82,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
 
     ''' <summary>
     ''' Returns "1" when the branch table has at least one row and "0" when it is empty. If the call
-    ''' fails, it returns the exception message. The loaded data is kept in ds_DatosSucursal either
+    ''' fails, it shows and returns the exception message. The loaded data is kept in ds_DatosSucursal either
     ''' way.
     ''' </summary>
     Private Function BuscarSucursal() As String
@@ -98,6 +98,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
 
             Return MessageKey
         Catch ex As Exception
+            MsgBox(ex.Message)
             Return ex.Message
         End Try
 
