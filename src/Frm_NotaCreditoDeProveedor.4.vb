@@ -117,12 +117,20 @@ Partial Public Class Frm_NotaCreditoDeProveedor
         DatosNotaCreditoProveedor.GetChanges()
 
         ' The edit buttons are re-enabled and the form cleared only when Guardar does not return
-        ' "-1". On "-1" the form keeps the negated quantities.
+        ' "-1". On "-1" the original number and quantity signs are restored on the form.
         If Guardar(False, False, True) <> "-1" Then
             Btn_Guardar.Enabled = True
             Btn_Agregar.Enabled = True
             Btn_Eliminar.Enabled = True
             LimpiarControles()
+        Else
+            DatosNotaCreditoProveedor.Tables("HDR").Rows(0)("NumDoc") = Documento_Anulado
+            For Each _tabla As String In New String() {"LINE", "LOTES", "UBICACIONES"}
+                For Each _row As System.Data.DataRow In DatosNotaCreditoProveedor.Tables(_tabla).Rows
+                    _row("Cantidad") = _row("Cantidad") * (-1)
+                    _row("CantidadXUndMed") = _row("CantidadXUndMed") * (-1)
+                Next
+            Next
         End If
 
 
