@@ -13,11 +13,10 @@ Partial Public Class Frm_NotaCreditoDeProveedor
             Try
                 sender.text = RemCurSymbol(sender.text)
                 If Trim(sender.text).Length = 0 Then
-                    ' Blank input becomes 0, but the method exits before recalculating, so the
-                    ' lines keep their previous PorcDescuentoFin.
+                    ' Blank input becomes 0 and is then recalculated like any other amount, so the
+                    ' lines lose their previous PorcDescuentoFin.
                     sender.text = 0
                     sender.focus()
-                    Exit Sub
                 End If
                 ' Zero is accepted and clears the discount. Positive amounts below 0.000001 are
                 ' rejected and focus stays in the box.
@@ -83,7 +82,6 @@ Partial Public Class Frm_NotaCreditoDeProveedor
             If Trim(sender.text).Length = 0 Then
                 sender.text = 0
                 sender.focus()
-                Exit Sub
             End If
             If CDec(sender.text) > 0 AndAlso CDec(sender.text) < 0.000001 Then
                 MensajeLocal(String.Format("El monto de descuento debe ser mayor o igual a {0}", FormatNumber(0.000001, 6)), 1)
@@ -202,6 +200,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                                                                   .FormOrigen = Me.Name, .TopMost = True}
         ListaSeriales.BringToFront()
         ListaSeriales.ShowDialog()
+        ListaSeriales.Dispose()
     End Sub
 
     Private Sub MenuItemListaLotes_Click(sender As Object, e As EventArgs) Handles MenuItemListaLotes.Click
@@ -210,6 +209,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                                                                   .FormOrigen = Me.Name, .TopMost = True}
         ListaLotes.BringToFront()
         ListaLotes.ShowDialog()
+        ListaLotes.Dispose()
     End Sub
 
     Private Sub MenuItemListaUbicaciones_Click(sender As Object, e As EventArgs) Handles MenuItemListaUbicaciones.Click
@@ -218,6 +218,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                                                                   .FormOrigen = Me.Name, .TopMost = True}
         ListaUbicaciones.BringToFront()
         ListaUbicaciones.ShowDialog()
+        ListaUbicaciones.Dispose()
     End Sub
 
 
