@@ -218,7 +218,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
             Txt_CodAlmacen.Focus()
             Return "1"
 
-        ElseIf ds_Articulo.Tables(0).Rows(0)("ArtInv") AndAlso CDec(Txt_Cantidad.Text) * ds_Articulo.Tables(0).Rows(0)("FactorUMCompra") > ds_Articulo.Tables(0).Rows(0)("Existencia") Then
+        ElseIf ds_Articulo.Tables(0).Rows(0)("ArtInv") AndAlso CDec(Txt_Cantidad.Text) * ds_Articulo.Tables(0).Rows(0)("FactorUMCompra") > If(IsDBNull(ds_Articulo.Tables(0).Rows(0)("Existencia")), 0D, CDec(ds_Articulo.Tables(0).Rows(0)("Existencia"))) Then
 
             MensajeLocal("La cantidad es mayor a la existencia actual", 1)
             Txt_Cantidad.Focus()
