@@ -246,11 +246,11 @@ Public Class Frm_NotaCreditoDeProveedorSerial
                     Or CStr(row.Field(Of String)("IMEI")).ToLower.Contains(filtro)
 
             If Query.Any Then
-                ' The grid is bound to a new table built from the matching rows.
-                Grd_Seriales.DataSource = Query.CopyToDataTable
+                ' The grid stays bound to DatosSerial and its default view shows only the matching rows.
+                DatosSerial.Tables(0).DefaultView.RowFilter = If(filtro = "", "", String.Format("Serial LIKE '*{0}*' OR IMEI LIKE '*{0}*'", EscaparLike(filtro)))
             Else
-                ' With no match, an empty clone keeps the column layout in place.
-                Grd_Seriales.DataSource = DatosSerial.Tables(0).Clone
+                ' With no match, the view shows no rows and the column layout stays in place.
+                DatosSerial.Tables(0).DefaultView.RowFilter = "1 = 0"
             End If
             Grd_Seriales.Update()
 
@@ -259,6 +259,21 @@ Public Class Frm_NotaCreditoDeProveedorSerial
         End Try
 
     End Sub
+
+    Private Function EscaparLike(valor As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In valor
+            Select Case c
+                Case "*"c, "%"c, "["c, "]"c
+                    sb.Append("[").Append(c).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString
+    End Function
 
     Private Sub Grd_Seriales_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles Grd_Seriales.CurrentCellDirtyStateChanged
         If Grd_Seriales.IsCurrentCellDirty Then
