@@ -128,6 +128,7 @@ Partial Public Class Frm_OrdenCompra
 
     Public Sub LimpiarControles()
         ' The document number is refreshed first, before the dataset and controls are reset.
+        Txt_NumDocumento.Text = ""
         Correlativos()
         ' The grid is rebound to the LINE table of the new dataset, so rows from the previous
         ' order disappear.
@@ -137,7 +138,6 @@ Partial Public Class Frm_OrdenCompra
         lbl_NombreProveedor.Text = ""
         Txt_CodProveedor.Text = ""
         lbl_NombreProveedor.Text = ""
-        Txt_NumDocumento.Text = ""
         Txt_CodAlmacen.Text = ""
         Lbl_Almacen.Text = ""
         Txt_Referencia.Text = ""
@@ -211,6 +211,7 @@ Partial Public Class Frm_OrdenCompra
     Private Sub Btn_Duplicar_Click(sender As Object, e As EventArgs) Handles Btn_Duplicar.Click, MenuItemDuplicar.Click
         ' DuplicarOrden keeps the loaded lines. The code below reopens the form so they can be
         ' saved as a new order.
+        Txt_NumDocumento.Text = ""
         DuplicarOrden()
 
         Btn_Guardar.Enabled = True
@@ -226,7 +227,6 @@ Partial Public Class Frm_OrdenCompra
 
         Lbl_Estatus.Text = "Nueva Orden"
         Lbl_Estatus.ForeColor = Color.Black
-        Txt_NumDocumento.Text = ""
         Txt_Referencia.Enabled = True
         Txt_Referencia.Text = ""
         DateDesde.Enabled = True
