@@ -80,6 +80,7 @@ Partial Public Class Frm_OrdenCompra
                 ' Any failure stops Enter from reaching the textbox. Rows already recalculated
                 ' keep their new values, and TotalizarLineas is skipped.
                 e.SuppressKeyPress = True
+                MensajeLocal($"Error:{ex.Message}", Globales.TipoMensaje.Advertencia)
             End Try
 
         End If
@@ -133,6 +134,8 @@ Partial Public Class Frm_OrdenCompra
             End If
             TotalizarLineas()
         Catch ex As Exception
+            MensajeLocal($"Error:{ex.Message}", Globales.TipoMensaje.Advertencia)
+            sender.focus()
         End Try
 
     End Sub
