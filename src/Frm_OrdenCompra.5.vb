@@ -213,8 +213,8 @@ Partial Public Class Frm_OrdenCompra
             Grd_Articulos.DataSource = ds_Orden.Tables("LINE")
             ' Rate and currency are locked once lines exist, because the line costs were already
             ' converted with them.
-            Txt_Tasa.Enabled = False
-            Cmb_Moneda.Enabled = False
+            Txt_Tasa.Enabled = (ds_Orden.Tables("LINE").Rows.Count = 0)
+            Cmb_Moneda.Enabled = (ds_Orden.Tables("LINE").Rows.Count = 0)
             DarFormato()
             TotalizarLineas()
             ' The progress splash is closed on both the success path and the error path.
@@ -222,6 +222,7 @@ Partial Public Class Frm_OrdenCompra
             MensajeLocal("Carga masiva procesada exitosamente.", 2)
         Catch ex As Exception
             CerrarSplashRobusto()
+            Grd_Articulos.DataSource = ds_Orden.Tables("LINE")
             MsgBox("Error procesando carga: " & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
@@ -417,7 +418,7 @@ Partial Public Class Frm_OrdenCompra
             Exit Sub
         End If
 
-        If CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
+        If Not IsNumeric(Txt_Tasa.Text) OrElse (CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001) Then
             MensajeLocal("La tasa de cambio no puede ser cero", 1)
             Txt_Tasa.Focus()
             Exit Sub
@@ -450,7 +451,7 @@ Partial Public Class Frm_OrdenCompra
             Txt_Tasa.Focus()
             Exit Sub
         End If
-        If CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
+        If Not IsNumeric(Txt_Tasa.Text) OrElse (CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001) Then
             MensajeLocal("La tasa de cambio no puede ser cero", 1)
             Txt_Tasa.Focus()
             Exit Sub
