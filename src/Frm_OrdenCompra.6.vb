@@ -88,7 +88,10 @@ Partial Public Class Frm_OrdenCompra
     Private Sub Btn_Agregar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Agregar.Click
         ' Only "0" from the checks lets the line be added.
         If ValidacionesAgregar() = "0" Then
-            AgregarArticulo()
+            Dim Resultado As String = AgregarArticulo()
+            If Resultado <> "0" Then
+                MsgBox(Resultado)
+            End If
         End If
     End Sub
 
@@ -112,7 +115,7 @@ Partial Public Class Frm_OrdenCompra
             Txt_Cantidad.Focus()
             Return "1"
 
-        ElseIf CDec(Txt_Tasa.Text) = 0 Or CDbl(CDec(Txt_Cantidad.Text)) < 0.000001 Then
+        ElseIf CDbl(CDec(Txt_Cantidad.Text)) < 0.000001 Then
             MensajeLocal("La cantidad debe ser mayor a cero", 1)
             Txt_Cantidad.Focus()
             Return "1"
