@@ -66,7 +66,7 @@ Partial Public Class Frm_OrdenCompra
                 ' either key types the same character.
                 e.KeyChar = decimalSeparator.Chars(0)
 
-                If txt.TextLength = 0 OrElse txt.SelectionLength = txt.TextLength OrElse (txt.TextLength = 1 AndAlso (txt.Text.Contains("-"c) OrElse Me.Text.Contains("+"c))) Then
+                If txt.TextLength = 0 OrElse txt.SelectionLength = txt.TextLength OrElse (txt.TextLength = 1 AndAlso (txt.Text.Contains("-"c) OrElse txt.Text.Contains("+"c))) Then
                     'impedir punto al principio, que haya dos puntos, y que despues del signo haya un punto
                     SendKeys.Send("{0}")
                     ' Braces make SendKeys type "0" and the separator as literal keys. Both pass
@@ -200,7 +200,7 @@ Partial Public Class Frm_OrdenCompra
                     fp.TopMost = True
 
 
-                    fp.Text = If(Cmb_Moneda.Text = "USD", "Ingrese Costo USD", "Ingrese Costo Bs")
+                    fp.Text = If(Cmb_Moneda.Text = "Bs", "Ingrese Costo Bs", "Ingrese Costo " & Cmb_Moneda.Text)
                     fp.txt_filtro.MaxLength = 15
 
                     fp.Lbl_nombre.Text = "Costo Unid."
