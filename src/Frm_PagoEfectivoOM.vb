@@ -48,8 +48,9 @@ Public Class Frm_PagoEfectivoOM
             Exit Sub
         End If
 
-        ' CDec throws on text that is not a number, so only empty input is caught with a message.
-        If CDec(Txt_monto.Text) <= 0 Then
+        ' Text that is not a number, or an amount of zero or less, is caught with a message.
+        Dim MontoValidado As Decimal
+        If Not Decimal.TryParse(Txt_monto.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, MontoValidado) OrElse MontoValidado <= 0 Then
             MensajeLocal("Debe indicar un monto valido", 1)
             Exit Sub
         End If
