@@ -169,11 +169,13 @@ Partial Public Class Frm_PagoProveedores
                 Frm_Motivo.ShowDialog()
             Else
                 Frm_Motivo.Caso = "ANULAR_PAGO_PROVEEDOR"
+                Frm_Motivo.Hide()
                 Frm_Motivo.BringToFront()
                 Frm_Motivo.Txt_Motivo.Focus()
+                Frm_Motivo.ShowDialog()
             End If
-            ' If Frm_Motivo already exists it is only brought forward, not shown modally. In that
-            ' case AnularPago runs straight away, with whatever Txt_MotivoAnulacion holds.
+            ' If Frm_Motivo already exists it is hidden and shown again modally, so AnularPago
+            ' runs only after the reason has been entered.
             AnularPago()
         End If
     End Sub
@@ -265,7 +267,7 @@ Partial Public Class Frm_PagoProveedores
 
     ''' <summary>
     ''' Loads a saved payment read-only. An empty HDR leaves the form untouched, and every exception
-    ''' is swallowed with the form left partly filled.
+    ''' is shown in a message, with the form possibly left partly filled.
     ''' </summary>
     Public Sub AsignarInfoPago(ByVal NroPago As String)
         Try
@@ -388,6 +390,7 @@ Partial Public Class Frm_PagoProveedores
                 TotalizarPago()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -494,6 +497,7 @@ Partial Public Class Frm_PagoProveedores
                 TotalizarDocumentos()
             Catch EX As Exception
                 e.SuppressKeyPress = True
+                MensajeLocal(EX.Message, 1)
             End Try
         End If
     End Sub
