@@ -16,14 +16,17 @@ Partial Public Class Frm_PagoProveedores
                 MensajeLocal("La tasa de cambio Usd debe ser mayor a cero", 1)
                 sender.focus()
             Else
+                ' All three rates are read before any row changes, so a blank or non-numeric Eur or
+                ' Cop box makes CDec throw. The catch then shows the error and returns focus,
+                ' with no row updated.
+                Dim ValorTasaUsd As Decimal = CDec(Txt_TasaUsd.Text)
+                Dim ValorTasaEur As Decimal = CDec(Txt_TasaEur.Text)
+                Dim ValorTasaCop As Decimal = CDec(Txt_TasaCop.Text)
                 If DatosDocumentos.Tables("DOC").Rows.Count > 0 Then
                     For Each FILA As DataRow In DatosDocumentos.Tables("DOC").Rows
-                        ' All three rates are read on every pass, so a blank or non-numeric Eur or
-                        ' Cop box makes CDec throw. The catch then ends the pass with no message,
-                        ' after any rows already handled were updated.
-                        FILA("TasaUsd") = CDec(Txt_TasaUsd.Text)
-                        FILA("TasaEUR") = CDec(Txt_TasaEur.Text)
-                        FILA("TasaCOP") = CDec(Txt_TasaCop.Text)
+                        FILA("TasaUsd") = ValorTasaUsd
+                        FILA("TasaEUR") = ValorTasaEur
+                        FILA("TasaCOP") = ValorTasaCop
 
                         ' Only TasaUsd enters the amounts. USD documents keep their dollar figures
                         ' and get new local ones; any other currency keeps its local figures and
@@ -44,6 +47,8 @@ Partial Public Class Frm_PagoProveedores
                 TotalizarDocumentos()
             End If
         Catch ex As Exception
+            MensajeLocal(ex.Message, 1)
+            sender.focus()
         End Try
     End Sub
     Private Sub Txt_TasaEur_KeyDown(sender As Object, e As KeyEventArgs) Handles Txt_TasaEur.KeyDown
@@ -60,11 +65,14 @@ Partial Public Class Frm_PagoProveedores
                     e.SuppressKeyPress = True
                     MensajeLocal("La tasa de cambio Eur debe ser mayor a cero", 1)
                 Else
+                    Dim ValorTasaUsd As Decimal = CDec(Txt_TasaUsd.Text)
+                    Dim ValorTasaEur As Decimal = CDec(Txt_TasaEur.Text)
+                    Dim ValorTasaCop As Decimal = CDec(Txt_TasaCop.Text)
                     If DatosDocumentos.Tables("DOC").Rows.Count > 0 Then
                         For Each FILA As DataRow In DatosDocumentos.Tables("DOC").Rows
-                            FILA("TasaUsd") = CDec(Txt_TasaUsd.Text)
-                            FILA("TasaEUR") = CDec(Txt_TasaEur.Text)
-                            FILA("TasaCOP") = CDec(Txt_TasaCop.Text)
+                            FILA("TasaUsd") = ValorTasaUsd
+                            FILA("TasaEUR") = ValorTasaEur
+                            FILA("TasaCOP") = ValorTasaCop
 
                             ' The Eur handler also recalculates with TasaUsd. Editing the euro
                             ' rate only changes the stored TasaEUR and the totals.
@@ -82,6 +90,7 @@ Partial Public Class Frm_PagoProveedores
             Catch ex As Exception
                 ' Any failure, including a bad conversion, swallows the Enter key.
                 e.SuppressKeyPress = True
+                MensajeLocal(ex.Message, 1)
             End Try
         End If
     End Sub
@@ -94,11 +103,14 @@ Partial Public Class Frm_PagoProveedores
                 MensajeLocal("La tasa de cambio Eur debe ser mayor a cero", 1)
                 sender.focus()
             Else
+                Dim ValorTasaUsd As Decimal = CDec(Txt_TasaUsd.Text)
+                Dim ValorTasaEur As Decimal = CDec(Txt_TasaEur.Text)
+                Dim ValorTasaCop As Decimal = CDec(Txt_TasaCop.Text)
                 If DatosDocumentos.Tables("DOC").Rows.Count > 0 Then
                     For Each FILA As DataRow In DatosDocumentos.Tables("DOC").Rows
-                        FILA("TasaUsd") = CDec(Txt_TasaUsd.Text)
-                        FILA("TasaEUR") = CDec(Txt_TasaEur.Text)
-                        FILA("TasaCOP") = CDec(Txt_TasaCop.Text)
+                        FILA("TasaUsd") = ValorTasaUsd
+                        FILA("TasaEUR") = ValorTasaEur
+                        FILA("TasaCOP") = ValorTasaCop
 
                         If FILA("MonedaDoc").ToString.ToUpper = "USD" Then
                             FILA("MontoDeuda") = FILA("MontoDeudaUSD") * FILA("TasaUsd")
@@ -112,6 +124,8 @@ Partial Public Class Frm_PagoProveedores
                 TotalizarDocumentos()
             End If
         Catch ex As Exception
+            MensajeLocal(ex.Message, 1)
+            sender.focus()
         End Try
     End Sub
 
@@ -127,11 +141,14 @@ Partial Public Class Frm_PagoProveedores
                     e.SuppressKeyPress = True
                     MensajeLocal("La tasa de cambio Cop debe ser mayor a cero", 1)
                 Else
+                    Dim ValorTasaUsd As Decimal = CDec(Txt_TasaUsd.Text)
+                    Dim ValorTasaEur As Decimal = CDec(Txt_TasaEur.Text)
+                    Dim ValorTasaCop As Decimal = CDec(Txt_TasaCop.Text)
                     If DatosDocumentos.Tables("DOC").Rows.Count > 0 Then
                         For Each FILA As DataRow In DatosDocumentos.Tables("DOC").Rows
-                            FILA("TasaUsd") = CDec(Txt_TasaUsd.Text)
-                            FILA("TasaEUR") = CDec(Txt_TasaEur.Text)
-                            FILA("TasaCOP") = CDec(Txt_TasaCop.Text)
+                            FILA("TasaUsd") = ValorTasaUsd
+                            FILA("TasaEUR") = ValorTasaEur
+                            FILA("TasaCOP") = ValorTasaCop
 
                             If FILA("MonedaDoc").ToString.ToUpper = "USD" Then
                                 FILA("MontoDeuda") = FILA("MontoDeudaUSD") * FILA("TasaUsd")
@@ -146,6 +163,7 @@ Partial Public Class Frm_PagoProveedores
                 End If
             Catch ex As Exception
                 e.SuppressKeyPress = True
+                MensajeLocal(ex.Message, 1)
             End Try
         End If
     End Sub
@@ -158,11 +176,14 @@ Partial Public Class Frm_PagoProveedores
                 MensajeLocal("La tasa de cambio Cop debe ser mayor a cero", 1)
                 sender.focus()
             Else
+                Dim ValorTasaUsd As Decimal = CDec(Txt_TasaUsd.Text)
+                Dim ValorTasaEur As Decimal = CDec(Txt_TasaEur.Text)
+                Dim ValorTasaCop As Decimal = CDec(Txt_TasaCop.Text)
                 If DatosDocumentos.Tables("DOC").Rows.Count > 0 Then
                     For Each FILA As DataRow In DatosDocumentos.Tables("DOC").Rows
-                        FILA("TasaUsd") = CDec(Txt_TasaUsd.Text)
-                        FILA("TasaEUR") = CDec(Txt_TasaEur.Text)
-                        FILA("TasaCOP") = CDec(Txt_TasaCop.Text)
+                        FILA("TasaUsd") = ValorTasaUsd
+                        FILA("TasaEUR") = ValorTasaEur
+                        FILA("TasaCOP") = ValorTasaCop
 
                         If FILA("MonedaDoc").ToString.ToUpper = "USD" Then
                             FILA("MontoDeuda") = FILA("MontoDeudaUSD") * FILA("TasaUsd")
@@ -176,6 +197,8 @@ Partial Public Class Frm_PagoProveedores
                 TotalizarDocumentos()
             End If
         Catch ex As Exception
+            MensajeLocal(ex.Message, 1)
+            sender.focus()
         End Try
     End Sub
 
