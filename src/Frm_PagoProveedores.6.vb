@@ -14,8 +14,9 @@ Partial Public Class Frm_PagoProveedores
             Exit Sub
         End If
 
-        ' Any rate below 0.000001 is rejected, and that includes zero and negative rates.
-        If CDec(Txt_TasaUsd.Text) = 0 Or CDec(Txt_TasaUsd.Text) < 0.000001 Then
+        ' Text that is not a number, and any rate below 0.000001 (zero and negative rates
+        ' included), is rejected with a message. The same holds for the Eur and Cop rates below.
+        If Not IsNumeric(Txt_TasaUsd.Text) OrElse CDec(Txt_TasaUsd.Text) = 0 OrElse CDec(Txt_TasaUsd.Text) < 0.000001 Then
             MensajeLocal("La tasa de cambio Usd debe ser mayor a cero", 1)
             Exit Sub
         End If
@@ -25,7 +26,7 @@ Partial Public Class Frm_PagoProveedores
             Exit Sub
         End If
 
-        If CDec(Txt_TasaEur.Text) = 0 Or CDec(Txt_TasaEur.Text) < 0.000001 Then
+        If Not IsNumeric(Txt_TasaEur.Text) OrElse CDec(Txt_TasaEur.Text) = 0 OrElse CDec(Txt_TasaEur.Text) < 0.000001 Then
             MensajeLocal("La tasa de cambio Eur debe ser mayor a cero", 1)
             Exit Sub
         End If
@@ -35,7 +36,7 @@ Partial Public Class Frm_PagoProveedores
             Exit Sub
         End If
 
-        If CDec(Txt_TasaCop.Text) = 0 Or CDec(Txt_TasaCop.Text) < 0.000001 Then
+        If Not IsNumeric(Txt_TasaCop.Text) OrElse CDec(Txt_TasaCop.Text) = 0 OrElse CDec(Txt_TasaCop.Text) < 0.000001 Then
             MensajeLocal("La tasa de cambio Cop debe ser mayor a cero", 1)
             Exit Sub
         End If
@@ -121,7 +122,7 @@ Partial Public Class Frm_PagoProveedores
             Case "Tarjeta crédito"
                 If Not Frm_PagoTarjeta.Created Then
                     Frm_PagoTarjeta.Lbl_monto.Text = "Monto"
-                    Frm_PagoTarjeta.MedioPago = "Tarjeta débito"
+                    Frm_PagoTarjeta.MedioPago = "Tarjeta crédito"
                     Frm_PagoTarjeta.StartPosition = FormStartPosition.CenterScreen
                     Frm_PagoTarjeta.TopMost = True
                     Frm_PagoTarjeta.ShowDialog()
@@ -250,9 +251,11 @@ Partial Public Class Frm_PagoProveedores
 
                 If Dr.Length > 0 Then
                     Dim DrC As DataRow = Dr.First
-                    ' Only the three amounts are added. The stored ITF and ISLR amounts, the rates
-                    ' and the other columns keep the values from the first entry.
+                    ' The three amounts and the ITF and ISLR amounts are added. The rates and the
+                    ' other columns keep the values from the first entry.
                     DrC("Monto") += MontoBs
+                    DrC("MontoITF") += MontoITF
+                    DrC("MontoISLR") += MontoISLR
                     DrC("MontoUsd") += MontoUsd
                     DrC("MontoOM") += MontoOM
                     ' This marks the merged row as unchanged, the same state the delete handler
