@@ -16,7 +16,7 @@ Public Class Frm_ParametrizacionLibroVenta
         FechaFin = DateHasta.Value
 
         If Grd_Parametros.Rows.Count > 0 Then
-            If DatosLibro.Equals(DatosLibroResp) = False Then
+            If DatosIguales(DatosLibro, DatosLibroResp) = False Then
                 If MessageBox.Show("Se perderan los datos sin guardar,¿Desea continuar?", "Información del Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then
                     Return
                 End If
@@ -33,7 +33,8 @@ Public Class Frm_ParametrizacionLibroVenta
         Try
             DatosRecuperadosCalendario = Ws.GetParametrizacionCajaLibrodeVentas(FechaInicio, FechaFin)
         Catch ex As Exception
-
+            MensajeLocal("Error consultando datos", 1)
+            Exit Sub
         End Try
 
         DatosCaja = Ws.GetCajaSelectAll
@@ -87,6 +88,20 @@ Public Class Frm_ParametrizacionLibroVenta
 
         DarFormato()
     End Sub
+    Private Function DatosIguales(ByVal A As DataSet, ByVal B As DataSet) As Boolean
+        If A.Tables.Count <> B.Tables.Count Then Return False
+        For t = 0 To A.Tables.Count - 1
+            Dim TablaA As DataTable = A.Tables(t)
+            Dim TablaB As DataTable = B.Tables(t)
+            If TablaA.Rows.Count <> TablaB.Rows.Count OrElse TablaA.Columns.Count <> TablaB.Columns.Count Then Return False
+            For r = 0 To TablaA.Rows.Count - 1
+                For c = 0 To TablaA.Columns.Count - 1
+                    If Not Object.Equals(TablaA.Rows(r)(c), TablaB.Rows(r)(c)) Then Return False
+                Next
+            Next
+        Next
+        Return True
+    End Function
     Private Sub DarFormato()
         Grd_Parametros.Columns("Fecha").ReadOnly = True
         For i = 1 To Grd_Parametros.Columns.Count - 1
