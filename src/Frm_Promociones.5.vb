@@ -12,6 +12,7 @@ Partial Public Class Frm_Promociones
         ' gets them back when the user switches away from 07.
         Btn_BuscarGrupoPromo.Enabled = True
         Btn_CrearEditarGrupo.Enabled = True
+        GrpBx_PorFormaPago.Visible = False
 
         ' Values are compared as strings, so a type code must match exactly, leading zero
         ' included.
