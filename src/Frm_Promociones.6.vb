@@ -14,6 +14,8 @@ Partial Public Class Frm_Promociones
         Dim CantidadPagar As Decimal = 0.0
         Dim PorcDescuento As Decimal = 0.0
         Dim PrecioPagar As Decimal = 0.0
+        Dim GrupoPromocionInfo As DataSet = Nothing
+        Dim DatosIncluyentesDiferente As DataSet = Nothing
 
         Try
 
@@ -211,10 +213,9 @@ Partial Public Class Frm_Promociones
                     End If
                 End If
 
-                ' The group is written to the service inside this block. That happens before the
-                ' group, criterion and date checks further down, so a later failed check still
-                ' leaves this group saved.
-                Dim GrupoPromocionInfo As New DataSet
+                ' The group data is prepared inside this block and written to the service only
+                ' after the group, criterion and date checks further down have passed.
+                GrupoPromocionInfo = New DataSet
                 GrupoPromocionInfo = Ws.GetGrupoPromocionSelectInfoByCodigo(Txt_GrupoPromo.Text)
                 'cargar datos del grupo de promocion
 
@@ -238,32 +239,11 @@ Partial Public Class Frm_Promociones
 
                 Next
 
-                Dim DatosIncluyentesDiferente As New DataSet
+                DatosIncluyentesDiferente = New DataSet
                 DatosIncluyentesDiferente = DatosIncluyentesIgual.Copy
                 ' After the Clear above, the exclusion set adds no rows in this merge. The group
                 ' is saved with the inclusion rows only.
                 DatosIncluyentesDiferente.Merge(DatosExcluyentesIgual)
-
-                ' If the group lookup returns no tables, no group is created or updated.
-                If GrupoPromocionInfo.Tables.Count > 0 Then
-                    If GrupoPromocionInfo.Tables(0).Rows.Count > 0 Then
-                        Ws.CreateUpdateGrupoPromocion(Txt_GrupoPromo.Text, GrupoPromocionInfo.Tables(0).Rows(0)("NombreGrupo"),
-                                                      GrupoPromocionInfo.Tables(0).Rows(0)("CodGrupoArticulo"),
-                                                      GrupoPromocionInfo.Tables(0).Rows(0)("CodSubGrupoArticulo"),
-                                                      GrupoPromocionInfo.Tables(0).Rows(0)("CodMarca"),
-                                                      GrupoPromocionInfo.Tables(0).Rows(0)("CodDepartamento"),
-                                                      GrupoPromocionInfo.Tables(0).Rows(0)("CodCategoria"),
-                                                      GrupoPromocionInfo.Tables(0).Rows(0)("CodComposicion"), True, DatosIncluyentesDiferente)
-                    Else
-                        Ws.CreateUpdateGrupoPromocion(Txt_GrupoPromo.Text, $"PROMO {Txt_Codigo.Text}",
-                                           "TODOS",
-                                           "TODOS",
-                                           "TODOS",
-                                           "TODOS",
-                                           "TODOS",
-                                           "TODOS", True, DatosIncluyentesDiferente)
-                    End If
-                End If
 
             End If
 
@@ -364,11 +344,11 @@ Partial Public Class Frm_Promociones
             Dim HoraInicioOK As DateTime = Dt_HoraInicio.Value
             ' Joins the date of the "from" picker with the time of day of the start-time picker.
             ' The end value is built the same way.
-            HoraInicioOK = Dt_FechaDesde.Value.Add(HoraInicioOK.TimeOfDay)
+            HoraInicioOK = Dt_FechaDesde.Value.Date.Add(HoraInicioOK.TimeOfDay)
 
             Dim HoraFinOK As DateTime = Dt_HoraFin.Value
 
-            HoraFinOK = Dt_FechaHasta.Value.Add(HoraFinOK.TimeOfDay)
+            HoraFinOK = Dt_FechaHasta.Value.Date.Add(HoraFinOK.TimeOfDay)
 
             ' The dates are compared first, and the times only when both fall on the same day. An
             ' earlier end time on a later day is therefore accepted.
@@ -383,6 +363,29 @@ Partial Public Class Frm_Promociones
                     Exit Sub
                 End If
 
+            End If
+
+            ' If the group lookup returns no tables, no group is created or updated.
+            If GrupoPromocionInfo IsNot Nothing Then
+                If GrupoPromocionInfo.Tables.Count > 0 Then
+                    If GrupoPromocionInfo.Tables(0).Rows.Count > 0 Then
+                        Ws.CreateUpdateGrupoPromocion(Txt_GrupoPromo.Text, GrupoPromocionInfo.Tables(0).Rows(0)("NombreGrupo"),
+                                                      GrupoPromocionInfo.Tables(0).Rows(0)("CodGrupoArticulo"),
+                                                      GrupoPromocionInfo.Tables(0).Rows(0)("CodSubGrupoArticulo"),
+                                                      GrupoPromocionInfo.Tables(0).Rows(0)("CodMarca"),
+                                                      GrupoPromocionInfo.Tables(0).Rows(0)("CodDepartamento"),
+                                                      GrupoPromocionInfo.Tables(0).Rows(0)("CodCategoria"),
+                                                      GrupoPromocionInfo.Tables(0).Rows(0)("CodComposicion"), True, DatosIncluyentesDiferente)
+                    Else
+                        Ws.CreateUpdateGrupoPromocion(Txt_GrupoPromo.Text, $"PROMO {Txt_Codigo.Text}",
+                                           "TODOS",
+                                           "TODOS",
+                                           "TODOS",
+                                           "TODOS",
+                                           "TODOS",
+                                           "TODOS", True, DatosIncluyentesDiferente)
+                    End If
+                End If
             End If
 
             ' Tables(0) is the header. An existing row, from a loaded promotion, is updated in
@@ -525,7 +528,7 @@ Partial Public Class Frm_Promociones
             End If
 
         Catch ex As Exception
-
+            MensajeLocal(msg_app_save_error & " " & ex.Message, TIPO_MSJ.ALERTA)
         End Try
 
     End Sub
