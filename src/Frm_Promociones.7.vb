@@ -176,7 +176,8 @@ Partial Public Class Frm_Promociones
             End If
             If CDec(Txt_PrecioMax.Text) < CDec(Txt_PrecioMin.Text) Then
                 MensajeLocal("El precio maximo debe ser mayor o igual a precio minimo", 1)
-                Txt_PrecioMin.Focus()
+                Txt_PrecioMax.Focus()
+                Txt_PrecioMax.SelectAll()
             End If
         End If
     End Sub
