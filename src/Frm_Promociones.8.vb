@@ -279,6 +279,7 @@ Partial Public Class Frm_Promociones
         ' Nothing.
         Ventana.DatosPrecios = DatosPromoListaPrecios.Copy
         Ventana.ShowDialog()
+        Ventana.Dispose()
     End Sub
 #End Region
 
@@ -313,6 +314,7 @@ Partial Public Class Frm_Promociones
         Ventana.Lbl_Buscar.Text = "Id. Forma de Pago/Nombre"
         Ventana.Txt_Filtro.Focus()
         Ventana.ShowDialog()
+        Ventana.Dispose()
     End Sub
 #End Region
 
