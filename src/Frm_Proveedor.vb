@@ -96,6 +96,7 @@ Public Class Frm_Proveedor
         BuscarProveedor.Lbl_Buscar.Text = "Codigo/Descripción"
         BuscarProveedor.Txt_Filtro.Focus()
         BuscarProveedor.ShowDialog()
+        BuscarProveedor.Dispose()
     End Sub
     ''' <summary>
     ''' This loads row 0 of GENERAL. Each DBNull column becomes an empty text, an unticked box, no
@@ -311,6 +312,7 @@ Public Class Frm_Proveedor
         Txt_DiasCredito.Text = 0
         Txt_LimiteCredito.Text = FormatNumber(0, 2)
         Btn_Eliminar.Enabled = False
+        Accion = "A"
     End Sub
 #End Region
 
@@ -639,8 +641,10 @@ Public Class Frm_Proveedor
     Private Sub Chk_AgenteRetencionIVA_Click(sender As Object, e As EventArgs) Handles Chk_AgenteRetencionIVA.Click
         If Trim(Cmb_Prefijo.Text).ToUpper <> "J" And Trim(Cmb_Prefijo.Text).ToUpper <> "G" Then
             If FrmMensaje_AceptarCancelar.Show("Esta opción solo esta disponible para entes jurídicos, gubernamentales y firmas personales, ¿Desea autorizar la asinación de Agente de retención de IVA?", "Información de sistema") <> DialogResult.OK Then
-                Chk_AgenteRetencionIVA.Checked = True
-                Btn_RetencionesIVA.Enabled = True
+                Chk_AgenteRetencionIVA.Checked = False
+                Btn_RetencionesIVA.Enabled = False
+                Txt_CodigoRetencionIVA.Text = ""
+                Txt_PorcRetencionIVA.Text = FormatNumber(0, 2)
             Else
                 If Chk_AgenteRetencionIVA.Checked = True Then
                     Chk_AgenteRetencionIVA.Checked = True
@@ -675,6 +679,7 @@ Public Class Frm_Proveedor
         BuscarRetencionesIVA.Lbl_Buscar.Text = "Id./Descripción"
         BuscarRetencionesIVA.Txt_Filtro.Focus()
         BuscarRetencionesIVA.ShowDialog()
+        BuscarRetencionesIVA.Dispose()
     End Sub
 
     ''' <summary>
@@ -710,6 +715,7 @@ Public Class Frm_Proveedor
             }
             BuscarRetencionISLR.Txt_Filtro.Focus()
             BuscarRetencionISLR.ShowDialog()
+            BuscarRetencionISLR.Dispose()
         End If
     End Sub
 
@@ -729,6 +735,7 @@ Public Class Frm_Proveedor
         }
         BuscarRetencionesMunicipales.Txt_Filtro.Focus()
         BuscarRetencionesMunicipales.ShowDialog()
+        BuscarRetencionesMunicipales.Dispose()
     End Sub
 #End Region
 
@@ -778,6 +785,7 @@ Public Class Frm_Proveedor
         BuscarTipoProveedor.Lbl_Buscar.Text = "Id. Tipo/Descripción"
         BuscarTipoProveedor.Txt_Filtro.Focus()
         BuscarTipoProveedor.ShowDialog()
+        BuscarTipoProveedor.Dispose()
     End Sub
     ''' <summary>
     ''' The Tag is set to "" so save stores an empty code.
@@ -798,6 +806,7 @@ Public Class Frm_Proveedor
         BuscarPais.Lbl_Buscar.Text = "Id./Nombre"
         BuscarPais.Txt_Filtro.Focus()
         BuscarPais.ShowDialog()
+        BuscarPais.Dispose()
     End Sub
 
     Private Sub Btn_LimpiarPais_Click(sender As Object, e As EventArgs) Handles Btn_LimpiarPais.Click
@@ -820,6 +829,7 @@ Public Class Frm_Proveedor
         BuscarEstado.Lbl_Buscar.Text = "Id./Nombre"
         BuscarEstado.Txt_Filtro.Focus()
         BuscarEstado.ShowDialog()
+        BuscarEstado.Dispose()
     End Sub
     Private Sub Btn_LimpiarEstado_Click(sender As Object, e As EventArgs) Handles Btn_LimpiarEstado.Click
         Txt_Estado.Text = ""
