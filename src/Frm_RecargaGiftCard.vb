@@ -194,7 +194,7 @@ Public Class Frm_RecargaGiftCard
             Exit Sub
         End If
 
-        If CDec(Me.Txt_MontoRecarga.Text) <= 0 Then
+        If Trim(Me.Txt_MontoRecarga.Text) = "" OrElse CDec(Me.Txt_MontoRecarga.Text) <= 0 Then
             MensajeLocal("El monto de la recarga debe ser mayor a cero", 1)
             Exit Sub
         End If
