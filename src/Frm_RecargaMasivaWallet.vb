@@ -126,7 +126,7 @@ Public Class Frm_RecargaMasivaWallet
                     Throw New ArgumentNullException()
                 End If
 
-                Dim extension As String = Path.GetExtension(rutaArchivo)
+                Dim extension As String = Path.GetExtension(rutaArchivo).ToLowerInvariant()
 
                 If extension <> ".csv" And extension <> ".txt" Then
                     Throw New ArgumentException("La extensión " & extension & " del archivo no está permitida.")
@@ -433,9 +433,9 @@ Public Class Frm_RecargaMasivaWallet
                 End If
 
                 Try
-                    ' Only zero is rejected here. A value that cannot be read as a decimal in the
+                    ' Zero and negative amounts are rejected here. A value that cannot be read as a decimal in the
                     ' current culture ends validation with the conversion error's message.
-                    If CDec(dr("MontoRecarga")) = 0 Then
+                    If CDec(dr("MontoRecarga")) <= 0 Then
 
                         Return String.Format("No se ha ingresado un monto válido de recarga  para la Wallet ""{0}"", el monto debe ser mayor a cero", dr("CodWallet"))
                     End If
