@@ -179,6 +179,7 @@ Public Class Frm_RecargaWallet
         Dim Frm = New Frm_RecargaMasivaWallet
         Frm.StartPosition = FormStartPosition.CenterScreen
         Frm.ShowDialog()
+        Frm.Dispose()
     End Sub
 
     Private Sub Btn_BuscarTarjeta_Click(sender As Object, e As EventArgs) Handles Btn_BuscarTarjeta.Click
@@ -189,6 +190,7 @@ Public Class Frm_RecargaWallet
         frm_vendedores.Text = "Buscar Wallet"
         frm_vendedores.Txt_Filtro.Focus()
         frm_vendedores.ShowDialog()
+        frm_vendedores.Dispose()
     End Sub
 
     Private Sub Txt_MontoRecarga_KeyDown(sender As Object, e As KeyEventArgs) Handles Txt_MontoRecarga.KeyDown
