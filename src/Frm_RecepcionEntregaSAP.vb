@@ -150,13 +150,12 @@ Public Class Frm_RecepcionEntregaSAP
     End Sub
 
     Sub Totalizar()
-        Dim Contador As Integer = 0
+        Dim Contador As Decimal = 0
         ' Contado accumulates Cantidad, shown as Total documento. Contador accumulates
         ' Cantidad_Procesada, shown as Total contado.
-        Dim Contado As Integer = 0
-        ' The accumulators are Integer, so each += converts the Decimal sum back with banker's
-        ' rounding. Lines of 2.5 and 1.5 give 2, then 4.
-        Dim Diferencia As Integer = 0
+        Dim Contado As Decimal = 0
+        ' The accumulators are Decimal, so fractional quantities are summed without rounding.
+        Dim Diferencia As Decimal = 0
         For i = 0 To DatosEntregaLine.Tables(0).Rows.Count - 1
             ' A DBNull in any of the three columns makes CDec throw. The grid handlers that wrap
             ' Totalizar in Try swallow it; in CellEndEdit it reaches the event caller.
@@ -180,10 +179,9 @@ Public Class Frm_RecepcionEntregaSAP
                 If result = DialogResult.No Then
                     Exit Sub
                 End If
-                ' The text is converted to a number, so "0,00" and "0.00" both equal 0. It is the
-                ' sum of signed line differences, so a line short by 2 and another over by 2 total
-                ' 0 and take this branch with no report, email or audit entry.
-                If txt_diferencia.Text = 0 Then
+                ' This branch is taken only when every line has a zero difference, so a line short
+                ' by 2 and another over by 2 still produce the report, email and audit entry.
+                If DatosEntregaLine.Tables(0).Select("Cantidad_Devuelta <> 0").Length = 0 Then
                     For i As Integer = 0 To DatosEntregaLine.Tables(0).Rows.Count - 1
                         ' Each line goes in its own call. An exception stops the loop and shows
                         ' its message, and calls already made are not undone here.
@@ -237,6 +235,8 @@ Public Class Frm_RecepcionEntregaSAP
     ''' </summary>
     Private Function ConsolidarReportes() As String
         Try
+            CRDocument.Close()
+            CRDocument.Dispose()
             CRDocument = New CrystalDecisions.CrystalReports.Engine.ReportDocument
             CRDocument.Load(rutaArchivos & "EntregaDeMercancia.rpt")
             CRDocument.SetParameterValue("Compañia", "")
@@ -279,12 +279,13 @@ Public Class Frm_RecepcionEntregaSAP
 
     Private Function EnviarCorreo() As Boolean
         Dim DatosTasa As New DataSet
+        Dim smtp_user As New System.Net.Mail.SmtpClient
+        Dim message As New System.Net.Mail.MailMessage
+        Dim Reporte As System.Net.Mail.Attachment = Nothing
         Try
             Dim fechaFormateada As String
             fechaFormateada = Today.Day & Today.Month & Today.Year
 
-            Dim smtp_user As New System.Net.Mail.SmtpClient
-            Dim message As New System.Net.Mail.MailMessage
 
             Dim msg_subject As String
 
@@ -293,7 +294,7 @@ Public Class Frm_RecepcionEntregaSAP
                 "por Diferencia en el Conteo."
 
             Dim Ruta As String = rutaArchivosPDF & "Entrega " & DatosEntregaLine.Tables(0).Rows(0).Item("NroDocumentoSap") & " " & "Almacen" & " " & DatosEntregaLine.Tables(0).Rows(0).Item("Almacen") & " " & ".pdf"
-            Dim Reporte As New System.Net.Mail.Attachment(Ruta)
+            Reporte = New System.Net.Mail.Attachment(Ruta)
 
             Dim dt As New DataSet
             dt = Ws.GetParametrizacionSelectAll()
@@ -337,6 +338,10 @@ Public Class Frm_RecepcionEntregaSAP
 
         Catch ex As Exception
             Return False
+        Finally
+            If Reporte IsNot Nothing Then Reporte.Dispose()
+            message.Dispose()
+            smtp_user.Dispose()
         End Try
         Return True
     End Function
@@ -624,7 +629,7 @@ Public Class Frm_RecepcionEntregaSAP
                             ' from the first row, so the document must already have a line.
                             DatosEntregaLine.Tables(0).Rows.Add(txt_document.Text, DatosEntregaLine.Tables(0).Rows.Count + 1, DatosUpc.Tables(0).Rows(0).Item("CodArticulo"), DatosUpc.Tables(0).Rows(0).Item("NomArticulo"), 0, 1, -1, "EMI", True, DatosEntregaLine.Tables(0).Rows(0).Item("Almacen"), DatosEntregaLine.Tables(0).Rows(0).Item("Fecha"), 0, DatosEntregaLine.Tables(0).Rows(0).Item("StatusDocumento"))
 
-                            Ws.AgregarLineaFacturaProveedorSAP(txt_document.Text, DatosEntregaLine.Tables(0).Rows.Count + 1, DatosEntregaLine.Tables(0).Rows(0).Item("Fecha"), DatosUpc.Tables(0).Rows(0).Item("CodArticulo"), DatosUpc.Tables(0).Rows(0).Item("NomArticulo"), 0, 1, -1, DatosEntregaLine.Tables(0).Rows(0).Item("Almacen"), DatosEntregaLine.Tables(0).Rows(0).Item("StatusDocumento"), "EMI", Usuario)
+                            Ws.AgregarLineaFacturaProveedorSAP(txt_document.Text, DatosEntregaLine.Tables(0).Rows.Count, DatosEntregaLine.Tables(0).Rows(0).Item("Fecha"), DatosUpc.Tables(0).Rows(0).Item("CodArticulo"), DatosUpc.Tables(0).Rows(0).Item("NomArticulo"), 0, 1, -1, DatosEntregaLine.Tables(0).Rows(0).Item("Almacen"), DatosEntregaLine.Tables(0).Rows(0).Item("StatusDocumento"), "EMI", Usuario)
                             seleccionarFilaInsertada(DatosUpc.Tables(0).Rows(0).Item("CodArticulo"))
                         End If
                     End If
@@ -681,12 +686,11 @@ Public Class Frm_RecepcionEntregaSAP
             dv.Table = DatosEntregaLine.Tables(0)
             Dim filtrobsqueda As String = Codigo
             ' LIKE wildcards in the code are escaped before the code is placed in the filter.
+            ' EscapeLikeValueWildcards also doubles apostrophes, so they are doubled only once.
             If filtrobsqueda.Contains("*") Or filtrobsqueda.Contains("%") Or filtrobsqueda.Contains("[") Or filtrobsqueda.Contains("]") Then
                 filtrobsqueda = EscapeLikeValueWildcards(filtrobsqueda)
-            End If
-
-            If filtrobsqueda.Contains("\'") Then
-                filtrobsqueda = EscapeLikeValueWildcards(filtrobsqueda)
+            ElseIf filtrobsqueda.Contains("'") Then
+                filtrobsqueda = filtrobsqueda.Replace("'", "''")
             End If
             Select Case Caso
                 Case 0
