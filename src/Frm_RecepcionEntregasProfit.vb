@@ -152,13 +152,13 @@ Public Class Frm_RecepcionEntregasProfit
     End Sub
 
     Sub Totalizar()
-        ' The sum is an Integer, so each addition is rounded to a whole number; quantities 2.5 and
-        ' 1.5 give 2, then 4. A DBNull Cantidad makes CDec throw.
-        Dim tt As Integer = 0
+        ' The sum is a Decimal, so fractional quantities keep their value. A DBNull Cantidad makes
+        ' CDec throw.
+        Dim tt As Decimal = 0
         For i = 0 To DatosEntregaLine.Tables(0).Rows.Count - 1
             tt = tt + CDec(DatosEntregaLine.Tables(0).Rows(i).Item("Cantidad"))
         Next
-        txt_total.Text = FormatNumber(tt, 0)
+        txt_total.Text = FormatNumber(tt, 2)
     End Sub
 
     Private Sub Btn_Rechazar_Click(sender As Object, e As EventArgs) Handles Btn_Rechazar.Click
