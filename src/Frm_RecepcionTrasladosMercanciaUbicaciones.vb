@@ -170,7 +170,7 @@ Public Class Frm_RecepcionTrasladosMercanciaUbicaciones
     End Sub
 
     Private Function ComprobarUbicacionAgregado(CodUbicacion As String) As Boolean
-        Return DatosUbicaciones.AsEnumerable().Where(Function(b) b.Field(Of String)("CodUbicacion") = CodUbicacion).Count() > 0
+        Return DatosUbicaciones.AsEnumerable().Where(Function(b) Trim(b.Field(Of String)("CodUbicacion")) = Trim(CodUbicacion)).Count() > 0
     End Function
 
     Private Sub Btn_Eliminar_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Eliminar.Click
@@ -243,5 +243,6 @@ Public Class Frm_RecepcionTrasladosMercanciaUbicaciones
             .Txt_Filtro.Focus()
             .ShowDialog()
         End With
+        Busqueda.Dispose()
     End Sub
 End Class
