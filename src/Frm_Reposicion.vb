@@ -113,9 +113,13 @@ Public Class Frm_Reposicion
         Close()
     End Sub
 
+    Private Sub Frm_Reposicion_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If CRDocument.IsLoaded Then CRDocument.Close()
+    End Sub
+
     ''' <summary>
     ''' Fills Data_Reporte, which ConsolidarReportes binds to the report, so this must run first.
-    ''' Errors are swallowed, and Data_Reporte then keeps its previous contents.
+    ''' Errors are passed on to the caller, so no report is built from previous contents.
     ''' </summary>
     Sub GetData()
 
@@ -125,7 +129,7 @@ Public Class Frm_Reposicion
             Data_Reporte = Reposicion.Copy()
 
         Catch ex As Exception
-
+            Throw
 
         End Try
 
@@ -136,16 +140,19 @@ Public Class Frm_Reposicion
     ''' </summary>
     Private Function EnviarCorreo(ByVal Mensaje As String) As Boolean
         Dim dsDatosNotificacion As New DataSet
+        Dim ServidorSMTP As System.Net.Mail.SmtpClient = Nothing
+        Dim Correo As System.Net.Mail.MailMessage = Nothing
+        Dim adjunto As System.Net.Mail.Attachment = Nothing
         Try
 
             ' ConsolidarReportes builds this same unpadded day-month-year suffix, e.g. day 5 and
             ' month 3 give "53" plus the year. Both must stay identical or the attachment path
             ' will not match the exported file.
             Dim Dia = Today.Day & Today.Month & Today.Year
-            Dim ServidorSMTP As New System.Net.Mail.SmtpClient 'Declara un objeto SmtpClient para enviar el correo
-            Dim Correo As New System.Net.Mail.MailMessage 'Declara el objeto mensaje
+            ServidorSMTP = New System.Net.Mail.SmtpClient 'Declara un objeto SmtpClient para enviar el correo
+            Correo = New System.Net.Mail.MailMessage 'Declara el objeto mensaje
             Dim email = rutaArchivosPDF + "\SolicitudesDeReposicion\\Listado Reposicion " & Dia & ".pdf"
-            Dim adjunto As New System.Net.Mail.Attachment(email) 'Declara un nuevo adjunto
+            adjunto = New System.Net.Mail.Attachment(email) 'Declara un nuevo adjunto
             Dim DatosEmail As New DataSet
             DatosEmail = Ws.GetParametrizacionSelectAll
             'Configura el servidor SMTP para el envio
@@ -181,6 +188,10 @@ Public Class Frm_Reposicion
 
         Catch ex As Exception
             Return False
+        Finally
+            If adjunto IsNot Nothing Then adjunto.Dispose()
+            If Correo IsNot Nothing Then Correo.Dispose()
+            If ServidorSMTP IsNot Nothing Then ServidorSMTP.Dispose()
         End Try
 
         Return True
@@ -193,6 +204,7 @@ Public Class Frm_Reposicion
     Public Function ConsolidarReportes() As String
         Try
 
+            If CRDocument.IsLoaded Then CRDocument.Close()
             CRDocument.Load(rutaArchivos & "Listado Reposicion.rpt")
             CRDocument.SetParameterValue("compañia", "")
             CRDocument.SetParameterValue("rif", "")
@@ -302,9 +314,8 @@ Public Class Frm_Reposicion
                 ErrorLog(Retorno)
             End If
             If Correo Then
-                ' Re-queries the service, so each status update uses the Codigo and
-                ' FechaReposicion of the list pending at this moment, not the grid rows.
-                Reposicion = Ws.GetEnvioArticuloReposicion
+                ' Uses the list loaded by GetData, so each status update uses the Codigo and
+                ' FechaReposicion of the rows in the mailed report, not the grid rows.
                 If Reposicion.Tables.Count > 0 Then
                     If Reposicion.Tables(0).Rows.Count > 0 Then
                         For i As Integer = 0 To Reposicion.Tables(0).Rows.Count - 1
@@ -320,7 +331,7 @@ Public Class Frm_Reposicion
                 MsgBox("Ocurrió un error al enviar la solicitud, por favor intente nuevamente", MsgBoxStyle.Critical, "Informacíon del sistema")
             End If
         Catch ex As Exception
-
+            MsgBox("Ocurrió un error al procesar la solicitud: " & ex.Message, MsgBoxStyle.Critical, "Informacíon del sistema")
         End Try
     End Sub
 
@@ -379,8 +390,8 @@ Public Class Frm_Reposicion
             If Data_Auditoria.RowCount = 0 Then
                 Return
             End If
-            ' Fila is a grid index, used directly as the DataTable row index because the grid is
-            ' bound to Datos.Tables(0).
+            ' Fila is a grid index. The DataTable row is taken from the grid row's bound item,
+            ' because sorting the grid changes its order against Datos.Tables(0).
             Dim Fila As Integer = Data_Auditoria.CurrentCell.RowIndex
             ' The service deletion happens first. The local row is removed afterwards, so the grid
             ' drops it without a reload.
@@ -388,7 +399,7 @@ Public Class Frm_Reposicion
 
             Try
                 If Datos.Tables(0).Rows(0).RowState <> DataRowState.Deleted Then
-                    Datos.Tables(0).Rows(Fila).Delete()
+                    CType(Data_Auditoria.Rows(Fila).DataBoundItem, DataRowView).Row.Delete()
                     ' AcceptChanges removes the deleted row from the table, so later indices shift
                     ' down by one.
                     Datos.AcceptChanges()
