@@ -281,7 +281,8 @@ Partial Public Class Frm_RifasYSorteos
         GrpBx_SorteoTipo02.Visible = False
         GrpBx_SorteoTipo03.Visible = False
         GrpBx_SorteoTipo04.Visible = False
-        GrpBx_SorteoTipo05.Visible = Not GrpBx_SorteoTipo06.Visible
+        GrpBx_SorteoTipo05.Visible = False
+        GrpBx_SorteoTipo06.Visible = False
         GrpBx_SorteoTipo07.Visible = False
         ' The default group box is brought to the front so it covers the type boxes that share its
         ' area.
