@@ -185,6 +185,7 @@ Partial Public Class Frm_RifasYSorteos
 
                 ' Each branch zeroes the amount boxes that belong to other types. This keeps a
                 ' value from a previously loaded draw from staying next to the new type.
+                Txt_TotalUsdSorteoTipo06.Text = FormatNumber(0, 2)
                 If DatosBusqueda.Tables(0).Rows(0)("Tipo") = "01" Then
 
                     Txt_PorCadaUsdSorteoTipo03.Text = FormatNumber(0, 2)
