@@ -563,6 +563,7 @@ Partial Public Class Frm_RifasYSorteos
             End If
 
         Catch ex As Exception
+            MensajeLocal(msg_app_save_error, 1)
 
         End Try
     End Sub
