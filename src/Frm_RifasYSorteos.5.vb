@@ -220,7 +220,7 @@ Partial Public Class Frm_RifasYSorteos
     ''' the checked option.
     ''' </summary>
     Private Sub RB_IntervaloDiasCumple_EnabledChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RB_IntervaloDiasCumple.EnabledChanged
-        If RB_IntervaloDiasCumple.Enabled = True Then
+        If RB_IntervaloDiasCumple.Enabled = True AndAlso RB_IntervaloDiasCumple.Checked = True Then
             Txt_DiasAntesCumple.Enabled = True
             Txt_DiasDespuesCumple.Enabled = True
         Else
@@ -409,7 +409,7 @@ Partial Public Class Frm_RifasYSorteos
                 Else
                     MensajeLocal("Artículo no encontrado", 1)
                 End If
-                Txt_CodArticuloSorteoTipo02.Text = ""
+                If ds.Tables.Count = 0 OrElse ds.Tables(0).Rows.Count = 0 Then Txt_CodArticuloSorteoTipo02.Text = ""
 
             End If
         End If
