@@ -28,6 +28,12 @@ Partial Public Class Frm_RifasYSorteos
             Return
         End If
 
+        If Len(Trim(Txt_CodArticuloSorteoTipo06.Text)) = 0 OrElse Len(Trim(Txt_DescArtSorteoTipo06.Text)) = 0 Then
+            MensajeLocal("Debe ingresar un articulo valido", vbCritical)
+            Txt_CodArticuloSorteoTipo06.Focus()
+            Return
+        End If
+
         Dim Dt As New DataTable
         ' The new table is discarded. Dt refers to the grid's own bound table, so rows added or
         ' removed through it appear in the grid directly.
@@ -36,6 +42,7 @@ Partial Public Class Frm_RifasYSorteos
         If ExisteCodigoSorteoTipo06(Txt_CodArticuloSorteoTipo06.Text, Dt) Then
             MensajeLocal("El articulo ya se encuentra agregado.", vbCritical)
             Txt_CodArticuloSorteoTipo06.Text = ""
+            Txt_DescArtSorteoTipo06.Text = ""
             ' After a duplicate, the quantity is reset to 0 formatted with two decimals, the same
             ' state left after a successful add.
             Txt_CantidadSorteoTipo06.Text = FormatNumber(0, 2)
@@ -89,6 +96,7 @@ Partial Public Class Frm_RifasYSorteos
         DarFormatoArticulosSorteoTipo06()
 
         Txt_CodArticuloSorteoTipo06.Text = ""
+        Txt_DescArtSorteoTipo06.Text = ""
         Txt_CantidadSorteoTipo06.Text = FormatNumber(0, 2)
         Txt_CodArticuloSorteoTipo06.Focus()
         Txt_CodArticuloSorteoTipo06.SelectAll()
@@ -213,12 +221,19 @@ Partial Public Class Frm_RifasYSorteos
             Return
         End If
 
+        If Len(Trim(Txt_CodArticuloSorteoTipo07.Text)) = 0 OrElse Len(Trim(Txt_DescArtSorteoTipo07.Text)) = 0 Then
+            MensajeLocal("Debe ingresar un articulo valido", vbCritical)
+            Txt_CodArticuloSorteoTipo07.Focus()
+            Return
+        End If
+
         Dim Dt As New DataTable
         Dt = Grd_ArticulosSorteoTipo07.DataSource
 
         If ExisteCodigoSorteoTipo07(Txt_CodArticuloSorteoTipo07.Text, Dt) Then
             MensajeLocal("El articulo ya se encuentra agregado.", vbCritical)
             Txt_CodArticuloSorteoTipo07.Text = ""
+            Txt_DescArtSorteoTipo07.Text = ""
             Txt_CodArticuloSorteoTipo07.Focus()
             Txt_CodArticuloSorteoTipo07.SelectAll()
             Return
@@ -259,6 +274,7 @@ Partial Public Class Frm_RifasYSorteos
         DarFormatoArticulosSorteoTipo07()
 
         Txt_CodArticuloSorteoTipo07.Text = ""
+        Txt_DescArtSorteoTipo07.Text = ""
         Txt_CodArticuloSorteoTipo07.Focus()
         Txt_CodArticuloSorteoTipo07.SelectAll()
     End Sub
