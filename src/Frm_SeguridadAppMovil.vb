@@ -150,9 +150,10 @@ Public Class Frm_SeguridadAppMovil
     End Sub
     Private Sub Chk_select_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_Select.CheckedChanged
         Try
-            ' Only root nodes are set.
+            ' Root nodes and all their child nodes are set.
             For i As Integer = 0 To Arbol_AppPedidos.Nodes.Count - 1
                 Arbol_AppPedidos.Nodes(i).Checked = Chk_Select.Checked
+                CheckAllChildNodes(Arbol_AppPedidos.Nodes(i), Chk_Select.Checked)
             Next
         Catch
         End Try
