@@ -258,6 +258,7 @@ Public Class Frm_SeguridadFront
         Try
             For i = 0 To Arbol_Front.Nodes.Count - 1
                 Arbol_Front.Nodes(i).Checked = Chk_select.Checked
+                CheckAllChildNodes(Arbol_Front.Nodes(i), Chk_select.Checked)
             Next
         Catch
         End Try
@@ -265,7 +266,7 @@ Public Class Frm_SeguridadFront
 
     Private Sub Chk_selectBackOffice_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_selectBackOffice.CheckedChanged
         Try
-            For i = 0 To Arbol_BackOffice.GetNodeCount(True) - 1
+            For i = 0 To Arbol_BackOffice.Nodes.Count - 1
                 Arbol_BackOffice.Nodes(i).Checked = Chk_selectBackOffice.Checked
                 ' Children are set explicitly here because AfterCheck ignores changes made from
                 ' code.
