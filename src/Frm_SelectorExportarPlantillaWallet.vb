@@ -41,12 +41,13 @@ Public Class Frm_SelectorExportarPlantillaWallet
 
                 Dim Ws_Resultado As New DataSet
 
-                ' If the service call throws, Ws_Resultado keeps the empty DataSet created above,
-                ' so the target screen still gets a copy, just with no tables.
+                ' If the service call throws, the error is shown and the dialog stays open
+                ' without handing anything to the target screen.
                 Try
                     Ws_Resultado = Ws.GetWalletPlantillaExportacion(Cbo_GrpWallet.SelectedValue, Moneda, Cbo_Estatus.SelectedValue)
                 Catch ex As Exception
-
+                    MensajeLocal("Error al obtener la plantilla de exportación: " & ex.Message, 1)
+                    Exit Sub
                 End Try
 
                 ' Copy hands the target screen its own DataSet, separate from this dialog's.
@@ -84,7 +85,8 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 Try
                     Ws_Resultado = Ws.GetWalletPlantillaExportacion(Cbo_GrpWallet.SelectedValue, Moneda, Cbo_Estatus.SelectedValue)
                 Catch ex As Exception
-
+                    MensajeLocal("Error al obtener la plantilla de exportación: " & ex.Message, 1)
+                    Exit Sub
                 End Try
 
                 Frm_DebitoMasivoWallet.DatosPlantillaExportacion = Ws_Resultado.Copy
@@ -121,7 +123,8 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 Try
                     Ws_Resultado = Ws.GetWalletPlantillaExportacion(Cbo_GrpWallet.SelectedValue, Moneda, Cbo_Estatus.SelectedValue)
                 Catch ex As Exception
-
+                    MensajeLocal("Error al obtener la plantilla de exportación: " & ex.Message, 1)
+                    Exit Sub
                 End Try
 
                 Frm_ActivacionMasivaWallet.DatosPlantillaExportacion = Ws_Resultado.Copy
