@@ -5,13 +5,17 @@ Public Class Frm_SelectorMoneda
 
     ''' <summary>
     ''' Works on a new instance, so the result comes back through shared fields. Moneda receives
-    ''' "Bs" or "USD", and 1 is returned after Aceptar.
+    ''' "Bs" or "USD", and 1 is returned after Aceptar. A cancelled dialog returns 0 and leaves Moneda as
+    ''' the caller passed it.
     ''' </summary>
     Public Overloads Function Show(ByRef Moneda As String) As Integer
+        IdBoton = 0
+        ValorMoneda = Moneda
         SelectorMonedaFormaLibre = New Frm_SelectorMoneda
         SelectorMonedaFormaLibre.TopMost = True
         SelectorMonedaFormaLibre.StartPosition = FormStartPosition.CenterScreen
         SelectorMonedaFormaLibre.ShowDialog()
+        SelectorMonedaFormaLibre.Dispose()
         Moneda = ValorMoneda
         Return IdBoton
     End Function
