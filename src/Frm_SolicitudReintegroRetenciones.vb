@@ -259,7 +259,7 @@ Public Class Frm_SolicitudReintegroRetenciones
                 Exit Sub
             End If
             Dim Var = Grd_Datos.Item("Checked", e.RowIndex).Value
-            Grd_Datos.Item("Checked", e.RowIndex).Value = Not Var
+            Grd_Datos.Item("Checked", e.RowIndex).Value = Var
             Grd_Datos.EndEdit()
         End If
     End Sub
