@@ -89,7 +89,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
 
             If Trim(Txt_CodSucDestino.Text).Length = 0 Then
                 MensajeLocal("Debe de seleccionar una Sucursal de Destino", 1)
-                Txt_CodAlmOrigen.Focus()
+                Txt_CodSucDestino.Focus()
                 Return "1"
             End If
 
