@@ -10,6 +10,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
         Frm.Lbl_Buscar.Text = "Codigo/Descripción"
         Frm.Txt_Filtro.Focus()
         Frm.ShowDialog()
+        Frm.Dispose()
 
         ' ShowDialog is modal, so this runs after the search closes. If the branch left no
         ' warehouse code, the warehouse search opens at once.
@@ -71,6 +72,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
         Frm.Lbl_Buscar.Text = "Codigo/Descripción"
         Frm.Txt_Filtro.Focus()
         Frm.ShowDialog()
+        Frm.Dispose()
     End Sub
 
     Public Sub AsignarAlmacenDestino(ByVal CodAlmacen As String, ByVal NomAlmacen As String)
@@ -145,7 +147,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
 
     ''' <summary>
     ''' This runs the same checks and recalculation as Enter, so tabbing away also applies the rate.
-    ''' On a bad value focus goes back to the box, and exceptions are swallowed silently.
+    ''' On a bad value or a failed calculation focus goes back to the box and a message is shown.
     ''' </summary>
     Private Sub Txt_Tasa_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Tasa.Leave
         Try
@@ -183,7 +185,8 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
             TotalizarLineas()
 
         Catch ex As Exception
-
+            MensajeLocal(String.Format("Error:{0}", ex.Message), 1)
+            sender.focus()
         End Try
     End Sub
 
