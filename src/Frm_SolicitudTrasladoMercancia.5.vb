@@ -117,8 +117,8 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
                 ' scan is looked up only once.
                 Txt_Barra.Text = ""
             ElseIf Articulo.Length > 0 Then
-                Me.BuscarArtCodBarra(Articulo)
                 Txt_Barra.Text = ""
+                Me.BuscarArtCodBarra(Articulo)
             End If
         End If
     End Sub
