@@ -357,6 +357,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
                 Nueva_Cantidad.txt_filtro.SelectAll()
                 Nueva_Cantidad.txt_filtro.Focus()
                 Nueva_Cantidad.ShowDialog()
+                Nueva_Cantidad.Dispose()
 
             ElseIf Linea.Cells("UndMed").Selected = True Then
                 ' Serialized and IMEI lines keep PZA with factor 1, so their unit cannot be
@@ -379,8 +380,10 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
                 Selector_UnidadMedida.Fila = DatosSolicitudTraslado.Tables("LINE").Rows.IndexOf(NroLinea)
                 Selector_UnidadMedida.BringToFront()
                 Selector_UnidadMedida.ShowDialog()
+                Selector_UnidadMedida.Dispose()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
