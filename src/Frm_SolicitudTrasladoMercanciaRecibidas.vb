@@ -193,6 +193,7 @@ Public Class Frm_SolicitudTrasladoMercanciaRecibidas
             .Txt_Filtro.Focus()
             .ShowDialog()
         End With
+        Busqueda.Dispose()
 
     End Sub
 
