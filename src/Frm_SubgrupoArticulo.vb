@@ -150,7 +150,6 @@ Public Class Frm_SubgrupoArticulo
 
         Else
             MensajeLocal(msg_app_save_error, 1)
-            LimpiarControles()
             Exit Sub
         End If
     End Sub
