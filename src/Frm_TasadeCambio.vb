@@ -114,11 +114,12 @@ Public Class Frm_TasadeCambio
                     Resultado = Ws.UpdatePrecioUsdBackofice(CDec(Txt_TasaUSD.Text))
                     ''Debe actualizar el precio de los combos con el nuevo cambio de tasa.
                     Try
-                        ' A failure here is swallowed so the rate save and the audit still go
-                        ' ahead.
+                        ' A failure here is logged and shown, and the rate save and the audit
+                        ' still go ahead.
                         Ws.UpdatePreciosCombo(CDec(Txt_TasaUSD.Text))
                     Catch ex As Exception
-
+                        ErrorLog(ex.Message)
+                        MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                     End Try
                 End If
 
@@ -244,17 +245,20 @@ Public Class Frm_TasadeCambio
     End Sub
     Private Function EnviarCorreo() As Boolean
         Dim datos_correo As New DataSet
+        Dim ObjetoCorreo As Net.Mail.SmtpClient = Nothing
+        Dim mensajecorreo As System.Net.Mail.MailMessage = Nothing
+        Dim Adjunto As Net.Mail.Attachment = Nothing
         Try
             ' Built the same way as in ConsolidarReportes; both must agree or the attachment path
             ' misses the exported file. Day 12 and month 3 give "123", then the year is appended.
             Dim fechaHoy = (Today.Day & Today.Month) & Today.Year
-            Dim ObjetoCorreo As New Net.Mail.SmtpClient()
-            Dim mensajecorreo As New System.Net.Mail.MailMessage()
+            ObjetoCorreo = New Net.Mail.SmtpClient()
+            mensajecorreo = New System.Net.Mail.MailMessage()
             Dim asunto As String = "Cambio de Tasa USD / EURO / COP "
             Dim RUTA_PDF As String = rutaArchivosPDF & "\CambiosDeTasa\" & "\Cambio de tasa " & ConfigEmpresa.Compañia & " " & fechaHoy & ".pdf"
             ' The file is opened here, so a missing PDF throws and the function returns False
             ' before any SMTP setup.
-            Dim Adjunto As New Net.Mail.Attachment(RUTA_PDF)
+            Adjunto = New Net.Mail.Attachment(RUTA_PDF)
             Dim Param As New DataSet
             Param = Ws.GetParametrizacionSelectAll
             ObjetoCorreo.Credentials = New System.Net.NetworkCredential(ConfigPOS.Email.EmailNotificacion, ConfigPOS.Email.PasswordEmailNotificacion)
@@ -283,6 +287,10 @@ Public Class Frm_TasadeCambio
             mensajecorreo.CC.Clear()
         Catch
             Return False
+        Finally
+            If mensajecorreo IsNot Nothing Then mensajecorreo.Dispose()
+            If Adjunto IsNot Nothing Then Adjunto.Dispose()
+            If ObjetoCorreo IsNot Nothing Then ObjetoCorreo.Dispose()
         End Try
         Return True
     End Function
