@@ -429,6 +429,9 @@ Public Class Frm_TrasladoBoveda
                 If UCase(DatosEgreso.Tables(0).Rows(0).Item("Anulado")) = "N" Then
                     Btn_Imprimir.Enabled = True
                     Btn_Anular.Enabled = True
+                Else
+                    Btn_Imprimir.Enabled = False
+                    Btn_Anular.Enabled = False
                 End If
 
 
@@ -751,8 +754,13 @@ Public Class Frm_TrasladoBoveda
 
         DatosSaldo = Ws.GetBuscarSaldoDisponible(Cbo_CodTenedorV.Text)
 
-        ' Only currencies returned by the service update their label. A currency with no row keeps
-        ' whatever the label showed before.
+        Lbl_MontoBolivar.Text = "0,00"
+        Lbl_MontoDolar.Text = "0,00"
+        Lbl_MontoEuro.Text = "0,00"
+        Lbl_MontoPeso.Text = "0,00"
+
+        ' Only currencies returned by the service update their label. A currency with no row shows
+        ' 0,00.
         If DatosSaldo.Tables(0).Rows.Count > 0 Then
             For i = 0 To DatosSaldo.Tables(0).Rows.Count - 1
                 If DatosSaldo.Tables(0).Rows(i).Item("CodigoMoneda") = "USD" Then
@@ -820,6 +828,7 @@ Public Class Frm_TrasladoBoveda
                 DatosEgreso.Tables(1).Rows(i)("Monto") = DatosEgreso.Tables(1).Rows(i)("Monto") * -1
             Next
             DatosEgreso.AcceptChanges()
+            Btn_Anular.Enabled = False
 
         End If
 
