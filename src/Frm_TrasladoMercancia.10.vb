@@ -58,7 +58,7 @@ Partial Public Class Frm_TrasladoMercancia
                 ' braces make SendKeys send the characters literally.
                 If ((txtCaja.TextLength = 0) _
                             OrElse txtCaja.SelectionLength = txtCaja.TextLength _
-                            OrElse (txtCaja.TextLength = 1 AndAlso (txtCaja.Text.Contains("-") OrElse Text.Contains("+")))) Then
+                            OrElse (txtCaja.TextLength = 1 AndAlso (txtCaja.Text.Contains("-") OrElse txtCaja.Text.Contains("+")))) Then
                     System.Windows.Forms.SendKeys.Send("{0}")
                     System.Windows.Forms.SendKeys.Send("{" + decimalSeparator + "}")
                     e.Handled = True
@@ -82,6 +82,7 @@ Partial Public Class Frm_TrasladoMercancia
         ' When the whole text is selected, the accepted key replaces it, so the old text is
         ' cleared before the character is inserted.
         If (condicion _
+            And Not Char.IsControl(e.KeyChar) _
             And txtCaja.SelectionLength = txtCaja.TextLength) Then
             txtCaja.Text = String.Empty
         End If
