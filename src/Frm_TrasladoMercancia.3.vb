@@ -69,13 +69,13 @@ Partial Public Class Frm_TrasladoMercancia
 
             If Trim(Txt_CodSucDestino.Text).Length = 0 Then
                 MensajeLocal("Debe de seleccionar una Sucursal de Destino", 1)
-                Txt_CodAlmOrigen.Focus()
+                Txt_CodSucDestino.Focus()
                 Return "1"
             End If
 
             If Trim(Txt_CodAlmDestino.Text).Length = 0 Then
                 MensajeLocal("Debe de seleccionar un Almacen de Destino", 1)
-                Txt_CodAlmOrigen.Focus()
+                Txt_CodAlmDestino.Focus()
                 Return "1"
             End If
 
