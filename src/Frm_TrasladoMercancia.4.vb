@@ -237,6 +237,7 @@ Partial Public Class Frm_TrasladoMercancia
     Private Sub AnularTraslado()
 
         Dim docReversion As String = DatosTraslados.Tables("HDR").Rows(0).Item("NumDoc")
+        Dim datosOriginales As DataSet = DatosTraslados.Copy()
 
         DatosTraslados.Tables("HDR").Rows(0).Item("NumDoc") = Txt_NumDocumento.Text
         DatosTraslados.Tables("HDR").Rows(0).Item("FechaCreacion") = Date.Today
@@ -283,7 +284,7 @@ Partial Public Class Frm_TrasladoMercancia
         ObjTypeBase = "67"
 
         ' The form is reset for a new entry only if the void was saved. Otherwise DatosTraslados
-        ' keeps the negated data.
+        ' gets back the data it had before the void.
         If Guardar(False, True) <> "-1" Then         'Se Indica que se anulara el documento que se esta copiando
             'Preparando interfaz de creacion de nuevo documento
             Btn_Guardar.Enabled = True
@@ -291,6 +292,9 @@ Partial Public Class Frm_TrasladoMercancia
             Btn_Eliminar.Enabled = True
 
             LimpiarControles()
+        Else
+            DatosTraslados.Clear()
+            DatosTraslados.Merge(datosOriginales)
         End If
 
     End Sub
