@@ -10,7 +10,7 @@ Partial Public Class Frm_TrasladoMercancia
         If (e.KeyCode = Keys.Enter) Then
             e.Handled = True
             ' A non-numeric rate makes CDec throw, and so does a failing row. The catch then
-            ' suppresses the key, and TotalizarLineas is not reached. Rows already processed keep
+            ' suppresses the key, reports the error and totals the lines again. Rows already processed keep
             ' their new values.
             Try
 
@@ -62,6 +62,11 @@ Partial Public Class Frm_TrasladoMercancia
 
             Catch ex As Exception
                 e.SuppressKeyPress = True
+                MensajeLocal(ex.Message, 1)
+                Try
+                    TotalizarLineas()
+                Catch
+                End Try
             End Try
         End If
     End Sub
@@ -72,7 +77,7 @@ Partial Public Class Frm_TrasladoMercancia
 
     Private Sub Txt_Tasa_Leave(sender As Object, e As EventArgs) Handles Txt_Tasa.Leave
         ' This is the same recalculation as the Enter key, run when focus leaves. An invalid rate
-        ' returns focus to the box. Exceptions are swallowed silently.
+        ' returns focus to the box. Exceptions are reported and the lines are totalled again.
         Try
             If Trim(sender.text).Length = 0 Then
                 MensajeLocal("Debe introducir una tasa de cambio", 1)
@@ -115,7 +120,11 @@ Partial Public Class Frm_TrasladoMercancia
             TotalizarLineas()
 
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
+            Try
+                TotalizarLineas()
+            Catch
+            End Try
         End Try
 
     End Sub
