@@ -248,7 +248,7 @@ Partial Public Class Frm_TrasladoMercancia
             MensajeLocal("Debe definir una tasa", 1)
             Txt_Tasa.Focus()
             Exit Sub
-        ElseIf (CDec(Txt_Tasa.Text) = 0) Or (CDec(Txt_Tasa.Text) < 0.000001) Then
+        ElseIf Not IsNumeric(Txt_Tasa.Text) OrElse (CDec(Txt_Tasa.Text) = 0) OrElse (CDec(Txt_Tasa.Text) < 0.000001) Then
             MensajeLocal("La tasa de cambio no puede ser cero", 1)
             Txt_Tasa.Focus()
             Exit Sub
@@ -294,7 +294,7 @@ Partial Public Class Frm_TrasladoMercancia
             MensajeLocal("Debe definir una tasa", 1)
             Txt_Tasa.Focus()
             Exit Sub
-        ElseIf (CDec(Txt_Tasa.Text) = 0) Or (CDec(Txt_Tasa.Text) < 0.000001) Then
+        ElseIf Not IsNumeric(Txt_Tasa.Text) OrElse (CDec(Txt_Tasa.Text) = 0) OrElse (CDec(Txt_Tasa.Text) < 0.000001) Then
             MensajeLocal("La tasa de cambio no puede ser cero", 1)
             Txt_Tasa.Focus()
             Exit Sub
