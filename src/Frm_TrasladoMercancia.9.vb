@@ -119,9 +119,9 @@ Partial Public Class Frm_TrasladoMercancia
                 Case "1"
                     'Aqui se buscara el Ultimo Surtido y sera cargado por defecto en el momento de agregar el producto en el grid
                     Dim CodUbicacion As New DataSet
-                    ' The last entry location is looked up in the origin warehouse entered on the
+                    ' The last entry location is looked up in the destination warehouse entered on the
                     ' form.
-                    CodUbicacion = Ws.GetUltimaUbicacionDeEntradaByAlmacen(Txt_CodAlmOrigen.Text, ds_Articulo.Tables(0).Rows(0).Item("CodArticulo"))
+                    CodUbicacion = Ws.GetUltimaUbicacionDeEntradaByAlmacen(Txt_CodAlmDestino.Text, ds_Articulo.Tables(0).Rows(0).Item("CodArticulo"))
                     If CodUbicacion IsNot Nothing AndAlso CodUbicacion.Tables.Count > 0 AndAlso CodUbicacion.Tables(0).Rows.Count > 0 Then
                         If Not IsDBNull(CodUbicacion.Tables(0).Rows(0).Item("UltUbicacionDeEntrada")) Then
                             CodUbicacionDestino = CodUbicacion.Tables(0).Rows(0).Item("UltUbicacionDeEntrada")
