@@ -77,7 +77,7 @@ Public Class Frm_TrasladoMercanciaSerialNegativo
                 For Each itemrow As DataRow In ListSerialBy
                     TotalCantidadSerial += 1
                     Dim NewRow As DataRow = Frm_TrasladoMercancia.DatosTraslados.Tables("SERIAL").NewRow
-                    NewRow.Item("NumDoc") = Frm_EntradaDeMercancia.Txt_NumDocumento.Text
+                    NewRow.Item("NumDoc") = Frm_TrasladoMercancia.Txt_NumDocumento.Text
                     NewRow.Item("NroLinea") = 0
                     NewRow.Item("NroLineaDoc") = NroLineaDoc
                     NewRow.Item("NroLineaSerial") = TotalCantidadSerial
@@ -133,7 +133,7 @@ Public Class Frm_TrasladoMercanciaSerialNegativo
                         For Each itemrow As DataRow In ListSerialBy
                             TotalCantidadSerial += 1
                             Dim NewRow As DataRow = Frm_TrasladoMercancia.DatosTraslados.Tables("SERIAL").NewRow
-                            NewRow.Item("NumDoc") = Frm_EntradaDeMercancia.Txt_NumDocumento.Text
+                            NewRow.Item("NumDoc") = Frm_TrasladoMercancia.Txt_NumDocumento.Text
                             NewRow.Item("NroLinea") = 0
                             NewRow.Item("NroLineaDoc") = NroLineaDoc
                             NewRow.Item("NroLineaSerial") = TotalCantidadSerial
@@ -267,7 +267,8 @@ Public Class Frm_TrasladoMercanciaSerialNegativo
 
             ' Moving the current cell away and back forces the current row to show the new
             ' checkbox value. The branches keep the move inside the first and last columns.
-            If (sender.CurrentCell.ColumnIndex = 0) Then
+            If (sender.CurrentCell Is Nothing) Then
+            ElseIf (sender.CurrentCell.ColumnIndex = 0) Then
                 sender.CurrentCell = sender(sender.CurrentCell.ColumnIndex + 1, sender.CurrentCell.RowIndex)
                 sender.CurrentCell = sender(sender.CurrentCell.ColumnIndex - 1, sender.CurrentCell.RowIndex)
             ElseIf (sender.CurrentCell.ColumnIndex = sender.Columns.Count - 1) Then
