@@ -22,7 +22,7 @@ Public Class Frm_TrasladosRealizados
 
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
         'VALIDAR QUE EXSITA LA PARAMETRIZACION DE LA LA SUCURSAL.
-        If str_CodSucursal.Length = 0 Then
+        If String.IsNullOrEmpty(str_CodSucursal) Then
             MsgBox("Debe definir un código de sucursal en las parametrizaciones")
             Return
         End If
@@ -175,6 +175,10 @@ Public Class Frm_TrasladosRealizados
                 ReportsLaunch.Show()
             End If
         Catch ex As Exception
+            Try
+                Globales.CerrarSplashRobusto()
+            Catch
+            End Try
             Throw New Exception("Error in LlenarGrupos: " & ex.Message)
         End Try
         Try
