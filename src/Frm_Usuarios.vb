@@ -259,6 +259,7 @@ GrabarUsuario:
         Chk_bloqueado.Checked = False
         Txt_idusuario.ReadOnly = False
         Btn_Eliminar.Enabled = False
+        UsuarioExistente = False
         Jerarquia = "998"
         Nivel = ""
         LongitudClave = 0
@@ -550,6 +551,7 @@ GrabarUsuario:
                 End If
             End If
         Catch ex As Exception
+            MensajeLocal(ex.Message, 1)
         End Try
     End Sub
 
@@ -674,6 +676,7 @@ GrabarUsuario:
                 End If
             End If
         Catch ex As Exception
+            MensajeLocal(ex.Message, 1)
         End Try
     End Sub
 
@@ -700,6 +703,7 @@ GrabarUsuario:
                 Reporte = "ETIQUETA"
                 FEtiquetas.Show()
             Catch ex As Exception
+                MensajeLocal(ex.Message, 1)
             End Try
         End If
     End Sub
