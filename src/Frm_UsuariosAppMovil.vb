@@ -93,7 +93,7 @@ Public Class Frm_UsuariosAppMovil
             Exit Sub
         End If
 
-        If String.IsNullOrWhiteSpace(Txt_VenSap.Tag.ToString.Trim) Then
+        If String.IsNullOrWhiteSpace(Txt_VenSap.Tag.ToString.Trim) OrElse Txt_VenSap.Tag.ToString.Trim = "-1" Then
             MensajeLocal("Debe seleccionar un vendedor", 1)
             Txt_VenSap.Focus()
             Exit Sub
@@ -237,6 +237,7 @@ Public Class Frm_UsuariosAppMovil
         RegistrosPermisosApp.Reset()
         ExistenteRegistros = False
         PermisosModificados = False
+        UsuarioExistente = False
 
         Txt_idusuario.Focus()
 
@@ -429,7 +430,7 @@ Public Class Frm_UsuariosAppMovil
                 End If
             End If
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, 1)
         End Try
     End Sub
 

@@ -29,6 +29,7 @@ Public Class SeguridadJobsTests
         Using f As New Frm_UsuariosAppMovil
             f.Show()
             f.Txt_idusuario.Text = "M01" : f.Txt_nombre.Text = "OPERADOR MOVIL" : f.Txt_Password.Text = "Movil2026" : f.Txt_correo.Text = "movil@localhost"
+            f.Txt_VenSap.Tag = "2"
             f.Btn_Guardar.PerformClick()
         End Using
         Assert.Equal("OPERADOR MOVIL", Globales.Ws.GetUsuariosAppMovilByCodigo("M01").Tables(0).Rows(0)("Nombre"))
