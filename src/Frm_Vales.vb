@@ -242,7 +242,16 @@ Public Class Frm_Vales
             ' Each currency keeps a single line: a repeated currency is added into the existing
             ' Monto instead of creating a second row.
             If ActualizarLinea > 0 Then
-                Datos.Tables("LINE").Rows(PosicionLinea).Item("Monto") = CDec(Datos.Tables("LINE").Rows(PosicionLinea).Item("Monto")) + CDec(Me.Txt_monto.Text)
+                Dim NuevoMonto As Decimal = CDec(Datos.Tables("LINE").Rows(PosicionLinea).Item("Monto")) + CDec(Me.Txt_monto.Text)
+                If (Me.Cbo_moneda1.Text = "USD" AndAlso NuevoMonto > CType(Me.Lbl_MontoDolar.Text, Decimal)) OrElse
+                   (Me.Cbo_moneda1.Text = "Bs" AndAlso NuevoMonto > CType(Me.Lbl_MontoBolivar.Text, Decimal)) OrElse
+                   (Me.Cbo_moneda1.Text = "EUR" AndAlso NuevoMonto > CType(Me.Lbl_MontoEuro.Text, Decimal)) OrElse
+                   (Me.Cbo_moneda1.Text = "COP" AndAlso NuevoMonto > CType(Me.Lbl_MontoPeso.Text, Decimal)) Then
+                    MensajeLocal("Debe ingresar un monto menor", 1)
+                    Me.Txt_monto.Focus()
+                    Exit Sub
+                End If
+                Datos.Tables("LINE").Rows(PosicionLinea).Item("Monto") = NuevoMonto
 
             Else
                 ' Values are positional, in the column order DarFormato names: NroVale,
@@ -269,15 +278,17 @@ Public Class Frm_Vales
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
         Me.Btn_Eliminar.Enabled = True
         If Data_Auditoria.Rows.Count > 0 Then
-            Dim CodigoAux = Me.Data_Auditoria.CurrentRow.Cells(0).Value
+            Dim CodigoAux = CType(Me.Data_Auditoria.CurrentRow.DataBoundItem, DataRowView).Row
+            ' The row is looked for in the table the grid shows (LINE), which is not Tables(0) for a new voucher.
+            Dim Lineas As DataTable = CodigoAux.Table
             ' The loop runs backwards so removing a row doesn't shift the indexes still to be
             ' visited.
-            For i As Integer = Me.Datos.Tables(0).Rows.Count - 1 To 0 Step -1
+            For i As Integer = Lineas.Rows.Count - 1 To 0 Step -1
                 Try
-                    If (Me.Datos.Tables(0).Rows(i).RowState <> DataRowState.Deleted) Then
-                        If Me.Datos.Tables(0).Rows(i).Item(0) = CodigoAux Then
-                            Me.Datos.Tables(0).Rows(i).Delete()
-                            Me.Datos.Tables(0).Rows.Remove(Me.Datos.Tables(0).Rows(i))
+                    If (Lineas.Rows(i).RowState <> DataRowState.Deleted) Then
+                        If Lineas.Rows(i) Is CodigoAux Then
+                            Lineas.Rows(i).Delete()
+                            Lineas.Rows.Remove(Lineas.Rows(i))
                             Exit For
                         End If
                     End If
@@ -286,12 +297,12 @@ Public Class Frm_Vales
                 End Try
             Next
             Me.Datos.GetChanges()
+            Me.Data_Auditoria.DataSource = Lineas
         Else
             MensajeLocal("No existe información para eliminar", 1)
             Me.Txt_monto.Focus()
             Exit Sub
         End If
-        Me.Data_Auditoria.DataSource = Me.Datos.Tables(0)
         Call totalizar()
         Me.Btn_Eliminar.Enabled = True
 
@@ -446,6 +457,7 @@ Public Class Frm_Vales
         End If
 
         Dim RIF = Me.Cbo_Prefijo.Text + "-" + Me.txt_cedula.Text
+        Datos.Tables("HDR").Rows.Clear()
         Datos.Tables("HDR").Rows.Add(Me.Txt_codigo.Text, 0, "VALE", "", DateTime.Today, monto, montoUSD, RIF, Me.txt_nombre.Text,
                                      Me.txt_direccion.Text, Me.txt_telefono.Text, Me.Txt_comentario.Text, Globales.Usuario, Globales.Usuario,
                                      "", 0, 0, "", ConfigPOS.TasaCambio.TasaUsd, ConfigPOS.TasaCambio.TasaEuro, Cbo_CodTenedorV.Text, Cbo_NomTenedorV.Text)
