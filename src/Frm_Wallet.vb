@@ -213,7 +213,7 @@ Public Class Frm_Wallet
             DatosWallet.Tables(0).Rows(0).Item("Saldo") = CDec(Txt_Saldo.Text)
             DatosWallet.Tables(0).Rows(0).Item("SaldoUsd") = CDec(Txt_SaldoUsd.Text)
             DatosWallet.Tables(0).Rows(0).Item("CodCliente") = Txt_Cliente.Text
-            DatosWallet.Tables(0).Rows(0).Item("FechaCreacion") = Date.Today
+            If IsDBNull(DatosWallet.Tables(0).Rows(0).Item("FechaCreacion")) Then DatosWallet.Tables(0).Rows(0).Item("FechaCreacion") = Date.Today
             DatosWallet.Tables(0).Rows(0).Item("FechaActivacion") = Dt_FechaDesde.Value
             DatosWallet.Tables(0).Rows(0).Item("FechaVencimiento") = Dt_FechaHasta.Value
             DatosWallet.Tables(0).Rows(0).Item("Bloqueado") = Chk_Bloqueado.Checked
