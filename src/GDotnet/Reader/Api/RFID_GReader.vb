@@ -111,11 +111,13 @@ Namespace GDotnet.Reader.Api
         Private Shared ClientConn As Global.GDotnet.Reader.Api.DAL.GClient
 
         ''' <summary>
-        ''' Each new instance replaces the Shared client, so instances created earlier also end up
-        ''' using this new, unopened client.
+        ''' The Shared client is created by the first instance only, so every instance uses the
+        ''' same client.
         ''' </summary>
         Public Sub New()
-            ClientConn = New Global.GDotnet.Reader.Api.DAL.GClient()
+            If ClientConn Is Nothing Then
+                ClientConn = New Global.GDotnet.Reader.Api.DAL.GClient()
+            End If
         End Sub
 
         ''' <summary>
@@ -155,6 +157,7 @@ Namespace GDotnet.Reader.Api
                     Dim st As New Global.GDotnet.Reader.Api.Protocol.Gx.MsgBaseStop()
                     ClientConn.SendSynMsg(st)
                     If (st.RtCode <> 0) Then
+                        ClientConn.Close()
                         Throw New Exception("Error inicializando lector RFID")
                     End If
 
@@ -237,6 +240,7 @@ Namespace GDotnet.Reader.Api
         Private Shared BuffTag As New Queue(Of Global.GDotnet.Reader.Api.DAL.EncapedLogBaseEpcInfo)
         Private Shared BuffMax As Integer = 100000
         Private Shared KeepConsumer As Boolean = False
+        Private Shared ConsumerDone As New ManualResetEvent(True)
 
         ''' <summary>
         ''' Runs one inventory of about one second and fills ListlogBaseEpcInfo. Errors from the
@@ -296,20 +300,22 @@ Namespace GDotnet.Reader.Api
             If (Not KeepConsumer) Then
                 Dim cont As Long
                 KeepConsumer = True
-                ' Only the result list is cleared. Tags still in BuffTag from an earlier run are
-                ' consumed into this new list.
+                ' Only the result list is cleared. Tags that reach BuffTag after an earlier run
+                ' ended are consumed into this new list.
                 ListlogBaseEpcInfo.Clear()
 
                 cont = 1
 
                 ' Iniciar Hilo de consumo
+                ConsumerDone.Reset()
                 ThreadPool.QueueUserWorkItem(Sub(o)
-                                                 While (KeepConsumer)
+                                                 While (True)
                                                      Try
                                                          Dim msg As Global.GDotnet.Reader.Api.DAL.EncapedLogBaseEpcInfo = Nothing
 
                                                          SyncLock WaitRead
                                                              If (BuffTag.Count <= 0) Then
+                                                                 If (Not KeepConsumer) Then Exit While
                                                                  ' The one-second timeout makes the loop recheck
                                                                  ' KeepConsumer even when no Pulse arrives.
                                                                  Monitor.Wait(WaitRead, 1000)
@@ -344,6 +350,7 @@ Namespace GDotnet.Reader.Api
 
                                                      End Try
                                                  End While
+                                                 ConsumerDone.Set()
                                              End Sub)
             End If
         End Sub
@@ -357,12 +364,13 @@ Namespace GDotnet.Reader.Api
                 End SyncLock
             Catch ex As Exception
             End Try
+            ConsumerDone.WaitOne()
         End Sub
 
 
         ''' <summary>
         ''' Writes a barcode into the EPC bank (Area 1) of the tag whose TID matches. Any exception
-        ''' returns False without setting Error.
+        ''' returns False with its message in Error.
         ''' </summary>
         Public Function EscribirEtiquetas(CodigoBarra As String, TID As String, Password As String, ByRef [Error] As String) As Boolean
             Try
@@ -415,6 +423,7 @@ Namespace GDotnet.Reader.Api
 
                 Return True
             Catch ex As Exception
+                [Error] = ex.Message
                 Return False
             End Try
         End Function
@@ -435,7 +444,7 @@ Namespace GDotnet.Reader.Api
 
 
                 ' Planteamos los datos del usuario segun formato ISO/IEC 15962
-                Dim Data As Integer = If(UserData.Length Mod 4 = 0, UserData.Length / 4, UserData.Length / 4 + 1)
+                Dim Data As Integer = If(UserData.Length Mod 4 = 0, UserData.Length \ 4, UserData.Length \ 4 + 1)
                 UserData = (Convert.ToString(CType(Data << 11, UInt16), 16)).PadLeft(4, "0") & UserData
                 msgWtiteEpc.HexWriteData = UserData.Trim().PadRight((Data + 1) * 4, "0")
                 msgWtiteEpc.BwriteData = Global.GDotnet.Reader.Api.Utils.Util.ConvertHexStringToByteArray(msgWtiteEpc.HexWriteData)
@@ -477,7 +486,7 @@ Namespace GDotnet.Reader.Api
                 msgWtiteEpc.Start = 0
 
                 ' Planteamos la reserva de datos segun formato ISO/IEC 15962
-                Dim Reserva As Integer = If(ReservedData.Length Mod 4 = 0, ReservedData.Length / 4, ReservedData.Length / 4 + 1)
+                Dim Reserva As Integer = If(ReservedData.Length Mod 4 = 0, ReservedData.Length \ 4, ReservedData.Length \ 4 + 1)
                 ReservedData = (Convert.ToString(CType(Reserva << 11, UInt16), 16)).PadLeft(4, "0") & ReservedData
                 msgWtiteEpc.HexWriteData = ReservedData.Trim().PadRight((Reserva + 1) * 4, "0")
                 msgWtiteEpc.BwriteData = Global.GDotnet.Reader.Api.Utils.Util.ConvertHexStringToByteArray(msgWtiteEpc.HexWriteData)
