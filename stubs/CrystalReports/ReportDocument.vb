@@ -34,6 +34,20 @@ Namespace CrystalDecisions.CrystalReports.Engine
             _tablas.Clear()
         End Sub
 
+        ''' <summary>True from Load until Close.</summary>
+        Public ReadOnly Property IsLoaded As Boolean
+            Get
+                Return Name <> ""
+            End Get
+        End Property
+
+        ''' <summary>Lets go of the template and of what the program gave it.</summary>
+        Public Sub Close()
+            Name = ""
+            _parametros.Clear()
+            _tablas.Clear()
+        End Sub
+
         Public Sub SetDataSource(ByVal dataSet As DataSet)
             _tablas.Clear()
             For Each table As DataTable In dataSet.Tables

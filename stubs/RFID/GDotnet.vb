@@ -47,6 +47,11 @@ Namespace GDotnet.Reader.Api.DAL
             Return True
         End Function
 
+        Public Sub Close()
+            _abierto = False
+            _inventariando = False
+        End Sub
+
         ''' <summary>Carries out the message against the field and sets its RtCode and RtMsg.</summary>
         Public Sub SendSynMsg(ByVal msg As Protocol.Gx.MsgBase)
             If Not _abierto Then
