@@ -43,7 +43,9 @@ Public Class Frm_ListaVentasProductoResumido
         If Not ReportsLaunch.Created Then
             ReportsLaunch.Show()
         Else
+            Dim ArticuloReporte = ReportsLaunch.Articulo
             ReportsLaunch.Close()
+            ReportsLaunch.Articulo = ArticuloReporte
             ReportsLaunch.Show()
         End If
         Try
