@@ -45,7 +45,9 @@ Public Class Frm_ListaVentasPorArticulo
         If Not ReportsLaunch.Created Then
             ReportsLaunch.Show()
         Else
+            Dim ArticuloReporte = ReportsLaunch.Articulo
             ReportsLaunch.Close()
+            ReportsLaunch.Articulo = ArticuloReporte
             ReportsLaunch.Show()
         End If
         ' A failure while closing the splash is ignored so the report window still stays open.
