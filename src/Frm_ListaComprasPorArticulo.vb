@@ -20,10 +20,10 @@ Public Class Frm_ListaComprasPorArticulo
         Show_Progress(msg_loading, 30)
         Data_Reporte = Nothing
         Reporte = "Listado Compras por Articulo"
-        ' A non-empty textbox labels the report with the CodArticulo field, not the textbox text.
+        ' A non-empty textbox labels the report with the typed article code.
         ' Otherwise the group's display text is used.
         If Txt_CodArticulo.Text <> "" Then
-            ReportsLaunch.Articulo = CodArticulo
+            ReportsLaunch.Articulo = Trim(Txt_CodArticulo.Text)
         Else
             ReportsLaunch.Articulo = Cbo_GrupoArt.Text
         End If
@@ -36,7 +36,9 @@ Public Class Frm_ListaComprasPorArticulo
         If Not ReportsLaunch.Created Then
             ReportsLaunch.Show()
         Else
+            Dim ArticuloReporte = ReportsLaunch.Articulo
             ReportsLaunch.Close()
+            ReportsLaunch.Articulo = ArticuloReporte
             ReportsLaunch.Show()
         End If
         ' Any error while closing the splash is ignored, so the report stays open.
