@@ -25,7 +25,7 @@ Public Class Frm_ListaMovimientoProductoInventario
         ' The report label is the article code when one article was chosen, otherwise the group's
         ' display text.
         If Txt_CodArticulo.Text <> "" Then
-            ReportsLaunch.Articulo = CodArticulo
+            ReportsLaunch.Articulo = Trim(Txt_CodArticulo.Text)
         Else
             ReportsLaunch.Articulo = Cbo_GrupoArt.Text
         End If
@@ -36,7 +36,9 @@ Public Class Frm_ListaMovimientoProductoInventario
         If Not ReportsLaunch.Created Then
             ReportsLaunch.Show()
         Else
+            Dim ArticuloReporte = ReportsLaunch.Articulo
             ReportsLaunch.Close()
+            ReportsLaunch.Articulo = ArticuloReporte
             ReportsLaunch.Show()
         End If
         ' Failures while closing the splash are ignored so they do not block the report.
