@@ -17,10 +17,10 @@ Public Class Frm_ListaMovimientoProductoInventarioResumido
             Data_Reporte = Nothing
             Reporte = "Listado Movimiento Por Producto Resumido"
 
-            ' A non-empty code box passes CodArticulo, not the box text. Otherwise the group
+            ' A non-empty code box passes the typed article code. Otherwise the group
             ' combo's display text is passed.
             If Txt_CodArticulo.Text <> "" Then
-                ReportsLaunch.Articulo = CodArticulo
+                ReportsLaunch.Articulo = Trim(Txt_CodArticulo.Text)
             Else
                 ReportsLaunch.Articulo = Cbo_GrupoArt.Text
             End If
@@ -32,7 +32,9 @@ Public Class Frm_ListaMovimientoProductoInventarioResumido
             If ReportsLaunch.Created = False Then
                 ReportsLaunch.Show()
             Else
+                Dim ArticuloReporte = ReportsLaunch.Articulo
                 ReportsLaunch.Close()
+                ReportsLaunch.Articulo = ArticuloReporte
                 ReportsLaunch.Show()
             End If
             ' A failure closing the splash is ignored, because the preview is already shown by
