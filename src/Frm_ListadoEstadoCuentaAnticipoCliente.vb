@@ -227,8 +227,8 @@ Public Class Frm_ListadoEstadoCuentaAnticipoCliente
                     Dim rifcliente As String = CStr(Clientes.Tables(0).Rows(0).Item("RifCliente"))
                     ' Drops the letter and hyphen. Example: "V-12345678" leaves "12345678" here
                     ' and "V" in the combo.
-                    Txt_RifCliente.Text = new_rif.Substring(2)
-                    Cmb_Prefijo.Text = new_rif.Substring(0, 1)
+                    Txt_RifCliente.Text = rifcliente.Substring(2)
+                    Cmb_Prefijo.Text = rifcliente.Substring(0, 1)
                 End If
                 If IsDBNull(Clientes.Tables(0).Rows(0).Item("NomCliente")) Then
                     lbl_nomcliente.Text = ""
