@@ -90,8 +90,6 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
     End Sub
 
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
-        If datos.Tables.Count > 0 Then datos.Tables.Clear()
-
         'Recupero las fechas
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
@@ -157,6 +155,8 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
             Exit Sub
         End If
 
+        ' Earlier result tables are cleared only when the new result is here.
+        If datos.Tables.Count > 0 Then datos.Tables.Clear()
         datos = E.Result
         Try
             'Operaciones sobre la interfaz, aquí
