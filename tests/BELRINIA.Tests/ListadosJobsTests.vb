@@ -36,6 +36,29 @@ Public Class ListadosJobsTests
         End Using
     End Sub
 
+    ' The report is labelled with the typed article, also when the open viewer is reopened, and a rejected search
+    ' (start after end) still prints the rows on screen.
+    <Fact>
+    Public Sub VentasPorProductoSeImprimenConSuArticuloTrasUnaBusquedaRechazada()
+        Using f As New Frm_ListaVentasProducto
+            f.Show()
+            f.DateDesde.Value = Date.Today.AddDays(-1)
+            f.Rd_articulo.Checked = True
+            f.Txt_CodArticulo.Text = "A001"
+            f.Btn_Aceptar.PerformClick()
+            f.DateDesde.Value = Date.Today
+            f.DateHasta.Value = Date.Today.AddDays(-1)
+            f.Btn_Aceptar.PerformClick()
+            f.Btn_Imprimir.PerformClick()
+            f.Btn_Imprimir.PerformClick()
+            Dim Visor = Application.OpenForms.OfType(Of ReportsLaunch)().Single()
+            Dim Articulo = Visor.Articulo
+            Visor.Close()
+            Assert.Equal("A001", Articulo)
+            Assert.Equal(2, Globales.Data_Reporte.Tables(0).Rows.Count)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub VentasDeUnClienteMuestranSusLineas()
         Using f As New Frm_ListaFacturasClientes
@@ -69,6 +92,19 @@ Public Class ListadosJobsTests
             f.Btn_Aceptar.PerformClick()
             Assert.Equal(1, f.GridCotizaciones.Rows.Count)
             Assert.Equal("A001", f.GridDetallesCotizacion.Rows(0).Cells("CodArticulo").Value)
+        End Using
+    End Sub
+
+    ' The printout lists the till of the last query, not a till picked afterwards without querying.
+    <Fact>
+    Public Sub CotizacionesSeImprimenDeLaCajaConsultada()
+        Using f As New Frm_ListadoCotizaciones
+            f.Show()
+            f.Cbo_Caja.SelectedIndex = 0
+            f.Btn_Aceptar.PerformClick()
+            f.Cbo_Caja.SelectedValue = "02"
+            Assert.True(Imprimir(f.Btn_Imprimir))
+            Assert.Equal(1, Globales.Data_Reporte.Tables("Cotizaciones").Rows.Count)
         End Using
     End Sub
 
