@@ -67,16 +67,19 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurnoAgrupado
 
     Private Sub Btn_Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Aceptar.Click
         Try
-            If DatosCabecera.Tables.Count > 0 Then
-                DatosCabecera.Tables.Clear()
-                DatosCabecera.Clear()
-            End If
             FechaInicio = DateDesde.Value
             FechaFinal = DateHasta.Value
 
             If (FechaInicio > FechaFinal) Then
                 MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
                 Exit Sub
+            End If
+
+            ' Dropped only after validation, so a rejected range leaves DatosCabecera matching
+            ' the grid.
+            If DatosCabecera.Tables.Count > 0 Then
+                DatosCabecera.Tables.Clear()
+                DatosCabecera.Clear()
             End If
 
             ' Uses the pickers' displayed text, so the period follows their short date format.
