@@ -327,10 +327,7 @@ Public Class Frm_ListadoSerialesDisponible
                 ' Text with LIKE wildcard characters or a single quote goes through
                 ' EscapeLikeValueWildcards before it is placed between the quotes of the pattern.
                 ' A RowFilter that does not parse is reported by the Catch.
-                If searchtext.Contains("*") Or searchtext.Contains("%") Or searchtext.Contains("[") Or searchtext.Contains("]") Then
-                    searchtext = EscapeLikeValueWildcards(searchtext)
-                End If
-                If searchtext.Contains("'") Then
+                If searchtext.Contains("*") Or searchtext.Contains("%") Or searchtext.Contains("[") Or searchtext.Contains("]") Or searchtext.Contains("'") Then
                     searchtext = EscapeLikeValueWildcards(searchtext)
                 End If
                 ' For the text ab the filter is " (Serial Like '%ab%' or IMEI Like '%ab%')", which
