@@ -502,11 +502,9 @@ Public Class Frm_ListadoCuentasCobrar
 
             If Cbo_Vendedor.SelectedIndex > 0 Then
                 NombreVendedor = Cbo_Vendedor.SelectedValue
-                If NombreVendedor.Contains("*") Or NombreVendedor.Contains("%") Or NombreVendedor.Contains("[") Or NombreVendedor.Contains("]") Then
-                    NombreVendedor = EscapeLikeValueWildcards(NombreVendedor)
-                End If
+                ' Compared by equality, so only quotes are doubled.
                 If NombreVendedor.Contains("'") Then
-                    NombreVendedor = EscapeLikeValueWildcards(NombreVendedor)
+                    NombreVendedor = NombreVendedor.Replace("'", "''")
                 End If
                 ' The value compared with CodigoVendedorSAP comes from the combo's ValueMember,
                 ' CodigoVendedor, even though it is stored in NombreVendedor.
