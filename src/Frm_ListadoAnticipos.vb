@@ -107,7 +107,7 @@ Public Class Frm_ListadoAnticipos
         cbo_nombre.Enabled = False
         Txt_OM.Text = 0
         Txt_bs.Text = 0
-        datos = Ws.GetListadoAnticiposPorCaja("2019-01-01", "2019-01-01", "")
+        datos = Ws.GetListadoAnticiposPorCaja("1900-01-01", "1900-01-01", "")
         Data_Auditoria.DataSource = datos.Tables(0)
         DarFormato()
 
