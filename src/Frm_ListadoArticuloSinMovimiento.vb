@@ -81,7 +81,7 @@ Public Class Frm_ListadoArticuloSinMovimiento
 
             Cbo_GrupoArt.SelectedIndex = 0
 
-            datos = Ws.GetArticulosSinMovimientoEstructura("2019-01-01", "2019-01-01", "")
+            datos = Ws.GetArticulosSinMovimientoEstructura("1900-01-01", "1900-01-01", "")
             Data_Auditoria.DataSource = datos.Tables(0)
             DarFormato()
         End If
