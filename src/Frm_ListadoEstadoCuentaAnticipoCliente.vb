@@ -62,9 +62,6 @@ Public Class Frm_ListadoEstadoCuentaAnticipoCliente
     End Sub
 
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
-        ' Tables are cleared before validation, so they are also cleared when a check below stops
-        ' the search.
-        If datos.Tables.Count > 0 Then datos.Tables.Clear()
         fecha1 = CDate(DateDesde.Value)
         fecha2 = CDate(DateHasta.Value)
         ' Only a start after the end is refused; equal dates give a one-day range.
@@ -83,6 +80,9 @@ Public Class Frm_ListadoEstadoCuentaAnticipoCliente
             Cmb_Prefijo.DroppedDown = True
             Exit Sub
         End If
+        ' Tables are cleared only after validation, so a check that stops the search keeps the
+        ' data the grid shows.
+        If datos.Tables.Count > 0 Then datos.Tables.Clear()
         ' Example: prefix "J" and number "123456789" give "J-123456789".
         Dim rifcliente As String = Cmb_Prefijo.Text + "-" + Txt_RifCliente.Text
         datos = Globales.Ws.GetSaldoAFavorCliente_EstadoCuenta_Listado(rifcliente, fecha1, fecha2)
