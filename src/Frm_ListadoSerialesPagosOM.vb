@@ -121,9 +121,6 @@ Public Class Frm_ListadoSerialesPagosOM
     End Sub
 
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
-        If Not datos.Tables.Count = 0 Then
-            datos.Tables.Clear()
-        End If
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
 
@@ -136,6 +133,9 @@ Public Class Frm_ListadoSerialesPagosOM
         If fecha1 > fecha2 Then
             MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
             Exit Sub
+        End If
+        If Not datos.Tables.Count = 0 Then
+            datos.Tables.Clear()
         End If
 
         ' Each checkbox combination has its own service call, and every branch exits after
