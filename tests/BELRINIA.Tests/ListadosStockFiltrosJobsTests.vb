@@ -64,6 +64,24 @@ Public Class ListadosStockFiltrosJobsTests
         End Using
     End Sub
 
+    ' A range that is refused (start after end) keeps the rows shown, and Imprimir hands those rows to the report.
+    <Fact>
+    Public Sub RecuentoRechazadoImprimeLoQueLaGrillaMuestra()
+        Using f As New Frm_ListadoRecuentoDeInventario
+            f.Show()
+            f.DateDesde.Value = Date.Today.AddDays(-1)
+            f.Cbo_Vendedores.SelectedValue = "1"
+            f.Btn_Aceptar.PerformClick()
+            f.DateDesde.Value = Date.Today
+            f.DateHasta.Value = Date.Today.AddDays(-1)
+            f.Btn_Aceptar.PerformClick()
+            f.Btn_Imprimir.PerformClick()
+            Application.OpenForms.OfType(Of ReportsLaunch)().Single().Close()
+            Assert.Equal(2, f.Data_Auditoria.Rows.Count)
+            Assert.Equal({"A001", "A004"}, Globales.Data_Reporte.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("CodArticulo"))).ToArray())
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RecepcionesSeReducenAlTrasladoElegido()
         Using f As New frm_Listado_Recepciones_Mercancia

@@ -55,4 +55,20 @@ Public Class ListadosVentasFiltrosJobsTests
             Assert.Equal({"J-30000002"}, f.Data_Auditoria.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
         End Using
     End Sub
+
+    ' Invoice 00000104 (219,00, commission 6,57) was collected in two receipts, 100 + 119: the document and
+    ' commission totals count the invoice once, the collected amount and earned commission add both receipts.
+    <Fact>
+    Public Sub ComisionPorCobroCuentaUnaVezLaFacturaCobradaEnDosRecibos()
+        Using f As New Frm_ListadoVentasComisionPorCobro
+            f.Show()
+            f.DateDesde.Value = Date.Today.AddDays(-1)
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal(2, f.Grd_VentasHDR.Rows.Count)
+            Assert.Equal(219D.ToString("C2", Globales.VenezuelaFormat), f.txt_TotalDocumento.Text)
+            Assert.Equal(6.57D.ToString("C2", Globales.VenezuelaFormat), f.txt_TotalComisiones.Text)
+            Assert.Equal(219D.ToString("C2", Globales.VenezuelaFormat), f.txt_TotalMontoCobro.Text)
+            Assert.Equal(6.57D.ToString("C2", Globales.VenezuelaFormat), f.txt_TotalComisionGenerada.Text)
+        End Using
+    End Sub
 End Class
