@@ -327,7 +327,7 @@ Public Class Frm_ListadoDeEgresos
 
     ''' <summary>
     ''' Each selection change queries the service for that document's lines. Any failure is
-    ''' swallowed and leaves the line grid as it was.
+    ''' swallowed and empties the line grid.
     ''' </summary>
     Private Sub grdDatos_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdDatos.SelectionChanged
         Try
@@ -352,7 +352,10 @@ Public Class Frm_ListadoDeEgresos
 
             End If
         Catch ex As Exception
-
+            Dim tablaLinea As DataTable = TryCast(Grd_linea.DataSource, DataTable)
+            If tablaLinea IsNot Nothing Then
+                tablaLinea.Rows.Clear()
+            End If
         End Try
     End Sub
 
