@@ -37,6 +37,7 @@ Public Class Frm_MaestroCampoAdicional1
         }
         ModalBusqueda.Lbl_Buscar.Text = "Codigo/Descripción"
         ModalBusqueda.ShowDialog()
+        ModalBusqueda.Dispose()
 
         ' Ds_GBusqueda is shared with the search dialog. It is copied before Reset, because Reset
         ' empties it for the next search.
@@ -134,7 +135,7 @@ Public Class Frm_MaestroCampoAdicional1
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
-                Me.Timer1.Enabled = True
+                Me.Timer1.Stop()
                 ' Errors stay 10 seconds and successes 5. A new message restarts the timer.
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
@@ -143,7 +144,7 @@ Public Class Frm_MaestroCampoAdicional1
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
-                Me.Timer1.Enabled = True
+                Me.Timer1.Stop()
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
         End Select
