@@ -49,6 +49,7 @@ Public Class Frm_MaestroCampoAdicional2
         DatosBusqueda.Text = $"Buscar {If(Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 2")}"
         DatosBusqueda.Lbl_Buscar.Text = "Codigo/Descripción"
         DatosBusqueda.ShowDialog()
+        DatosBusqueda.Dispose()
         If Globales.Ds_GBusqueda.Tables.Count > 0 Then
             If Globales.Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
                 ' Copy before the Reset below, because the shared global dataset is emptied there
