@@ -44,6 +44,7 @@ Public Class Frm_MaestroCampoAdicional3
         Busqueda.Text = String.Format("Buscar {0}", If(InfoCampo IsNot Nothing AndAlso Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 3"))
         Busqueda.Lbl_Buscar.Text = "Codigo/Descripción"
         Busqueda.ShowDialog()
+        Busqueda.Dispose()
         Dim Ds_aux As DataSet
         Ds_aux = Globales.Ds_GBusqueda
         If Ds_aux.Tables.Count > 0 Then
@@ -163,7 +164,7 @@ Public Class Frm_MaestroCampoAdicional3
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
                 Me.Etiqueta.ForeColor = Color.White
-                Me.Timer1.Enabled = True
+                Me.Timer1.Stop()
                 ' Errors stay 10 seconds and successes 5. A new message restarts the countdown,
                 ' and Timer1_Tick hides the bar.
                 Me.Timer1.Interval = 10000
@@ -173,7 +174,7 @@ Public Class Frm_MaestroCampoAdicional3
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
                 Me.Etiqueta.ForeColor = Color.White
-                Me.Timer1.Enabled = True
+                Me.Timer1.Stop()
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
         End Select
