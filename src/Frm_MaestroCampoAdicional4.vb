@@ -50,6 +50,7 @@ Public Class Frm_MaestroCampoAdicional4
 
         FrmBusqueda.Lbl_Buscar.Text = "Codigo/Descripción"
         FrmBusqueda.ShowDialog()
+        FrmBusqueda.Dispose()
 
         If Globales.Ds_GBusqueda.Tables.Count > 0 Then
             If Globales.Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
