@@ -47,6 +47,7 @@ Public Class Frm_MaestroCampoAdicional5
         buscar.Text = $"Buscar {If(InfoCampo IsNot Nothing AndAlso Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 5")}"
         buscar.Lbl_Buscar.Text = "Codigo/Descripción"
         buscar.ShowDialog()
+        buscar.Dispose()
 
         If Globales.Ds_GBusqueda.Tables.Count > 0 Then
             If Globales.Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
@@ -165,7 +166,7 @@ Public Class Frm_MaestroCampoAdicional5
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
-                Timer1.Enabled = True
+                Timer1.Stop()
                 ' Errors stay for 10 s and successes for 5 s. Each new message restarts the timer.
                 Timer1.Interval = 10000
                 Timer1.Start()
@@ -174,7 +175,7 @@ Public Class Frm_MaestroCampoAdicional5
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
-                Timer1.Enabled = True
+                Timer1.Stop()
                 Timer1.Interval = 5000
                 Timer1.Start()
 
