@@ -42,6 +42,7 @@ Public Class Frm_MaestroCampoAdicional6
         frm.Text = String.Format("Buscar {0}", If(InfoCampo IsNot Nothing AndAlso Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 6"))
         frm.Lbl_Buscar.Text = "Codigo/Descripción"
         frm.ShowDialog()
+        frm.Dispose()
 
         If Ds_GBusqueda.Tables.Count > 0 Then
             If Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
