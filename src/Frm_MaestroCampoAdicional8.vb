@@ -38,6 +38,7 @@ Public Class Frm_MaestroCampoAdicional8
         f.Text = String.Format("Buscar {0}", If(InfoCampo IsNot Nothing AndAlso Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 8"))
         f.Lbl_Buscar.Text = "Codigo/Descripción"
         f.ShowDialog()
+        f.Dispose()
         If Ds_GBusqueda.Tables.Count > 0 AndAlso Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
             Datos = Ds_GBusqueda.Copy
         End If
@@ -137,7 +138,7 @@ Public Class Frm_MaestroCampoAdicional8
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
-                Timer1.Enabled = True
+                Timer1.Stop()
                 ' Each message restarts the timer. Errors stay 10 seconds and successes 5. Any
                 ' other Tipo shows nothing.
                 Timer1.Interval = 10000
@@ -147,7 +148,7 @@ Public Class Frm_MaestroCampoAdicional8
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
-                Timer1.Enabled = True
+                Timer1.Stop()
                 Timer1.Interval = 5000
                 Timer1.Start()
             Case Else
