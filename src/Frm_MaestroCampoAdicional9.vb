@@ -36,6 +36,7 @@ Public Class Frm_MaestroCampoAdicional9
         frmbusqueda.Text = String.Format("Buscar {0}", If(Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 9"))
         frmbusqueda.Lbl_Buscar.Text = "Codigo/Descripción"
         frmbusqueda.ShowDialog()
+        frmbusqueda.Dispose()
         If Globales.Ds_GBusqueda.Tables.Count > 0 AndAlso Globales.Ds_GBusqueda.Tables(0).Rows.Count > 0 Then
             ' Copied because the shared search DataSet is reset on the next line; the reset keeps
             ' a later search from seeing these rows.
