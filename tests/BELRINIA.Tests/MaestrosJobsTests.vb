@@ -55,6 +55,20 @@ Public Class MaestrosJobsTests
     End Sub
 
     <Fact>
+    Public Sub DepartamentoNuevoNoPisaAlQueTomoSuCodigo()
+        Using f As New Frm_MaestroDepartamento
+            f.Show()
+            Dim codigo = f.Txt_Codigo.Text
+            ' Meanwhile another user saves a department under the proposed code.
+            Globales.Ws.CreateUpdateDepartamento(codigo, "LACTEOS", Date.Today, Date.Today, "2")
+            f.Txt_Descripcion.Text = "PANADERIA"
+            f.Btn_Guardar.PerformClick()
+            Assert.Equal("LACTEOS", Globales.Ws.GetDepartamentoSelect(codigo).Tables(0).Rows(0)("Descripcion"))
+            Assert.Contains("PANADERIA", Globales.Ws.GetDepartamentoSelectAll().Tables(0).AsEnumerable().Select(Function(r) CStr(r("Descripcion"))))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ComposicionGuardadaSeRecarga()
         Using f As New Frm_MaestroComposicion
             f.Txt_Codigo.Text = "07" : f.Txt_Descripcion.Text = "POLIESTER"
