@@ -148,6 +148,21 @@ Public Class AutorizacionCargasJobsTests
     End Sub
 
     <Fact>
+    Public Sub GrupoDeUnidadesConLaUnidadAgregadaAntesDelCodigoLaGuarda()
+        Using f As New Frm_MaestroGrupoUndsMedida
+            f.Show()
+            f.BuscarUndMed("UND")
+            f.Btn_AgregarGrd.PerformClick()
+            f.Txt_CodGrpUM.Text = "UNB" : f.Txt_DescrpcionGrpUM.Text = "UNIDADES B"
+            Assert.Empty(Mensajes(Sub()
+                                      f.Btn_Guardar.PerformClick()
+                                      f.BuscarGrupoUM("UNB")
+                                  End Sub))
+            Assert.Equal({"UND"}, f.Grd_GrpUM.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Id_UndMd").Value)).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CodigoDeBarrasAgregadoSeGuardaConElArticulo()
         ' The barcode editor works on the master's default instance, as the program opens both.
         Dim Maestro = Global.BELRINIA.My.MyProject.Forms.Frm_MaestroArticulos
