@@ -236,10 +236,9 @@ Partial Public Class Frm_NotaCreditoDeProveedor
 
                 If Trim(sender.text).Length = 0 Then
 
-                    ' An empty box becomes 0 but exits before the lines are updated.
+                    ' An empty box becomes 0 and is applied to the lines like any other value.
                     sender.text = 0
                     sender.focus()
-                    Exit Sub
 
                 ElseIf _
                     CDec(sender.text) > 0 AndAlso
@@ -316,7 +315,6 @@ Partial Public Class Frm_NotaCreditoDeProveedor
 
                 sender.text = 0
                 sender.focus()
-                Exit Sub
 
             ElseIf _
                 CDec(sender.text) > 0 AndAlso
