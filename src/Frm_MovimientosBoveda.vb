@@ -930,6 +930,7 @@ Public Class Frm_MovimientosBoveda
         ' Autorizado is cleared at once, so each later void needs a fresh authorization.
         If Autorizado Then
             Autorizado = False
+            Dim Original As DataSet = DatosEgreso.Copy
             Correlativos()
             ' These two assignments read the original NroTransaccion, so they must stay before it
             ' is overwritten below.
@@ -965,6 +966,10 @@ Public Class Frm_MovimientosBoveda
                 Correlativos()
                 MensajeLocal(msg_success, 2)
             Else
+                DatosEgreso = Original
+                Data_Auditoria.DataSource = DatosEgreso.Tables("LINE")
+                DarFormato()
+                Txt_codigo.Text = Trim(DatosEgreso.Tables(0).Rows(0).Item("NroTransaccion"))
                 MensajeLocal("Error guardando datos", 1)
                 MsgBox(respuesta(1))
             End If
