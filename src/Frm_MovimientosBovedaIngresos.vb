@@ -987,12 +987,16 @@ Public Class Frm_MovimientosBovedaIngresos
 
     End Sub
     ''' <summary>
-    ''' DatosProveedor must already hold a "GENERAL" table from GetProveedorByCodigo. Guardar
-    ''' requires a provider code, and leaving that field runs the lookup. An existing row is
+    ''' DatosProveedor normally holds a "GENERAL" table from GetProveedorByCodigo, since leaving
+    ''' the code field runs the lookup; if it does not, the lookup is run here. An existing row is
     ''' overwritten with the typed data. Otherwise a new row is made from the typed code, with blank
     ''' or zero defaults.
     ''' </summary>
     Private Function CrearActualizarProveedor(ByVal rif As String) As String
+        If Not DatosProveedor.Tables.Contains("GENERAL") Then
+            DatosProveedor = Globales.Ws.GetProveedorByCodigo(Txt_CodProveedor.Text)
+        End If
+
         ''validar si existe el proveedor
         If DatosProveedor.Tables("GENERAL").Rows.Count > 0 Then
             DatosProveedor.Tables("GENERAL").Rows(0).Item("NombreProveedor") = txt_nombre.Text
@@ -1031,8 +1035,11 @@ Public Class Frm_MovimientosBovedaIngresos
 
         Dim resp As String = Globales.Ws.CreateOrUpdate_Proveedor(DatosProveedor)
 
-        ' The log entry is written whatever resp holds. The caller checks resp afterwards.
-        Globales.Ws.InsertOrUpdateTransaccionPOS("2001", Me.AccionProveedor, 1, "Id_Proveedor", Txt_CodProveedor.Text)
+        ' The log entry is written only when the supplier save returned "0". The caller checks
+        ' resp afterwards.
+        If resp = "0" Then
+            Globales.Ws.InsertOrUpdateTransaccionPOS("2001", Me.AccionProveedor, 1, "Id_Proveedor", Txt_CodProveedor.Text)
+        End If
         Return resp
     End Function
 
