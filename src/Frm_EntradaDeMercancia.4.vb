@@ -233,13 +233,21 @@ Partial Public Class Frm_EntradaDeMercancia
         ds_Entrada.GetChanges()
 
         ' The form is cleared and the edit buttons re-enabled only when Guardar does not return
-        ' "-1". Otherwise the negated data stays loaded.
+        ' "-1". Otherwise the original number and quantity signs are restored on the form.
         If Guardar(False, False, True) <> "-1" Then
             Btn_Guardar.Enabled = True
             Btn_Agregar.Enabled = True
             Btn_Eliminar.Enabled = True
 
             LimpiarControles()
+        Else
+            ds_Entrada.Tables("HDR").Rows(0)("NumDoc") = NumDocAnular
+            For Each _tabla As String In New String() {"LINE", "LOTES", "UBICACIONES"}
+                For Each _row As System.Data.DataRow In ds_Entrada.Tables(_tabla).Rows
+                    _row("Cantidad") = _row("Cantidad") * (-1)
+                    _row("CantidadXUndMed") = _row("CantidadXUndMed") * (-1)
+                Next
+            Next
         End If
 
     End Sub
