@@ -112,4 +112,25 @@ Public Class BovedaWalletSaldosJobsTests
         End Using
     End Sub
 
+    ' Eliminar on a vault income takes the selected currency's line out of the movement.
+    <Fact>
+    Public Sub IngresoDeBovedaQuitaLaLineaEliminada()
+        Using f As New Frm_MovimientosBovedaIngresos
+            f.Show()
+            f.cbo_TipoMovimiento.SelectedIndex = 0
+            f.Cbo_Motivo.SelectedIndex = 0
+            f.Cbo_NomTenedorV.SelectedIndex = 0
+            f.Cbo_moneda.SelectedIndex = 0
+            f.Txt_monto.Text = "40"
+            f.Btn_Agregar.PerformClick()
+            f.Cbo_moneda.SelectedIndex = 1
+            f.Txt_monto.Text = "5"
+            f.Btn_Agregar.PerformClick()
+            f.Data_Auditoria.CurrentCell = f.Data_Auditoria.Rows(1).Cells("Monto")
+            f.Btn_Eliminar.PerformClick()
+            Assert.Equal(1, f.Data_Auditoria.Rows.Count)
+            Assert.Equal(40D, CDec(f.Data_Auditoria.Rows(0).Cells("Monto").Value))
+        End Using
+    End Sub
+
 End Class
