@@ -559,4 +559,25 @@ Public Class InventarioComprasJobsTests
         End Using
     End Sub
 
+    ' Clearing the final discount percentage of a supplier credit note (Enter on the blank box) takes it off the lines.
+    <Fact>
+    Public Sub NotaDeCreditoSinDescuentoFinalLoQuitaDeLasLineas()
+        Using f As New Frm_NotaCreditoDeProveedor
+            f.Show()
+            Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+            Llamar(f, "AsignarAlmacen")
+            Fijar(f, "ds_Articulo", Globales.Ws.GetArticuloAByCodBusqueda("A001"))
+            f.Txt_Cantidad.Text = "2"
+            f.Txt_Costo.Text = "100"
+            f.AgregarArticulo(-1)
+            f.Txt_PorcDescFin.Text = "10"
+            Llamar(f, "Txt_PorcDescFin_KeyDown", f.Txt_PorcDescFin, New KeyEventArgs(Keys.Enter))
+            Assert.Equal(10D, CDec(f.DatosNotaCreditoProveedor.Tables("LINE").Rows(0)("PorcDescuentoFin")))
+            f.Txt_PorcDescFin.Text = ""
+            Llamar(f, "Txt_PorcDescFin_KeyDown", f.Txt_PorcDescFin, New KeyEventArgs(Keys.Enter))
+            Assert.Equal(0D, CDec(f.DatosNotaCreditoProveedor.Tables("LINE").Rows(0)("PorcDescuentoFin")))
+        End Using
+    End Sub
+
 End Class
