@@ -123,7 +123,7 @@ Public Class Frm_RecargaWallet
         If Trim(Txt_CodWallet.Text) = "" Then
             MensajeLocal("Debe ingresar el codigo de la tarjeta", 1)
             Exit Sub
-        ElseIf CDec(Txt_MontoRecarga.Text) <= 0 Then
+        ElseIf Trim(Txt_MontoRecarga.Text) = "" OrElse CDec(Txt_MontoRecarga.Text) <= 0 Then
             MensajeLocal("El monto de la recarga debe ser mayor a cero", 1)
             Exit Sub
         ElseIf Convert.ToDouble(CDec(Txt_MontoRecarga.Text)) <= 0.000001 Then
