@@ -29,7 +29,7 @@ Public Class Frm_RecargaGrupoWallet
         If Trim(Txt_Codigo.Text) = "" Then
             MensajeLocal("Debe seleccionar un grupo de Wallets", 1)
             Exit Sub
-        ElseIf CDec(Txt_MontoRecarga.Text) <= 0 Then
+        ElseIf Trim(Txt_MontoRecarga.Text) = "" OrElse CDec(Txt_MontoRecarga.Text) <= 0 Then
             MensajeLocal("El monto de la recarga debe ser mayor a cero", 1)
             Exit Sub
         ElseIf Convert.ToDouble(CDec(Txt_MontoRecarga.Text)) <= 0.000001 Then
@@ -71,7 +71,8 @@ Public Class Frm_RecargaGrupoWallet
     End Sub
 
     Private Sub Txt_MontoRecarga_Leave(sender As Object, e As EventArgs) Handles Txt_MontoRecarga.Leave
-        ' A blank box goes back to zero so the CDec in Btn_Guardar_Click gets a number.
+        ' A blank box goes back to zero. F2 saves without leaving the box, so Btn_Guardar_Click
+        ' checks for a blank amount itself.
         If Trim(sender.Text).Length = 0 Then
             sender.Text = FormatNumber(0, 2)
         End If
