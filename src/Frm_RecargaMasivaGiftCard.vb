@@ -372,9 +372,9 @@ Public Class Frm_RecargaMasivaGiftCard
                 Return String.Format("No se ha ingresado un monto de recarga para la GiftCard ""{0}""", DrGif("CodGiftCard"))
             Else
                 Try
-                    ' A value that is not numeric makes CDec throw, and the exception message is
-                    ' returned as the validation result.
-                    If CDec(DrGif("MontoRecarga")) = 0 Then
+                    ' Zero and negative amounts are rejected. A value that is not numeric makes CDec
+                    ' throw, and the exception message is returned as the validation result.
+                    If CDec(DrGif("MontoRecarga")) <= 0 Then
                         Return String.Format("No se ha ingresado un monto válido de recarga  para la GiftCard ""{0}"", el monto debe ser mayor a cero", DrGif("CodGiftCard"))
                     End If
                 Catch ex As Exception
