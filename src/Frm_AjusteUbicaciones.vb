@@ -312,7 +312,7 @@ Public Class Frm_AjusteUbicaciones
     Private Function ComprobarUbicacionAgregado(ByVal CodUbicacion As String) As Boolean
 
         ' Each location may appear only once in the split.
-        Dim Filas = DatosUbicaciones.AsEnumerable().Where(Function(p) p.Field(Of String)("CodUbicacion") = CodUbicacion).Count
+        Dim Filas = DatosUbicaciones.AsEnumerable().Where(Function(p) Trim(p.Field(Of String)("CodUbicacion")) = Trim(CodUbicacion)).Count
 
         Return If(Filas > 0, True, False)
 
