@@ -214,9 +214,9 @@ Public Class Frm_EntradaUbicaciones
         Txt_CodUbicacion.Focus()
     End Sub
     Private Function ComprobarUbicacionAgregado(CodUbicacion As String) As Boolean
-        ' This is an exact, case-sensitive match on CodUbicacion, and it runs before the quantity
-        ' checks.
-        Dim CantArt As Integer = DatosUbicaciones.AsEnumerable.Where(Function(b) b.Field(Of String)("CodUbicacion") = CodUbicacion).Count
+        ' This is a case-sensitive match on the trimmed CodUbicacion, and it runs before the
+        ' quantity checks.
+        Dim CantArt As Integer = DatosUbicaciones.AsEnumerable.Where(Function(b) Trim(b.Field(Of String)("CodUbicacion")) = Trim(CodUbicacion)).Count
         Return CantArt > 0
     End Function
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
