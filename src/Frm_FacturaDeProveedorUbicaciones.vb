@@ -214,9 +214,9 @@ Public Class Frm_FacturaDeProveedorUbicaciones
 
     Private Function ComprobarUbicacionAgregado(ByVal CodUbicacion As String) As Boolean
         Dim R As Boolean = False
-        ' An exact, case-sensitive string comparison, so codes differing only in case or spacing
-        ' count as different.
-        If DatosUbicaciones.AsEnumerable().Where(Function(b) b.Field(Of String)("CodUbicacion") = CodUbicacion).Count > 0 Then R = True
+        ' A case-sensitive comparison of the trimmed codes, so codes differing only in case count
+        ' as different.
+        If DatosUbicaciones.AsEnumerable().Where(Function(b) Trim(b.Field(Of String)("CodUbicacion")) = Trim(CodUbicacion)).Count > 0 Then R = True
         Return R
     End Function
 
