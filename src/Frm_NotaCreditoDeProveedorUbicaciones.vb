@@ -239,9 +239,9 @@ Public Class Frm_NotaCreditoDeProveedorUbicaciones
         Txt_CodUbicacion.Focus()
     End Sub
     Private Function ComprobarUbicacionAgregado(ByVal CodUbicacion As String) As Boolean
-        ' This is an exact, case-sensitive match with no trimming.
+        ' This is a case-sensitive match on the trimmed codes.
         Dim suma As Integer = (From fila In Me.DatosUbicaciones
-                    Where fila.Field(Of String)("CodUbicacion") = CodUbicacion).Count
+                    Where Trim(fila.Field(Of String)("CodUbicacion")) = Trim(CodUbicacion)).Count
         Return (If(suma > 0, True, False))
     End Function
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
