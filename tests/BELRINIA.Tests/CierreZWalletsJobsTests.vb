@@ -46,4 +46,25 @@ Public Class CierreZWalletsJobsTests
         End Using
     End Sub
 
+    ' A bulk top-up file with a negative amount for W0001 is refused when read, so it cannot be posted
+    ' to lower the wallet's balance.
+    <Fact>
+    Public Sub RecargaMasivaRechazaUnMontoNegativo()
+        Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "Recargas-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Carpeta)
+        Dim Archivo = IO.Path.Combine(Carpeta, "recargas.csv")
+        IO.File.WriteAllText(Archivo, "CodWallet;CodCliente;MontoRecarga;Comentario" & vbCrLf & "W0001;V-10000001;-5;AJUSTE" & vbCrLf)
+        Try
+            Using f As New Frm_RecargaMasivaWallet
+                f.Show()
+                f.OpenFileDialog1.FileName = Archivo : f.Txt_RutaData.Text = Archivo
+                Assert.Equal({"No se ha ingresado un monto válido de recarga  para la Wallet ""W0001"", el monto debe ser mayor a cero"},
+                             AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_LeerData.PerformClick(), True))
+                Assert.False(f.Btn_uploadPOS.Enabled)
+            End Using
+        Finally
+            IO.Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
 End Class

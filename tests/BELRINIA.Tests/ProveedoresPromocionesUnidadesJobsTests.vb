@@ -29,6 +29,30 @@ Public Class ProveedoresPromocionesUnidadesJobsTests
         End Using
     End Sub
 
+    ' A natural-person supplier (prefix V) is asked before being made an IVA withholding agent;
+    ' declining (as a click on the box does) leaves the box unticked and its withholding button off.
+    <Fact>
+    Public Sub ProveedorNaturalQueDeclinaNoQuedaComoAgenteDeRetencion()
+        Using f As New Frm_Proveedor
+            f.Show()
+            Dim Mostrados As New List(Of String)
+            Dim Reloj As New Timer With {.Interval = 50}
+            AddHandler Reloj.Tick,
+                Sub()
+                    Dim Dialogo = Application.OpenForms.OfType(Of FrmMensaje_AceptarCancelar)().FirstOrDefault(Function(x) x.Visible)
+                    If Dialogo Is Nothing Then Exit Sub
+                    Mostrados.Add(Dialogo.Controls.Find("LblMensaje", True)(0).Text)
+                    DirectCast(Dialogo.Controls.Find("BtnCancelar", True)(0), IButtonControl).PerformClick()
+                End Sub
+            Reloj.Start()
+            GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Chk_AgenteRetencionIVA, {EventArgs.Empty})
+            Reloj.Stop()
+            Assert.Single(Mostrados)
+            Assert.False(f.Chk_AgenteRetencionIVA.Checked)
+            Assert.False(f.Btn_RetencionesIVA.Enabled)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RecargaMasivaDeGiftCardGuardaElVencimientoDelArchivo()
         Dim Carpeta = Path.Combine(Path.GetTempPath(), "Recargas-" & Guid.NewGuid().ToString("N"))
