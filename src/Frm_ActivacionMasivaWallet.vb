@@ -135,9 +135,9 @@ Public Class Frm_ActivacionMasivaWallet
                     Throw New ArgumentNullException()
                 End If
 
-                Dim extension As String = Path.GetExtension(rutaArchivo)
+                Dim extension As String = Path.GetExtension(rutaArchivo).ToLowerInvariant()
 
-                ' The comparison is case-sensitive, so a file ending in ".CSV" is rejected.
+                ' The extension is lower-cased first, so a file ending in ".CSV" is accepted.
                 If Not (extension = ".csv" Or extension = ".txt") Then
                     Throw New ArgumentException("La extensión " & extension & " del archivo no está permitida.")
                 End If
