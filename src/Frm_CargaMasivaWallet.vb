@@ -157,8 +157,8 @@ Public Class Frm_CargaMasivaWallet
             If String.IsNullOrEmpty(RutaArchivo) Then
                 Throw New ArgumentNullException()
             End If
-            Dim extension As String = Path.GetExtension(RutaArchivo)
-            ' The comparison is case-sensitive, so a file with a ".CSV" extension is rejected.
+            Dim extension As String = Path.GetExtension(RutaArchivo).ToLowerInvariant()
+            ' The extension is lower-cased first, so a file with a ".CSV" extension is accepted.
             If extension = ".csv" Or extension = ".txt" Then
                 ' Continuar con el procesamiento del archivo
             Else
