@@ -149,8 +149,8 @@ Public Class Frm_DebitoMasivoWallet
                     Throw New ArgumentNullException()
                 End If
 
-                Dim extensionArchivo As String = Path.GetExtension(RutaCSV)
-                ' The comparison is case-sensitive, so a file ending in .CSV or .TXT is rejected.
+                Dim extensionArchivo As String = Path.GetExtension(RutaCSV).ToLowerInvariant()
+                ' The extension is lower-cased first, so a file ending in .CSV or .TXT is accepted.
                 If extensionArchivo = ".csv" Or extensionArchivo = ".txt" Then
 
                 Else
@@ -427,9 +427,9 @@ Public Class Frm_DebitoMasivoWallet
                 Else
                     Try
                         ' CDec parses using the current culture, and non-numeric text throws and
-                        ' is returned as the message. This check rejects only an amount of exactly
-                        ' zero.
-                        If CDec(Drx("MontoDebitar")) = 0 Then
+                        ' is returned as the message. This check rejects zero and negative
+                        ' amounts.
+                        If CDec(Drx("MontoDebitar")) <= 0 Then
                             Return $"No se ha ingresado un monto válido a debitar  para la Wallet ""{Drx.Item("CodWallet")}"", el monto debe ser mayor a cero"
                         End If
                     Catch ex As Exception
