@@ -259,11 +259,18 @@ Partial Public Class Frm_RifasYSorteos
             Exit Sub
         End If
 
+        If Len(Trim(Txt_CodArticuloSorteoTipo02.Text)) = 0 OrElse Len(Trim(Txt_DescripcionArticuloSorteoTipo02.Text)) = 0 Then
+            MensajeLocal("Debe ingresar un articulo valido", 1)
+            Txt_CodArticuloSorteoTipo02.Focus()
+            Exit Sub
+        End If
+
         Dim Dt As New DataTable
         Dt = Grd_ArticulosSorteoTipo02.DataSource
         If ExisteCodigoSorteoTipo02(Txt_CodArticuloSorteoTipo02.Text, Dt) Then
             MensajeLocal("El articulo ya se encuentra agregado.", 1)
             Txt_CodArticuloSorteoTipo02.Text = ""
+            Txt_DescripcionArticuloSorteoTipo02.Text = ""
             Txt_CantidadSorteoTipo02.Text = FormatNumber(0, 2)
             Txt_CodArticuloSorteoTipo02.Focus()
             Txt_CodArticuloSorteoTipo02.SelectAll()
@@ -315,6 +322,7 @@ Partial Public Class Frm_RifasYSorteos
         DarFormatoArticulos()
 
         Txt_CodArticuloSorteoTipo02.Text = ""
+        Txt_DescripcionArticuloSorteoTipo02.Text = ""
         Txt_CantidadSorteoTipo02.Text = FormatNumber(0, 2)
         Txt_CodArticuloSorteoTipo02.Focus()
         Txt_CodArticuloSorteoTipo02.SelectAll()
