@@ -207,10 +207,10 @@ Partial Public Class Frm_TrasladoMercancia
         Else
 
             If (codigo.Length > 0) Then
-                BuscarArtCodBarra(codigo)
-                ' The box is cleared after each lookup so the Leave handler does not look the same
-                ' code up a second time when focus moves on.
+                ' The box is cleared before each lookup so the Leave handler does not look the same
+                ' code up a second time when the lookup moves focus.
                 Txt_Barra.Text = ""
+                BuscarArtCodBarra(codigo)
             End If
 
         End If
