@@ -129,6 +129,24 @@ Public Class AutorizacionCargasJobsTests
     End Sub
 
     <Fact>
+    Public Sub RifaPorArticuloGuardaElCodigoBuscadoConEnter()
+        Dim Codigo As String
+        Using f As New Frm_RifasYSorteos
+            f.Show()
+            Codigo = f.Txt_Codigo.Text
+            f.Txt_Descripcion.Text = "RIFA HARINA" : f.Chk_lunes.Checked = True
+            f.Cbo_TipoSorteo.SelectedValue = "02"
+            GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Cbo_TipoSorteo, {EventArgs.Empty})
+            f.Txt_CodArticuloSorteoTipo02.Text = "A001"
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Txt_CodArticuloSorteoTipo02.TextBox, {New KeyEventArgs(Keys.Enter)})
+            f.Txt_CantidadSorteoTipo02.Text = "2"
+            f.Btn_AgregarArticuloSorteoTipo02.PerformClick()
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Assert.Equal({"A001"}, Globales.Ws.GetSorteoSelectByCodigo(Codigo).Tables("LINE").AsEnumerable().Select(Function(r) CStr(r("CodArticulo"))).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub GrupoDeUnidadesGuardadoSeRecargaYSeLimpia()
         Using f As New Frm_MaestroGrupoUndsMedida
             f.Show()
