@@ -82,4 +82,25 @@ Public Class SeguridadJobsTests
         Assert.Equal(4, CInt(Globales.Ws.GetNivelUsuariosSelect("AUDITOR").Tables(0).Rows(0)("hierarchy")))
     End Sub
 
+    <Fact>
+    Public Sub SeleccionarTodosLosDerechosFrontLosGuardaTodos()
+        ' Users and its rights dialog work on each other's default instances, as the program opens them.
+        Dim Usuarios = Global.BELRINIA.My.MyProject.Forms.Frm_Usuarios
+        Try
+            Usuarios.Show()
+            Usuarios.Txt_idusuario.Text = "9" : Usuarios.Txt_nombre.Text = "SUPERVISOR NUEVE" : Usuarios.Txt_password1.Text = "Super2026"
+            Usuarios.Cbo_nivel.SelectedIndex = 2
+            Usuarios.Button1.PerformClick()
+            Dim Derechos = Global.BELRINIA.My.MyProject.Forms.Frm_SeguridadFront
+            Derechos.Chk_select.Checked = True
+            Derechos.Btn_Guardar.PerformClick()
+            Usuarios.Btn_Guardar.PerformClick()
+        Finally
+            Usuarios.Close()
+        End Try
+        Dim Front = Globales.Ws.GetUserSecurityFront("9").Tables(0).Rows.Cast(Of DataRow)()
+        Assert.NotEmpty(Front)
+        Assert.All(Front, Sub(r) Assert.True(CBool(r("Acceso")), CStr(r("TextoArbol"))))
+    End Sub
+
 End Class
