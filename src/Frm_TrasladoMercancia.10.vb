@@ -242,7 +242,7 @@ Partial Public Class Frm_TrasladoMercancia
                 End If
 
             Catch ex As Exception
-
+                MensajeLocal(ex.Message, 1)
             End Try
         End If
     End Sub
