@@ -106,4 +106,44 @@ Public Class ValesWalletsMonedaJobsTests
         End Using
     End Sub
 
+    ' A currency added twice is kept in one line; the two amounts together may not pass the holder's balance (100 USD).
+    <Fact>
+    Public Sub ValeNoSumaEnUnaLineaMasQueElSaldo()
+        Dim Vale As String
+        Using f As New Frm_Vales
+            f.Show()
+            Vale = f.Txt_codigo.Text
+            f.Cbo_NomTenedorV.SelectedIndex = 0
+            For Each Monto In {"60", "60"}
+                f.Cbo_moneda.SelectedIndex = 1
+                f.Txt_monto.Text = Monto
+                f.Btn_Agregar.PerformClick()
+            Next
+            f.txt_cedula.Text = "11222444" : f.txt_nombre.Text = "ANA DIAZ" : f.txt_telefono.Text = "0412-1112244"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Assert.Equal(60D, CDec(Globales.Ws.GetValesAll(Vale, Date.Today).Tables("LINE").Rows.Cast(Of DataRow)().Single()("Monto")))
+    End Sub
+
+    ' The line picked in the grid is the one removed, not another line of the same voucher.
+    <Fact>
+    Public Sub ValeQuitaLaLineaSeleccionada()
+        Dim Vale As String
+        Using f As New Frm_Vales
+            f.Show()
+            Vale = f.Txt_codigo.Text
+            f.Cbo_NomTenedorV.SelectedIndex = 0
+            For Each Linea In {(0, "10"), (1, "5")}
+                f.Cbo_moneda.SelectedIndex = Linea.Item1
+                f.Txt_monto.Text = Linea.Item2
+                f.Btn_Agregar.PerformClick()
+            Next
+            f.Data_Auditoria.CurrentCell = f.Data_Auditoria.Rows(0).Cells("Monto")
+            f.Btn_Eliminar.PerformClick()
+            f.txt_cedula.Text = "11222555" : f.txt_nombre.Text = "LUIS DIAZ" : f.txt_telefono.Text = "0412-1112255"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Assert.Equal("DOLARES", Globales.Ws.GetValesAll(Vale, Date.Today).Tables("LINE").Rows.Cast(Of DataRow)().Single()("TipoMoneda"))
+    End Sub
+
 End Class
