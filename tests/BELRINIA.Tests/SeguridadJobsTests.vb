@@ -24,6 +24,23 @@ Public Class SeguridadJobsTests
         Assert.Equal(Modulos("KLKPOS"), Modulos("5"))
     End Sub
 
+    ' A user created after another was opened and saved again is new too, and gets the template's rights.
+    <Fact>
+    Public Sub UsuarioNuevoTrasGuardarUnoExistenteRecibeLosPermisosDeLaPlantilla()
+        Using f As New Frm_Usuarios
+            f.Show()
+            f.Txt_idusuario.Text = "7" : f.Txt_nombre.Text = "CAJERO SIETE" : f.Txt_password1.Text = "Caja2027"
+            f.Cbo_nivel.SelectedIndex = 2
+            f.Btn_Guardar.PerformClick()
+            f.BuscarUsuario("7")
+            f.Btn_Guardar.PerformClick()
+            f.Txt_idusuario.Text = "8" : f.Txt_nombre.Text = "CAJERO OCHO" : f.Txt_password1.Text = "Caja2028"
+            f.Cbo_nivel.SelectedIndex = 2
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Assert.NotEmpty(Globales.Ws.GetUserSecurityBackOffice("8").Tables(0).Rows)
+    End Sub
+
     <Fact>
     Public Sub UsuarioAppMovilGuardadoConSusPermisos()
         Using f As New Frm_UsuariosAppMovil
