@@ -259,7 +259,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
                 OrElse targetTextBox.SelectionLength = targetTextBox.TextLength _
                 OrElse
                     (targetTextBox.TextLength = 1 _
-                     AndAlso (targetTextBox.Text.Contains("-") OrElse Text.Contains("+"))) _
+                     AndAlso (targetTextBox.Text.Contains("-") OrElse targetTextBox.Text.Contains("+"))) _
                     ) Then
                     ' When the box is empty, fully selected, or holds only a sign, "0" and the
                     ' separator are typed instead, so the value gets a leading zero. The original
@@ -285,6 +285,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
         End Select
         ' where all the text is selected, the new key replaces it
         If (evAllowDigit _
+            And Not Char.IsControl(e.KeyChar) _
             And targetTextBox.SelectionLength = targetTextBox.TextLength) Then
             targetTextBox.Text = String.Empty
         End If
