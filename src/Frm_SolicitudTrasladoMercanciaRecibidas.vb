@@ -514,7 +514,7 @@ Public Class Frm_SolicitudTrasladoMercanciaRecibidas
 
                     ' No permitimos que se ingrese primero el separador decimal...
                     If Texto.TextLength = 0 OrElse Texto.SelectionLength = Texto.TextLength OrElse
-           (Texto.TextLength = 1 AndAlso (Texto.Text.Contains("-") OrElse (Text.Contains("+")))) Then
+           (Texto.TextLength = 1 AndAlso (Texto.Text.Contains("-") OrElse (Texto.Text.Contains("+")))) Then
                         ' A separator typed first, or over a full selection, becomes "0" plus the
                         ' separator; for example, "." gives "0,".
                         SendKeys.Send("{0}")
@@ -539,7 +539,7 @@ Public Class Frm_SolicitudTrasladoMercanciaRecibidas
             End Select
 
             ' Si todo el texto esta seleccionado y va a ser reemplazado por un dígito, borramos todo...
-            If ControlKey And Texto.SelectionLength = Texto.TextLength Then Texto.Text = String.Empty
+            If ControlKey And Not Char.IsControl(e.KeyChar) And Texto.SelectionLength = Texto.TextLength Then Texto.Text = String.Empty
 
             If Negative Then   ' Permitimos cantidades negativas...
                 ' Si ya existe un signo el el texto, no permitimos que se agregue (con anterioridad)...
