@@ -38,6 +38,22 @@ Public Class PromocionesCombosJobsTests
         End Using
     End Sub
 
+    ' A special price list promotion refused for ending before it starts writes no promotion group either.
+    <Fact>
+    Public Sub PromocionRechazadaPorSusFechasNoGuardaSuGrupo()
+        Using f As New Frm_Promociones
+            f.Show()
+            f.Txt_Descripcion.Text = "PRECIO ESPECIAL" : f.Chk_lunes.Checked = True
+            f.Cbo_TipoPromo.SelectedValue = "07" : f.Txt_CantidadListaPrecioEspecial.Text = "1"
+            f.DatosPromoListaPrecios = Globales.Ws.GetPromocionListaPreciosSelect("")
+            f.DatosPromoListaPrecios.Tables(0).Rows.Add(f.Txt_Codigo.Text, "A001", "HARINA DE MAIZ 1KG", 32.85, 0.9)
+            f.Dt_FechaHasta.Value = Date.Today.AddDays(-1)
+            f.Btn_Guardar.PerformClick()
+            Assert.NotEqual("", f.Txt_GrupoPromo.Text)
+            Assert.Equal(0, Globales.Ws.GetGrupoPromocionSelectInfoByCodigo(f.Txt_GrupoPromo.Text).Tables(0).Rows.Count)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ComboConDosArticulosYUnAlternativoSeRecarga()
         ' The alternatives' dialog writes into the combo form's default instance, as the program opens them.
