@@ -1,3 +1,4 @@
+Imports System.Windows.Forms
 Imports BELRINIA
 
 ' The supplier invoices a supplier payment offers, and a payment annulled, through their forms against the stand-in.
@@ -38,6 +39,47 @@ Public Class OrdenPagosProveedorJobsTests
                         InventarioComprasJobsTests.Llamar(f, "Guardar")
                     End Using
                 Next
+            End Sub)
+    End Sub
+
+    ' A payment of 100 by credit card (method 31) is added to the payment as a credit card line, operation C.
+    <Fact>
+    Public Sub PagoConTarjetaDeCreditoSeAgregaComoCredito()
+        Dim Metodos = Globales.Ws.GetFormaPagoSelect("")
+        Metodos.Tables("HDR").Rows.Add("31", "TARJETA CREDITO PROVEEDORES", "Tarjeta crédito", "BANESCO CTA CTE", 0D, 0D, True, "1102-02")
+        Assert.Equal("0", Globales.Ws.CreateUpdateCondicionPago(Metodos))
+        ' The card dialog reads and writes the payment form's default instance, as the program opens them.
+        Dim f = BELRINIA.My.MyProject.Forms.Frm_PagoProveedores
+        InventarioComprasJobsTests.EnCulturaDelLogin(
+            Sub()
+                Dim Rellena As New Timer With {.Interval = 200}
+                Dim Vueltas As Integer = 0
+                AddHandler Rellena.Tick, Sub()
+                                             Dim Tarjeta = Application.OpenForms.OfType(Of Frm_PagoTarjeta)().FirstOrDefault()
+                                             If Tarjeta Is Nothing OrElse Not Tarjeta.Visible Then Return
+                                             ' A dialog that offers no method is closed after two seconds.
+                                             Vueltas += 1
+                                             If Tarjeta.Cbo_FormaPago.Items.Count = 0 Then
+                                                 If Vueltas >= 10 Then Rellena.Stop() : Tarjeta.Close()
+                                                 Return
+                                             End If
+                                             Rellena.Stop()
+                                             Tarjeta.Cbo_FormaPago.SelectedIndex = 0
+                                             Tarjeta.Txt_monto.Text = "100" : Tarjeta.Txt_referencia.Text = "123456"
+                                             Tarjeta.Btn_Aceptar.PerformClick()
+                                         End Sub
+                Try
+                    f.Show()
+                    InventarioComprasJobsTests.Llamar(f, "AsignarProveedor", Globales.Ws.GetProveedorByCodigo("P001"))
+                    f.Cmb_FormaPago.SelectedValue = "Tarjeta crédito"
+                    Rellena.Start()
+                    f.Btn_Agregar.PerformClick()
+                    Dim Lineas = f.DatosPagoProveedor.Tables("LINE").Rows.Cast(Of DataRow)()
+                    Assert.Equal({"Tarjeta crédito:31:C:100"}, Lineas.Select(Function(r) r("TipoPago") & ":" & r("CodFPago") & ":" & r("TipoTarjeta") & ":" & CDec(r("Monto"))).ToArray())
+                Finally
+                    Rellena.Stop()
+                    f.Close()
+                End Try
             End Sub)
     End Sub
 
