@@ -610,6 +610,7 @@ Partial Public Class Frm_Promociones
         Busqueda.Lbl_Buscar.Text = "Id.Grupo/Nombre"
         Busqueda.Txt_Filtro.Focus()
         Busqueda.ShowDialog()
+        Busqueda.Dispose()
 
     End Sub
 End Class
