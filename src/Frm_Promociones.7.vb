@@ -12,6 +12,7 @@ Partial Public Class Frm_Promociones
             .Lbl_Buscar.Text = "Id. Lista de Precios/Nombre"
             .Txt_Filtro.Focus()
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -24,6 +25,7 @@ Partial Public Class Frm_Promociones
             .Lbl_Buscar.Text = "Id. Fidelizacion/Nombre"
             .Txt_Filtro.Focus()
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -36,6 +38,7 @@ Partial Public Class Frm_Promociones
             .Lbl_Buscar.Text = "Id. Tipo/Descripción"
             .Txt_Filtro.Focus()
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
