@@ -426,7 +426,8 @@ Public Class Engine
                 ' matches (a row matching none is dropped), e.g. a promotion once for each article of its group.
                 Dim spec = arg.Split("/"c)
                 Dim eq = spec(0).Split("="c)
-                Dim target = eq(1).Split("."c)
+                ' Table.Key splits at its last dot, so Table may be a document's lines (e.g. GrupoUndMedida.LINE).
+                Dim target = {eq(1).Substring(0, eq(1).LastIndexOf("."c)), eq(1).Substring(eq(1).LastIndexOf("."c) + 1)}
                 Dim other = Store.Tables(target(0))
                 Dim conds = If(spec.Length > 2, spec(2).Split(","c).Select(Function(c) c.Split("="c)).ToArray(), New String()() {})
                 Dim items = spec(1).Split(","c).Select(Function(i) i.Split(">"c)).Where(Function(link) other IsNot Nothing AndAlso other.Columns.Contains(link(0))).ToList()
