@@ -165,6 +165,7 @@ Module Globales
         Dim DiasVac As Integer = 15
         Dim AniosVac As Integer
         AniosVac = (DateDiff("yyyy", FechaInicio, FechaFin))
+        If FechaInicio.AddYears(AniosVac) > FechaFin Then AniosVac -= 1
         DiasVac = DiasVac + AniosVac
         Return DiasVac
     End Function
@@ -262,9 +263,7 @@ Module Globales
 
         Fecha = Fecha
 
-        Return Mid(Fecha, 7, 4) & "-" & _
-               Mid(Fecha, 4, 2) & "-" & _
-               Mid(Fecha, 1, 2) & " 00:00:00.000"
+        Return Fecha.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture) & " 00:00:00.000"
 
     End Function
 
@@ -793,7 +792,7 @@ Module Globales
 
 
             Presupuesto = cadena(0)
-            Decimales = Mid(DecimalesS, 3, 2)
+            Decimales = Mid(DecimalesS, 3, 1)
             If Decimales.Length < 1 Then
                 Decimales = 0
             End If
@@ -842,7 +841,7 @@ Module Globales
 
 
             Presupuesto = cadena(0)
-            Decimales = Mid(DecimalesS, 3, 2)
+            Decimales = Mid(DecimalesS, 3, 1)
             If Decimales.Length < 1 Then
                 Decimales = 0
             End If
@@ -1648,6 +1647,8 @@ Module Globales
             Respuesta.MensageError = "Servidor del Seniat no puede ser accesado."
             Return Respuesta
 
+        Finally
+            XmlR.Close()
         End Try
 
     End Function
@@ -1660,7 +1661,7 @@ Module Globales
 
 #Region "Variables Miembros"
 
-        Dim Número As Integer
+        Dim Número As String
 
         Dim I As Integer
         Dim longitud As Integer

@@ -53,4 +53,22 @@ Public Class PedidosMasivosJobsTests
         End Try
     End Sub
 
+    ' A line's net price and its tax are rounded on their third decimal, in the program's es-VE culture: 10,3421
+    ' keeps 10,34 and 10,3451 goes up to 10,35.
+    <Fact>
+    Public Sub PrecioEImpuestoSeRedondeanPorSuTercerDecimal()
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Globales.SetCultureInfo()
+            Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
+            Assert.Equal(10.34D, Globales.IsRedondearMontoBolivares(10.3421D))
+            Assert.Equal(10.35D, Globales.IsRedondearMontoBolivares(10.3451D))
+            Assert.Equal(1.2D, Globales.IsRedondearImpuestoBolivares(1.2021D))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+            Globalization.CultureInfo.DefaultThreadCurrentCulture = Nothing
+            Globalization.CultureInfo.DefaultThreadCurrentUICulture = Nothing
+        End Try
+    End Sub
+
 End Class
