@@ -134,9 +134,10 @@ Public Class KLKPOSSmsVentas
     End Sub
 
     Public Sub NotificacionError(ByVal Mensaje As String)
+        Dim Cliente As System.Net.Mail.SmtpClient = Nothing
+        Dim correo As MailMessage = Nothing
         Try
-            Dim Cliente As New System.Net.Mail.SmtpClient
-            Dim correo As New MailMessage
+            Cliente = New System.Net.Mail.SmtpClient
             Cliente.Credentials = New NetworkCredential(ConfigPOS.Email.EmailNotificacion, ConfigPOS.Email.PasswordEmailNotificacion)
             Cliente.Port = ConfigPOS.Email.Puerto
             Cliente.EnableSsl = True
@@ -156,6 +157,9 @@ Public Class KLKPOSSmsVentas
             Cliente.Send(correo)
         Catch ex As Exception
 
+        Finally
+            If correo IsNot Nothing Then correo.Dispose()
+            If Cliente IsNot Nothing Then Cliente.Dispose()
         End Try
 
 
