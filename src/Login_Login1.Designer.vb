@@ -62,7 +62,7 @@ Partial Class Login_Login1
         Me.Txt_Pass.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
         Me.Txt_Pass.Location = New System.Drawing.Point(399, 194)
         Me.Txt_Pass.MaxLength = 10
-        Me.Txt_Pass.Multiline = True
+        Me.Txt_Pass.Multiline = False
         Me.Txt_Pass.Name = "Txt_Pass"
         Me.Txt_Pass.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.Txt_Pass.Size = New System.Drawing.Size(216, 24)
