@@ -108,10 +108,10 @@ Partial Public Class Principal
                 IDUltimoEvento = liInfo.dTime
                 Contador = IDEvento - IDUltimoEvento
             End If
-            ' TimeLocked is taken as minutes. For example, TimeLocked = 5 gives 300, which matches
-            ' only while idle time is 300000 to 300999 ms.
+            ' TimeLocked is taken as minutes. For example, TimeLocked = 5 gives 300, which is reached
+            ' once idle time is 300000 ms or more.
             Dim liTimeIdle As Integer = CInt(Globales.ConfigPOS.Interfaces.TimeLocked) * 60
-            If (Contador \ 1000) = (liTimeIdle) Then
+            If (Contador \ 1000) >= (liTimeIdle) Then
                 ' Both timers stop before the modal login opens, so no further lock checks or
                 ' dashboard refreshes run behind it.
                 Timer4.Stop()
@@ -170,7 +170,8 @@ Partial Public Class Principal
             PanelInvisible()
             Exit Sub
         End If
-        ' An unrecognised or empty selection falls back to sales when allowed, then to inventory.
+        ' An unrecognised or empty selection, or a view the user may not see, falls back to sales
+        ' when allowed, then to inventory.
         Select Case Me.cbo_vista.selectedValue
             Case "VENTAS"
                 If t1 Then
@@ -196,6 +197,11 @@ Partial Public Class Principal
                     Exit Sub
                 End If
         End Select
+        If t1 Then
+            CargarVentasAsincronas()
+        Else
+            CargarInventariosAsincronos()
+        End If
     End Sub
 
     Public Sub CargarInventariosAsincronos()
@@ -285,8 +291,8 @@ Partial Public Class Principal
                 Me.Lbl_IGTF.Text = FormatNumber(If(IsDBNull(DS.Tables(1).Rows(0).Item("TotalBsIGTF")), 0, DS.Tables(1).Rows(0).Item("TotalBsIGTF")), 2)
                 Me.Lbl_IGTF_Usd.Text = FormatNumber(If(IsDBNull(DS.Tables(1).Rows(0).Item("TotalBsIGTF_Usd")), 0, DS.Tables(1).Rows(0).Item("TotalBsIGTF_Usd")), 2)
             Catch ex As Exception
-                Me.Lbl_IGTF.Text = FormatNumber(If(IsDBNull(DS.Tables(1).Rows(0).Item("TotalBsIGTF")), 0, DS.Tables(1).Rows(0).Item("TotalBsIGTF")), 2)
-                Me.Lbl_IGTF_Usd.Text = FormatNumber(If(IsDBNull(DS.Tables(1).Rows(0).Item("TotalBsIGTF_Usd")), 0, DS.Tables(1).Rows(0).Item("TotalBsIGTF_Usd")), 2)
+                Me.Lbl_IGTF.Text = FormatNumber(0, 2)
+                Me.Lbl_IGTF_Usd.Text = FormatNumber(0, 2)
             End Try
         Catch ex As Exception
         End Try
@@ -295,33 +301,36 @@ Partial Public Class Principal
 
     Public Sub CargarVentasGlobalesFormaPago(sender As Object, E As GetVentasGlobalesFormaPagoCompletedEventArgs)
         Dim DS As New DataSet
-        DS = E.Result
-        Me.grd_vista2.DataSource = DS.Tables(0)
-        For i As Integer = 0 To Me.grd_vista2.Columns.Count - 1
-            Me.grd_vista2.Columns(i).Visible = False
-        Next
-        Me.grd_vista2.Columns("TipoCobro").Visible = True
-        Me.grd_vista2.Columns("MontoTransaccion").Visible = True
-        Me.grd_vista2.Columns("MontoTransaccionUsd").Visible = True
+        Try
+            DS = E.Result
+            Me.grd_vista2.DataSource = DS.Tables(0)
+            For i As Integer = 0 To Me.grd_vista2.Columns.Count - 1
+                Me.grd_vista2.Columns(i).Visible = False
+            Next
+            Me.grd_vista2.Columns("TipoCobro").Visible = True
+            Me.grd_vista2.Columns("MontoTransaccion").Visible = True
+            Me.grd_vista2.Columns("MontoTransaccionUsd").Visible = True
 
-        Me.grd_vista2.Columns("TipoCobro").HeaderText = "Forma de Pago"
-        Me.grd_vista2.Columns("MontoTransaccion").HeaderText = "Monto Transaccion"
-        Me.grd_vista2.Columns("MontoTransaccionUsd").HeaderText = "Monto Transaccion Usd"
+            Me.grd_vista2.Columns("TipoCobro").HeaderText = "Forma de Pago"
+            Me.grd_vista2.Columns("MontoTransaccion").HeaderText = "Monto Transaccion"
+            Me.grd_vista2.Columns("MontoTransaccionUsd").HeaderText = "Monto Transaccion Usd"
 
-        Me.grd_vista2.Columns("TipoCobro").AutoSizeMode = Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
-        Me.grd_vista2.Columns("MontoTransaccion").AutoSizeMode = Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
-        Me.grd_vista2.Columns("MontoTransaccionUsd").AutoSizeMode = Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+            Me.grd_vista2.Columns("TipoCobro").AutoSizeMode = Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+            Me.grd_vista2.Columns("MontoTransaccion").AutoSizeMode = Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+            Me.grd_vista2.Columns("MontoTransaccionUsd").AutoSizeMode = Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
 
-        Me.grd_vista2.Columns("MontoTransaccion").DefaultCellStyle.FormatProvider = Globales.VenezuelaFormat
-        Me.grd_vista2.Columns("MontoTransaccionUsd").DefaultCellStyle.FormatProvider = Globales.USAFormat
+            Me.grd_vista2.Columns("MontoTransaccion").DefaultCellStyle.FormatProvider = Globales.VenezuelaFormat
+            Me.grd_vista2.Columns("MontoTransaccionUsd").DefaultCellStyle.FormatProvider = Globales.USAFormat
 
-        Me.grd_vista2.Columns("MontoTransaccion").DefaultCellStyle.Format = "C2"
-        Me.grd_vista2.Columns("MontoTransaccionUsd").DefaultCellStyle.Format = "C2"
+            Me.grd_vista2.Columns("MontoTransaccion").DefaultCellStyle.Format = "C2"
+            Me.grd_vista2.Columns("MontoTransaccionUsd").DefaultCellStyle.Format = "C2"
 
-        Me.grd_vista2.Columns("MontoTransaccion").DefaultCellStyle.Alignment = Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.grd_vista2.Columns("MontoTransaccionUsd").DefaultCellStyle.Alignment = Windows.Forms.DataGridViewContentAlignment.MiddleRight
+            Me.grd_vista2.Columns("MontoTransaccion").DefaultCellStyle.Alignment = Windows.Forms.DataGridViewContentAlignment.MiddleRight
+            Me.grd_vista2.Columns("MontoTransaccionUsd").DefaultCellStyle.Alignment = Windows.Forms.DataGridViewContentAlignment.MiddleRight
 
-        ' If anything above throws, this line is never reached.
+        Catch ex As Exception
+        End Try
+        ' This runs even after a failed load.
         RemoveHandler Globales.Ws.GetVentasGlobalesFormaPagoCompleted, AddressOf CargarVentasGlobalesFormaPago
     End Sub
 
