@@ -222,7 +222,7 @@ Partial Public Class Principal
                 End If
 
             Case "SELECCIONE"
-                Dim xRow As Integer = Grd_vista1.CurrentCell.RowIndex
+                Dim xRow As Integer = grd_vista2.CurrentCell.RowIndex
                 If Not Ws.HasAccess(Usuario, "BELRINIA_Listado_Movimientos_Caja") Then
                     MsgBox("No posee privilegios para acceder a esta ventana", MsgBoxStyle.Critical)
                     Return
