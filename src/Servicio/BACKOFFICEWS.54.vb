@@ -310,8 +310,8 @@ Namespace Servicio
             End If
         End Sub
         
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.norvalor.com.ve/GetPagosProveedores_All", RequestNamespace:="http://www.kl" & _ 
-                    "k.com.ve/", ResponseNamespace:="http://www.norvalor.com.ve/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.norvalor.com.ve/GetPagosProveedores_All", RequestNamespace:="http://www.no" & _ 
+                    "rvalor.com.ve/", ResponseNamespace:="http://www.norvalor.com.ve/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function GetPagosProveedores_All() As System.Data.DataSet
             ' Zero-length argument array for an operation with no parameters.
             Dim results() As Object = Me.Invoke("GetPagosProveedores_All", New Object(-1) {})
