@@ -67,7 +67,13 @@ Public Class RFID_UHFREADER18
 
         Dim Comadr As Byte = 255
 
-        If AbrirConexion(frmHandle, Port, Comadr) <> 0 Then
+        Dim openResult As Integer = AbrirConexion(frmHandle, Port, Comadr)
+        If openResult <> 0 Then
+            If openResult = 1 Then
+                Dim objFallo As Object = frmHandle
+                CerrarConexion(objFallo)
+                frmHandle = CInt(objFallo)
+            End If
             Return -1
         End If
         Try
@@ -76,7 +82,7 @@ Public Class RFID_UHFREADER18
             ' Appends 11 random digits. The combined string is parsed as hex, so codBarra must
             ' contain only hex digits.
             For i As Integer = 0 To 10
-                numeros = numeros + random.Next(0, 9).ToString()
+                numeros = numeros + random.Next(0, 10).ToString()
             Next
 
             codBarra = codBarra & numeros
@@ -126,6 +132,11 @@ Public Class RFID_UHFREADER18
         ' New Byte(2000) holds 2001 bytes.
         Dim EPC As Byte() = New Byte(2000) {}
         If state <> 0 Then
+            If state = 1 Then
+                Dim objFallo As Object = frmHandle
+                CerrarConexion(objFallo)
+                frmHandle = CInt(objFallo)
+            End If
             CardNum = -1
             Return EPC
         End If
@@ -200,6 +211,11 @@ Public Class RFID_UHFREADER18
             End If
 
         Else
+            If state = 1 Then
+                Dim objFallo As Object = frmHandle
+                CerrarConexion(objFallo)
+                frmHandle = CInt(objFallo)
+            End If
             Return "error"
         End If
     End Function
