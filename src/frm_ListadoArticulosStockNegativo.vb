@@ -96,6 +96,7 @@ Public Class frm_ListadoArticulosStockNegativo
     Private Sub ActualizarGrid()
         If ds_Datos.Tables.Count > 0 Then
             grd_Datos.DataSource = ds_Datos.Tables(0)
+            DarFormato()
         End If
     End Sub
 

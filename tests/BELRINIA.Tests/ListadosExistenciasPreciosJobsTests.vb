@@ -86,6 +86,7 @@ Public Class ListadosExistenciasPreciosJobsTests
             f.cmb_Grupo.SelectedValue = "200"
             f.Btn_Aceptar.PerformClick()
             Assert.Equal({"A004:02:-2"}, f.grd_Datos.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("CodArticulo").Value & ":" & r.Cells("CodigoAlmacen").Value & ":" & CDec(r.Cells("Existencia").Value)).ToArray())
+            Assert.False(f.grd_Datos.Columns("CodigoAlmacen").Visible)
         End Using
     End Sub
 
