@@ -55,6 +55,7 @@ Public Class frm_MaestroMarca
             Resultado = Ws.DeleteMarcaByCodigo(Codigo)
 
         Catch ex As Exception
+            MensajeLocal("El registro no fue eliminado debido a un inconveniente, cierre el formulario e intente de nuevo", 1)
             Resultado = "1"
         End Try
 
