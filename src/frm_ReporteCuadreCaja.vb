@@ -18,10 +18,10 @@ Public Class frm_ReporteCuadreCaja
         str_Sucursal = CStr(dsx.Tables(0).Rows(0)("NombreSucursal"))
     End Sub
     Private Sub Consultar(ByVal FechaI As Date, ByVal FechaF As Date, ByVal CodCaja As String)
-        ' Set before the query, so it changes even when the query fails.
-        str_Periodo = "Del " & CStr(FechaI) & " al " & CStr(FechaF)
         Try
             ds_Datos = Ws.GetReporteCuadreCaja(FechaI, FechaF, CodCaja)
+            ' Set after the query, so it changes only when the query succeeds.
+            str_Periodo = "Del " & CStr(FechaI) & " al " & CStr(FechaF)
             ' An empty table is still bound, which clears the grid while keeping the columns
             ' DarFormato names.
             If ds_Datos.Tables.Count > 0 AndAlso ds_Datos.Tables(0).Rows.Count >= 0 Then
@@ -29,6 +29,7 @@ Public Class frm_ReporteCuadreCaja
                 DarFormato()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub LimpiarCampos()
@@ -67,7 +68,11 @@ Public Class frm_ReporteCuadreCaja
             Catch
             End Try
         Catch ex As Exception
-
+            Try
+                CerrarSplashRobusto()
+            Catch
+            End Try
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Function ValidarConsulta() As String
