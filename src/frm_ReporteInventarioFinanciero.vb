@@ -155,11 +155,12 @@ Public Class frm_ReporteInventarioFinanciero
 
         Try
             Moneda = cmb_Moneda.Text
-            ds_Datos = Globales.Ws.GetInventarioFinancieroActual(Moneda, str_CodGrupo)
+            Dim ds_Nuevo As DataSet = Globales.Ws.GetInventarioFinancieroActual(Moneda, str_CodGrupo)
 
             ' On an empty result the previous grid and totals stay as they were.
-            If ds_Datos.Tables.Count > 0 Then
-                If ds_Datos.Tables(0).Rows.Count > 0 Then
+            If ds_Nuevo.Tables.Count > 0 Then
+                If ds_Nuevo.Tables(0).Rows.Count > 0 Then
+                    ds_Datos = ds_Nuevo
                     grd_Datos.DataSource = ds_Datos.Tables(0)
                     DarFormato()
                     Totalizar()

@@ -42,6 +42,22 @@ Public Class StockLecturasJobsTests
         End Using
     End Sub
 
+    ' A group with no stock, after the full query, keeps the rows on screen, and Imprimir prints those rows.
+    <Fact>
+    Public Sub InventarioFinancieroSinResultadoImprimeLoQueMuestra()
+        Using f As New frm_ReporteInventarioFinanciero
+            f.Show()
+            f.Btn_Consultar.PerformClick()
+            Dim Filas = f.grd_Datos.Rows.Count
+            f.str_CodGrupo = "300"
+            Assert.Single(AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_Consultar.PerformClick()))
+            f.Btn_Imprimir.PerformClick()
+            Application.OpenForms.OfType(Of ReportsLaunch)().Single().Close()
+            Assert.Equal(Filas, f.grd_Datos.Rows.Count)
+            Assert.Equal(Filas, Globales.Data_Reporte.Tables(0).Rows.Count)
+        End Using
+    End Sub
+
     ' A001, sold today, after a receipt today: its stock in 01 and 0 days since its last entry.
     <Fact>
     Public Sub TopDeVentasDaElStockYLosDiasDesdeLaUltimaEntrada()
