@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports BELRINIA
 Imports BELRINIA.Tests.InventarioComprasJobsTests
 
-' Issue 38: a void is saved as a new document under the next number, and the document it voids stays, marked
+' A void is saved as a new document under the next number, and the document it voids stays, marked
 ' annulled; each run through the document's own form against the stand-in.
 <Collection("Globales.Ws")>
 Public Class AnulacionDocumentosJobsTests

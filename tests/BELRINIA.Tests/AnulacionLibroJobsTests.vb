@@ -1,7 +1,7 @@
 Imports BELRINIA
 Imports BELRINIA.Tests.InventarioComprasJobsTests
 
-' Issue 43: a void moves stock the other way from its document, and the stock ledger logs it so (a receipt's void as
+' A void moves stock the other way from its document, and the stock ledger logs it so (a receipt's void as
 ' an exit, a transfer's as an entry); a supplier invoice's void checks the stock of the articles kept in stock only.
 <Collection("Globales.Ws")>
 Public Class AnulacionLibroJobsTests

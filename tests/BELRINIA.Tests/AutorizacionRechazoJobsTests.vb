@@ -1,6 +1,6 @@
 Imports BELRINIA
 
-' Issue 48: the supervisor prompt's refusal shows its message before the prompt closes, through the prompt
+' The supervisor prompt's refusal shows its message before the prompt closes, through the prompt
 ' against the stand-in's seed.
 <Collection("Globales.Ws")>
 Public Class AutorizacionRechazoJobsTests
@@ -51,7 +51,7 @@ Public Class AutorizacionRechazoJobsTests
         Assert.True(Globales.Autorizado)
     End Sub
 
-    ' Issue 51: a supervisor's password in the prompt that unlocks Parametrizaciones' lock time is refused with its
+    ' A supervisor's password in the prompt that unlocks Parametrizaciones' lock time is refused with its
     ' MsgBox shown (recorded under the application's title), and nothing is unlocked. (Closed before its message,
     ' the prompt showed none and its modal loop never ended: this test hung.)
     <Fact>

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports BELRINIA
 Imports BELRINIA.Tests.InventarioComprasJobsTests
 
-' Issue 47: Compras por artículo shows in USD the lines' USD amounts (the seed's at their invoice's rate, 36.50; a
+' Compras por artículo shows in USD the lines' USD amounts (the seed's at their invoice's rate, 36.50; a
 ' saved invoice's its own), and a saved invoice's line the article's names, as the seed's FP-2001 line of A001 shows.
 <Collection("Globales.Ws")>
 Public Class ComprasArticuloMonedaNombresJobsTests

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports BELRINIA
 Imports BELRINIA.Tests.InventarioComprasJobsTests
 
-' Issue 42: the transfer a request becomes shows the origin's stock as the documents left it, and the purchase
+' The transfer a request becomes shows the origin's stock as the documents left it, and the purchase
 ' listings list the supplier invoices saved in Factura de proveedor beside the seed's (FP-1001, FP-2001), until
 ' their void. Figures are read before and after, so the order of the tests does not matter.
 <Collection("Globales.Ws")>
@@ -82,7 +82,7 @@ Public Class ComprasListadosSolicitudJobsTests
         Assert.Contains("4202:P001:355.66", Facturas)
     End Sub
 
-    ' Once voided, an invoice of 2 x A003 leaves Compras por artículo; Compras por proveedor (TODOS, issue 47) lists it
+    ' Once voided, an invoice of 2 x A003 leaves Compras por artículo; Compras por proveedor (TODOS) lists it
     ' once (not its void).
     <Fact>
     Public Sub FacturaAnuladaSaleDeAmbosListados()

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports BELRINIA
 Imports BELRINIA.Tests.InventarioComprasJobsTests
 
-' Issue 47: Compras por proveedor follows its supplier, status and "all dates" choices, for the seed's invoices
+' Compras por proveedor follows its supplier, status and "all dates" choices, for the seed's invoices
 ' (FP-1001 of P001 today, FP-2001 of P002 yesterday) and those saved here alike.
 <Collection("Globales.Ws")>
 Public Class ComprasProveedorFiltrosJobsTests

@@ -1,7 +1,7 @@
 Imports BELRINIA
 
 ' A payment method of a PROFIT 2K8 back end, saved through its form with the cash box its search lists, and a merchant
-' account reopened through its search and saved again, keeping its bank (issue 57), against the stand-in.
+' account reopened through its search and saved again, keeping its bank, against the stand-in.
 <Collection("Globales.Ws")>
 Public Class FormasPagoProfitJobsTests
     Implements IClassFixture(Of StandInFixture)

@@ -1,7 +1,7 @@
 Imports BELRINIA
 Imports BELRINIA.Tests.InventarioComprasJobsTests
 
-' Issue 42: a document bringing in a lot or a bin line with no row yet makes its row in the stand-in (the lot with
+' A document bringing in a lot or a bin line with no row yet makes its row in the stand-in (the lot with
 ' its article, warehouse and expiry, the bin with its article, warehouse and name), which the lot and bin searches
 ' of later documents and the document's void then find. Figures are read before and after.
 <Collection("Globales.Ws")>

@@ -1,7 +1,7 @@
 Imports BELRINIA
 
 ' Stock documents post their lines in the stand-in: the warehouse's stock, the bins and the stock ledger move
-' as each document the forms save says (issue 38). Figures are read before and after, so the order of the
+' as each document the forms save says. Figures are read before and after, so the order of the
 ' tests does not matter.
 <Collection("Globales.Ws")>
 Public Class StockDocumentosJobsTests

@@ -1,6 +1,6 @@
 Imports BELRINIA
 
-' The screens that show stock read what the stock documents move (issue 42): the article master's warehouses,
+' The screens that show stock read what the stock documents move: the article master's warehouses,
 ' Inventario financiero, Top de ventas and Artículos sin movimiento. Figures are read before and after, so the order
 ' of the tests does not matter.
 <Collection("Globales.Ws")>

@@ -1,8 +1,7 @@
 Imports BELRINIA
 
 ' Recepción de Mercancía offers a transfer saved here to this branch beside the seed's transfer 7; receiving it
-' brings its goods into the destination warehouse (A003, which 03 held none of, too) and takes it off the list
-' (issue 54).
+' brings its goods into the destination warehouse (A003, which 03 held none of, too) and takes it off the list.
 <Collection("Globales.Ws")>
 Public Class TrasladosRecepcionJobsTests
     Implements IClassFixture(Of StandInFixture)

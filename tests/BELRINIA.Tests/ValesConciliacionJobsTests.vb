@@ -1,6 +1,6 @@
 Imports BELRINIA
 
-' Issue 52: a voucher's saved invoice line is deleted only through the supervisor's prompt and stays deleted once
+' A voucher's saved invoice line is deleted only through the supervisor's prompt and stays deleted once
 ' saved, through the reconciliation form against the stand-in's seed.
 <Collection("Globales.Ws")>
 Public Class ValesConciliacionJobsTests
