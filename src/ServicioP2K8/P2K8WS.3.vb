@@ -1,8 +1,0 @@
-Namespace ServicioP2K8
-    
-    Partial Public Class P2K8WS
-        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
-        
-    End Class
-    
-End Namespace
