@@ -25,7 +25,7 @@ Public Class Frm_Parametrizacion
     End Sub
 
     Private Sub LlenarCombos()
-        ' "Nunca" turns the lock off; the others are minutes (Principal.7 multiplies by 60).
+        ' "Nunca" turns the lock off; the others are minutes (Principal.CargaResumenes.vb multiplies by 60).
         Cbo_TiempoBloqueo.Items.AddRange(New Object() {"Nunca", "5", "10", "15", "30", "60"})
         Cbo_TipoConexion.Items.AddRange(New Object() {"Local", "Remota"})
     End Sub
