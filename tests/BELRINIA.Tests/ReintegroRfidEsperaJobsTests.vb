@@ -5,7 +5,7 @@ Imports BELRINIA
 ' sale's tick still being edited when Eliminar is clicked.
 ' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
 <Collection("Globales.Ws")>
-Public Class MonoMendsJobsTests
+Public Class ReintegroRfidEsperaJobsTests
     Implements IClassFixture(Of StandInFixture)
 
     Public Sub New(standIn As StandInFixture)

@@ -5,7 +5,7 @@ Imports BELRINIA
 ' company showing the version.
 ' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
 <Collection("Globales.Ws")>
-Public Class MendsFechaRifVersionJobsTests
+Public Class EsperaDireccionesTituloJobsTests
     Implements IClassFixture(Of StandInFixture)
 
     Public Sub New(standIn As StandInFixture)
