@@ -213,7 +213,7 @@ Public Class Config_Servers
     Private Sub Txt_Server_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Txt_Server.KeyPress
         ' Enter moves to the URL field, and marking it handled keeps the key from reaching the
         ' text box.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
             Txt_URL.Focus()
         End If
@@ -221,7 +221,7 @@ Public Class Config_Servers
 
     Private Sub Txt_URL_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Txt_URL.KeyPress
         ' Enter saves only while adding a new server, not while editing an existing one.
-        If e.KeyChar = Chr(13) And Btn_Modificar.Text = "Guardar" Then
+        If e.KeyChar = ControlChars.Cr And Btn_Modificar.Text = "Guardar" Then
             e.Handled = True
             Btn_Modificar.PerformClick()
         End If

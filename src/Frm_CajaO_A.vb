@@ -36,7 +36,7 @@ Public Class Frm_CajaO_A
     ''' Despite its name, this handler is wired to Txt_saldototal. Pressing Enter there saves.
     ''' </summary>
     Private Sub Txt_totalapertura_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_saldototal.KeyPress
-        If (e.KeyChar = Chr(13)) Then
+        If (e.KeyChar = ControlChars.Cr) Then
             e.Handled = True
             Btn_Guardar.PerformClick()
         End If
@@ -68,7 +68,7 @@ Public Class Frm_CajaO_A
     ''' Enter acts as Tab on these read-only fields.
     ''' </summary>
     Private Sub CamposEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_fecha.KeyPress, Txt_descripcioncaja.KeyPress, Txt_totalapertura.KeyPress, Txt_codigoapertura.KeyPress, Txt_saldoanterior.KeyPress, Txt_montorestante.KeyPress, txt_transferido.KeyPress
-        If (e.KeyChar = Chr(13)) Then
+        If (e.KeyChar = ControlChars.Cr) Then
             e.Handled = True
             SendKeys.Send(vbTab)
         End If

@@ -122,7 +122,7 @@ Public Class Frm_Empresa
     Private Sub Campos_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_razonsocial.KeyPress, txt_direccion.KeyPress, txt_correo.KeyPress, MsTxt_Telephone.KeyPress, msk_cel.KeyPress, txt_rif.KeyPress
 
         ' Enter moves to the next field in tab order instead of being typed or ringing.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
             SendKeys.Send(vbTab)
         End If
@@ -131,7 +131,7 @@ Public Class Frm_Empresa
 
     Private Sub txt_pagina_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_pagina.KeyPress
         ' The web page is the last field, so Enter there saves.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
             Btn_Guardar.PerformClick()
         End If
