@@ -317,7 +317,7 @@ Partial Public Class Frm_AjusteInventario
         End If
 
         ' Enter adds the article after the digit filter has run.
-        If e.KeyCode = 13 Then Btn_Agregar.PerformClick()
+        If e.KeyCode = Keys.Enter Then Btn_Agregar.PerformClick()
     End Sub
     Private Sub Txt_Cantidad_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Txt_Cantidad.KeyPress
         DecimalPointComa(sender, e)
