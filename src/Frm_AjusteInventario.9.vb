@@ -311,9 +311,9 @@ Partial Public Class Frm_AjusteInventario
     End Sub
     Private Sub Txt_Cantidad_KeyDown(sender As Object, e As KeyEventArgs) Handles Txt_Cantidad.KeyDown
         If PermiteDecimales Then
-            SoloNum(sender, CType(e, KeyEventArgs))
+            SoloNum(sender, e)
         Else
-            SoloNumEntero(sender, CType(e, KeyEventArgs))
+            SoloNumEntero(sender, e)
         End If
 
         ' Enter adds the article after the digit filter has run.
