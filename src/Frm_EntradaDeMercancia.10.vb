@@ -16,16 +16,16 @@ Partial Public Class Frm_EntradaDeMercancia
                 ' In Bs the rate divides to get the foreign amount. For example, cost 100, rate 40
                 ' and quantity 3 give CostoOM 2.5, TotalBs 300 and TotalOM 7.5. A zero rate or
                 ' non-numeric text throws, and the Catch returns the message.
-                dec_CostoOM = CType(dec_CostoBs / CType(Txt_Tasa.Text, Decimal), Decimal)
-                dec_TotalBs = CType(Txt_Cantidad.Text, Decimal) * CType(dec_CostoBs, Decimal)
-                dec_TotalOM = CType(dec_TotalBs / CType(Txt_Tasa.Text, Decimal), Decimal)
+                dec_CostoOM = dec_CostoBs / CType(Txt_Tasa.Text, Decimal)
+                dec_TotalBs = CType(Txt_Cantidad.Text, Decimal) * dec_CostoBs
+                dec_TotalOM = dec_TotalBs / CType(Txt_Tasa.Text, Decimal)
             Else
                 dec_CostoOM = CType(Txt_Costo.Text, Decimal)
                 ' In foreign currency the rate multiplies to get Bs. For example, cost 2.5 at rate
                 ' 40 gives CostoBs 100.
-                dec_CostoBs = CType(dec_CostoOM * CType(Txt_Tasa.Text, Decimal), Decimal)
-                dec_TotalOM = CType(Txt_Cantidad.Text, Decimal) * CType(dec_CostoOM, Decimal)
-                dec_TotalBs = CType(dec_TotalOM * CType(Txt_Tasa.Text, Decimal), Decimal)
+                dec_CostoBs = dec_CostoOM * CType(Txt_Tasa.Text, Decimal)
+                dec_TotalOM = CType(Txt_Cantidad.Text, Decimal) * dec_CostoOM
+                dec_TotalBs = dec_TotalOM * CType(Txt_Tasa.Text, Decimal)
             End If
 
             Dim Row As DataRow = ds_Entrada.Tables("LINE").NewRow
@@ -297,15 +297,15 @@ Partial Public Class Frm_EntradaDeMercancia
     Public Sub TotalizarLineas()
         ' Field(Of Decimal) throws on DBNull, so every line needs Cantidad, TotalBs and TotalOM.
         ' An empty table sums to 0.
-        Dim Unidades As Decimal = CType(ds_Entrada.Tables("LINE"), DataTable).AsEnumerable().Sum(Function(S) S.Field(Of Decimal)("Cantidad"))
+        Dim Unidades As Decimal = ds_Entrada.Tables("LINE").AsEnumerable().Sum(Function(S) S.Field(Of Decimal)("Cantidad"))
         Dim Total As Decimal
 
         ' The total comes from the column matching the chosen currency, which is why the currency
         ' is locked while lines exist.
         If Cmb_Moneda.Text = "Bs" Then
-            Total = CType(ds_Entrada.Tables("LINE"), DataTable).AsEnumerable().Sum(Function(S) S.Field(Of Decimal)("TotalBs"))
+            Total = ds_Entrada.Tables("LINE").AsEnumerable().Sum(Function(S) S.Field(Of Decimal)("TotalBs"))
         Else
-            Total = CType(ds_Entrada.Tables("LINE"), DataTable).AsEnumerable().Sum(Function(S) S.Field(Of Decimal)("TotalOM"))
+            Total = ds_Entrada.Tables("LINE").AsEnumerable().Sum(Function(S) S.Field(Of Decimal)("TotalOM"))
         End If
 
 
