@@ -406,11 +406,11 @@ VerificarAcceso:
             ' searches, even when the box is empty.
             If Accion = "B" Then 'Si voy a Buscar
                 If Len(Trim(Txt_Rif.Text)) > 0 Then
-                    BuscarCliente(CStr(Txt_Rif.Text))
+                    BuscarCliente(Txt_Rif.Text)
                     Txt_Nombre.Focus()
                 End If
             Else ' Agregar o Editar ,toco enter dentro del RIF, busca el cliente
-                BuscarCliente(CStr(Txt_Rif.Text))
+                BuscarCliente(Txt_Rif.Text)
                 Txt_Nombre.Focus()
             End If
         End If
