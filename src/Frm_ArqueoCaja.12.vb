@@ -439,7 +439,7 @@ Partial Public Class Frm_ArqueoCaja
         If pantallaprincipal.Bounds.Size.Height > 768 Then
             If (AltoContenido + CantTxtView + 10) <= 514 Then
                 Dim newSize = New Size
-                newSize.Width = CInt(Me.Panel1.Bounds.Width.ToString)
+                newSize.Width = Me.Panel1.Bounds.Width
                 newSize.Height = (AltoContenido + CantTxtView) + 10
                 Me.Panel1.Size = newSize
                 Me.Panel1.MaximumSize = newSize
@@ -449,7 +449,7 @@ Partial Public Class Frm_ArqueoCaja
             ' height leaves the panel at its designer size.
             If (AltoContenido + CantTxtView + 10) < Me.Panel1.Size.Height Then
                 Dim newSize = New Size
-                newSize.Width = CInt(Me.Panel1.Bounds.Width.ToString)
+                newSize.Width = Me.Panel1.Bounds.Width
                 newSize.Height = (AltoContenido + CantTxtView) + 10
                 Me.Panel1.Size = newSize
                 Me.Panel1.MaximumSize = newSize

@@ -418,7 +418,7 @@ Partial Public Class Frm_ArqueoCaja_X
             If AlturaTexbox + cantCampTextbox + 10 <= 514 Then
 
                 '⚠Ajustamos el tamaño del panel para que se muestren los controles en su interior
-                Dim tamanoPnl As New Size With {.Width = Panel1.Bounds.Width.ToString, .Height = AlturaTexbox + cantCampTextbox + 10}
+                Dim tamanoPnl As New Size With {.Width = Panel1.Bounds.Width, .Height = AlturaTexbox + cantCampTextbox + 10}
                 ' MaximumSize is pinned to the same size, so the panel cannot grow past the fitted
                 ' height later.
                 Me.Panel1.Size = tamanoPnl
@@ -429,7 +429,7 @@ Partial Public Class Frm_ArqueoCaja_X
             ' On screens 768 high or less, the panel only ever shrinks. A computed height equal to
             ' or larger than the current one leaves it unchanged.
             If AlturaTexbox + cantCampTextbox + 10 < Panel1.Size.Height Then
-                Dim tamnoPnl As New Size With {.Width = Panel1.Bounds.Width.ToString, .Height = AlturaTexbox + cantCampTextbox + 10}
+                Dim tamnoPnl As New Size With {.Width = Panel1.Bounds.Width, .Height = AlturaTexbox + cantCampTextbox + 10}
                 Me.Panel1.Size = tamnoPnl
                 Me.Panel1.MaximumSize = tamnoPnl
             End If
