@@ -496,8 +496,7 @@ Public Class Frm_AjusteInventarioConERP
                 MsgBox(resultado)
             End If
         Catch ex As Exception
-            Dim Exception = ex.Message.ToString
-            MessageBox.Show("Error guardando ajuste de inventario: " & Exception)
+            MessageBox.Show("Error guardando ajuste de inventario: " & ex.Message)
         End Try
 
     End Sub
