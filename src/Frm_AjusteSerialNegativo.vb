@@ -30,9 +30,9 @@ Public Class Frm_AjusteSerialNegativo
                 Dim IMEIActual As String = R.Field(Of String)("IMEI")
                 ' A row is pre-ticked only when both Serial and IMEI match. VB string equality
                 ' treats Nothing as "", so a null IMEI matches a null or empty one.
-                Dim ss = TablaSerial.Any(Function(x) x.Serial = SerialActual AndAlso x.IMEI = IMEIActual)
+                Dim EstaEnDocumento = TablaSerial.Any(Function(x) x.Serial = SerialActual AndAlso x.IMEI = IMEIActual)
 
-                If (ss) Then
+                If (EstaEnDocumento) Then
                     R("Checked") = True
                 End If
             Next
