@@ -100,12 +100,12 @@ Public Class Frm_BajardelErpSelectProfit2K8
             Exit Sub
         End If
 
-        Dim Cool As Boolean = False
+        Dim HaySeleccion As Boolean = False
 
         For Each ctl As GroupBox In Controls.OfType(Of GroupBox)
             For Each control As CheckBox In ctl.Controls.OfType(Of CheckBox)
                 If control.Checked = True Then
-                    Cool = True
+                    HaySeleccion = True
                 End If
                 ' The worker reads the Checked values from its own thread, and disabling the boxes
                 ' keeps the selection fixed while it runs.
@@ -113,7 +113,7 @@ Public Class Frm_BajardelErpSelectProfit2K8
             Next
         Next
 
-        If Cool = False Then
+        If HaySeleccion = False Then
             Me.LimpiarControles()
             MsgBox("Debe seleccionar una opción a sincronizar, por favor verifique")
             Exit Sub
