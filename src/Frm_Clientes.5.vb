@@ -361,8 +361,8 @@ VerificarAcceso:
                 If (Srp.Status) Then
                     ' Keeps only the text before the first "(", so "NAME (ALIAS)" becomes "NAME "
                     ' with its trailing space. A name with no parenthesis is kept whole.
-                    Dim realSongName As String() = Srp.RazonSocial.Split("("c)
-                    Txt_Nombre.Text = realSongName(0)
+                    Dim PartesRazonSocial As String() = Srp.RazonSocial.Split("("c)
+                    Txt_Nombre.Text = PartesRazonSocial(0)
                     Txt_Direccion.Focus()
                     Try : CerrarSplashRobusto() : Catch : End Try
                 Else
