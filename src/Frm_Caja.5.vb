@@ -443,9 +443,9 @@ Partial Public Class Frm_Caja
             ' The clicked label's Tag picks the text box to unlock, so each label wired to this
             ' handler needs an integer Tag that is a key above. Any other Tag raises
             ' KeyNotFoundException here, outside any Try.
-            Dim textBox__1 As TextBox = dicTextBox(sender.tag)
-            textBox__1.Enabled = True
-            textBox__1.Focus()
+            Dim TxtCorrelativo As TextBox = dicTextBox(sender.tag)
+            TxtCorrelativo.Enabled = True
+            TxtCorrelativo.Focus()
         End If
     End Sub
 
@@ -464,9 +464,9 @@ Partial Public Class Frm_Caja
             }
             ' Tag values 1 to 4 map to invoice, credit note, debit note and invoice control
             ' number, in that order. A label with any other Tag throws here.
-            Dim textBox__1 As TextBox = dicTextBox(sender.tag)
-            textBox__1.Enabled = True
-            textBox__1.Focus()
+            Dim TxtCorrelativo As TextBox = dicTextBox(sender.tag)
+            TxtCorrelativo.Enabled = True
+            TxtCorrelativo.Focus()
         End If
     End Sub
 End Class
