@@ -16,20 +16,20 @@ Partial Public Class Frm_CargaMasivaPedidos
         Try
             Dim msj As String = ""
 
-            Dim bkd As New DataSet
+            Dim DsCombo As New DataSet
             ' Table 0 holds the bundle header (only its first row is read); table 1 holds one row
             ' per component.
-            bkd = Ws.ConsultarLineaCodigo(Codigo)
+            DsCombo = Ws.ConsultarLineaCodigo(Codigo)
 
             ' An empty header table makes Rows(0) throw, which comes back to the caller as that
             ' exception's message.
-            If bkd.Tables(0).Rows(0)("inactivo") = True Then
+            If DsCombo.Tables(0).Rows(0)("inactivo") = True Then
                 Throw New Exception("Combo inactivo favor verificar.")
             End If
 
             ' The bundle is found on the order by matching CodArticulo to the bundle code, so a
             ' repeated load adds to the same line.
-            Dim ArticuloExiste = DsPedido.Tables("LINE").AsEnumerable().Where(Function(Part) Part.Field(Of String)("CodArticulo") = bkd.Tables(0).Rows(0)("CodCombo")).ToArray()
+            Dim ArticuloExiste = DsPedido.Tables("LINE").AsEnumerable().Where(Function(Part) Part.Field(Of String)("CodArticulo") = DsCombo.Tables(0).Rows(0)("CodCombo")).ToArray()
 
             If ArticuloExiste.Length = 0 Then
 
@@ -38,8 +38,8 @@ Partial Public Class Frm_CargaMasivaPedidos
                 NuevaLinea("NumFactura") = pedido.NumPedido
                 NuevaLinea("NumLineas") = DsPedido.Tables("LINE").Rows.Count + 1
 
-                NuevaLinea("CodArticulo") = bkd.Tables(0).Rows(0)("CodCombo")
-                NuevaLinea("Descripcion") = bkd.Tables(0).Rows(0)("NombreCombo")
+                NuevaLinea("CodArticulo") = DsCombo.Tables(0).Rows(0)("CodCombo")
+                NuevaLinea("Descripcion") = DsCombo.Tables(0).Rows(0)("NombreCombo")
 
                 NuevaLinea("Cantidad") = 1
                 ' The bundle line carries no amount; each component is passed its bundle price in
@@ -52,7 +52,7 @@ Partial Public Class Frm_CargaMasivaPedidos
                 NuevaLinea("CodigoAlmacen") = Almacen.CodigoAlmacen
 
                 'CodBarra y CodArticulo deben ser iguales
-                NuevaLinea("CodBarra") = bkd.Tables(0).Rows(0)("CodCombo")
+                NuevaLinea("CodBarra") = DsCombo.Tables(0).Rows(0)("CodCombo")
                 NuevaLinea("MontoImpuesto") = 0
                 NuevaLinea("CodImpuesto") = ConfigPOS.ImpresoraFiscal.CodImp_E
                 NuevaLinea("CodCaja") = CodCaja
@@ -172,11 +172,11 @@ Partial Public Class Frm_CargaMasivaPedidos
 
             ' Components are processed from the last row to the first, so they are added in
             ' reverse table order.
-            For i_cos = bkd.Tables(1).Rows.Count - 1 To 0 Step -1
+            For i_cos = DsCombo.Tables(1).Rows.Count - 1 To 0 Step -1
 
                 ' Each component is added again on every call, including when the bundle line
                 ' already existed and only its quantity went up.
-                msj = AgregarDetalleCombo(bkd.Tables(1).Rows(i_cos)("CodProducto"), bkd.Tables(1).Rows(i_cos)("PrecioComboDolares"), Almacen.CodigoAlmacen, bkd.Tables(0).Rows(0)("CodCombo"), bkd.Tables(1).Rows(i_cos)("Cantidad"), bkd.Tables(1).Rows(i_cos)("CodListaArtAlt"), pedido)
+                msj = AgregarDetalleCombo(DsCombo.Tables(1).Rows(i_cos)("CodProducto"), DsCombo.Tables(1).Rows(i_cos)("PrecioComboDolares"), Almacen.CodigoAlmacen, DsCombo.Tables(0).Rows(0)("CodCombo"), DsCombo.Tables(1).Rows(i_cos)("Cantidad"), DsCombo.Tables(1).Rows(i_cos)("CodListaArtAlt"), pedido)
 
                 ' Any reply other than "0" stops the loop, so the remaining components are not
                 ' added.
