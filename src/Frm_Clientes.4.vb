@@ -198,8 +198,8 @@ Partial Public Class Frm_Clientes
                 ' If the bank list cannot be read, the save is refused rather than skipping the
                 ' check.
                 If Not CuentaOperacion Is Nothing AndAlso CuentaOperacion.Tables.Count > 0 Then
-                    Dim ff As Boolean = CuentaOperacion.Tables(0).AsEnumerable().Any(Function(row) row.Field(Of String)("eCodigo") = Strings.Left(cuentaBanco, 4))
-                    If ff = False Then
+                    Dim ExisteBanco As Boolean = CuentaOperacion.Tables(0).AsEnumerable().Any(Function(row) row.Field(Of String)("eCodigo") = Strings.Left(cuentaBanco, 4))
+                    If ExisteBanco = False Then
                         Call MensajeLocal("Los primeros 4 digitos del Nro. de Cuenta no corresponden a ningún banco", 1)
                         Txt_CuentaBanco.Focus()
                         Exit Sub
