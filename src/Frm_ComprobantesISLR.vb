@@ -133,10 +133,10 @@ Public Class Frm_ComprobantesISLR
 
             ' Lines are renumbered 1..n in table order and stamped with branch and user just
             ' before sending.
-            Dim ff As Integer = 0
+            Dim ContadorLinea As Integer = 0
             For Each dr As DataRow In DatosComprobantes.Tables("LINE").Rows
-                ff += 1
-                dr("NroLinea") = ff
+                ContadorLinea += 1
+                dr("NroLinea") = ContadorLinea
                 dr("IDSucursal") = ConfigPOS.Sucursal.CodSucursal
                 dr("Usuario") = Usuario
             Next
