@@ -359,33 +359,25 @@ Public Class Frm_AjusteSerialPositivo
 
         ' Single quotes are doubled to fit the DataTable expression literal, so O'1 becomes
         ' 'O''1'.
-        Dim Result As Boolean = DatosSerial.Select(String.Format("Serial = '{0}'", Replace(Serial, "'", "''"))).Length > 0
-
-        Return Result
+        Return DatosSerial.Select(String.Format("Serial = '{0}'", Replace(Serial, "'", "''"))).Length > 0
 
     End Function
 
     Private Function ComprobarSerialAgregadoDocumento(ByVal Serial As String, CodArticulo As String) As Boolean
 
-        Dim Result As Boolean = Frm_AjusteInventario.DatosAjuste.Tables("SERIAL").Select(String.Format("Serial = '{0}' and (CodArticulo <>'{1}' or NroLineaDoc <> {2})", Replace(Serial, "'", "''"), Replace(CodArticulo, "'", "''"), NroLineaDoc)).Length > 0
-
-        Return Result
+        Return Frm_AjusteInventario.DatosAjuste.Tables("SERIAL").Select(String.Format("Serial = '{0}' and (CodArticulo <>'{1}' or NroLineaDoc <> {2})", Replace(Serial, "'", "''"), Replace(CodArticulo, "'", "''"), NroLineaDoc)).Length > 0
 
     End Function
 
     Private Function ComprobarIMEIAgregado(ByVal IMEI As String) As Boolean
 
-        Dim Result As Boolean = DatosSerial.Select(String.Format("IMEI = '{0}'", Replace(IMEI, "'", "''"))).Length > 0
-
-        Return Result
+        Return DatosSerial.Select(String.Format("IMEI = '{0}'", Replace(IMEI, "'", "''"))).Length > 0
 
     End Function
 
     Private Function ComprobarIMEIAgregadoDocumento(ByVal IMEI As String, CodArticulo As String) As Boolean
 
-        Dim Result As Boolean = Frm_AjusteInventario.DatosAjuste.Tables("SERIAL").Select(String.Format("IMEI = '{0}' and (CodArticulo <>'{1}' or NroLineaDoc <> {2})", Replace(IMEI, "'", "''"), Replace(CodArticulo, "'", "''"), NroLineaDoc)).Length > 0
-
-        Return Result
+        Return Frm_AjusteInventario.DatosAjuste.Tables("SERIAL").Select(String.Format("IMEI = '{0}' and (CodArticulo <>'{1}' or NroLineaDoc <> {2})", Replace(IMEI, "'", "''"), Replace(CodArticulo, "'", "''"), NroLineaDoc)).Length > 0
 
     End Function
 
