@@ -41,8 +41,7 @@ Partial Public Class Frm_Caja
     Private Sub Grd_Almacen_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grd_Almacen.CellContentClick
         If e.RowIndex >= 0 AndAlso e.ColumnIndex = Grd_Almacen.Columns("AlmacenPredeterminado").Index Then
             Dim Fila As DataGridViewRow = Grd_Almacen.Rows(e.RowIndex)
-            Dim Valor0 As Boolean = CBool(Fila.Cells("AlmacenPredeterminado").Value)
-            Fila.Cells("AlmacenPredeterminado").Value = Not Valor0
+            Fila.Cells("AlmacenPredeterminado").Value = Not CBool(Fila.Cells("AlmacenPredeterminado").Value)
 
             ' Only one warehouse may be the default. Every other row is cleared after the toggle.
             ' Clicking the checked row unchecks it, which leaves no default at all.
