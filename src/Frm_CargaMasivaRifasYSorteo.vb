@@ -281,8 +281,7 @@ Public Class Frm_CargaMasivaRifasYSorteo
     Private Sub Frm_AsistenteData_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             ' Every running process with this name is killed; any error is ignored.
-            Dim aProcessName2 As String = "splash"
-            Dim processes = Process.GetProcessesByName(aProcessName2)
+            Dim processes = Process.GetProcessesByName("splash")
             For Each proceso In processes
                 proceso.Kill()
             Next
