@@ -266,8 +266,7 @@ Public Class Frm_ClienteSelectorRetenciones
     End Sub
 
     Private Sub Grd_Busqueda_ColumnHeaderMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles Grd_Busqueda.ColumnHeaderMouseDoubleClick
-        Dim Col As DataGridView = Grd_Busqueda
-        Select Case Col.Columns(e.ColumnIndex).Name
+        Select Case Grd_Busqueda.Columns(e.ColumnIndex).Name
             Case "Checked"
 
                 Dim Rows As DataGridViewRow() = (From Row As DataGridViewRow In Grd_Busqueda.Rows.OfType(Of DataGridViewRow)() Select Row).ToArray
