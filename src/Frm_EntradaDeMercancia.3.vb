@@ -297,8 +297,7 @@ Partial Public Class Frm_EntradaDeMercancia
 
 
             If Cmb_Moneda.Text = "Bs" Then
-                Dim svaTotalBsHDR As Decimal = ds_Entrada.Tables("LINE").AsEnumerable.Sum(Function(S) S.Field(Of Decimal)("TotalBs"))
-                dec_TotalHDRBs = svaTotalBsHDR
+                dec_TotalHDRBs = ds_Entrada.Tables("LINE").AsEnumerable.Sum(Function(S) S.Field(Of Decimal)("TotalBs"))
                 ' Totals come from the currency selected in the header. In Bs the line TotalBs
                 ' values are summed and divided by the rate: 3650 Bs at a rate of 36.50 gives 100.
                 ' A rate of zero or a non-numeric rate throws here, and the Catch turns that into
@@ -306,9 +305,7 @@ Partial Public Class Frm_EntradaDeMercancia
                 dec_TotalHDROM = dec_TotalHDRBs / CDec(Txt_Tasa.Text)
             Else
 
-                Dim svaTotalOmsHDR As Decimal = ds_Entrada.Tables("LINE").AsEnumerable.Sum(Function(S) S.Field(Of Decimal)("TotalOM"))
-
-                dec_TotalHDROM = svaTotalOmsHDR
+                dec_TotalHDROM = ds_Entrada.Tables("LINE").AsEnumerable.Sum(Function(S) S.Field(Of Decimal)("TotalOM"))
                 ' In USD the line TotalOM values are summed and multiplied by the rate: 100 at
                 ' 36.50 gives 3650 Bs.
                 dec_TotalHDRBs = dec_TotalHDROM * CDec(Txt_Tasa.Text)
