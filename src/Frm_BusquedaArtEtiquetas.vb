@@ -655,10 +655,10 @@ Public Class Frm_BusquedaArtEtiquetas
             End If
 
             If (Cbo_Categoria.SelectedIndex > 0) Then
-                Dim Cbo_Categoria1 As String = ""
-                Cbo_Categoria1 = CType(Cbo_Categoria.SelectedValue, String)
-                If Not String.IsNullOrEmpty(Cbo_Categoria1) Then
-                    query = query.Where(Function(row) row.Field(Of String)("Cod_Categoria") = Cbo_Categoria1)
+                Dim categoria As String = ""
+                categoria = CType(Cbo_Categoria.SelectedValue, String)
+                If Not String.IsNullOrEmpty(categoria) Then
+                    query = query.Where(Function(row) row.Field(Of String)("Cod_Categoria") = categoria)
                 End If
             End If
 
