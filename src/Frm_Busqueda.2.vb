@@ -19,11 +19,11 @@ Partial Public Class Frm_Busqueda
         Try
 
             'Muestra el resultado en la Grilla
-            Dim filtro As New Frm_Busqueda.lb() ' Nueva instancia de la clase "lb"
+            Dim filtro As New Frm_Busqueda.FiltroPorCaso() ' Nueva instancia de la clase "FiltroPorCaso"
 
             ' Normalised once here so every predicate sees the same value. For example, "  Caja 1
             ' " becomes "caja 1", and input made only of spaces becomes an empty string.
-            filtro.cpe = Txt_Filtro.Text.Trim.ToLower
+            filtro.TextoFiltro = Txt_Filtro.Text.Trim.ToLower
 
             ' Starts as every row of the first table. A value of Caso that no branch below
             ' reassigns keeps this sequence, and the grid then shows the whole loaded list
@@ -37,439 +37,439 @@ Partial Public Class Frm_Busqueda
                 Case "BUSCARALMACENSAP"
                     ' Each branch only builds the query; no row is tested until the result is
                     ' enumerated further down. The predicate captures filtro, so it reads whatever
-                    ' cpe holds at enumeration time, not when the query is built.
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpf(dp)
+                    ' TextoFiltro holds at enumeration time, not when the query is built.
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARALMACENSAP(row)
                 Case "BUSCARCLIENTESAP"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpg(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCLIENTESAP(row)
                 Case "BUSCARLISTAPRECIOSAP"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cph(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARLISTAPRECIOSAP(row)
                 Case "BUSCARLISTAPRECIOSAPMAYOR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpi(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARLISTAPRECIOSAPMAYOR(row)
                 Case "BUSCARCMONEDASSAP"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpj(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCMONEDASSAP(row)
                 Case "BUSCARIMPUESTOSAP"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpk(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARIMPUESTOSAP(row)
                 Case "BUSQUEDADEGRUPOARTICULO_PPL"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpl(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDADEGRUPOARTICULO_PPL(row)
                 Case "RETENCIONES"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpm(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_RETENCIONES(row)
                 Case "BUSQUEDA_MAESTRO_ALMACEN"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpn(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_MAESTRO_ALMACEN(row)
                 Case "BUSQUEDA_SUCURSALES"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpo(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_SUCURSALES(row)
                 Case "BUSQUEDA_UBICACION_MAESTRO_ALMACEN"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpp(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_UBICACION_MAESTRO_ALMACEN(row)
                 Case "BUSQUEDA_ALMACEN_UBICACION"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpq(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_ALMACEN_UBICACION(row)
                 Case "BUSQUEDA_MAESTRO_UBICACION"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpr(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_MAESTRO_UBICACION(row)
                 Case "BUSCARCTAMERCHANT1"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cps(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCTAMERCHANT1(row)
                 Case "BUSCARCUENTAMERCHANT"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpt(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCUENTAMERCHANT(row)
                 Case "BUSCARCUENTABANCARIAMERCHANT"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpu(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCUENTABANCARIAMERCHANT(row)
                 Case "BUSCARTARJETAMERCHANT"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpv(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARTARJETAMERCHANT(row)
                 Case "BUSCARCAJAERPFORMAPAGOMERCHANT"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpw(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCAJAERPFORMAPAGOMERCHANT(row)
                 Case "BUSCARBANCOFORMAPAGOMERCHANT"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpx(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARBANCOFORMAPAGOMERCHANT(row)
                 Case "MOTIVOS_NC"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpy(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_MOTIVOS_NC(row)
                 Case "MOTIVOS_NotaDebito"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cpz(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_MOTIVOS_NotaDebito(row)
                 Case "MOTIVOS_AjusteInv"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqa(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_MOTIVOS_AjusteInv(row)
                 Case "MOTIVOS_Descuentos"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqb(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_MOTIVOS_Descuentos(row)
                 Case "MOTIVOS_CambioPrecio"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqc(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_MOTIVOS_CambioPrecio(row)
                 Case "CANAL_DE_VENTA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqd(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_CANAL_DE_VENTA(row)
                 Case "MEDIOS_DE_ENVIO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqe(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_MEDIOS_DE_ENVIO(row)
                 Case "BUSQUEDA_MAESTRO_TIPO_CONTRIBUYENTE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqf(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_MAESTRO_TIPO_CONTRIBUYENTE(row)
                 Case "BUSCAR_ARTICULO_AUDITORIA_PRECIO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqg(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_AUDITORIA_PRECIO(row)
                 Case "NIVEL_USUARIO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqh(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_NIVEL_USUARIO(row)
                 Case "USUARIO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqi(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_USUARIO(row)
                 Case "USUARIO_WALLET"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqj(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_USUARIO_WALLET(row)
                 Case "BUSCARVENDEDORSAP"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqk(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARVENDEDORSAP(row)
                 Case "USUARIO_APP_MOVIL"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cql(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_USUARIO_APP_MOVIL(row)
                 Case "BUSCAR_VENDEDOR_APP_MOVIL"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqm(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_VENDEDOR_APP_MOVIL(row)
                 Case "VENDEDOR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqn(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_VENDEDOR(row)
                 Case "REPARTIDOR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqo(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_REPARTIDOR(row)
                 Case "BUSCARCAJA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqp(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCAJA(row)
                 Case "BUSCARFPAGOCAJAS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqq(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARFPAGOCAJAS(row)
                 Case "BUSCARFORMAREINTEGROCAJAS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqr(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARFORMAREINTEGROCAJAS(row)
                 Case "BUSCARALMACENSAPCAJAS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqs(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARALMACENSAPCAJAS(row)
                 Case "BUSCARSERIESAP"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqt(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARSERIESAP(row)
                 Case "DEPARTAMENTOCAJA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqu(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_DEPARTAMENTOCAJA(row)
                 Case "BUSCARENCARGADO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqv(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARENCARGADO(row)
                 Case "BUSCARFORMAPAGO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqw(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARFORMAPAGO(row)
                 Case "BUSCARCUENTABANCARIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqx(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCUENTABANCARIA(row)
                 Case "BUSCARTARJETA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqy(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARTARJETA(row)
                 Case "BUSCARCUENTAFORMAPAGO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cqz(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCUENTAFORMAPAGO(row)
                 Case "BUSCARCAJAERPFORMAPAGO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cra(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCAJAERPFORMAPAGO(row)
                 Case "BUSCARBANCOFORMAPAGO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crb(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARBANCOFORMAPAGO(row)
                 Case "BUSCARFORMAREINTEGRO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crc(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARFORMAREINTEGRO(row)
                 Case "BUSCARCUENTAFORMAREINTEGRO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crd(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCUENTAFORMAREINTEGRO(row)
                 Case "MAESTROARTICULO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cre(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_MAESTROARTICULO(row)
                 Case "BUSQUEDA_UND_MED_COMPRA_MAESTROARTICULO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crf(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_UND_MED_COMPRA_MAESTROARTICULO(row)
                 Case "BUSQUEDA_UND_MED_VENTA_MAESTROARTICULO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crg(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_UND_MED_VENTA_MAESTROARTICULO(row)
                 Case "LISTAPRECIO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crh(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_LISTAPRECIO(row)
                 Case "LISTAPRECIOBASE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cri(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_LISTAPRECIOBASE(row)
                 Case "PRELIMINAR_CAMBIO_PRECIO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crj(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_PRELIMINAR_CAMBIO_PRECIO(row)
                 Case "BUSQUEDA_UNIDAD_MEDIDA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crk(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_UNIDAD_MEDIDA(row)
 
                 Case "BUSQUEDA_GRUPO_UNIDAD_MEDIDA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crl(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_GRUPO_UNIDAD_MEDIDA(row)
                 Case "BUSQUEDA_UNIDAD_MEDIDA_MAESTRO_GRUPOSUM"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crm(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_UNIDAD_MEDIDA_MAESTRO_GRUPOSUM(row)
                 Case "BUSQUEDADEGRUPOARTICULO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crn(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDADEGRUPOARTICULO(row)
                 Case "GRUPO ARTICULO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cro(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_GRUPO_ARTICULO(row)
                 Case "BUSQUEDASUBGRUPO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crp(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDASUBGRUPO(row)
                 Case "SUBGRUPO ARTICULO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crq(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_SUBGRUPO_ARTICULO(row)
                 Case "MARCA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crr(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_MARCA(row)
                 Case "DEPARTAMENTO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crs(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_DEPARTAMENTO(row)
                 Case "BUSQUEDA_MAESTRO_CATEGORIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crt(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_MAESTRO_CATEGORIA(row)
                 Case "BUSQUEDA_MAESTRO_TEXTURA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cru(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_MAESTRO_TEXTURA(row)
                 Case "BUSQUEDA_MAESTRO_COMPOSICION"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crv(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_MAESTRO_COMPOSICION(row)
                 Case "BUSQUEDA_MAESTRO_FORMAGEOMETRICA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crw(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_MAESTRO_FORMAGEOMETRICA(row)
                 Case "BUSQUEDA_MAESTRO_COLORES"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crx(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_MAESTRO_COLORES(row)
                 Case "BUSQUEDA_MAESTRO_TIPOARTICULO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cry(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_MAESTRO_TIPOARTICULO(row)
                 ' All ten additional-field searches use the single predicate crz.
                 Case "ADICIONAL 1", "ADICIONAL 2", "ADICIONAL 3", "ADICIONAL 4", "ADICIONAL 5", "ADICIONAL 6", "ADICIONAL 7", "ADICIONAL 8", "ADICIONAL 9", "ADICIONAL 10"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.crz(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_ADICIONAL(row)
                 Case "BUSCARPROMOCION"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csa(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARPROMOCION(row)
                 Case "BUSCAR_LISTASPRECIO_PROMOCION"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csb(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_LISTASPRECIO_PROMOCION(row)
                 Case "BUSCAR_FIDELIZACIONES_SELECTOR_PROMOCION"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csc(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_FIDELIZACIONES_SELECTOR_PROMOCION(row)
                 Case "BUSCAR_GRUPOPROMOCION_PROMOCION"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csd(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_GRUPOPROMOCION_PROMOCION(row)
                 Case "GRUPO_PROMOCION"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cse(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_GRUPO_PROMOCION(row)
                 Case "GRUPOPROMO_ARTICULO_INCLUIR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csf(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_GRUPOPROMO_ARTICULO_INCLUIR(row)
                 Case "GRUPOPROMO_ARTICULO_EXCLUIR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csg(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_GRUPOPROMO_ARTICULO_EXCLUIR(row)
                 Case "TIPO_CLIENTE_SELECTOR_PROMO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csh(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_TIPO_CLIENTE_SELECTOR_PROMO(row)
                 Case "BUSCAR_FORMAPAGO_SELECTOR_PROMOCION"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csi(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_FORMAPAGO_SELECTOR_PROMOCION(row)
 
                 Case "COMBO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csj(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_COMBO(row)
                 Case "BUSCARPRODUCTO_COMBO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csk(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARPRODUCTO_COMBO(row)
                 Case "ARTICULOS_ALTERNATIVOS_COMBOS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csl(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_ARTICULOS_ALTERNATIVOS_COMBOS(row)
                 Case "BUSCAR_COMBO_EXISTENCIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csm(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_COMBO_EXISTENCIA(row)
                 Case "BUSCARSORTEO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csn(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARSORTEO(row)
                 ' The three raffle item types share cso.
                 Case "BUSCAR ARTICULO SORTEO TIPO 02", "BUSCAR ARTICULO SORTEO TIPO 06", "BUSCAR ARTICULO SORTEO TIPO 07"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cso(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_SORTEO(row)
                 Case "BUSCAR_FIDELIZACIONES_SELECTOR_SORTEO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csp(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_FIDELIZACIONES_SELECTOR_SORTEO(row)
                 Case "TIPO_CLIENTE_SELECTOR_SORTEO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csq(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_TIPO_CLIENTE_SELECTOR_SORTEO(row)
                 Case "BUSCAR_FORMAPAGO_SELECTOR_SORTEO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csr(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_FORMAPAGO_SELECTOR_SORTEO(row)
                 ' Gift card lookup and gift card recharge filter the same way through css.
                 Case "GIFTCARD", "GIFTCARD_RECARGA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.css(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_GIFTCARD(row)
                 Case "CLIENTE_GIFTCARD"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cst(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_CLIENTE_GIFTCARD(row)
                 Case "BUSCAR_FIDELIZACION"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csu(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_FIDELIZACION(row)
 
                 ' The three wallet modes share csv.
                 Case "WALLET", "WALLET_RECARGA", "WALLET_DEBITO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csv(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_WALLET(row)
                 Case "GRUPO_WALLET"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csw(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_GRUPO_WALLET(row)
 
                 Case "CLIENTE_WALLET"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csx(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_CLIENTE_WALLET(row)
                 Case "BUSQUEDA_MAESTRO_GRUPO_WALLET"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csy(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_MAESTRO_GRUPO_WALLET(row)
                 Case "BUSCAR_CAMPAÑA_DONACIONES"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.csz(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_CAMPAÑA_DONACIONES(row)
                 Case "BUSCAR_ARTICULO_CAMPAÑA_DONACIONES"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cta(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_CAMPAÑA_DONACIONES(row)
 
 
                 Case "BUSCARCLIENTE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctb(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCLIENTE(row)
                 Case "LISTAPRECIOS_CLIENTE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctc(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_LISTAPRECIOS_CLIENTE(row)
                 Case "BUSCAR_FIDELIZACIONES_CLIENTE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctd(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_FIDELIZACIONES_CLIENTE(row)
                 Case "TIPO_CLIENTE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cte(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_TIPO_CLIENTE(row)
                 Case "BUSCAR_VENDEDOR_CLIENTE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctf(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_VENDEDOR_CLIENTE(row)
                 Case "LISTA_DIRECCIONES_CLIENTE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctg(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_LISTA_DIRECCIONES_CLIENTE(row)
 
                 Case "BUSCAR_PROVEEDOR_MAESTRO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cth(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_PROVEEDOR_MAESTRO(row)
                 Case "TIPO_PROVEEDOR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cti(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_TIPO_PROVEEDOR(row)
                 Case "PAIS_PROVEEDOR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctj(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_PAIS_PROVEEDOR(row)
                 Case "ESTADO_PROVEEDOR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctk(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_ESTADO_PROVEEDOR(row)
 
                 Case "RETENCION_IVA_PROVEEDOR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctl(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_RETENCION_IVA_PROVEEDOR(row)
                 Case "BUSCARCLIENTEESTADOCUENTA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctm(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCLIENTEESTADOCUENTA(row)
                 Case "BUSCARCLIENTELISTADOANTICIPOS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctn(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCLIENTELISTADOANTICIPOS(row)
                 Case "PAGO_PROVEEDORES"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cto(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_PAGO_PROVEEDORES(row)
                 Case "COMPROBANTE_IVA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctp(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_COMPROBANTE_IVA(row)
                 Case "COMPROBANTE_ISLR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctq(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_COMPROBANTE_ISLR(row)
                 Case "BUSCARCUENTASAP"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctr(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCUENTASAP(row)
                 Case "BUSCARCUENTASAPCONTRAPARTIDA"
 
                 Case "CAJAOPERATIVAABIERTA"
 
                 Case "CAJAOPERATIVA1"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cts(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_CAJAOPERATIVA1(row)
                 Case "CAJAOPERATIVACOMPACTA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctt(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_CAJAOPERATIVACOMPACTA(row)
                 Case "CAJAOPERATIVA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctu(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_CAJAOPERATIVA(row)
 
                 Case "BUSCAR_MOVIMIENTOSBOVEDA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctv(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_MOVIMIENTOSBOVEDA(row)
 
                 Case "BUSCAR_PROVEEDOR_BENEFICIARIO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctw(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_PROVEEDOR_BENEFICIARIO(row)
                 Case "BUSCAR_MOVIMIENTOSBOVEDAINGRESOS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctx(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_MOVIMIENTOSBOVEDAINGRESOS(row)
 
                 Case "BUSCAR_ACREEDOR_RENEFICIARIO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cty(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ACREEDOR_RENEFICIARIO(row)
                 Case "BUSCAR_TRASLADOBOVEDA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.ctz(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_TRASLADOBOVEDA(row)
                 Case "BUSCARVALES"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cua(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARVALES(row)
                 Case "BUSCARVALEACONCILIAR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cub(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARVALEACONCILIAR(row)
                 Case "BUSCARARTICULOSVALESFACTURAS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuc(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARARTICULOSVALESFACTURAS(row)
 
                 Case "PROVEEDOR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cud(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_PROVEEDOR(row)
 
                 ' Item search with or without a warehouse uses the same predicate, cue.
                 Case "ARTICULO", "ARTICULO_BYALMACEN"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cue(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_ARTICULO(row)
 
                 Case "ALMACEN"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuf(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_ALMACEN(row)
 
                 Case "SELECCIONAR_RRMM"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cug(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_SELECCIONAR_RRMM(row)
                 Case "SELECCIONAR_ISLR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuh(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_SELECCIONAR_ISLR(row)
 
                 Case "ORDEN_A_ENTRADA", "ORDEN_A_FACTURA_PROVEEDOR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cui(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_ORDEN_A_ENTRADA(row)
                 Case "BUSQUEDA_UBICACION_ENTRADA_MERCANCIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuj(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_UBICACION_ENTRADA_MERCANCIA(row)
                 Case "BUSQUEDA_UBICACION_FACTURA_PROVEEDOR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuk(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_UBICACION_FACTURA_PROVEEDOR(row)
 
                 Case "ARTICULO_NOTA_CREDITO_PROVEEDOR_FACTURA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cul(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_ARTICULO_NOTA_CREDITO_PROVEEDOR_FACTURA(row)
 
                 Case "ARTICULO_SERVICIO_NOTA_CREDITO_PROVEEDOR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cum(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_ARTICULO_SERVICIO_NOTA_CREDITO_PROVEEDOR(row)
                 Case "FACTURA_PROVEEDOR_A_NOTA_CREDITO_PROVEEDOR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cun(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_FACTURA_PROVEEDOR_A_NOTA_CREDITO_PROVEEDOR(row)
                 Case "BUSCAR_LOTES_NOTA_CREDITO_PROVEEDOR_FACTURA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuo(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_LOTES_NOTA_CREDITO_PROVEEDOR_FACTURA(row)
                 Case "BUSQUEDA_UBICACION_NOTA_CREDITO_PROVEEDOR_FACTURA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cup(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_UBICACION_NOTA_CREDITO_PROVEEDOR_FACTURA(row)
                 Case "BUSCARARTICULOAJUSTE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuq(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARARTICULOAJUSTE(row)
                 Case "BUSCAR_LOTES_AJUSTE_NEGATIVO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cur(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_LOTES_AJUSTE_NEGATIVO(row)
 
 
                 Case "BUSQUEDA_UBICACION_AJUSTE_MERCANCIA_POSITIVO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cus(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_UBICACION_AJUSTE_MERCANCIA_POSITIVO(row)
                 Case "BUSQUEDA_UBICACION_AJUSTE_MERCANCIA_NEGATIVO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cut(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_UBICACION_AJUSTE_MERCANCIA_NEGATIVO(row)
                 Case "BUSCAR_ARTICULO_TRASLADO_MERCANCIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuu(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_TRASLADO_MERCANCIA(row)
                 Case "BUSCAR_ALMACEN_ORIGEN_TRASLADO_MERCANCIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuv(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ALMACEN_ORIGEN_TRASLADO_MERCANCIA(row)
                 Case "BUSCAR_SUCURSAL_DESTINO_TRASLADO_MERCANCIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuw(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_SUCURSAL_DESTINO_TRASLADO_MERCANCIA(row)
                 Case "BUSCAR_ALMACEN_DESTINO_TRASLADO_MERCANCIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cux(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ALMACEN_DESTINO_TRASLADO_MERCANCIA(row)
                 Case "BUSCAR_LOTES_TRASLADO_MERCANCIA_NEGATIVO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuy(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_LOTES_TRASLADO_MERCANCIA_NEGATIVO(row)
 
                 Case "BUSQUEDA_UBICACION_TRASLADO_MERCANCIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cuz(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_UBICACION_TRASLADO_MERCANCIA(row)
 
                 Case "BUSCAR_TRASLADO_MERCANCIA_A_RECEPCIONAR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cva(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_TRASLADO_MERCANCIA_A_RECEPCIONAR(row)
                 Case "BUSQUEDA_UBICACION_TRASLADO_MERCANCIA_A_RECEPCIONAR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvb(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_UBICACION_TRASLADO_MERCANCIA_A_RECEPCIONAR(row)
                 Case "BUSCARAJUSTEINVENTARIO_ERP"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvc(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARAJUSTEINVENTARIO_ERP(row)
                 Case "BUSCARARTICULOAJUSTE_ERP"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvd(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARARTICULOAJUSTE_ERP(row)
                 Case "BUSCAR_ENTREGAS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cve(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ENTREGAS(row)
                 Case "BUSCAR_ENTREGAS_PROFIT_2K8"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvf(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ENTREGAS_PROFIT_2K8(row)
                 Case "BUSCAR_ARTICULO_SOLICITUD_TRASLADO_MERCANCIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvg(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_SOLICITUD_TRASLADO_MERCANCIA(row)
                 Case "BUSCAR_ALMACEN_ORIGEN_SOLICITUD_TRASLADO_MERCANCIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvh(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ALMACEN_ORIGEN_SOLICITUD_TRASLADO_MERCANCIA(row)
                 Case "BUSCAR_SUCURSAL_DESTINO_SOLICITUD_TRASLADO_MERCANCIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvi(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_SUCURSAL_DESTINO_SOLICITUD_TRASLADO_MERCANCIA(row)
                 Case "BUSCAR_ALMACEN_DESTINO_SOLICITUD_TRASLADO_MERCANCIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvj(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ALMACEN_DESTINO_SOLICITUD_TRASLADO_MERCANCIA(row)
                 Case "BUSCAR_SOLICITUD_TRASLADO_MERCANCIA_TRASLADO_FORM_TRASLADOS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvk(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_SOLICITUD_TRASLADO_MERCANCIA_TRASLADO_FORM_TRASLADOS(row)
                 Case "BUSCAR_SOLICITUD_TRASLADO_MERCANCIA_A_PROCESAR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvl(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_SOLICITUD_TRASLADO_MERCANCIA_A_PROCESAR(row)
                 Case "BUSCAR_LISTASPRECIO_SINCRONIZACION_ERP"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvm(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_LISTASPRECIO_SINCRONIZACION_ERP(row)
                 Case "USUARIO_LISTADO_MOV_CAJA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvn(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_USUARIO_LISTADO_MOV_CAJA(row)
                 Case "USUARIO_LISTADO_ARQUEOS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvo(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_USUARIO_LISTADO_ARQUEOS(row)
                 Case "USUARIO_LISTADO_IOD"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvp(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_USUARIO_LISTADO_IOD(row)
                 Case "USUARIO_LISTADO_VENTAS_GENERAL"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvq(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_USUARIO_LISTADO_VENTAS_GENERAL(row)
 
 
                 Case "BUSCARCLIENTEFACTURA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvr(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCLIENTEFACTURA(row)
 
                 ' These four customer searches all use the cvs predicate, so a change to it
                 ' affects each of them alike.
                 Case "BUSCAR_CLIENTAVENTACREDITO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvs(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_CLIENTAVENTACREDITO(row)
                 Case "BUSCAR_CLIENTE_ABONOSFACTURA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvs(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_CLIENTAVENTACREDITO(row)
                 Case "BUSCARCLIENTEVENTASPORCOBRAR"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvs(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_CLIENTAVENTACREDITO(row)
                 Case "BUSCAR_CLIENTE_FACTURAS_VENCIDAS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvs(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_CLIENTAVENTACREDITO(row)
                 Case "BUSCAR_ARTICULO_LISTA_COSTOGANANCIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvt(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTA_COSTOGANANCIA(row)
 
                 ' The detailed and summarised listings share cvu, just as the two movement
                 ' listings below share cvw.
                 Case "BUSCAR_ARTICULO_LISTADO_VENTAS_X_PRODUCTO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvu(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTADO_VENTAS_X_PRODUCTO(row)
                 Case "BUSCAR_ARTICULO_LISTADO_VENTAS_X_PRODUCTO_RESUMIDO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvu(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTADO_VENTAS_X_PRODUCTO(row)
                 Case "BUSCAR_ARTICULO_LISTADO_VENTA_X_ARTICULO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvv(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTADO_VENTA_X_ARTICULO(row)
                 Case "BUSCAR_ARTICULO_LISTADO_MOV_X_PRODUCTO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvw(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTADO_MOV_X_PRODUCTO(row)
                 Case "BUSCAR_ARTICULO_LISTADO_MOV_X_PRODUCTO_RESUMIDO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvw(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTADO_MOV_X_PRODUCTO(row)
                 Case "BUSCAR_ARTICULO_LISTADO_COMPRAS_X_PRODUCTO"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvx(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTADO_COMPRAS_X_PRODUCTO(row)
                 Case "BUSCARPRODUCTOAUDITORIA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvy(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARPRODUCTOAUDITORIA(row)
                 Case "BUSCARLISTADOENTRADA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cvz(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARLISTADOENTRADA(row)
                 Case "BUSCARLISTADOENTRADA1"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwa(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARLISTADOENTRADA1(row)
                 Case "USUARIO_REPORTE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwb(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_USUARIO_REPORTE(row)
                 Case "BUSCAR_TRASLADO_REALIZADO_REPORTE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwc(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_TRASLADO_REALIZADO_REPORTE(row)
                 Case "BUSCAR_TRASLADO_RECIBIDO_REPORTE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwd(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_TRASLADO_RECIBIDO_REPORTE(row)
 
                 ' Sent and received transfer reports filter their items with the same predicate,
                 ' cwe.
                 Case "BUSCAR_ARTICULO_TRASLADO_REALIZADO_REPORTE", "BUSCAR_ARTICULO_TRASLADO_RECIBIDO_REPORTE"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwe(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_TRASLADO_REPORTE(row)
 
                 ' The availability and audit serial listings share cwf.
                 Case "BUSCAR_ARTICULO_LISTADO_DISPONIBILIDAD_SERIALES", "BUSCAR_ARTICULO_LISTADO_AUDITORIA_SERIALES"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwf(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTADO_SERIALES(row)
 
                 Case "BUSCAR_ARTICULO_LISTADO_MOTIVOS_MERMA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwg(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTADO_MOTIVOS_MERMA(row)
                 Case "BUSCAR_ARTICULO_LISTADO_PROMOCIONES_ACTIVAS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwh(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTADO_PROMOCIONES_ACTIVAS(row)
                 Case "BUSCAR_CLIENTE_LISTADO_GIFTCARDS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwi(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_CLIENTE_LISTADO_GIFTCARDS(row)
                 Case "BUSCAR_CLIENTE_LISTADO_WALLETS"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwj(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_CLIENTE_LISTADO_WALLETS(row)
                 Case "GRUPO_WALLET_LISTADO_TRANSACCIONES"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwk(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_GRUPO_WALLET_LISTADO_TRANSACCIONES(row)
                 Case "NROGUIAETIQUETA"
-                    lst = From dp As DataRow In DatosBusqueda.Tables(0) Where filtro.cwl(dp)
+                    lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_NROGUIAETIQUETA(row)
             End Select
 
 

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports BELRINIA
 
 ' The search dialog (Frm_Busqueda) narrows the loaded list as text is typed: Buscar filters
-' DatosBusqueda through the case's lb predicate and binds the result to the grid.
+' DatosBusqueda through the case's FiltroPorCaso predicate and binds the result to the grid.
 Public Class BusquedaTests
 
     Private Shared Function Filtrar(Texto As String) As DataTable
