@@ -335,7 +335,7 @@ Public Class Frm_Donaciones
         End If
 
         ' Amounts below 0.000001 are rejected, including zero, negatives and the default 0,00.
-        If CDbl(CDec(Txt_MontoDonativo.Text)) < CDbl(0.000001) Then
+        If CDbl(CDec(Txt_MontoDonativo.Text)) < 0.000001 Then
             MensajeLocal("Debe monto ingresado debe ser mayor o igual a 0,000001", 1)
             Txt_MontoDonativo.Focus()
             Txt_MontoDonativo.SelectAll()
