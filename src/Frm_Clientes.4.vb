@@ -369,31 +369,31 @@ Partial Public Class Frm_Clientes
                 fiscals.First()("FechaModificado") = Date.Now
             Else
                 'Si no existe la inserta
-                Dim _fsico = DatosDireccionesCliente.Tables(0).NewRow()
-                _fsico("CodCliente") = String.Format("{0}-{1}", Cmb_Prefijo.Text, Trim(Txt_Rif.Text))
-                _fsico("CodDireccion") = "FISCAL"
-                _fsico("Rif") = String.Format("{0}-{1}", Cmb_Prefijo.Text, Trim(Txt_Rif.Text))
-                _fsico("Nombre") = Trim(Txt_Nombre.Text)
-                _fsico("Direccion") = Trim(Txt_Direccion.Text)
-                _fsico("Pais") = ""
-                _fsico("Estado") = ""
-                _fsico("Ciudad") = ""
-                _fsico("Longitud") = 0
-                _fsico("Latitud") = 0
-                _fsico("CodigoPostal") = ""
-                _fsico("CodigoLocalizacion") = ""
-                _fsico("Territorio") = ""
-                _fsico("CodSunagro") = ""
-                _fsico("PersonaContacto") = ""
-                _fsico("Telefono1") = Trim(Txt_Telefono.Text)
-                _fsico("Telefono2") = Trim(Txt_TelefonoLocal.Text)
-                _fsico("Telefono3") = ""
-                _fsico("FechaNacimiento") = DTP_FechaNacimiento.Value.Date
-                _fsico("FechaModificado") = Date.Now
-                _fsico("FechaCreacion") = Date.Now
-                _fsico("Condado") = ""
-                _fsico("Distrito") = ""
-                DatosDireccionesCliente.Tables(0).Rows.Add(_fsico)
+                Dim _fiscal = DatosDireccionesCliente.Tables(0).NewRow()
+                _fiscal("CodCliente") = String.Format("{0}-{1}", Cmb_Prefijo.Text, Trim(Txt_Rif.Text))
+                _fiscal("CodDireccion") = "FISCAL"
+                _fiscal("Rif") = String.Format("{0}-{1}", Cmb_Prefijo.Text, Trim(Txt_Rif.Text))
+                _fiscal("Nombre") = Trim(Txt_Nombre.Text)
+                _fiscal("Direccion") = Trim(Txt_Direccion.Text)
+                _fiscal("Pais") = ""
+                _fiscal("Estado") = ""
+                _fiscal("Ciudad") = ""
+                _fiscal("Longitud") = 0
+                _fiscal("Latitud") = 0
+                _fiscal("CodigoPostal") = ""
+                _fiscal("CodigoLocalizacion") = ""
+                _fiscal("Territorio") = ""
+                _fiscal("CodSunagro") = ""
+                _fiscal("PersonaContacto") = ""
+                _fiscal("Telefono1") = Trim(Txt_Telefono.Text)
+                _fiscal("Telefono2") = Trim(Txt_TelefonoLocal.Text)
+                _fiscal("Telefono3") = ""
+                _fiscal("FechaNacimiento") = DTP_FechaNacimiento.Value.Date
+                _fiscal("FechaModificado") = Date.Now
+                _fiscal("FechaCreacion") = Date.Now
+                _fiscal("Condado") = ""
+                _fiscal("Distrito") = ""
+                DatosDireccionesCliente.Tables(0).Rows.Add(_fiscal)
             End If
 
             If (DatosDireccionesCliente.Tables(0).Rows.Count > 0) Then
