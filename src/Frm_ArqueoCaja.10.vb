@@ -16,7 +16,7 @@ Partial Public Class Frm_ArqueoCaja
             Exit Sub
         End If
 
-        If My.Forms.FrmMensaje_AceptarCancelar.Show("¿DESEA EJECUTAR EL CIERRE DE CAJA?", "Información del Sistema") = 1 Then
+        If My.Forms.FrmMensaje_AceptarCancelar.Show("¿DESEA EJECUTAR EL CIERRE DE CAJA?", "Información del Sistema") = DialogResult.OK Then
 
             Dim SumaTeoricos As Decimal = 0
             Dim SumaFisicos As Decimal = 0
@@ -47,7 +47,7 @@ Partial Public Class Frm_ArqueoCaja
                 ' text must not be changed without changing this check.
                 If Label2.Text = "Negativo" Then '---- CIERRE NEGATIVO CON TRANSACCIONES
 
-                    If My.Forms.FrmMensaje_AceptarCancelar.Show("Se realizara el cierre de caja con una diferencia negativa ¿Desea continuar?", "Información del Sistema") = 1 Then
+                    If My.Forms.FrmMensaje_AceptarCancelar.Show("Se realizara el cierre de caja con una diferencia negativa ¿Desea continuar?", "Información del Sistema") = DialogResult.OK Then
 
                         If Not My.Forms.Frm_Autorizacion.Created Then
                             My.Forms.Frm_Autorizacion.StartPosition = FormStartPosition.CenterScreen
@@ -166,7 +166,7 @@ Partial Public Class Frm_ArqueoCaja
                 Catch ex As Exception
                     My.Forms.FrmMensaje_SoloAceptar.Show("En estos momentos no es posible el reporte de cierre de caja, por favor intente generar el mismo a traves del BackOffice", "Información del Sistema")
                     ' The full exception text is shown only if the user asks for it.
-                    If My.Forms.FrmMensaje_AceptarCancelar.Show("¿DESEA VISUALIZAR EL MENSAJE DEL SISTEMA?", "Información del Sistema") = 1 Then
+                    If My.Forms.FrmMensaje_AceptarCancelar.Show("¿DESEA VISUALIZAR EL MENSAJE DEL SISTEMA?", "Información del Sistema") = DialogResult.OK Then
                         My.Forms.FrmMensaje_SoloAceptar.Show(ex.ToString(), "Información del Sistema")
                     End If
                 End Try

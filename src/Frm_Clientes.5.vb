@@ -102,7 +102,7 @@ VerificarAcceso:
                 End If
             End If
         Else
-            If FrmMensaje_AceptarCancelar.Show("Esta opción solo esta disponible para entes jurídicos, gubernamentales y firmas personales, ¿Desea autorizar la asinación de Agente de retención de IVA?", "Información de sistema") = 1 Then
+            If FrmMensaje_AceptarCancelar.Show("Esta opción solo esta disponible para entes jurídicos, gubernamentales y firmas personales, ¿Desea autorizar la asinación de Agente de retención de IVA?", "Información de sistema") = DialogResult.OK Then
                 If Len(Trim(ConfigEmpresa.CodRetencion)) = 0 Then 'No está configurado un código de retención para la sucursal
                     If Chk_AgenteRetencionIVA.Checked = True Then
                         Chk_AgenteRetencionIVA.Checked = False
