@@ -41,8 +41,7 @@ Partial Public Class Frm_Caja
     Private Sub Grd_Almacen_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grd_Almacen.CellContentClick
         If e.RowIndex >= 0 AndAlso e.ColumnIndex = Grd_Almacen.Columns("AlmacenPredeterminado").Index Then
             Dim Fila As DataGridViewRow = Grd_Almacen.Rows(e.RowIndex)
-            Dim Valor0 As Boolean = CBool(Fila.Cells("AlmacenPredeterminado").Value)
-            Fila.Cells("AlmacenPredeterminado").Value = Not Valor0
+            Fila.Cells("AlmacenPredeterminado").Value = Not CBool(Fila.Cells("AlmacenPredeterminado").Value)
 
             ' Only one warehouse may be the default. Every other row is cleared after the toggle.
             ' Clicking the checked row unchecks it, which leaves no default at all.
@@ -443,9 +442,9 @@ Partial Public Class Frm_Caja
             ' The clicked label's Tag picks the text box to unlock, so each label wired to this
             ' handler needs an integer Tag that is a key above. Any other Tag raises
             ' KeyNotFoundException here, outside any Try.
-            Dim textBox__1 As TextBox = dicTextBox(sender.tag)
-            textBox__1.Enabled = True
-            textBox__1.Focus()
+            Dim TxtCorrelativo As TextBox = dicTextBox(sender.tag)
+            TxtCorrelativo.Enabled = True
+            TxtCorrelativo.Focus()
         End If
     End Sub
 
@@ -464,9 +463,9 @@ Partial Public Class Frm_Caja
             }
             ' Tag values 1 to 4 map to invoice, credit note, debit note and invoice control
             ' number, in that order. A label with any other Tag throws here.
-            Dim textBox__1 As TextBox = dicTextBox(sender.tag)
-            textBox__1.Enabled = True
-            textBox__1.Focus()
+            Dim TxtCorrelativo As TextBox = dicTextBox(sender.tag)
+            TxtCorrelativo.Enabled = True
+            TxtCorrelativo.Focus()
         End If
     End Sub
 End Class

@@ -102,7 +102,7 @@ VerificarAcceso:
                 End If
             End If
         Else
-            If FrmMensaje_AceptarCancelar.Show("Esta opción solo esta disponible para entes jurídicos, gubernamentales y firmas personales, ¿Desea autorizar la asinación de Agente de retención de IVA?", "Información de sistema") = 1 Then
+            If FrmMensaje_AceptarCancelar.Show("Esta opción solo esta disponible para entes jurídicos, gubernamentales y firmas personales, ¿Desea autorizar la asinación de Agente de retención de IVA?", "Información de sistema") = DialogResult.OK Then
                 If Len(Trim(ConfigEmpresa.CodRetencion)) = 0 Then 'No está configurado un código de retención para la sucursal
                     If Chk_AgenteRetencionIVA.Checked = True Then
                         Chk_AgenteRetencionIVA.Checked = False
@@ -361,8 +361,8 @@ VerificarAcceso:
                 If (Srp.Status) Then
                     ' Keeps only the text before the first "(", so "NAME (ALIAS)" becomes "NAME "
                     ' with its trailing space. A name with no parenthesis is kept whole.
-                    Dim realSongName As String() = Srp.RazonSocial.Split("("c)
-                    Txt_Nombre.Text = realSongName(0)
+                    Dim PartesRazonSocial As String() = Srp.RazonSocial.Split("("c)
+                    Txt_Nombre.Text = PartesRazonSocial(0)
                     Txt_Direccion.Focus()
                     Try : CerrarSplashRobusto() : Catch : End Try
                 Else
@@ -406,11 +406,11 @@ VerificarAcceso:
             ' searches, even when the box is empty.
             If Accion = "B" Then 'Si voy a Buscar
                 If Len(Trim(Txt_Rif.Text)) > 0 Then
-                    BuscarCliente(CStr(Txt_Rif.Text))
+                    BuscarCliente(Txt_Rif.Text)
                     Txt_Nombre.Focus()
                 End If
             Else ' Agregar o Editar ,toco enter dentro del RIF, busca el cliente
-                BuscarCliente(CStr(Txt_Rif.Text))
+                BuscarCliente(Txt_Rif.Text)
                 Txt_Nombre.Focus()
             End If
         End If
