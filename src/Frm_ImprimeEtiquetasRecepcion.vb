@@ -74,13 +74,13 @@ Public Class Frm_ImprimeEtiquetasRecepcion
             Exit Sub
         End If
 
-        ' X1 is built from the grid's rows, not from Tabla1. When Txt_Filtro narrows the grid,
+        ' FilasSeleccionadas is built from the grid's rows, not from Tabla1. When Txt_Filtro narrows the grid,
         ' only the visible checked rows are printed, while the check above counts every checked
         ' row in Tabla1. If all checked rows are filtered out, nothing prints and the list still
         ' reloads.
-        Dim X1 As New DataTable
+        Dim FilasSeleccionadas As New DataTable
         For Each dgvColumn As DataGridViewColumn In Data_Auditoria.Columns
-            X1.Columns.Add(dgvColumn.Name, GetType(String))
+            FilasSeleccionadas.Columns.Add(dgvColumn.Name, GetType(String))
         Next
 
 
@@ -88,23 +88,23 @@ Public Class Frm_ImprimeEtiquetasRecepcion
             If Not dgvRow.IsNewRow Then
                 If CBool(dgvRow.Cells("Checked").Value) = True Then
                     ' Crear una nueva fila en el DataTable y llenarla con los datos del DataGridViewRow
-                    Dim dtRow As DataRow = X1.NewRow()
+                    Dim dtRow As DataRow = FilasSeleccionadas.NewRow()
                     For Each dgvColumn As DataGridViewColumn In Data_Auditoria.Columns
                         dtRow(dgvColumn.Name) = dgvRow.Cells(dgvColumn.Name).Value
                     Next
 
                     ' Agregar la nueva fila al DataTable
-                    X1.Rows.Add(dtRow)
+                    FilasSeleccionadas.Rows.Add(dtRow)
                 End If
 
             End If
         Next
-        For i As Integer = 0 To X1.Rows.Count - 1 Step 1
+        For i As Integer = 0 To FilasSeleccionadas.Rows.Count - 1 Step 1
 
             Dim CadPrecio As String = ""
             Dim Titulo As String = ""
             Dim DatosEtiqueta As New DataSet
-            DatosEtiqueta = Ws.GetArticuloConsultaEtiquetas(X1.Rows(i).Item("Articulo"), Globales.ConfigPOS.ListaPrecio.CodListaPrecioSap)
+            DatosEtiqueta = Ws.GetArticuloConsultaEtiquetas(FilasSeleccionadas.Rows(i).Item("Articulo"), Globales.ConfigPOS.ListaPrecio.CodListaPrecioSap)
 
             impresora = ConfigPOS.ImpresoraEtiquetadora
             ' Requires at least one warehouse marked Principal. This line is outside the per-item
@@ -124,9 +124,9 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                     Dim descuento_sin_iva_unit As Decimal = 0.0
                     Dim descuento_iva As Decimal = 0.0
                     Dim PU As Decimal = 0.0
-                    Dim TTT As Decimal = 0.0
+                    Dim total_usd As Decimal = 0.0
                     Dim TUS As Decimal = 0.0
-                    Dim IA2 As Decimal = 0.0
+                    Dim precio_base_usd As Decimal = 0.0
                     Dim IA3 As Decimal = 0.0
                     Dim PRUNIT As Decimal = 0.0
                     Dim postotal As Decimal = 0.0
@@ -142,7 +142,7 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                     Dim postotalcop As Decimal = 0.0
                     Dim desca As Decimal = 0.0
                     Dim preciocop As Decimal = 0.0
-                    Dim precio_usd As Decimal = 0.0
+                    Dim descuento_usd As Decimal = 0.0
                     Dim precio_pesos As Decimal = 0.0
                     Dim precio_con_iva_cop As Decimal = 0.0
                     Dim descuento_con_iva_cop As Decimal = 0.0
@@ -152,7 +152,7 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                     Dim descuento_unit_cop As Decimal = 0.0
                     Dim descuento_sin_iva_cop As Decimal = 0.0
                     Dim descuento_iva_cop As Decimal = 0.0
-                    Dim cl1 As Decimal = 0.0
+                    Dim descuento_cop As Decimal = 0.0
 
                     '' CALCULOS PRECIOS
                     If DatosEtiqueta.Tables(0).Rows.Count > 0 Then
@@ -162,11 +162,11 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                         ' under the current culture.
                         If IsDBNull(DatosEtiqueta.Tables(0).Rows(0).Item("Precio")) Then
                             precio_con_iva = 0
-                            IA2 = 0
+                            precio_base_usd = 0
                             precio_sin_iva = 0
                         Else
                             precio_con_iva = FormatNumber(DatosEtiqueta.Tables(0).Rows(0).Item("Precio"), 2)
-                            IA2 = CDec(DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd"))
+                            precio_base_usd = CDec(DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd"))
                             precio_sin_iva = FormatNumber(DatosEtiqueta.Tables(0).Rows(0).Item("Precio"), 2)
                         End If
                         '' Validar 
@@ -176,13 +176,13 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                             ' These literal strings convert to zero.
                             descuento_unit = "0,00"
                             IA3 = "0,00"
-                            precio_usd = "0,00"
+                            descuento_usd = "0,00"
                         Else
                             ' Discount in local currency, e.g. Precio 100 at PorcDescAuto 10 gives
-                            ' 10. precio_usd holds the USD discount amount, not a price, and goes
+                            ' 10. descuento_usd holds the USD discount amount and goes
                             ' to DescuentoUSD.
                             descuento_unit = DatosEtiqueta.Tables(0).Rows(0).Item("Precio") * DatosEtiqueta.Tables(0).Rows(0).Item("PorcDescAuto") / 100
-                            precio_usd = (DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd")) * (DatosEtiqueta.Tables(0).Rows(0).Item("PorcDescAuto")) / 100
+                            descuento_usd = (DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd")) * (DatosEtiqueta.Tables(0).Rows(0).Item("PorcDescAuto")) / 100
                             TUS = FormatNumber(descuento_unit, 2)
                         End If
 
@@ -206,19 +206,19 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                             descuento_iva = FormatCurrency(descuento_iva, 2)
                         End If
 
-                        ' PU is price plus tax without the discount, e.g. 100 + 16 = 116. TTT is
+                        ' PU is price plus tax without the discount, e.g. 100 + 16 = 116. total_usd is
                         ' the same sum in USD.
                         PU = precio_sin_iva + precio_iva
-                        TTT = IA2 + precio_iva_usd
+                        total_usd = precio_base_usd + precio_iva_usd
 
-                        If IsRedondearMonto(TTT) Then
-                            TTT = Picardecimales(TTT, 2)
+                        If IsRedondearMonto(total_usd) Then
+                            total_usd = Picardecimales(total_usd, 2)
                         Else
-                            TTT = Picardecimales(TTT, 2)
+                            total_usd = Picardecimales(total_usd, 2)
                         End If
-                        ' Pesos come from the USD total, e.g. TTT 11.60 at TasaPesos 4000 gives
+                        ' Pesos come from the USD total, e.g. total_usd 11.60 at TasaPesos 4000 gives
                         ' 46400.
-                        precio_pesos = TTT * Globales.ConfigPOS.TasaCambio.TasaPesos
+                        precio_pesos = total_usd * Globales.ConfigPOS.TasaCambio.TasaPesos
                         precio_pesos = Picardecimales(precio_pesos, 2)
 
                         ' When the USD total needs rounding and a discount applies, the base price
@@ -226,15 +226,15 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                         ' 16% PrecioUsd = 11.61 / 1.16 = 10.0086. Precio is then PrecioUsd times
                         ' TasaUsd, and everything below is recomputed from these overwritten row
                         ' values.
-                        If IsRedondearMonto(TTT) Then
+                        If IsRedondearMonto(total_usd) Then
                             If descuento_unit > 0 Then
                                 precio_iva_usd = (DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd")) * (DatosEtiqueta.Tables(0).Rows(0).Item("PorcImpuesto")) / 100
-                                TTT = IA2 + precio_iva_usd
-                                TTT = Picardecimales(TTT, 2)
+                                total_usd = precio_base_usd + precio_iva_usd
+                                total_usd = Picardecimales(total_usd, 2)
                                 ' postotalusd holds the Boolean result as a Decimal (True becomes
                                 ' -1), and If() below treats any nonzero value as True.
-                                postotalusd = IsRedondearMonto(TTT)
-                                postotalcop = If(postotalusd, CDec(TTT + 0.01), CDec(TTT))
+                                postotalusd = IsRedondearMonto(total_usd)
+                                postotalcop = If(postotalusd, CDec(total_usd + 0.01), CDec(total_usd))
                                 DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd") = CDec(postotalcop) / (1 + (CDec(DatosEtiqueta.Tables(0).Rows(0).Item("PorcImpuesto")) / 100))
                                 DatosEtiqueta.Tables(0).Rows(0).Item("Precio") = DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd") * Globales.ConfigPOS.TasaCambio.TasaUsd
 
@@ -242,17 +242,17 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                                     precio_sin_iva = CDec("")
                                 Else
                                     precio_con_iva = DatosEtiqueta.Tables(0).Rows(0).Item("Precio")
-                                    IA2 = DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd")
+                                    precio_base_usd = DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd")
                                     precio_sin_iva = FormatNumber(DatosEtiqueta.Tables(0).Rows(0).Item("Precio"), 2)
                                 End If
 
                                 If IsDBNull(DatosEtiqueta.Tables(0).Rows(0).Item("PorcDescAuto")) Then
                                     desca = "0,00"
                                     IA3 = "0,00"
-                                    precio_usd = "0,00"
+                                    descuento_usd = "0,00"
                                 Else
                                     descuento_unit = DatosEtiqueta.Tables(0).Rows(0).Item("Precio") * DatosEtiqueta.Tables(0).Rows(0).Item("PorcDescAuto") / 100
-                                    precio_usd = (DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd")) * (DatosEtiqueta.Tables(0).Rows(0).Item("PorcDescAuto")) / 100
+                                    descuento_usd = (DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd")) * (DatosEtiqueta.Tables(0).Rows(0).Item("PorcDescAuto")) / 100
                                     TUS = FormatCurrency(descuento_unit)
                                 End If
 
@@ -276,20 +276,20 @@ Public Class Frm_ImprimeEtiquetasRecepcion
 
                         End If
                         PU = precio_sin_iva + precio_iva
-                        TTT = IA2 + precio_iva_usd
+                        total_usd = precio_base_usd + precio_iva_usd
 
                         ' When IsRedondearMonto holds, 0.01 is added after cutting to two
                         ' decimals, e.g. 11.59 becomes 11.60. Pesos are then recomputed from this
-                        ' final TTT.
-                        If IsRedondearMonto(TTT) Then
-                            TTT = Picardecimales(TTT, 2)
-                            TTT += 0.01
-                            TTT = FormatNumber(TTT)
+                        ' final total_usd.
+                        If IsRedondearMonto(total_usd) Then
+                            total_usd = Picardecimales(total_usd, 2)
+                            total_usd += 0.01
+                            total_usd = FormatNumber(total_usd)
                         Else
-                            TTT = Picardecimales(TTT, 2)
+                            total_usd = Picardecimales(total_usd, 2)
                         End If
 
-                        precio_pesos = TTT * Globales.ConfigPOS.TasaCambio.TasaPesos
+                        precio_pesos = total_usd * Globales.ConfigPOS.TasaCambio.TasaPesos
                         precio_pesos = Picardecimales(precio_pesos, 2)
                     End If
 
@@ -326,19 +326,19 @@ Public Class Frm_ImprimeEtiquetasRecepcion
 
                     ' QR magnification shrinks as the article code grows: up to 15 chars gives 7,
                     ' 16–27 gives 6, 28–43 gives 5, and longer gives 4.
-                    Dim maglottext As Integer = 7
-                    Dim maglot As Integer = 7
+                    Dim magnificacion_qr As Integer = 7
+                    Dim longitud_codigo As Integer = 7
 
-                    maglot = Len(DatosEtiqueta.Tables(0).Rows(0).Item("CodArticulo"))
+                    longitud_codigo = Len(DatosEtiqueta.Tables(0).Rows(0).Item("CodArticulo"))
 
-                    If maglot > 43 Then
-                        maglottext = 4
-                    ElseIf maglot > 27 Then
-                        maglottext = 5
-                    ElseIf maglot > 15 Then
-                        maglottext = 6
+                    If longitud_codigo > 43 Then
+                        magnificacion_qr = 4
+                    ElseIf longitud_codigo > 27 Then
+                        magnificacion_qr = 5
+                    ElseIf longitud_codigo > 15 Then
+                        magnificacion_qr = 6
                     Else
-                        maglottext = 7
+                        magnificacion_qr = 7
                     End If
 
                     DatosEtiqueta.Tables(0).Rows(0).Item("EMPRESA") = txt_Empresa
@@ -362,14 +362,14 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                     DatosEtiqueta.Tables(0).Rows(0).Item("Iva") = FormatNumber(precio_iva, 2)
                     DatosEtiqueta.Tables(0).Rows(0).Item("Total") = FormatNumber(PU, 2)
 
-                    DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUSD") = FormatNumber(IA2, 2)
-                    DatosEtiqueta.Tables(0).Rows(0).Item("DescuentoUSD") = FormatNumber(precio_usd, 2)
+                    DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUSD") = FormatNumber(precio_base_usd, 2)
+                    DatosEtiqueta.Tables(0).Rows(0).Item("DescuentoUSD") = FormatNumber(descuento_usd, 2)
                     DatosEtiqueta.Tables(0).Rows(0).Item("IvaUSD") = FormatNumber(precio_iva_usd, 2)
-                    DatosEtiqueta.Tables(0).Rows(0).Item("TotalUSD") = FormatNumber(TTT, 2)
+                    DatosEtiqueta.Tables(0).Rows(0).Item("TotalUSD") = FormatNumber(total_usd, 2)
 
                     DatosEtiqueta.Tables(0).Rows(0).Item("PrecioCOP") = FormatNumber(preciocop, 2)
 
-                    DatosEtiqueta.Tables(0).Rows(0).Item("DescuentoCOP") = FormatNumber(cl1, 2)
+                    DatosEtiqueta.Tables(0).Rows(0).Item("DescuentoCOP") = FormatNumber(descuento_cop, 2)
                     DatosEtiqueta.Tables(0).Rows(0).Item("IvaCOP") = FormatNumber(descuento_iva_usd, 2)
                     DatosEtiqueta.Tables(0).Rows(0).Item("TotalCOP") = FormatNumber(precio_pesos, 2)
 
@@ -377,12 +377,12 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                     DatosEtiqueta.Tables(0).Rows(0).Item("FechaM") = If(Len(DatosEtiqueta.Tables(0).Rows(0).Item("FechaM")) = 1, "0" + DatosEtiqueta.Tables(0).Rows(0).Item("FechaM").ToString, DatosEtiqueta.Tables(0).Rows(0).Item("FechaM"))
                     DatosEtiqueta.Tables(0).Rows(0).Item("FechaD") = If(Len(DatosEtiqueta.Tables(0).Rows(0).Item("FechaD")) = 1, "0" + DatosEtiqueta.Tables(0).Rows(0).Item("FechaD").ToString, DatosEtiqueta.Tables(0).Rows(0).Item("FechaD"))
 
-                    DatosEtiqueta.Tables(0).Rows(0).Item("MagnificacionQR") = maglottext
+                    DatosEtiqueta.Tables(0).Rows(0).Item("MagnificacionQR") = magnificacion_qr
 
                     DatosEtiqueta.Tables(0).Rows(0).Item("base64") = base64
                     ' A dot is replaced by a comma before CInt. An empty quantity raises an
                     ' exception, which the outer Catch reports, and that item is skipped.
-                    DatosEtiqueta.Tables(0).Rows(0).Item("Cantidad") = CInt(Replace(X1.Rows(i).Item("Cantidad"), ".", ","))
+                    DatosEtiqueta.Tables(0).Rows(0).Item("Cantidad") = CInt(Replace(FilasSeleccionadas.Rows(i).Item("Cantidad"), ".", ","))
                     DatosEtiqueta.AcceptChanges()
 
                     Dim ParametrosImprimir() As Object
@@ -408,7 +408,7 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                                 ' quantity. Report errors are ignored.
                                 Data_Reporte = DatosEtiqueta.Copy
                                 Rp.ReporteEtiqueta = rpt
-                                Rp.Copias = CInt(Replace(X1.Rows(i).Item("Cantidad"), ".", ","))
+                                Rp.Copias = CInt(Replace(FilasSeleccionadas.Rows(i).Item("Cantidad"), ".", ","))
                                 Rp.Fecha = Date.Today
                                 Rp.Imprime = impresora
                                 Reporte = "ETIQUETA"
@@ -451,8 +451,8 @@ Public Class Frm_ImprimeEtiquetasRecepcion
         LimpiarControles()
     End Sub
     Private Sub Btn_Busqueda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Busqueda.Click
-        Dim Frm_K As New Frm_Busqueda
-        With Frm_K
+        Dim Frm_Busq As New Frm_Busqueda
+        With Frm_Busq
             .StartPosition = FormStartPosition.CenterScreen
             .Caso = "NROGUIAETIQUETA"
             .Text = "Buscar Guia"
@@ -747,9 +747,9 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                 Exit Sub
             End If
 
-            Dim X1 As New DataTable
+            Dim FilasSeleccionadas As New DataTable
             For Each dgvColumn As DataGridViewColumn In Data_Auditoria.Columns
-                X1.Columns.Add(dgvColumn.Name, GetType(String))
+                FilasSeleccionadas.Columns.Add(dgvColumn.Name, GetType(String))
             Next
 
 
@@ -757,22 +757,22 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                 If Not dgvRow.IsNewRow Then
                     If CBool(dgvRow.Cells("Checked").Value) = True Then
                         ' Crear una nueva fila en el DataTable y llenarla con los datos del DataGridViewRow
-                        Dim dtRow As DataRow = X1.NewRow()
+                        Dim dtRow As DataRow = FilasSeleccionadas.NewRow()
                         For Each dgvColumn As DataGridViewColumn In Data_Auditoria.Columns
                             dtRow(dgvColumn.Name) = dgvRow.Cells(dgvColumn.Name).Value
                         Next
 
                         ' Agregar la nueva fila al DataTable
-                        X1.Rows.Add(dtRow)
+                        FilasSeleccionadas.Rows.Add(dtRow)
                     End If
 
                 End If
             Next
             ' Each selected visible row is reported with the quantity shown in the grid. Errors
             ' are shown per item and the loop continues.
-            For i As Integer = 0 To X1.Rows.Count - 1 Step 1
+            For i As Integer = 0 To FilasSeleccionadas.Rows.Count - 1 Step 1
                 Try
-                    Ws.DeleteorUpdate_EtiquetasListaGuia(Txt_iddepartamento.Text, X1.Rows(i).Item("Articulo"), X1.Rows(i).Item("Cantidad"))
+                    Ws.DeleteorUpdate_EtiquetasListaGuia(Txt_iddepartamento.Text, FilasSeleccionadas.Rows(i).Item("Articulo"), FilasSeleccionadas.Rows(i).Item("Cantidad"))
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try
