@@ -136,7 +136,7 @@ Public Class Frm_ImprimeEtiquetas
                     Dim Descuento As Decimal = 0.0
                     Dim DescuentoOrig As Decimal = 0.0
                     Dim Iva As Decimal = 0.0
-                    Dim Pantes As Decimal = 0.0
+                    Dim PrecioSinIva As Decimal = 0.0
                     Dim Precio As Decimal = 0.0
                     Dim IvaOrig As Decimal = 0.0
                     Dim Total As Decimal = 0.0
@@ -151,12 +151,12 @@ Public Class Frm_ImprimeEtiquetas
 
                     If ds.Tables(0).Rows.Count > 0 Then
                         If IsDBNull(ds.Tables(0).Rows(0).Item("Precio")) Then
-                            Pantes = 0.0
+                            PrecioSinIva = 0.0
                             PrecioUsd = 0.0
 
                             Precio = 0.0
                         Else
-                            Pantes = FormatNumber(ds.Tables(0).Rows(0).Item("Precio"), 2)
+                            PrecioSinIva = FormatNumber(ds.Tables(0).Rows(0).Item("Precio"), 2)
                             PrecioUsd = CDec(ds.Tables(0).Rows(0).Item("PrecioUsd"))
                             Precio = FormatNumber(ds.Tables(0).Rows(0).Item("Precio"), 2)
                         End If
@@ -178,7 +178,7 @@ Public Class Frm_ImprimeEtiquetas
                             ' For example, Precio 100 with PorcImpuesto 16 gives Iva 16 and Total
                             ' 116. Iva and Total are taken on the undiscounted price.
                             Iva = ds.Tables(0).Rows(0).Item("Precio") * ds.Tables(0).Rows(0).Item("PorcImpuesto") / 100
-                            IvaOrig = (Pantes - Descuento) * ds.Tables(0).Rows(0).Item("PorcImpuesto") / 100
+                            IvaOrig = (PrecioSinIva - Descuento) * ds.Tables(0).Rows(0).Item("PorcImpuesto") / 100
                             IvaSinFormUsd = ds.Tables(0).Rows(0).Item("PrecioUsd") * ds.Tables(0).Rows(0).Item("PorcImpuesto") / 100
                             Try
                                 IvaOrig = FormatNumber(IvaOrig, 2)
@@ -195,7 +195,7 @@ Public Class Frm_ImprimeEtiquetas
                         End If
 
 
-                        Total = Pantes + Iva
+                        Total = PrecioSinIva + Iva
                         TotalSinFormUsd = PrecioUsd + IvaSinFormUsd
                         ' The check runs on the raw total, before Picardecimales or FormatNumber
                         ' change it below.
@@ -241,11 +241,11 @@ Public Class Frm_ImprimeEtiquetas
                             ds.Tables(0).Rows(0).Item("Precio") = ds.Tables(0).Rows(0).Item("PrecioUsd") * ConfigPOS.TasaCambio.TasaUsd
 
                             If IsDBNull(ds.Tables(0).Rows(0).Item("Precio")) Then
-                                Pantes = ""
+                                PrecioSinIva = ""
                             Else
                                 Precio = ds.Tables(0).Rows(0).Item("Precio")
                                 PrecioUsd = ds.Tables(0).Rows(0).Item("PrecioUsd")
-                                Pantes = FormatNumber(ds.Tables(0).Rows(0).Item("Precio"), 2)
+                                PrecioSinIva = FormatNumber(ds.Tables(0).Rows(0).Item("Precio"), 2)
                             End If
 
 
@@ -261,7 +261,7 @@ Public Class Frm_ImprimeEtiquetas
 
                             If ds.Tables(0).Rows(0).Item("PorcImpuesto") > 0 Then
                                 Iva = ds.Tables(0).Rows(0).Item("Precio") * ds.Tables(0).Rows(0).Item("PorcImpuesto") / 100
-                                IvaOrig = (Pantes - Descuento) * ds.Tables(0).Rows(0).Item("PorcImpuesto") / 100
+                                IvaOrig = (PrecioSinIva - Descuento) * ds.Tables(0).Rows(0).Item("PorcImpuesto") / 100
                                 IvaSinFormUsd = ds.Tables(0).Rows(0).Item("PrecioUsd") * ds.Tables(0).Rows(0).Item("PorcImpuesto") / 100
                                 Try
                                     IvaOrig = CDec(FormatNumber(IvaOrig, 2))
@@ -278,7 +278,7 @@ Public Class Frm_ImprimeEtiquetas
                         End If
 
                         'Colombia
-                        Total = Pantes + Iva
+                        Total = PrecioSinIva + Iva
                         TotalSinFormUsd = PrecioUsd + IvaSinFormUsd
 
                         ' The second pass applies the same 0.01 raise to the final USD total
@@ -297,18 +297,18 @@ Public Class Frm_ImprimeEtiquetas
                     End If
                     PLANTILLA = Ws.GetEtiquetaZPLByCodigo(r("CodigoFormato"))
 
-                    Dim NomArticulo1, NomArticulo2, NomArticulo3 As Integer
-                    NomArticulo1 = 0
-                    NomArticulo2 = 0
-                    NomArticulo3 = 0
+                    Dim LongDescripcion1, LongDescripcion2, LongDescripcion3 As Integer
+                    LongDescripcion1 = 0
+                    LongDescripcion2 = 0
+                    LongDescripcion3 = 0
                     Dim CadenaRep As String
 
                     Dim ArrayTipoEtiqueta = DatosEtiquetas.Tables(0).Select(String.Format("Codigo='{0}'", r("CodigoFormato")))
                     If ArrayTipoEtiqueta.Length > 0 Then
                         TipoEtiqueta = ArrayTipoEtiqueta.First.Item("FormatoCodeBar")
-                        NomArticulo1 = ArrayTipoEtiqueta.First.Item("LongDescripcion1")
-                        NomArticulo2 = ArrayTipoEtiqueta.First.Item("LongDescripcion2")
-                        NomArticulo3 = ArrayTipoEtiqueta.First.Item("LongDescripcion3")
+                        LongDescripcion1 = ArrayTipoEtiqueta.First.Item("LongDescripcion1")
+                        LongDescripcion2 = ArrayTipoEtiqueta.First.Item("LongDescripcion2")
+                        LongDescripcion3 = ArrayTipoEtiqueta.First.Item("LongDescripcion3")
                         Dim PrecioEPL As Boolean = ArrayTipoEtiqueta.First.Item("ImprimePrecioEPL")
                         CadenaRep = ArrayTipoEtiqueta.First.Item("ReporteCrystalEPL")
 
@@ -333,15 +333,15 @@ Public Class Frm_ImprimeEtiquetas
 
                     ds.Tables(0).Rows(0).Item("EMPRESA") = EMPRESA
                     ds.Tables(0).Rows(0).Item("CodAlmacen") = CodAlmacen
-                    Dim Tect As String = ds.Tables(0).Rows(0).Item("NomArticulo")
+                    Dim NomArticuloCompleto As String = ds.Tables(0).Rows(0).Item("NomArticulo")
                     ' The name is cut into three consecutive slices whose lengths come from the
                     ' label format. For example, lengths 20/20/10 on a 45-character name give
                     ' characters 1–20, 21–40 and 41–45. A slice that starts past the end is empty.
-                    ds.Tables(0).Rows(0).Item("NomArticulo") = Mid(Tect, 1, NomArticulo1)
+                    ds.Tables(0).Rows(0).Item("NomArticulo") = Mid(NomArticuloCompleto, 1, LongDescripcion1)
 
-                    ds.Tables(0).Rows(0).Item("NomArticulo2") = Mid(Tect, NomArticulo1 + 1, NomArticulo2)
+                    ds.Tables(0).Rows(0).Item("NomArticulo2") = Mid(NomArticuloCompleto, LongDescripcion1 + 1, LongDescripcion2)
 
-                    ds.Tables(0).Rows(0).Item("NomArticulo3") = Mid(Tect, NomArticulo1 + NomArticulo2 + 1, NomArticulo3)
+                    ds.Tables(0).Rows(0).Item("NomArticulo3") = Mid(NomArticuloCompleto, LongDescripcion1 + LongDescripcion2 + 1, LongDescripcion3)
                     ds.Tables(0).Rows(0).Item("CodBarra") = ds.Tables(0).Rows(0).Item("CodBarra")
                     ds.Tables(0).Rows(0).Item("Precio") = FormatNumber(Precio, 2)
                     ds.Tables(0).Rows(0).Item("Descuento") = FormatNumber(Descuento, 2)
