@@ -65,7 +65,7 @@ Public Class Frm_EntradaLotes
 
                 ' First throws if no LINE row matches; the outer Catch then shows the message and
                 ' the form stays open.
-                Dim dl As DataRow = Frm_EntradaDeMercancia.ds_Entrada.Tables("LINE").Select(String.Format("CodArticulo = '{0}' And NroLinea = {1}", Lbl_CodArticulo.Text, NroLineaDoc)).First
+                Dim FilaLinea As DataRow = Frm_EntradaDeMercancia.ds_Entrada.Tables("LINE").Select(String.Format("CodArticulo = '{0}' And NroLinea = {1}", Lbl_CodArticulo.Text, NroLineaDoc)).First
 
                 Dim lote As String = ""
 
@@ -78,20 +78,20 @@ Public Class Frm_EntradaLotes
                     End If
                 Next
 
-                dl("Lote") = lote
+                FilaLinea("Lote") = lote
                 ' Quantity is the sum of the stored lot quantities, without the display rounding of
                 ' NumDecimalesCantidad.
-                dl("Cantidad") = DatosLotes.AsEnumerable.Sum(Function(b) b.Field(Of Decimal)("Cantidad"))
+                FilaLinea("Cantidad") = DatosLotes.AsEnumerable.Sum(Function(b) b.Field(Of Decimal)("Cantidad"))
                 ' E.g. 10 units with FactorUM 12 give 120.
-                dl("CantidadXUndMed") = dl("Cantidad") * CDec(dl("FactorUM"))
+                FilaLinea("CantidadXUndMed") = FilaLinea("Cantidad") * CDec(FilaLinea("FactorUM"))
 
                 If Frm_EntradaDeMercancia.Txt_Orden.Text <> "" Then
                 End If
 
                 ' Line totals are recomputed from unit cost times the new quantity before the
                 ' document is totalled.
-                dl("TotalBs") = dl("CostoUnitarioTotalBs") * dl("Cantidad")
-                dl("TotalOM") = dl("CostoUnitarioTotalOM") * dl("Cantidad")
+                FilaLinea("TotalBs") = FilaLinea("CostoUnitarioTotalBs") * FilaLinea("Cantidad")
+                FilaLinea("TotalOM") = FilaLinea("CostoUnitarioTotalOM") * FilaLinea("Cantidad")
 
                 Frm_EntradaDeMercancia.TotalizarLineas()
             Else
@@ -121,10 +121,10 @@ Public Class Frm_EntradaLotes
                 Frm_EntradaDeMercancia.Txt_Cantidad.Text = CStr(CDec(Txt_CantidadTotal.Text))
 
                 If Frm_EntradaDeMercancia.ValidarArticuloAgregar() = "0" Then
-                    Dim dm As String = ""
-                    dm = Frm_EntradaDeMercancia.AgregarArticulo()
+                    Dim Resultado As String = ""
+                    Resultado = Frm_EntradaDeMercancia.AgregarArticulo()
 
-                    If dm = "0" Then
+                    If Resultado = "0" Then
                         ' The line just added must carry this NroLineaDoc, or First throws.
                         Dim last As DataRow = Frm_EntradaDeMercancia.ds_Entrada.Tables("LINE").Select(String.Format("CodArticulo = '{0}' And NroLinea = {1}", Lbl_CodArticulo.Text, NroLineaDoc)).First
 
@@ -163,8 +163,8 @@ Public Class Frm_EntradaLotes
 
                         Frm_EntradaDeMercancia.ds_Entrada.AcceptChanges()
                     Else
-                        MensajeLocal(dm, 1)
-                        MsgBox(dm)
+                        MensajeLocal(Resultado, 1)
+                        MsgBox(Resultado)
                         Exit Sub
                     End If
                 Else
