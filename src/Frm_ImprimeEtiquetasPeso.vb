@@ -279,7 +279,7 @@ Public Class Frm_ImprimeEtiquetasPeso
                         TotalUSD = PrecioUsd + IvaUSD
                         ' The rounding test runs on the raw total, before Picardecimales or
                         ' FormatNumber touch it.
-                        Dim bo As Boolean = IsRedondearMonto(TotalUSD)
+                        Dim Redondeo As Boolean = IsRedondearMonto(TotalUSD)
                         ' When label rounding is off, the total goes through Picardecimales at 2
                         ' decimals. When it is on, FormatNumber with its default digit count
                         ' applies.
@@ -292,7 +292,7 @@ Public Class Frm_ImprimeEtiquetasPeso
                         ' price. For example, 11.60 at TasaPesos 4000 gives 46400.00.
                         TotalCOP = TotalUSD * ConfigPOS.TasaCambio.TasaPesos
                         TotalCOP = Picardecimales(TotalCOP, 2)
-                        If bo And Not ConfigPOS.RedondearPrecioEtiqueta Then
+                        If Redondeo And Not ConfigPOS.RedondearPrecioEtiqueta Then
                             Dim monto As Decimal
                             If Descuento > 0 Then
                                 IvaUSD = (DataEtiquetas.Tables(0).Rows(0).Item("PrecioUsd") * DataEtiquetas.Tables(0).Rows(0).Item("PorcImpuesto")) / 100
