@@ -142,15 +142,15 @@ Public Class Frm_ListaCierreAgrupado
         ' does not reformat the grid.
         TipoCondicionPago = If(IsNothing(Cbo_CondicionPago.SelectedValue), "2", Cbo_CondicionPago.SelectedValue)
 
-        Dim ca As String = ""
-        ca = If(IsNothing(Cbo_Caja.SelectedValue), "", Cbo_Caja.SelectedValue)
+        Dim CodCaja As String = ""
+        CodCaja = If(IsNothing(Cbo_Caja.SelectedValue), "", Cbo_Caja.SelectedValue)
 
         If Cbo_Caja.Text = "AGRUPADO" Then
             datos = Ws.GetListadoCierresAgrupadoCajas(fechadesde, fechahasta, Moneda, TipoCondicionPago)
         ElseIf Cbo_Caja.Text = "TODAS" Then
             datos = Ws.GetListadoCierresTodas(fechadesde, fechahasta, Moneda, TipoCondicionPago)
         Else
-            datos = Ws.GetListadoCierres(ca, fechadesde, fechahasta, Moneda, TipoCondicionPago)
+            datos = Ws.GetListadoCierres(CodCaja, fechadesde, fechahasta, Moneda, TipoCondicionPago)
         End If
 
         Data_Auditoria.DataSource = datos.Tables(0)

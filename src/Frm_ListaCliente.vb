@@ -45,17 +45,17 @@ Public Class Frm_ListaCliente
     End Sub
 
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
-        Dim tip As Integer = -1
+        Dim TipoCliente As Integer = -1
         If Me.cbo_tipo.SelectedIndex = 0 Then
-            tip = -1
+            TipoCliente = -1
         ElseIf Me.cbo_tipo.SelectedIndex = 1 Then
-            tip = 1
+            TipoCliente = 1
         ElseIf Me.cbo_tipo.SelectedIndex = 2 Then
-            tip = 0
+            TipoCliente = 0
         Else
-            tip = -1
+            TipoCliente = -1
         End If
-        datos = Ws.GetListadoClientesTipo(tip)
+        datos = Ws.GetListadoClientesTipo(TipoCliente)
         Me.Data_Auditoria.DataSource = datos.Tables(0)
         ' Headers are set by position, so the service must return at least five columns in this
         ' order.

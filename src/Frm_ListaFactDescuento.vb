@@ -137,12 +137,12 @@ Public Class Frm_ListaFactDescuento
         Else
 
             Dim caja As String = ObtenerCajaSeleccionada()
-            Dim tipode As String = ObtenerTipoDescuento()
+            Dim TipoDescuento As String = ObtenerTipoDescuento()
             ' The currency is read only when Consultar is pressed. Changing the combo alone does
             ' not reformat the grids or the totals.
             Moneda = cmb_Moneda.Text
 
-            datos = Ws.ConsultarVentasConDescuento(fecha1, fecha2, caja, tipode, Moneda)
+            datos = Ws.ConsultarVentasConDescuento(fecha1, fecha2, caja, TipoDescuento, Moneda)
 
             GrdDescuento.DataSource = datos.Tables("VentasDescuento")
 

@@ -433,10 +433,10 @@ Public Class Frm_ListaFacturasClientes
 
     Private Sub Btn_Busqueda_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Busqueda.Click
         ' The search form is modeless, and this handler does not wait for or read its result.
-        Dim Frm_O As New Frm_Busqueda With {.StartPosition = FormStartPosition.CenterScreen, .Caso = "BUSCARCLIENTEFACTURA", .Text = "Buscar clientes"}
-        Frm_O.Lbl_Buscar.Text = "Cedula/Descripción"
-        Frm_O.Show()
-        Frm_O.Txt_Filtro.Focus()
+        Dim Frm_Busq As New Frm_Busqueda With {.StartPosition = FormStartPosition.CenterScreen, .Caso = "BUSCARCLIENTEFACTURA", .Text = "Buscar clientes"}
+        Frm_Busq.Lbl_Buscar.Text = "Cedula/Descripción"
+        Frm_Busq.Show()
+        Frm_Busq.Txt_Filtro.Focus()
     End Sub
 
     Private Sub Frm_ListaFacturasClientes_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize

@@ -186,15 +186,15 @@ Public Class Frm_ListaVentasXHora
         Me.Horadesde = Convert.ToDateTime(Me.Cbo_HoraInicio.SelectedValue)
         Me.Horahasta = Convert.ToDateTime(Me.Cbo_HoraFin.SelectedValue)
 
-        Dim xTipo As Integer = 0
-        xTipo = System.DateTime.Compare(Me.Horadesde, Me.Horahasta)
+        Dim ComparacionHoras As Integer = 0
+        ComparacionHoras = System.DateTime.Compare(Me.Horadesde, Me.Horahasta)
 
         ' The hour rule is checked apart from the dates. For example, from 18:00 on one day to
         ' 08:00 on the next is rejected even though the dates differ.
         If Date.Compare(fecha1, fecha2) > 0 Then
             MsgBox("La fecha inicial no puede ser mayor a la fecha final", MsgBoxStyle.Critical)
             Exit Sub
-        ElseIf xTipo > 0 Then
+        ElseIf ComparacionHoras > 0 Then
             MsgBox("La hora inicial no puede ser mayor a la hora final", MsgBoxStyle.Critical)
             Exit Sub
         End If
