@@ -66,25 +66,25 @@ Public Class Frm_ListaVentasComicionRepartidores
     End Sub
 
     Private Sub LlenarComboRepartidor()
-        Dim x_Data As New DataSet
-        x_Data = Ws.GetRepartidoresAll
+        Dim DatosRepartidores As New DataSet
+        DatosRepartidores = Ws.GetRepartidoresAll
 
 
-        Dim x_NuevoData As DataRow = x_Data.Tables(0).NewRow
-        x_NuevoData("Codigo") = "Todos"
-        x_NuevoData("Nombre") = "Todos"
-        x_NuevoData("Bloqueado") = False
-        x_NuevoData("FechaCreacion") = New Date(1900, 1, 1)
-        x_NuevoData("FechaModificacion") = New Date(1900, 1, 1)
-        x_NuevoData("Usuario") = ""
-        x_NuevoData("PorcComision") = 0
-        x_Data.Tables(0).Rows.InsertAt(x_NuevoData, 0)
+        Dim FilaTodos As DataRow = DatosRepartidores.Tables(0).NewRow
+        FilaTodos("Codigo") = "Todos"
+        FilaTodos("Nombre") = "Todos"
+        FilaTodos("Bloqueado") = False
+        FilaTodos("FechaCreacion") = New Date(1900, 1, 1)
+        FilaTodos("FechaModificacion") = New Date(1900, 1, 1)
+        FilaTodos("Usuario") = ""
+        FilaTodos("PorcComision") = 0
+        DatosRepartidores.Tables(0).Rows.InsertAt(FilaTodos, 0)
 
 
         ' ValueMember is Codigo, so SelectedValue is the driver code that Consultar sends.
-        Me.cmb_vendedor.DataSource = x_Data.Tables(0)
-        Me.cmb_vendedor.DisplayMember = Trim(x_Data.Tables(0).Columns("Nombre").ColumnName.ToString) '--> Descripción
-        Me.cmb_vendedor.ValueMember = Trim(x_Data.Tables(0).Columns("Codigo").ColumnName.ToString) '--> Código
+        Me.cmb_vendedor.DataSource = DatosRepartidores.Tables(0)
+        Me.cmb_vendedor.DisplayMember = Trim(DatosRepartidores.Tables(0).Columns("Nombre").ColumnName.ToString) '--> Descripción
+        Me.cmb_vendedor.ValueMember = Trim(DatosRepartidores.Tables(0).Columns("Codigo").ColumnName.ToString) '--> Código
         Me.cmb_vendedor.SelectedIndex = 0
 
     End Sub

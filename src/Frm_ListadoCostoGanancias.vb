@@ -66,26 +66,26 @@ Public Class Frm_ListadoCostoGanancias
     End Sub
     Private Sub llenarcombo()
         Try
-            Dim dtcombo3 As New DataSet
-            dtcombo3 = Ws.GetGrupoArticuloSAPB1All()
-            Dim _fila1 As DataRow = dtcombo3.Tables(0).NewRow
+            Dim DatosGrupos As New DataSet
+            DatosGrupos = Ws.GetGrupoArticuloSAPB1All()
+            Dim _fila1 As DataRow = DatosGrupos.Tables(0).NewRow
             _fila1("Descripcion") = "TODOS"
             _fila1("id") = "TODOS"
-            dtcombo3.Tables(0).Rows.InsertAt(_fila1, 0)
-            Me.Cbo_GrupoArt.DataSource = dtcombo3.Tables(0)
-            Me.Cbo_GrupoArt.DisplayMember = Trim(dtcombo3.Tables(0).Columns("Descripcion").ColumnName.ToString)
-            Me.Cbo_GrupoArt.ValueMember = Trim(dtcombo3.Tables(0).Columns("id").ColumnName.ToString)
+            DatosGrupos.Tables(0).Rows.InsertAt(_fila1, 0)
+            Me.Cbo_GrupoArt.DataSource = DatosGrupos.Tables(0)
+            Me.Cbo_GrupoArt.DisplayMember = Trim(DatosGrupos.Tables(0).Columns("Descripcion").ColumnName.ToString)
+            Me.Cbo_GrupoArt.ValueMember = Trim(DatosGrupos.Tables(0).Columns("id").ColumnName.ToString)
             Me.Cbo_GrupoArt.SelectedIndex = 0
 
-            Dim dtcombo5 As New DataSet
-            dtcombo5 = Ws.GetCategoriasAll()
-            Dim _fila3 As DataRow = dtcombo5.Tables(0).NewRow
+            Dim DatosCategorias As New DataSet
+            DatosCategorias = Ws.GetCategoriasAll()
+            Dim _fila3 As DataRow = DatosCategorias.Tables(0).NewRow
             _fila3("NombreCategoria") = "TODAS"
             _fila3("IdCategoria") = "TODAS"
-            dtcombo5.Tables(0).Rows.InsertAt(_fila3, 0)
-            Me.Cbo_Categoria.DataSource = dtcombo5.Tables(0)
-            Me.Cbo_Categoria.DisplayMember = Trim(dtcombo5.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
-            Me.Cbo_Categoria.ValueMember = Trim(dtcombo5.Tables(0).Columns("IdCategoria").ColumnName.ToString)
+            DatosCategorias.Tables(0).Rows.InsertAt(_fila3, 0)
+            Me.Cbo_Categoria.DataSource = DatosCategorias.Tables(0)
+            Me.Cbo_Categoria.DisplayMember = Trim(DatosCategorias.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
+            Me.Cbo_Categoria.ValueMember = Trim(DatosCategorias.Tables(0).Columns("IdCategoria").ColumnName.ToString)
             Me.Cbo_Categoria.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
