@@ -282,9 +282,9 @@ Public Class Frm_ListaVentasXHora
 
 
         Dim ttrans As Decimal = 0
-        Dim NCpag As Decimal = 0
-        Dim ttransNC As Decimal = 0
-        Dim NCttransNC As Decimal = 0
+        Dim CantOperacionesNC As Decimal = 0
+        Dim TotalFacturas As Decimal = 0
+        Dim TotalNotasCredito As Decimal = 0
         Dim suma As Decimal = 0
 
         ' Only rows whose TipoDoc is exactly "Factura" are counted. Hidden columns still hold
@@ -292,13 +292,13 @@ Public Class Frm_ListaVentasXHora
         For i As Integer = 0 To Me.Data_Auditoria.RowCount - 1
             If Me.Data_Auditoria.Rows(i).Cells("TipoDoc").Value = "Factura" Then
                 ttrans += Val(Me.Data_Auditoria.Rows(i).Cells("CantidadDeOperaciones").Value)
-                ttransNC += Val(Me.Data_Auditoria.Rows(i).Cells("TotalFacturado").Value)
+                TotalFacturas += Val(Me.Data_Auditoria.Rows(i).Cells("TotalFacturado").Value)
             End If
         Next
         For i As Integer = 0 To Me.Data_Auditoria.RowCount - 1
             If Me.Data_Auditoria.Rows(i).Cells("TipoDoc").Value = "Nota Credito" Then
-                NCpag += Val(Me.Data_Auditoria.Rows(i).Cells("CantidadDeOperaciones").Value)
-                NCttransNC += Val(Me.Data_Auditoria.Rows(i).Cells("TotalFacturado").Value)
+                CantOperacionesNC += Val(Me.Data_Auditoria.Rows(i).Cells("CantidadDeOperaciones").Value)
+                TotalNotasCredito += Val(Me.Data_Auditoria.Rows(i).Cells("TotalFacturado").Value)
             End If
         Next
 
@@ -307,7 +307,7 @@ Public Class Frm_ListaVentasXHora
         ' Multiplication binds before subtraction, so this adds the credit-note total rather than
         ' subtracting it. Invoices of 100 with credit notes stored as -20 give 80; credit notes
         ' stored as 20 would give 120. The result is rounded to two decimals.
-        suma = FormatNumber(ttransNC - NCttransNC * -1, 2)
+        suma = FormatNumber(TotalFacturas - TotalNotasCredito * -1, 2)
 
         Dim totalFacturado, totalDescuento As Decimal
         Dim totalBaseImponible, totalImpuesto As Decimal
