@@ -22,21 +22,21 @@ Public Class Frm_ListaCierre
                 Data_Reporte = Nothing
                 Reporte = "CIERRE"
 
-                Dim _temp As New DataSet
+                Dim DatosCierre As New DataSet
                 ' Hidden columns 4 and 5 carry the keys for both report queries, so they must stay
                 ' in the result even though they are not shown. Note that the two calls take them
                 ' in different orders.
-                _temp = Ws.GetCierreCajaSelect(Data_Auditoria.Rows(fila).Cells(0).Value, Data_Auditoria.Rows(fila).Cells(5).Value, Data_Auditoria.Rows(fila).Cells(4).Value)
-                Data_Reporte = _temp.Copy
-                    Dim _temp2 As New DataSet
+                DatosCierre = Ws.GetCierreCajaSelect(Data_Auditoria.Rows(fila).Cells(0).Value, Data_Auditoria.Rows(fila).Cells(5).Value, Data_Auditoria.Rows(fila).Cells(4).Value)
+                Data_Reporte = DatosCierre.Copy
+                    Dim DatosDesglose As New DataSet
                 Data_Reporte2 = Nothing
-                ' If the breakdown query fails, _temp2 stays the empty DataSet and the report
+                ' If the breakdown query fails, DatosDesglose stays the empty DataSet and the report
                 ' opens with no breakdown instead of stopping.
                 Try
-                    _temp2 = Ws.GetReporteCierreCajaDesglose(Data_Auditoria.Rows(fila).Cells(4).Value, Data_Auditoria.Rows(fila).Cells(5).Value)
+                    DatosDesglose = Ws.GetReporteCierreCajaDesglose(Data_Auditoria.Rows(fila).Cells(4).Value, Data_Auditoria.Rows(fila).Cells(5).Value)
                 Catch
                 End Try
-                Data_Reporte2 = _temp2.Copy
+                Data_Reporte2 = DatosDesglose.Copy
 
                 ' Data_Reporte and Data_Reporte2 must be set before this point. An open report is
                 ' closed and shown again so it loads the new data.

@@ -321,25 +321,25 @@ Public Class Frm_ListaComprasPorArticulo
     ''' </summary>
     Private Sub Totalizar()
 
-        Dim Cant1 As Decimal = 0
-        Dim Cant2 As Decimal = 0
+        Dim CantVentas As Decimal = 0
+        Dim CantDevoluciones As Decimal = 0
         Dim dt As New DataTable
         ' The grid's DataSource must be a DataTable, so this only works after a query result has
         ' been bound.
         dt = Data_Auditoria.DataSource
         ' Field(Of Decimal) throws if a CantidadXUndMed cell is DBNull or not Decimal. A null
         ' TipoDoc compares as an empty string and is skipped.
-        Cant1 = dt.AsEnumerable().
+        CantVentas = dt.AsEnumerable().
                    Where(Function(t) t.Field(Of String)("TipoDoc") = "FA").
                    Sum(Function(t) t.Field(Of Decimal)("CantidadXUndMed"))
 
 
-        Cant2 = dt.AsEnumerable().
+        CantDevoluciones = dt.AsEnumerable().
                    Where(Function(t) t.Field(Of String)("TipoDoc") = "NC").
                    Sum(Function(t) t.Field(Of Decimal)("CantidadXUndMed"))
-        txt_tventas.Text = FormatNumber(Cant1, 2)
-        Txt_tdev.Text = FormatNumber(Cant2, 2)
-        Txt_ttrans.Text = FormatNumber(Cant1 + Cant2 * -1, 2)
+        txt_tventas.Text = FormatNumber(CantVentas, 2)
+        Txt_tdev.Text = FormatNumber(CantDevoluciones, 2)
+        Txt_ttrans.Text = FormatNumber(CantVentas + CantDevoluciones * -1, 2)
 
 
     End Sub

@@ -213,25 +213,25 @@ Public Class Frm_ListadoFormaPagoOM
         Dim cop As Decimal = 0
 
 
-        Dim monedast1 As Decimal = 0
-        Dim monedast2 As Decimal = 0
-        Dim monedast3 As Decimal = 0
+        Dim UsdBs As Decimal = 0
+        Dim EurBs As Decimal = 0
+        Dim CopBs As Decimal = 0
         For i As Integer = 0 To Me.Data_Auditoria.RowCount - 1
             ' A blank currency is counted as dollars.
             If Me.Data_Auditoria.Rows(i).Cells(10).Value = "DOLARES" Or Me.Data_Auditoria.Rows(i).Cells(10).Value = "" Then
                 USD = USD + Val(Me.Data_Auditoria.Rows(i).Cells(7).Value)
 
                 ' Column 4 is summed per currency into the hidden local-currency subtotals.
-                monedast1 = monedast1 + Val(Me.Data_Auditoria.Rows(i).Cells(4).Value)
+                UsdBs = UsdBs + Val(Me.Data_Auditoria.Rows(i).Cells(4).Value)
 
             ElseIf Me.Data_Auditoria.Rows(i).Cells(10).Value = "EUROS" Then
                 EUR = EUR + Val(Me.Data_Auditoria.Rows(i).Cells(7).Value)
 
-                monedast2 = monedast2 + Val(Me.Data_Auditoria.Rows(i).Cells(4).Value)
+                EurBs = EurBs + Val(Me.Data_Auditoria.Rows(i).Cells(4).Value)
             ElseIf Me.Data_Auditoria.Rows(i).Cells(10).Value = "PESOS" Then
                 cop = cop + Val(Me.Data_Auditoria.Rows(i).Cells(7).Value)
 
-                monedast3 = monedast3 + Val(Me.Data_Auditoria.Rows(i).Cells(4).Value)
+                CopBs = CopBs + Val(Me.Data_Auditoria.Rows(i).Cells(4).Value)
             End If
         Next
 
@@ -239,9 +239,9 @@ Public Class Frm_ListadoFormaPagoOM
         Txt_EUR.Text = FormatNumber(EUR, 2)
         Txt_COP.Text = FormatNumber(cop, 2)
 
-        Txt_usdBS.Text = FormatNumber(monedast1, 2)
-        Txt_eurBS.Text = FormatNumber(monedast2, 2)
-        Txt_copBS.Text = FormatNumber(monedast3, 2)
+        Txt_usdBS.Text = FormatNumber(UsdBs, 2)
+        Txt_eurBS.Text = FormatNumber(EurBs, 2)
+        Txt_copBS.Text = FormatNumber(CopBs, 2)
     End Sub
 
     Private Sub totalizarBs()
