@@ -537,7 +537,7 @@ Public Class Frm_ImprimeHablador
                             PrecioTotalPesos = PrecioTotalUSD * ConfigPOS.TasaCambio.TasaPesos
                             PrecioTotalPesos = Picardecimales(PrecioTotalPesos, 2)
 
-                            Dim MagniqicacionQR As Integer = 7
+                            Dim MagnificacionQR As Integer = 7
                             'Variacion del Tamaño del Codigo QR
                             Dim LongCodigo As Integer = Len(Datos.Tables(0).Rows(0).Item("CodArticulo"))
 
@@ -546,13 +546,13 @@ Public Class Frm_ImprimeHablador
                             ' gives 4.
                             Select Case LongCodigo
                                 Case Is > 43
-                                    MagniqicacionQR = 4
+                                    MagnificacionQR = 4
                                 Case Is > 27
-                                    MagniqicacionQR = 5
+                                    MagnificacionQR = 5
                                 Case Is > 15
-                                    MagniqicacionQR = 6
+                                    MagnificacionQR = 6
                                 Case Else
-                                    MagniqicacionQR = 7
+                                    MagnificacionQR = 7
                             End Select
 
                             Datos.Tables(0).Rows(0).Item("EMPRESA") = Empresa
@@ -587,7 +587,7 @@ Public Class Frm_ImprimeHablador
                             Datos.Tables(0).Rows(0).Item("FechaM") = If(Len(Datos.Tables(0).Rows(0).Item("FechaM")) = 1, "0" + Datos.Tables(0).Rows(0).Item("FechaM").ToString, Datos.Tables(0).Rows(0).Item("FechaM"))
                             Datos.Tables(0).Rows(0).Item("FechaD") = If(Len(Datos.Tables(0).Rows(0).Item("FechaD")) = 1, "0" + Datos.Tables(0).Rows(0).Item("FechaD").ToString, Datos.Tables(0).Rows(0).Item("FechaD"))
 
-                            Datos.Tables(0).Rows(0).Item("MagnificacionQR") = MagniqicacionQR
+                            Datos.Tables(0).Rows(0).Item("MagnificacionQR") = MagnificacionQR
                             Datos.Tables(0).Rows(0).Item("base64") = base64
                             Datos.Tables(0).Rows(0).Item("Cantidad") = CInt(R.Item("Cantidad"))
                             ' ImportRow keeps the row state, so the copies arrive as Unchanged

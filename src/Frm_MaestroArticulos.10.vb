@@ -24,7 +24,7 @@ Partial Public Class Frm_MaestroArticulos
                 Txt_CostoUSD.Text = FormatNumber((Monto / ConfigPOS.TasaCambio.TasaUsd), 6)
 
                 If IsNumeric(Txt_CostoUSD.Text) = True Then
-                    Dim Var As Decimal = Txt_CostoUSD.Text
+                    Dim CostoUsd As Decimal = Txt_CostoUSD.Text
                 End If
             End If
 
@@ -80,7 +80,7 @@ Partial Public Class Frm_MaestroArticulos
                 Txt_Costo.Text = FormatNumber((Monto * ConfigPOS.TasaCambio.TasaUsd), 6)
 
                 If IsNumeric(Txt_Costo.Text) = True Then
-                    Dim Var As Decimal = Txt_Costo.Text
+                    Dim Costo As Decimal = Txt_Costo.Text
                 End If
             End If
 
