@@ -475,15 +475,15 @@ Public Class Frm_ListadoFacturasPlazoVencido
     Private Sub Btn_Busqueda_Click(sender As Object, e As EventArgs) Handles Btn_Busqueda.Click
 
         ' Shown modeless, so this method returns before the user picks anything.
-        Dim F As New Frm_Busqueda
+        Dim Frm_Busq As New Frm_Busqueda
 
-        F.StartPosition = FormStartPosition.CenterScreen
+        Frm_Busq.StartPosition = FormStartPosition.CenterScreen
 
-        F.Caso = "BUSCAR_CLIENTE_FACTURAS_VENCIDAS"
-        F.Text = "Buscar cliente"
-        F.Lbl_Buscar.Text = "Código/Nombre"
-        F.Show()
-        F.Txt_Filtro.Focus()
+        Frm_Busq.Caso = "BUSCAR_CLIENTE_FACTURAS_VENCIDAS"
+        Frm_Busq.Text = "Buscar cliente"
+        Frm_Busq.Lbl_Buscar.Text = "Código/Nombre"
+        Frm_Busq.Show()
+        Frm_Busq.Txt_Filtro.Focus()
 
 
     End Sub

@@ -40,13 +40,13 @@ Public Class Frm_MaestroMotivosNC
         End If
     End Sub
     Private Sub Btn_Busqueda_Click(sender As Object, e As EventArgs) Handles Btn_Busqueda.Click
-        Dim LupaEscudoLocal As New Frm_Busqueda() With {.StartPosition = FormStartPosition.CenterScreen}
-        LupaEscudoLocal.Caso = "MOTIVOS_NC"
-        LupaEscudoLocal.Text = "Buscar Motivo NC"
-        LupaEscudoLocal.Lbl_Buscar.Text = "CodigoMotivo/DescripcionMotivo"
+        Dim Frm_Busq As New Frm_Busqueda() With {.StartPosition = FormStartPosition.CenterScreen}
+        Frm_Busq.Caso = "MOTIVOS_NC"
+        Frm_Busq.Text = "Buscar Motivo NC"
+        Frm_Busq.Lbl_Buscar.Text = "CodigoMotivo/DescripcionMotivo"
         ' Show is non-modal, so this returns at once and no selection is read here.
-        LupaEscudoLocal.Show()
-        LupaEscudoLocal.Txt_Filtro.Focus()
+        Frm_Busq.Show()
+        Frm_Busq.Txt_Filtro.Focus()
     End Sub
     Private Sub LimpiarCampos()
         txt_Id.Text = ""
