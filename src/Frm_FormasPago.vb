@@ -197,25 +197,25 @@ Public Class Frm_FormasPago
                 DatosFormaPago.Tables("HDR").Rows(0).Item("FormaPagoERP") = ""
                 DatosFormaPago.Tables("HDR").Rows(0).Item("Moneda") = value
             Else
-                Dim NewARTI As DataRow = DatosFormaPago.Tables("HDR").NewRow
-                NewARTI("CodFPago") = Txt_codfpago.Text
-                NewARTI("Descripcion") = Txt_descripcion.Text
-                NewARTI("TipoFPago") = Cbo_formapago.Text
-                NewARTI("CuentaSAP") = Lbl_CuentaSap.Text
-                NewARTI("PorcRetISLR") = CDec(Txt_ISLR.Text)
-                NewARTI("PorcDebBanc") = CDec(Txt_PorcDBancario.Text)
-                NewARTI("Activo") = If(Chk_activo.CheckState <> CheckState.Unchecked, 0, 1)
-                NewARTI("CodCtaSAP") = Txt_CodCtaSAP.Text
-                NewARTI("IdFPagoSAP") = IdFPagoSAP
-                NewARTI("TarjetaCredito") = TarjetaCredito
-                NewARTI("CodigoBanco") = txt_cuentaBancaria.Text
-                NewARTI("CodigoTarjeta") = Txt_tarjeta.Text
-                NewARTI("CodigoCuentaBancaria") = txt_cuentaBancaria.Text
-                NewARTI("CodigoCajaERP") = ""
-                NewARTI("FormaPagoERP") = ""
-                NewARTI("Moneda") = value
+                Dim NuevaFila As DataRow = DatosFormaPago.Tables("HDR").NewRow
+                NuevaFila("CodFPago") = Txt_codfpago.Text
+                NuevaFila("Descripcion") = Txt_descripcion.Text
+                NuevaFila("TipoFPago") = Cbo_formapago.Text
+                NuevaFila("CuentaSAP") = Lbl_CuentaSap.Text
+                NuevaFila("PorcRetISLR") = CDec(Txt_ISLR.Text)
+                NuevaFila("PorcDebBanc") = CDec(Txt_PorcDBancario.Text)
+                NuevaFila("Activo") = If(Chk_activo.CheckState <> CheckState.Unchecked, 0, 1)
+                NuevaFila("CodCtaSAP") = Txt_CodCtaSAP.Text
+                NuevaFila("IdFPagoSAP") = IdFPagoSAP
+                NuevaFila("TarjetaCredito") = TarjetaCredito
+                NuevaFila("CodigoBanco") = txt_cuentaBancaria.Text
+                NuevaFila("CodigoTarjeta") = Txt_tarjeta.Text
+                NuevaFila("CodigoCuentaBancaria") = txt_cuentaBancaria.Text
+                NuevaFila("CodigoCajaERP") = ""
+                NuevaFila("FormaPagoERP") = ""
+                NuevaFila("Moneda") = value
 
-                DatosFormaPago.Tables("HDR").Rows.Add(NewARTI)
+                DatosFormaPago.Tables("HDR").Rows.Add(NuevaFila)
             End If
 
             Resultado = Globales.Ws.CreateUpdateCondicionPago(DatosFormaPago)

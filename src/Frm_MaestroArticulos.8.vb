@@ -230,22 +230,22 @@ Partial Public Class Frm_MaestroArticulos
 
     Private Function ValidarBarraCreada(ByVal Barras As String) As String
         Try
-            Dim EntidadB As String
+            Dim codigoBarra As String
             Dim ds As DataSet
             ' The check reads Txt_CodBarra, not the Barras argument, so callers must put the
             ' candidate in the textbox before calling.
-            EntidadB = Txt_CodBarra.Text
-            ds = Ws.GetItemCodeByCodeBarPOS_SAP_Articulo(EntidadB)
+            codigoBarra = Txt_CodBarra.Text
+            ds = Ws.GetItemCodeByCodeBarPOS_SAP_Articulo(codigoBarra)
 
             If ds.Tables.Count > 0 Then
                 If ds.Tables(0).Rows.Count > 0 Then
                     Dim foundRows() As DataRow
-                    foundRows = ds.Tables(0).Select(String.Format("CodBarra = '{0}'", EntidadB))
+                    foundRows = ds.Tables(0).Select(String.Format("CodBarra = '{0}'", codigoBarra))
                     If foundRows.Length > 0 Then
                         For Each dr2 As DataRow In foundRows
                             ' A barcode counts as taken only when it belongs to a different
                             ' article, so an article's own existing code passes.
-                            If Txt_CodArticulo.Text <> dr2("CodArticulo") And EntidadB = dr2("CodBarra") Then
+                            If Txt_CodArticulo.Text <> dr2("CodArticulo") And codigoBarra = dr2("CodBarra") Then
                                 Return "1"
                             End If
                         Next
