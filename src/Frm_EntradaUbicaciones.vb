@@ -140,7 +140,7 @@ Public Class Frm_EntradaUbicaciones
 
     Private Sub Txt_Contidad_KeyDown(sender As Object, e As KeyEventArgs) Handles Txt_Cantidad.KeyDown
         Globales.SoloNum(sender, e)
-        If e.KeyCode = 13 Then ' enter
+        If e.KeyCode = Keys.Enter Then ' enter
             e.Handled = True
             Btn_Agregar.PerformClick()
         End If

@@ -225,21 +225,21 @@ Public Class Frm_ListaCierreAgrupado
 
     Private Sub cbo_caja_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
         ' Key code 13 is Enter. Enter moves from Caja to Desde to Hasta.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If
     End Sub
 
     Private Sub DateDesde_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles DateDesde.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateHasta.Focus()
         End If
     End Sub
 
     Private Sub DateHasta_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles DateHasta.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             ' Enter on the end date runs the query.
             Btn_Aceptar.PerformClick()
@@ -247,7 +247,7 @@ Public Class Frm_ListaCierreAgrupado
     End Sub
 
     Private Sub cbo_nombre_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles Cbo_Caja.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If

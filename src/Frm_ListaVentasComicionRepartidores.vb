@@ -312,13 +312,13 @@ Public Class Frm_ListaVentasComicionRepartidores
         '== Si se presiona ENTER pasa el foco al objeto
         '== siguiente Version 02-03-2011
         '===============================================
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If
     End Sub
     Private Sub DateDesde_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DateDesde.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateHasta.Focus()
         End If
@@ -354,7 +354,7 @@ Public Class Frm_ListaVentasComicionRepartidores
     End Sub
 
     Private Sub DateHasta_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DateHasta.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             ' Enter on the end date runs the same query as the Consultar button, including its
             ' validation.

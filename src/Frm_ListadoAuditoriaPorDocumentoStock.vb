@@ -237,14 +237,14 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
 
     Private Sub cbo_caja_KeyDown(sender As Object, e As KeyEventArgs)
         ' Key code 13 is Enter; here it moves focus to the next filter field.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If
     End Sub
 
     Private Sub DateDesde_KeyDown(sender As Object, e As KeyEventArgs) Handles DateDesde.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateHasta.Focus()
         End If
@@ -252,14 +252,14 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
 
     Private Sub DateHasta_KeyDown(sender As Object, e As KeyEventArgs) Handles DateHasta.KeyDown
         ' Enter in the last date field runs the query as if Consultar had been clicked.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             Btn_Aceptar.PerformClick()
         End If
     End Sub
 
     Private Sub cbo_nombre_KeyDown(sender As Object, e As KeyEventArgs)
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If
@@ -286,7 +286,7 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
     End Sub
 
     Private Sub Txt_RifCliente_KeyDown(sender As Object, e As KeyEventArgs) Handles Txt_NumDoc.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             Btn_Aceptar.PerformClick()
         End If

@@ -238,7 +238,7 @@ Public Class Frm_ListadoDeIngresos
         grdDatos.Select()
     End Sub
     Private Sub cbo_caja_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If
@@ -246,7 +246,7 @@ Public Class Frm_ListadoDeIngresos
 
     Private Sub DateDesde_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DateDesde.KeyDown
         ' Key code 13 is Enter, which moves on to the next date picker.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateHasta.Focus()
         End If
@@ -254,7 +254,7 @@ Public Class Frm_ListadoDeIngresos
 
     Private Sub DateHasta_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DateHasta.KeyDown
         ' Enter on the end date runs the query, just as clicking Consultar does.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             Btn_Aceptar.PerformClick()
         End If
@@ -287,7 +287,7 @@ Public Class Frm_ListadoDeIngresos
 
     End Sub
     Private Sub cbo_nombre_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If
