@@ -71,7 +71,7 @@ Public Class Frm_FormasPagoProfit2K8
     Private Sub CamposEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_descripcion.KeyPress, Txt_CodCtaSAP.KeyPress, Txt_ISLR.KeyPress
         ' Enter acts as Tab. Handled stops the key from reaching the control, so the multiline
         ' description never gets a line break.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
             SendKeys.Send(vbTab)
         End If

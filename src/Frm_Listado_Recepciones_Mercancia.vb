@@ -44,7 +44,7 @@ Public Class frm_Listado_Recepciones_Mercancia
 
         ' The rows are read from the table at index 1.
         If ds_Datos.Tables.Contains("Table") Then
-            If ds_Datos.Tables(1).Rows.Count = 0 Then MsgBox("No existen registros en el rango de fechas seleccionado", 16)
+            If ds_Datos.Tables(1).Rows.Count = 0 Then MsgBox("No existen registros en el rango de fechas seleccionado", MsgBoxStyle.Critical)
         End If
 
     End Sub
@@ -54,7 +54,7 @@ Public Class frm_Listado_Recepciones_Mercancia
     End Sub
 
     Private Sub Btn_Imprimir_Click(sender As Object, e As EventArgs) Handles Btn_Imprimir.Click
-        If grd_Datos.Rows.Count = 0 Then MsgBox("No existe ninguna información para imprimir", 16) : Exit Sub
+        If grd_Datos.Rows.Count = 0 Then MsgBox("No existe ninguna información para imprimir", MsgBoxStyle.Critical) : Exit Sub
         Imprimir()
     End Sub
 
@@ -152,7 +152,7 @@ Public Class frm_Listado_Recepciones_Mercancia
                 Globales.CerrarSplashRobusto()
             Catch
             End Try
-            MsgBox("Error in LlenarGrupos: " + ex.Message, 16)
+            MsgBox("Error in LlenarGrupos: " + ex.Message, MsgBoxStyle.Critical)
         End Try
         ' This is kept apart from the try above, and its errors are ignored, so a failure closing
         ' the splash never reaches the user.
