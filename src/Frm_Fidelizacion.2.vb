@@ -56,8 +56,8 @@ Partial Public Class Frm_Fidelizacion
             Cbo_Nivel.DataSource = dtNivel
             ' The column names set here must match the columns added above, or the combo cannot
             ' show or return values.
-            Cbo_Nivel.DisplayMember = Trim(dtNivel.Columns("Display").ColumnName.ToString)
-            Cbo_Nivel.ValueMember = Trim(dtNivel.Columns("Value").ColumnName.ToString)
+            Cbo_Nivel.DisplayMember = Trim(dtNivel.Columns("Display").ColumnName)
+            Cbo_Nivel.ValueMember = Trim(dtNivel.Columns("Value").ColumnName)
             ' Binding a DataSource selects the first row by default, so the selection is reset to
             ' leave no level chosen until the user picks one.
             Cbo_Nivel.SelectedIndex = -1

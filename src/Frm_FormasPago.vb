@@ -117,8 +117,8 @@ Public Class Frm_FormasPago
 
 
         Cbo_Moneda.DataSource = Dt_CboMoneada
-        Cbo_Moneda.DisplayMember = Trim(Dt_CboMoneada.Columns("Valor").ColumnName.ToString())
-        Cbo_Moneda.ValueMember = Trim(Dt_CboMoneada.Columns("Index").ColumnName.ToString())
+        Cbo_Moneda.DisplayMember = Trim(Dt_CboMoneada.Columns("Valor").ColumnName)
+        Cbo_Moneda.ValueMember = Trim(Dt_CboMoneada.Columns("Index").ColumnName)
 
         LimpiarControles()
         Txt_descripcion.Focus()

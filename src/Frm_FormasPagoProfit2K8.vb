@@ -107,8 +107,8 @@ Public Class Frm_FormasPagoProfit2K8
         'Agrego DataTable al Cbo_Moneda
         Cbo_Moneda.DataSource = Dt_CboMoneada
         ' The member names resolve to "Valor" for display and "Index" for the value.
-        Cbo_Moneda.DisplayMember = Trim((Dt_CboMoneada.Columns("Valor").ColumnName).ToString)
-        Cbo_Moneda.ValueMember = Trim((Dt_CboMoneada.Columns("Index").ColumnName).ToString)
+        Cbo_Moneda.DisplayMember = Trim((Dt_CboMoneada.Columns("Valor").ColumnName))
+        Cbo_Moneda.ValueMember = Trim((Dt_CboMoneada.Columns("Index").ColumnName))
 
         LimpiarControles()
         Txt_descripcion.Focus()

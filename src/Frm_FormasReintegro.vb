@@ -78,9 +78,9 @@ Public Class Frm_FormasReintegro
         Dt_CboMoneada.Rows.Add({"EUROS", "EUR"})
         Dt_CboMoneada.Rows.Add({"PESOS", "COP"})
         Cbo_Moneda.DataSource = Dt_CboMoneada
-        Cbo_Moneda.DisplayMember = Trim(Dt_CboMoneada.Columns("Valor").ColumnName.ToString())
+        Cbo_Moneda.DisplayMember = Trim(Dt_CboMoneada.Columns("Valor").ColumnName)
         ' The Index column holds the code that is saved as Moneda.
-        Cbo_Moneda.ValueMember = Trim(Dt_CboMoneada.Columns("Index").ColumnName.ToString())
+        Cbo_Moneda.ValueMember = Trim(Dt_CboMoneada.Columns("Index").ColumnName)
 
         LimpiarControles()
         Txt_descripcion.Focus()

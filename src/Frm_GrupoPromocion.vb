@@ -98,8 +98,8 @@ Public Class Frm_GrupoPromocion
             lFila("Descripcion") = "TODOS"
             lDs.Tables(0).Rows.InsertAt(lFila, 0)
             Cbo_SubGrupo.DataSource = lDs.Tables(0)
-            Cbo_SubGrupo.DisplayMember = Trim(lDs.Tables(0).Columns.Item("Descripcion").ColumnName.ToString)
-            Cbo_SubGrupo.ValueMember = Trim(lDs.Tables(0).Columns.Item("Codigo").ColumnName.ToString)
+            Cbo_SubGrupo.DisplayMember = Trim(lDs.Tables(0).Columns.Item("Descripcion").ColumnName)
+            Cbo_SubGrupo.ValueMember = Trim(lDs.Tables(0).Columns.Item("Codigo").ColumnName)
             Cbo_SubGrupo.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -117,8 +117,8 @@ Public Class Frm_GrupoPromocion
             lFila("Nombre") = "TODOS"
             lDs.Tables(0).Rows.InsertAt(lFila, 0)
             Cbo_Marca.DataSource = lDs.Tables(0)
-            Cbo_Marca.DisplayMember = Trim(lDs.Tables(0).Columns.Item("Nombre").ColumnName.ToString)
-            Cbo_Marca.ValueMember = Trim(lDs.Tables(0).Columns.Item("Codigo").ColumnName.ToString)
+            Cbo_Marca.DisplayMember = Trim(lDs.Tables(0).Columns.Item("Nombre").ColumnName)
+            Cbo_Marca.ValueMember = Trim(lDs.Tables(0).Columns.Item("Codigo").ColumnName)
             Cbo_Marca.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -136,8 +136,8 @@ Public Class Frm_GrupoPromocion
             lFila("Descripcion") = "TODOS"
             lDs.Tables(0).Rows.InsertAt(lFila, 0)
             Cbo_Departamento.DataSource = lDs.Tables(0)
-            Cbo_Departamento.DisplayMember = Trim(lDs.Tables(0).Columns.Item("Descripcion").ColumnName.ToString)
-            Cbo_Departamento.ValueMember = Trim(lDs.Tables(0).Columns.Item("CodDepartamento").ColumnName.ToString)
+            Cbo_Departamento.DisplayMember = Trim(lDs.Tables(0).Columns.Item("Descripcion").ColumnName)
+            Cbo_Departamento.ValueMember = Trim(lDs.Tables(0).Columns.Item("CodDepartamento").ColumnName)
             Cbo_Departamento.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -155,8 +155,8 @@ Public Class Frm_GrupoPromocion
             lFila("NombreCategoria") = "TODOS"
             lDs.Tables(0).Rows.InsertAt(lFila, 0)
             Cbo_Categoria.DataSource = lDs.Tables(0)
-            Cbo_Categoria.DisplayMember = Trim(lDs.Tables(0).Columns.Item("NombreCategoria").ColumnName.ToString)
-            Cbo_Categoria.ValueMember = Trim(lDs.Tables(0).Columns.Item("IdCategoria").ColumnName.ToString)
+            Cbo_Categoria.DisplayMember = Trim(lDs.Tables(0).Columns.Item("NombreCategoria").ColumnName)
+            Cbo_Categoria.ValueMember = Trim(lDs.Tables(0).Columns.Item("IdCategoria").ColumnName)
             Cbo_Categoria.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -174,8 +174,8 @@ Public Class Frm_GrupoPromocion
             lFila("NombreComposicion") = "TODOS"
             lDs.Tables(0).Rows.InsertAt(lFila, 0)
             Cbo_Composicion.DataSource = lDs.Tables(0)
-            Cbo_Composicion.DisplayMember = Trim(lDs.Tables(0).Columns.Item("NombreComposicion").ColumnName.ToString)
-            Cbo_Composicion.ValueMember = Trim(lDs.Tables(0).Columns.Item("IdComposicion").ColumnName.ToString)
+            Cbo_Composicion.DisplayMember = Trim(lDs.Tables(0).Columns.Item("NombreComposicion").ColumnName)
+            Cbo_Composicion.ValueMember = Trim(lDs.Tables(0).Columns.Item("IdComposicion").ColumnName)
             Cbo_Composicion.SelectedIndex = 0
 
         Catch ex As Exception

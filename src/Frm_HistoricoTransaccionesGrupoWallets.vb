@@ -59,8 +59,8 @@ Public Class Frm_HistoricoTransaccionesGrupoWallets
         dw.Rows.Add("NOTA DE DEBITO", "NOTA DE DEBITO")
 
         Me.Cbo_TipoTransaccion.DataSource = dw
-        Me.Cbo_TipoTransaccion.DisplayMember = Trim(dw.Columns("Display").ColumnName.ToString)
-        Me.Cbo_TipoTransaccion.ValueMember = Trim(dw.Columns("Value").ColumnName.ToString)
+        Me.Cbo_TipoTransaccion.DisplayMember = Trim(dw.Columns("Display").ColumnName)
+        Me.Cbo_TipoTransaccion.ValueMember = Trim(dw.Columns("Value").ColumnName)
         ' Index 0 makes SelectedValue "TODAS" before Load runs the first query.
         Me.Cbo_TipoTransaccion.SelectedIndex = 0
 

@@ -63,8 +63,8 @@ Public Class Frm_HistoricoTransaccionesWallets
 
 
         Cbo_TipoTransaccion.DataSource = dt
-        Cbo_TipoTransaccion.DisplayMember = Trim(dt.Columns("Display").ColumnName.ToString)
-        Cbo_TipoTransaccion.ValueMember = Trim(dt.Columns("Value").ColumnName.ToString)
+        Cbo_TipoTransaccion.DisplayMember = Trim(dt.Columns("Display").ColumnName)
+        Cbo_TipoTransaccion.ValueMember = Trim(dt.Columns("Value").ColumnName)
         Cbo_TipoTransaccion.SelectedIndex = 0
     End Sub
 

@@ -64,8 +64,8 @@ Public Class Frm_ImprimeEtiquetas
             DatosEtiquetas.Tables(0).ImportRow(a)
         Next
         Cbo_TipoEtiqueta.DataSource = DatosEtiquetas.Tables(0)
-        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName.ToString())
-        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName.ToString())
+        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName)
+        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName)
         ' SelectedIndex = 0 throws on an empty list. The fallback of -1 makes Agregar reject the
         ' row.
         Try
@@ -79,8 +79,8 @@ Public Class Frm_ImprimeEtiquetas
         Dim DataListasPrecio As DataSet = New DataSet
         DataListasPrecio = Globales.Ws.GetListasDePrecioVenta()
         Cbo_ListaPrecio.DataSource = DataListasPrecio.Tables(0)
-        Cbo_ListaPrecio.DisplayMember = Trim(DataListasPrecio.Tables(0).Columns("NombreListaPrecio").ColumnName.ToString())
-        Cbo_ListaPrecio.ValueMember = Trim(DataListasPrecio.Tables(0).Columns("CodigoListaPrecio").ColumnName.ToString())
+        Cbo_ListaPrecio.DisplayMember = Trim(DataListasPrecio.Tables(0).Columns("NombreListaPrecio").ColumnName)
+        Cbo_ListaPrecio.ValueMember = Trim(DataListasPrecio.Tables(0).Columns("CodigoListaPrecio").ColumnName)
         Cbo_ListaPrecio.SelectedValue = ConfigPOS.ListaPrecio.CodListaPrecioSap
     End Sub
     Private Sub DarFormato()

@@ -80,8 +80,8 @@ Public Class Frm_ImprimeEtiquetasPeso
         Next
 
         Cbo_TipoEtiqueta.DataSource = DatosEtiquetas.Tables(0)
-        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName.ToString)
-        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName.ToString)
+        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName)
+        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName)
         ' SelectedIndex 0 throws when no weighed formats exist, so the combo is left with nothing
         ' selected.
         Try
@@ -97,8 +97,8 @@ Public Class Frm_ImprimeEtiquetasPeso
         DataListas = Ws.GetListasDePrecioVenta
 
         Cbo_ListaPrecio.DataSource = DataListas.Tables(0)
-        Cbo_ListaPrecio.DisplayMember = Trim(DataListas.Tables(0).Columns("NombreListaPrecio").ColumnName.ToString)
-        Cbo_ListaPrecio.ValueMember = Trim(DataListas.Tables(0).Columns("CodigoListaPrecio").ColumnName.ToString)
+        Cbo_ListaPrecio.DisplayMember = Trim(DataListas.Tables(0).Columns("NombreListaPrecio").ColumnName)
+        Cbo_ListaPrecio.ValueMember = Trim(DataListas.Tables(0).Columns("CodigoListaPrecio").ColumnName)
         Cbo_ListaPrecio.SelectedValue = ConfigPOS.ListaPrecio.CodListaPrecioSap
     End Sub
 

@@ -624,8 +624,8 @@ Public Class Frm_ImprimeEtiquetasRecepcion
 
 
         Cbo_TipoEtiqueta.DataSource = DatosEtiquetas.Tables(0)
-        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns.Item("Nombre").ColumnName.ToString)
-        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns.Item("Codigo").ColumnName.ToString)
+        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns.Item("Nombre").ColumnName)
+        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns.Item("Codigo").ColumnName)
         Cbo_TipoEtiqueta.SelectedIndex = -1
     End Sub
     Private DatosEtiquetas As DataSet

@@ -66,8 +66,8 @@ Public Class Frm_ImprimeHablador
         DatosEtiquetas = Ws.GetHabladoresAll()
 
         Cbo_TipoEtiqueta.DataSource = DatosEtiquetas.Tables(0)
-        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName.ToString)
-        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName.ToString)
+        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName)
+        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName)
 
 
         ' Setting SelectedIndex to 0 throws when the format list is empty, so the combo falls back
@@ -86,8 +86,8 @@ Public Class Frm_ImprimeHablador
         DatosListas = Ws.GetListasDePrecioVenta()
 
         Cbo_ListaPrecio.DataSource = DatosListas.Tables(0)
-        Cbo_ListaPrecio.DisplayMember = Trim(DatosListas.Tables(0).Columns("NombreListaPrecio").ColumnName.ToString)
-        Cbo_ListaPrecio.ValueMember = Trim(DatosListas.Tables(0).Columns("CodigoListaPrecio").ColumnName.ToString)
+        Cbo_ListaPrecio.DisplayMember = Trim(DatosListas.Tables(0).Columns("NombreListaPrecio").ColumnName)
+        Cbo_ListaPrecio.ValueMember = Trim(DatosListas.Tables(0).Columns("CodigoListaPrecio").ColumnName)
 
         ' The combo starts on the list configured for this point of sale. Agregar and
         ' LimpiarControles return it there.
