@@ -82,8 +82,8 @@ Public Class Frm_LibroDeInventario
     Private Sub LlenarAlmacenes()
         Almacenes = Ws.GetAlmacenesAll()
         Cmb_Alm.DataSource = Almacenes.Tables(0)
-        Cmb_Alm.DisplayMember = Trim(Almacenes.Tables(0).Columns.Item("NombreAlmacen").ColumnName.ToString)
-        Cmb_Alm.ValueMember = Trim(Almacenes.Tables(0).Columns.Item("CodigoAlmacen").ColumnName.ToString)
+        Cmb_Alm.DisplayMember = Trim(Almacenes.Tables(0).Columns.Item("NombreAlmacen").ColumnName)
+        Cmb_Alm.ValueMember = Trim(Almacenes.Tables(0).Columns.Item("CodigoAlmacen").ColumnName)
         Try
             ' An empty warehouse list makes this throw. The error is swallowed, SelectedValue
             ' stays Nothing, and Btn_Aceptar_Click refuses to query.

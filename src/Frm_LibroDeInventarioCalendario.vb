@@ -83,8 +83,8 @@ Public Class Frm_LibroDeInventarioCalendario
         Cmb_Alm.DataSource = Almacenes.Tables(0)
         ' The service table must have NombreAlmacen and CodigoAlmacen columns, or these lines
         ' throw.
-        Cmb_Alm.DisplayMember = Trim(Almacenes.Tables(0).Columns("NombreAlmacen").ColumnName.ToString)
-        Cmb_Alm.ValueMember = Trim(Almacenes.Tables(0).Columns("CodigoAlmacen").ColumnName.ToString)
+        Cmb_Alm.DisplayMember = Trim(Almacenes.Tables(0).Columns("NombreAlmacen").ColumnName)
+        Cmb_Alm.ValueMember = Trim(Almacenes.Tables(0).Columns("CodigoAlmacen").ColumnName)
         Try
             ' With no warehouses this throws and SelectedValue stays Nothing. Btn_Aceptar_Click
             ' then refuses to query.

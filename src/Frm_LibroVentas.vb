@@ -56,8 +56,8 @@ Public Class Frm_LibroVentas
         Dim DtSucursales As DataSet = New DataSet
         DtSucursales = Ws.GetSucursalesAll
         Cbo_Sucursal.DataSource = DtSucursales.Tables(0)
-        Cbo_Sucursal.DisplayMember = Trim(DtSucursales.Tables(0).Columns("NomSucursal").ColumnName.ToString)
-        Cbo_Sucursal.ValueMember = Trim(DtSucursales.Tables(0).Columns("BPLId").ColumnName.ToString)
+        Cbo_Sucursal.DisplayMember = Trim(DtSucursales.Tables(0).Columns("NomSucursal").ColumnName)
+        Cbo_Sucursal.ValueMember = Trim(DtSucursales.Tables(0).Columns("BPLId").ColumnName)
         ' Expects at least one branch, because index 0 fails on an empty table.
         Cbo_Sucursal.SelectedIndex = 0
     End Sub

@@ -54,8 +54,8 @@ Public Class Frm_LibroVentasDetallado
         Dim Sucursales As New DataSet
         Sucursales = Ws.GetSucursalesAll
         Cbo_Sucursal.DataSource = Sucursales.Tables(0)
-        Cbo_Sucursal.DisplayMember = Trim(Sucursales.Tables(0).Columns("NomSucursal").ColumnName.ToString())
-        Cbo_Sucursal.ValueMember = Trim(Sucursales.Tables(0).Columns("BPLId").ColumnName.ToString())
+        Cbo_Sucursal.DisplayMember = Trim(Sucursales.Tables(0).Columns("NomSucursal").ColumnName)
+        Cbo_Sucursal.ValueMember = Trim(Sucursales.Tables(0).Columns("BPLId").ColumnName)
         ' Requires at least one branch row. Otherwise selecting index 0 fails.
         Cbo_Sucursal.SelectedIndex = 0
     End Sub

@@ -86,8 +86,8 @@ Public Class Frm_ListaCierreAgrupado
             ds3.Tables(0).Rows.Add(New Object() {"Anticipo", "3"})
         End If
         Me.Cbo_CondicionPago.DataSource = ds3.Tables(0)
-        Me.Cbo_CondicionPago.DisplayMember = Trim(ds3.Tables(0).Columns("Display").ColumnName.ToString())
-        Me.Cbo_CondicionPago.ValueMember = Trim(ds3.Tables(0).Columns("Value").ColumnName.ToString())
+        Me.Cbo_CondicionPago.DisplayMember = Trim(ds3.Tables(0).Columns("Display").ColumnName)
+        Me.Cbo_CondicionPago.ValueMember = Trim(ds3.Tables(0).Columns("Value").ColumnName)
         Me.Cbo_CondicionPago.SelectedIndex = 0
     End Sub
 
@@ -105,8 +105,8 @@ Public Class Frm_ListaCierreAgrupado
             ndata.Tables(0).ImportRow(cuenta)
         Next
         Me.Cbo_Caja.DataSource = ndata.Tables(0)
-        Me.Cbo_Caja.DisplayMember = Trim(ndata.Tables(0).Columns("NomCaja").ColumnName.ToString())
-        Me.Cbo_Caja.ValueMember = Trim(ndata.Tables(0).Columns("CodCaja").ColumnName.ToString())
+        Me.Cbo_Caja.DisplayMember = Trim(ndata.Tables(0).Columns("NomCaja").ColumnName)
+        Me.Cbo_Caja.ValueMember = Trim(ndata.Tables(0).Columns("CodCaja").ColumnName)
         ' With no selection, Text is empty and SelectedValue is Nothing, so a query then goes to
         ' GetListadoCierres with an empty register code.
         Me.Cbo_Caja.SelectedIndex = -1

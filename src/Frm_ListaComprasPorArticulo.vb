@@ -89,8 +89,8 @@ Public Class Frm_ListaComprasPorArticulo
             ds_GruposXTodos.Tables(0).ImportRow(fila)
         Next
         Cbo_GrupoArt.DataSource = ds_GruposXTodos.Tables(0)
-        Cbo_GrupoArt.DisplayMember = Trim(ds_GruposXTodos.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        Cbo_GrupoArt.ValueMember = Trim(ds_GruposXTodos.Tables(0).Columns("id").ColumnName.ToString)
+        Cbo_GrupoArt.DisplayMember = Trim(ds_GruposXTodos.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_GrupoArt.ValueMember = Trim(ds_GruposXTodos.Tables(0).Columns("id").ColumnName)
         Cbo_GrupoArt.SelectedIndex = 0
     End Sub
     Private Sub LlenarComboCategoria()
@@ -104,8 +104,8 @@ Public Class Frm_ListaComprasPorArticulo
             ds_CategoriasXTodos.Tables(0).ImportRow(fila)
         Next
         Cbo_Categoria.DataSource = ds_CategoriasXTodos.Tables(0)
-        Cbo_Categoria.DisplayMember = Trim(ds_CategoriasXTodos.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
-        Cbo_Categoria.ValueMember = Trim(ds_CategoriasXTodos.Tables(0).Columns("IdCategoria").ColumnName.ToString)
+        Cbo_Categoria.DisplayMember = Trim(ds_CategoriasXTodos.Tables(0).Columns("NombreCategoria").ColumnName)
+        Cbo_Categoria.ValueMember = Trim(ds_CategoriasXTodos.Tables(0).Columns("IdCategoria").ColumnName)
         Cbo_Categoria.SelectedIndex = 0
     End Sub
     Private Sub Btn_Salir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Salir.Click

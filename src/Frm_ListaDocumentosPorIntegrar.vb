@@ -54,8 +54,8 @@ Public Class Frm_ListaDocumentosPorIntegrar
         dts.Tables(0).Rows.InsertAt(nuevaFila, 0)
 
         Cbo_Sucursal.DataSource = dts.Tables(0)
-        Cbo_Sucursal.DisplayMember = Trim(dts.Tables(0).Columns("NomSucursal").ColumnName.ToString())
-        Cbo_Sucursal.ValueMember = Trim(dts.Tables(0).Columns("BPLId").ColumnName.ToString())
+        Cbo_Sucursal.DisplayMember = Trim(dts.Tables(0).Columns("NomSucursal").ColumnName)
+        Cbo_Sucursal.ValueMember = Trim(dts.Tables(0).Columns("BPLId").ColumnName)
 
         Cbo_Sucursal.SelectedIndex = 0
     End Sub
@@ -70,8 +70,8 @@ Public Class Frm_ListaDocumentosPorIntegrar
         Tabla.Rows.Add("C", "COBROS")
 
         Cbo_TipoDoc.DataSource = Tabla
-        Cbo_TipoDoc.DisplayMember = Trim(Tabla.Columns("Display").ColumnName.ToString())
-        Cbo_TipoDoc.ValueMember = Trim(Tabla.Columns("Value").ColumnName.ToString())
+        Cbo_TipoDoc.DisplayMember = Trim(Tabla.Columns("Display").ColumnName)
+        Cbo_TipoDoc.ValueMember = Trim(Tabla.Columns("Value").ColumnName)
         Cbo_TipoDoc.SelectedIndex = 0
     End Sub
 

@@ -346,8 +346,8 @@ Public Class Frm_ListaExistencia
         Almacenes.Tables(0).Rows.InsertAt(newrowAl, 0)
 
         Cmb_Alm.DataSource = Almacenes.Tables(0)
-        Cmb_Alm.DisplayMember = Trim(Almacenes.Tables(0).Columns("NombreAlmacen").ColumnName.ToString)
-        Cmb_Alm.ValueMember = Trim(Almacenes.Tables(0).Columns("CodigoAlmacen").ColumnName.ToString)
+        Cmb_Alm.DisplayMember = Trim(Almacenes.Tables(0).Columns("NombreAlmacen").ColumnName)
+        Cmb_Alm.ValueMember = Trim(Almacenes.Tables(0).Columns("CodigoAlmacen").ColumnName)
     End Sub
 
     Private Sub LlenarCombosFiltrosAdicionales()
@@ -375,8 +375,8 @@ Public Class Frm_ListaExistencia
             data.Tables(0).Rows.Add("N", "Stock negativo")
 
             Cbo_Existencia.DataSource = data.Tables(0)
-            Cbo_Existencia.DisplayMember = Trim(data.Tables(0).Columns("Display").ColumnName.ToString)
-            Cbo_Existencia.ValueMember = Trim(data.Tables(0).Columns("Value").ColumnName.ToString)
+            Cbo_Existencia.DisplayMember = Trim(data.Tables(0).Columns("Display").ColumnName)
+            Cbo_Existencia.ValueMember = Trim(data.Tables(0).Columns("Value").ColumnName)
             ' Index 1 is "C", the same condition as the first fetch in Load.
             Cbo_Existencia.SelectedIndex = 1
         Catch ex As Exception
@@ -396,8 +396,8 @@ Public Class Frm_ListaExistencia
             data.Tables(0).Rows.Add("S", "Servicios")
 
             Cbo_TipoArticulo.DataSource = data.Tables(0)
-            Cbo_TipoArticulo.DisplayMember = Trim(data.Tables(0).Columns("Display").ColumnName.ToString)
-            Cbo_TipoArticulo.ValueMember = Trim(data.Tables(0).Columns("Value").ColumnName.ToString)
+            Cbo_TipoArticulo.DisplayMember = Trim(data.Tables(0).Columns("Display").ColumnName)
+            Cbo_TipoArticulo.ValueMember = Trim(data.Tables(0).Columns("Value").ColumnName)
             Cbo_TipoArticulo.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -414,8 +414,8 @@ Public Class Frm_ListaExistencia
             MarcaData.Tables(0).Rows.InsertAt(newrow, 0)
 
             Cbo_Marca.DataSource = MarcaData.Tables(0)
-            Cbo_Marca.DisplayMember = Trim(MarcaData.Tables(0).Columns("Nombre").ColumnName.ToString)
-            Cbo_Marca.ValueMember = Trim(MarcaData.Tables(0).Columns("Codigo").ColumnName.ToString)
+            Cbo_Marca.DisplayMember = Trim(MarcaData.Tables(0).Columns("Nombre").ColumnName)
+            Cbo_Marca.ValueMember = Trim(MarcaData.Tables(0).Columns("Codigo").ColumnName)
             Cbo_Marca.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -432,8 +432,8 @@ Public Class Frm_ListaExistencia
             DepaData.Tables(0).Rows.InsertAt(newrow, 0)
 
             Cbo_Departamento.DataSource = DepaData.Tables(0)
-            Cbo_Departamento.DisplayMember = Trim(DepaData.Tables(0).Columns("Descripcion").ColumnName.ToString)
-            Cbo_Departamento.ValueMember = Trim(DepaData.Tables(0).Columns("CodDepartamento").ColumnName.ToString)
+            Cbo_Departamento.DisplayMember = Trim(DepaData.Tables(0).Columns("Descripcion").ColumnName)
+            Cbo_Departamento.ValueMember = Trim(DepaData.Tables(0).Columns("CodDepartamento").ColumnName)
             Cbo_Departamento.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -450,8 +450,8 @@ Public Class Frm_ListaExistencia
             GrpArtData.Tables(0).Rows.InsertAt(newrow, 0)
 
             Cbo_GrpArtc.DataSource = GrpArtData.Tables(0)
-            Cbo_GrpArtc.DisplayMember = Trim(GrpArtData.Tables(0).Columns("Descripcion").ColumnName.ToString)
-            Cbo_GrpArtc.ValueMember = Trim(GrpArtData.Tables(0).Columns("id").ColumnName.ToString)
+            Cbo_GrpArtc.DisplayMember = Trim(GrpArtData.Tables(0).Columns("Descripcion").ColumnName)
+            Cbo_GrpArtc.ValueMember = Trim(GrpArtData.Tables(0).Columns("id").ColumnName)
             Cbo_GrpArtc.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -468,8 +468,8 @@ Public Class Frm_ListaExistencia
             SubGrupoData.Tables(0).Rows.InsertAt(newrow, 0)
 
             Cbo_SubGrupo.DataSource = SubGrupoData.Tables(0)
-            Cbo_SubGrupo.DisplayMember = Trim(SubGrupoData.Tables(0).Columns("Descripcion").ColumnName.ToString)
-            Cbo_SubGrupo.ValueMember = Trim(SubGrupoData.Tables(0).Columns("Codigo").ColumnName.ToString)
+            Cbo_SubGrupo.DisplayMember = Trim(SubGrupoData.Tables(0).Columns("Descripcion").ColumnName)
+            Cbo_SubGrupo.ValueMember = Trim(SubGrupoData.Tables(0).Columns("Codigo").ColumnName)
             Cbo_SubGrupo.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -487,8 +487,8 @@ Public Class Frm_ListaExistencia
             CategoriasData.Tables(0).Rows.InsertAt(newrow, 0)
 
             Cbo_Categoria.DataSource = CategoriasData.Tables(0)
-            Cbo_Categoria.DisplayMember = Trim(CategoriasData.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
-            Cbo_Categoria.ValueMember = Trim(CategoriasData.Tables(0).Columns("IdCategoria").ColumnName.ToString)
+            Cbo_Categoria.DisplayMember = Trim(CategoriasData.Tables(0).Columns("NombreCategoria").ColumnName)
+            Cbo_Categoria.ValueMember = Trim(CategoriasData.Tables(0).Columns("IdCategoria").ColumnName)
             Cbo_Categoria.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -505,8 +505,8 @@ Public Class Frm_ListaExistencia
             ComposicionData.Tables(0).Rows.InsertAt(newrow, 0)
 
             Cbo_Composicion.DataSource = ComposicionData.Tables(0)
-            Cbo_Composicion.DisplayMember = Trim(ComposicionData.Tables(0).Columns("NombreComposicion").ColumnName.ToString)
-            Cbo_Composicion.ValueMember = Trim(ComposicionData.Tables(0).Columns("IdComposicion").ColumnName.ToString)
+            Cbo_Composicion.DisplayMember = Trim(ComposicionData.Tables(0).Columns("NombreComposicion").ColumnName)
+            Cbo_Composicion.ValueMember = Trim(ComposicionData.Tables(0).Columns("IdComposicion").ColumnName)
             Cbo_Composicion.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -523,8 +523,8 @@ Public Class Frm_ListaExistencia
             Data.Tables(0).Rows.InsertAt(newrow, 0)
 
             Cbo_Color.DataSource = Data.Tables(0)
-            Cbo_Color.DisplayMember = Trim(Data.Tables(0).Columns("NombreColor").ColumnName.ToString)
-            Cbo_Color.ValueMember = Trim(Data.Tables(0).Columns("IdColor").ColumnName.ToString)
+            Cbo_Color.DisplayMember = Trim(Data.Tables(0).Columns("NombreColor").ColumnName)
+            Cbo_Color.ValueMember = Trim(Data.Tables(0).Columns("IdColor").ColumnName)
             Cbo_Color.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -108,8 +108,8 @@ Public Class Frm_ListaFactDescuento
 
         Cbo_Caja.DataSource = dataset.Tables(0)
 
-        Cbo_Caja.DisplayMember = Trim(dataset.Tables(0).Columns("NomCaja").ColumnName.ToString())
-        Cbo_Caja.ValueMember = Trim(dataset.Tables(0).Columns("CodCaja").ColumnName.ToString())
+        Cbo_Caja.DisplayMember = Trim(dataset.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(dataset.Tables(0).Columns("CodCaja").ColumnName)
 
         Cbo_Caja.SelectedIndex = 0
 

@@ -131,8 +131,8 @@ Public Class Frm_ListaMotivosMerma
         Next
 
         Cbo_GrupoArt.DataSource = DsTipoArticulo.Tables(0)
-        Cbo_GrupoArt.DisplayMember = Trim(DsTipoArticulo.Tables(0).Columns("Descripcion").ColumnName.ToString())
-        Cbo_GrupoArt.ValueMember = Trim(DsTipoArticulo.Tables(0).Columns("id").ColumnName.ToString())
+        Cbo_GrupoArt.DisplayMember = Trim(DsTipoArticulo.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_GrupoArt.ValueMember = Trim(DsTipoArticulo.Tables(0).Columns("id").ColumnName)
         Cbo_GrupoArt.SelectedIndex = 0
     End Sub
     Private Sub Btn_Salir_Click(sender As Object, e As EventArgs) Handles Btn_Salir.Click

@@ -87,8 +87,8 @@ Public Class Frm_ListaMovimientoCaja
         DatosCombo.Tables(0).Rows.Add("Detallado", "1")
 
         Cbo_FormatoReporte.DataSource = DatosCombo.Tables(0)
-        Cbo_FormatoReporte.DisplayMember = Trim(DatosCombo.Tables(0).Columns("Display").ColumnName.ToString)
-        Cbo_FormatoReporte.ValueMember = Trim(DatosCombo.Tables(0).Columns("Value").ColumnName.ToString)
+        Cbo_FormatoReporte.DisplayMember = Trim(DatosCombo.Tables(0).Columns("Display").ColumnName)
+        Cbo_FormatoReporte.ValueMember = Trim(DatosCombo.Tables(0).Columns("Value").ColumnName)
         Cbo_FormatoReporte.SelectedIndex = 0
 
     End Sub
@@ -117,8 +117,8 @@ Public Class Frm_ListaMovimientoCaja
         End If
 
         Cbo_CondicionPago.DataSource = DatosCombo.Tables(0)
-        Cbo_CondicionPago.DisplayMember = Trim(DatosCombo.Tables(0).Columns("Display").ColumnName.ToString)
-        Cbo_CondicionPago.ValueMember = Trim(DatosCombo.Tables(0).Columns("Value").ColumnName.ToString)
+        Cbo_CondicionPago.DisplayMember = Trim(DatosCombo.Tables(0).Columns("Display").ColumnName)
+        Cbo_CondicionPago.ValueMember = Trim(DatosCombo.Tables(0).Columns("Value").ColumnName)
         Cbo_CondicionPago.SelectedIndex = 0
     End Sub
 
@@ -135,8 +135,8 @@ Public Class Frm_ListaMovimientoCaja
         Next
 
         Cbo_Caja.DataSource = datos.Tables(0)
-        Cbo_Caja.DisplayMember = Trim(datos.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Cbo_Caja.ValueMember = Trim(datos.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Cbo_Caja.DisplayMember = Trim(datos.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(datos.Tables(0).Columns("CodCaja").ColumnName)
         Cbo_Caja.SelectedIndex = 0
     End Sub
 
@@ -149,8 +149,8 @@ Public Class Frm_ListaMovimientoCaja
         datos.Tables(0).Rows.InsertAt(fila, 0)
 
         Cbo_Vendedores.DataSource = datos.Tables(0)
-        Cbo_Vendedores.DisplayMember = Trim(datos.Tables(0).Columns("NombreVendedor").ColumnName.ToString)
-        Cbo_Vendedores.ValueMember = Trim(datos.Tables(0).Columns("CodigoVendedor").ColumnName.ToString)
+        Cbo_Vendedores.DisplayMember = Trim(datos.Tables(0).Columns("NombreVendedor").ColumnName)
+        Cbo_Vendedores.ValueMember = Trim(datos.Tables(0).Columns("CodigoVendedor").ColumnName)
         Cbo_Vendedores.SelectedIndex = 0
 
     End Sub

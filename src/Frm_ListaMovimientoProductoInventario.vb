@@ -89,8 +89,8 @@ Public Class Frm_ListaMovimientoProductoInventario
 
         Cbo_Caja.DataSource = NewDs.Tables(0)
         ' This throws if the service table has no NomCaja or CodCaja column.
-        Cbo_Caja.DisplayMember = Trim(NewDs.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Cbo_Caja.ValueMember = Trim(NewDs.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Cbo_Caja.DisplayMember = Trim(NewDs.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(NewDs.Tables(0).Columns("CodCaja").ColumnName)
         Cbo_Caja.SelectedIndex = 0
     End Sub
     Private Sub LlenarComboGrupos()
@@ -104,8 +104,8 @@ Public Class Frm_ListaMovimientoProductoInventario
         Next
 
         Cbo_GrupoArt.DataSource = NewDs.Tables(0)
-        Cbo_GrupoArt.DisplayMember = Trim(NewDs.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        Cbo_GrupoArt.ValueMember = Trim(NewDs.Tables(0).Columns("id").ColumnName.ToString)
+        Cbo_GrupoArt.DisplayMember = Trim(NewDs.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_GrupoArt.ValueMember = Trim(NewDs.Tables(0).Columns("id").ColumnName)
         Cbo_GrupoArt.SelectedIndex = 0
     End Sub
     Private Sub LlenarComboCategoria()
@@ -120,8 +120,8 @@ Public Class Frm_ListaMovimientoProductoInventario
         Next
 
         Cbo_Categoria.DataSource = NewDs.Tables(0)
-        Cbo_Categoria.DisplayMember = Trim(NewDs.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
-        Cbo_Categoria.ValueMember = Trim(NewDs.Tables(0).Columns("IdCategoria").ColumnName.ToString)
+        Cbo_Categoria.DisplayMember = Trim(NewDs.Tables(0).Columns("NombreCategoria").ColumnName)
+        Cbo_Categoria.ValueMember = Trim(NewDs.Tables(0).Columns("IdCategoria").ColumnName)
         Cbo_Categoria.SelectedIndex = 0
     End Sub
 

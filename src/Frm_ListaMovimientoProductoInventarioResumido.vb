@@ -93,8 +93,8 @@ Public Class Frm_ListaMovimientoProductoInventarioResumido
             DT_.Tables(0).ImportRow(NewProv)
         Next
         Cbo_Caja.DataSource = DT_.Tables(0)
-        Cbo_Caja.DisplayMember = Trim(DT_.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Cbo_Caja.ValueMember = Trim(DT_.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Cbo_Caja.DisplayMember = Trim(DT_.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(DT_.Tables(0).Columns("CodCaja").ColumnName)
         Cbo_Caja.SelectedIndex = 0
     End Sub
 
@@ -108,8 +108,8 @@ Public Class Frm_ListaMovimientoProductoInventarioResumido
             DT_.Tables(0).ImportRow(NewProv)
         Next
         Cbo_GrupoArt.DataSource = DT_.Tables(0)
-        Cbo_GrupoArt.DisplayMember = Trim(DT_.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        Cbo_GrupoArt.ValueMember = Trim(DT_.Tables(0).Columns("id").ColumnName.ToString)
+        Cbo_GrupoArt.DisplayMember = Trim(DT_.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_GrupoArt.ValueMember = Trim(DT_.Tables(0).Columns("id").ColumnName)
         Cbo_GrupoArt.SelectedIndex = 0
     End Sub
 
@@ -124,8 +124,8 @@ Public Class Frm_ListaMovimientoProductoInventarioResumido
             DT_.Tables(0).ImportRow(NewProv)
         Next
         Cbo_Categoria.DataSource = DT_.Tables(0)
-        Cbo_Categoria.DisplayMember = Trim(DT_.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
-        Cbo_Categoria.ValueMember = Trim(DT_.Tables(0).Columns("IdCategoria").ColumnName.ToString)
+        Cbo_Categoria.DisplayMember = Trim(DT_.Tables(0).Columns("NombreCategoria").ColumnName)
+        Cbo_Categoria.ValueMember = Trim(DT_.Tables(0).Columns("IdCategoria").ColumnName)
         Cbo_Categoria.SelectedIndex = 0
     End Sub
 

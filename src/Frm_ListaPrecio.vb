@@ -393,8 +393,8 @@ Public Class Frm_ListaPrecio
         Almacenes = Ws.GetAlmacenesAll()
 
         Cmb_Alm.DataSource = Almacenes.Tables(0)
-        Cmb_Alm.DisplayMember = Trim(Almacenes.Tables(0).Columns.Item("NombreAlmacen").ColumnName.ToString)
-        Cmb_Alm.ValueMember = Trim(Almacenes.Tables(0).Columns.Item("CodigoAlmacen").ColumnName.ToString)
+        Cmb_Alm.DisplayMember = Trim(Almacenes.Tables(0).Columns.Item("NombreAlmacen").ColumnName)
+        Cmb_Alm.ValueMember = Trim(Almacenes.Tables(0).Columns.Item("CodigoAlmacen").ColumnName)
 
     End Sub
 
@@ -412,8 +412,8 @@ Public Class Frm_ListaPrecio
 
         ListasDePrecio = Ws.GetListasDePrecioSAPB1()
         Cmb_List.DataSource = ListasDePrecio.Tables(0)
-        Cmb_List.DisplayMember = Trim(ListasDePrecio.Tables(0).Columns.Item("NombreListaPrecio").ColumnName.ToString)
-        Cmb_List.ValueMember = Trim(ListasDePrecio.Tables(0).Columns.Item("CodigoListaPrecio").ColumnName.ToString)
+        Cmb_List.DisplayMember = Trim(ListasDePrecio.Tables(0).Columns.Item("NombreListaPrecio").ColumnName)
+        Cmb_List.ValueMember = Trim(ListasDePrecio.Tables(0).Columns.Item("CodigoListaPrecio").ColumnName)
         ' Both branches select the configured list. Only whether the user may change it differs.
         If Not ConfigPOS.ListaPrecio.ManejaListasdePrecios Then
             Cmb_List.SelectedValue = ConfigPOS.ListaPrecio.CodListaPrecioSap
@@ -461,8 +461,8 @@ Public Class Frm_ListaPrecio
             Combos.Tables(0).Rows.Add("N", "Stock negativo")
 
             Me.Cbo_Existencia.DataSource = Combos.Tables(0)
-            Me.Cbo_Existencia.DisplayMember = Trim(Combos.Tables(0).Columns.Item("Display").ColumnName.ToString)
-            Me.Cbo_Existencia.ValueMember = Trim(Combos.Tables(0).Columns.Item("Value").ColumnName.ToString)
+            Me.Cbo_Existencia.DisplayMember = Trim(Combos.Tables(0).Columns.Item("Display").ColumnName)
+            Me.Cbo_Existencia.ValueMember = Trim(Combos.Tables(0).Columns.Item("Value").ColumnName)
 
             Me.Cbo_Existencia.SelectedIndex = 0
 
@@ -483,8 +483,8 @@ Public Class Frm_ListaPrecio
             Combos.Tables(0).Rows.Add("S", "Servicios")
 
             Me.Cbo_TipoArticulo.DataSource = Combos.Tables(0)
-            Me.Cbo_TipoArticulo.DisplayMember = Trim(Combos.Tables(0).Columns.Item("Display").ColumnName.ToString)
-            Me.Cbo_TipoArticulo.ValueMember = Trim(Combos.Tables(0).Columns.Item("Value").ColumnName.ToString)
+            Me.Cbo_TipoArticulo.DisplayMember = Trim(Combos.Tables(0).Columns.Item("Display").ColumnName)
+            Me.Cbo_TipoArticulo.ValueMember = Trim(Combos.Tables(0).Columns.Item("Value").ColumnName)
 
             Me.Cbo_TipoArticulo.SelectedIndex = 0
 
@@ -508,8 +508,8 @@ Public Class Frm_ListaPrecio
             CatalogoMarcas.Tables(0).Rows.InsertAt(Fila, 0)
 
             Cbo_Marca.DataSource = CatalogoMarcas.Tables(0)
-            Cbo_Marca.DisplayMember = Trim(CatalogoMarcas.Tables(0).Columns.Item("Nombre").ColumnName.ToString)
-            Cbo_Marca.ValueMember = Trim(CatalogoMarcas.Tables(0).Columns.Item("Codigo").ColumnName.ToString)
+            Cbo_Marca.DisplayMember = Trim(CatalogoMarcas.Tables(0).Columns.Item("Nombre").ColumnName)
+            Cbo_Marca.ValueMember = Trim(CatalogoMarcas.Tables(0).Columns.Item("Codigo").ColumnName)
 
             Cbo_Marca.SelectedIndex = 0
         Catch ex As Exception
@@ -529,8 +529,8 @@ Public Class Frm_ListaPrecio
             Departamento.Tables(0).Rows.InsertAt(Fila, 0)
 
             Cbo_Departamento.DataSource = Departamento.Tables(0)
-            Cbo_Departamento.DisplayMember = Trim(Departamento.Tables(0).Columns.Item("Descripcion").ColumnName.ToString)
-            Cbo_Departamento.ValueMember = Trim(Departamento.Tables(0).Columns.Item("CodDepartamento").ColumnName.ToString)
+            Cbo_Departamento.DisplayMember = Trim(Departamento.Tables(0).Columns.Item("Descripcion").ColumnName)
+            Cbo_Departamento.ValueMember = Trim(Departamento.Tables(0).Columns.Item("CodDepartamento").ColumnName)
 
             Cbo_Departamento.SelectedIndex = 0
         Catch ex As Exception
@@ -550,8 +550,8 @@ Public Class Frm_ListaPrecio
             GrupoArticulo.Tables(0).Rows.InsertAt(Fila, 0)
 
             Cbo_GrpArtc.DataSource = GrupoArticulo.Tables(0)
-            Cbo_GrpArtc.DisplayMember = Trim(GrupoArticulo.Tables(0).Columns.Item("Descripcion").ColumnName.ToString)
-            Cbo_GrpArtc.ValueMember = Trim(GrupoArticulo.Tables(0).Columns.Item("id").ColumnName.ToString)
+            Cbo_GrpArtc.DisplayMember = Trim(GrupoArticulo.Tables(0).Columns.Item("Descripcion").ColumnName)
+            Cbo_GrpArtc.ValueMember = Trim(GrupoArticulo.Tables(0).Columns.Item("id").ColumnName)
 
             Cbo_GrpArtc.SelectedIndex = 0
         Catch ex As Exception
@@ -571,8 +571,8 @@ Public Class Frm_ListaPrecio
             SubFamiliap.Tables(0).Rows.InsertAt(Fila, 0)
 
             Cbo_SubGrupo.DataSource = SubFamiliap.Tables(0)
-            Cbo_SubGrupo.DisplayMember = Trim(SubFamiliap.Tables(0).Columns.Item("Descripcion").ColumnName.ToString)
-            Cbo_SubGrupo.ValueMember = Trim(SubFamiliap.Tables(0).Columns.Item("Codigo").ColumnName.ToString)
+            Cbo_SubGrupo.DisplayMember = Trim(SubFamiliap.Tables(0).Columns.Item("Descripcion").ColumnName)
+            Cbo_SubGrupo.ValueMember = Trim(SubFamiliap.Tables(0).Columns.Item("Codigo").ColumnName)
 
             Cbo_SubGrupo.SelectedIndex = 0
         Catch ex As Exception
@@ -593,8 +593,8 @@ Public Class Frm_ListaPrecio
             Categoria.Tables(0).Rows.InsertAt(Fila, 0)
 
             Cbo_Categoria.DataSource = Categoria.Tables(0)
-            Cbo_Categoria.DisplayMember = Trim(Categoria.Tables(0).Columns.Item("NombreCategoria").ColumnName.ToString)
-            Cbo_Categoria.ValueMember = Trim(Categoria.Tables(0).Columns.Item("IdCategoria").ColumnName.ToString)
+            Cbo_Categoria.DisplayMember = Trim(Categoria.Tables(0).Columns.Item("NombreCategoria").ColumnName)
+            Cbo_Categoria.ValueMember = Trim(Categoria.Tables(0).Columns.Item("IdCategoria").ColumnName)
 
             Cbo_Categoria.SelectedIndex = 0
         Catch ex As Exception
@@ -614,8 +614,8 @@ Public Class Frm_ListaPrecio
             Composicion.Tables(0).Rows.InsertAt(Fila, 0)
 
             Cbo_Composicion.DataSource = Composicion.Tables(0)
-            Cbo_Composicion.DisplayMember = Trim(Composicion.Tables(0).Columns.Item("NombreComposicion").ColumnName.ToString)
-            Cbo_Composicion.ValueMember = Trim(Composicion.Tables(0).Columns.Item("IdComposicion").ColumnName.ToString)
+            Cbo_Composicion.DisplayMember = Trim(Composicion.Tables(0).Columns.Item("NombreComposicion").ColumnName)
+            Cbo_Composicion.ValueMember = Trim(Composicion.Tables(0).Columns.Item("IdComposicion").ColumnName)
 
             Cbo_Composicion.SelectedIndex = 0
         Catch ex As Exception
@@ -635,8 +635,8 @@ Public Class Frm_ListaPrecio
             Colores.Tables(0).Rows.InsertAt(Fila, 0)
 
             Cbo_Color.DataSource = Colores.Tables(0)
-            Cbo_Color.DisplayMember = Trim(Colores.Tables(0).Columns.Item("NombreColor").ColumnName.ToString)
-            Cbo_Color.ValueMember = Trim(Colores.Tables(0).Columns.Item("IdColor").ColumnName.ToString)
+            Cbo_Color.DisplayMember = Trim(Colores.Tables(0).Columns.Item("NombreColor").ColumnName)
+            Cbo_Color.ValueMember = Trim(Colores.Tables(0).Columns.Item("IdColor").ColumnName)
 
             Cbo_Color.SelectedIndex = 0
         Catch ex As Exception

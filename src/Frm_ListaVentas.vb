@@ -130,8 +130,8 @@ Public Class Frm_ListaVentas
         ds.Tables(0).Rows.Add("Detallado", "1")
 
         Cbo_FormatoReporte.DataSource = ds.Tables(0)
-        Cbo_FormatoReporte.DisplayMember = Trim(ds.Tables(0).Columns("Display").ColumnName.ToString)
-        Cbo_FormatoReporte.ValueMember = Trim(ds.Tables(0).Columns("Value").ColumnName.ToString)
+        Cbo_FormatoReporte.DisplayMember = Trim(ds.Tables(0).Columns("Display").ColumnName)
+        Cbo_FormatoReporte.ValueMember = Trim(ds.Tables(0).Columns("Value").ColumnName)
         Cbo_FormatoReporte.SelectedIndex = 0
     End Sub
 
@@ -145,8 +145,8 @@ Public Class Frm_ListaVentas
         ds.Tables(0).Rows.Add("A Crédito", "1")
 
         Cbo_CondicionPago.DataSource = ds.Tables(0)
-        Cbo_CondicionPago.DisplayMember = Trim(ds.Tables(0).Columns("Display").ColumnName.ToString)
-        Cbo_CondicionPago.ValueMember = Trim(ds.Tables(0).Columns("Value").ColumnName.ToString)
+        Cbo_CondicionPago.DisplayMember = Trim(ds.Tables(0).Columns("Display").ColumnName)
+        Cbo_CondicionPago.ValueMember = Trim(ds.Tables(0).Columns("Value").ColumnName)
         Cbo_CondicionPago.SelectedIndex = 0
         If Not ConfigPOS.Modulos.ManejaFacturacionACredito Then
             Label15.Visible() = False
@@ -165,8 +165,8 @@ Public Class Frm_ListaVentas
         ds.Tables(0).Rows.Add("No Fiscal", "1")
 
         Cbo_TipoFisacal.DataSource = ds.Tables(0)
-        Cbo_TipoFisacal.DisplayMember = Trim(ds.Tables(0).Columns("Display").ColumnName.ToString)
-        Cbo_TipoFisacal.ValueMember = Trim(ds.Tables(0).Columns("Value").ColumnName.ToString)
+        Cbo_TipoFisacal.DisplayMember = Trim(ds.Tables(0).Columns("Display").ColumnName)
+        Cbo_TipoFisacal.ValueMember = Trim(ds.Tables(0).Columns("Value").ColumnName)
         ' Index 1 selects Fiscal (value "0"). The combo starts hidden, so queries cover only
         ' fiscal documents unless Ctrl+T reveals it and another option is chosen.
         Cbo_TipoFisacal.SelectedIndex = 1
@@ -183,8 +183,8 @@ Public Class Frm_ListaVentas
         ds.Tables(0).Rows.InsertAt(drTodas, 0)
 
         Cbo_Caja.DataSource = ds.Tables(0)
-        Cbo_Caja.DisplayMember = Trim(ds.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Cbo_Caja.ValueMember = Trim(ds.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Cbo_Caja.DisplayMember = Trim(ds.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(ds.Tables(0).Columns("CodCaja").ColumnName)
         Cbo_Caja.SelectedIndex = 0
     End Sub
     Private Sub LlenarComboMoneda()

@@ -85,9 +85,9 @@ Public Class Frm_ListaVentasComicionGrupoArticulo
             ' The placeholder goes at index 0 so that SelectedIndex = 0 selects it.
             Data.Tables(0).Rows.InsertAt(row, 0)
             Me.Cbo_GrupoArt.DataSource = Data.Tables(0)
-            Me.Cbo_GrupoArt.DisplayMember = Trim(Data.Tables(0).Columns("Descripcion").ColumnName.ToString) 'Text field 
+            Me.Cbo_GrupoArt.DisplayMember = Trim(Data.Tables(0).Columns("Descripcion").ColumnName) 'Text field 
 
-            Me.Cbo_GrupoArt.ValueMember = Trim(Data.Tables(0).Columns("id").ColumnName.ToString)
+            Me.Cbo_GrupoArt.ValueMember = Trim(Data.Tables(0).Columns("id").ColumnName)
 
             Me.Cbo_GrupoArt.SelectedIndex = 0
 
@@ -112,9 +112,9 @@ Public Class Frm_ListaVentasComicionGrupoArticulo
 
         Data.Tables(0).Rows.InsertAt(row, 0)
         Me.cmb_vendedor.DataSource = Data.Tables(0)
-        Me.cmb_vendedor.DisplayMember = Trim(Data.Tables(0).Columns("NombreVendedor").ColumnName.ToString) 'Text field 
+        Me.cmb_vendedor.DisplayMember = Trim(Data.Tables(0).Columns("NombreVendedor").ColumnName) 'Text field 
 
-        Me.cmb_vendedor.ValueMember = Trim(Data.Tables(0).Columns("CodigoVendedor").ColumnName.ToString)
+        Me.cmb_vendedor.ValueMember = Trim(Data.Tables(0).Columns("CodigoVendedor").ColumnName)
 
         Me.cmb_vendedor.SelectedIndex = 0
     End Sub

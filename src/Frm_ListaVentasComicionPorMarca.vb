@@ -54,8 +54,8 @@ Public Class Frm_ListaVentasComicionPorMarca
             DS.Tables(0).Rows.InsertAt(Row, 0)
 
             Cbo_MarcaArt.DataSource = DS.Tables(0)
-            Cbo_MarcaArt.DisplayMember = Trim(DS.Tables(0).Columns("Nombre").ColumnName.ToString())
-            Cbo_MarcaArt.ValueMember = Trim(DS.Tables(0).Columns("Codigo").ColumnName.ToString())
+            Cbo_MarcaArt.DisplayMember = Trim(DS.Tables(0).Columns("Nombre").ColumnName)
+            Cbo_MarcaArt.ValueMember = Trim(DS.Tables(0).Columns("Codigo").ColumnName)
             Cbo_MarcaArt.SelectedIndex = 0
         Catch ex As Exception
             ' The error is rethrown with a prefix, and the Load handler shows it in a MsgBox.
@@ -79,8 +79,8 @@ Public Class Frm_ListaVentasComicionPorMarca
         Row.Item("PorcComision") = 0
         DS.Tables(0).Rows.InsertAt(Row, 0)
         cmb_vendedor.DataSource = DS.Tables(0)
-        cmb_vendedor.DisplayMember = Trim(DS.Tables(0).Columns("NombreVendedor").ColumnName.ToString())
-        cmb_vendedor.ValueMember = Trim(DS.Tables(0).Columns("CodigoVendedor").ColumnName.ToString())
+        cmb_vendedor.DisplayMember = Trim(DS.Tables(0).Columns("NombreVendedor").ColumnName)
+        cmb_vendedor.ValueMember = Trim(DS.Tables(0).Columns("CodigoVendedor").ColumnName)
         cmb_vendedor.SelectedIndex = 0
     End Sub
 
@@ -102,8 +102,8 @@ Public Class Frm_ListaVentasComicionPorMarca
         DS.Rows.Add(New Object() {"Resumido", "R"})
 
         Cbo_TipoReporte.DataSource = DS
-        Cbo_TipoReporte.DisplayMember = Trim(DS.Columns("Display").ColumnName.ToString())
-        Cbo_TipoReporte.ValueMember = Trim(DS.Columns("Value").ColumnName.ToString())
+        Cbo_TipoReporte.DisplayMember = Trim(DS.Columns("Display").ColumnName)
+        Cbo_TipoReporte.ValueMember = Trim(DS.Columns("Value").ColumnName)
         Cbo_TipoReporte.SelectedIndex = 0
 
     End Sub

@@ -83,8 +83,8 @@ Public Class Frm_ListaVentasComicionRepartidores
 
         ' ValueMember is Codigo, so SelectedValue is the driver code that Consultar sends.
         Me.cmb_vendedor.DataSource = DatosRepartidores.Tables(0)
-        Me.cmb_vendedor.DisplayMember = Trim(DatosRepartidores.Tables(0).Columns("Nombre").ColumnName.ToString) '--> Descripción
-        Me.cmb_vendedor.ValueMember = Trim(DatosRepartidores.Tables(0).Columns("Codigo").ColumnName.ToString) '--> Código
+        Me.cmb_vendedor.DisplayMember = Trim(DatosRepartidores.Tables(0).Columns("Nombre").ColumnName) '--> Descripción
+        Me.cmb_vendedor.ValueMember = Trim(DatosRepartidores.Tables(0).Columns("Codigo").ColumnName) '--> Código
         Me.cmb_vendedor.SelectedIndex = 0
 
     End Sub

@@ -84,8 +84,8 @@ Public Class Frm_ListaVentasComicionVendedores
         seleccion_todos.Item("PorcComision") = 0
         Vendedores.Tables(0).Rows.InsertAt(seleccion_todos, 0)
         cmb_vendedor.DataSource = Vendedores.Tables(0)
-        cmb_vendedor.DisplayMember = Trim(Vendedores.Tables(0).Columns("NombreVendedor").ColumnName.ToString)
-        cmb_vendedor.ValueMember = Trim(Vendedores.Tables(0).Columns("CodigoVendedor").ColumnName.ToString)
+        cmb_vendedor.DisplayMember = Trim(Vendedores.Tables(0).Columns("NombreVendedor").ColumnName)
+        cmb_vendedor.ValueMember = Trim(Vendedores.Tables(0).Columns("CodigoVendedor").ColumnName)
         cmb_vendedor.SelectedIndex = 0
     End Sub
     ''' <summary>

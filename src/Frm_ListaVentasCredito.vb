@@ -95,8 +95,8 @@ Public Class Frm_ListaVentasCredito
         Next
 
         Cbo_Caja.DataSource = dtsDestino.Tables(0)
-        Cbo_Caja.DisplayMember = Trim(dtsDestino.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Cbo_Caja.ValueMember = Trim(dtsDestino.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Cbo_Caja.DisplayMember = Trim(dtsDestino.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(dtsDestino.Tables(0).Columns("CodCaja").ColumnName)
         Cbo_Caja.SelectedIndex = 0
 
     End Sub
@@ -111,8 +111,8 @@ Public Class Frm_ListaVentasCredito
         dtsVendedor.Tables(0).Rows.InsertAt(FilaNueva, 0)
 
         Cbo_Vendedores.DataSource = dtsVendedor.Tables(0)
-        Cbo_Vendedores.DisplayMember = Trim(dtsVendedor.Tables(0).Columns("NombreVendedor").ColumnName.ToString)
-        Cbo_Vendedores.ValueMember = Trim(dtsVendedor.Tables(0).Columns("CodigoVendedor").ColumnName.ToString)
+        Cbo_Vendedores.DisplayMember = Trim(dtsVendedor.Tables(0).Columns("NombreVendedor").ColumnName)
+        Cbo_Vendedores.ValueMember = Trim(dtsVendedor.Tables(0).Columns("CodigoVendedor").ColumnName)
         Cbo_Vendedores.SelectedIndex = 0
 
     End Sub

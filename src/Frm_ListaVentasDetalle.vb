@@ -83,8 +83,8 @@ Public Class Frm_ListaVentasDetalle
         ds.Tables(0).Rows.InsertAt(dr, 0)
 
         Cbo_Caja.DataSource = ds.Tables(0)
-        Cbo_Caja.DisplayMember = Trim(ds.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Cbo_Caja.ValueMember = Trim(ds.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Cbo_Caja.DisplayMember = Trim(ds.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(ds.Tables(0).Columns("CodCaja").ColumnName)
 
         Cbo_Caja.SelectedIndex = 0
 
@@ -106,8 +106,8 @@ Public Class Frm_ListaVentasDetalle
         dt.Tables(0).Rows.Add(New Object() {"Detallado", "1"})
 
         Cbo_FormatoReporte.DataSource = dt.Tables(0)
-        Cbo_FormatoReporte.DisplayMember = Trim(dt.Tables(0).Columns("Display").ColumnName.ToString)
-        Cbo_FormatoReporte.ValueMember = Trim(dt.Tables(0).Columns("Value").ColumnName.ToString)
+        Cbo_FormatoReporte.DisplayMember = Trim(dt.Tables(0).Columns("Display").ColumnName)
+        Cbo_FormatoReporte.ValueMember = Trim(dt.Tables(0).Columns("Value").ColumnName)
         Cbo_FormatoReporte.SelectedIndex = 0
     End Sub
 

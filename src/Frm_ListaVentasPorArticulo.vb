@@ -101,8 +101,8 @@ Public Class Frm_ListaVentasPorArticulo
             Cajas2.Tables(0).ImportRow(Row)
         Next
         Cbo_Caja.DataSource = Cajas2.Tables(0)
-        Cbo_Caja.DisplayMember = Trim(Cajas2.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Cbo_Caja.ValueMember = Trim(Cajas2.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Cbo_Caja.DisplayMember = Trim(Cajas2.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(Cajas2.Tables(0).Columns("CodCaja").ColumnName)
         ' With no register selected the text stays empty, so Btn_Aceptar refuses to run until one
         ' is chosen.
         Cbo_Caja.SelectedIndex = -1
@@ -118,8 +118,8 @@ Public Class Frm_ListaVentasPorArticulo
             Datos2.Tables(0).ImportRow(Row)
         Next
         Cbo_GrupoArt.DataSource = Datos2.Tables(0)
-        Cbo_GrupoArt.DisplayMember = Trim(Datos2.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        Cbo_GrupoArt.ValueMember = Trim(Datos2.Tables(0).Columns("id").ColumnName.ToString)
+        Cbo_GrupoArt.DisplayMember = Trim(Datos2.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_GrupoArt.ValueMember = Trim(Datos2.Tables(0).Columns("id").ColumnName)
         Cbo_GrupoArt.SelectedIndex = 0
     End Sub
 
@@ -133,8 +133,8 @@ Public Class Frm_ListaVentasPorArticulo
             Datos2.Tables(0).ImportRow(Row)
         Next
         Cbo_Categoria.DataSource = Datos2.Tables(0)
-        Cbo_Categoria.DisplayMember = Trim(Datos2.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
-        Cbo_Categoria.ValueMember = Trim(Datos2.Tables(0).Columns("IdCategoria").ColumnName.ToString)
+        Cbo_Categoria.DisplayMember = Trim(Datos2.Tables(0).Columns("NombreCategoria").ColumnName)
+        Cbo_Categoria.ValueMember = Trim(Datos2.Tables(0).Columns("IdCategoria").ColumnName)
         Cbo_Categoria.SelectedIndex = 0
     End Sub
 

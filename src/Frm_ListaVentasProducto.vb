@@ -96,8 +96,8 @@ Public Class Frm_ListaVentasProducto
             y.Tables(0).ImportRow(z)
         Next
         Cbo_Caja.DataSource = y.Tables(0)
-        Cbo_Caja.DisplayMember = Trim(y.Tables(0).Columns("NomCaja").ColumnName.ToString())
-        Cbo_Caja.ValueMember = Trim(y.Tables(0).Columns("CodCaja").ColumnName.ToString())
+        Cbo_Caja.DisplayMember = Trim(y.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(y.Tables(0).Columns("CodCaja").ColumnName)
         Cbo_Caja.SelectedIndex = 0
     End Sub
 
@@ -112,8 +112,8 @@ Public Class Frm_ListaVentasProducto
             y.Tables(0).ImportRow(z)
         Next
         Cbo_GrupoArt.DataSource = y.Tables(0)
-        Cbo_GrupoArt.DisplayMember = Trim(y.Tables(0).Columns("Descripcion").ColumnName.ToString())
-        Cbo_GrupoArt.ValueMember = Trim(y.Tables(0).Columns("id").ColumnName.ToString())
+        Cbo_GrupoArt.DisplayMember = Trim(y.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_GrupoArt.ValueMember = Trim(y.Tables(0).Columns("id").ColumnName)
         Cbo_GrupoArt.SelectedIndex = 0
 
     End Sub
@@ -129,8 +129,8 @@ Public Class Frm_ListaVentasProducto
             y.Tables(0).ImportRow(z)
         Next
         Cbo_Categoria.DataSource = y.Tables(0)
-        Cbo_Categoria.DisplayMember = Trim(y.Tables(0).Columns("NombreCategoria").ColumnName.ToString())
-        Cbo_Categoria.ValueMember = Trim(y.Tables(0).Columns("IdCategoria").ColumnName.ToString())
+        Cbo_Categoria.DisplayMember = Trim(y.Tables(0).Columns("NombreCategoria").ColumnName)
+        Cbo_Categoria.ValueMember = Trim(y.Tables(0).Columns("IdCategoria").ColumnName)
         Cbo_Categoria.SelectedIndex = 0
     End Sub
 

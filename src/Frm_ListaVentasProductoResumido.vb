@@ -107,8 +107,8 @@ Public Class Frm_ListaVentasProductoResumido
 
         ' Columns("NomCaja") returns Nothing for a missing column, so a renamed column fails here
         ' with a null reference.
-        Cbo_Caja.DisplayMember = Trim(dtt.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Cbo_Caja.ValueMember = Trim(dtt.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Cbo_Caja.DisplayMember = Trim(dtt.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(dtt.Tables(0).Columns("CodCaja").ColumnName)
 
         Cbo_Caja.SelectedIndex = 0
     End Sub
@@ -123,8 +123,8 @@ Public Class Frm_ListaVentasProductoResumido
         Next
         Cbo_GrupoArt.DataSource = dtt.Tables(0)
 
-        Cbo_GrupoArt.DisplayMember = Trim(dtt.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        Cbo_GrupoArt.ValueMember = Trim(dtt.Tables(0).Columns("id").ColumnName.ToString)
+        Cbo_GrupoArt.DisplayMember = Trim(dtt.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_GrupoArt.ValueMember = Trim(dtt.Tables(0).Columns("id").ColumnName)
 
         Cbo_GrupoArt.SelectedIndex = 0
     End Sub
@@ -139,8 +139,8 @@ Public Class Frm_ListaVentasProductoResumido
         Next
         Cbo_Categoria.DataSource = dtt.Tables(0)
 
-        Cbo_Categoria.DisplayMember = Trim(dtt.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
-        Cbo_Categoria.ValueMember = Trim(dtt.Tables(0).Columns("IdCategoria").ColumnName.ToString)
+        Cbo_Categoria.DisplayMember = Trim(dtt.Tables(0).Columns("NombreCategoria").ColumnName)
+        Cbo_Categoria.ValueMember = Trim(dtt.Tables(0).Columns("IdCategoria").ColumnName)
 
         Cbo_Categoria.SelectedIndex = 0
     End Sub

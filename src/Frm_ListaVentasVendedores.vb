@@ -112,8 +112,8 @@ Public Class Frm_ListaVentasVendedores
         Consulta.Tables(0).Rows.InsertAt(Fila, 0)
 
         cbo_vendedor.DataSource = Consulta.Tables(0)
-        cbo_vendedor.DisplayMember = Trim(Consulta.Tables(0).Columns.Item("NombreVendedor").ColumnName.ToString)
-        cbo_vendedor.ValueMember = Trim(Consulta.Tables(0).Columns.Item("CodigoVendedor").ColumnName.ToString)
+        cbo_vendedor.DisplayMember = Trim(Consulta.Tables(0).Columns.Item("NombreVendedor").ColumnName)
+        cbo_vendedor.ValueMember = Trim(Consulta.Tables(0).Columns.Item("CodigoVendedor").ColumnName)
         cbo_vendedor.SelectedIndex = 0
 
     End Sub

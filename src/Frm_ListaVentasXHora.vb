@@ -140,12 +140,12 @@ Public Class Frm_ListaVentasXHora
         res2.Tables(0).Rows.Add("11:00:00 p. m.", "23:00:00")
         res2.Tables(0).Rows.Add("11:59:59 p. m.", "23:59:59")
         Me.Cbo_HoraInicio.DataSource = res.Tables(0)
-        Me.Cbo_HoraInicio.DisplayMember = Trim(res.Tables(0).Columns("valor").ColumnName.ToString)
-        Me.Cbo_HoraInicio.ValueMember = Trim(res.Tables(0).Columns("indice").ColumnName.ToString)
+        Me.Cbo_HoraInicio.DisplayMember = Trim(res.Tables(0).Columns("valor").ColumnName)
+        Me.Cbo_HoraInicio.ValueMember = Trim(res.Tables(0).Columns("indice").ColumnName)
 
         Me.Cbo_HoraFin.DataSource = res2.Tables(0)
-        Me.Cbo_HoraFin.DisplayMember = Trim(res2.Tables(0).Columns("valor").ColumnName.ToString)
-        Me.Cbo_HoraFin.ValueMember = Trim(res2.Tables(0).Columns("indice").ColumnName.ToString)
+        Me.Cbo_HoraFin.DisplayMember = Trim(res2.Tables(0).Columns("valor").ColumnName)
+        Me.Cbo_HoraFin.ValueMember = Trim(res2.Tables(0).Columns("indice").ColumnName)
         ' Index 24 is the 23:59:59 row, which exists only in the end list. The start list has 24
         ' rows, so index 24 is out of range there.
         Me.Cbo_HoraFin.SelectedIndex = 24
