@@ -101,8 +101,8 @@ Public Class Frm_ListadoAbonosFactCredito
         Next
         Cbo_Caja.DataSource = dtsAux.Tables(0)
         ' GetCajaSelectAll must return NomCaja and CodCaja columns, or this line throws.
-        Cbo_Caja.DisplayMember = Trim(dtsAux.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Cbo_Caja.ValueMember = Trim(dtsAux.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Cbo_Caja.DisplayMember = Trim(dtsAux.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(dtsAux.Tables(0).Columns("CodCaja").ColumnName)
         Cbo_Caja.SelectedIndex = 0
     End Sub
 
@@ -119,8 +119,8 @@ Public Class Frm_ListadoAbonosFactCredito
         ds.Tables(0).Rows.InsertAt(dr, 0)
 
         Cbo_Vendedores.DataSource = ds.Tables(0)
-        Cbo_Vendedores.DisplayMember = Trim(ds.Tables(0).Columns("NombreVendedor").ColumnName.ToString)
-        Cbo_Vendedores.ValueMember = Trim(ds.Tables(0).Columns("CodigoVendedor").ColumnName.ToString)
+        Cbo_Vendedores.DisplayMember = Trim(ds.Tables(0).Columns("NombreVendedor").ColumnName)
+        Cbo_Vendedores.ValueMember = Trim(ds.Tables(0).Columns("CodigoVendedor").ColumnName)
         Cbo_Vendedores.SelectedIndex = 0
     End Sub
 

@@ -93,8 +93,8 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurno
         _Ds.Tables(0).Rows.Add({"Resumido", "0"})
         _Ds.Tables(0).Rows.Add({"Detallado", "1"})
         Cbo_FormatoReporte.DataSource = _Ds.Tables(0)
-        Cbo_FormatoReporte.DisplayMember = Trim(_Ds.Tables(0).Columns("Display").ColumnName.ToString)
-        Cbo_FormatoReporte.ValueMember = Trim(_Ds.Tables(0).Columns("Value").ColumnName.ToString)
+        Cbo_FormatoReporte.DisplayMember = Trim(_Ds.Tables(0).Columns("Display").ColumnName)
+        Cbo_FormatoReporte.ValueMember = Trim(_Ds.Tables(0).Columns("Value").ColumnName)
         Cbo_FormatoReporte.SelectedIndex = 0
     End Sub
     ''' <summary>
@@ -109,8 +109,8 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurno
         _Ds.Tables(0).Rows.Add({"Resumido", "0"})
         _Ds.Tables(0).Rows.Add({"Detallado", "1"})
         Cbo_FormatoVista.DataSource = _Ds.Tables(0)
-        Cbo_FormatoVista.DisplayMember = Trim(_Ds.Tables(0).Columns("Display").ColumnName.ToString)
-        Cbo_FormatoVista.ValueMember = Trim(_Ds.Tables(0).Columns("Value").ColumnName.ToString)
+        Cbo_FormatoVista.DisplayMember = Trim(_Ds.Tables(0).Columns("Display").ColumnName)
+        Cbo_FormatoVista.ValueMember = Trim(_Ds.Tables(0).Columns("Value").ColumnName)
         Cbo_FormatoVista.SelectedIndex = 0
     End Sub
     Private Sub LlenarComboCaja()
@@ -128,8 +128,8 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurno
 
         Next
         Cbo_Caja.DataSource = DsAux.Tables(0)
-        Cbo_Caja.DisplayMember = Trim(DsAux.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Cbo_Caja.ValueMember = Trim(DsAux.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Cbo_Caja.DisplayMember = Trim(DsAux.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(DsAux.Tables(0).Columns("CodCaja").ColumnName)
         Cbo_Caja.SelectedIndex = 0
     End Sub
     ''' <summary>

@@ -284,8 +284,8 @@ Public Class Frm_ListadoArticuloSinMovimiento
             data.Tables(0).Rows.InsertAt(row, 0)
 
             Cbo_GrupoArt.DataSource = data.Tables(0)
-            Cbo_GrupoArt.DisplayMember = Trim(data.Tables(0).Columns("Descripcion").ColumnName.ToString)
-            Cbo_GrupoArt.ValueMember = Trim(data.Tables(0).Columns("id").ColumnName.ToString)
+            Cbo_GrupoArt.DisplayMember = Trim(data.Tables(0).Columns("Descripcion").ColumnName)
+            Cbo_GrupoArt.ValueMember = Trim(data.Tables(0).Columns("id").ColumnName)
             Cbo_GrupoArt.SelectedIndex = 0
 
         Catch ex As Exception
@@ -310,8 +310,8 @@ Public Class Frm_ListadoArticuloSinMovimiento
         Next
 
         Cbo_Categoria.DataSource = newDataSet.Tables(0)
-        Cbo_Categoria.DisplayMember = Trim(newDataSet.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
-        Cbo_Categoria.ValueMember = Trim(newDataSet.Tables(0).Columns("IdCategoria").ColumnName.ToString)
+        Cbo_Categoria.DisplayMember = Trim(newDataSet.Tables(0).Columns("NombreCategoria").ColumnName)
+        Cbo_Categoria.ValueMember = Trim(newDataSet.Tables(0).Columns("IdCategoria").ColumnName)
         Cbo_Categoria.SelectedIndex = 0
 
     End Sub

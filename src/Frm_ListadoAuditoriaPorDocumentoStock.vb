@@ -280,8 +280,8 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
         Next
 
         Cbo_TipoDoc.DataSource = ds_docAll.Tables(0) 'Datos para rellenar
-        Cbo_TipoDoc.DisplayMember = Trim(ds_docAll.Tables(0).Columns("Nombre").ColumnName.ToString)
-        Cbo_TipoDoc.ValueMember = Trim(ds_docAll.Tables(0).Columns("id").ColumnName.ToString)
+        Cbo_TipoDoc.DisplayMember = Trim(ds_docAll.Tables(0).Columns("Nombre").ColumnName)
+        Cbo_TipoDoc.ValueMember = Trim(ds_docAll.Tables(0).Columns("id").ColumnName)
         Cbo_TipoDoc.SelectedIndex = 0
     End Sub
 

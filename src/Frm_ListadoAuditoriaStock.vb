@@ -390,8 +390,8 @@ Public Class Frm_ListadoAuditoriaStock
     Private Sub LlenarAlmacenes()
         Almacenes = Ws.GetAlmacenesAll()
         Cmb_Alm.DataSource = Almacenes.Tables(0)
-        Cmb_Alm.DisplayMember = Trim(Almacenes.Tables(0).Columns("NombreAlmacen").ColumnName.ToString())
-        Cmb_Alm.ValueMember = Trim(Almacenes.Tables(0).Columns("CodigoAlmacen").ColumnName.ToString())
+        Cmb_Alm.DisplayMember = Trim(Almacenes.Tables(0).Columns("NombreAlmacen").ColumnName)
+        Cmb_Alm.ValueMember = Trim(Almacenes.Tables(0).Columns("CodigoAlmacen").ColumnName)
     End Sub
 
     Private Sub cmb_alm_selectedindexchange(sender As Object, e As EventArgs) Handles Cmb_Alm.SelectedIndexChanged

@@ -73,8 +73,8 @@ Public Class Frm_ListadoCostoGanancias
             _fila1("id") = "TODOS"
             DatosGrupos.Tables(0).Rows.InsertAt(_fila1, 0)
             Me.Cbo_GrupoArt.DataSource = DatosGrupos.Tables(0)
-            Me.Cbo_GrupoArt.DisplayMember = Trim(DatosGrupos.Tables(0).Columns("Descripcion").ColumnName.ToString)
-            Me.Cbo_GrupoArt.ValueMember = Trim(DatosGrupos.Tables(0).Columns("id").ColumnName.ToString)
+            Me.Cbo_GrupoArt.DisplayMember = Trim(DatosGrupos.Tables(0).Columns("Descripcion").ColumnName)
+            Me.Cbo_GrupoArt.ValueMember = Trim(DatosGrupos.Tables(0).Columns("id").ColumnName)
             Me.Cbo_GrupoArt.SelectedIndex = 0
 
             Dim DatosCategorias As New DataSet
@@ -84,8 +84,8 @@ Public Class Frm_ListadoCostoGanancias
             _fila3("IdCategoria") = "TODAS"
             DatosCategorias.Tables(0).Rows.InsertAt(_fila3, 0)
             Me.Cbo_Categoria.DataSource = DatosCategorias.Tables(0)
-            Me.Cbo_Categoria.DisplayMember = Trim(DatosCategorias.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
-            Me.Cbo_Categoria.ValueMember = Trim(DatosCategorias.Tables(0).Columns("IdCategoria").ColumnName.ToString)
+            Me.Cbo_Categoria.DisplayMember = Trim(DatosCategorias.Tables(0).Columns("NombreCategoria").ColumnName)
+            Me.Cbo_Categoria.ValueMember = Trim(DatosCategorias.Tables(0).Columns("IdCategoria").ColumnName)
             Me.Cbo_Categoria.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -104,8 +104,8 @@ Public Class Frm_ListadoCotizaciones
         Ds.Tables(0).Rows.InsertAt(e, 0)
 
         Me.Cbo_Caja.DataSource = Ds.Tables(0)
-        Me.Cbo_Caja.DisplayMember = Trim(Ds.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Me.Cbo_Caja.ValueMember = Trim(Ds.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Me.Cbo_Caja.DisplayMember = Trim(Ds.Tables(0).Columns("NomCaja").ColumnName)
+        Me.Cbo_Caja.ValueMember = Trim(Ds.Tables(0).Columns("CodCaja").ColumnName)
         Me.Cbo_Caja.SelectedIndex = 0
 
     End Sub

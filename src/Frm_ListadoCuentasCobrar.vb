@@ -92,8 +92,8 @@ Public Class Frm_ListadoCuentasCobrar
             dr.Item("NomCaja") = "TODAS"
             ds1.Tables(0).Rows.InsertAt(dr, 0)
             cbo_caja.DataSource = ds1.Tables(0)
-            cbo_caja.DisplayMember = Trim(ds1.Tables(0).Columns("NomCaja").ColumnName.ToString)
-            cbo_caja.ValueMember = Trim(ds1.Tables(0).Columns("CodCaja").ColumnName.ToString)
+            cbo_caja.DisplayMember = Trim(ds1.Tables(0).Columns("NomCaja").ColumnName)
+            cbo_caja.ValueMember = Trim(ds1.Tables(0).Columns("CodCaja").ColumnName)
             cbo_caja.SelectedIndex = 0
 
             'Vendedores
@@ -104,8 +104,8 @@ Public Class Frm_ListadoCuentasCobrar
 
             ds2.Tables(0).Rows.InsertAt(dr2, 0)
             Cbo_Vendedor.DataSource = ds2.Tables(0)
-            Cbo_Vendedor.DisplayMember = Trim(ds2.Tables(0).Columns("NombreVendedor").ColumnName.ToString)
-            Cbo_Vendedor.ValueMember = Trim(ds2.Tables(0).Columns("CodigoVendedor").ColumnName.ToString)
+            Cbo_Vendedor.DisplayMember = Trim(ds2.Tables(0).Columns("NombreVendedor").ColumnName)
+            Cbo_Vendedor.ValueMember = Trim(ds2.Tables(0).Columns("CodigoVendedor").ColumnName)
             Cbo_Vendedor.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, msg_app_error)

@@ -120,8 +120,8 @@ Public Class Frm_ListadoDeEgresos
             data.Tables(0).Rows.Add(dts.Tables(0).Rows(i)(0), dts.Tables(0).Rows(i)(1))
         Next
         Cbo_NomTenedorV.DataSource = data.Tables(0)
-        Cbo_NomTenedorV.DisplayMember = Trim(data.Tables(0).Columns("valor").ColumnName.ToString)
-        Cbo_NomTenedorV.ValueMember = Trim(data.Tables(0).Columns("indice").ColumnName.ToString)
+        Cbo_NomTenedorV.DisplayMember = Trim(data.Tables(0).Columns("valor").ColumnName)
+        Cbo_NomTenedorV.ValueMember = Trim(data.Tables(0).Columns("indice").ColumnName)
     End Sub
 
     Private Sub llenarcomboUsuarios()

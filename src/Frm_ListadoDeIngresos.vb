@@ -111,8 +111,8 @@ Public Class Frm_ListadoDeIngresos
             dt_tenedores_de_valor.Tables(0).Rows.Add(datos2.Tables(0).Rows(i)(0), datos2.Tables(0).Rows(i)(1))
         Next
         Cbo_NomTenedorV.DataSource = dt_tenedores_de_valor.Tables(0)
-        Cbo_NomTenedorV.DisplayMember = Trim(dt_tenedores_de_valor.Tables(0).Columns("valor").ColumnName.ToString)
-        Cbo_NomTenedorV.ValueMember = Trim(dt_tenedores_de_valor.Tables(0).Columns("indice").ColumnName.ToString)
+        Cbo_NomTenedorV.DisplayMember = Trim(dt_tenedores_de_valor.Tables(0).Columns("valor").ColumnName)
+        Cbo_NomTenedorV.ValueMember = Trim(dt_tenedores_de_valor.Tables(0).Columns("indice").ColumnName)
     End Sub
     Private Sub llenarcomboUsuarios()
         Dim datos2 As New DataSet

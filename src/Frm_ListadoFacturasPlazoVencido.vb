@@ -103,8 +103,8 @@ Public Class Frm_ListadoFacturasPlazoVencido
             dr("NombreVendedor") = "TODOS"
             dst_Pro.Tables(0).Rows.InsertAt(dr, 0)
             Me.Cbo_Vendedor.DataSource = dst_Pro.Tables(0)
-            Me.Cbo_Vendedor.DisplayMember = Trim(dst_Pro.Tables(0).Columns("NombreVendedor").ColumnName.ToString)
-            Me.Cbo_Vendedor.ValueMember = Trim(dst_Pro.Tables(0).Columns("CodigoVendedor").ColumnName.ToString)
+            Me.Cbo_Vendedor.DisplayMember = Trim(dst_Pro.Tables(0).Columns("NombreVendedor").ColumnName)
+            Me.Cbo_Vendedor.ValueMember = Trim(dst_Pro.Tables(0).Columns("CodigoVendedor").ColumnName)
             ' This fires SelectedIndexChanged, but loaded is still False during Load, so no filter
             ' runs.
             Me.Cbo_Vendedor.SelectedIndex = 0

@@ -60,8 +60,8 @@ Public Class Frm_ListadoGiftCards
             dtEstatus.Rows.Add("0", "Bloqueada")
 
             Cbo_Estatus.DataSource = dtEstatus
-            Cbo_Estatus.DisplayMember = Trim(dtEstatus.Columns("Display").ColumnName.ToString)
-            Cbo_Estatus.ValueMember = Trim(dtEstatus.Columns("Value").ColumnName.ToString)
+            Cbo_Estatus.DisplayMember = Trim(dtEstatus.Columns("Display").ColumnName)
+            Cbo_Estatus.ValueMember = Trim(dtEstatus.Columns("Value").ColumnName)
             Cbo_Estatus.SelectedIndex = 0
 
             ' Llenar Cbo Asignada
@@ -75,8 +75,8 @@ Public Class Frm_ListadoGiftCards
             DtAsignada.Rows.Add("0", "Sin Asignar")
 
             Cbo_Asignada.DataSource = DtAsignada
-            Cbo_Asignada.DisplayMember = Trim(DtAsignada.Columns("Display").ColumnName.ToString)
-            Cbo_Asignada.ValueMember = Trim(DtAsignada.Columns("Value").ColumnName.ToString)
+            Cbo_Asignada.DisplayMember = Trim(DtAsignada.Columns("Display").ColumnName)
+            Cbo_Asignada.ValueMember = Trim(DtAsignada.Columns("Value").ColumnName)
             Cbo_Asignada.SelectedIndex = 0
 
         Catch ex As Exception

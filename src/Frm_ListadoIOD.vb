@@ -88,8 +88,8 @@ Public Class Frm_ListadoIOD
 
         Cbo_Caja.DataSource = datasetNew.Tables(0)
         ' Both lookups throw if the till table lacks NomCaja or CodCaja.
-        Cbo_Caja.DisplayMember = Trim(datasetNew.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Cbo_Caja.ValueMember = Trim(datasetNew.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Cbo_Caja.DisplayMember = Trim(datasetNew.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(datasetNew.Tables(0).Columns("CodCaja").ColumnName)
 
         Cbo_Caja.SelectedIndex = 0
     End Sub

@@ -103,8 +103,8 @@ Public Class Frm_ListadoMaestrodeArticulos
         dtsGrp.Tables(0).Rows.InsertAt(FilaNueva, 0)
 
         Cbo_GrpArticulo.DataSource = dtsGrp.Tables(0)
-        Cbo_GrpArticulo.DisplayMember = Trim(dtsGrp.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        Cbo_GrpArticulo.ValueMember = Trim(dtsGrp.Tables(0).Columns("id").ColumnName.ToString)
+        Cbo_GrpArticulo.DisplayMember = Trim(dtsGrp.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_GrpArticulo.ValueMember = Trim(dtsGrp.Tables(0).Columns("id").ColumnName)
 
         Try
             Cbo_GrpArticulo.SelectedIndex = 0
@@ -125,8 +125,8 @@ Public Class Frm_ListadoMaestrodeArticulos
         dtsGrp.Tables(0).Rows.InsertAt(FilaNueva, 0)
 
         Cbo_Departamento.DataSource = dtsGrp.Tables(0)
-        Cbo_Departamento.DisplayMember = Trim(dtsGrp.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        Cbo_Departamento.ValueMember = Trim(dtsGrp.Tables(0).Columns("CodDepartamento").ColumnName.ToString)
+        Cbo_Departamento.DisplayMember = Trim(dtsGrp.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_Departamento.ValueMember = Trim(dtsGrp.Tables(0).Columns("CodDepartamento").ColumnName)
 
         Try
             Cbo_Departamento.SelectedIndex = 0
@@ -148,8 +148,8 @@ Public Class Frm_ListadoMaestrodeArticulos
         dtsGrp.Tables(0).Rows.InsertAt(FilaNueva, 0)
 
         Cbo_Procedencia.DataSource = dtsGrp.Tables(0)
-        Cbo_Procedencia.DisplayMember = Trim(dtsGrp.Tables(0).Columns("Adicional03").ColumnName.ToString)
-        Cbo_Procedencia.ValueMember = Trim(dtsGrp.Tables(0).Columns("Adicional03").ColumnName.ToString)
+        Cbo_Procedencia.DisplayMember = Trim(dtsGrp.Tables(0).Columns("Adicional03").ColumnName)
+        Cbo_Procedencia.ValueMember = Trim(dtsGrp.Tables(0).Columns("Adicional03").ColumnName)
 
         Try
             Cbo_Procedencia.SelectedIndex = 0
@@ -171,8 +171,8 @@ Public Class Frm_ListadoMaestrodeArticulos
         dtsGrp.Tables(0).Rows.InsertAt(FilaNueva, 0)
 
         Cbo_Ubicacion.DataSource = dtsGrp.Tables(0)
-        Cbo_Ubicacion.DisplayMember = Trim(dtsGrp.Tables(0).Columns("Adicional05").ColumnName.ToString)
-        Cbo_Ubicacion.ValueMember = Trim(dtsGrp.Tables(0).Columns("Adicional05").ColumnName.ToString)
+        Cbo_Ubicacion.DisplayMember = Trim(dtsGrp.Tables(0).Columns("Adicional05").ColumnName)
+        Cbo_Ubicacion.ValueMember = Trim(dtsGrp.Tables(0).Columns("Adicional05").ColumnName)
 
         Try
             Cbo_Ubicacion.SelectedIndex = 0
@@ -193,8 +193,8 @@ Public Class Frm_ListadoMaestrodeArticulos
         dtsGrp.Tables(0).Rows.InsertAt(FilaNueva, 0)
 
         Cbo_Marca.DataSource = dtsGrp.Tables(0)
-        Cbo_Marca.DisplayMember = Trim(dtsGrp.Tables(0).Columns("Nombre").ColumnName.ToString)
-        Cbo_Marca.ValueMember = Trim(dtsGrp.Tables(0).Columns("Codigo").ColumnName.ToString)
+        Cbo_Marca.DisplayMember = Trim(dtsGrp.Tables(0).Columns("Nombre").ColumnName)
+        Cbo_Marca.ValueMember = Trim(dtsGrp.Tables(0).Columns("Codigo").ColumnName)
 
         Try
             Cbo_Marca.SelectedIndex = 0

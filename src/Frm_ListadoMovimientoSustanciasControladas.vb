@@ -85,8 +85,8 @@ Public Class Frm_ListadoMovimientoSustanciasControladas
         d.Tables(0).Rows.InsertAt(row, 0)
 
         Cbo_GrpArticulo.DataSource = d.Tables(0)
-        Cbo_GrpArticulo.DisplayMember = Trim(d.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        Cbo_GrpArticulo.ValueMember = Trim(d.Tables(0).Columns("id").ColumnName.ToString)
+        Cbo_GrpArticulo.DisplayMember = Trim(d.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_GrpArticulo.ValueMember = Trim(d.Tables(0).Columns("id").ColumnName)
         Try
             Cbo_GrpArticulo.SelectedIndex = 0
         Catch ex As Exception

@@ -94,8 +94,8 @@ Public Class Frm_ListadoOrdenDeEntrega
         dt.Rows.Add("1", "facturadas")
 
         Cbo_Estatus.DataSource = dt
-        Cbo_Estatus.DisplayMember = Trim(dt.Columns("Display").ColumnName.ToString)
-        Cbo_Estatus.ValueMember = Trim(dt.Columns("Value").ColumnName.ToString)
+        Cbo_Estatus.DisplayMember = Trim(dt.Columns("Display").ColumnName)
+        Cbo_Estatus.ValueMember = Trim(dt.Columns("Value").ColumnName)
         Cbo_Estatus.SelectedIndex = 0
     End Sub
     Private Sub LlenarComboCaja()
@@ -111,8 +111,8 @@ Public Class Frm_ListadoOrdenDeEntrega
         Ds.Tables(0).Rows.InsertAt(filaCaja, 0)
 
         Cbo_Caja.DataSource = Ds.Tables(0)
-        Cbo_Caja.DisplayMember = Trim(Ds.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        Cbo_Caja.ValueMember = Trim(Ds.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        Cbo_Caja.DisplayMember = Trim(Ds.Tables(0).Columns("NomCaja").ColumnName)
+        Cbo_Caja.ValueMember = Trim(Ds.Tables(0).Columns("CodCaja").ColumnName)
         Cbo_Caja.SelectedIndex = 0
     End Sub
     Private Sub Btn_Salir_Click(sender As Object, e As EventArgs) Handles Btn_Salir.Click

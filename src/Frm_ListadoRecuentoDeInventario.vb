@@ -77,8 +77,8 @@ Public Class Frm_ListadoRecuentoDeInventario
         ds.Tables(0).Rows.Add("Resumido", "1")
 
         Cbo_CondicionPago.DataSource = ds.Tables(0)
-        Cbo_CondicionPago.DisplayMember = Trim(ds.Tables(0).Columns("Display").ColumnName.ToString)
-        Cbo_CondicionPago.ValueMember = Trim(ds.Tables(0).Columns("Value").ColumnName.ToString)
+        Cbo_CondicionPago.DisplayMember = Trim(ds.Tables(0).Columns("Display").ColumnName)
+        Cbo_CondicionPago.ValueMember = Trim(ds.Tables(0).Columns("Value").ColumnName)
         Cbo_CondicionPago.SelectedIndex = 0
     End Sub
 
@@ -94,8 +94,8 @@ Public Class Frm_ListadoRecuentoDeInventario
 
 
         Cbo_Vendedores.DataSource = ds.Tables(0)
-        Cbo_Vendedores.DisplayMember = Trim(ds.Tables(0).Columns("Operador").ColumnName.ToString)
-        Cbo_Vendedores.ValueMember = Trim(ds.Tables(0).Columns("Codoperador").ColumnName.ToString)
+        Cbo_Vendedores.DisplayMember = Trim(ds.Tables(0).Columns("Operador").ColumnName)
+        Cbo_Vendedores.ValueMember = Trim(ds.Tables(0).Columns("Codoperador").ColumnName)
         Cbo_Vendedores.SelectedIndex = 0
     End Sub
 

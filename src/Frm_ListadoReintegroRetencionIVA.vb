@@ -84,8 +84,8 @@ Public Class Frm_ListadoReintegroRetencionIVA
             lrow("NomCaja") = "TODAS"
             Dataset.Tables(0).Rows.InsertAt(lrow, 0)
             Cbo_Caja.DataSource = Dataset.Tables(0)
-            Cbo_Caja.DisplayMember = Trim(Dataset.Tables(0).Columns("NomCaja").ColumnName.ToString)
-            Cbo_Caja.ValueMember = Trim(Dataset.Tables(0).Columns("CodCaja").ColumnName.ToString)
+            Cbo_Caja.DisplayMember = Trim(Dataset.Tables(0).Columns("NomCaja").ColumnName)
+            Cbo_Caja.ValueMember = Trim(Dataset.Tables(0).Columns("CodCaja").ColumnName)
             Cbo_Caja.SelectedIndex = 0
 
 
@@ -97,8 +97,8 @@ Public Class Frm_ListadoReintegroRetencionIVA
             StatusDB.Rows.Add("N", "Pendiente")
             StatusDB.Rows.Add("P", "Procesado")
             Cbo_Estatus.DataSource = StatusDB
-            Cbo_Estatus.DisplayMember = Trim(StatusDB.Columns("Display").ColumnName.ToString)
-            Cbo_Estatus.ValueMember = Trim(StatusDB.Columns("Value").ColumnName.ToString)
+            Cbo_Estatus.DisplayMember = Trim(StatusDB.Columns("Display").ColumnName)
+            Cbo_Estatus.ValueMember = Trim(StatusDB.Columns("Value").ColumnName)
             Cbo_Estatus.SelectedIndex = 0
 
 

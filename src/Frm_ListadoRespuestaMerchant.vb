@@ -57,8 +57,8 @@ Public Class Frm_ListadoRespuestaMerchant
             Dt.Tables(0).Rows.InsertAt(Opcion1, 0)
 
             Cbo_Respuesta.DataSource = Dt.Tables(0)
-            Cbo_Respuesta.DisplayMember = Trim(Dt.Tables(0).Columns("MensajeRespuesta").ColumnName.ToString)
-            Cbo_Respuesta.ValueMember = Trim(Dt.Tables(0).Columns("CodRespuesta").ColumnName.ToString)
+            Cbo_Respuesta.DisplayMember = Trim(Dt.Tables(0).Columns("MensajeRespuesta").ColumnName)
+            Cbo_Respuesta.ValueMember = Trim(Dt.Tables(0).Columns("CodRespuesta").ColumnName)
             Cbo_Respuesta.SelectedIndex = 0
         Catch ex As Exception
             ' Rethrown with context so Load reports it and stops before the first query.

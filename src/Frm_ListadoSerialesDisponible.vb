@@ -67,8 +67,8 @@ Public Class Frm_ListadoSerialesDisponible
         dt.Rows.Add(2, "TODOS")
 
         Cbo_StatusSerial.DataSource = dt
-        Cbo_StatusSerial.DisplayMember = Trim(dt.Columns.Item("Display").ColumnName.ToString)
-        Cbo_StatusSerial.ValueMember = Trim(dt.Columns.Item("Value").ColumnName.ToString)
+        Cbo_StatusSerial.DisplayMember = Trim(dt.Columns.Item("Display").ColumnName)
+        Cbo_StatusSerial.ValueMember = Trim(dt.Columns.Item("Value").ColumnName)
         Cbo_StatusSerial.SelectedIndex = 0
     End Sub
 
@@ -76,8 +76,8 @@ Public Class Frm_ListadoSerialesDisponible
         Dim datos1 As New DataSet
         datos1 = ws.GetAlmacenesAll
         Cbo_Almacen.DataSource = datos1.Tables(0)
-        Cbo_Almacen.DisplayMember = Trim(datos1.Tables(0).Columns.Item("NombreAlmacen").ColumnName.ToString)
-        Cbo_Almacen.ValueMember = Trim(datos1.Tables(0).Columns.Item("CodigoAlmacen").ColumnName.ToString)
+        Cbo_Almacen.DisplayMember = Trim(datos1.Tables(0).Columns.Item("NombreAlmacen").ColumnName)
+        Cbo_Almacen.ValueMember = Trim(datos1.Tables(0).Columns.Item("CodigoAlmacen").ColumnName)
         ' No warehouse is preselected, so Btn_Aceptar requires the user to choose one.
         Cbo_Almacen.SelectedIndex = -1
     End Sub
@@ -99,8 +99,8 @@ Public Class Frm_ListadoSerialesDisponible
             row1("Nombre") = "TODOS"
             dataset.Tables(0).Rows.InsertAt(row1, 0)
             Cbo_Marca.DataSource = dataset.Tables(0)
-            Cbo_Marca.DisplayMember = Trim(dataset.Tables(0).Columns.Item("Nombre").ColumnName.ToString)
-            Cbo_Marca.ValueMember = Trim(dataset.Tables(0).Columns.Item("Codigo").ColumnName.ToString)
+            Cbo_Marca.DisplayMember = Trim(dataset.Tables(0).Columns.Item("Nombre").ColumnName)
+            Cbo_Marca.ValueMember = Trim(dataset.Tables(0).Columns.Item("Codigo").ColumnName)
             Cbo_Marca.SelectedIndex = 0
         Catch ex As Exception
             ' If the fill fails, the combo stays unbound and its SelectedIndex stays -1.
@@ -117,8 +117,8 @@ Public Class Frm_ListadoSerialesDisponible
             row1("Descripcion") = "TODOS"
             dataset.Tables(0).Rows.InsertAt(row1, 0)
             Cbo_Departamento.DataSource = dataset.Tables(0)
-            Cbo_Departamento.DisplayMember = Trim(dataset.Tables(0).Columns.Item("Descripcion").ColumnName.ToString)
-            Cbo_Departamento.ValueMember = Trim(dataset.Tables(0).Columns.Item("CodDepartamento").ColumnName.ToString)
+            Cbo_Departamento.DisplayMember = Trim(dataset.Tables(0).Columns.Item("Descripcion").ColumnName)
+            Cbo_Departamento.ValueMember = Trim(dataset.Tables(0).Columns.Item("CodDepartamento").ColumnName)
             Cbo_Departamento.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -134,8 +134,8 @@ Public Class Frm_ListadoSerialesDisponible
             row1("Descripcion") = "TODOS"
             dataset.Tables(0).Rows.InsertAt(row1, 0)
             Cbo_GrpArtc.DataSource = dataset.Tables(0)
-            Cbo_GrpArtc.DisplayMember = Trim(dataset.Tables(0).Columns.Item("Descripcion").ColumnName.ToString)
-            Cbo_GrpArtc.ValueMember = Trim(dataset.Tables(0).Columns.Item("id").ColumnName.ToString)
+            Cbo_GrpArtc.DisplayMember = Trim(dataset.Tables(0).Columns.Item("Descripcion").ColumnName)
+            Cbo_GrpArtc.ValueMember = Trim(dataset.Tables(0).Columns.Item("id").ColumnName)
             Cbo_GrpArtc.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -151,8 +151,8 @@ Public Class Frm_ListadoSerialesDisponible
             row1("Descripcion") = "TODOS"
             dataset.Tables(0).Rows.InsertAt(row1, 0)
             Cbo_SubGrupo.DataSource = dataset.Tables(0)
-            Cbo_SubGrupo.DisplayMember = Trim(dataset.Tables(0).Columns.Item("Descripcion").ColumnName.ToString)
-            Cbo_SubGrupo.ValueMember = Trim(dataset.Tables(0).Columns.Item("Codigo").ColumnName.ToString)
+            Cbo_SubGrupo.DisplayMember = Trim(dataset.Tables(0).Columns.Item("Descripcion").ColumnName)
+            Cbo_SubGrupo.ValueMember = Trim(dataset.Tables(0).Columns.Item("Codigo").ColumnName)
             Cbo_SubGrupo.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -168,8 +168,8 @@ Public Class Frm_ListadoSerialesDisponible
             row1("NombreCategoria") = "TODAS"
             dataset.Tables(0).Rows.InsertAt(row1, 0)
             Cbo_Categoria.DataSource = dataset.Tables(0)
-            Cbo_Categoria.DisplayMember = Trim(dataset.Tables(0).Columns.Item("NombreCategoria").ColumnName.ToString)
-            Cbo_Categoria.ValueMember = Trim(dataset.Tables(0).Columns.Item("IdCategoria").ColumnName.ToString)
+            Cbo_Categoria.DisplayMember = Trim(dataset.Tables(0).Columns.Item("NombreCategoria").ColumnName)
+            Cbo_Categoria.ValueMember = Trim(dataset.Tables(0).Columns.Item("IdCategoria").ColumnName)
             Cbo_Categoria.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)

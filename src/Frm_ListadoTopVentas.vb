@@ -341,8 +341,8 @@ Public Class Frm_ListadoTopVentas
             datos_agrupados.Tables(0).ImportRow(item)
         Next item
         Cbo_GrupoArt.DataSource = datos_agrupados.Tables(0)
-        Cbo_GrupoArt.DisplayMember = Trim(datos_agrupados.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        Cbo_GrupoArt.ValueMember = Trim(datos_agrupados.Tables(0).Columns("id").ColumnName.ToString)
+        Cbo_GrupoArt.DisplayMember = Trim(datos_agrupados.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_GrupoArt.ValueMember = Trim(datos_agrupados.Tables(0).Columns("id").ColumnName)
         Cbo_GrupoArt.SelectedIndex = 0
 
 
@@ -357,8 +357,8 @@ Public Class Frm_ListadoTopVentas
             datos_agrupado_cat.Tables(0).ImportRow(itemCat)
         Next itemCat
         Cbo_Categoria.DataSource = datos_agrupado_cat.Tables(0)
-        Cbo_Categoria.DisplayMember = Trim(datos_agrupado_cat.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
-        Cbo_Categoria.ValueMember = Trim(datos_agrupado_cat.Tables(0).Columns("IdCategoria").ColumnName.ToString)
+        Cbo_Categoria.DisplayMember = Trim(datos_agrupado_cat.Tables(0).Columns("NombreCategoria").ColumnName)
+        Cbo_Categoria.ValueMember = Trim(datos_agrupado_cat.Tables(0).Columns("IdCategoria").ColumnName)
         Cbo_Categoria.SelectedIndex = 0
     End Sub
 

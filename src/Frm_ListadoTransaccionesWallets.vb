@@ -108,8 +108,8 @@ Public Class Frm_ListadoTransaccionesWallets
         ' Value and Display are equal, so the Value string, e.g. "TODAS", is what gets sent as
         ' TipoTransaccion.
         Cbo_TipoTransaccion.DataSource = Tabla_Tipos
-        Cbo_TipoTransaccion.DisplayMember = Trim(Tabla_Tipos.Columns("Display").ColumnName.ToString)
-        Cbo_TipoTransaccion.ValueMember = Trim(Tabla_Tipos.Columns("Value").ColumnName.ToString)
+        Cbo_TipoTransaccion.DisplayMember = Trim(Tabla_Tipos.Columns("Display").ColumnName)
+        Cbo_TipoTransaccion.ValueMember = Trim(Tabla_Tipos.Columns("Value").ColumnName)
         Cbo_TipoTransaccion.SelectedIndex = 0
 
     End Sub
@@ -128,8 +128,8 @@ Public Class Frm_ListadoTransaccionesWallets
         Tabla_Tipos.Tables(0).Rows.Add("Detallado", "1")
 
         Cbo_FormatoReporte.DataSource = Tabla_Tipos.Tables(0)
-        Cbo_FormatoReporte.DisplayMember = Trim(Tabla_Tipos.Tables(0).Columns("Display").ColumnName.ToString)
-        Cbo_FormatoReporte.ValueMember = Trim(Tabla_Tipos.Tables(0).Columns("Value").ColumnName.ToString)
+        Cbo_FormatoReporte.DisplayMember = Trim(Tabla_Tipos.Tables(0).Columns("Display").ColumnName)
+        Cbo_FormatoReporte.ValueMember = Trim(Tabla_Tipos.Tables(0).Columns("Value").ColumnName)
         Cbo_FormatoReporte.SelectedIndex = 0
 
     End Sub

@@ -111,8 +111,8 @@ Public Class Frm_ListadoVentasComisionPorCobro
         ds.Tables(0).Rows.InsertAt(row, 0)
 
         Cbo_Vendedores.DataSource = ds.Tables(0)
-        Cbo_Vendedores.DisplayMember = Trim(ds.Tables(0).Columns.Item("NombreVendedor").ColumnName.ToString())
-        Cbo_Vendedores.ValueMember = Trim(ds.Tables(0).Columns.Item("CodigoVendedor").ColumnName.ToString())
+        Cbo_Vendedores.DisplayMember = Trim(ds.Tables(0).Columns.Item("NombreVendedor").ColumnName)
+        Cbo_Vendedores.ValueMember = Trim(ds.Tables(0).Columns.Item("CodigoVendedor").ColumnName)
         Cbo_Vendedores.SelectedIndex = 0
     End Sub
 

@@ -48,8 +48,8 @@ Public Class Frm_ListadoWallets
             DatosComboBox.Tables(0).Rows.InsertAt(Row, 0)
 
             Cbo_GrpWallets.DataSource = DatosComboBox.Tables(0)
-            Cbo_GrpWallets.DisplayMember = Trim((DatosComboBox.Tables(0).Columns("Nombre").ColumnName).ToString)
-            Cbo_GrpWallets.ValueMember = Trim((DatosComboBox.Tables(0).Columns("GrpWallet").ColumnName).ToString)
+            Cbo_GrpWallets.DisplayMember = Trim((DatosComboBox.Tables(0).Columns("Nombre").ColumnName))
+            Cbo_GrpWallets.ValueMember = Trim((DatosComboBox.Tables(0).Columns("GrpWallet").ColumnName))
             Cbo_GrpWallets.SelectedIndex = 0
 
             Dim Tabla_Moneda As New DataTable
@@ -60,8 +60,8 @@ Public Class Frm_ListadoWallets
             Tabla_Moneda.Rows.Add("USD", "USD")
             Tabla_Moneda.Rows.Add("Bs", "Bs")
             Cbo_Moneda.DataSource = Tabla_Moneda
-            Cbo_Moneda.DisplayMember = Trim((Tabla_Moneda.Columns("Display").ColumnName).ToString)
-            Cbo_Moneda.ValueMember = Trim((Tabla_Moneda.Columns("Value").ColumnName).ToString)
+            Cbo_Moneda.DisplayMember = Trim((Tabla_Moneda.Columns("Display").ColumnName))
+            Cbo_Moneda.ValueMember = Trim((Tabla_Moneda.Columns("Value").ColumnName))
             Cbo_Moneda.SelectedIndex = 0
 
             Dim Tabla_Estatus As New DataTable
@@ -73,8 +73,8 @@ Public Class Frm_ListadoWallets
             Tabla_Estatus.Rows.Add("Activas", "0")
             Tabla_Estatus.Rows.Add("Inactivas", "1")
             Cbo_Estatus.DataSource = Tabla_Estatus
-            Cbo_Estatus.DisplayMember = Trim((Tabla_Estatus.Columns("Display").ColumnName).ToString)
-            Cbo_Estatus.ValueMember = Trim((Tabla_Estatus.Columns("Value").ColumnName).ToString)
+            Cbo_Estatus.DisplayMember = Trim((Tabla_Estatus.Columns("Display").ColumnName))
+            Cbo_Estatus.ValueMember = Trim((Tabla_Estatus.Columns("Value").ColumnName))
             Cbo_Estatus.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -393,8 +393,8 @@ Public Class Frm_Listado_FacturasDespachadas
             DatosCaja.Tables(0).Rows.InsertAt(RowTodos, 0)
 
             cbo_caja.DataSource = DatosCaja.Tables(0)
-            cbo_caja.DisplayMember = Trim(DatosCaja.Tables(0).Columns("NomCaja").ColumnName.ToString)
-            cbo_caja.ValueMember = Trim(DatosCaja.Tables(0).Columns("CodCaja").ColumnName.ToString)
+            cbo_caja.DisplayMember = Trim(DatosCaja.Tables(0).Columns("NomCaja").ColumnName)
+            cbo_caja.ValueMember = Trim(DatosCaja.Tables(0).Columns("CodCaja").ColumnName)
             cbo_caja.SelectedIndex = 0
 
         Catch ex As Exception

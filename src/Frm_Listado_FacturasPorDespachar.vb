@@ -119,8 +119,8 @@ Public Class Frm_Listado_FacturasPorDespachar
             ds.Tables(0).Rows.InsertAt(fila, 0)
 
             cbo_caja.DataSource = ds.Tables(0)
-            cbo_caja.DisplayMember = Trim(ds.Tables(0).Columns("NomCaja").ColumnName.ToString)
-            cbo_caja.ValueMember = Trim(ds.Tables(0).Columns("CodCaja").ColumnName.ToString)
+            cbo_caja.DisplayMember = Trim(ds.Tables(0).Columns("NomCaja").ColumnName)
+            cbo_caja.ValueMember = Trim(ds.Tables(0).Columns("CodCaja").ColumnName)
             cbo_caja.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
