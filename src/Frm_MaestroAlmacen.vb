@@ -79,8 +79,8 @@ Public Class Frm_MaestroAlmacen
         ' Issues offer only the single "0" entry, so every save sends "0" for the issue method.
         dts.Rows.Add("0", "Selección")
         Me.Cbo_MetodoAsigSalida.DataSource = dts
-        Me.Cbo_MetodoAsigSalida.DisplayMember = Trim(dts.Columns("Display").ColumnName.ToString)
-        Me.Cbo_MetodoAsigSalida.ValueMember = Trim(dts.Columns("Value").ColumnName.ToString)
+        Me.Cbo_MetodoAsigSalida.DisplayMember = Trim(dts.Columns("Display").ColumnName)
+        Me.Cbo_MetodoAsigSalida.ValueMember = Trim(dts.Columns("Value").ColumnName)
         Me.Cbo_MetodoAsigSalida.SelectedIndex = 0
 
         Dim dtd = New DataTable() With {.TableName = "MtdAsigDev"}
@@ -90,8 +90,8 @@ Public Class Frm_MaestroAlmacen
         dtd.Rows.Add("1", "Ubicación del Documneto Base")
         dtd.Rows.Add("2", "Ultima Ubicación de Entrada")
         Me.Cbo_MetodoAsigDevolucion.DataSource = dtd
-        Me.Cbo_MetodoAsigDevolucion.DisplayMember = Trim(dtd.Columns("Display").ColumnName.ToString)
-        Me.Cbo_MetodoAsigDevolucion.ValueMember = Trim(dtd.Columns("Value").ColumnName.ToString)
+        Me.Cbo_MetodoAsigDevolucion.DisplayMember = Trim(dtd.Columns("Display").ColumnName)
+        Me.Cbo_MetodoAsigDevolucion.ValueMember = Trim(dtd.Columns("Value").ColumnName)
         Me.Cbo_MetodoAsigDevolucion.SelectedIndex = 0
 
         Dim dte = New DataTable() With {.TableName = "MtdAsigEnt"}
@@ -101,8 +101,8 @@ Public Class Frm_MaestroAlmacen
         dte.Rows.Add("1", "Ultima Ubicación de Entrada")
         dte.Rows.Add("2", "Selección Manual")
         Me.Cbo_MetodoAsigEntrada.DataSource = dte
-        Me.Cbo_MetodoAsigEntrada.DisplayMember = Trim(dte.Columns("Display").ColumnName.ToString)
-        Me.Cbo_MetodoAsigEntrada.ValueMember = Trim(dte.Columns("Value").ColumnName.ToString)
+        Me.Cbo_MetodoAsigEntrada.DisplayMember = Trim(dte.Columns("Display").ColumnName)
+        Me.Cbo_MetodoAsigEntrada.ValueMember = Trim(dte.Columns("Value").ColumnName)
         Me.Cbo_MetodoAsigEntrada.SelectedIndex = 0
 
     End Sub

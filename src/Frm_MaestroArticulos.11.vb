@@ -172,8 +172,8 @@ Partial Public Class Frm_MaestroArticulos
                                     ds.Tables(0).Rows.InsertAt(dr, 0)
 
                                     cboReferencia.DataSource = ds.Tables(0)
-                                    cboReferencia.DisplayMember = Trim(ds.Tables(0).Columns("Nombre").ColumnName.ToString)
-                                    cboReferencia.ValueMember = Trim(ds.Tables(0).Columns("Codigo").ColumnName.ToString)
+                                    cboReferencia.DisplayMember = Trim(ds.Tables(0).Columns("Nombre").ColumnName)
+                                    cboReferencia.ValueMember = Trim(ds.Tables(0).Columns("Codigo").ColumnName)
                                     cboReferencia.SelectedIndex = 0
                                 Catch ex As Exception
                                     'No se hace nada en este caso, simplemente que el control quede en blanco

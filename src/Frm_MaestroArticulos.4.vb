@@ -27,8 +27,8 @@ Partial Public Class Frm_MaestroArticulos
             End If
 
             Cbo_Impuesto.DataSource = ds_Impuesto.Tables(0)
-            Cbo_Impuesto.DisplayMember = Trim(ds_Impuesto.Tables(0).Columns("CodigoImpuesto").ColumnName.ToString)
-            Cbo_Impuesto.ValueMember = Trim(ds_Impuesto.Tables(0).Columns("CodigoImpuesto").ColumnName.ToString)
+            Cbo_Impuesto.DisplayMember = Trim(ds_Impuesto.Tables(0).Columns("CodigoImpuesto").ColumnName)
+            Cbo_Impuesto.ValueMember = Trim(ds_Impuesto.Tables(0).Columns("CodigoImpuesto").ColumnName)
             ' Clears the first-row selection that binding makes, so no tax code is chosen until
             ' the user picks one.
             Cbo_Impuesto.SelectedIndex = -1
@@ -46,8 +46,8 @@ Partial Public Class Frm_MaestroArticulos
             ds_GrupoUMedida = Ws.GetGruposUnidadesMedida
 
             Cbo_GrupoUM.DataSource = ds_GrupoUMedida.Tables(0)
-            Cbo_GrupoUM.DisplayMember = Trim(ds_GrupoUMedida.Tables(0).Columns("NombreGrpUndMedida").ColumnName.ToString)
-            Cbo_GrupoUM.ValueMember = Trim(ds_GrupoUMedida.Tables(0).Columns("Id_GrpUndMd").ColumnName.ToString)
+            Cbo_GrupoUM.DisplayMember = Trim(ds_GrupoUMedida.Tables(0).Columns("NombreGrpUndMedida").ColumnName)
+            Cbo_GrupoUM.ValueMember = Trim(ds_GrupoUMedida.Tables(0).Columns("Id_GrpUndMd").ColumnName)
             Cbo_GrupoUM.SelectedIndex = -1
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -61,8 +61,8 @@ Partial Public Class Frm_MaestroArticulos
             Dim dsListaPrecio As DataSet = Ws.GetListasDePrecioSAPB1
 
             Cbo_ListaPrecios.DataSource = dsListaPrecio.Tables(0)
-            Cbo_ListaPrecios.DisplayMember = Trim(dsListaPrecio.Tables(0).Columns("NombreListaPrecio").ColumnName.ToString)
-            Cbo_ListaPrecios.ValueMember = Trim(dsListaPrecio.Tables(0).Columns("CodigoListaPrecio").ColumnName.ToString)
+            Cbo_ListaPrecios.DisplayMember = Trim(dsListaPrecio.Tables(0).Columns("NombreListaPrecio").ColumnName)
+            Cbo_ListaPrecios.ValueMember = Trim(dsListaPrecio.Tables(0).Columns("CodigoListaPrecio").ColumnName)
 
             ' Set after ValueMember, because the default code is matched against the
             ' CodigoListaPrecio column.

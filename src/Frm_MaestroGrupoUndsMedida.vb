@@ -64,8 +64,8 @@ Public Class Frm_MaestroGrupoUndsMedida
         ' name as display.
         ListaPreciosCombo.DataPropertyName = "CodListaPrecio"
         ListaPreciosCombo.DataSource = ListaPrecio.Tables(0)
-        ListaPreciosCombo.DisplayMember = Trim(ListaPrecio.Tables(0).Columns("NombreListaPrecio").ColumnName.ToString)
-        ListaPreciosCombo.ValueMember = Trim(ListaPrecio.Tables(0).Columns("CodigoListaPrecio").ColumnName.ToString)
+        ListaPreciosCombo.DisplayMember = Trim(ListaPrecio.Tables(0).Columns("NombreListaPrecio").ColumnName)
+        ListaPreciosCombo.ValueMember = Trim(ListaPrecio.Tables(0).Columns("CodigoListaPrecio").ColumnName)
         Grd_GrpUM.Columns.Add(ListaPreciosCombo)
 
         '------------------

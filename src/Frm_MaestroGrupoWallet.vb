@@ -68,8 +68,8 @@ Public Class Frm_MaestroGrupoWallet
 
         '        Asigno los datos
         Me.Cbo_Moneda.DataSource = Control_Datos
-        Me.Cbo_Moneda.DisplayMember = Trim(Control_Datos.Columns.Item("Display").ColumnName.ToString())
-        Me.Cbo_Moneda.ValueMember = Trim(Control_Datos.Columns.Item("Value").ColumnName.ToString())
+        Me.Cbo_Moneda.DisplayMember = Trim(Control_Datos.Columns.Item("Display").ColumnName)
+        Me.Cbo_Moneda.ValueMember = Trim(Control_Datos.Columns.Item("Value").ColumnName)
         ' No currency is preselected, so Guardar's check forces the user to pick one.
         Me.Cbo_Moneda.SelectedIndex = -1
     End Sub

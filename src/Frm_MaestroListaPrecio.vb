@@ -213,8 +213,8 @@ Public Class Frm_MaestroListaPrecio
             Dim Ds_CodigoMoneda As New DataSet
             Ds_CodigoMoneda = Ws.GetMonedasTiendaAll
             cmb_Moneda.DataSource = Ds_CodigoMoneda.Tables(0)
-            cmb_Moneda.DisplayMember = Trim(Ds_CodigoMoneda.Tables(0).Columns("DescripcionMoneda").ColumnName.ToString)
-            cmb_Moneda.ValueMember = Trim(Ds_CodigoMoneda.Tables(0).Columns("CodigoMoneda").ColumnName.ToString)
+            cmb_Moneda.DisplayMember = Trim(Ds_CodigoMoneda.Tables(0).Columns("DescripcionMoneda").ColumnName)
+            cmb_Moneda.ValueMember = Trim(Ds_CodigoMoneda.Tables(0).Columns("CodigoMoneda").ColumnName)
             ' Binding a DataSource selects the first row, so the selection is cleared afterwards
             ' to leave no currency preselected.
             cmb_Moneda.SelectedIndex = -1

@@ -26,8 +26,8 @@ Public Class Frm_MaestroMotivosAjustesInv
         Dt_Trans.Rows.Add("E", "Entrada de Inventario")
         Dt_Trans.Rows.Add("S", "Salida de Inventario")
         Cbo_Tipo.DataSource = Dt_Trans
-        Cbo_Tipo.DisplayMember = Trim(Dt_Trans.Columns.Item("Display").ColumnName.ToString)
-        Cbo_Tipo.ValueMember = Trim(Dt_Trans.Columns.Item("TipoDoc").ColumnName.ToString)
+        Cbo_Tipo.DisplayMember = Trim(Dt_Trans.Columns.Item("Display").ColumnName)
+        Cbo_Tipo.ValueMember = Trim(Dt_Trans.Columns.Item("TipoDoc").ColumnName)
 
         ' Clear the selection after binding so no type is picked by default. ValidarGuardar
         ' rejects index -1, so the user must choose.
