@@ -146,7 +146,7 @@ Partial Public Class Frm_FacturaDeProveedor
             ' "0" uses the warehouse default. "1" uses the last entry location, falling back to
             ' the default. "2" adds no location row. Any other value leaves the code empty and
             ' shows the message below.
-            Select Case Almacen.MetodoAsigEntrada.ToString.ToUpper
+            Select Case Almacen.MetodoAsigEntrada.ToUpper
                 Case "0"
                     CodUbicacion = Almacen.UbicacionDefault
                 Case "1"  'Última Ubicación de la Última Entrada

@@ -27,7 +27,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 End If
                 ' A count is always whole, so a fractional quantity such as 2.5 never turns green.
                 Dim cantidadSeriales = DatosFactProveedor.Tables(tablaDetalle).AsEnumerable.
-                                    Count(Function(r) CInt(r.Field(Of Integer)("NroLineaDoc")) = numeroLinea AndAlso
+                                    Count(Function(r) r.Field(Of Integer)("NroLineaDoc") = numeroLinea AndAlso
                                                       r.Field(Of String)("CodArticulo") = filaLinea("CodArticulo"))
                 ' Comparar la cantidad si son la misma entonces verdes hay todos los seriales, caso contrario poner narajas
                 Dim color As Color = If(cantidadArticulos = cantidadSeriales, Color.LightGreen, Color.Orange)
@@ -53,7 +53,7 @@ Partial Public Class Frm_FacturaDeProveedor
             ' Sumar las cantidades asignadas en tablaDetalle para esta línea y artículo
             Dim cantidadAsignada = DatosFactProveedor.Tables(tablaDetalle).AsEnumerable.
                                Where(Function(r)
-                                         Dim nroLineaDoc = CInt(r.Field(Of Integer)("NroLineaDoc"))
+                                         Dim nroLineaDoc = r.Field(Of Integer)("NroLineaDoc")
                                          Dim codArticulo = r.Field(Of String)("CodArticulo")
                                          ' Validar si es de la misma línea y del mismo artículo de la línea
                                          Return nroLineaDoc = numeroLinea AndAlso codArticulo = filaLinea("CodArticulo")

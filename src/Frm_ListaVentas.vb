@@ -605,7 +605,7 @@ Public Class Frm_ListaVentas
             NumDecimales = ConfigPOS.Interfaces.NumDecimalesCantidad
         End If
 
-        Me.Txt_Articulos.Text = FormatNumber(CType(Facturassuma, Decimal), NumDecimales)
+        Me.Txt_Articulos.Text = FormatNumber(Facturassuma, NumDecimales)
         Me.Txt_Articulos.TextAlign = HorizontalAlignment.Right
     End Sub
 

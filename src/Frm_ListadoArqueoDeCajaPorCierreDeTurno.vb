@@ -193,7 +193,7 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurno
     ''' </summary>
     Private Sub Consultar(FechaDesde As Date, FechaHasta As Date, CodCajero As String, CodCaja As String, Moneda As String, NumTurno As String, PorFechaCierre As Boolean)
         Try
-            DatosCabecera = Ws.GetListadoCierreDeTurnoFormaPago(FechaDesde, FechaHasta, CodCajero, CodCaja, Moneda, NumTurno.ToString, PorFechaCierre)
+            DatosCabecera = Ws.GetListadoCierreDeTurnoFormaPago(FechaDesde, FechaHasta, CodCajero, CodCaja, Moneda, NumTurno, PorFechaCierre)
 
             ' Binding raises SelectionChanged, which reads DatosCabecera.Tables(1). DatosCabecera
             ' must therefore be replaced before this line.
