@@ -99,8 +99,7 @@ Public Class Frm_ImprimeEtiquetas
         Using ms As New MemoryStream()
             image.Save(ms, format)
             Dim imageBytes As Byte() = ms.ToArray()
-            Dim base64Str As String = Convert.ToBase64String(imageBytes)
-            Return base64Str
+            Return Convert.ToBase64String(imageBytes)
         End Using
     End Function
 

@@ -129,8 +129,7 @@ Public Class Frm_ImprimeEtiquetasPeso
             Dim imageBytes As Byte() = ms.ToArray()
 
             ' Convert byte[] to Base64 String
-            Dim base64p As String = Convert.ToBase64String(imageBytes)
-            Return base64p
+            Return Convert.ToBase64String(imageBytes)
         End Using
     End Function
 
