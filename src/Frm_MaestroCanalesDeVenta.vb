@@ -27,8 +27,7 @@ Public Class Frm_MaestroCanalesDeVenta
     Private Sub Correlativo()
         ' The code is read-only on screen, so it comes only from this service call or from a
         ' loaded record.
-        Dim str_id As String = KLKclass.Ws.GetNextIdCanalDeVenta()
-        Txt_Codigo.Text = str_id
+        Txt_Codigo.Text = KLKclass.Ws.GetNextIdCanalDeVenta()
     End Sub
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click

@@ -22,8 +22,7 @@ Public Class Frm_MaestroRepartidores
     End Sub
 
     Private Sub Correlativo()
-        Dim Idrep As String = Ws.GetNextIdRepartidor()
-        Txt_Id.Text = Idrep
+        Txt_Id.Text = Ws.GetNextIdRepartidor()
 
     End Sub
 
