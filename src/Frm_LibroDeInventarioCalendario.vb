@@ -289,8 +289,7 @@ Public Class Frm_LibroDeInventarioCalendario
     End Sub
     'En el Sub general, mostramos el mensaje, primero pasándole al frm un color que en caso del Label este debe tener
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
-        Dim TipoMensaje As Integer = Tipo
-        Select Case TipoMensaje
+        Select Case Tipo
             'Tipo 1:Significa Error, se muestra en Rojo
             Case 1
                 Me.Mensaje.Visible = True

@@ -157,9 +157,7 @@ Public Class Frm_MaestroCampoAdicional7
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
 
-        Dim vb_Temp As Integer
-        vb_Temp = Tipo
-        Select Case vb_Temp
+        Select Case Tipo
             Case 1
 
                 Me.Mensaje.Visible = True
