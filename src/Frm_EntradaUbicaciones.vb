@@ -17,7 +17,7 @@ Public Class Frm_EntradaUbicaciones
         Dim CantidadTotal As Decimal = 0
         ' Cantidad must be a non-null Decimal column. An empty table sums to 0.
         CantidadTotal = DatosUbicaciones.AsEnumerable.Sum(Function(b) b.Field(Of Decimal)("Cantidad"))
-        Txt_CantidadTotal.Text = FormatNumber(CDec(CantidadTotal), Globales.ConfigPOS.Interfaces.NumDecimalesCantidad)
+        Txt_CantidadTotal.Text = FormatNumber(CantidadTotal, Globales.ConfigPOS.Interfaces.NumDecimalesCantidad)
     End Sub
     Private Sub Frm_EntradaUbicaciones_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Me.Dispose()
@@ -199,7 +199,7 @@ Public Class Frm_EntradaUbicaciones
 
             Dim CantidadTotal As Decimal = 0
             CantidadTotal = DatosUbicaciones.AsEnumerable.Sum(Function(b) b.Field(Of Decimal)("Cantidad"))
-            Txt_CantidadTotal.Text = FormatNumber(CDec(CantidadTotal), Globales.ConfigPOS.Interfaces.NumDecimalesCantidad)
+            Txt_CantidadTotal.Text = FormatNumber(CantidadTotal, Globales.ConfigPOS.Interfaces.NumDecimalesCantidad)
             LimpiarControlesEntrada()
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -68,11 +68,11 @@ Partial Public Class Frm_FacturaDeProveedor
         ' VAT is needed in both currencies. Txt_Tasa is bolivars per dollar, so 3600 Bs at 36
         ' gives 100 USD. A zero or non-numeric rate throws.
         If Cmb_Moneda.Text = "Bs" Then
-            IVABS = CDec(IVA)
-            IVAUSD = CDec(Decimal.Divide(IVA, CDec(Txt_Tasa.Text)))
+            IVABS = IVA
+            IVAUSD = Decimal.Divide(IVA, CDec(Txt_Tasa.Text))
         Else
-            IVAUSD = CDec(IVA)
-            IVABS = CDec(Decimal.Multiply(IVA, CDec(Txt_Tasa.Text)))
+            IVAUSD = IVA
+            IVABS = Decimal.Multiply(IVA, CDec(Txt_Tasa.Text))
         End If
 
         CalcularRetenciones(IVABS, IVAUSD)

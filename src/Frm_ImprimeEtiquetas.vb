@@ -224,13 +224,13 @@ Public Class Frm_ImprimeEtiquetas
                                 TotalSinFormUsd = Picardecimales(TotalSinFormUsd, 2)
 
                                 If IsRedondearMonto(TotalSinFormUsd) = True Then
-                                    PrecioSinFormateo = CDec(TotalSinFormUsd) + 0.01
+                                    PrecioSinFormateo = TotalSinFormUsd + 0.01
                                 Else
 
-                                    PrecioSinFormateo = CDec(TotalSinFormUsd)
+                                    PrecioSinFormateo = TotalSinFormUsd
                                 End If
                             Else
-                                PrecioSinFormateo = CDec(TotalSinFormUsd) + 0.01
+                                PrecioSinFormateo = TotalSinFormUsd + 0.01
                             End If
 
                             ' The pre-tax USD price is worked back from the target total. For

@@ -234,8 +234,8 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                                 ' postotalusd holds the Boolean result as a Decimal (True becomes
                                 ' -1), and If() below treats any nonzero value as True.
                                 postotalusd = IsRedondearMonto(total_usd)
-                                postotalcop = If(postotalusd, CDec(total_usd + 0.01), CDec(total_usd))
-                                DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd") = CDec(postotalcop) / (1 + (CDec(DatosEtiqueta.Tables(0).Rows(0).Item("PorcImpuesto")) / 100))
+                                postotalcop = If(postotalusd, CDec(total_usd + 0.01), total_usd)
+                                DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd") = postotalcop / (1 + (CDec(DatosEtiqueta.Tables(0).Rows(0).Item("PorcImpuesto")) / 100))
                                 DatosEtiqueta.Tables(0).Rows(0).Item("Precio") = DatosEtiqueta.Tables(0).Rows(0).Item("PrecioUsd") * Globales.ConfigPOS.TasaCambio.TasaUsd
 
                                 If IsDBNull(DatosEtiqueta.Tables(0).Rows(0).Item("Precio")) Then

@@ -187,8 +187,8 @@ Public Class Frm_ListadoIGTFAgrupado
         Dim total_cop As Decimal = 0
         For Reg = 0 To Data_Auditoria.RowCount - 1
 
-            Total = CDec(Total) + Val(Data_Auditoria.Rows(Reg).Cells(5).Value)
-            total_cop = CDec(total_cop) + Val(Data_Auditoria.Rows(Reg).Cells(6).Value)
+            Total = Total + Val(Data_Auditoria.Rows(Reg).Cells(5).Value)
+            total_cop = total_cop + Val(Data_Auditoria.Rows(Reg).Cells(6).Value)
         Next
         Txt_USD.Text = FormatNumber(Total, 2)
         txt_COP.Text = FormatNumber(total_cop, 2)
@@ -196,7 +196,7 @@ Public Class Frm_ListadoIGTFAgrupado
     Private Sub totalizarBs()
         Dim Total As Decimal = 0
         For Reg = 0 To Data_Auditoria.RowCount - 1
-            Total = CDec(Total) + Val(Data_Auditoria.Rows(Reg).Cells(4).Value)
+            Total = Total + Val(Data_Auditoria.Rows(Reg).Cells(4).Value)
         Next
         Txt_bs.Text = FormatNumber(Total, 2)
 

@@ -164,7 +164,7 @@ Public Class Frm_ListadoVentasFormaPago
             total_importe = total_importe + CDec(Data_Auditoria.Rows(i).Cells(5).Value)
         Next
 
-        txt_bi.Text = CDec(total_importe).ToString("N2")
+        txt_bi.Text = total_importe.ToString("N2")
 
     End Sub
 
