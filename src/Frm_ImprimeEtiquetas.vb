@@ -34,8 +34,7 @@ Public Class Frm_ImprimeEtiquetas
             ' The logo is optional. If loading fails, the error is ignored and base64 stays
             ' Nothing.
             Using Image = Drawing.Image.FromFile(My.Application.Info.DirectoryPath + "\" + "LogoZPL.Png")
-                Dim format As ImageFormat = ImageFormat.Png
-                base64 = ImageToBase64(Image, format)
+                base64 = ImageToBase64(Image, ImageFormat.Png)
             End Using
         Catch ex As Exception
 

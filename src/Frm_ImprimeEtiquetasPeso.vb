@@ -42,8 +42,7 @@ Public Class Frm_ImprimeEtiquetasPeso
             ' The logo is optional. A missing or unreadable file leaves base64 empty and printing
             ' goes on.
             Using image1 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\LogoZPL.Png")
-                Dim format1 As ImageFormat = ImageFormat.Png
-                base64 = ImageToBase64(image1, format1)
+                base64 = ImageToBase64(image1, ImageFormat.Png)
             End Using
         Catch ex As Exception
 

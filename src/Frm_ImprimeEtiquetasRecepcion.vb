@@ -523,8 +523,7 @@ Public Class Frm_ImprimeEtiquetasRecepcion
         Txt_iddepartamento.Focus()
         Try
             Using image As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\LogoZPL.Png")
-                Dim format As ImageFormat = ImageFormat.Png
-                base64 = ImageToBase64(image, format)
+                base64 = ImageToBase64(image, ImageFormat.Png)
             End Using
         Catch ex As Exception
         End Try

@@ -35,8 +35,7 @@ Public Class Frm_ImprimeHablador
             ' A missing or unreadable logo file is ignored and labels still print. In that case
             ' base64 stays unset.
             Using Logo As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\LogoZPL.Png")
-                Dim format As System.Drawing.Imaging.ImageFormat = System.Drawing.Imaging.ImageFormat.Png
-                base64 = ImageToBase64(Logo, format)
+                base64 = ImageToBase64(Logo, System.Drawing.Imaging.ImageFormat.Png)
             End Using
         Catch ex As Exception
         End Try
