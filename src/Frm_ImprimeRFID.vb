@@ -289,8 +289,7 @@ Public Class Frm_ImprimeRFID
                             ' Each tag occupies 14 bytes in TagsEPCID, and 12 of them are copied
                             ' starting one byte into the record. For i = 1 that is bytes 15 to 26.
                             Array.Copy(TagsEPCID, (i * 14) + 1, TagID, 0, 12)
-                            Dim TagSelect As Byte() = TagID
-                            Dim Resp As Integer = RFID.writeCodBarra(codigoBarra, TagSelect, Txt_Password.Text)
+                            Dim Resp As Integer = RFID.writeCodBarra(codigoBarra, TagID, Txt_Password.Text)
                             If Resp = 1 Then
                                 ContNoEscritos += 1
                                 ' A failed write (Resp = 1) steps i back so the same tag is tried
