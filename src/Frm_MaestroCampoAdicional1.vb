@@ -32,7 +32,7 @@ Public Class Frm_MaestroCampoAdicional1
         Dim ModalBusqueda As New Frm_Busqueda With {
             .StartPosition = FormStartPosition.CenterScreen,
             .Caso = "ADICIONAL 1",
-            .IdAdicional = 1,
+            .IdAdicional = IdAdicional,
             .Text = $"Buscar {If(InfoCampo IsNot Nothing AndAlso Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 1")}"
         }
         ModalBusqueda.Lbl_Buscar.Text = "Codigo/Descripción"

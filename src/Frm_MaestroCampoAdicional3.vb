@@ -40,7 +40,7 @@ Public Class Frm_MaestroCampoAdicional3
         Busqueda.StartPosition = FormStartPosition.CenterScreen
 
         Busqueda.Caso = "ADICIONAL 3"
-        Busqueda.IdAdicional = 3
+        Busqueda.IdAdicional = IdAdicional
         Busqueda.Text = String.Format("Buscar {0}", If(InfoCampo IsNot Nothing AndAlso Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 3"))
         Busqueda.Lbl_Buscar.Text = "Codigo/Descripción"
         Busqueda.ShowDialog()

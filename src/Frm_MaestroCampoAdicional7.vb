@@ -25,13 +25,13 @@ Public Class Frm_MaestroCampoAdicional7
 
     Private Sub BuscarDatos()
         'Busca los datos
-        Datos = Ws.GetTablaAdicionalSelectByCodigo(7, "0x0x0x")
+        Datos = Ws.GetTablaAdicionalSelectByCodigo(IdAdicional, "0x0x0x")
 
         'Abre el ventana de busqueda
         Dim Form As New Frm_Busqueda
         Form.StartPosition = FormStartPosition.CenterScreen
         Form.Caso = "ADICIONAL 7"
-        Form.IdAdicional = 7
+        Form.IdAdicional = IdAdicional
         Form.Text = String.Format("Buscar {0}", If(InfoCampo IsNot Nothing AndAlso Not String.IsNullOrEmpty(InfoCampo.NombrePersonalizado), InfoCampo.NombrePersonalizado, "Campo Adicional 7"))
         Form.Lbl_Buscar.Text = "Codigo/Descripción"
         Form.ShowDialog()
@@ -96,7 +96,7 @@ Public Class Frm_MaestroCampoAdicional7
     ''' </summary>
     Private Function Guardar(ByVal Codigo As String, ByVal Nombre As String) As String
         Try
-            Return Ws.InsertOrUpdateTablaAdicional(7, Codigo, Nombre, Globales.Usuario)
+            Return Ws.InsertOrUpdateTablaAdicional(IdAdicional, Codigo, Nombre, Globales.Usuario)
         Catch ex As Exception
             Return ex.Message
         End Try
@@ -134,10 +134,10 @@ Public Class Frm_MaestroCampoAdicional7
         Dim Dt As New DataSet
         Try
             ' A code still assigned to any article is never deleted.
-            If Ws.VerificarCodigoCampoAdicionalEnUso(7, Codigo) Then
+            If Ws.VerificarCodigoCampoAdicionalEnUso(IdAdicional, Codigo) Then
                 Return "El Codigo no puede ser eliminado ya que se encuentra asignado ha uno o mas articulos"
             End If
-            Return Ws.DeleteTablaAdicionalByCodigo(7, Codigo)
+            Return Ws.DeleteTablaAdicionalByCodigo(IdAdicional, Codigo)
         Catch ex As Exception
             Return ex.Message
         End Try
