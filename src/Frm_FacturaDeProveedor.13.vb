@@ -215,18 +215,18 @@ Partial Public Class Frm_FacturaDeProveedor
 
                 ' Dependent rows are removed by the old number before renumbering, so they cannot
                 ' be re-linked to another line.
-                Dim Datarows1() As DataRow = DatosFactProveedor.Tables("SERIAL").Select(String.Format("NroLineaDoc = {0}", NroLinea))
-                For Each row1 As DataRow In Datarows1
+                Dim SerialesEliminar() As DataRow = DatosFactProveedor.Tables("SERIAL").Select(String.Format("NroLineaDoc = {0}", NroLinea))
+                For Each row1 As DataRow In SerialesEliminar
                     DatosFactProveedor.Tables("SERIAL").Rows.Remove(row1)
                 Next
 
-                Dim Datarows2() As DataRow = DatosFactProveedor.Tables("LOTES").Select(String.Format("NroLineaDoc = {0}", NroLinea))
-                For Each row2 As DataRow In Datarows2
+                Dim LotesEliminar() As DataRow = DatosFactProveedor.Tables("LOTES").Select(String.Format("NroLineaDoc = {0}", NroLinea))
+                For Each row2 As DataRow In LotesEliminar
                     DatosFactProveedor.Tables("LOTES").Rows.Remove(row2)
                 Next
 
-                Dim Datarows3() As DataRow = DatosFactProveedor.Tables("UBICACIONES").Select(String.Format("NroLineaDoc = {0}", NroLinea))
-                For Each row3 As DataRow In Datarows3
+                Dim UbicacionesEliminar() As DataRow = DatosFactProveedor.Tables("UBICACIONES").Select(String.Format("NroLineaDoc = {0}", NroLinea))
+                For Each row3 As DataRow In UbicacionesEliminar
                     DatosFactProveedor.Tables("UBICACIONES").Rows.Remove(row3)
                 Next
 
@@ -237,25 +237,25 @@ Partial Public Class Frm_FacturaDeProveedor
                     Dim Lineadr As Integer = CInt(dr("NroLinea"))
                     dr("NroLinea") = i
 
-                    Dim Datarows7() As DataRow = DatosFactProveedor.Tables("SERIAL").Select(String.Format("NroLineaDoc = {0}", Lineadr))
-                    If Datarows7.Length > 0 Then
-                        For Each row7 As DataRow In Datarows7
+                    Dim SerialesLinea() As DataRow = DatosFactProveedor.Tables("SERIAL").Select(String.Format("NroLineaDoc = {0}", Lineadr))
+                    If SerialesLinea.Length > 0 Then
+                        For Each row7 As DataRow In SerialesLinea
                             row7("NroLineaDoc") = i
                         Next
                         DatosFactProveedor.GetChanges()
                     End If
 
-                    Dim Datarows8() As DataRow = DatosFactProveedor.Tables("LOTES").Select(String.Format("NroLineaDoc = {0}", Lineadr))
-                    If Datarows8.Length > 0 Then
-                        For Each row8 As DataRow In Datarows8
+                    Dim LotesLinea() As DataRow = DatosFactProveedor.Tables("LOTES").Select(String.Format("NroLineaDoc = {0}", Lineadr))
+                    If LotesLinea.Length > 0 Then
+                        For Each row8 As DataRow In LotesLinea
                             row8("NroLineaDoc") = i
                         Next
                         DatosFactProveedor.GetChanges()
                     End If
 
-                    Dim Datarows9() As DataRow = DatosFactProveedor.Tables("UBICACIONES").Select(String.Format("NroLineaDoc = {0}", Lineadr))
-                    If Datarows9.Length > 0 Then
-                        For Each row9 As DataRow In Datarows9
+                    Dim UbicacionesLinea() As DataRow = DatosFactProveedor.Tables("UBICACIONES").Select(String.Format("NroLineaDoc = {0}", Lineadr))
+                    If UbicacionesLinea.Length > 0 Then
+                        For Each row9 As DataRow In UbicacionesLinea
                             row9("NroLineaDoc") = i
                         Next
                         DatosFactProveedor.GetChanges()
