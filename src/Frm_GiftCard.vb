@@ -59,8 +59,8 @@ Public Class Frm_GiftCard
     End Sub
 
     Private Sub Btn_BuscarTarjeta_Click(sender As Object, e As EventArgs) Handles Btn_BuscarTarjeta.Click
-        Dim Form1 As New Frm_Busqueda
-        With Form1
+        Dim Frm_Busq As New Frm_Busqueda
+        With Frm_Busq
             .StartPosition = FormStartPosition.CenterScreen
             .Caso = "GIFTCARD"
             .Text = "Buscar giftcard"
@@ -105,8 +105,8 @@ Public Class Frm_GiftCard
     End Sub
 
     Private Sub Btn_BuscarCliente_Click(sender As Object, e As EventArgs) Handles Btn_BuscarCliente.Click
-        Dim Form1 As New Frm_Busqueda
-        With Form1
+        Dim Frm_Busq As New Frm_Busqueda
+        With Frm_Busq
             .StartPosition = FormStartPosition.CenterScreen
             .Caso = "CLIENTE_GIFTCARD"
             .Text = "Buscar cliente"

@@ -73,21 +73,21 @@ Public Class Frm_ListaCierreAgrupado
         cmb_Moneda.SelectedIndex = 0
     End Sub
     Private Sub LlenarComboCondicionPago()
-        Dim ds3 As New DataSet
-        ds3.Tables.Add()
-        ds3.Tables(0).Columns.Add("Display", GetType(String))
-        ds3.Tables(0).Columns.Add("Value", GetType(String))
+        Dim dsCondicionPago As New DataSet
+        dsCondicionPago.Tables.Add()
+        dsCondicionPago.Tables(0).Columns.Add("Display", GetType(String))
+        dsCondicionPago.Tables(0).Columns.Add("Value", GetType(String))
         ' "2" stands for every condition and is also the fallback used when querying.
-        ds3.Tables(0).Rows.Add(New Object() {"Todos", "2"})
-        ds3.Tables(0).Rows.Add(New Object() {"Contado", "0"})
-        ds3.Tables(0).Rows.Add(New Object() {"A Crédito", "1"})
+        dsCondicionPago.Tables(0).Rows.Add(New Object() {"Todos", "2"})
+        dsCondicionPago.Tables(0).Rows.Add(New Object() {"Contado", "0"})
+        dsCondicionPago.Tables(0).Rows.Add(New Object() {"A Crédito", "1"})
         If ConfigPOS.Modulos.ManejaSaldoAfavor Then
             ' Offered only when ManejaSaldoAfavor is on.
-            ds3.Tables(0).Rows.Add(New Object() {"Anticipo", "3"})
+            dsCondicionPago.Tables(0).Rows.Add(New Object() {"Anticipo", "3"})
         End If
-        Me.Cbo_CondicionPago.DataSource = ds3.Tables(0)
-        Me.Cbo_CondicionPago.DisplayMember = Trim(ds3.Tables(0).Columns("Display").ColumnName)
-        Me.Cbo_CondicionPago.ValueMember = Trim(ds3.Tables(0).Columns("Value").ColumnName)
+        Me.Cbo_CondicionPago.DataSource = dsCondicionPago.Tables(0)
+        Me.Cbo_CondicionPago.DisplayMember = Trim(dsCondicionPago.Tables(0).Columns("Display").ColumnName)
+        Me.Cbo_CondicionPago.ValueMember = Trim(dsCondicionPago.Tables(0).Columns("Value").ColumnName)
         Me.Cbo_CondicionPago.SelectedIndex = 0
     End Sub
 

@@ -384,10 +384,10 @@ Public Class Frm_ListaVentasProducto
         Dim resultado = From t In dt Where t.Field(Of String)("TipoDoc") = "FA" _
                         Select t.Field(Of Decimal)("TotalCantidadXUndMed")
         TotalVenta = resultado.Sum()
-        Dim resultado3 = From t In dt Where t.Field(Of String)("TipoDoc") = "NC" Select t.Field(Of Decimal)("TotalCantidadXUndMed")
+        Dim resultadoNC = From t In dt Where t.Field(Of String)("TipoDoc") = "NC" Select t.Field(Of Decimal)("TotalCantidadXUndMed")
         ' Return quantities arrive negative, so they are flipped to show as positive. Example: FA
         ' rows 5 and 3 give 8 sold, an NC row of -2 gives 2 returned, and net is 8 - 2 = 6.
-        Totaldev = resultado3.Sum() * -1
+        Totaldev = resultadoNC.Sum() * -1
 
         txt_tventas.Text = FormatNumber(TotalVenta, 2)
         Txt_tdev.Text = FormatNumber(Totaldev, 2)
