@@ -62,8 +62,8 @@ Public Class Frm_ListaVentasProductoResumido
         DateHasta.Value = Date.Today
         DateHasta.MaxDate = Date.Today
         If ConfigPOS.FiltroSENIAT Then
-            DateDesde.MinDate = CDate(ConfigPOS.FechaFiltroSENIAT)
-            DateHasta.MinDate = CDate(ConfigPOS.FechaFiltroSENIAT)
+            DateDesde.MinDate = ConfigPOS.FechaFiltroSENIAT
+            DateHasta.MinDate = ConfigPOS.FechaFiltroSENIAT
         End If
         ' Resize reformats the grid only once this is set. Any exception there is swallowed.
         Loaded = True

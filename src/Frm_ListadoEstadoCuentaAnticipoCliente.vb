@@ -62,8 +62,8 @@ Public Class Frm_ListadoEstadoCuentaAnticipoCliente
     End Sub
 
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
-        fecha1 = CDate(DateDesde.Value)
-        fecha2 = CDate(DateHasta.Value)
+        fecha1 = DateDesde.Value
+        fecha2 = DateHasta.Value
         ' Only a start after the end is refused; equal dates give a one-day range.
         If Date.Compare(fecha1, fecha2) > 0 Then
             MensajeLocal("La fecha inicial debe ser menor a la fecha final", 1)
