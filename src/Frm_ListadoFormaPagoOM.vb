@@ -142,12 +142,12 @@ Public Class Frm_ListadoFormaPagoOM
         If (datos.Tables.Count > 0) Then datos.Tables.Clear()
 
 
-        Dim itemP As String = ObtenerCajaSeleccionada()
-        Dim itemP2 As String = ObtenerFormaPago()
-        Dim itemP3 As String = ObtenerTipoMoneda()
-        Dim itemP4 As String = ObtenerFormaPagoIGTF()
+        Dim CajaSeleccionada As String = ObtenerCajaSeleccionada()
+        Dim FormaPago As String = ObtenerFormaPago()
+        Dim TipoMoneda As String = ObtenerTipoMoneda()
+        Dim FormaPagoIGTF As String = ObtenerFormaPagoIGTF()
 
-        datos = Globales.Ws.ConsultarPagosOtrasMonedas(fecha1, fecha2, itemP, itemP2, itemP3, itemP4)
+        datos = Globales.Ws.ConsultarPagosOtrasMonedas(fecha1, fecha2, CajaSeleccionada, FormaPago, TipoMoneda, FormaPagoIGTF)
 
 
         ' The report data is refreshed here too, and printing copies it again from datos.
