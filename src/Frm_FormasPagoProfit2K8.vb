@@ -71,7 +71,7 @@ Public Class Frm_FormasPagoProfit2K8
     Private Sub CamposEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_descripcion.KeyPress, Txt_CodCtaSAP.KeyPress, Txt_ISLR.KeyPress
         ' Enter acts as Tab. Handled stops the key from reaching the control, so the multiline
         ' description never gets a line break.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
             SendKeys.Send(vbTab)
         End If
@@ -107,8 +107,8 @@ Public Class Frm_FormasPagoProfit2K8
         'Agrego DataTable al Cbo_Moneda
         Cbo_Moneda.DataSource = Dt_CboMoneada
         ' The member names resolve to "Valor" for display and "Index" for the value.
-        Cbo_Moneda.DisplayMember = Trim((Dt_CboMoneada.Columns("Valor").ColumnName).ToString)
-        Cbo_Moneda.ValueMember = Trim((Dt_CboMoneada.Columns("Index").ColumnName).ToString)
+        Cbo_Moneda.DisplayMember = Trim((Dt_CboMoneada.Columns("Valor").ColumnName))
+        Cbo_Moneda.ValueMember = Trim((Dt_CboMoneada.Columns("Index").ColumnName))
 
         LimpiarControles()
         Txt_descripcion.Focus()

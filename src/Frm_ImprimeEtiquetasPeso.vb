@@ -42,8 +42,7 @@ Public Class Frm_ImprimeEtiquetasPeso
             ' The logo is optional. A missing or unreadable file leaves base64 empty and printing
             ' goes on.
             Using image1 As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\LogoZPL.Png")
-                Dim format1 As ImageFormat = ImageFormat.Png
-                base64 = ImageToBase64(image1, format1)
+                base64 = ImageToBase64(image1, ImageFormat.Png)
             End Using
         Catch ex As Exception
 
@@ -80,8 +79,8 @@ Public Class Frm_ImprimeEtiquetasPeso
         Next
 
         Cbo_TipoEtiqueta.DataSource = DatosEtiquetas.Tables(0)
-        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName.ToString)
-        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName.ToString)
+        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName)
+        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName)
         ' SelectedIndex 0 throws when no weighed formats exist, so the combo is left with nothing
         ' selected.
         Try
@@ -97,8 +96,8 @@ Public Class Frm_ImprimeEtiquetasPeso
         DataListas = Ws.GetListasDePrecioVenta
 
         Cbo_ListaPrecio.DataSource = DataListas.Tables(0)
-        Cbo_ListaPrecio.DisplayMember = Trim(DataListas.Tables(0).Columns("NombreListaPrecio").ColumnName.ToString)
-        Cbo_ListaPrecio.ValueMember = Trim(DataListas.Tables(0).Columns("CodigoListaPrecio").ColumnName.ToString)
+        Cbo_ListaPrecio.DisplayMember = Trim(DataListas.Tables(0).Columns("NombreListaPrecio").ColumnName)
+        Cbo_ListaPrecio.ValueMember = Trim(DataListas.Tables(0).Columns("CodigoListaPrecio").ColumnName)
         Cbo_ListaPrecio.SelectedValue = ConfigPOS.ListaPrecio.CodListaPrecioSap
     End Sub
 
@@ -129,8 +128,7 @@ Public Class Frm_ImprimeEtiquetasPeso
             Dim imageBytes As Byte() = ms.ToArray()
 
             ' Convert byte[] to Base64 String
-            Dim base64p As String = Convert.ToBase64String(imageBytes)
-            Return base64p
+            Return Convert.ToBase64String(imageBytes)
         End Using
     End Function
 
@@ -279,7 +277,7 @@ Public Class Frm_ImprimeEtiquetasPeso
                         TotalUSD = PrecioUsd + IvaUSD
                         ' The rounding test runs on the raw total, before Picardecimales or
                         ' FormatNumber touch it.
-                        Dim bo As Boolean = IsRedondearMonto(TotalUSD)
+                        Dim Redondeo As Boolean = IsRedondearMonto(TotalUSD)
                         ' When label rounding is off, the total goes through Picardecimales at 2
                         ' decimals. When it is on, FormatNumber with its default digit count
                         ' applies.
@@ -292,7 +290,7 @@ Public Class Frm_ImprimeEtiquetasPeso
                         ' price. For example, 11.60 at TasaPesos 4000 gives 46400.00.
                         TotalCOP = TotalUSD * ConfigPOS.TasaCambio.TasaPesos
                         TotalCOP = Picardecimales(TotalCOP, 2)
-                        If bo And Not ConfigPOS.RedondearPrecioEtiqueta Then
+                        If Redondeo And Not ConfigPOS.RedondearPrecioEtiqueta Then
                             Dim monto As Decimal
                             If Descuento > 0 Then
                                 IvaUSD = (DataEtiquetas.Tables(0).Rows(0).Item("PrecioUsd") * DataEtiquetas.Tables(0).Rows(0).Item("PorcImpuesto")) / 100

@@ -35,8 +35,7 @@ Public Class Frm_ImprimeHablador
             ' A missing or unreadable logo file is ignored and labels still print. In that case
             ' base64 stays unset.
             Using Logo As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\LogoZPL.Png")
-                Dim format As System.Drawing.Imaging.ImageFormat = System.Drawing.Imaging.ImageFormat.Png
-                base64 = ImageToBase64(Logo, format)
+                base64 = ImageToBase64(Logo, System.Drawing.Imaging.ImageFormat.Png)
             End Using
         Catch ex As Exception
         End Try
@@ -66,8 +65,8 @@ Public Class Frm_ImprimeHablador
         DatosEtiquetas = Ws.GetHabladoresAll()
 
         Cbo_TipoEtiqueta.DataSource = DatosEtiquetas.Tables(0)
-        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName.ToString)
-        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName.ToString)
+        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName)
+        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName)
 
 
         ' Setting SelectedIndex to 0 throws when the format list is empty, so the combo falls back
@@ -86,8 +85,8 @@ Public Class Frm_ImprimeHablador
         DatosListas = Ws.GetListasDePrecioVenta()
 
         Cbo_ListaPrecio.DataSource = DatosListas.Tables(0)
-        Cbo_ListaPrecio.DisplayMember = Trim(DatosListas.Tables(0).Columns("NombreListaPrecio").ColumnName.ToString)
-        Cbo_ListaPrecio.ValueMember = Trim(DatosListas.Tables(0).Columns("CodigoListaPrecio").ColumnName.ToString)
+        Cbo_ListaPrecio.DisplayMember = Trim(DatosListas.Tables(0).Columns("NombreListaPrecio").ColumnName)
+        Cbo_ListaPrecio.ValueMember = Trim(DatosListas.Tables(0).Columns("CodigoListaPrecio").ColumnName)
 
         ' The combo starts on the list configured for this point of sale. Agregar and
         ' LimpiarControles return it there.
@@ -537,7 +536,7 @@ Public Class Frm_ImprimeHablador
                             PrecioTotalPesos = PrecioTotalUSD * ConfigPOS.TasaCambio.TasaPesos
                             PrecioTotalPesos = Picardecimales(PrecioTotalPesos, 2)
 
-                            Dim MagniqicacionQR As Integer = 7
+                            Dim MagnificacionQR As Integer = 7
                             'Variacion del Tamaño del Codigo QR
                             Dim LongCodigo As Integer = Len(Datos.Tables(0).Rows(0).Item("CodArticulo"))
 
@@ -546,13 +545,13 @@ Public Class Frm_ImprimeHablador
                             ' gives 4.
                             Select Case LongCodigo
                                 Case Is > 43
-                                    MagniqicacionQR = 4
+                                    MagnificacionQR = 4
                                 Case Is > 27
-                                    MagniqicacionQR = 5
+                                    MagnificacionQR = 5
                                 Case Is > 15
-                                    MagniqicacionQR = 6
+                                    MagnificacionQR = 6
                                 Case Else
-                                    MagniqicacionQR = 7
+                                    MagnificacionQR = 7
                             End Select
 
                             Datos.Tables(0).Rows(0).Item("EMPRESA") = Empresa
@@ -587,7 +586,7 @@ Public Class Frm_ImprimeHablador
                             Datos.Tables(0).Rows(0).Item("FechaM") = If(Len(Datos.Tables(0).Rows(0).Item("FechaM")) = 1, "0" + Datos.Tables(0).Rows(0).Item("FechaM").ToString, Datos.Tables(0).Rows(0).Item("FechaM"))
                             Datos.Tables(0).Rows(0).Item("FechaD") = If(Len(Datos.Tables(0).Rows(0).Item("FechaD")) = 1, "0" + Datos.Tables(0).Rows(0).Item("FechaD").ToString, Datos.Tables(0).Rows(0).Item("FechaD"))
 
-                            Datos.Tables(0).Rows(0).Item("MagnificacionQR") = MagniqicacionQR
+                            Datos.Tables(0).Rows(0).Item("MagnificacionQR") = MagnificacionQR
                             Datos.Tables(0).Rows(0).Item("base64") = base64
                             Datos.Tables(0).Rows(0).Item("Cantidad") = CInt(R.Item("Cantidad"))
                             ' ImportRow keeps the row state, so the copies arrive as Unchanged

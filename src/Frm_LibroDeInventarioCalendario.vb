@@ -83,8 +83,8 @@ Public Class Frm_LibroDeInventarioCalendario
         Cmb_Alm.DataSource = Almacenes.Tables(0)
         ' The service table must have NombreAlmacen and CodigoAlmacen columns, or these lines
         ' throw.
-        Cmb_Alm.DisplayMember = Trim(Almacenes.Tables(0).Columns("NombreAlmacen").ColumnName.ToString)
-        Cmb_Alm.ValueMember = Trim(Almacenes.Tables(0).Columns("CodigoAlmacen").ColumnName.ToString)
+        Cmb_Alm.DisplayMember = Trim(Almacenes.Tables(0).Columns("NombreAlmacen").ColumnName)
+        Cmb_Alm.ValueMember = Trim(Almacenes.Tables(0).Columns("CodigoAlmacen").ColumnName)
         Try
             ' With no warehouses this throws and SelectedValue stays Nothing. Btn_Aceptar_Click
             ' then refuses to query.
@@ -289,8 +289,7 @@ Public Class Frm_LibroDeInventarioCalendario
     End Sub
     'En el Sub general, mostramos el mensaje, primero pasándole al frm un color que en caso del Label este debe tener
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
-        Dim TipoMensaje As Integer = Tipo
-        Select Case TipoMensaje
+        Select Case Tipo
             'Tipo 1:Significa Error, se muestra en Rojo
             Case 1
                 Me.Mensaje.Visible = True

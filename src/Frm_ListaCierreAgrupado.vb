@@ -73,21 +73,21 @@ Public Class Frm_ListaCierreAgrupado
         cmb_Moneda.SelectedIndex = 0
     End Sub
     Private Sub LlenarComboCondicionPago()
-        Dim ds3 As New DataSet
-        ds3.Tables.Add()
-        ds3.Tables(0).Columns.Add("Display", GetType(String))
-        ds3.Tables(0).Columns.Add("Value", GetType(String))
+        Dim dsCondicionPago As New DataSet
+        dsCondicionPago.Tables.Add()
+        dsCondicionPago.Tables(0).Columns.Add("Display", GetType(String))
+        dsCondicionPago.Tables(0).Columns.Add("Value", GetType(String))
         ' "2" stands for every condition and is also the fallback used when querying.
-        ds3.Tables(0).Rows.Add(New Object() {"Todos", "2"})
-        ds3.Tables(0).Rows.Add(New Object() {"Contado", "0"})
-        ds3.Tables(0).Rows.Add(New Object() {"A Crédito", "1"})
+        dsCondicionPago.Tables(0).Rows.Add(New Object() {"Todos", "2"})
+        dsCondicionPago.Tables(0).Rows.Add(New Object() {"Contado", "0"})
+        dsCondicionPago.Tables(0).Rows.Add(New Object() {"A Crédito", "1"})
         If ConfigPOS.Modulos.ManejaSaldoAfavor Then
             ' Offered only when ManejaSaldoAfavor is on.
-            ds3.Tables(0).Rows.Add(New Object() {"Anticipo", "3"})
+            dsCondicionPago.Tables(0).Rows.Add(New Object() {"Anticipo", "3"})
         End If
-        Me.Cbo_CondicionPago.DataSource = ds3.Tables(0)
-        Me.Cbo_CondicionPago.DisplayMember = Trim(ds3.Tables(0).Columns("Display").ColumnName.ToString())
-        Me.Cbo_CondicionPago.ValueMember = Trim(ds3.Tables(0).Columns("Value").ColumnName.ToString())
+        Me.Cbo_CondicionPago.DataSource = dsCondicionPago.Tables(0)
+        Me.Cbo_CondicionPago.DisplayMember = Trim(dsCondicionPago.Tables(0).Columns("Display").ColumnName)
+        Me.Cbo_CondicionPago.ValueMember = Trim(dsCondicionPago.Tables(0).Columns("Value").ColumnName)
         Me.Cbo_CondicionPago.SelectedIndex = 0
     End Sub
 
@@ -105,8 +105,8 @@ Public Class Frm_ListaCierreAgrupado
             ndata.Tables(0).ImportRow(cuenta)
         Next
         Me.Cbo_Caja.DataSource = ndata.Tables(0)
-        Me.Cbo_Caja.DisplayMember = Trim(ndata.Tables(0).Columns("NomCaja").ColumnName.ToString())
-        Me.Cbo_Caja.ValueMember = Trim(ndata.Tables(0).Columns("CodCaja").ColumnName.ToString())
+        Me.Cbo_Caja.DisplayMember = Trim(ndata.Tables(0).Columns("NomCaja").ColumnName)
+        Me.Cbo_Caja.ValueMember = Trim(ndata.Tables(0).Columns("CodCaja").ColumnName)
         ' With no selection, Text is empty and SelectedValue is Nothing, so a query then goes to
         ' GetListadoCierres with an empty register code.
         Me.Cbo_Caja.SelectedIndex = -1
@@ -142,15 +142,15 @@ Public Class Frm_ListaCierreAgrupado
         ' does not reformat the grid.
         TipoCondicionPago = If(IsNothing(Cbo_CondicionPago.SelectedValue), "2", Cbo_CondicionPago.SelectedValue)
 
-        Dim ca As String = ""
-        ca = If(IsNothing(Cbo_Caja.SelectedValue), "", Cbo_Caja.SelectedValue)
+        Dim CodCaja As String = ""
+        CodCaja = If(IsNothing(Cbo_Caja.SelectedValue), "", Cbo_Caja.SelectedValue)
 
         If Cbo_Caja.Text = "AGRUPADO" Then
             datos = Ws.GetListadoCierresAgrupadoCajas(fechadesde, fechahasta, Moneda, TipoCondicionPago)
         ElseIf Cbo_Caja.Text = "TODAS" Then
             datos = Ws.GetListadoCierresTodas(fechadesde, fechahasta, Moneda, TipoCondicionPago)
         Else
-            datos = Ws.GetListadoCierres(ca, fechadesde, fechahasta, Moneda, TipoCondicionPago)
+            datos = Ws.GetListadoCierres(CodCaja, fechadesde, fechahasta, Moneda, TipoCondicionPago)
         End If
 
         Data_Auditoria.DataSource = datos.Tables(0)
@@ -225,21 +225,21 @@ Public Class Frm_ListaCierreAgrupado
 
     Private Sub cbo_caja_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
         ' Key code 13 is Enter. Enter moves from Caja to Desde to Hasta.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If
     End Sub
 
     Private Sub DateDesde_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles DateDesde.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateHasta.Focus()
         End If
     End Sub
 
     Private Sub DateHasta_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles DateHasta.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             ' Enter on the end date runs the query.
             Btn_Aceptar.PerformClick()
@@ -247,7 +247,7 @@ Public Class Frm_ListaCierreAgrupado
     End Sub
 
     Private Sub cbo_nombre_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles Cbo_Caja.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If

@@ -89,8 +89,8 @@ Public Class Frm_ListaComprasPorArticulo
             ds_GruposXTodos.Tables(0).ImportRow(fila)
         Next
         Cbo_GrupoArt.DataSource = ds_GruposXTodos.Tables(0)
-        Cbo_GrupoArt.DisplayMember = Trim(ds_GruposXTodos.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        Cbo_GrupoArt.ValueMember = Trim(ds_GruposXTodos.Tables(0).Columns("id").ColumnName.ToString)
+        Cbo_GrupoArt.DisplayMember = Trim(ds_GruposXTodos.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_GrupoArt.ValueMember = Trim(ds_GruposXTodos.Tables(0).Columns("id").ColumnName)
         Cbo_GrupoArt.SelectedIndex = 0
     End Sub
     Private Sub LlenarComboCategoria()
@@ -104,8 +104,8 @@ Public Class Frm_ListaComprasPorArticulo
             ds_CategoriasXTodos.Tables(0).ImportRow(fila)
         Next
         Cbo_Categoria.DataSource = ds_CategoriasXTodos.Tables(0)
-        Cbo_Categoria.DisplayMember = Trim(ds_CategoriasXTodos.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
-        Cbo_Categoria.ValueMember = Trim(ds_CategoriasXTodos.Tables(0).Columns("IdCategoria").ColumnName.ToString)
+        Cbo_Categoria.DisplayMember = Trim(ds_CategoriasXTodos.Tables(0).Columns("NombreCategoria").ColumnName)
+        Cbo_Categoria.ValueMember = Trim(ds_CategoriasXTodos.Tables(0).Columns("IdCategoria").ColumnName)
         Cbo_Categoria.SelectedIndex = 0
     End Sub
     Private Sub Btn_Salir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Salir.Click
@@ -321,25 +321,25 @@ Public Class Frm_ListaComprasPorArticulo
     ''' </summary>
     Private Sub Totalizar()
 
-        Dim Cant1 As Decimal = 0
-        Dim Cant2 As Decimal = 0
+        Dim CantVentas As Decimal = 0
+        Dim CantDevoluciones As Decimal = 0
         Dim dt As New DataTable
         ' The grid's DataSource must be a DataTable, so this only works after a query result has
         ' been bound.
         dt = Data_Auditoria.DataSource
         ' Field(Of Decimal) throws if a CantidadXUndMed cell is DBNull or not Decimal. A null
         ' TipoDoc compares as an empty string and is skipped.
-        Cant1 = dt.AsEnumerable().
+        CantVentas = dt.AsEnumerable().
                    Where(Function(t) t.Field(Of String)("TipoDoc") = "FA").
                    Sum(Function(t) t.Field(Of Decimal)("CantidadXUndMed"))
 
 
-        Cant2 = dt.AsEnumerable().
+        CantDevoluciones = dt.AsEnumerable().
                    Where(Function(t) t.Field(Of String)("TipoDoc") = "NC").
                    Sum(Function(t) t.Field(Of Decimal)("CantidadXUndMed"))
-        txt_tventas.Text = FormatNumber(Cant1, 2)
-        Txt_tdev.Text = FormatNumber(Cant2, 2)
-        Txt_ttrans.Text = FormatNumber(Cant1 + Cant2 * -1, 2)
+        txt_tventas.Text = FormatNumber(CantVentas, 2)
+        Txt_tdev.Text = FormatNumber(CantDevoluciones, 2)
+        Txt_ttrans.Text = FormatNumber(CantVentas + CantDevoluciones * -1, 2)
 
 
     End Sub

@@ -66,25 +66,25 @@ Public Class Frm_ListaVentasComicionRepartidores
     End Sub
 
     Private Sub LlenarComboRepartidor()
-        Dim x_Data As New DataSet
-        x_Data = Ws.GetRepartidoresAll
+        Dim DatosRepartidores As New DataSet
+        DatosRepartidores = Ws.GetRepartidoresAll
 
 
-        Dim x_NuevoData As DataRow = x_Data.Tables(0).NewRow
-        x_NuevoData("Codigo") = "Todos"
-        x_NuevoData("Nombre") = "Todos"
-        x_NuevoData("Bloqueado") = False
-        x_NuevoData("FechaCreacion") = New Date(1900, 1, 1)
-        x_NuevoData("FechaModificacion") = New Date(1900, 1, 1)
-        x_NuevoData("Usuario") = ""
-        x_NuevoData("PorcComision") = 0
-        x_Data.Tables(0).Rows.InsertAt(x_NuevoData, 0)
+        Dim FilaTodos As DataRow = DatosRepartidores.Tables(0).NewRow
+        FilaTodos("Codigo") = "Todos"
+        FilaTodos("Nombre") = "Todos"
+        FilaTodos("Bloqueado") = False
+        FilaTodos("FechaCreacion") = New Date(1900, 1, 1)
+        FilaTodos("FechaModificacion") = New Date(1900, 1, 1)
+        FilaTodos("Usuario") = ""
+        FilaTodos("PorcComision") = 0
+        DatosRepartidores.Tables(0).Rows.InsertAt(FilaTodos, 0)
 
 
         ' ValueMember is Codigo, so SelectedValue is the driver code that Consultar sends.
-        Me.cmb_vendedor.DataSource = x_Data.Tables(0)
-        Me.cmb_vendedor.DisplayMember = Trim(x_Data.Tables(0).Columns("Nombre").ColumnName.ToString) '--> Descripción
-        Me.cmb_vendedor.ValueMember = Trim(x_Data.Tables(0).Columns("Codigo").ColumnName.ToString) '--> Código
+        Me.cmb_vendedor.DataSource = DatosRepartidores.Tables(0)
+        Me.cmb_vendedor.DisplayMember = Trim(DatosRepartidores.Tables(0).Columns("Nombre").ColumnName) '--> Descripción
+        Me.cmb_vendedor.ValueMember = Trim(DatosRepartidores.Tables(0).Columns("Codigo").ColumnName) '--> Código
         Me.cmb_vendedor.SelectedIndex = 0
 
     End Sub
@@ -312,13 +312,13 @@ Public Class Frm_ListaVentasComicionRepartidores
         '== Si se presiona ENTER pasa el foco al objeto
         '== siguiente Version 02-03-2011
         '===============================================
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If
     End Sub
     Private Sub DateDesde_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DateDesde.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateHasta.Focus()
         End If
@@ -354,7 +354,7 @@ Public Class Frm_ListaVentasComicionRepartidores
     End Sub
 
     Private Sub DateHasta_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DateHasta.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             ' Enter on the end date runs the same query as the Consultar button, including its
             ' validation.

@@ -140,12 +140,12 @@ Public Class Frm_ListaVentasXHora
         res2.Tables(0).Rows.Add("11:00:00 p. m.", "23:00:00")
         res2.Tables(0).Rows.Add("11:59:59 p. m.", "23:59:59")
         Me.Cbo_HoraInicio.DataSource = res.Tables(0)
-        Me.Cbo_HoraInicio.DisplayMember = Trim(res.Tables(0).Columns("valor").ColumnName.ToString)
-        Me.Cbo_HoraInicio.ValueMember = Trim(res.Tables(0).Columns("indice").ColumnName.ToString)
+        Me.Cbo_HoraInicio.DisplayMember = Trim(res.Tables(0).Columns("valor").ColumnName)
+        Me.Cbo_HoraInicio.ValueMember = Trim(res.Tables(0).Columns("indice").ColumnName)
 
         Me.Cbo_HoraFin.DataSource = res2.Tables(0)
-        Me.Cbo_HoraFin.DisplayMember = Trim(res2.Tables(0).Columns("valor").ColumnName.ToString)
-        Me.Cbo_HoraFin.ValueMember = Trim(res2.Tables(0).Columns("indice").ColumnName.ToString)
+        Me.Cbo_HoraFin.DisplayMember = Trim(res2.Tables(0).Columns("valor").ColumnName)
+        Me.Cbo_HoraFin.ValueMember = Trim(res2.Tables(0).Columns("indice").ColumnName)
         ' Index 24 is the 23:59:59 row, which exists only in the end list. The start list has 24
         ' rows, so index 24 is out of range there.
         Me.Cbo_HoraFin.SelectedIndex = 24
@@ -186,15 +186,15 @@ Public Class Frm_ListaVentasXHora
         Me.Horadesde = Convert.ToDateTime(Me.Cbo_HoraInicio.SelectedValue)
         Me.Horahasta = Convert.ToDateTime(Me.Cbo_HoraFin.SelectedValue)
 
-        Dim xTipo As Integer = 0
-        xTipo = System.DateTime.Compare(Me.Horadesde, Me.Horahasta)
+        Dim ComparacionHoras As Integer = 0
+        ComparacionHoras = System.DateTime.Compare(Me.Horadesde, Me.Horahasta)
 
         ' The hour rule is checked apart from the dates. For example, from 18:00 on one day to
         ' 08:00 on the next is rejected even though the dates differ.
         If Date.Compare(fecha1, fecha2) > 0 Then
             MsgBox("La fecha inicial no puede ser mayor a la fecha final", MsgBoxStyle.Critical)
             Exit Sub
-        ElseIf xTipo > 0 Then
+        ElseIf ComparacionHoras > 0 Then
             MsgBox("La hora inicial no puede ser mayor a la hora final", MsgBoxStyle.Critical)
             Exit Sub
         End If
@@ -282,9 +282,9 @@ Public Class Frm_ListaVentasXHora
 
 
         Dim ttrans As Decimal = 0
-        Dim NCpag As Decimal = 0
-        Dim ttransNC As Decimal = 0
-        Dim NCttransNC As Decimal = 0
+        Dim CantOperacionesNC As Decimal = 0
+        Dim TotalFacturas As Decimal = 0
+        Dim TotalNotasCredito As Decimal = 0
         Dim suma As Decimal = 0
 
         ' Only rows whose TipoDoc is exactly "Factura" are counted. Hidden columns still hold
@@ -292,13 +292,13 @@ Public Class Frm_ListaVentasXHora
         For i As Integer = 0 To Me.Data_Auditoria.RowCount - 1
             If Me.Data_Auditoria.Rows(i).Cells("TipoDoc").Value = "Factura" Then
                 ttrans += Val(Me.Data_Auditoria.Rows(i).Cells("CantidadDeOperaciones").Value)
-                ttransNC += Val(Me.Data_Auditoria.Rows(i).Cells("TotalFacturado").Value)
+                TotalFacturas += Val(Me.Data_Auditoria.Rows(i).Cells("TotalFacturado").Value)
             End If
         Next
         For i As Integer = 0 To Me.Data_Auditoria.RowCount - 1
             If Me.Data_Auditoria.Rows(i).Cells("TipoDoc").Value = "Nota Credito" Then
-                NCpag += Val(Me.Data_Auditoria.Rows(i).Cells("CantidadDeOperaciones").Value)
-                NCttransNC += Val(Me.Data_Auditoria.Rows(i).Cells("TotalFacturado").Value)
+                CantOperacionesNC += Val(Me.Data_Auditoria.Rows(i).Cells("CantidadDeOperaciones").Value)
+                TotalNotasCredito += Val(Me.Data_Auditoria.Rows(i).Cells("TotalFacturado").Value)
             End If
         Next
 
@@ -307,7 +307,7 @@ Public Class Frm_ListaVentasXHora
         ' Multiplication binds before subtraction, so this adds the credit-note total rather than
         ' subtracting it. Invoices of 100 with credit notes stored as -20 give 80; credit notes
         ' stored as 20 would give 120. The result is rounded to two decimals.
-        suma = FormatNumber(ttransNC - NCttransNC * -1, 2)
+        suma = FormatNumber(TotalFacturas - TotalNotasCredito * -1, 2)
 
         Dim totalFacturado, totalDescuento As Decimal
         Dim totalBaseImponible, totalImpuesto As Decimal

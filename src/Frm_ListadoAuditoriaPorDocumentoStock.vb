@@ -237,14 +237,14 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
 
     Private Sub cbo_caja_KeyDown(sender As Object, e As KeyEventArgs)
         ' Key code 13 is Enter; here it moves focus to the next filter field.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If
     End Sub
 
     Private Sub DateDesde_KeyDown(sender As Object, e As KeyEventArgs) Handles DateDesde.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateHasta.Focus()
         End If
@@ -252,14 +252,14 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
 
     Private Sub DateHasta_KeyDown(sender As Object, e As KeyEventArgs) Handles DateHasta.KeyDown
         ' Enter in the last date field runs the query as if Consultar had been clicked.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             Btn_Aceptar.PerformClick()
         End If
     End Sub
 
     Private Sub cbo_nombre_KeyDown(sender As Object, e As KeyEventArgs)
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If
@@ -280,13 +280,13 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
         Next
 
         Cbo_TipoDoc.DataSource = ds_docAll.Tables(0) 'Datos para rellenar
-        Cbo_TipoDoc.DisplayMember = Trim(ds_docAll.Tables(0).Columns("Nombre").ColumnName.ToString)
-        Cbo_TipoDoc.ValueMember = Trim(ds_docAll.Tables(0).Columns("id").ColumnName.ToString)
+        Cbo_TipoDoc.DisplayMember = Trim(ds_docAll.Tables(0).Columns("Nombre").ColumnName)
+        Cbo_TipoDoc.ValueMember = Trim(ds_docAll.Tables(0).Columns("id").ColumnName)
         Cbo_TipoDoc.SelectedIndex = 0
     End Sub
 
     Private Sub Txt_RifCliente_KeyDown(sender As Object, e As KeyEventArgs) Handles Txt_NumDoc.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             Btn_Aceptar.PerformClick()
         End If

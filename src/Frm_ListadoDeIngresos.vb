@@ -111,8 +111,8 @@ Public Class Frm_ListadoDeIngresos
             dt_tenedores_de_valor.Tables(0).Rows.Add(datos2.Tables(0).Rows(i)(0), datos2.Tables(0).Rows(i)(1))
         Next
         Cbo_NomTenedorV.DataSource = dt_tenedores_de_valor.Tables(0)
-        Cbo_NomTenedorV.DisplayMember = Trim(dt_tenedores_de_valor.Tables(0).Columns("valor").ColumnName.ToString)
-        Cbo_NomTenedorV.ValueMember = Trim(dt_tenedores_de_valor.Tables(0).Columns("indice").ColumnName.ToString)
+        Cbo_NomTenedorV.DisplayMember = Trim(dt_tenedores_de_valor.Tables(0).Columns("valor").ColumnName)
+        Cbo_NomTenedorV.ValueMember = Trim(dt_tenedores_de_valor.Tables(0).Columns("indice").ColumnName)
     End Sub
     Private Sub llenarcomboUsuarios()
         Dim datos2 As New DataSet
@@ -238,7 +238,7 @@ Public Class Frm_ListadoDeIngresos
         grdDatos.Select()
     End Sub
     Private Sub cbo_caja_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If
@@ -246,7 +246,7 @@ Public Class Frm_ListadoDeIngresos
 
     Private Sub DateDesde_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DateDesde.KeyDown
         ' Key code 13 is Enter, which moves on to the next date picker.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateHasta.Focus()
         End If
@@ -254,7 +254,7 @@ Public Class Frm_ListadoDeIngresos
 
     Private Sub DateHasta_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DateHasta.KeyDown
         ' Enter on the end date runs the query, just as clicking Consultar does.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             Btn_Aceptar.PerformClick()
         End If
@@ -287,7 +287,7 @@ Public Class Frm_ListadoDeIngresos
 
     End Sub
     Private Sub cbo_nombre_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             e.Handled = True
             DateDesde.Focus()
         End If
