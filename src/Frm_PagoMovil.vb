@@ -13,8 +13,8 @@ Public Class Frm_PagoMovil
             End If
         Next
         Cbo_BancoEmisor.DataSource = DtBancosEmisores
-        Cbo_BancoEmisor.DisplayMember = Trim(DtBancosEmisores.Columns("Descripcion").ColumnName.ToString)
-        Cbo_BancoEmisor.ValueMember = Trim(DtBancosEmisores.Columns("CodFPago").ColumnName.ToString)
+        Cbo_BancoEmisor.DisplayMember = Trim(DtBancosEmisores.Columns("Descripcion").ColumnName)
+        Cbo_BancoEmisor.ValueMember = Trim(DtBancosEmisores.Columns("CodFPago").ColumnName)
         ' No bank is preselected after binding, so the check in the accept handler forces the user
         ' to pick one.
         Cbo_BancoEmisor.SelectedIndex = -1
@@ -22,8 +22,8 @@ Public Class Frm_PagoMovil
         Dim Ds As New DataSet
         Ds = Ws.GetBancoAll
         Cbo_BancoDestinatario.DataSource = Ds.Tables(0)
-        Cbo_BancoDestinatario.DisplayMember = Trim(Ds.Tables(0).Columns("NombreBanco").ColumnName.ToString)
-        Cbo_BancoDestinatario.ValueMember = Trim(Ds.Tables(0).Columns("CodigoBanco").ColumnName.ToString)
+        Cbo_BancoDestinatario.DisplayMember = Trim(Ds.Tables(0).Columns("NombreBanco").ColumnName)
+        Cbo_BancoDestinatario.ValueMember = Trim(Ds.Tables(0).Columns("CodigoBanco").ColumnName)
         Cbo_BancoDestinatario.SelectedIndex = -1
 
 

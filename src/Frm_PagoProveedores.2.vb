@@ -66,8 +66,8 @@ Partial Public Class Frm_PagoProveedores
         dt.Rows.Add("Pago móvil", "Pago móvil")
 
         Cmb_FormaPago.DataSource = dt
-        Cmb_FormaPago.DisplayMember = Trim(dt.Columns.Item("Display").ColumnName.ToString())
-        Cmb_FormaPago.ValueMember = Trim(dt.Columns.Item("Value").ColumnName.ToString())
+        Cmb_FormaPago.DisplayMember = Trim(dt.Columns.Item("Display").ColumnName)
+        Cmb_FormaPago.ValueMember = Trim(dt.Columns.Item("Value").ColumnName)
         ' No payment method is preselected; the user must pick one.
         Cmb_FormaPago.SelectedIndex = -1
     End Sub

@@ -18,8 +18,8 @@ Public Class Frm_PagoTarjeta
         Next
 
         Cbo_FormaPago.DataSource = DtFormaPago
-        Cbo_FormaPago.DisplayMember = Trim(DtFormaPago.Columns("Descripcion").ColumnName.ToString)
-        Cbo_FormaPago.ValueMember = Trim(DtFormaPago.Columns("CodFPago").ColumnName.ToString)
+        Cbo_FormaPago.DisplayMember = Trim(DtFormaPago.Columns("Descripcion").ColumnName)
+        Cbo_FormaPago.ValueMember = Trim(DtFormaPago.Columns("CodFPago").ColumnName)
         ' Nothing is preselected, so Aceptar refuses to continue until the user picks a method.
         Cbo_FormaPago.SelectedIndex = -1
 

@@ -14,8 +14,8 @@ Public Class Frm_PagoTranferencia
         Next
 
         Cbo_BancoEmisor.DataSource = DtBancosEmisores
-        Cbo_BancoEmisor.DisplayMember = Trim(DtBancosEmisores.Columns("Descripcion").ColumnName.ToString)
-        Cbo_BancoEmisor.ValueMember = Trim(DtBancosEmisores.Columns("CodFPago").ColumnName.ToString)
+        Cbo_BancoEmisor.DisplayMember = Trim(DtBancosEmisores.Columns("Descripcion").ColumnName)
+        Cbo_BancoEmisor.ValueMember = Trim(DtBancosEmisores.Columns("CodFPago").ColumnName)
         ' No bank is preselected after binding, so validation forces an explicit choice.
         Cbo_BancoEmisor.SelectedIndex = -1
 
@@ -23,8 +23,8 @@ Public Class Frm_PagoTranferencia
         DtBancos = Ws.GetBancoAll()
 
         Cbo_BancoDestinatario.DataSource = DtBancos.Tables(0)
-        Cbo_BancoDestinatario.DisplayMember = Trim(DtBancos.Tables(0).Columns("NombreBanco").ColumnName.ToString)
-        Cbo_BancoDestinatario.ValueMember = Trim(DtBancos.Tables(0).Columns("CodigoBanco").ColumnName.ToString)
+        Cbo_BancoDestinatario.DisplayMember = Trim(DtBancos.Tables(0).Columns("NombreBanco").ColumnName)
+        Cbo_BancoDestinatario.ValueMember = Trim(DtBancos.Tables(0).Columns("CodigoBanco").ColumnName)
         Cbo_BancoDestinatario.SelectedIndex = -1
 
         Dt_fecha.Value = Date.Today

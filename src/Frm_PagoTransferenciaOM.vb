@@ -16,8 +16,8 @@ Public Class Frm_PagoTransferenciaOM
             Next
 
             Cbo_BancoEmisor.DataSource = DtBancosEmisores
-            Cbo_BancoEmisor.DisplayMember = Trim(DtBancosEmisores.Columns("Descripcion").ColumnName.ToString())
-            Cbo_BancoEmisor.ValueMember = Trim(DtBancosEmisores.Columns("CodFPago").ColumnName.ToString())
+            Cbo_BancoEmisor.DisplayMember = Trim(DtBancosEmisores.Columns("Descripcion").ColumnName)
+            Cbo_BancoEmisor.ValueMember = Trim(DtBancosEmisores.Columns("CodFPago").ColumnName)
             Cbo_BancoEmisor.SelectedIndex = -1
 
         Dim Ds As New DataSet
@@ -26,8 +26,8 @@ Public Class Frm_PagoTransferenciaOM
         ' remains.
         Data = Globales.Ws.GetBancosMerchantSelectAll.Tables(0).AsEnumerable().Where(Function(r) r.Field(Of String)("Moneda").ToUpper <> "BS").CopyToDataTable
         Cbo_BancoDestinatario.DataSource = Data
-        Cbo_BancoDestinatario.DisplayMember = Trim(Data.Columns("Nombre").ColumnName.ToString())
-        Cbo_BancoDestinatario.ValueMember = Trim(Data.Columns("Codigo").ColumnName.ToString())
+        Cbo_BancoDestinatario.DisplayMember = Trim(Data.Columns("Nombre").ColumnName)
+        Cbo_BancoDestinatario.ValueMember = Trim(Data.Columns("Codigo").ColumnName)
         Cbo_BancoDestinatario.SelectedIndex = 0
 
         Dt_fecha.Value = Date.Today
