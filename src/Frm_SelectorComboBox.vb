@@ -423,8 +423,8 @@ Public Class Frm_SelectorComboBox
                 Cbo_Valor.DataSource = Datos.Tables(0)
                 ' Columns("Nombre") returns Nothing for a missing column, so reading ColumnName
                 ' also fails fast if the service's table lacks it.
-                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("Nombre").ColumnName.ToString())
-                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Codigo").ColumnName.ToString())
+                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("Nombre").ColumnName)
+                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Codigo").ColumnName)
                 ' When no row has this value, nothing stays selected and Aceptar asks for a choice
                 ' before writing anything.
                 Cbo_Valor.SelectedValue = ValorSelecionado
@@ -441,8 +441,8 @@ Public Class Frm_SelectorComboBox
 
                 Datos = Ws.GetGrupoUndMedidaMaestroByCodigo(CodGrupoUM)
                 Cbo_Valor.DataSource = Datos.Tables("LINE")
-                Cbo_Valor.DisplayMember = Trim(Datos.Tables("LINE").Columns("NombreUndMedida").ColumnName.ToString())
-                Cbo_Valor.ValueMember = Trim(Datos.Tables("LINE").Columns("Id_UndMd").ColumnName.ToString())
+                Cbo_Valor.DisplayMember = Trim(Datos.Tables("LINE").Columns("NombreUndMedida").ColumnName)
+                Cbo_Valor.ValueMember = Trim(Datos.Tables("LINE").Columns("Id_UndMd").ColumnName)
                 Cbo_Valor.SelectedValue = ValorSelecionado
 
             Case "UNIDAD_MEDIDA_AJUSTE_INVENTARIO"
@@ -451,72 +451,72 @@ Public Class Frm_SelectorComboBox
                 ' label before the form loads.
                 Datos = Ws.GetUnidadesMedidaByCodArticulo(Lbl_Codigo.Text)
                 Cbo_Valor.DataSource = Datos.Tables(0)
-                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName.ToString())
-                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName.ToString())
+                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName)
+                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName)
                 Cbo_Valor.SelectedValue = ValorSelecionado
 
             Case "UNIDAD_MEDIDA_ENTRADA_MERCANCIA"
 
                 Datos = Ws.GetUnidadesMedidaByCodArticulo(Lbl_Codigo.Text)
                 Cbo_Valor.DataSource = Datos.Tables(0)
-                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName.ToString())
-                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName.ToString())
+                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName)
+                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName)
                 Cbo_Valor.SelectedValue = ValorSelecionado
 
             Case "TIPO_IMPUESTO_ARTICULO_FACTURA_PROVEEDOR"
 
                 Datos = Ws.GetImpuestosSAPB1All()
                 Cbo_Valor.DataSource = Datos.Tables(0)
-                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreImpuesto").ColumnName.ToString())
-                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("CodigoImpuesto").ColumnName.ToString())
+                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreImpuesto").ColumnName)
+                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("CodigoImpuesto").ColumnName)
                 Cbo_Valor.SelectedValue = ValorSelecionado
 
             Case "UNIDAD_MEDIDA_FACTURA_PROVEEDOR"
 
                 Datos = Ws.GetUnidadesMedidaByCodArticulo(Lbl_Codigo.Text)
                 Cbo_Valor.DataSource = Datos.Tables(0)
-                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName.ToString())
-                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName.ToString())
+                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName)
+                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName)
                 Cbo_Valor.SelectedValue = ValorSelecionado
 
             Case "TIPO_IMPUESTO_ARTICULO_NOTA_CREDITO_PROVEEDOR"
 
                 Datos = Ws.GetImpuestosSAPB1All()
                 Cbo_Valor.DataSource = Datos.Tables(0)
-                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreImpuesto").ColumnName.ToString())
-                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("CodigoImpuesto").ColumnName.ToString())
+                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreImpuesto").ColumnName)
+                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("CodigoImpuesto").ColumnName)
                 Cbo_Valor.SelectedValue = ValorSelecionado
 
             Case "UNIDAD_MEDIDA_NOTA_CREDITO_PROVEEDOR"
 
                 Datos = Ws.GetUnidadesMedidaByCodArticulo(Lbl_Codigo.Text)
                 Cbo_Valor.DataSource = Datos.Tables(0)
-                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName.ToString())
-                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName.ToString())
+                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName)
+                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName)
                 Cbo_Valor.SelectedValue = ValorSelecionado
 
             Case "UNIDAD_MEDIDA_ORDEN_COMPRA_MERCANCIA"
 
                 Datos = Ws.GetUnidadesMedidaByCodArticulo(Lbl_Codigo.Text)
                 Cbo_Valor.DataSource = Datos.Tables(0)
-                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName.ToString())
-                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName.ToString())
+                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName)
+                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName)
                 Cbo_Valor.SelectedValue = ValorSelecionado
 
             Case "UNIDAD_MEDIDA_TRASLADOS_MERCANCIA"
 
                 Datos = Ws.GetUnidadesMedidaByCodArticulo(Lbl_Codigo.Text)
                 Cbo_Valor.DataSource = Datos.Tables(0)
-                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName.ToString())
-                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName.ToString())
+                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName)
+                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName)
                 Cbo_Valor.SelectedValue = ValorSelecionado
 
             Case "UNIDAD_MEDIDA_SOLICITUD_TRASLADOS_MERCANCIA"
 
                 Datos = Ws.GetUnidadesMedidaByCodArticulo(Lbl_Codigo.Text)
                 Cbo_Valor.DataSource = Datos.Tables(0)
-                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName.ToString())
-                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName.ToString())
+                Cbo_Valor.DisplayMember = Trim(Datos.Tables(0).Columns("NombreUndMedida").ColumnName)
+                Cbo_Valor.ValueMember = Trim(Datos.Tables(0).Columns("Id_UndMd").ColumnName)
                 Cbo_Valor.SelectedValue = ValorSelecionado
 
         End Select

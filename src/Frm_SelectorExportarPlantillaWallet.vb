@@ -224,8 +224,8 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 Datos.Tables(0).Rows.InsertAt(Fila, 0)
 
                 Me.Cbo_GrpWallet.DataSource = Datos.Tables(0)
-                Me.Cbo_GrpWallet.DisplayMember = Trim(Datos.Tables(0).Columns("Nombre").ColumnName.ToString)
-                Me.Cbo_GrpWallet.ValueMember = Trim(Datos.Tables(0).Columns("GrpWallet").ColumnName.ToString)
+                Me.Cbo_GrpWallet.DisplayMember = Trim(Datos.Tables(0).Columns("Nombre").ColumnName)
+                Me.Cbo_GrpWallet.ValueMember = Trim(Datos.Tables(0).Columns("GrpWallet").ColumnName)
                 Me.Cbo_GrpWallet.SelectedIndex = 0
 
 
@@ -240,8 +240,8 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 DT_TipoM.Rows.Add("Bs", "Bs")
 
                 Me.Cbo_Moneda.DataSource = DT_TipoM
-                Me.Cbo_Moneda.DisplayMember = Trim(DT_TipoM.Columns("Display").ColumnName.ToString)
-                Me.Cbo_Moneda.ValueMember = Trim(DT_TipoM.Columns("Value").ColumnName.ToString)
+                Me.Cbo_Moneda.DisplayMember = Trim(DT_TipoM.Columns("Display").ColumnName)
+                Me.Cbo_Moneda.ValueMember = Trim(DT_TipoM.Columns("Value").ColumnName)
                 Me.Cbo_Moneda.SelectedIndex = 0
 
                 'Cbo_Estatus
@@ -257,8 +257,8 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 DT_Estatus.Rows.Add("Inactivas", "1")
 
                 Me.Cbo_Estatus.DataSource = DT_Estatus
-                Me.Cbo_Estatus.DisplayMember = Trim(DT_Estatus.Columns("Display").ColumnName.ToString)
-                Me.Cbo_Estatus.ValueMember = Trim(DT_Estatus.Columns("Value").ColumnName.ToString)
+                Me.Cbo_Estatus.DisplayMember = Trim(DT_Estatus.Columns("Display").ColumnName)
+                Me.Cbo_Estatus.ValueMember = Trim(DT_Estatus.Columns("Value").ColumnName)
                 Me.Cbo_Estatus.SelectedIndex = 0
 
         End Select

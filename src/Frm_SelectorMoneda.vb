@@ -30,8 +30,8 @@ Public Class Frm_SelectorMoneda
         Datos.Rows.Add("USD", "Dolares")
 
         Cbo_Moneda.DataSource = Datos
-        Cbo_Moneda.DisplayMember = Trim(Datos.Columns("Display").ColumnName.ToString)
-        Cbo_Moneda.ValueMember = Trim(Datos.Columns("Value").ColumnName.ToString)
+        Cbo_Moneda.DisplayMember = Trim(Datos.Columns("Display").ColumnName)
+        Cbo_Moneda.ValueMember = Trim(Datos.Columns("Value").ColumnName)
         Cbo_Moneda.DropDownStyle = ComboBoxStyle.DropDownList
         ' Binding the DataSource selects the first row, so clearing it makes the user choose
         ' explicitly.
