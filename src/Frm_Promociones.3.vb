@@ -72,8 +72,8 @@ Partial Public Class Frm_Promociones
         dstComboTipoPromo.AcceptChanges()
         dstComboTipoPromo.GetChanges()
         Cbo_TipoPromo.DataSource = dstComboTipoPromo.Tables(0)
-        Cbo_TipoPromo.DisplayMember = Trim(dstComboTipoPromo.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        Cbo_TipoPromo.ValueMember = Trim(dstComboTipoPromo.Tables(0).Columns("Codigo").ColumnName.ToString)
+        Cbo_TipoPromo.DisplayMember = Trim(dstComboTipoPromo.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_TipoPromo.ValueMember = Trim(dstComboTipoPromo.Tables(0).Columns("Codigo").ColumnName)
         ' Setting SelectedIndex to 0 is valid only because of the blank row. LimpiarControles
         ' relies on the same thing, so the type combo must be loaded before LimpiarControles runs.
         Cbo_TipoPromo.SelectedIndex = 0
@@ -99,8 +99,8 @@ Partial Public Class Frm_Promociones
             dtsListasPrecio = Ws.GetListasDePrecioVenta()
             'Carga el combo con los datos recibidos
             Cbo_ListaPrecioPorPagoUSD.DataSource = dtsListasPrecio.Tables(0)
-            Cbo_ListaPrecioPorPagoUSD.DisplayMember = Trim(dtsListasPrecio.Tables(0).Columns("NombreListaPrecio").ColumnName.ToString)
-            Cbo_ListaPrecioPorPagoUSD.ValueMember = Trim(dtsListasPrecio.Tables(0).Columns("CodigoListaPrecio").ColumnName.ToString)
+            Cbo_ListaPrecioPorPagoUSD.DisplayMember = Trim(dtsListasPrecio.Tables(0).Columns("NombreListaPrecio").ColumnName)
+            Cbo_ListaPrecioPorPagoUSD.ValueMember = Trim(dtsListasPrecio.Tables(0).Columns("CodigoListaPrecio").ColumnName)
 
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -28,8 +28,8 @@ Public Class Frm_RecargaWallet
 
         Cbo_Moneda.DataSource = dt
 
-        Cbo_Moneda.DisplayMember = Trim(dt.Columns.Item("Display").ColumnName.ToString)
-        Cbo_Moneda.ValueMember = Trim(dt.Columns.Item("Value").ColumnName.ToString)
+        Cbo_Moneda.DisplayMember = Trim(dt.Columns.Item("Display").ColumnName)
+        Cbo_Moneda.ValueMember = Trim(dt.Columns.Item("Value").ColumnName)
 
         ' Binding the DataSource selects the first row, so this reset keeps the combo blank until
         ' a wallet is loaded.

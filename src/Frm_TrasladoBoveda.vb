@@ -87,15 +87,15 @@ Public Class Frm_TrasladoBoveda
         Next
 
         Cbo_SucOrigen.DataSource = DataSucursal.Tables(0)
-        Cbo_SucOrigen.DisplayMember = Trim(DataSucursal.Tables(0).Columns("NomSucursal").ColumnName.ToString)
-        Cbo_SucOrigen.ValueMember = Trim(DataSucursal.Tables(0).Columns("CodSucursal").ColumnName.ToString)
+        Cbo_SucOrigen.DisplayMember = Trim(DataSucursal.Tables(0).Columns("NomSucursal").ColumnName)
+        Cbo_SucOrigen.ValueMember = Trim(DataSucursal.Tables(0).Columns("CodSucursal").ColumnName)
         ' Index 0 needs at least one origin branch row. An empty table makes this assignment
         ' throw.
         Cbo_SucOrigen.SelectedIndex = 0
 
         Cbo_SucDestino.DataSource = DataSucDestino.Tables(0)
-        Cbo_SucDestino.DisplayMember = Trim(DataSucDestino.Tables(0).Columns("NomSucursal").ColumnName.ToString)
-        Cbo_SucDestino.ValueMember = Trim(DataSucDestino.Tables(0).Columns("CodSucursal").ColumnName.ToString)
+        Cbo_SucDestino.DisplayMember = Trim(DataSucDestino.Tables(0).Columns("NomSucursal").ColumnName)
+        Cbo_SucDestino.ValueMember = Trim(DataSucDestino.Tables(0).Columns("CodSucursal").ColumnName)
         ' No destination is preselected, so the user must choose one before saving.
         Cbo_SucDestino.SelectedIndex = -1
 

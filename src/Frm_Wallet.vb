@@ -32,8 +32,8 @@ Public Class Frm_Wallet
         dt.Rows.Add("Bs", "Bs")
 
         Me.Cbo_Moneda.DataSource = dt
-        Me.Cbo_Moneda.DisplayMember = Trim(dt.Columns("Display").ColumnName.ToString)
-        Me.Cbo_Moneda.ValueMember = Trim(dt.Columns("Value").ColumnName.ToString)
+        Me.Cbo_Moneda.DisplayMember = Trim(dt.Columns("Display").ColumnName)
+        Me.Cbo_Moneda.ValueMember = Trim(dt.Columns("Value").ColumnName)
         ' Starts with no currency so Btn_Guardar's check forces an explicit choice.
         Me.Cbo_Moneda.SelectedIndex = -1
 
