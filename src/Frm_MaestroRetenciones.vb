@@ -25,8 +25,8 @@ Public Class Frm_MaestroRetenciones
             Cbo_TipoContribuyente.DataSource = Ds_TC.Tables(0)
             ' Any failure here, from the service or from a missing column, is swallowed and leaves
             ' the combos without data.
-            Cbo_TipoContribuyente.DisplayMember = Trim(Ds_TC.Tables(0).Columns("Nombre").ColumnName.ToString)
-            Cbo_TipoContribuyente.ValueMember = Trim(Ds_TC.Tables(0).Columns("Codigo").ColumnName.ToString)
+            Cbo_TipoContribuyente.DisplayMember = Trim(Ds_TC.Tables(0).Columns("Nombre").ColumnName)
+            Cbo_TipoContribuyente.ValueMember = Trim(Ds_TC.Tables(0).Columns("Codigo").ColumnName)
             Cbo_TipoContribuyente.SelectedIndex = -1
             Dim TipoRetencion As New DataTable
             TipoRetencion.TableName = "TipoRetencion"
@@ -38,8 +38,8 @@ Public Class Frm_MaestroRetenciones
             TipoRetencion.Rows.Add("ISLR", "ISLR")
             TipoRetencion.Rows.Add("RRMM", "MUNICIPAL")
             Cbo_TipoRetencion.DataSource = TipoRetencion
-            Cbo_TipoRetencion.DisplayMember = Trim(TipoRetencion.Columns("Display").ColumnName.ToString)
-            Cbo_TipoRetencion.ValueMember = Trim(TipoRetencion.Columns("Value").ColumnName.ToString)
+            Cbo_TipoRetencion.DisplayMember = Trim(TipoRetencion.Columns("Display").ColumnName)
+            Cbo_TipoRetencion.ValueMember = Trim(TipoRetencion.Columns("Value").ColumnName)
             Cbo_TipoRetencion.SelectedIndex = -1
 
         Catch ex As Exception

@@ -59,8 +59,8 @@ Partial Public Class Frm_NotaCreditoDeProveedor
         tabla.Rows.Add(New Object() {"F", "Financiera"})
 
         Cbo_TipoDoc.DataSource = tabla
-        Cbo_TipoDoc.DisplayMember = Trim(tabla.Columns("Display").ColumnName.ToString)
-        Cbo_TipoDoc.ValueMember = Trim(tabla.Columns("TipoDoc").ColumnName.ToString)
+        Cbo_TipoDoc.DisplayMember = Trim(tabla.Columns("Display").ColumnName)
+        Cbo_TipoDoc.ValueMember = Trim(tabla.Columns("TipoDoc").ColumnName)
 
         Cbo_TipoDoc.SelectedIndex = 0
     End Sub

@@ -60,8 +60,8 @@ Public Class Frm_Proveedor
             Cbo_TipoContribuyente.DataSource = Ds.Tables(0)
             ' Columns("Nombre") returns Nothing when the column is absent, so reading ColumnName
             ' throws. This makes a missing column fail here and not later.
-            Cbo_TipoContribuyente.DisplayMember = Trim(Ds.Tables(0).Columns("Nombre").ColumnName.ToString)
-            Cbo_TipoContribuyente.ValueMember = Trim(Ds.Tables(0).Columns("Codigo").ColumnName.ToString)
+            Cbo_TipoContribuyente.DisplayMember = Trim(Ds.Tables(0).Columns("Nombre").ColumnName)
+            Cbo_TipoContribuyente.ValueMember = Trim(Ds.Tables(0).Columns("Codigo").ColumnName)
         Catch ex As Exception
 
         End Try
@@ -73,8 +73,8 @@ Public Class Frm_Proveedor
         Dim Ds As New DataSet
         Ds = Ws.GetCondicionesDeCredito
         Cbo_CondicionCredito.DataSource = Ds.Tables(0)
-        Cbo_CondicionCredito.DisplayMember = Trim(Ds.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        Cbo_CondicionCredito.ValueMember = Trim(Ds.Tables(0).Columns("Codigo").ColumnName.ToString)
+        Cbo_CondicionCredito.DisplayMember = Trim(Ds.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_CondicionCredito.ValueMember = Trim(Ds.Tables(0).Columns("Codigo").ColumnName)
         ' Binding the DataSource already selected row 0 and raised SelectedIndexChanged, which
         ' filled in that condition's days. Setting SelectedIndex to -1 undoes that, so the days go
         ' back to 0 and the limit to 0,00.

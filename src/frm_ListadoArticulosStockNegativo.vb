@@ -167,8 +167,8 @@ Public Class frm_ListadoArticulosStockNegativo
             dr("id") = "TODOS"
             dse_Grupo.Tables(0).Rows.InsertAt(dr, 0)
             cmb_Grupo.DataSource = dse_Grupo.Tables(0)
-            cmb_Grupo.DisplayMember = Trim(dse_Grupo.Tables(0).Columns("Descripcion").ColumnName.ToString())
-            cmb_Grupo.ValueMember = Trim(dse_Grupo.Tables(0).Columns("id").ColumnName.ToString())
+            cmb_Grupo.DisplayMember = Trim(dse_Grupo.Tables(0).Columns("Descripcion").ColumnName)
+            cmb_Grupo.ValueMember = Trim(dse_Grupo.Tables(0).Columns("id").ColumnName)
             cmb_Grupo.SelectedIndex = 0
 
         Catch ex As Exception

@@ -146,8 +146,8 @@ Public Class frm_Listado_Compras_Proveedores
         ds.Tables.Add(t)
 
         cbo_Estatus.DataSource = ds.Tables(0)
-        cbo_Estatus.DisplayMember = Trim(ds.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        cbo_Estatus.ValueMember = Trim(ds.Tables(0).Columns("IdEstatus").ColumnName.ToString)
+        cbo_Estatus.DisplayMember = Trim(ds.Tables(0).Columns("Descripcion").ColumnName)
+        cbo_Estatus.ValueMember = Trim(ds.Tables(0).Columns("IdEstatus").ColumnName)
         cbo_Estatus.SelectedIndex = 0
     End Sub
 

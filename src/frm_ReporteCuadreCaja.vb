@@ -96,8 +96,8 @@ Public Class frm_ReporteCuadreCaja
         dsx.Tables(0).Rows.Add("", "Todas")
 
         cmb_Caja.DataSource = dsx.Tables(0)
-        cmb_Caja.DisplayMember = Trim(dsx.Tables(0).Columns("NomCaja").ColumnName.ToString)
-        cmb_Caja.ValueMember = Trim(dsx.Tables(0).Columns("CodCaja").ColumnName.ToString)
+        cmb_Caja.DisplayMember = Trim(dsx.Tables(0).Columns("NomCaja").ColumnName)
+        cmb_Caja.ValueMember = Trim(dsx.Tables(0).Columns("CodCaja").ColumnName)
         ' Binding a DataSource selects the first row; resetting here makes the user choose, as
         ' ValidarConsulta requires.
         cmb_Caja.SelectedIndex = -1
