@@ -281,7 +281,7 @@ Module Globales
             Next I
             Return MontoTemp
         Catch ex As NullReferenceException
-            MsgBox(ex.Message.ToString, vbOKOnly)
+            MsgBox(ex.Message, vbOKOnly)
 
             Return ""
 
@@ -1119,7 +1119,7 @@ Module Globales
             Next I
             Return Num
         Catch ex As NullReferenceException
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Critical, )
+            MsgBox(ex.Message, MsgBoxStyle.Critical, )
 
             Return ""
 

@@ -29,7 +29,7 @@ Public Class KLKPOSSmsVentas
             Next
             Return Nuevo
         Catch EX As NullReferenceException
-            MsgBox(EX.Message.ToString)
+            MsgBox(EX.Message)
             Return ""
         End Try
     End Function
@@ -179,7 +179,7 @@ Public Class KLKPOSSmsVentas
             Next
             Return Valor
         Catch EX As NullReferenceException
-            MsgBox(EX.Message.ToString, MsgBoxStyle.Critical)
+            MsgBox(EX.Message, MsgBoxStyle.Critical)
             Return ""
         End Try
     End Function
