@@ -242,8 +242,8 @@ Public Class Frm_NotaCreditoDeProveedorSerial
             filtro = Txt_Filtro.Text.Trim.ToLower
 
             Dim Query = From row As DataRow In DatosSerial.Tables(0).AsEnumerable
-                    Where CStr(row.Field(Of String)("Serial")).ToLower.Contains(filtro) _
-                    Or CStr(row.Field(Of String)("IMEI")).ToLower.Contains(filtro)
+                    Where row.Field(Of String)("Serial").ToLower.Contains(filtro) _
+                    Or row.Field(Of String)("IMEI").ToLower.Contains(filtro)
 
             If Query.Any Then
                 ' The grid stays bound to DatosSerial and its default view shows only the matching rows.

@@ -661,7 +661,7 @@ Public Class Frm_RecepcionTrasladosNORVALOR
             ' Method "0" uses the warehouse default. "1" uses the article's last entry location in
             ' this warehouse and falls back to the default. "2" leaves the choice to the user and
             ' adds no row. Any other value leaves the code empty and shows the message below.
-            Select Case Almacen.MetodoAsigEntrada.ToString.ToUpper
+            Select Case Almacen.MetodoAsigEntrada.ToUpper
                 Case "0"
                     'UBICACION POR DEFAULT
                     CodUbicacion = Almacen.UbicacionDefault

@@ -645,7 +645,7 @@ Public Class Frm_TrasladoBoveda
         ' column layout.
         If DatosEgreso.Tables("HDR").Rows.Count = 0 Then
 
-            DatosEgreso.Tables("HDR").Rows.Add(Txt_codigo.Text, cbo_TipoMovimiento.Text, Cbo_Motivo.Text, Date.Today, monto, Rif, txt_nombre.Text, txt_direccion.Text, txt_telefono.Text, Txt_comentario.Text, Cbo_SucOrigen.Text.ToString, Cbo_SucOrigen.SelectedValue, Cbo_SucDestino.Text, Cbo_SucDestino.SelectedValue, Globales.Usuario, Globales.Usuario, cuenta, Globales.ConfigPOS.TasaCambio.TasaUsd, Globales.ConfigPOS.TasaCambio.TasaEuro, Cbo_CodTenedorV.Text, Cbo_NomTenedorV.Text, Globales.ConfigPOS.TasaCambio.TasaPesos, "N", "", Date.Now.TimeOfDay, ReviFecha)
+            DatosEgreso.Tables("HDR").Rows.Add(Txt_codigo.Text, cbo_TipoMovimiento.Text, Cbo_Motivo.Text, Date.Today, monto, Rif, txt_nombre.Text, txt_direccion.Text, txt_telefono.Text, Txt_comentario.Text, Cbo_SucOrigen.Text, Cbo_SucOrigen.SelectedValue, Cbo_SucDestino.Text, Cbo_SucDestino.SelectedValue, Globales.Usuario, Globales.Usuario, cuenta, Globales.ConfigPOS.TasaCambio.TasaUsd, Globales.ConfigPOS.TasaCambio.TasaEuro, Cbo_CodTenedorV.Text, Cbo_NomTenedorV.Text, Globales.ConfigPOS.TasaCambio.TasaPesos, "N", "", Date.Now.TimeOfDay, ReviFecha)
 
         Else
 
@@ -659,7 +659,7 @@ Public Class Frm_TrasladoBoveda
             DatosEgreso.Tables("HDR").Rows(0)("Direccion") = txt_direccion.Text
             DatosEgreso.Tables("HDR").Rows(0)("Telefono") = txt_telefono.Text
             DatosEgreso.Tables("HDR").Rows(0)("Comentario") = Txt_comentario.Text
-            DatosEgreso.Tables("HDR").Rows(0)("SucursalOrigen") = Cbo_SucOrigen.Text.ToString
+            DatosEgreso.Tables("HDR").Rows(0)("SucursalOrigen") = Cbo_SucOrigen.Text
             DatosEgreso.Tables("HDR").Rows(0)("CodSucursalOrigen") = Cbo_SucOrigen.SelectedValue
             DatosEgreso.Tables("HDR").Rows(0)("SucursalDestino") = Cbo_SucDestino.Text
             DatosEgreso.Tables("HDR").Rows(0)("CodSucursalDestino") = Cbo_SucDestino.SelectedValue

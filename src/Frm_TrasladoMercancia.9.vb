@@ -111,7 +111,7 @@ Partial Public Class Frm_TrasladoMercancia
             ' "0" always uses the default location. "1" uses the last entry location, falling back
             ' to the default. "2" lets the user choose, so no row is added. Any other value leaves
             ' the code empty and ends at the message below.
-            Select Case Almacen.MetodoAsigEntrada.ToString.ToUpper
+            Select Case Almacen.MetodoAsigEntrada.ToUpper
                 Case "0"
                     'Las entradas al inventario siempre se cargan el la ubicacion por defecto
                     CodUbicacionDestino = Almacen.UbicacionDefault
