@@ -526,7 +526,7 @@ Public Class Frm_MaestroRetenciones
             If fila_datagrid.Cells("DescTipoContribuyente").Selected Then
                 ' The taxpayer type can be edited only on ISLR rows, matching
                 ' Cbo_TipoRetencion_SelectedIndexChanged, which disables it for the other types.
-                If CBool(IsDBNull(fila_datagrid.Cells("Tipo").Value)) OrElse Not (fila_datagrid.Cells("Tipo").Value = "ISLR") Then
+                If IsDBNull(fila_datagrid.Cells("Tipo").Value) OrElse Not (fila_datagrid.Cells("Tipo").Value = "ISLR") Then
                     Return
                 End If
 
@@ -575,7 +575,7 @@ Public Class Frm_MaestroRetenciones
             ElseIf fila_datagrid.Cells("BaseMinima").Selected Then
                 ' The double negative reads: open the dialog only when Tipo is not null and is
                 ' ISLR or RRMM. IVA rows keep BaseMinima at 0, as the form enforces.
-                If Not (CBool(IsDBNull(fila_datagrid.Cells("Tipo").Value)) OrElse Not (fila_datagrid.Cells("Tipo").Value = "ISLR" Or fila_datagrid.Cells("Tipo").Value = "RRMM")) Then
+                If Not (IsDBNull(fila_datagrid.Cells("Tipo").Value) OrElse Not (fila_datagrid.Cells("Tipo").Value = "ISLR" Or fila_datagrid.Cells("Tipo").Value = "RRMM")) Then
                     Dim Fila_Temp = DatosRetenciones.Tables(0).Select(String.Format("CodRetencion='{0}'", Convert.ToString(fila_datagrid.Cells("CodRetencion").Value).Replace("'", "''"))).First
                     Dim VentanaLocal As New Frm_Monto
                     VentanaLocal.Caso = "BASE_MINIMA_RETENCION"
@@ -599,7 +599,7 @@ Public Class Frm_MaestroRetenciones
 
             ElseIf fila_datagrid.Cells("Sustraendo").Selected Then
 
-                If Not (CBool(IsDBNull(fila_datagrid.Cells("Tipo").Value)) OrElse Not (fila_datagrid.Cells("Tipo").Value = "ISLR" Or fila_datagrid.Cells("Tipo").Value = "RRMM")) Then
+                If Not (IsDBNull(fila_datagrid.Cells("Tipo").Value) OrElse Not (fila_datagrid.Cells("Tipo").Value = "ISLR" Or fila_datagrid.Cells("Tipo").Value = "RRMM")) Then
                     Dim Fila_Temp = DatosRetenciones.Tables(0).Select(String.Format("CodRetencion='{0}'", Convert.ToString(fila_datagrid.Cells("CodRetencion").Value).Replace("'", "''"))).First
                     Dim VentanaLocal As New Frm_Monto
                     VentanaLocal.Caso = "SUSTRAENDO_RETENCION"
@@ -620,7 +620,7 @@ Public Class Frm_MaestroRetenciones
                     VentanaLocal.Dispose()
                 End If
             ElseIf fila_datagrid.Cells("PorcBaseImponible").Selected Then
-                If Not (CBool(IsDBNull(fila_datagrid.Cells("Tipo").Value)) OrElse Not (fila_datagrid.Cells("Tipo").Value = "ISLR" Or fila_datagrid.Cells("Tipo").Value = "RRMM")) Then
+                If Not (IsDBNull(fila_datagrid.Cells("Tipo").Value) OrElse Not (fila_datagrid.Cells("Tipo").Value = "ISLR" Or fila_datagrid.Cells("Tipo").Value = "RRMM")) Then
                     Dim Fila_Temp = DatosRetenciones.Tables(0).Select(String.Format("CodRetencion='{0}'", Convert.ToString(fila_datagrid.Cells("CodRetencion").Value).Replace("'", "''"))).First
                     Dim VentanaLocal As New Frm_Monto
                     VentanaLocal.Caso = "PORC_BASE_IMPONIBLE_RETENCION"

@@ -46,7 +46,7 @@ Public Class Frm_TrasladoMercanciaSerialNegativo
         DarFormato()
         Txt_Filtro.Focus()
         ' Counts ticked rows in the whole table, including rows later hidden by the filter.
-        Txt_Cantidad.Text = FormatNumber((From x In DatosSerial.Tables(0) Where CBool(x.Field(Of Boolean)("Checked"))).Count, 0)
+        Txt_Cantidad.Text = FormatNumber((From x In DatosSerial.Tables(0) Where x.Field(Of Boolean)("Checked")).Count, 0)
 
 
     End Sub
@@ -244,7 +244,7 @@ Public Class Frm_TrasladoMercanciaSerialNegativo
             ' count is taken; until then the grid keeps it as a pending edit.
             Grd_Seriales.CommitEdit(DataGridViewDataErrorContexts.Commit)
 
-            Txt_Cantidad.Text = FormatNumber((From x In DatosSerial.Tables(0) Where CBool(x.Field(Of Boolean)("Checked"))).Count, 0)
+            Txt_Cantidad.Text = FormatNumber((From x In DatosSerial.Tables(0) Where x.Field(Of Boolean)("Checked")).Count, 0)
 
         End If
     End Sub
@@ -284,7 +284,7 @@ Public Class Frm_TrasladoMercanciaSerialNegativo
             Txt_Filtro.Select()
             Grd_Seriales.Select()
 
-            Txt_Cantidad.Text = FormatNumber((From x In DatosSerial.Tables(0) Where CBool(x.Field(Of Boolean)("Checked"))).Count, 0)
+            Txt_Cantidad.Text = FormatNumber((From x In DatosSerial.Tables(0) Where x.Field(Of Boolean)("Checked")).Count, 0)
 
         End If
     End Sub
