@@ -419,7 +419,7 @@ Public Class Frm_RecargaMasivaGiftCard
                     Return String.Format("El monto de la recarga es mayor al saldo maximo de la GiftCard ""{0}""", DrGif("CodGiftCard"))
                 End If
 
-                If CDec(dsGiftCard.Tables(0).Rows(0)("saldo")) < CDec(CDec(dsGiftCard.Tables(0).Rows(0)("SaldoActual")) + CDec(DrGif("MontoRecarga"))) Then
+                If CDec(dsGiftCard.Tables(0).Rows(0)("saldo")) < CDec(dsGiftCard.Tables(0).Rows(0)("SaldoActual")) + CDec(DrGif("MontoRecarga")) Then
                     Return String.Format("El monto de la recarga sobrepasa el saldo maximo de la GiftCard ""{0}""", DrGif("CodGiftCard"))
                 End If
 

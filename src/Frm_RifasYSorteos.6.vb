@@ -81,7 +81,7 @@ Partial Public Class Frm_RifasYSorteos
         Fila.Item("NroLinea") = Dt.Rows.Count + 1
         Fila.Item("CodArticulo") = CodArticulo
         Fila.Item("NomArticulo") = Descripcion
-        Fila.Item("Cantidad") = CDec(Cantidad)
+        Fila.Item("Cantidad") = Cantidad
 
         ' NoOpcional is True only when the chosen text is "Si", ignoring case. SrtNoOpcional keeps
         ' the text as chosen for display.
@@ -263,7 +263,7 @@ Partial Public Class Frm_RifasYSorteos
         FILA.Item("NroLinea") = Dt.Rows.Count + 1
         FILA.Item("CodArticulo") = CodArticulo
         FILA.Item("NomArticulo") = Descripcion
-        FILA.Item("Cantidad") = CDec(Cantidad)
+        FILA.Item("Cantidad") = Cantidad
 
         FILA.Item("NoOpcional") = UCase(NoOpcional) = UCase("Si")
         FILA.Item("SrtNoOpcional") = NoOpcional

@@ -305,8 +305,8 @@ Public Class frm_Listado_Compras_Proveedores
 
         ' Two decimals in the regional format, e.g. 1234.5 shows as 1.234,50 where the comma is
         ' the decimal sign.
-        Txt_TotalArticulos.Text = FormatNumber(CDec(TotalArticulos), 2)
-        Txt_TotalBs.Text = FormatNumber(CDec(TotalBs), 2)
+        Txt_TotalArticulos.Text = FormatNumber(TotalArticulos, 2)
+        Txt_TotalBs.Text = FormatNumber(TotalBs, 2)
     End Sub
 
 #End Region
