@@ -54,7 +54,7 @@ Public Class Frm_Usuarios
     End Sub
 
     Private Sub CamposEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_idusuario.KeyPress, Txt_nombre.KeyPress, Txt_telefono.KeyPress, Txt_correo.KeyPress, Txt_password1.KeyPress
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
             SendKeys.Send(vbTab)
         End If
@@ -625,7 +625,7 @@ GrabarUsuario:
 
         If Chk_visiblePassword.Checked Then
             Txt_password1.UseSystemPasswordChar = False
-            Txt_password1.PasswordChar = Microsoft.VisualBasic.ChrW(0)
+            Txt_password1.PasswordChar = ControlChars.NullChar
             Txt_password1.Text = claveActual
         Else
             Txt_password1.UseSystemPasswordChar = True

@@ -452,7 +452,7 @@ Public Class Frm_UsuariosAppMovil
 
         If Chk_visiblePassword.Checked = True Then
             Txt_Password.UseSystemPasswordChar = False
-            Txt_Password.PasswordChar = ChrW(0)
+            Txt_Password.PasswordChar = ControlChars.NullChar
             Txt_Password.Text = password1
         Else
             Txt_Password.UseSystemPasswordChar = True

@@ -193,7 +193,7 @@ Public Class Login_Login1
     End Sub
 
     Private Sub Txt_Pass_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_Pass.KeyPress
-        If e.KeyChar = Chr(13) Then ' Presiona el boton de Login en caso de presionar enter
+        If e.KeyChar = ControlChars.Cr Then ' Presiona el boton de Login en caso de presionar enter
             e.Handled = True
             Btn_Aceptar.PerformClick()
         End If
