@@ -197,9 +197,9 @@ Module Globales
         End If
 
         Select Case Keyascii
-            Case 8
+            Case Keys.Back
                 SoloNumeros = Keyascii
-            Case 13
+            Case Keys.Enter
                 SoloNumeros = Keyascii
         End Select
 
