@@ -29,8 +29,7 @@ Public Class Frm_MaestroVendedor
     Private Sub Correlativo()
         ' The proposed code comes from the service. Txt_IdVendedor is read-only, so the code
         ' changes only here or when a record is looked up.
-        Dim id As String = Ws.GetNextIdVendedores()
-        Txt_IdVendedor.Text = id
+        Txt_IdVendedor.Text = Ws.GetNextIdVendedores()
     End Sub
 
     Private Sub Btn_Busqueda_Click(sender As Object, e As EventArgs) Handles Btn_Busqueda.Click
@@ -202,8 +201,7 @@ Public Class Frm_MaestroVendedor
 
             End If
 
-            Dim vresp As String = Ws.InsertVendedor(ds_Vendedor)
-            Return vresp
+            Return Ws.InsertVendedor(ds_Vendedor)
         Catch ex As Exception
             MsgBox($"Error en Guardar {ex.Message}")
             Return "1"
