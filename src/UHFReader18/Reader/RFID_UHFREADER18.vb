@@ -200,8 +200,7 @@ Public Class RFID_UHFREADER18
             If codBarra <> String.Empty Then
                 Try
 
-                    Dim arr As Byte() = HexStringToByteArray(codBarra)
-                    Return System.Text.Encoding.ASCII.GetString(arr)
+                    Return System.Text.Encoding.ASCII.GetString(HexStringToByteArray(codBarra))
                 Catch ex As Exception
                     ' If the conversion throws, the raw hex is returned.
                     Return codBarra

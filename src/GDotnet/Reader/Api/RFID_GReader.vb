@@ -104,8 +104,7 @@ Namespace GDotnet.Reader.Api
         ''' </summary>
         Public Function StringToHex(text As String) As String
             Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(text)
-            Dim hex As String = String.Concat(bytes.Select(Function(b) b.ToString("X2")))
-            Return hex
+            Return String.Concat(bytes.Select(Function(b) b.ToString("X2")))
         End Function
 
         Private Shared ClientConn As Global.GDotnet.Reader.Api.DAL.GClient
