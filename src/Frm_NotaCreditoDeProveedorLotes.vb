@@ -303,8 +303,7 @@ Public Class Frm_NotaCreditoDeProveedorLotes
     Private Function ComprobarLoteAgregado(ByVal Lote As String) As Boolean
 
         Dim vec = (From P As DataRow In DatosLotes.AsEnumerable() Where P.Field(Of String)("Lote") = Lote)
-        Dim iResultado = vec.Count
-        If iResultado > 0 Then Return True Else Return False
+        If vec.Count > 0 Then Return True Else Return False
     End Function
 
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click

@@ -295,8 +295,7 @@ Partial Public Class Frm_TrasladoMercancia
     End Sub
 
     Private Function ExisteCodigoArticuloAgregadoDocumento(Codigo As String) As Boolean
-        Dim Resultado As DataRow() = DatosTraslados.Tables("LINE").[Select]((String.Format("CodArticulo='{0}'", Codigo)))
-        Return Resultado.Length > 0
+        Return DatosTraslados.Tables("LINE").[Select]((String.Format("CodArticulo='{0}'", Codigo))).Length > 0
     End Function
 
     Public Sub TotalizarLineas()

@@ -237,8 +237,7 @@ Public Class Frm_TrasladoMercanciaUbicaciones
         Txt_CodUbicacion.Focus()
     End Sub
     Private Function ComprobarUbicacionAgregado(CodUbicacion As String) As Boolean
-        Dim Cantidad As Integer = (From Data In DatosUbicaciones Where Trim(Data.Field(Of String)("CodUbicacion")) = Trim(CodUbicacion)).Count
-        Return Cantidad > 0
+        Return (From Data In DatosUbicaciones Where Trim(Data.Field(Of String)("CodUbicacion")) = Trim(CodUbicacion)).Count > 0
     End Function
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
 

@@ -891,8 +891,7 @@ Module Globales
             If Convert.ToDouble(CDec("0," & Decimales)) < 0.05 Then
                 Decimales = 0
             End If
-            Dim Resultado2 As Decimal = CDec(Presupuesto & "," & Decimales)
-            Return Resultado2
+            Return CDec(Presupuesto & "," & Decimales)
         Catch
             Return CDec(cadena(0) & ",00")
         End Try
