@@ -500,8 +500,7 @@ Public Class Frm_RecargaMasivaGiftCard
 
                 ' Escribir cada fila del DataTable, separando los valores con punto y coma
                 For Each fila As DataRow In Dt.Rows
-                    Dim linea = String.Join(";", fila.ItemArray)
-                    Writer.WriteLine(linea)
+                    Writer.WriteLine(String.Join(";", fila.ItemArray))
                 Next
             End Using
             Return True

@@ -596,8 +596,7 @@ Public Class Frm_RecargaMasivaWallet
                 sw.WriteLine(columnNames)
 
                 For Each row As DataRow In Dt.Rows
-                    Dim line As String = String.Join(";", row.ItemArray)
-                    sw.WriteLine(line)
+                    sw.WriteLine(String.Join(";", row.ItemArray))
                 Next
             End Using
             Return True
