@@ -1144,20 +1144,20 @@ Public Class Frm_Monto
                     txt_filtro.Focus()
                     Exit Sub
                 End If
-                Dim dfs As Integer = 0
+                Dim DiasDesdeReposicion As Integer = 0
                 Try
-                    ' Any exception from the service or the date conversion leaves dfs at 0. Zero
+                    ' Any exception from the service or the date conversion leaves DiasDesdeReposicion at 0. Zero
                     ' is below 7, so a failed lookup takes the reject branch below and no restock
                     ' is created.
-                    dfs = DateDiff(DateInterval.Day, Ws.GetDiferenciaFechaReposicion(Frm_ListadoTopVentas.Grd_Listado.Rows.Item(Fila).Cells("CodArticulo").Value), Date.Today) + 1
+                    DiasDesdeReposicion = DateDiff(DateInterval.Day, Ws.GetDiferenciaFechaReposicion(Frm_ListadoTopVentas.Grd_Listado.Rows.Item(Fila).Cells("CodArticulo").Value), Date.Today) + 1
                 Catch ex As Exception
-                    dfs = 0
+                    DiasDesdeReposicion = 0
                 End Try
 
-                ' dfs is the number of calendar days since the last restock mark, counting both
+                ' DiasDesdeReposicion is the number of calendar days since the last restock mark, counting both
                 ' ends. A mark made today gives 1 and one made six days ago gives 7. Anything
                 ' below 7 is rejected, so a new mark is only allowed from the seventh day on.
-                If dfs < 7 Then 'reposicion creada recientemente existente
+                If DiasDesdeReposicion < 7 Then 'reposicion creada recientemente existente
 
 
                     ' The service is called a second time here to get the date for the message. It

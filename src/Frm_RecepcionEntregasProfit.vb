@@ -154,11 +154,11 @@ Public Class Frm_RecepcionEntregasProfit
     Sub Totalizar()
         ' The sum is a Decimal, so fractional quantities keep their value. A DBNull Cantidad makes
         ' CDec throw.
-        Dim tt As Decimal = 0
+        Dim TotalCantidad As Decimal = 0
         For i = 0 To DatosEntregaLine.Tables(0).Rows.Count - 1
-            tt = tt + CDec(DatosEntregaLine.Tables(0).Rows(i).Item("Cantidad"))
+            TotalCantidad = TotalCantidad + CDec(DatosEntregaLine.Tables(0).Rows(i).Item("Cantidad"))
         Next
-        txt_total.Text = FormatNumber(tt, 2)
+        txt_total.Text = FormatNumber(TotalCantidad, 2)
     End Sub
 
     Private Sub Btn_Rechazar_Click(sender As Object, e As EventArgs) Handles Btn_Rechazar.Click
@@ -178,16 +178,16 @@ Public Class Frm_RecepcionEntregasProfit
     End Sub
 
     Private Sub btn_BuscSucD_Click(sender As Object, e As EventArgs) Handles Btn_BuscSucD.Click
-        Dim Frm33 As New Frm_Busqueda
+        Dim FrmBusqueda As New Frm_Busqueda
 
-        Frm33.StartPosition = FormStartPosition.CenterScreen
-        Frm33.Caso = "BUSCAR_ENTREGAS_PROFIT_2K8"
-        Frm33.Text = "Buscar Entradas"
-        Frm33.Lbl_Buscar.Text = "Código/Nombre"
+        FrmBusqueda.StartPosition = FormStartPosition.CenterScreen
+        FrmBusqueda.Caso = "BUSCAR_ENTREGAS_PROFIT_2K8"
+        FrmBusqueda.Text = "Buscar Entradas"
+        FrmBusqueda.Lbl_Buscar.Text = "Código/Nombre"
         ' The search form is shown modeless, so this handler returns at once and reads nothing
         ' back.
-        Frm33.Show()
-        Frm33.Txt_Filtro.Focus()
+        FrmBusqueda.Show()
+        FrmBusqueda.Txt_Filtro.Focus()
     End Sub
 
     ''' <summary>
