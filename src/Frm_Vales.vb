@@ -148,30 +148,30 @@ Public Class Frm_Vales
     ''' counts as Bs, so 360 of it also adds 360 and 10.
     ''' </summary>
     Private Sub totalizar()
-        Dim VariableSuma As Decimal = 0.0
-        Dim VariableSuma2 As Decimal = 0.0
+        Dim TotalBs As Decimal = 0.0
+        Dim TotalUsd As Decimal = 0.0
 
         For i = 0 To Me.Data_Auditoria.RowCount - 1
 
             ' These checks compare the currency description, so they must match the
             ' DescripcionMoneda values loaded into Cbo_moneda.
             If Me.Data_Auditoria.Rows(i).Cells("TipoMoneda").Value = "DOLARES" Then
-                VariableSuma = VariableSuma + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaUsd)
-                VariableSuma2 = VariableSuma2 + Me.Data_Auditoria.Rows(i).Cells("Monto").Value
+                TotalBs = TotalBs + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaUsd)
+                TotalUsd = TotalUsd + Me.Data_Auditoria.Rows(i).Cells("Monto").Value
             ElseIf Me.Data_Auditoria.Rows(i).Cells("TipoMoneda").Value = "EUROS" Then
-                VariableSuma = VariableSuma + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro)
-                VariableSuma2 = VariableSuma2 + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro) / (Globales.ConfigPOS.TasaCambio.TasaUsd)
+                TotalBs = TotalBs + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro)
+                TotalUsd = TotalUsd + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro) / (Globales.ConfigPOS.TasaCambio.TasaUsd)
             ElseIf Me.Data_Auditoria.Rows(i).Cells("TipoMoneda").Value = "PESOS" Then
-                VariableSuma = VariableSuma + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro)
-                VariableSuma2 = VariableSuma2 + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro) / (Globales.ConfigPOS.TasaCambio.TasaUsd)
+                TotalBs = TotalBs + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro)
+                TotalUsd = TotalUsd + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro) / (Globales.ConfigPOS.TasaCambio.TasaUsd)
             Else
-                VariableSuma = VariableSuma + Me.Data_Auditoria.Rows(i).Cells("Monto").Value
-                VariableSuma2 = VariableSuma2 + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value / (Globales.ConfigPOS.TasaCambio.TasaUsd))
+                TotalBs = TotalBs + Me.Data_Auditoria.Rows(i).Cells("Monto").Value
+                TotalUsd = TotalUsd + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value / (Globales.ConfigPOS.TasaCambio.TasaUsd))
             End If
         Next
-        monto = VariableSuma
+        monto = TotalBs
         ' montoUSD is rounded to 6 decimals, while monto keeps full precision.
-        montoUSD = FormatNumber(VariableSuma2, 6)
+        montoUSD = FormatNumber(TotalUsd, 6)
     End Sub
 
     Private Sub Btn_Salir_Click(sender As Object, e As EventArgs)
