@@ -222,7 +222,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
         Dim IsDecimalPoint As Boolean
         Dim NegativeAllowed As Boolean
         Dim IsDeletePressed As Boolean
-        Dim nds As String = Nothing
+        Dim SeparadorDecimal As String = Nothing
 
         Select Case e.KeyChar
             ' Both comma and point become the decimal separator of the column's format provider,
@@ -232,15 +232,15 @@ Partial Public Class Frm_NotaCreditoDeProveedor
 
                 Dim format = Me.Grd_Articulos.Columns(Me.Grd_Articulos.CurrentCellAddress.X).DefaultCellStyle.FormatProvider
                 Dim culture = If(DirectCast(format, CultureInfo), Thread.CurrentThread.CurrentCulture)
-                nds = culture.NumberFormat.NumberDecimalSeparator
-                e.KeyChar = nds.Chars(0)
+                SeparadorDecimal = culture.NumberFormat.NumberDecimalSeparator
+                e.KeyChar = SeparadorDecimal.Chars(0)
 
                 ' On empty or fully selected text, a leading zero is sent before the separator.
                 ' Typing "." into an empty cell gives "0," under a comma culture. The original key
                 ' is then discarded.
                 If SearchText.TextLength = 0 OrElse SearchText.SelectionLength = SearchText.TextLength OrElse (SearchText.TextLength = 1 AndAlso (SearchText.Text.Contains("-") OrElse SearchText.Text.Contains("+"))) Then
                     SendKeys.Send("{0}")
-                    SendKeys.Send("{" & nds & "}")
+                    SendKeys.Send("{" & SeparadorDecimal & "}")
                     e.Handled = True
                     Return
                 End If
@@ -279,7 +279,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
         End If
 
         ' Blocks a second decimal separator.
-        If IsDecimalPoint AndAlso (SearchText.Text.IndexOf(nds) >= 0) Then
+        If IsDecimalPoint AndAlso (SearchText.Text.IndexOf(SeparadorDecimal) >= 0) Then
             e.Handled = True
         End If
 
