@@ -28,12 +28,12 @@ Module Mensajes
     End Function
 
     Friend Function RTSMS() As String
-        Dim dbu As String = miGateway.GetCredits
+        Dim Creditos As String = miGateway.GetCredits
         Return ""
     End Function
 
     Friend Function RTSMS1() As String
-        Dim ff As Boolean = CStr(miGateway.GetStatus)
+        Dim Estatus As Boolean = CStr(miGateway.GetStatus)
         Return ""
     End Function
 
