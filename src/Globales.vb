@@ -31,10 +31,10 @@ Module Globales
     Friend TipoForm, ResultadoAuditoria As String
     Friend ModificaPermisos As Boolean
     Private ReadOnly CERRAR_SPLASH_SIGNAL As String = My.Application.Info.DirectoryPath & "\Slash_Finished.sig"
-    Public Declare Function GetClassLong Lib "user32" Alias "GetClassLongA" (ByVal Dt As IntPtr, ByVal UI As Integer) As Integer
+    Public Declare Function GetClassLong Lib "user32" Alias "GetClassLongA" (ByVal hWnd As IntPtr, ByVal nIndex As Integer) As Integer
     Public Declare Function GetDesktopWindow Lib "user32" Alias "GetDesktopWindow" () As Integer
-    Public Declare Function SetClassLong Lib "user32" Alias "SetClassLongA" (ByVal Dt As IntPtr, ByVal IDF As Integer, ByVal IGT As Integer) As Integer
-    Public Declare Function SetWindowLong Lib "user32" Alias "SetWindowLongA" (ByVal Wo As IntPtr, ByVal Ni As Integer, ByVal NK As Integer) As Integer
+    Public Declare Function SetClassLong Lib "user32" Alias "SetClassLongA" (ByVal hWnd As IntPtr, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
+    Public Declare Function SetWindowLong Lib "user32" Alias "SetWindowLongA" (ByVal hWnd As IntPtr, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
 
     Friend Ws As New Servicio.BACKOFFICEWS
     Friend ConfigPOS As New ConfiguracionPOS
