@@ -164,9 +164,9 @@ Partial Public Class Principal
         Timer5.Stop()
         ' A user needs at least one of these two permissions, or the summaries are hidden and
         ' Timer5 stays stopped.
-        Dim t1 As Boolean = Globales.Ws.HasAccess(Globales.Usuario, "BELRINIA_Panel_Ventas") 'Autorización de global de 
-        Dim t2 As Boolean = Globales.Ws.HasAccess(Globales.Usuario, "BELRINIA_Panel_Inventario") 'Autorización de total
-        If Not (t1 Or t2) Then
+        Dim VentasAccess As Boolean = Globales.Ws.HasAccess(Globales.Usuario, "BELRINIA_Panel_Ventas") 'Autorización de global de 
+        Dim InventarioAccess As Boolean = Globales.Ws.HasAccess(Globales.Usuario, "BELRINIA_Panel_Inventario") 'Autorización de total
+        If Not (VentasAccess Or InventarioAccess) Then
             PanelInvisible()
             Exit Sub
         End If
@@ -174,30 +174,30 @@ Partial Public Class Principal
         ' when allowed, then to inventory.
         Select Case Me.cbo_vista.selectedValue
             Case "VENTAS"
-                If t1 Then
+                If VentasAccess Then
                     CargarVentasAsincronas()
 
                     Exit Sub
                 End If
             Case "INVENTARIO"
-                If t2 Then
+                If InventarioAccess Then
                     CargarInventariosAsincronos()
 
                     Exit Sub
                 End If
             Case Else
-                If t1 Then
+                If VentasAccess Then
                     CargarVentasAsincronas()
 
                     Exit Sub
 
-                ElseIf t2 Then
+                ElseIf InventarioAccess Then
                     CargarInventariosAsincronos()
 
                     Exit Sub
                 End If
         End Select
-        If t1 Then
+        If VentasAccess Then
             CargarVentasAsincronas()
         Else
             CargarInventariosAsincronos()
