@@ -288,9 +288,9 @@ Partial Public Class Principal
                 ' Every sub-item of Btn_ReptInventario is hidden first, then only four are shown
                 ' again. In the other branches nothing is hidden here, so buttons hidden by an
                 ' earlier user stay hidden only if the loop hid them.
-                Dim dd = Btn_ReptInventario.SubItems.OfType(Of DevComponents.DotNetBar.ButtonItem)()
-                For Each dr In dd
-                    dr.Visible = False
+                Dim SubBotones = Btn_ReptInventario.SubItems.OfType(Of DevComponents.DotNetBar.ButtonItem)()
+                For Each Boton In SubBotones
+                    Boton.Visible = False
                 Next
                 Btn_listadoexistencia.Visible = True
                 Btn_ListadodePrecios.Visible = True
