@@ -206,28 +206,28 @@ Partial Public Class Frm_TrasladoMercancia
 
         ' The dialog receives a copy of the dataset, so edits made there never reach
         ' DatosTraslados.
-        Dim fSerales As New Frm_ListaSerialesDocumento() With {.StartPosition = FormStartPosition.CenterScreen, .DatosDocumento = DatosTraslados.Copy(), .FormOrigen = Name, .TopMost = True}
+        Dim fSeriales As New Frm_ListaSerialesDocumento() With {.StartPosition = FormStartPosition.CenterScreen, .DatosDocumento = DatosTraslados.Copy(), .FormOrigen = Name, .TopMost = True}
 
-        fSerales.BringToFront()
-        fSerales.ShowDialog()
+        fSeriales.BringToFront()
+        fSeriales.ShowDialog()
 
     End Sub
 
     Private Sub MenuItemListaLotes_Click(sender As Object, e As EventArgs) Handles MenuItemListaLotes.Click
 
-        Dim fSerales As New Frm_ListaLotesDocumento() With {.StartPosition = FormStartPosition.CenterScreen, .DatosDocumento = DatosTraslados.Copy(), .FormOrigen = Name, .TopMost = True}
+        Dim fLotes As New Frm_ListaLotesDocumento() With {.StartPosition = FormStartPosition.CenterScreen, .DatosDocumento = DatosTraslados.Copy(), .FormOrigen = Name, .TopMost = True}
 
-        fSerales.BringToFront()
-        fSerales.ShowDialog()
+        fLotes.BringToFront()
+        fLotes.ShowDialog()
 
     End Sub
 
     Private Sub MenuItemListaUbicaciones_Click(sender As Object, e As EventArgs) Handles MenuItemListaUbicaciones.Click
 
-        Dim fSerales As New Frm_ListaUbicacionesDocumento() With {.StartPosition = FormStartPosition.CenterScreen, .DatosDocumento = DatosTraslados.Copy(), .FormOrigen = Name, .TopMost = True}
+        Dim fUbicaciones As New Frm_ListaUbicacionesDocumento() With {.StartPosition = FormStartPosition.CenterScreen, .DatosDocumento = DatosTraslados.Copy(), .FormOrigen = Name, .TopMost = True}
 
-        fSerales.BringToFront()
-        fSerales.ShowDialog()
+        fUbicaciones.BringToFront()
+        fUbicaciones.ShowDialog()
 
     End Sub
 
