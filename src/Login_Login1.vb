@@ -160,9 +160,9 @@ Public Class Login_Login1
             For i = Combo_Servers.Items.Count - 1 To 0 Step -1
                 Combo_Servers.Items.RemoveAt(i)
             Next
-            Dim X As Object
-            For Each X In Datos.Tables(0).Rows
-                Combo_Servers.Items.Add(X("Servidor") & Space(100) & ";" & X("URL"))
+            Dim Fila As Object
+            For Each Fila In Datos.Tables(0).Rows
+                Combo_Servers.Items.Add(Fila("Servidor") & Space(100) & ";" & Fila("URL"))
             Next
             For i = Datos.Tables(0).Rows.Count - 1 To 0 Step -1
                 Datos.Tables(0).Rows(i).Delete()
@@ -213,8 +213,8 @@ Public Class Login_Login1
     End Sub
 
     Private Sub PtrLogin_Click(sender As System.Object, e As System.EventArgs) Handles PtrLogin.Click
-        Dim lcls_restar_instancias As New Config_Servers
-        lcls_restar_instancias.ShowDialog(Me)
+        Dim FrmConfigServidores As New Config_Servers
+        FrmConfigServidores.ShowDialog(Me)
         carga_inicial()
     End Sub
 
