@@ -269,18 +269,18 @@ Public Class Frm_MovimientosBovedaIngresos
 
         ' Keeps one line per currency. A second amount in a currency already listed is added to
         ' that line: 100,00 then 25,50 in the same currency gives one line of 125,50. Posicion
-        ' counts the rows before the match. When aux stays 0 a new row is appended.
+        ' counts the rows before the match. When Coincidencias stays 0 a new row is appended.
         If DatosIngreso.Tables("LINE").Rows.Count > 0 Then
-            Dim aux = 0
+            Dim Coincidencias = 0
             Dim Posicion = 0
             For i = 0 To DatosIngreso.Tables("LINE").Rows.Count - 1
                 If DatosIngreso.Tables("LINE").Rows(i)("TipoMoneda") = Cbo_moneda.Text Then
-                    aux = aux + 1
+                    Coincidencias = Coincidencias + 1
                     Exit For
                 End If
                 Posicion = Posicion + 1
             Next
-            If aux > 0 Then
+            If Coincidencias > 0 Then
                 DatosIngreso.Tables("LINE").Rows(Posicion)("Monto") = CDec(DatosIngreso.Tables("LINE").Rows(Posicion)("Monto")) + CDec(Txt_monto.Text)
             Else
                 ' Rows.Add is positional, so the values must follow LINE's column order. The
@@ -705,17 +705,17 @@ Public Class Frm_MovimientosBovedaIngresos
             MsgBox(RESP)
             Exit Sub
         End If
-        ' aux(0) = "200" means success, and aux(1) is then the new document number. On any other
-        ' code, aux(1) holds the error text shown below.
-        Dim aux() As String = Globales.Ws.CreateUpdate_MovimientoBovedaIngresos(DatosIngreso, Usuario, Nom_Usuario)
+        ' Respuesta(0) = "200" means success, and Respuesta(1) is then the new document number. On any other
+        ' code, Respuesta(1) holds the error text shown below.
+        Dim Respuesta() As String = Globales.Ws.CreateUpdate_MovimientoBovedaIngresos(DatosIngreso, Usuario, Nom_Usuario)
 
 
-        If aux(0) = "200" Then
+        If Respuesta(0) = "200" Then
             If Data_Auditoria.Rows.Count = 0 Then
                 MensajeLocal("No existe información para imprimir", 1)
                 Exit Sub
             Else
-                Me.Txt_codigo.Text = aux(1)
+                Me.Txt_codigo.Text = Respuesta(1)
                 DatosIngreso.Tables("HDR").Rows(0).Item("NroTransaccion") = Me.Txt_codigo.Text
                 For i = 0 To DatosIngreso.Tables("LINE").Rows.Count - 1
                     ' Loops over LINE's row count but writes through Tables(1). This relies on
@@ -754,7 +754,7 @@ Public Class Frm_MovimientosBovedaIngresos
             End If
         Else
             MensajeLocal("Error guardando datos", 1)
-            MsgBox(aux(1))
+            MsgBox(Respuesta(1))
         End If
     End Sub
 
