@@ -56,8 +56,8 @@ Partial Public Class Frm_RifasYSorteos
         ' SelectedIndex = 0 works only after DataSource is set. LimpiarControles later resets it
         ' to -1, so the form opens with no type selected.
         Cbo_TipoSorteo.DataSource = Tabla.Tables(0)
-        Cbo_TipoSorteo.DisplayMember = "" & Trim(Tabla.Tables(0).Columns("Descripcion").ColumnName) & ""
-        Cbo_TipoSorteo.ValueMember = "" & Trim(Tabla.Tables(0).Columns("Codigo").ColumnName) & ""
+        Cbo_TipoSorteo.DisplayMember = Trim(Tabla.Tables(0).Columns("Descripcion").ColumnName)
+        Cbo_TipoSorteo.ValueMember = Trim(Tabla.Tables(0).Columns("Codigo").ColumnName)
         Cbo_TipoSorteo.SelectedIndex = 0
         '----------
         For I As Integer = 0 To Tabla.Tables(0).Rows.Count - 1
