@@ -1043,7 +1043,7 @@ Module Globales
 
             stream = System.IO.File.OpenWrite(ProgPath)
             Dim streamWriter As StreamWriter = New StreamWriter(stream, System.Text.Encoding.ASCII)
-            ErrorLine = "log- " & ErrorFront & "  | Fecha y Hora:" & Date.Now.ToString & ""
+            ErrorLine = "log- " & ErrorFront & "  | Fecha y Hora:" & Date.Now.ToString
 
             streamWriter.WriteLine(ErrorLine)
             streamWriter.Close()
