@@ -32,15 +32,15 @@ Partial Public Class Frm_RifasYSorteos
 
                 If DatosSorteo.Tables.Count > 0 Then
                     If DatosSorteo.Tables(1).Rows.Count > 0 Then
-                        For oo = 0 To DatosSorteo.Tables(1).Rows.Count - 1
+                        For Fila = 0 To DatosSorteo.Tables(1).Rows.Count - 1
                             ' Column 0 of each detail table holds the draw code. The same code is
                             ' written to every row, so all copied lines point at one draw.
-                            DatosSorteo.Tables(1).Rows(oo).Item(0) = Txt_Codigo.Text
+                            DatosSorteo.Tables(1).Rows(Fila).Item(0) = Txt_Codigo.Text
                         Next
                     End If
                     If DatosSorteo.Tables(2).Rows.Count > 0 Then
-                        For oo = 0 To DatosSorteo.Tables(2).Rows.Count - 1
-                            DatosSorteo.Tables(2).Rows(oo).Item(0) = Txt_Codigo.Text
+                        For Fila = 0 To DatosSorteo.Tables(2).Rows.Count - 1
+                            DatosSorteo.Tables(2).Rows(Fila).Item(0) = Txt_Codigo.Text
                         Next
                     End If
                 End If
