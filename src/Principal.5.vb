@@ -70,8 +70,8 @@ Partial Public Class Principal
                 Try
                     Dim splash() As Process = Process.GetProcessesByName("splash")
 
-                    For Each asd As Process In splash
-                        asd.Kill()
+                    For Each Proceso As Process In splash
+                        Proceso.Kill()
                     Next
                 Catch ex As Exception
 
@@ -80,8 +80,8 @@ Partial Public Class Principal
                 Try
                     Dim splash() As Process = Process.GetProcessesByName("Manual")
 
-                    For Each asd As Process In splash
-                        asd.Kill()
+                    For Each Proceso As Process In splash
+                        Proceso.Kill()
                     Next
                 Catch ex As Exception
 
