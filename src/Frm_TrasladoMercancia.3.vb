@@ -118,41 +118,41 @@ Partial Public Class Frm_TrasladoMercancia
                 End If
 
 
-                For Each bvi As DataRow In DatosTraslados.Tables("LINE").Rows
+                For Each Linea As DataRow In DatosTraslados.Tables("LINE").Rows
                     Dim DsExistencias As New DataSet
-                    DsExistencias = Ws.GetArticuloExistenciaPorAlmacen(bvi("CodArticulo"), bvi("CodAlmOrigen"))
+                    DsExistencias = Ws.GetArticuloExistenciaPorAlmacen(Linea("CodArticulo"), Linea("CodAlmOrigen"))
 
                     If DsExistencias.Tables.Count > 0 Then
                         If DsExistencias.Tables(0).Rows.Count > 0 Then
                             ' Stock is refreshed from the service and written back into the line
                             ' row, so the dataset sent on save carries the new figure. If the
                             ' service returns no rows, the earlier Existencia stays.
-                            bvi("Existencia") = DsExistencias.Tables(0).Rows(0)("Existencia")
+                            Linea("Existencia") = DsExistencias.Tables(0).Rows(0)("Existencia")
                         End If
                     End If
 
                     ' Example: Existencia 10 and CantidadXUndMed 12 give -2, so the save stops at
                     ' this line.
-                    If bvi("Existencia") - bvi("CantidadXUndMed") < 0 Then
-                        MensajeLocal(String.Format("El inventario recae en negativo para el articulo:{0}, Nro.Linea:{1}", bvi("CodArticulo"), bvi("NroLinea")), 1)
+                    If Linea("Existencia") - Linea("CantidadXUndMed") < 0 Then
+                        MensajeLocal(String.Format("El inventario recae en negativo para el articulo:{0}, Nro.Linea:{1}", Linea("CodArticulo"), Linea("NroLinea")), 1)
                         Return "1"
                     End If
 
-                    If bvi("Serializado") = True Or bvi("IMEI") = True Then
+                    If Linea("Serializado") = True Or Linea("IMEI") = True Then
                         Dim cont = From row As DataRow In DatosTraslados.Tables("SERIAL")
-                                   Where row("NroLineaDoc") = bvi("NroLinea")
+                                   Where row("NroLineaDoc") = Linea("NroLinea")
 
                         ' The count of SERIAL rows for this line must equal Cantidad exactly, e.g.
                         ' Cantidad 3 needs three rows with NroLineaDoc equal to this NroLinea.
                         ' IMEI lines are counted from the same table.
-                        If cont.Count <> bvi("Cantidad") Then
-                            MensajeLocal(String.Format("No se han cargado los seriales para el articulo:{0}, Nro.Linea:{1}", bvi("CodArticulo"), bvi("NroLinea")), 1)
+                        If cont.Count <> Linea("Cantidad") Then
+                            MensajeLocal(String.Format("No se han cargado los seriales para el articulo:{0}, Nro.Linea:{1}", Linea("CodArticulo"), Linea("NroLinea")), 1)
                             Return "1"
                         End If
 
-                        If bvi("Serializado") = True Then
+                        If Linea("Serializado") = True Then
                             Dim Arrayr_Series() As DataRow
-                            Arrayr_Series = DatosTraslados.Tables("SERIAL").Select(String.Format("NroLineaDoc = {0}", bvi("NroLinea")))
+                            Arrayr_Series = DatosTraslados.Tables("SERIAL").Select(String.Format("NroLineaDoc = {0}", Linea("NroLinea")))
                             If Arrayr_Series.Length > 0 Then
                                 Dim Continuar As Boolean = False
                                 For Each row As DataRow In Arrayr_Series
@@ -192,9 +192,9 @@ Partial Public Class Frm_TrasladoMercancia
                             End If
                         End If
 
-                        If bvi("IMEI") = True Then
+                        If Linea("IMEI") = True Then
                             Dim Arrayr_IMEI() As DataRow
-                            Arrayr_IMEI = DatosTraslados.Tables("SERIAL").Select(String.Format("NroLineaDoc = {0}", bvi("NroLinea")))
+                            Arrayr_IMEI = DatosTraslados.Tables("SERIAL").Select(String.Format("NroLineaDoc = {0}", Linea("NroLinea")))
                             If Arrayr_IMEI.Length > 0 Then
                                 Dim Continuar As Boolean = False
                                 For Each row As DataRow In Arrayr_IMEI
@@ -231,34 +231,34 @@ Partial Public Class Frm_TrasladoMercancia
                         End If
                     End If
 
-                    If bvi("ArtLote") = True Then
-                        Dim Rows_Lotes = From row As DataRow In DatosTraslados.Tables("LOTES") Where row("NroLineaDoc") = bvi("NroLinea")
+                    If Linea("ArtLote") = True Then
+                        Dim Rows_Lotes = From row As DataRow In DatosTraslados.Tables("LOTES") Where row("NroLineaDoc") = Linea("NroLinea")
 
                         ' Lot quantities must add up to the line quantity, e.g. Cantidad 5 split
                         ' as lots of 2 and 3.
-                        If Rows_Lotes.Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> bvi("Cantidad") Then
-                            MensajeLocal(String.Format("No se han cargado los Números de Lote para el articulo:{0}, Nro.Linea:{1}", bvi("CodArticulo"), bvi("NroLinea")), 1)
+                        If Rows_Lotes.Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> Linea("Cantidad") Then
+                            MensajeLocal(String.Format("No se han cargado los Números de Lote para el articulo:{0}, Nro.Linea:{1}", Linea("CodArticulo"), Linea("NroLinea")), 1)
                             Return "1"
                         End If
 
                         Dim Arrayr_Lotes() As DataRow
-                        Arrayr_Lotes = DatosTraslados.Tables("LOTES").Select(String.Format("NroLineaDoc = {0}", bvi("NroLinea")))
+                        Arrayr_Lotes = DatosTraslados.Tables("LOTES").Select(String.Format("NroLineaDoc = {0}", Linea("NroLinea")))
                         If Arrayr_Lotes.Length > 0 Then
                             For Each row As DataRow In Arrayr_Lotes
                                 Dim Ds_LoteArt As New DataSet
                                 Ds_LoteArt.Reset()
-                                Ds_LoteArt = Ws.GetLoteByCodigo(row("Lote"), bvi("CodArticulo"), bvi("CodAlmOrigen"), "")
+                                Ds_LoteArt = Ws.GetLoteByCodigo(row("Lote"), Linea("CodArticulo"), Linea("CodAlmOrigen"), "")
 
                                 ' A lot with no stock record is reported as negative inventory,
                                 ' the same as one whose Exist_Disponible is below CantidadXUndMed.
                                 If Ds_LoteArt.Tables.Count > 0 AndAlso Ds_LoteArt.Tables(0).Rows.Count > 0 Then
                                     If Ds_LoteArt.Tables(0).Rows(0)("Exist_Disponible") - row("CantidadXUndMed") < 0 Then
-                                        MensajeLocal(String.Format("El inventario recae en negativo para el Lote:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("Lote"), bvi("CodArticulo"), bvi("CodAlmOrigen"), bvi("NroLinea")), 1)
+                                        MensajeLocal(String.Format("El inventario recae en negativo para el Lote:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("Lote"), Linea("CodArticulo"), Linea("CodAlmOrigen"), Linea("NroLinea")), 1)
                                         Return "1"
                                     End If
 
                                 Else
-                                    MensajeLocal(String.Format("El inventario recae en negativo para el Lote:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("Lote"), bvi("CodArticulo"), bvi("CodAlmOrigen"), bvi("NroLinea")), 1)
+                                    MensajeLocal(String.Format("El inventario recae en negativo para el Lote:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("Lote"), Linea("CodArticulo"), Linea("CodAlmOrigen"), Linea("NroLinea")), 1)
                                     Return "1"
                                 End If
 
@@ -268,30 +268,30 @@ Partial Public Class Frm_TrasladoMercancia
 
                     End If
 
-                    If bvi("RequiereUbicacion") = True Then
-                        Dim Rows_Ubicaciones = From row As DataRow In DatosTraslados.Tables("UBICACIONES") Where row("NroLineaDoc") = bvi("NroLinea")
+                    If Linea("RequiereUbicacion") = True Then
+                        Dim Rows_Ubicaciones = From row As DataRow In DatosTraslados.Tables("UBICACIONES") Where row("NroLineaDoc") = Linea("NroLinea")
                         ' Location quantities must add up to Cantidad. A location with no stock
                         ' record is rejected like one with too little stock.
-                        If Rows_Ubicaciones.Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> bvi("Cantidad") Then
-                            MensajeLocal(String.Format("No se han cargado las Ubicaciones para el articulo:{0}, Nro.Linea:{1}", bvi("CodArticulo"), bvi("NroLinea")), 1)
+                        If Rows_Ubicaciones.Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> Linea("Cantidad") Then
+                            MensajeLocal(String.Format("No se han cargado las Ubicaciones para el articulo:{0}, Nro.Linea:{1}", Linea("CodArticulo"), Linea("NroLinea")), 1)
                             Return "1"
                         End If
 
                         Dim Arrayr_Ubicaciones() As DataRow
-                        Arrayr_Ubicaciones = DatosTraslados.Tables("UBICACIONES").Select(String.Format("NroLineaDoc = {0}", bvi("NroLinea")))
+                        Arrayr_Ubicaciones = DatosTraslados.Tables("UBICACIONES").Select(String.Format("NroLineaDoc = {0}", Linea("NroLinea")))
                         If Arrayr_Ubicaciones.Length > 0 Then
                             For Each row As DataRow In Arrayr_Ubicaciones
                                 Dim Ds_UbicacionesArt As New DataSet
                                 Ds_UbicacionesArt.Reset()
-                                Ds_UbicacionesArt = Ws.GetExistenciaUbicacionArticuloByCodigo(row("CodUbicacion"), bvi("CodArticulo"), bvi("CodAlmOrigen"), "")
+                                Ds_UbicacionesArt = Ws.GetExistenciaUbicacionArticuloByCodigo(row("CodUbicacion"), Linea("CodArticulo"), Linea("CodAlmOrigen"), "")
 
                                 If Ds_UbicacionesArt.Tables.Count > 0 AndAlso Ds_UbicacionesArt.Tables(0).Rows.Count > 0 Then
                                     If Ds_UbicacionesArt.Tables(0).Rows(0)("Exist_Disponible") - row("CantidadXUndMed") < 0 Then
-                                        MensajeLocal(String.Format("El inventario recae en negativo en la Ubicación:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("CodUbicacion"), bvi("CodArticulo"), bvi("CodAlmOrigen"), bvi("NroLinea")), 1)
+                                        MensajeLocal(String.Format("El inventario recae en negativo en la Ubicación:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("CodUbicacion"), Linea("CodArticulo"), Linea("CodAlmOrigen"), Linea("NroLinea")), 1)
                                         Return "1"
                                     End If
                                 Else
-                                    MensajeLocal(String.Format("El inventario recae en negativo en la Ubicación:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("CodUbicacion"), bvi("CodArticulo"), bvi("CodAlmOrigen"), bvi("NroLinea")), 1)
+                                    MensajeLocal(String.Format("El inventario recae en negativo en la Ubicación:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("CodUbicacion"), Linea("CodArticulo"), Linea("CodAlmOrigen"), Linea("NroLinea")), 1)
                                     Return "1"
                                 End If
 

@@ -32,25 +32,25 @@ Partial Public Class Frm_TrasladoMercancia
 
                     If Cmb_Moneda.Text = "USD" Then
 
-                        For Each _i In DatosTraslados.Tables("LINE").Rows
+                        For Each Linea In DatosTraslados.Tables("LINE").Rows
 
                             ' Costo must be set first because Costo_UM and Total read it.
                             ' CostoUsd_UM must be set after CostoUsd for the same reason.
-                            _i("Costo") = _i("CostoUsd") * CDec(sender.Text)
-                            _i("Costo_UM") = _i("Costo") / _i("FactorUM")
-                            _i("Total") = _i("Costo") * _i("Cantidad")
-                            _i("TotalUsd") = _i("CostoUsd") * _i("Cantidad")
+                            Linea("Costo") = Linea("CostoUsd") * CDec(sender.Text)
+                            Linea("Costo_UM") = Linea("Costo") / Linea("FactorUM")
+                            Linea("Total") = Linea("Costo") * Linea("Cantidad")
+                            Linea("TotalUsd") = Linea("CostoUsd") * Linea("Cantidad")
 
                         Next
 
                     Else
 
-                        For Each _i In DatosTraslados.Tables("LINE").Rows
+                        For Each Linea In DatosTraslados.Tables("LINE").Rows
 
-                            _i("CostoUsd") = _i("Costo") / CDec(sender.Text)
-                            _i("CostoUsd_UM") = _i("CostoUsd") / _i("FactorUM")
-                            _i("Total") = _i("Costo") * _i("Cantidad")
-                            _i("TotalUsd") = _i("CostoUsd") * _i("Cantidad")
+                            Linea("CostoUsd") = Linea("Costo") / CDec(sender.Text)
+                            Linea("CostoUsd_UM") = Linea("CostoUsd") / Linea("FactorUM")
+                            Linea("Total") = Linea("Costo") * Linea("Cantidad")
+                            Linea("TotalUsd") = Linea("CostoUsd") * Linea("Cantidad")
 
                         Next
 
@@ -93,23 +93,23 @@ Partial Public Class Frm_TrasladoMercancia
 
                 If Cmb_Moneda.Text = "USD" Then
 
-                    For Each _i In DatosTraslados.Tables("LINE").Rows
+                    For Each Linea In DatosTraslados.Tables("LINE").Rows
 
-                        _i("Costo") = _i("CostoUsd") * CDec(sender.Text)
-                        _i("Costo_UM") = _i("Costo") / _i("FactorUM")
-                        _i("Total") = _i("Costo") * _i("Cantidad")
-                        _i("TotalUsd") = _i("CostoUsd") * _i("Cantidad")
+                        Linea("Costo") = Linea("CostoUsd") * CDec(sender.Text)
+                        Linea("Costo_UM") = Linea("Costo") / Linea("FactorUM")
+                        Linea("Total") = Linea("Costo") * Linea("Cantidad")
+                        Linea("TotalUsd") = Linea("CostoUsd") * Linea("Cantidad")
 
                     Next
 
                 Else
 
-                    For Each _i In DatosTraslados.Tables("LINE").Rows
+                    For Each Linea In DatosTraslados.Tables("LINE").Rows
 
-                        _i("CostoUsd") = _i("Costo") / CDec(sender.Text)
-                        _i("CostoUsd_UM") = _i("CostoUsd") / _i("FactorUM")
-                        _i("Total") = _i("Costo") * _i("Cantidad")
-                        _i("TotalUsd") = _i("CostoUsd") * _i("Cantidad")
+                        Linea("CostoUsd") = Linea("Costo") / CDec(sender.Text)
+                        Linea("CostoUsd_UM") = Linea("CostoUsd") / Linea("FactorUM")
+                        Linea("Total") = Linea("Costo") * Linea("Cantidad")
+                        Linea("TotalUsd") = Linea("CostoUsd") * Linea("Cantidad")
 
                     Next
 
