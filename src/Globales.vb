@@ -602,7 +602,7 @@ Module Globales
     End Sub
 
     Friend Function Picardecimales(valor As Decimal, Optional CantDecimal As Integer = 2) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim Decimales As String = ""
@@ -613,25 +613,25 @@ Module Globales
                 DecimalesS = cadena(1)
             End If
 
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Decimales = Mid(DecimalesS, 1, CantDecimal)
 
             While Decimales.Length < CantDecimal
                 Decimales = Decimales & "0"
             End While
-            Return CDec(Presupuesto & "," & Decimales)
+            Return CDec(ParteEntera & "," & Decimales)
         Catch
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             While Decimales.Length < CantDecimal
                 Decimales = Decimales & "0"
             End While
-            Return CDec(Presupuesto & "," & Decimales)
+            Return CDec(ParteEntera & "," & Decimales)
         End Try
 
     End Function
 
     Friend Function PicardecimalTotal(valor As Decimal, CantDecimal As Integer) As String
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim Decimales As String = ""
@@ -642,7 +642,7 @@ Module Globales
                 DecimalesS = cadena(1)
             End If
 
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Return Mid(DecimalesS, 1, CantDecimal)
         Catch
             Return 0
@@ -650,7 +650,7 @@ Module Globales
     End Function
 
     Friend Function FormatoCero(valor As Decimal, Optional CantDecimal As Integer = 2) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim Decimales As String = ""
@@ -663,17 +663,17 @@ Module Globales
                 DecimalesS = cadena(1)
             End If
 
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Decimales = Mid(DecimalesS, 1, 1)
             primer_Numero = Mid(DecimalesS, 1, 1)
 
-            Return CDec(Presupuesto & "," & Decimales & "0")
+            Return CDec(ParteEntera & "," & Decimales & "0")
         Catch
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Decimales = Mid(DecimalesS, 1, 1)
             primer_Numero = Mid(DecimalesS, 1, 1)
 
-            Return CDec(Presupuesto & "," & Decimales & "0")
+            Return CDec(ParteEntera & "," & Decimales & "0")
         End Try
     End Function
 
@@ -683,7 +683,7 @@ Module Globales
             Return False
         Else
 
-            Dim Presupuesto As String
+            Dim ParteEntera As String
             Dim DecimalesS As String = "00"
             Dim cadena() As String
             Dim Decimales As String = ""
@@ -696,7 +696,7 @@ Module Globales
                     DecimalesS = cadena(1)
                 End If
 
-                Presupuesto = cadena(0)
+                ParteEntera = cadena(0)
                 Decimales = Mid(DecimalesS, 1, 2)
 
 
@@ -732,7 +732,7 @@ Module Globales
     End Function
 
     Friend Function SoloDecimales(valor As Decimal) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim SolDec As Decimal
@@ -753,7 +753,7 @@ Module Globales
     End Function
 
     Friend Function SoloEnteros(valor As Decimal) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim SolEntero As Decimal
@@ -775,7 +775,7 @@ Module Globales
     End Function
 
     Friend Function IsRedondearMontoBolivares(valor As Decimal) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim Decimales As String = ""
@@ -791,7 +791,7 @@ Module Globales
             Dim Decimales_1 As String
 
 
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Decimales = Mid(DecimalesS, 3, 1)
             If Decimales.Length < 1 Then
                 Decimales = 0
@@ -800,7 +800,7 @@ Module Globales
                 Dim n As Integer = CInt(Mid(DecimalesS, 1, 2))
                 If n = 99 And Decimales >= 5 Then
                     Decimales_1 = "00"
-                    Presupuesto = CDbl(Presupuesto) + 1
+                    ParteEntera = CDbl(ParteEntera) + 1
                 Else
                     n += 1
                     Decimales_1 = n.ToString("00")
@@ -810,7 +810,7 @@ Module Globales
             Else
                 Decimales_1 = Mid(DecimalesS, 1, 2)
             End If
-            Resultado2 = CDec(Presupuesto & "," & Decimales_1)
+            Resultado2 = CDec(ParteEntera & "," & Decimales_1)
             If CDec(Decimales_1) = 99 Then
 
             Else
@@ -824,7 +824,7 @@ Module Globales
     End Function
 
     Friend Function IsRedondearImpuestoBolivares(valor As Decimal) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim Decimales As String = ""
@@ -840,7 +840,7 @@ Module Globales
             Dim Decimales_1 As String
 
 
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Decimales = Mid(DecimalesS, 3, 1)
             If Decimales.Length < 1 Then
                 Decimales = 0
@@ -849,7 +849,7 @@ Module Globales
                 Dim n As Integer = CInt(Mid(DecimalesS, 1, 2))
                 If n = 99 And Decimales >= 5 Then
                     Decimales_1 = "00"
-                    Presupuesto = CDbl(Presupuesto) + 1
+                    ParteEntera = CDbl(ParteEntera) + 1
                 Else
                     n += 1
                     Decimales_1 = n.ToString("00")
@@ -859,7 +859,7 @@ Module Globales
             Else
                 Decimales_1 = Mid(DecimalesS, 1, 2)
             End If
-            Resultado2 = CDec(Presupuesto & "," & Decimales_1)
+            Resultado2 = CDec(ParteEntera & "," & Decimales_1)
             If CDec(Decimales_1) = 99 Then
 
             Else
@@ -873,7 +873,7 @@ Module Globales
     End Function
 
     Friend Function RedondearDecimales(valor As Decimal) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim Decimales As String = ""
@@ -886,12 +886,12 @@ Module Globales
                 DecimalesS = cadena(1)
             End If
 
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Decimales = Mid(DecimalesS, 1, 2)
             If Convert.ToDouble(CDec("0," & Decimales)) < 0.05 Then
                 Decimales = 0
             End If
-            Return CDec(Presupuesto & "," & Decimales)
+            Return CDec(ParteEntera & "," & Decimales)
         Catch
             Return CDec(cadena(0) & ",00")
         End Try
