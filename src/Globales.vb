@@ -609,7 +609,7 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
 
@@ -638,7 +638,7 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
 
@@ -659,7 +659,7 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
 
@@ -692,7 +692,7 @@ Module Globales
             Try
                 cadena = CStr(valor).Split(",")
                 If cadena.Count > 1 Then
-                    Dim SinDecimales As String = cadena(1)
+                    Dim ParteDecimal As String = cadena(1)
                     DecimalesS = cadena(1)
                 End If
 
@@ -740,7 +740,7 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
 
@@ -762,7 +762,7 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
 
@@ -785,7 +785,7 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
             Dim Decimales_1 As String
@@ -834,7 +834,7 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
             Dim Decimales_1 As String
@@ -882,7 +882,7 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
 
