@@ -404,13 +404,13 @@ Public Class Frm_TrasladoBoveda
                 '*************ESTO ES ASI YA QUE EL RIF ESTA GUARDADO CON GUION, este guion va separar las entradas
                 Dim Rif As String = Trim(DatosEgreso.Tables(0).Rows(0).Item("RIF"))
                 ' The RIF is stored as prefix, separator, then number. For example, "V-12345678"
-                ' gives Dato1 "V" and Dato2 "12345678". A value shorter than two characters makes
+                ' gives PrefijoRif "V" and NumeroRif "12345678". A value shorter than two characters makes
                 ' Substring throw.
                 Dim largo As Integer = Rif.Length
-                Dim Dato1 As String = Rif.Substring(0, 1)
-                Dim Dato2 As String = Rif.Substring(2, largo - 2)
-                Cbo_Prefijo.Text = Trim(Dato1)
-                txt_cedula.Text = Trim(Dato2)
+                Dim PrefijoRif As String = Rif.Substring(0, 1)
+                Dim NumeroRif As String = Rif.Substring(2, largo - 2)
+                Cbo_Prefijo.Text = Trim(PrefijoRif)
+                txt_cedula.Text = Trim(NumeroRif)
                 '**************
 
                 txt_nombre.Text = Trim(DatosEgreso.Tables(0).Rows(0).Item("NomReceptor"))
