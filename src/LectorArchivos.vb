@@ -88,14 +88,13 @@ Public Class LectorArchivos
                     Throw New NotSupportedException($"La extensión '{extension}' no es soportada.")
             End Select
             Using reader
-                Dim result As DataSet = reader.AsDataSet(New ExcelDataSetConfiguration() With {
+                ' Every sheet comes back as its own table. The result is returned as is, without
+                ' the empty-file fallback used by LeerArchivoADataTable.
+                Return reader.AsDataSet(New ExcelDataSetConfiguration() With {
                     .ConfigureDataTable = Function(tableReader) New ExcelDataTableConfiguration() With {
                     .UseHeaderRow = primeraFilaEsEncabezado
                 }
                 })
-                ' Every sheet comes back as its own table. The result is returned as is, without
-                ' the empty-file fallback used by LeerArchivoADataTable.
-                Return result
 
 
             End Using
