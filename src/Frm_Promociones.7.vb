@@ -76,7 +76,7 @@ Partial Public Class Frm_Promociones
                 Txt_PorCadaArticulo.Text = 0
             End If
             If CDec(Txt_PorCadaArticulo.Text) = 0 Then
-                MensajeLocal("La cantidad a llevar debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad a llevar debe ser mayor a cero", TIPO_MSJ.ALERTA)
                 Txt_PorCadaArticulo.Focus()
             Else
                 Txt_PorCadaPagar.Focus()
@@ -93,10 +93,10 @@ Partial Public Class Frm_Promociones
                 Txt_PorCadaPagar.Text = 0
             End If
             If CDec(Txt_PorCadaPagar.Text) = 0 Then
-                MensajeLocal("La cantidad a pagar debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad a pagar debe ser mayor a cero", TIPO_MSJ.ALERTA)
                 Txt_PorCadaPagar.Focus()
             ElseIf CDec(Txt_PorCadaPagar.Text) > CDec(Txt_PorCadaArticulo.Text) Then
-                MensajeLocal("La cantidad a pagar no puede ser mayor a la cantidad a llevar", 1)
+                MensajeLocal("La cantidad a pagar no puede ser mayor a la cantidad a llevar", TIPO_MSJ.ALERTA)
                 Txt_PorCadaPagar.Focus()
             End If
         End If
@@ -110,7 +110,7 @@ Partial Public Class Frm_Promociones
                 Txt_PorcUnidades.Text = 0
             End If
             If CDec(Txt_PorcUnidades.Text) = 0 Then
-                MensajeLocal("La cantidad a llevar debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad a llevar debe ser mayor a cero", TIPO_MSJ.ALERTA)
                 Txt_PorcUnidades.Focus()
             Else
                 Txt_PorcUnidadesDescuento.Focus()
@@ -129,7 +129,7 @@ Partial Public Class Frm_Promociones
             ' Any value of 100 or more is rejected, so the highest accepted percent is just under
             ' 100.
             If CDec(Txt_PorcUnidadesDescuento.Text) >= 100 Then
-                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", 1)
+                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", TIPO_MSJ.ALERTA)
                 Txt_PorcUnidadesDescuento.Focus()
                 Txt_PorcUnidadesDescuento.SelectAll()
             End If
@@ -144,7 +144,7 @@ Partial Public Class Frm_Promociones
                 Txt_PorcArticuloDescuento.Text = 0
             End If
             If CDec(Txt_PorcArticuloDescuento.Text) >= 100 Then
-                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", 1)
+                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", TIPO_MSJ.ALERTA)
                 Txt_PorcArticuloDescuento.Focus()
                 Txt_PorcArticuloDescuento.SelectAll()
             End If
@@ -161,7 +161,7 @@ Partial Public Class Frm_Promociones
             End If
             ' Zero is an accepted minimum; only negative values are refused.
             If CDec(Txt_PrecioMin.Text) < 0 Then
-                MensajeLocal("El precio minimo debe ser mayor o igual a cero", 1)
+                MensajeLocal("El precio minimo debe ser mayor o igual a cero", TIPO_MSJ.ALERTA)
                 Txt_PrecioMin.Focus()
             Else
                 Txt_PrecioMax.Focus()
@@ -178,7 +178,7 @@ Partial Public Class Frm_Promociones
                 Txt_PrecioMax.Text = 0
             End If
             If CDec(Txt_PrecioMax.Text) < CDec(Txt_PrecioMin.Text) Then
-                MensajeLocal("El precio maximo debe ser mayor o igual a precio minimo", 1)
+                MensajeLocal("El precio maximo debe ser mayor o igual a precio minimo", TIPO_MSJ.ALERTA)
                 Txt_PrecioMax.Focus()
                 Txt_PrecioMax.SelectAll()
             End If
@@ -229,7 +229,7 @@ Partial Public Class Frm_Promociones
                 Txt_PorCadaPagar.Text = FormatNumber(0, 2)
             End If
             If CDec(Txt_PorCadaPagar.Text) > CDec(Txt_PorCadaArticulo.Text) Then
-                MensajeLocal("La cantidad a pagar no puede ser mayor a la cantidad a llevar", 1)
+                MensajeLocal("La cantidad a pagar no puede ser mayor a la cantidad a llevar", TIPO_MSJ.ALERTA)
                 Txt_PorCadaPagar.Focus()
             End If
         Catch ex As Exception
@@ -243,7 +243,7 @@ Partial Public Class Frm_Promociones
                 Txt_PorcUnidadesDescuento.Text = FormatNumber(0, 2)
             End If
             If CDec(Txt_PorcUnidadesDescuento.Text) >= 100 Then
-                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", 1)
+                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", TIPO_MSJ.ALERTA)
                 Txt_PorcUnidadesDescuento.Focus()
                 Txt_PorcUnidadesDescuento.SelectAll()
             End If
@@ -258,7 +258,7 @@ Partial Public Class Frm_Promociones
                 Txt_PorcArticuloDescuento.Text = FormatNumber(0, 2)
             End If
             If CDec(Txt_PorcArticuloDescuento.Text) >= 100 Then
-                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", 1)
+                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", TIPO_MSJ.ALERTA)
                 Txt_PorcArticuloDescuento.Focus()
                 Txt_PorcArticuloDescuento.SelectAll()
             End If
@@ -287,7 +287,7 @@ Partial Public Class Frm_Promociones
             ' When the field is left, the maximum is checked against the minimum, so an equal pair
             ' passes and a lower maximum is refused.
             If CDec(Txt_PrecioMax.Text) < CDec(Txt_PrecioMin.Text) Then
-                MensajeLocal("El precio maximo debe ser mayor o igual al precio minimo", 1)
+                MensajeLocal("El precio maximo debe ser mayor o igual al precio minimo", TIPO_MSJ.ALERTA)
                 Txt_PrecioMax.Focus()
                 Txt_PrecioMax.SelectAll()
             End If
@@ -470,24 +470,24 @@ Partial Public Class Frm_Promociones
             Txt_SegunUndsPorcDesc.Text = 0
         End If
         If CDec(Txt_SegunUnds.Text) = 0 Then
-            MensajeLocal("La cantidad a llevar debe ser mayor a cero", 1)
+            MensajeLocal("La cantidad a llevar debe ser mayor a cero", TIPO_MSJ.ALERTA)
             Txt_SegunUnds.Focus()
             Txt_SegunUnds.SelectAll()
         Else
             If CDec(Txt_SegunUndsPorcDesc.Text) = 0 Then
-                MensajeLocal("El porcentaje de descuento a aplicar debe ser mayor a cero", 1)
+                MensajeLocal("El porcentaje de descuento a aplicar debe ser mayor a cero", TIPO_MSJ.ALERTA)
                 Txt_SegunUndsPorcDesc.Focus()
                 Txt_SegunUndsPorcDesc.SelectAll()
             Else
                 ' After the zero check this rejects negative values and positive values below
                 ' 0.000001, so only a real positive quantity reaches the tier checks.
                 If CDbl(CDec(Txt_SegunUnds.Text)) < 0.000001 Then
-                    MensajeLocal("Debe ingresar un cantidad valida", 1)
+                    MensajeLocal("Debe ingresar un cantidad valida", TIPO_MSJ.ALERTA)
                     Txt_SegunUnds.Focus()
                     Txt_SegunUnds.SelectAll()
                 Else
                     If CDbl(CDec(Txt_SegunUndsPorcDesc.Text)) < 0.000001 Then
-                        MensajeLocal("Debe ingresar un porcentaje de descuento a aplicar válido", 1)
+                        MensajeLocal("Debe ingresar un porcentaje de descuento a aplicar válido", TIPO_MSJ.ALERTA)
                         Txt_SegunUndsPorcDesc.Focus()
                         Txt_SegunUndsPorcDesc.SelectAll()
                     Else
@@ -496,7 +496,7 @@ Partial Public Class Frm_Promociones
                         ' comparing against it alone is enough.
                         If Grd_SegunUndPorcDesc.RowCount > 0 Then 'si hay alguna linea mayor a cero, se debe validar que la cantidad sea mayor a la linea anterior
                             If CDec(Txt_SegunUnds.Text) <= CDec(Grd_SegunUndPorcDesc.Rows(Grd_SegunUndPorcDesc.RowCount - 1).Cells("CantidadVenta").Value) Then 'determina que la cantidad a llevar debe ser mayor a la cantidad de la linea anterior
-                                MensajeLocal("La cantidad de unidades no puede ser menor o igual al anterior", 1)
+                                MensajeLocal("La cantidad de unidades no puede ser menor o igual al anterior", TIPO_MSJ.ALERTA)
                                 Txt_SegunUnds.Focus()
                                 Txt_SegunUnds.SelectAll()
                                 Exit Sub
@@ -509,7 +509,7 @@ Partial Public Class Frm_Promociones
                                 ' example, after a row of 3 units at 10%, the next row needs more
                                 ' than 3 units and more than 10%, such as 6 units at 15%.
                                 If CDec(Txt_SegunUndsPorcDesc.Text) <= CDec(Grd_SegunUndPorcDesc.Rows(Grd_SegunUndPorcDesc.RowCount - 1).Cells("PorcDescuento").Value) Then 'determina que el porcentaje debe ser mayor a la linea anterior
-                                    MensajeLocal("El porcentaje de descunto no puede ser menor o igual al anterior", 1)
+                                    MensajeLocal("El porcentaje de descunto no puede ser menor o igual al anterior", TIPO_MSJ.ALERTA)
                                     Txt_SegunUndsPorcDesc.Focus()
                                     Txt_SegunUndsPorcDesc.SelectAll()
                                     Exit Sub
@@ -520,7 +520,7 @@ Partial Public Class Frm_Promociones
                         ' The upper bound is checked last, so a percent of 100 or more is rejected
                         ' only after it has passed the ordering checks against the previous tier.
                         If CDec(Txt_SegunUndsPorcDesc.Text) >= 100 Then
-                            MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", 1)
+                            MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", TIPO_MSJ.ALERTA)
                             Txt_SegunUndsPorcDesc.Focus()
                             Txt_SegunUndsPorcDesc.SelectAll()
                         Else
@@ -593,7 +593,7 @@ Partial Public Class Frm_Promociones
 
             End Try
         Else
-            MensajeLocal("No exiten datos para eliminar.", 1)
+            MensajeLocal("No exiten datos para eliminar.", TIPO_MSJ.ALERTA)
         End If
         ' Formatting is reapplied on every path, including when the table is already empty.
         Call DarFormatoSegunUndPorcDesc()

@@ -19,7 +19,7 @@ Partial Public Class Frm_Promociones
                     ' one before, the grid stays ascending. With a last tier of 10 units, 10 or 5
                     ' is rejected and 12 passes.
                     If CDec(sender.Text) <= CDec(Grd_SegunUndPorcDesc.Rows(Grd_SegunUndPorcDesc.RowCount - 1).Cells("CantidadVenta").Value) Then
-                        MensajeLocal("La cantidad de unidades no puede ser menor o igual al anterior", 1)
+                        MensajeLocal("La cantidad de unidades no puede ser menor o igual al anterior", TIPO_MSJ.ALERTA)
                         sender.Focus()
                         sender.SelectAll()
                         Exit Sub
@@ -42,7 +42,7 @@ Partial Public Class Frm_Promociones
                     ' Discounts must also rise with each tier. With a last row of 5%, entering 5
                     ' is rejected and 7.5 passes.
                     If CDec(sender.Text) <= CDec(Grd_SegunUndPorcDesc.Rows(Grd_SegunUndPorcDesc.RowCount - 1).Cells("PorcDescuento").Value) Then
-                        MensajeLocal("El porcentaje de descunto no puede ser menor o igual al anterior", 1)
+                        MensajeLocal("El porcentaje de descunto no puede ser menor o igual al anterior", TIPO_MSJ.ALERTA)
                         sender.Focus()
                         sender.SelectAll()
                         Exit Sub
@@ -51,7 +51,7 @@ Partial Public Class Frm_Promociones
             End If
             ' The percentage must stay below 100. For example, 99.99 passes and 100 is rejected.
             If CDec(sender.Text) >= 100 Then
-                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", 1)
+                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", TIPO_MSJ.ALERTA)
                 sender.Focus()
                 sender.SelectAll()
                 Exit Sub
@@ -70,13 +70,13 @@ Partial Public Class Frm_Promociones
 
         'Validaciones de la seccion de el grid 
         If CDec(Txt_CantidadUndPrecio.Text) = 0 Then
-            MensajeLocal("La cantidad a llevar debe ser mayor a cero", 1)
+            MensajeLocal("La cantidad a llevar debe ser mayor a cero", TIPO_MSJ.ALERTA)
             Txt_CantidadUndPrecio.Focus()
             Txt_CantidadUndPrecio.SelectAll()
             Exit Sub
         End If
         If CDec(Txt_PrecioUndPrecio.Text) = 0 Then
-            MensajeLocal("El precio a aplicar debe ser mayor a cero", 1)
+            MensajeLocal("El precio a aplicar debe ser mayor a cero", TIPO_MSJ.ALERTA)
             Txt_PrecioUndPrecio.Focus()
             Txt_PrecioUndPrecio.SelectAll()
             Exit Sub
@@ -84,13 +84,13 @@ Partial Public Class Frm_Promociones
         ' The zero case was handled above, so this catches negatives and amounts under 0.000001,
         ' such as -5 or 0.0000005.
         If CDec(Txt_CantidadUndPrecio.Text) < 0.000001 Then
-            MensajeLocal("Debe ingresar un cantidad valida", 1)
+            MensajeLocal("Debe ingresar un cantidad valida", TIPO_MSJ.ALERTA)
             Txt_CantidadUndPrecio.Focus()
             Txt_CantidadUndPrecio.SelectAll()
             Exit Sub
         End If
         If CDec(Txt_PrecioUndPrecio.Text) < 0.000001 Then
-            MensajeLocal("Debe ingresar un precio a aplicar válido", 1)
+            MensajeLocal("Debe ingresar un precio a aplicar válido", TIPO_MSJ.ALERTA)
             Txt_PrecioUndPrecio.Focus()
             Txt_PrecioUndPrecio.SelectAll()
             Exit Sub
@@ -98,7 +98,7 @@ Partial Public Class Frm_Promociones
         ' The ordering check runs last, only after the entry itself is valid.
         If Grd_UndPrecio.RowCount > 0 Then
             If CDec(Txt_CantidadUndPrecio.Text) <= CDec(Grd_UndPrecio.Rows(Grd_UndPrecio.RowCount - 1).Cells("CantidadVenta").Value) Then
-                MensajeLocal("La cantidad de unidades no puede ser menor o igual al anterior", 1)
+                MensajeLocal("La cantidad de unidades no puede ser menor o igual al anterior", TIPO_MSJ.ALERTA)
                 Txt_CantidadUndPrecio.Focus()
                 Txt_CantidadUndPrecio.SelectAll()
                 Exit Sub
@@ -159,7 +159,7 @@ Partial Public Class Frm_Promociones
             End Try
 
         Else
-            MensajeLocal("No exiten datos para eliminar.", 1)
+            MensajeLocal("No exiten datos para eliminar.", TIPO_MSJ.ALERTA)
         End If
         ' Formatting is reapplied even when nothing was removed.
         DarFormatoUndPrecio()
@@ -172,7 +172,7 @@ Partial Public Class Frm_Promociones
             If CDec(sender.Text) > 0 Then
                 If Grd_UndPrecio.RowCount > 0 Then
                     If CDec(sender.Text) <= CDec(Grd_UndPrecio.Rows(Grd_UndPrecio.RowCount - 1).Cells("CantidadVenta").Value) Then
-                        MensajeLocal("La cantidad de unidades no puede ser menor o igual al anterior", 1)
+                        MensajeLocal("La cantidad de unidades no puede ser menor o igual al anterior", TIPO_MSJ.ALERTA)
                         sender.Focus()
                         sender.SelectAll()
                         Exit Sub
@@ -194,7 +194,7 @@ Partial Public Class Frm_Promociones
             ' click rejects the entry on the quantity first.
             If CDec(Txt_CantidadUndPrecio.Text) > 0 Then
                 If CDec(sender.Text) = 0 Then
-                    MensajeLocal("El precio a aplicar debe ser mayor a cero", 1)
+                    MensajeLocal("El precio a aplicar debe ser mayor a cero", TIPO_MSJ.ALERTA)
                     sender.Focus()
                     sender.SelectAll()
                     Exit Sub
@@ -218,13 +218,13 @@ Partial Public Class Frm_Promociones
             ' A zero quantity is rejected first. The next check catches negatives and values under
             ' 0.000001.
             If CDec(sender.Text) = 0 Then
-                MensajeLocal("La cantidad de unidades debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad de unidades debe ser mayor a cero", TIPO_MSJ.ALERTA)
                 sender.Focus()
                 sender.SelectAll()
                 Exit Sub
             End If
             If CDec(sender.Text) < 0.000001 Then
-                MensajeLocal(String.Format("La cantidad de unidades debe ser mayor a {0}", FormatNumber(0.000001, 6)), 1)
+                MensajeLocal(String.Format("La cantidad de unidades debe ser mayor a {0}", FormatNumber(0.000001, 6)), TIPO_MSJ.ALERTA)
                 sender.Focus()
                 sender.SelectAll()
                 Exit Sub
@@ -251,13 +251,13 @@ Partial Public Class Frm_Promociones
             e.Handled = True
             If Len(Trim(sender.Text)) = 0 Then sender.Text = 0
             If CDec(sender.Text) = 0 Then
-                MensajeLocal("La cantidad de unidades debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad de unidades debe ser mayor a cero", TIPO_MSJ.ALERTA)
                 sender.Focus()
                 sender.SelectAll()
                 Exit Sub
             End If
             If CDec(sender.Text) < 0.000001 Then
-                MensajeLocal(String.Format("La cantidad de unidades debe ser mayor a {0}", FormatNumber(0.000001, 6)), 1)
+                MensajeLocal(String.Format("La cantidad de unidades debe ser mayor a {0}", FormatNumber(0.000001, 6)), TIPO_MSJ.ALERTA)
                 sender.Focus()
                 sender.SelectAll()
                 Exit Sub
@@ -291,7 +291,7 @@ Partial Public Class Frm_Promociones
             If Len(Trim(sender.Text)) = 0 Then sender.Text = 0
             ' As with the volume tiers, 100 or more is rejected, so at most 99.99 passes.
             If CDec(sender.Text) >= 100 Then
-                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", 1)
+                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", TIPO_MSJ.ALERTA)
                 sender.Focus()
                 sender.SelectAll()
                 Exit Sub
