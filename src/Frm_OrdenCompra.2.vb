@@ -99,21 +99,21 @@ Partial Public Class Frm_OrdenCompra
     ''' </summary>
     Private Function ValidacionesGuardar() As String
         If Trim(Txt_CodProveedor.Text).Length = 0 Then
-            MensajeLocal("Debe de ingresar un proveedor", 1)
+            MensajeLocal("Debe de ingresar un proveedor", Globales.TipoMensaje.Advertencia)
             Txt_CodProveedor.Focus()
             Return "1"
         ElseIf Trim(Txt_CodAlmacen.Text).Length = 0 Then
-            MensajeLocal("Debe de seleccionar un Almacen", 1)
+            MensajeLocal("Debe de seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             Return "1"
         ElseIf ds_Orden.Tables.Count < 0 Then
-            MensajeLocal("Los datos para la orden de compras estan incompletos, por favor verifique", 1)
+            MensajeLocal("Los datos para la orden de compras estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf Cmb_Moneda.Text = "" Then
-            MensajeLocal("Seleccione una moneda", 1)
+            MensajeLocal("Seleccione una moneda", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf ds_Orden.Tables("LINE").Rows.Count = 0 Then
-            MensajeLocal("No tiene ningun articulo agregado a la orden, por favor verifique", 1)
+            MensajeLocal("No tiene ningun articulo agregado a la orden, por favor verifique", Globales.TipoMensaje.Advertencia)
             Return "1"
         Else
             Return "0"

@@ -105,11 +105,11 @@ Partial Public Class Frm_OrdenCompra
             ' A numeric reply is the new document number. Any other reply is treated as an error
             ' text and is shown as it is.
             If IsNumeric(msg) Then
-                MensajeLocal(String.Format("Orden de compras Nro. {0} fue generada correctamente", msg), 2)
+                MensajeLocal(String.Format("Orden de compras Nro. {0} fue generada correctamente", msg), Globales.TipoMensaje.Exito)
                 MsgBox(String.Format("Orden de compras Nro. {0} fue generada correctamente", msg), MsgBoxStyle.Information)
                 Return msg
             Else
-                MensajeLocal("Hubo un inconveniente al guardar la cabecera de la orden de compras  , contacte al personal de soporte para su corrección", 1)
+                MensajeLocal("Hubo un inconveniente al guardar la cabecera de la orden de compras  , contacte al personal de soporte para su corrección", Globales.TipoMensaje.Advertencia)
                 MsgBox(msg)
                 ' Callers get "-1" for every failure, both a service refusal and an exception.
                 Return "-1"
@@ -184,9 +184,9 @@ Partial Public Class Frm_OrdenCompra
         If str_msg = "0" Then
             AnularOrdenCompra()
         ElseIf IsNumeric(str_msg) Then
-            MensajeLocal("El documento no puede ser anulado. Existe una entrada de mercancia asociada al documento", 1)
+            MensajeLocal("El documento no puede ser anulado. Existe una entrada de mercancia asociada al documento", Globales.TipoMensaje.Advertencia)
         Else
-            MensajeLocal(String.Format("Error: {0}", str_msg), 1)
+            MensajeLocal(String.Format("Error: {0}", str_msg), Globales.TipoMensaje.Advertencia)
             MsgBox(String.Format("Error: {0}", str_msg))
         End If
     End Sub
@@ -198,9 +198,9 @@ Partial Public Class Frm_OrdenCompra
         Dim str_msg = Globales.Ws.UpdateOrdenDeCompraAnuladoById(Num_doc, Comentario, Globales.Usuario, Globales.Nom_Usuario)
         ' Only "0" counts as success. Any other reply is shown as the error.
         If str_msg <> "0" Then
-            MensajeLocal(str_msg, 1)
+            MensajeLocal(str_msg, Globales.TipoMensaje.Advertencia)
         Else
-            MensajeLocal("Documento Anulado satisfactoriamente", 2)
+            MensajeLocal("Documento Anulado satisfactoriamente", Globales.TipoMensaje.Exito)
             Btn_Guardar.Enabled = True
             Btn_Agregar.Enabled = True
             LimpiarControles()

@@ -28,26 +28,26 @@ Partial Public Class Frm_OrdenCompra
     Private Sub Btn_Importar_Click(sender As Object, e As EventArgs) Handles Btn_Importar.Click, MenuItemImportarPlantilla.Click
         Try
             If Txt_CodAlmacen.TextLength = 0 Then
-                MensajeLocal("Debe de seleccionar una sucursal", 1)
+                MensajeLocal("Debe de seleccionar una sucursal", Globales.TipoMensaje.Advertencia)
                 Txt_CodAlmacen.Focus()
                 Exit Sub
             End If
 
             If Len(Trim(Txt_Tasa.Text)) = 0 Then
-                MensajeLocal("Debe definir una tasa", 1)
+                MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
                 Txt_Tasa.Focus()
                 Exit Sub
             End If
             ' Rejects zero, negatives and anything below 0.000001, because the rate is later a
             ' divisor. Text that does not parse makes CDec throw, and the Catch reports it.
             If CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
-                MensajeLocal("La tasa de cambio no puede ser cero", 1)
+                MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
                 Txt_Tasa.Focus()
                 Exit Sub
             End If
 
             If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-                MensajeLocal("Debe definir una Moneda", 1)
+                MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
                 Cmb_Moneda.Focus()
                 Exit Sub
             End If
@@ -219,7 +219,7 @@ Partial Public Class Frm_OrdenCompra
             TotalizarLineas()
             ' The progress splash is closed on both the success path and the error path.
             CerrarSplashRobusto()
-            MensajeLocal("Carga masiva procesada exitosamente.", 2)
+            MensajeLocal("Carga masiva procesada exitosamente.", Globales.TipoMensaje.Exito)
         Catch ex As Exception
             CerrarSplashRobusto()
             Grd_Articulos.DataSource = ds_Orden.Tables("LINE")
@@ -408,24 +408,24 @@ Partial Public Class Frm_OrdenCompra
     ''' </summary>
     Private Sub BuscarArtCodBarra(Codigo)
         If Txt_CodAlmacen.TextLength = 0 Then
-            MensajeLocal("Debe de seleccionar un almacen", 1)
+            MensajeLocal("Debe de seleccionar un almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             Exit Sub
         End If
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
         If Not IsNumeric(Txt_Tasa.Text) OrElse (CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001) Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Exit Sub
         End If
@@ -441,24 +441,24 @@ Partial Public Class Frm_OrdenCompra
 
     Private Sub Btn_BusquedaArticulo_Click(sender As Object, e As EventArgs) Handles btn_BusquedaArticulo.Click
         If Trim(Txt_CodAlmacen.Text).Length = 0 Then
-            MensajeLocal("Debe seleccionar un Almacen", 1)
+            MensajeLocal("Debe seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
         If Not IsNumeric(Txt_Tasa.Text) OrElse (CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001) Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Exit Sub
         End If

@@ -102,52 +102,52 @@ Partial Public Class Frm_OrdenCompra
     Private Function ValidacionesAgregar() As String
 
         If Len(Trim(Txt_CodArticulo.Text)) = 0 Then
-            MensajeLocal("Debe de ingresar un artículo", 1)
+            MensajeLocal("Debe de ingresar un artículo", Globales.TipoMensaje.Advertencia)
             Return "1"
 
         ElseIf Len(Trim(Txt_Cantidad.Text)) = 0 Then
-            MensajeLocal("Debe de ingresar una cantidad", 1)
+            MensajeLocal("Debe de ingresar una cantidad", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
             Return "1"
 
         ElseIf CDec(Txt_Cantidad.Text) <= 0 Then
-            MensajeLocal("La cantidad debe ser mayor a cero", 1)
+            MensajeLocal("La cantidad debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
             Return "1"
 
         ElseIf CDbl(CDec(Txt_Cantidad.Text)) < 0.000001 Then
-            MensajeLocal("La cantidad debe ser mayor a cero", 1)
+            MensajeLocal("La cantidad debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
             Return "1"
 
         ElseIf Len(Trim(Txt_CodAlmacen.Text)) = 0 Then
-            MensajeLocal("Debe seleccionar un almacen", 1)
+            MensajeLocal("Debe seleccionar un almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             Return "1"
 
         ElseIf Len(Trim(Txt_Costo.Text)) = 0 Then
-            MensajeLocal("Debe ingresar el costo", 1)
+            MensajeLocal("Debe ingresar el costo", Globales.TipoMensaje.Advertencia)
             Txt_Costo.Focus()
             Return "1"
 
         ElseIf Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Return "1"
 
         ElseIf CDec(Txt_Tasa.Text) = 0 Or CDbl(CDec(Txt_Tasa.Text)) < 0.000001 Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Return "1"
 
         ElseIf Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Return "1"
 
         ElseIf ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text) Then
 
-            MensajeLocal("El articulo ya se encuentra agregado.", 1)
+            MensajeLocal("El articulo ya se encuentra agregado.", Globales.TipoMensaje.Advertencia)
             Txt_CodArticulo.Text = ""
             Txt_Descripcion.Text = ""
             Txt_Cantidad.Text = FormatNumber(0, 2)
