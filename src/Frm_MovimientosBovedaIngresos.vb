@@ -304,14 +304,14 @@ Public Class Frm_MovimientosBovedaIngresos
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
         Btn_Eliminar.Enabled = True
         If Data_Auditoria.Rows.Count > 0 Then
-            Dim Aux As Object = Data_Auditoria.CurrentRow.Cells("CodTipoMoneda").Value
+            Dim CodMoneda As Object = Data_Auditoria.CurrentRow.Cells("CodTipoMoneda").Value
 
             ' Walks backwards so that RemoveAt does not shift rows not yet visited. Only the first
             ' matching row is removed.
             For i = DatosIngreso.Tables("LINE").Rows.Count - 1 To 0 Step -1
                 Try
                     If Not DatosIngreso.Tables("LINE").Rows(i).RowState = DataRowState.Deleted Then
-                        If DatosIngreso.Tables("LINE").Rows(i)("CodTipoMoneda") = Aux Then
+                        If DatosIngreso.Tables("LINE").Rows(i)("CodTipoMoneda") = CodMoneda Then
                             DatosIngreso.Tables("LINE").Rows.RemoveAt(i)
                             Exit For
                         End If
