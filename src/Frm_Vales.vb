@@ -278,15 +278,15 @@ Public Class Frm_Vales
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
         Me.Btn_Eliminar.Enabled = True
         If Data_Auditoria.Rows.Count > 0 Then
-            Dim CodigoAux = CType(Me.Data_Auditoria.CurrentRow.DataBoundItem, DataRowView).Row
+            Dim FilaSeleccionada = CType(Me.Data_Auditoria.CurrentRow.DataBoundItem, DataRowView).Row
             ' The row is looked for in the table the grid shows (LINE), which is not Tables(0) for a new voucher.
-            Dim Lineas As DataTable = CodigoAux.Table
+            Dim Lineas As DataTable = FilaSeleccionada.Table
             ' The loop runs backwards so removing a row doesn't shift the indexes still to be
             ' visited.
             For i As Integer = Lineas.Rows.Count - 1 To 0 Step -1
                 Try
                     If (Lineas.Rows(i).RowState <> DataRowState.Deleted) Then
-                        If Lineas.Rows(i) Is CodigoAux Then
+                        If Lineas.Rows(i) Is FilaSeleccionada Then
                             Lineas.Rows(i).Delete()
                             Lineas.Rows.Remove(Lineas.Rows(i))
                             Exit For
