@@ -307,18 +307,18 @@ Public Class Frm_MovimientosBoveda
         ' that row instead of creating another. contador ends at the matching row's index; with
         ' rows Bs, USD and a USD amount it is 1.
         If DatosEgreso.Tables("LINE").Rows.Count > 0 Then
-            Dim suma As Integer = 0
+            Dim Coincidencias As Integer = 0
             Dim contador As Integer = 0
             For i = 0 To DatosEgreso.Tables("LINE").Rows.Count - 1
                 If (DatosEgreso.Tables("LINE").Rows(i).Item("TipoMoneda") = Cbo_moneda.Text) Then
-                    suma += 1
+                    Coincidencias += 1
                     Exit For
                 Else
                     contador += 1
                 End If
             Next
 
-            If (suma > 0) Then
+            If (Coincidencias > 0) Then
                 DatosEgreso.Tables("LINE").Rows(contador).Item("Monto") += CDec(Txt_monto.Text)
             Else
                 ' Values are positional and must follow the column order of the LINE table
