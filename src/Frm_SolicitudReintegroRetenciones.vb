@@ -109,11 +109,10 @@ Public Class Frm_SolicitudReintegroRetenciones
             Dim Id_Column As Integer = e.ColumnIndex
             If Grd_Datos.Columns(e.ColumnIndex).Name = "Checked" Then
                 Dim Rows = Grd_Datos.Rows.OfType(Of DataGridViewRow).Select(Function(Row) Row).ToArray
-                ' The double CBool gives back the first row's own value, because -True is 1 and
-                ' CBool(1) is True. Row 0 decides the toggle: if it is unticked, every row is
+                ' Row 0 decides the toggle: if it is unticked, every row is
                 ' ticked, otherwise every row is cleared. With no rows, or a DBNull in row 0, the
                 ' lookup throws and the empty Catch ends the handler.
-                If Not CBool(-CBool(Grd_Datos.Rows(0).Cells(Id_Column).Value)) Then
+                If Not CBool(Grd_Datos.Rows(0).Cells(Id_Column).Value) Then
                     For Each Row In Rows
                         Row.Cells("Checked").Value = True
                     Next
@@ -258,8 +257,8 @@ Public Class Frm_SolicitudReintegroRetenciones
             If e.RowIndex < 0 Then
                 Exit Sub
             End If
-            Dim Var = Grd_Datos.Item("Checked", e.RowIndex).Value
-            Grd_Datos.Item("Checked", e.RowIndex).Value = Var
+            Dim Valor = Grd_Datos.Item("Checked", e.RowIndex).Value
+            Grd_Datos.Item("Checked", e.RowIndex).Value = Valor
             Grd_Datos.EndEdit()
         End If
     End Sub
