@@ -419,7 +419,7 @@ Public Class Frm_RecargaMasivaGiftCard
                     Return String.Format("El monto de la recarga es mayor al saldo maximo de la GiftCard ""{0}""", DrGif("CodGiftCard"))
                 End If
 
-                If CDec(dsGiftCard.Tables(0).Rows(0)("saldo")) < CDec(CDec(dsGiftCard.Tables(0).Rows(0)("SaldoActual")) + CDec(DrGif("MontoRecarga"))) Then
+                If CDec(dsGiftCard.Tables(0).Rows(0)("saldo")) < CDec(dsGiftCard.Tables(0).Rows(0)("SaldoActual")) + CDec(DrGif("MontoRecarga")) Then
                     Return String.Format("El monto de la recarga sobrepasa el saldo maximo de la GiftCard ""{0}""", DrGif("CodGiftCard"))
                 End If
 
@@ -500,8 +500,7 @@ Public Class Frm_RecargaMasivaGiftCard
 
                 ' Escribir cada fila del DataTable, separando los valores con punto y coma
                 For Each fila As DataRow In Dt.Rows
-                    Dim linea = String.Join(";", fila.ItemArray)
-                    Writer.WriteLine(linea)
+                    Writer.WriteLine(String.Join(";", fila.ItemArray))
                 Next
             End Using
             Return True

@@ -87,15 +87,15 @@ Public Class Frm_TrasladoBoveda
         Next
 
         Cbo_SucOrigen.DataSource = DataSucursal.Tables(0)
-        Cbo_SucOrigen.DisplayMember = Trim(DataSucursal.Tables(0).Columns("NomSucursal").ColumnName.ToString)
-        Cbo_SucOrigen.ValueMember = Trim(DataSucursal.Tables(0).Columns("CodSucursal").ColumnName.ToString)
+        Cbo_SucOrigen.DisplayMember = Trim(DataSucursal.Tables(0).Columns("NomSucursal").ColumnName)
+        Cbo_SucOrigen.ValueMember = Trim(DataSucursal.Tables(0).Columns("CodSucursal").ColumnName)
         ' Index 0 needs at least one origin branch row. An empty table makes this assignment
         ' throw.
         Cbo_SucOrigen.SelectedIndex = 0
 
         Cbo_SucDestino.DataSource = DataSucDestino.Tables(0)
-        Cbo_SucDestino.DisplayMember = Trim(DataSucDestino.Tables(0).Columns("NomSucursal").ColumnName.ToString)
-        Cbo_SucDestino.ValueMember = Trim(DataSucDestino.Tables(0).Columns("CodSucursal").ColumnName.ToString)
+        Cbo_SucDestino.DisplayMember = Trim(DataSucDestino.Tables(0).Columns("NomSucursal").ColumnName)
+        Cbo_SucDestino.ValueMember = Trim(DataSucDestino.Tables(0).Columns("CodSucursal").ColumnName)
         ' No destination is preselected, so the user must choose one before saving.
         Cbo_SucDestino.SelectedIndex = -1
 
@@ -404,13 +404,13 @@ Public Class Frm_TrasladoBoveda
                 '*************ESTO ES ASI YA QUE EL RIF ESTA GUARDADO CON GUION, este guion va separar las entradas
                 Dim Rif As String = Trim(DatosEgreso.Tables(0).Rows(0).Item("RIF"))
                 ' The RIF is stored as prefix, separator, then number. For example, "V-12345678"
-                ' gives Dato1 "V" and Dato2 "12345678". A value shorter than two characters makes
+                ' gives PrefijoRif "V" and NumeroRif "12345678". A value shorter than two characters makes
                 ' Substring throw.
                 Dim largo As Integer = Rif.Length
-                Dim Dato1 As String = Rif.Substring(0, 1)
-                Dim Dato2 As String = Rif.Substring(2, largo - 2)
-                Cbo_Prefijo.Text = Trim(Dato1)
-                txt_cedula.Text = Trim(Dato2)
+                Dim PrefijoRif As String = Rif.Substring(0, 1)
+                Dim NumeroRif As String = Rif.Substring(2, largo - 2)
+                Cbo_Prefijo.Text = Trim(PrefijoRif)
+                txt_cedula.Text = Trim(NumeroRif)
                 '**************
 
                 txt_nombre.Text = Trim(DatosEgreso.Tables(0).Rows(0).Item("NomReceptor"))
@@ -645,7 +645,7 @@ Public Class Frm_TrasladoBoveda
         ' column layout.
         If DatosEgreso.Tables("HDR").Rows.Count = 0 Then
 
-            DatosEgreso.Tables("HDR").Rows.Add(Txt_codigo.Text, cbo_TipoMovimiento.Text, Cbo_Motivo.Text, Date.Today, monto, Rif, txt_nombre.Text, txt_direccion.Text, txt_telefono.Text, Txt_comentario.Text, Cbo_SucOrigen.Text.ToString, Cbo_SucOrigen.SelectedValue, Cbo_SucDestino.Text, Cbo_SucDestino.SelectedValue, Globales.Usuario, Globales.Usuario, cuenta, Globales.ConfigPOS.TasaCambio.TasaUsd, Globales.ConfigPOS.TasaCambio.TasaEuro, Cbo_CodTenedorV.Text, Cbo_NomTenedorV.Text, Globales.ConfigPOS.TasaCambio.TasaPesos, "N", "", Date.Now.TimeOfDay, ReviFecha)
+            DatosEgreso.Tables("HDR").Rows.Add(Txt_codigo.Text, cbo_TipoMovimiento.Text, Cbo_Motivo.Text, Date.Today, monto, Rif, txt_nombre.Text, txt_direccion.Text, txt_telefono.Text, Txt_comentario.Text, Cbo_SucOrigen.Text, Cbo_SucOrigen.SelectedValue, Cbo_SucDestino.Text, Cbo_SucDestino.SelectedValue, Globales.Usuario, Globales.Usuario, cuenta, Globales.ConfigPOS.TasaCambio.TasaUsd, Globales.ConfigPOS.TasaCambio.TasaEuro, Cbo_CodTenedorV.Text, Cbo_NomTenedorV.Text, Globales.ConfigPOS.TasaCambio.TasaPesos, "N", "", Date.Now.TimeOfDay, ReviFecha)
 
         Else
 
@@ -659,7 +659,7 @@ Public Class Frm_TrasladoBoveda
             DatosEgreso.Tables("HDR").Rows(0)("Direccion") = txt_direccion.Text
             DatosEgreso.Tables("HDR").Rows(0)("Telefono") = txt_telefono.Text
             DatosEgreso.Tables("HDR").Rows(0)("Comentario") = Txt_comentario.Text
-            DatosEgreso.Tables("HDR").Rows(0)("SucursalOrigen") = Cbo_SucOrigen.Text.ToString
+            DatosEgreso.Tables("HDR").Rows(0)("SucursalOrigen") = Cbo_SucOrigen.Text
             DatosEgreso.Tables("HDR").Rows(0)("CodSucursalOrigen") = Cbo_SucOrigen.SelectedValue
             DatosEgreso.Tables("HDR").Rows(0)("SucursalDestino") = Cbo_SucDestino.Text
             DatosEgreso.Tables("HDR").Rows(0)("CodSucursalDestino") = Cbo_SucDestino.SelectedValue

@@ -148,30 +148,30 @@ Public Class Frm_Vales
     ''' counts as Bs, so 360 of it also adds 360 and 10.
     ''' </summary>
     Private Sub totalizar()
-        Dim VariableSuma As Decimal = 0.0
-        Dim VariableSuma2 As Decimal = 0.0
+        Dim TotalBs As Decimal = 0.0
+        Dim TotalUsd As Decimal = 0.0
 
         For i = 0 To Me.Data_Auditoria.RowCount - 1
 
             ' These checks compare the currency description, so they must match the
             ' DescripcionMoneda values loaded into Cbo_moneda.
             If Me.Data_Auditoria.Rows(i).Cells("TipoMoneda").Value = "DOLARES" Then
-                VariableSuma = VariableSuma + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaUsd)
-                VariableSuma2 = VariableSuma2 + Me.Data_Auditoria.Rows(i).Cells("Monto").Value
+                TotalBs = TotalBs + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaUsd)
+                TotalUsd = TotalUsd + Me.Data_Auditoria.Rows(i).Cells("Monto").Value
             ElseIf Me.Data_Auditoria.Rows(i).Cells("TipoMoneda").Value = "EUROS" Then
-                VariableSuma = VariableSuma + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro)
-                VariableSuma2 = VariableSuma2 + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro) / (Globales.ConfigPOS.TasaCambio.TasaUsd)
+                TotalBs = TotalBs + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro)
+                TotalUsd = TotalUsd + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro) / (Globales.ConfigPOS.TasaCambio.TasaUsd)
             ElseIf Me.Data_Auditoria.Rows(i).Cells("TipoMoneda").Value = "PESOS" Then
-                VariableSuma = VariableSuma + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro)
-                VariableSuma2 = VariableSuma2 + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro) / (Globales.ConfigPOS.TasaCambio.TasaUsd)
+                TotalBs = TotalBs + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro)
+                TotalUsd = TotalUsd + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro) / (Globales.ConfigPOS.TasaCambio.TasaUsd)
             Else
-                VariableSuma = VariableSuma + Me.Data_Auditoria.Rows(i).Cells("Monto").Value
-                VariableSuma2 = VariableSuma2 + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value / (Globales.ConfigPOS.TasaCambio.TasaUsd))
+                TotalBs = TotalBs + Me.Data_Auditoria.Rows(i).Cells("Monto").Value
+                TotalUsd = TotalUsd + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value / (Globales.ConfigPOS.TasaCambio.TasaUsd))
             End If
         Next
-        monto = VariableSuma
+        monto = TotalBs
         ' montoUSD is rounded to 6 decimals, while monto keeps full precision.
-        montoUSD = FormatNumber(VariableSuma2, 6)
+        montoUSD = FormatNumber(TotalUsd, 6)
     End Sub
 
     Private Sub Btn_Salir_Click(sender As Object, e As EventArgs)
@@ -278,15 +278,15 @@ Public Class Frm_Vales
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
         Me.Btn_Eliminar.Enabled = True
         If Data_Auditoria.Rows.Count > 0 Then
-            Dim CodigoAux = CType(Me.Data_Auditoria.CurrentRow.DataBoundItem, DataRowView).Row
+            Dim FilaSeleccionada = CType(Me.Data_Auditoria.CurrentRow.DataBoundItem, DataRowView).Row
             ' The row is looked for in the table the grid shows (LINE), which is not Tables(0) for a new voucher.
-            Dim Lineas As DataTable = CodigoAux.Table
+            Dim Lineas As DataTable = FilaSeleccionada.Table
             ' The loop runs backwards so removing a row doesn't shift the indexes still to be
             ' visited.
             For i As Integer = Lineas.Rows.Count - 1 To 0 Step -1
                 Try
                     If (Lineas.Rows(i).RowState <> DataRowState.Deleted) Then
-                        If Lineas.Rows(i) Is CodigoAux Then
+                        If Lineas.Rows(i) Is FilaSeleccionada Then
                             Lineas.Rows(i).Delete()
                             Lineas.Rows.Remove(Lineas.Rows(i))
                             Exit For

@@ -31,10 +31,10 @@ Module Globales
     Friend TipoForm, ResultadoAuditoria As String
     Friend ModificaPermisos As Boolean
     Private ReadOnly CERRAR_SPLASH_SIGNAL As String = My.Application.Info.DirectoryPath & "\Slash_Finished.sig"
-    Public Declare Function GetClassLong Lib "user32" Alias "GetClassLongA" (ByVal Dt As IntPtr, ByVal UI As Integer) As Integer
+    Public Declare Function GetClassLong Lib "user32" Alias "GetClassLongA" (ByVal hWnd As IntPtr, ByVal nIndex As Integer) As Integer
     Public Declare Function GetDesktopWindow Lib "user32" Alias "GetDesktopWindow" () As Integer
-    Public Declare Function SetClassLong Lib "user32" Alias "SetClassLongA" (ByVal Dt As IntPtr, ByVal IDF As Integer, ByVal IGT As Integer) As Integer
-    Public Declare Function SetWindowLong Lib "user32" Alias "SetWindowLongA" (ByVal Wo As IntPtr, ByVal Ni As Integer, ByVal NK As Integer) As Integer
+    Public Declare Function SetClassLong Lib "user32" Alias "SetClassLongA" (ByVal hWnd As IntPtr, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
+    Public Declare Function SetWindowLong Lib "user32" Alias "SetWindowLongA" (ByVal hWnd As IntPtr, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
 
     Friend Ws As New Servicio.BACKOFFICEWS
     Friend ConfigPOS As New ConfiguracionPOS
@@ -197,9 +197,9 @@ Module Globales
         End If
 
         Select Case Keyascii
-            Case 8
+            Case Keys.Back
                 SoloNumeros = Keyascii
-            Case 13
+            Case Keys.Enter
                 SoloNumeros = Keyascii
         End Select
 
@@ -281,7 +281,7 @@ Module Globales
             Next I
             Return MontoTemp
         Catch ex As NullReferenceException
-            MsgBox(ex.Message.ToString, vbOKOnly)
+            MsgBox(ex.Message, vbOKOnly)
 
             Return ""
 
@@ -602,47 +602,47 @@ Module Globales
     End Sub
 
     Friend Function Picardecimales(valor As Decimal, Optional CantDecimal As Integer = 2) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim Decimales As String = ""
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
 
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Decimales = Mid(DecimalesS, 1, CantDecimal)
 
             While Decimales.Length < CantDecimal
                 Decimales = Decimales & "0"
             End While
-            Return CDec(Presupuesto & "," & Decimales)
+            Return CDec(ParteEntera & "," & Decimales)
         Catch
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             While Decimales.Length < CantDecimal
                 Decimales = Decimales & "0"
             End While
-            Return CDec(Presupuesto & "," & Decimales)
+            Return CDec(ParteEntera & "," & Decimales)
         End Try
 
     End Function
 
     Friend Function PicardecimalTotal(valor As Decimal, CantDecimal As Integer) As String
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim Decimales As String = ""
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
 
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Return Mid(DecimalesS, 1, CantDecimal)
         Catch
             Return 0
@@ -650,7 +650,7 @@ Module Globales
     End Function
 
     Friend Function FormatoCero(valor As Decimal, Optional CantDecimal As Integer = 2) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim Decimales As String = ""
@@ -659,21 +659,21 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
 
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Decimales = Mid(DecimalesS, 1, 1)
             primer_Numero = Mid(DecimalesS, 1, 1)
 
-            Return CDec(Presupuesto & "," & Decimales & "0")
+            Return CDec(ParteEntera & "," & Decimales & "0")
         Catch
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Decimales = Mid(DecimalesS, 1, 1)
             primer_Numero = Mid(DecimalesS, 1, 1)
 
-            Return CDec(Presupuesto & "," & Decimales & "0")
+            Return CDec(ParteEntera & "," & Decimales & "0")
         End Try
     End Function
 
@@ -683,7 +683,7 @@ Module Globales
             Return False
         Else
 
-            Dim Presupuesto As String
+            Dim ParteEntera As String
             Dim DecimalesS As String = "00"
             Dim cadena() As String
             Dim Decimales As String = ""
@@ -692,11 +692,11 @@ Module Globales
             Try
                 cadena = CStr(valor).Split(",")
                 If cadena.Count > 1 Then
-                    Dim SinDecimales As String = cadena(1)
+                    Dim ParteDecimal As String = cadena(1)
                     DecimalesS = cadena(1)
                 End If
 
-                Presupuesto = cadena(0)
+                ParteEntera = cadena(0)
                 Decimales = Mid(DecimalesS, 1, 2)
 
 
@@ -732,7 +732,7 @@ Module Globales
     End Function
 
     Friend Function SoloDecimales(valor As Decimal) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim SolDec As Decimal
@@ -740,7 +740,7 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
 
@@ -753,7 +753,7 @@ Module Globales
     End Function
 
     Friend Function SoloEnteros(valor As Decimal) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim SolEntero As Decimal
@@ -762,7 +762,7 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
 
@@ -775,7 +775,7 @@ Module Globales
     End Function
 
     Friend Function IsRedondearMontoBolivares(valor As Decimal) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim Decimales As String = ""
@@ -785,13 +785,13 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
             Dim Decimales_1 As String
 
 
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Decimales = Mid(DecimalesS, 3, 1)
             If Decimales.Length < 1 Then
                 Decimales = 0
@@ -800,7 +800,7 @@ Module Globales
                 Dim n As Integer = CInt(Mid(DecimalesS, 1, 2))
                 If n = 99 And Decimales >= 5 Then
                     Decimales_1 = "00"
-                    Presupuesto = CDbl(Presupuesto) + 1
+                    ParteEntera = CDbl(ParteEntera) + 1
                 Else
                     n += 1
                     Decimales_1 = n.ToString("00")
@@ -810,7 +810,7 @@ Module Globales
             Else
                 Decimales_1 = Mid(DecimalesS, 1, 2)
             End If
-            Resultado2 = CDec(Presupuesto & "," & Decimales_1)
+            Resultado2 = CDec(ParteEntera & "," & Decimales_1)
             If CDec(Decimales_1) = 99 Then
 
             Else
@@ -824,7 +824,7 @@ Module Globales
     End Function
 
     Friend Function IsRedondearImpuestoBolivares(valor As Decimal) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim Decimales As String = ""
@@ -834,13 +834,13 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
             Dim Decimales_1 As String
 
 
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Decimales = Mid(DecimalesS, 3, 1)
             If Decimales.Length < 1 Then
                 Decimales = 0
@@ -849,7 +849,7 @@ Module Globales
                 Dim n As Integer = CInt(Mid(DecimalesS, 1, 2))
                 If n = 99 And Decimales >= 5 Then
                     Decimales_1 = "00"
-                    Presupuesto = CDbl(Presupuesto) + 1
+                    ParteEntera = CDbl(ParteEntera) + 1
                 Else
                     n += 1
                     Decimales_1 = n.ToString("00")
@@ -859,7 +859,7 @@ Module Globales
             Else
                 Decimales_1 = Mid(DecimalesS, 1, 2)
             End If
-            Resultado2 = CDec(Presupuesto & "," & Decimales_1)
+            Resultado2 = CDec(ParteEntera & "," & Decimales_1)
             If CDec(Decimales_1) = 99 Then
 
             Else
@@ -873,7 +873,7 @@ Module Globales
     End Function
 
     Friend Function RedondearDecimales(valor As Decimal) As Decimal
-        Dim Presupuesto As String
+        Dim ParteEntera As String
         Dim DecimalesS As String = "00"
         Dim cadena() As String
         Dim Decimales As String = ""
@@ -882,17 +882,16 @@ Module Globales
         Try
             cadena = CStr(valor).Split(",")
             If cadena.Count > 1 Then
-                Dim SinDecimales As String = cadena(1)
+                Dim ParteDecimal As String = cadena(1)
                 DecimalesS = cadena(1)
             End If
 
-            Presupuesto = cadena(0)
+            ParteEntera = cadena(0)
             Decimales = Mid(DecimalesS, 1, 2)
             If Convert.ToDouble(CDec("0," & Decimales)) < 0.05 Then
                 Decimales = 0
             End If
-            Dim Resultado2 As Decimal = CDec(Presupuesto & "," & Decimales)
-            Return Resultado2
+            Return CDec(ParteEntera & "," & Decimales)
         Catch
             Return CDec(cadena(0) & ",00")
         End Try
@@ -1044,7 +1043,7 @@ Module Globales
 
             stream = System.IO.File.OpenWrite(ProgPath)
             Dim streamWriter As StreamWriter = New StreamWriter(stream, System.Text.Encoding.ASCII)
-            ErrorLine = "log- " & ErrorFront & "  | Fecha y Hora:" & Date.Now.ToString & ""
+            ErrorLine = "log- " & ErrorFront & "  | Fecha y Hora:" & Date.Now.ToString
 
             streamWriter.WriteLine(ErrorLine)
             streamWriter.Close()
@@ -1119,7 +1118,7 @@ Module Globales
             Next I
             Return Num
         Catch ex As NullReferenceException
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Critical, )
+            MsgBox(ex.Message, MsgBoxStyle.Critical, )
 
             Return ""
 

@@ -146,8 +146,8 @@ Public Class frm_Listado_Compras_Proveedores
         ds.Tables.Add(t)
 
         cbo_Estatus.DataSource = ds.Tables(0)
-        cbo_Estatus.DisplayMember = Trim(ds.Tables(0).Columns("Descripcion").ColumnName.ToString)
-        cbo_Estatus.ValueMember = Trim(ds.Tables(0).Columns("IdEstatus").ColumnName.ToString)
+        cbo_Estatus.DisplayMember = Trim(ds.Tables(0).Columns("Descripcion").ColumnName)
+        cbo_Estatus.ValueMember = Trim(ds.Tables(0).Columns("IdEstatus").ColumnName)
         cbo_Estatus.SelectedIndex = 0
     End Sub
 
@@ -305,8 +305,8 @@ Public Class frm_Listado_Compras_Proveedores
 
         ' Two decimals in the regional format, e.g. 1234.5 shows as 1.234,50 where the comma is
         ' the decimal sign.
-        Txt_TotalArticulos.Text = FormatNumber(CDec(TotalArticulos), 2)
-        Txt_TotalBs.Text = FormatNumber(CDec(TotalBs), 2)
+        Txt_TotalArticulos.Text = FormatNumber(TotalArticulos, 2)
+        Txt_TotalBs.Text = FormatNumber(TotalBs, 2)
     End Sub
 
 #End Region
