@@ -69,8 +69,8 @@ Partial Public Class Frm_AjusteInventario
 
         Cbo_TipoDoc.DataSource = Tabla
 
-        Cbo_TipoDoc.DisplayMember = Trim(Tabla.Columns.Item("Display").ColumnName.ToString())
-        Cbo_TipoDoc.ValueMember = Trim(Tabla.Columns.Item("TipoDoc").ColumnName.ToString())
+        Cbo_TipoDoc.DisplayMember = Trim(Tabla.Columns.Item("Display").ColumnName)
+        Cbo_TipoDoc.ValueMember = Trim(Tabla.Columns.Item("TipoDoc").ColumnName)
         ' No document type is preselected, so the user must choose one before any reasons are
         ' loaded.
         Cbo_TipoDoc.SelectedIndex = -1

@@ -17,8 +17,8 @@ Partial Public Class Frm_AjusteInventario
 
         Ds_Datos = Ws.GetMotivosAjuste(Tipo)
         Me.Cbo_MotivosAj.DataSource = Ds_Datos.Tables(0)
-        Cbo_MotivosAj.DisplayMember = Trim(Ds_Datos.Tables(0).Columns("DescripcionMotivo").ColumnName.ToString)   'MuestraCampo
-        Cbo_MotivosAj.ValueMember = Trim(Ds_Datos.Tables(0).Columns("CodMotivo").ColumnName.ToString)   'ValorCampo
+        Cbo_MotivosAj.DisplayMember = Trim(Ds_Datos.Tables(0).Columns("DescripcionMotivo").ColumnName)   'MuestraCampo
+        Cbo_MotivosAj.ValueMember = Trim(Ds_Datos.Tables(0).Columns("CodMotivo").ColumnName)   'ValorCampo
         Cbo_MotivosAj.DropDownStyle = ComboBoxStyle.DropDownList
         ' No reason is preselected, so the user must choose one. ValidacionesGuardar refuses the
         ' save until a reason is chosen.

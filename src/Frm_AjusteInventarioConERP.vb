@@ -505,8 +505,8 @@ Public Class Frm_AjusteInventarioConERP
         Dts = Ws.GetAlmacenesAll
 
         cmb_AlmOrigen.DataSource = Dts.Tables(0)
-        cmb_AlmOrigen.DisplayMember = Trim(Dts.Tables(0).Columns("NombreAlmacen").ColumnName.ToString)
-        cmb_AlmOrigen.ValueMember = Trim(Dts.Tables(0).Columns("CodigoAlmacen").ColumnName.ToString)
+        cmb_AlmOrigen.DisplayMember = Trim(Dts.Tables(0).Columns("NombreAlmacen").ColumnName)
+        cmb_AlmOrigen.ValueMember = Trim(Dts.Tables(0).Columns("CodigoAlmacen").ColumnName)
         cmb_AlmOrigen.DropDownStyle = ComboBoxStyle.DropDownList
         ' Setting index 0 throws if the service returns no warehouses.
         cmb_AlmOrigen.SelectedIndex = 0
@@ -531,8 +531,8 @@ Public Class Frm_AjusteInventarioConERP
 
 
             Cbo_MotivosAj.DataSource = Dts.Tables(0)
-            Cbo_MotivosAj.DisplayMember = Trim(Dts.Tables(0).Columns("DescripcionMotivo").ColumnName.ToString)
-            Cbo_MotivosAj.ValueMember = Trim(Dts.Tables(0).Columns("CodMotivo").ColumnName.ToString)
+            Cbo_MotivosAj.DisplayMember = Trim(Dts.Tables(0).Columns("DescripcionMotivo").ColumnName)
+            Cbo_MotivosAj.ValueMember = Trim(Dts.Tables(0).Columns("CodMotivo").ColumnName)
             Cbo_MotivosAj.DropDownStyle = ComboBoxStyle.DropDownList
             ' No reason is preselected, so the user must choose one before adding lines.
             Cbo_MotivosAj.SelectedIndex = -1

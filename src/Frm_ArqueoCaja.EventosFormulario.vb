@@ -258,8 +258,8 @@ Partial Class Frm_ArqueoCaja
             _DataMoneda.Tables(0).Rows.Add("COP", "COP")
         End If
         cmb_Moneda.DataSource = _DataMoneda.Tables(0)
-        cmb_Moneda.DisplayMember = Trim(_DataMoneda.Tables(0).Columns("Cod").ColumnName.ToString())
-        cmb_Moneda.ValueMember = Trim(_DataMoneda.Tables(0).Columns("Value").ColumnName.ToString())
+        cmb_Moneda.DisplayMember = Trim(_DataMoneda.Tables(0).Columns("Cod").ColumnName)
+        cmb_Moneda.ValueMember = Trim(_DataMoneda.Tables(0).Columns("Value").ColumnName)
         cmb_Moneda.SelectedIndex = 0
     End Sub
     Private Sub LlenarData()

@@ -31,8 +31,8 @@ Partial Public Class Frm_ArqueoCaja_X
         cmb_Moneda.DataSource = dt.Tables(0)
         ' Cod and Value hold the same text, so the displayed item and SelectedValue are the same
         ' code.
-        cmb_Moneda.DisplayMember = Trim(dt.Tables(0).Columns("Cod").ColumnName.ToString)
-        cmb_Moneda.ValueMember = Trim(dt.Tables(0).Columns("Value").ColumnName.ToString)
+        cmb_Moneda.DisplayMember = Trim(dt.Tables(0).Columns("Cod").ColumnName)
+        cmb_Moneda.ValueMember = Trim(dt.Tables(0).Columns("Value").ColumnName)
 
         ' Index 0 is always Bs, because the three fixed rows are added before the optional one.
         cmb_Moneda.SelectedIndex = 0

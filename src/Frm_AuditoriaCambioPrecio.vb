@@ -48,8 +48,8 @@ Public Class Frm_AuditoriaCambioPrecio
             fila("CodigoListaPrecio") = "-1"
             MDATOS.Tables(0).Rows.Add(fila)
             cmb_ListaPrecio.DataSource = MDATOS.Tables(0)
-            cmb_ListaPrecio.DisplayMember = Trim(MDATOS.Tables(0).Columns("NombreListaPrecio").ColumnName.ToString)   'Mostrar
-            cmb_ListaPrecio.ValueMember = Trim(MDATOS.Tables(0).Columns("CodigoListaPrecio").ColumnName.ToString) 'Interno  
+            cmb_ListaPrecio.DisplayMember = Trim(MDATOS.Tables(0).Columns("NombreListaPrecio").ColumnName)   'Mostrar
+            cmb_ListaPrecio.ValueMember = Trim(MDATOS.Tables(0).Columns("CodigoListaPrecio").ColumnName) 'Interno  
             ' Preselects the configured list. Without this, the combo starts on the first row of
             ' the table.
             cmb_ListaPrecio.SelectedValue = ConfigPOS.ListaPrecio.CodListaPrecioSap

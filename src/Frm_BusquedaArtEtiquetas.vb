@@ -106,8 +106,8 @@ Public Class Frm_BusquedaArtEtiquetas
 
             Cbo_Existencia.DataSource = Ds.Tables(0)
             ''----------AQUI CARGAMOS EL DATAVIEW CON LOS DATOS NECESARIOS-----------
-            Cbo_Existencia.DisplayMember = Trim(Ds.Tables(0).Columns("Display").ColumnName.ToString)
-            Cbo_Existencia.ValueMember = Trim(Ds.Tables(0).Columns("Value").ColumnName.ToString)
+            Cbo_Existencia.DisplayMember = Trim(Ds.Tables(0).Columns("Display").ColumnName)
+            Cbo_Existencia.ValueMember = Trim(Ds.Tables(0).Columns("Value").ColumnName)
             '-----------------------------------------------------------------------
             Cbo_Existencia.SelectedIndex = 1
 
@@ -134,8 +134,8 @@ Public Class Frm_BusquedaArtEtiquetas
 
             Cbo_Marca.DataSource = Ds_Productos.Tables(0)
             ''----------AQUI CARGAMOS EL DATAVIEW CON LOS DATOS NECESARIOS-----------
-            Cbo_Marca.DisplayMember = Trim(Ds_Productos.Tables(0).Columns("Nombre").ColumnName.ToString)
-            Cbo_Marca.ValueMember = Trim(Ds_Productos.Tables(0).Columns("Codigo").ColumnName.ToString)
+            Cbo_Marca.DisplayMember = Trim(Ds_Productos.Tables(0).Columns("Nombre").ColumnName)
+            Cbo_Marca.ValueMember = Trim(Ds_Productos.Tables(0).Columns("Codigo").ColumnName)
             '-----------------------------------------------------------------------
             Cbo_Marca.SelectedIndex = 0
 
@@ -158,8 +158,8 @@ Public Class Frm_BusquedaArtEtiquetas
 
             Cbo_Departamento.DataSource = Ds.Tables(0)
             ''----------AQUI CARGAMOS EL DATAVIEW CON LOS DATOS NECESARIOS-----------
-            Cbo_Departamento.DisplayMember = Trim(Ds.Tables(0).Columns("Descripcion").ColumnName.ToString)
-            Cbo_Departamento.ValueMember = Trim(Ds.Tables(0).Columns("CodDepartamento").ColumnName.ToString)
+            Cbo_Departamento.DisplayMember = Trim(Ds.Tables(0).Columns("Descripcion").ColumnName)
+            Cbo_Departamento.ValueMember = Trim(Ds.Tables(0).Columns("CodDepartamento").ColumnName)
             '-----------------------------------------------------------------------
             Cbo_Departamento.SelectedIndex = 0
 
@@ -182,8 +182,8 @@ Public Class Frm_BusquedaArtEtiquetas
 
             Cbo_GrpArtc.DataSource = Ds.Tables(0)
             ''----------AQUI CARGAMOS EL DATAVIEW CON LOS DATOS NECESARIOS-----------
-            Cbo_GrpArtc.DisplayMember = Trim(Ds.Tables(0).Columns("Descripcion").ColumnName.ToString)
-            Cbo_GrpArtc.ValueMember = Trim(Ds.Tables(0).Columns("id").ColumnName.ToString)
+            Cbo_GrpArtc.DisplayMember = Trim(Ds.Tables(0).Columns("Descripcion").ColumnName)
+            Cbo_GrpArtc.ValueMember = Trim(Ds.Tables(0).Columns("id").ColumnName)
             '-----------------------------------------------------------------------
             Cbo_GrpArtc.SelectedIndex = 0
 
@@ -206,8 +206,8 @@ Public Class Frm_BusquedaArtEtiquetas
 
             Cbo_SubGrupo.DataSource = Ds.Tables(0)
             ''----------AQUI CARGAMOS EL DATAVIEW CON LOS DATOS NECESARIOS-----------
-            Cbo_SubGrupo.DisplayMember = Trim(Ds.Tables(0).Columns("Descripcion").ColumnName.ToString)
-            Cbo_SubGrupo.ValueMember = Trim(Ds.Tables(0).Columns("Codigo").ColumnName.ToString)
+            Cbo_SubGrupo.DisplayMember = Trim(Ds.Tables(0).Columns("Descripcion").ColumnName)
+            Cbo_SubGrupo.ValueMember = Trim(Ds.Tables(0).Columns("Codigo").ColumnName)
             '-----------------------------------------------------------------------
             Cbo_SubGrupo.SelectedIndex = 0
 
@@ -230,8 +230,8 @@ Public Class Frm_BusquedaArtEtiquetas
 
             Cbo_Categoria.DataSource = Ds.Tables(0)
             ''----------AQUI CARGAMOS EL DATAVIEW CON LOS DATOS NECESARIOS-----------
-            Cbo_Categoria.DisplayMember = Trim(Ds.Tables(0).Columns("NombreCategoria").ColumnName.ToString)
-            Cbo_Categoria.ValueMember = Trim(Ds.Tables(0).Columns("IdCategoria").ColumnName.ToString)
+            Cbo_Categoria.DisplayMember = Trim(Ds.Tables(0).Columns("NombreCategoria").ColumnName)
+            Cbo_Categoria.ValueMember = Trim(Ds.Tables(0).Columns("IdCategoria").ColumnName)
             '-----------------------------------------------------------------------
             Cbo_Categoria.SelectedIndex = 0
 
@@ -253,8 +253,8 @@ Public Class Frm_BusquedaArtEtiquetas
 
             Cbo_Composicion.DataSource = Ds.Tables(0)
             ''----------AQUI CARGAMOS EL DATAVIEW CON LOS DATOS NECESARIOS-----------
-            Cbo_Composicion.DisplayMember = Trim(Ds.Tables(0).Columns("NombreComposicion").ColumnName.ToString)
-            Cbo_Composicion.ValueMember = Trim(Ds.Tables(0).Columns("IdComposicion").ColumnName.ToString)
+            Cbo_Composicion.DisplayMember = Trim(Ds.Tables(0).Columns("NombreComposicion").ColumnName)
+            Cbo_Composicion.ValueMember = Trim(Ds.Tables(0).Columns("IdComposicion").ColumnName)
             '-----------------------------------------------------------------------
             Cbo_Composicion.SelectedIndex = 0
 
@@ -276,8 +276,8 @@ Public Class Frm_BusquedaArtEtiquetas
 
             Cbo_Color.DataSource = Ds.Tables(0)
             ''----------AQUI CARGAMOS EL DATAVIEW CON LOS DATOS NECESARIOS-----------
-            Cbo_Color.DisplayMember = Trim(Ds.Tables(0).Columns("NombreColor").ColumnName.ToString)
-            Cbo_Color.ValueMember = Trim(Ds.Tables(0).Columns("IdColor").ColumnName.ToString)
+            Cbo_Color.DisplayMember = Trim(Ds.Tables(0).Columns("NombreColor").ColumnName)
+            Cbo_Color.ValueMember = Trim(Ds.Tables(0).Columns("IdColor").ColumnName)
             '-----------------------------------------------------------------------
             Cbo_Color.SelectedIndex = 0
 

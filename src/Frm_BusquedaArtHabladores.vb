@@ -71,8 +71,8 @@ Public Class Frm_BusquedaArtHabladores
 
 
             Cbo_Existencia.DataSource = Ds.Tables(0)
-            Cbo_Existencia.DisplayMember = Trim(Ds.Tables(0).Columns.Item("Display").ColumnName.ToString())
-            Cbo_Existencia.ValueMember = Trim(Ds.Tables(0).Columns.Item("Value").ColumnName.ToString())
+            Cbo_Existencia.DisplayMember = Trim(Ds.Tables(0).Columns.Item("Display").ColumnName)
+            Cbo_Existencia.ValueMember = Trim(Ds.Tables(0).Columns.Item("Value").ColumnName)
 
             ' Index 1 ("Con Stock") is the default, and Btn_Cancelar restores it.
             Cbo_Existencia.SelectedIndex = 1
@@ -96,8 +96,8 @@ Public Class Frm_BusquedaArtHabladores
             Ds.Tables(0).Rows.InsertAt(Dr, 0)
 
             Cbo_Marca.DataSource = Ds.Tables(0)
-            Cbo_Marca.DisplayMember = Trim(Ds.Tables(0).Columns.Item("Nombre").ColumnName.ToString())
-            Cbo_Marca.ValueMember = Trim(Ds.Tables(0).Columns.Item("Codigo").ColumnName.ToString())
+            Cbo_Marca.DisplayMember = Trim(Ds.Tables(0).Columns.Item("Nombre").ColumnName)
+            Cbo_Marca.ValueMember = Trim(Ds.Tables(0).Columns.Item("Codigo").ColumnName)
             Cbo_Marca.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -117,8 +117,8 @@ Public Class Frm_BusquedaArtHabladores
             Ds.Tables(0).Rows.InsertAt(Dr, 0)
 
             Cbo_Departamento.DataSource = Ds.Tables(0)
-            Cbo_Departamento.DisplayMember = Trim(Ds.Tables(0).Columns.Item("Descripcion").ColumnName.ToString())
-            Cbo_Departamento.ValueMember = Trim(Ds.Tables(0).Columns.Item("CodDepartamento").ColumnName.ToString())
+            Cbo_Departamento.DisplayMember = Trim(Ds.Tables(0).Columns.Item("Descripcion").ColumnName)
+            Cbo_Departamento.ValueMember = Trim(Ds.Tables(0).Columns.Item("CodDepartamento").ColumnName)
             Cbo_Departamento.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -138,8 +138,8 @@ Public Class Frm_BusquedaArtHabladores
             Ds.Tables(0).Rows.InsertAt(Dr, 0)
 
             Cbo_GrpArtc.DataSource = Ds.Tables(0)
-            Cbo_GrpArtc.DisplayMember = Trim(Ds.Tables(0).Columns.Item("Descripcion").ColumnName.ToString())
-            Cbo_GrpArtc.ValueMember = Trim(Ds.Tables(0).Columns.Item("id").ColumnName.ToString())
+            Cbo_GrpArtc.DisplayMember = Trim(Ds.Tables(0).Columns.Item("Descripcion").ColumnName)
+            Cbo_GrpArtc.ValueMember = Trim(Ds.Tables(0).Columns.Item("id").ColumnName)
             Cbo_GrpArtc.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -159,8 +159,8 @@ Public Class Frm_BusquedaArtHabladores
             Ds.Tables(0).Rows.InsertAt(Dr, 0)
 
             Cbo_SubGrupo.DataSource = Ds.Tables(0)
-            Cbo_SubGrupo.DisplayMember = Trim(Ds.Tables(0).Columns.Item("Descripcion").ColumnName.ToString())
-            Cbo_SubGrupo.ValueMember = Trim(Ds.Tables(0).Columns.Item("Codigo").ColumnName.ToString())
+            Cbo_SubGrupo.DisplayMember = Trim(Ds.Tables(0).Columns.Item("Descripcion").ColumnName)
+            Cbo_SubGrupo.ValueMember = Trim(Ds.Tables(0).Columns.Item("Codigo").ColumnName)
             Cbo_SubGrupo.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -180,8 +180,8 @@ Public Class Frm_BusquedaArtHabladores
             Ds.Tables(0).Rows.InsertAt(Dr, 0)
 
             Cbo_Categoria.DataSource = Ds.Tables(0)
-            Cbo_Categoria.DisplayMember = Trim(Ds.Tables(0).Columns.Item("NombreCategoria").ColumnName.ToString())
-            Cbo_Categoria.ValueMember = Trim(Ds.Tables(0).Columns.Item("IdCategoria").ColumnName.ToString())
+            Cbo_Categoria.DisplayMember = Trim(Ds.Tables(0).Columns.Item("NombreCategoria").ColumnName)
+            Cbo_Categoria.ValueMember = Trim(Ds.Tables(0).Columns.Item("IdCategoria").ColumnName)
             Cbo_Categoria.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -201,8 +201,8 @@ Public Class Frm_BusquedaArtHabladores
             Ds.Tables(0).Rows.InsertAt(Dr, 0)
 
             Cbo_Composicion.DataSource = Ds.Tables(0)
-            Cbo_Composicion.DisplayMember = Trim(Ds.Tables(0).Columns.Item("NombreComposicion").ColumnName.ToString())
-            Cbo_Composicion.ValueMember = Trim(Ds.Tables(0).Columns.Item("IdComposicion").ColumnName.ToString())
+            Cbo_Composicion.DisplayMember = Trim(Ds.Tables(0).Columns.Item("NombreComposicion").ColumnName)
+            Cbo_Composicion.ValueMember = Trim(Ds.Tables(0).Columns.Item("IdComposicion").ColumnName)
             Cbo_Composicion.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -222,8 +222,8 @@ Public Class Frm_BusquedaArtHabladores
             Ds.Tables(0).Rows.InsertAt(Dr, 0)
 
             Cbo_Color.DataSource = Ds.Tables(0)
-            Cbo_Color.DisplayMember = Trim(Ds.Tables(0).Columns.Item("NombreColor").ColumnName.ToString())
-            Cbo_Color.ValueMember = Trim(Ds.Tables(0).Columns.Item("IdColor").ColumnName.ToString())
+            Cbo_Color.DisplayMember = Trim(Ds.Tables(0).Columns.Item("NombreColor").ColumnName)
+            Cbo_Color.ValueMember = Trim(Ds.Tables(0).Columns.Item("IdColor").ColumnName)
             Cbo_Color.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -80,8 +80,8 @@ Public Class Frm_BusquedaArtRFID
             ds.Tables(0).Rows.Add("S", "Sin Stock")
             ds.Tables(0).Rows.Add("N", "Stock negativo")
             Cbo_Existencia.DataSource = ds.Tables(0)
-            Cbo_Existencia.DisplayMember = Trim(ds.Tables(0).Columns("Display").ColumnName.ToString())
-            Cbo_Existencia.ValueMember = Trim(ds.Tables(0).Columns("Value").ColumnName.ToString())
+            Cbo_Existencia.DisplayMember = Trim(ds.Tables(0).Columns("Display").ColumnName)
+            Cbo_Existencia.ValueMember = Trim(ds.Tables(0).Columns("Value").ColumnName)
             Cbo_Existencia.SelectedIndex = 1
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -97,8 +97,8 @@ Public Class Frm_BusquedaArtRFID
             Fila.Item("Nombre") = "TODOS"
             DtsMarca.Tables(0).Rows.InsertAt(Fila, 0)
             Cbo_Marca.DataSource = DtsMarca.Tables(0)
-            Cbo_Marca.DisplayMember = Trim(DtsMarca.Tables(0).Columns("Nombre").ColumnName.ToString())
-            Cbo_Marca.ValueMember = Trim(DtsMarca.Tables(0).Columns("Codigo").ColumnName.ToString())
+            Cbo_Marca.DisplayMember = Trim(DtsMarca.Tables(0).Columns("Nombre").ColumnName)
+            Cbo_Marca.ValueMember = Trim(DtsMarca.Tables(0).Columns("Codigo").ColumnName)
             Cbo_Marca.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -113,8 +113,8 @@ Public Class Frm_BusquedaArtRFID
             Fila.Item("Descripcion") = "TODOS"
             dtsDepartamento.Tables(0).Rows.InsertAt(Fila, 0)
             Cbo_Departamento.DataSource = dtsDepartamento.Tables(0)
-            Cbo_Departamento.DisplayMember = Trim(dtsDepartamento.Tables(0).Columns("Descripcion").ColumnName.ToString())
-            Cbo_Departamento.ValueMember = Trim(dtsDepartamento.Tables(0).Columns("CodDepartamento").ColumnName.ToString())
+            Cbo_Departamento.DisplayMember = Trim(dtsDepartamento.Tables(0).Columns("Descripcion").ColumnName)
+            Cbo_Departamento.ValueMember = Trim(dtsDepartamento.Tables(0).Columns("CodDepartamento").ColumnName)
             Cbo_Departamento.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -130,8 +130,8 @@ Public Class Frm_BusquedaArtRFID
             Fila.Item("Descripcion") = "TODOS"
             dtsGrupoArtiulo.Tables(0).Rows.InsertAt(Fila, 0)
             Cbo_GrpArtc.DataSource = dtsGrupoArtiulo.Tables(0)
-            Cbo_GrpArtc.DisplayMember = Trim(dtsGrupoArtiulo.Tables(0).Columns("Descripcion").ColumnName.ToString())
-            Cbo_GrpArtc.ValueMember = Trim(dtsGrupoArtiulo.Tables(0).Columns("id").ColumnName.ToString())
+            Cbo_GrpArtc.DisplayMember = Trim(dtsGrupoArtiulo.Tables(0).Columns("Descripcion").ColumnName)
+            Cbo_GrpArtc.ValueMember = Trim(dtsGrupoArtiulo.Tables(0).Columns("id").ColumnName)
             Cbo_GrpArtc.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -148,8 +148,8 @@ Public Class Frm_BusquedaArtRFID
             ds.Tables(0).Rows.InsertAt(Fila, 0)
 
             Cbo_SubGrupo.DataSource = ds.Tables(0)
-            Cbo_SubGrupo.DisplayMember = Trim(ds.Tables(0).Columns("Descripcion").ColumnName.ToString())
-            Cbo_SubGrupo.ValueMember = Trim(ds.Tables(0).Columns("Codigo").ColumnName.ToString())
+            Cbo_SubGrupo.DisplayMember = Trim(ds.Tables(0).Columns("Descripcion").ColumnName)
+            Cbo_SubGrupo.ValueMember = Trim(ds.Tables(0).Columns("Codigo").ColumnName)
             Cbo_SubGrupo.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -165,8 +165,8 @@ Public Class Frm_BusquedaArtRFID
             Fila.Item("NombreCategoria") = "TODAS"
             Dts.Tables(0).Rows.InsertAt(Fila, 0)
             Cbo_Categoria.DataSource = Dts.Tables(0)
-            Cbo_Categoria.DisplayMember = Trim(Dts.Tables(0).Columns("NombreCategoria").ColumnName.ToString())
-            Cbo_Categoria.ValueMember = Trim(Dts.Tables(0).Columns("IdCategoria").ColumnName.ToString())
+            Cbo_Categoria.DisplayMember = Trim(Dts.Tables(0).Columns("NombreCategoria").ColumnName)
+            Cbo_Categoria.ValueMember = Trim(Dts.Tables(0).Columns("IdCategoria").ColumnName)
             Cbo_Categoria.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -182,8 +182,8 @@ Public Class Frm_BusquedaArtRFID
             Fila.Item("NombreComposicion") = "TODAS"
             Dts.Tables(0).Rows.InsertAt(Fila, 0)
             Cbo_Composicion.DataSource = Dts.Tables(0)
-            Cbo_Composicion.DisplayMember = Trim(Dts.Tables(0).Columns("NombreComposicion").ColumnName.ToString())
-            Cbo_Composicion.ValueMember = Trim(Dts.Tables(0).Columns("IdComposicion").ColumnName.ToString())
+            Cbo_Composicion.DisplayMember = Trim(Dts.Tables(0).Columns("NombreComposicion").ColumnName)
+            Cbo_Composicion.ValueMember = Trim(Dts.Tables(0).Columns("IdComposicion").ColumnName)
             Cbo_Composicion.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -199,8 +199,8 @@ Public Class Frm_BusquedaArtRFID
             Fila.Item("NombreColor") = "TODOS"
             Dts.Tables(0).Rows.InsertAt(Fila, 0)
             Cbo_Color.DataSource = Dts.Tables(0)
-            Cbo_Color.DisplayMember = Trim(Dts.Tables(0).Columns("NombreColor").ColumnName.ToString())
-            Cbo_Color.ValueMember = Trim(Dts.Tables(0).Columns("IdColor").ColumnName.ToString())
+            Cbo_Color.DisplayMember = Trim(Dts.Tables(0).Columns("NombreColor").ColumnName)
+            Cbo_Color.ValueMember = Trim(Dts.Tables(0).Columns("IdColor").ColumnName)
             Cbo_Color.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -326,8 +326,8 @@ Public Class Frm_BusquedaTransacciones
         dt.Rows.Add("Cerrados", "C")
 
         Me.Cbo_Estatus.DataSource = dt
-        Me.Cbo_Estatus.DisplayMember = Trim(dt.Columns.Item("Display").ColumnName.ToString)
-        Me.Cbo_Estatus.ValueMember = Trim(dt.Columns.Item("Value").ColumnName.ToString)
+        Me.Cbo_Estatus.DisplayMember = Trim(dt.Columns.Item("Display").ColumnName)
+        Me.Cbo_Estatus.ValueMember = Trim(dt.Columns.Item("Value").ColumnName)
         ' Index 1 is "Abiertos", so the first search shows only open documents ("O").
         Me.Cbo_Estatus.SelectedIndex = 1
     End Sub

@@ -314,8 +314,8 @@ Partial Public Class Frm_Caja
         TipoPasarela.Rows.Add("S", "Sitef")
         TipoPasarela.Rows.Add("I", "InstaPago")
         Cbo_TipoPasarela.DataSource = TipoPasarela
-        Cbo_TipoPasarela.DisplayMember = Trim(TipoPasarela.Columns("Display").ColumnName.ToString())
-        Cbo_TipoPasarela.ValueMember = Trim(TipoPasarela.Columns("Value").ColumnName.ToString())
+        Cbo_TipoPasarela.DisplayMember = Trim(TipoPasarela.Columns("Display").ColumnName)
+        Cbo_TipoPasarela.ValueMember = Trim(TipoPasarela.Columns("Value").ColumnName)
         Cbo_TipoPasarela.SelectedIndex = -1
 
         ' Despite its name, this table (S, N, P) feeds the Sitef voucher combo.
@@ -327,8 +327,8 @@ Partial Public Class Frm_Caja
         ComboBoxImpresoraVoucher.Rows.Add("N", "NO")
         ComboBoxImpresoraVoucher.Rows.Add("P", "PREGUNTAR")
         Cbo_ImpresionVoucherSitef.DataSource = ComboBoxImpresoraVoucher
-        Cbo_ImpresionVoucherSitef.DisplayMember = Trim(ComboBoxImpresoraVoucher.Columns("Display").ColumnName.ToString())
-        Cbo_ImpresionVoucherSitef.ValueMember = Trim(ComboBoxImpresoraVoucher.Columns("Value").ColumnName.ToString())
+        Cbo_ImpresionVoucherSitef.DisplayMember = Trim(ComboBoxImpresoraVoucher.Columns("Display").ColumnName)
+        Cbo_ImpresionVoucherSitef.ValueMember = Trim(ComboBoxImpresoraVoucher.Columns("Value").ColumnName)
         Cbo_ImpresionVoucherSitef.SelectedIndex = -1
 
         ' Despite its name, this table (codes 1 to 5) feeds Cbo_ImpresoraVoucher.
@@ -342,8 +342,8 @@ Partial Public Class Frm_Caja
         ComboBoxImpresoraVoucherSitef.Rows.Add("4", "Ticket (Solo Cierre)")
         ComboBoxImpresoraVoucherSitef.Rows.Add("5", "No")
         Cbo_ImpresoraVoucher.DataSource = ComboBoxImpresoraVoucherSitef
-        Cbo_ImpresoraVoucher.DisplayMember = Trim(ComboBoxImpresoraVoucherSitef.Columns("Display").ColumnName.ToString())
-        Cbo_ImpresoraVoucher.ValueMember = Trim(ComboBoxImpresoraVoucherSitef.Columns("Value").ColumnName.ToString())
+        Cbo_ImpresoraVoucher.DisplayMember = Trim(ComboBoxImpresoraVoucherSitef.Columns("Display").ColumnName)
+        Cbo_ImpresoraVoucher.ValueMember = Trim(ComboBoxImpresoraVoucherSitef.Columns("Value").ColumnName)
         Cbo_ImpresoraVoucher.SelectedIndex = -1
 
         Cbo_Tipo_Proceso.Items.Add("Caja")
@@ -357,8 +357,8 @@ Partial Public Class Frm_Caja
 
             ds = Ws.GetParametrizacionBalanzasModelosAll()
             Cbo_ModeloBalanza.DataSource = ds.Tables(0)
-            Cbo_ModeloBalanza.DisplayMember = Trim(ds.Tables(0).Columns("ModeloBalanza").ColumnName.ToString())
-            Cbo_ModeloBalanza.ValueMember = Trim(ds.Tables(0).Columns("CodModeloBalanza").ColumnName.ToString())
+            Cbo_ModeloBalanza.DisplayMember = Trim(ds.Tables(0).Columns("ModeloBalanza").ColumnName)
+            Cbo_ModeloBalanza.ValueMember = Trim(ds.Tables(0).Columns("CodModeloBalanza").ColumnName)
             Cbo_ModeloBalanza.SelectedIndex = -1
         Catch ex As Exception
         End Try

@@ -922,8 +922,8 @@ Public Class Frm_CambioDePrecio
             ' Binding a DataSource selects the first item. The index is set to -1 again after the
             ' members are set so no list starts chosen.
             cmb_ListaPrecio.DataSource = ds.Tables(0)
-            cmb_ListaPrecio.DisplayMember = Trim(ds.Tables(0).Columns("NombreListaPrecio").ColumnName.ToString)
-            cmb_ListaPrecio.ValueMember = Trim(ds.Tables(0).Columns("CodigoListaPrecio").ColumnName.ToString)
+            cmb_ListaPrecio.DisplayMember = Trim(ds.Tables(0).Columns("NombreListaPrecio").ColumnName)
+            cmb_ListaPrecio.ValueMember = Trim(ds.Tables(0).Columns("CodigoListaPrecio").ColumnName)
             cmb_ListaPrecio.SelectedIndex = -1
         Catch ex As Exception
             MsgBox("Error in: LlenarCombo, " & ex.Message & " ")

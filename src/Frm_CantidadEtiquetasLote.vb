@@ -38,8 +38,8 @@ Public Class Frm_CantidadEtiquetasLote
             DatosEtiquetas.Tables(0).ImportRow(row)
         Next
         Cbo_TipoEtiqueta.DataSource = DatosEtiquetas.Tables(0)
-        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName.ToString)
-        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName.ToString)
+        Cbo_TipoEtiqueta.DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName)
+        Cbo_TipoEtiqueta.ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName)
 
         ' No label type starts selected, so Aceptar rejects the dialog until one is chosen.
         Cbo_TipoEtiqueta.SelectedIndex = -1

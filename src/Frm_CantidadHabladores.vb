@@ -27,8 +27,8 @@ Public Class Frm_CantidadHabladores
         With Cbo_TipoEtiqueta
             .DataSource = DatosEtiquetas.Tables(0)
             ' The first table must have Nombre and Codigo columns.
-            .DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName.ToString)
-            .ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName.ToString)
+            .DisplayMember = Trim(DatosEtiquetas.Tables(0).Columns("Nombre").ColumnName)
+            .ValueMember = Trim(DatosEtiquetas.Tables(0).Columns("Codigo").ColumnName)
             ' Starts with no template chosen, so the check in Btn_Aceptar_Click makes the user
             ' pick one.
             .SelectedIndex = -1

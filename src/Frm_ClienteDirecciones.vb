@@ -56,8 +56,8 @@ Public Class Frm_ClienteDirecciones
             Dim _Dataset As New DataSet
             _Dataset = Ws.GetPaises
             Cbo_Pais.DataSource = _Dataset.Tables(0)
-            Cbo_Pais.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombrePais").ColumnName.ToString)
-            Cbo_Pais.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDPais").ColumnName.ToString)
+            Cbo_Pais.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombrePais").ColumnName)
+            Cbo_Pais.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDPais").ColumnName)
             Cbo_Pais.SelectedIndex = -1
 
         Catch ex As Exception
@@ -134,8 +134,8 @@ Public Class Frm_ClienteDirecciones
                 Dim _Dataset As New DataSet
                 _Dataset = Ws.GetEstadosByCodPias(Cbo_Pais.SelectedValue)
                 Cbo_Estado.DataSource = _Dataset.Tables(0)
-                Cbo_Estado.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombreEstado").ColumnName.ToString)
-                Cbo_Estado.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDEstado").ColumnName.ToString)
+                Cbo_Estado.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombreEstado").ColumnName)
+                Cbo_Estado.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDEstado").ColumnName)
             End If
 
             If IsDBNull(DrDireccion("Estado")) = True Then
@@ -146,8 +146,8 @@ Public Class Frm_ClienteDirecciones
                 Dim _Dataset As New DataSet
                 _Dataset = Ws.GetCondadosByCodEstado(Cbo_Estado.SelectedValue)
                 Cbo_Condado.DataSource = _Dataset.Tables(0)
-                Cbo_Condado.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombreCondado").ColumnName.ToString)
-                Cbo_Condado.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDCondado").ColumnName.ToString)
+                Cbo_Condado.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombreCondado").ColumnName)
+                Cbo_Condado.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDCondado").ColumnName)
             End If
 
             If IsDBNull(DrDireccion("Condado")) = True Then
@@ -158,8 +158,8 @@ Public Class Frm_ClienteDirecciones
                 Dim _Dataset As New DataSet
                 _Dataset = Ws.GetDistritosByCodCondado(Cbo_Condado.SelectedValue)
                 Cbo_Distrito.DataSource = _Dataset.Tables(0)
-                Cbo_Distrito.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombreDistrito").ColumnName.ToString)
-                Cbo_Distrito.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDDistrito").ColumnName.ToString)
+                Cbo_Distrito.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombreDistrito").ColumnName)
+                Cbo_Distrito.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDDistrito").ColumnName)
             End If
 
             If IsDBNull(DrDireccion("Distrito")) = True Then
@@ -415,8 +415,8 @@ Public Class Frm_ClienteDirecciones
                     Dim _Dataset As New DataSet
                     _Dataset = Ws.GetEstadosByCodPias(Cbo_Pais.SelectedValue)
                     Cbo_Estado.DataSource = _Dataset.Tables(0)
-                    Cbo_Estado.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombreEstado").ColumnName.ToString)
-                    Cbo_Estado.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDEstado").ColumnName.ToString)
+                    Cbo_Estado.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombreEstado").ColumnName)
+                    Cbo_Estado.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDEstado").ColumnName)
                     Cbo_Estado.SelectedIndex = -1
                 End If
             End If
@@ -436,8 +436,8 @@ Public Class Frm_ClienteDirecciones
                     Dim _Dataset As New DataSet
                     _Dataset = Ws.GetCondadosByCodEstado(Cbo_Estado.SelectedValue)
                     Cbo_Condado.DataSource = _Dataset.Tables(0)
-                    Cbo_Condado.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombreCondado").ColumnName.ToString)
-                    Cbo_Condado.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDCondado").ColumnName.ToString)
+                    Cbo_Condado.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombreCondado").ColumnName)
+                    Cbo_Condado.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDCondado").ColumnName)
                     Cbo_Condado.SelectedIndex = -1
                 End If
             End If
@@ -455,8 +455,8 @@ Public Class Frm_ClienteDirecciones
                     Dim _Dataset As New DataSet
                     _Dataset = Ws.GetDistritosByCodCondado(Cbo_Condado.SelectedValue)
                     Cbo_Distrito.DataSource = _Dataset.Tables(0)
-                    Cbo_Distrito.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombreDistrito").ColumnName.ToString)
-                    Cbo_Distrito.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDDistrito").ColumnName.ToString)
+                    Cbo_Distrito.DisplayMember = Trim(_Dataset.Tables(0).Columns.Item("NombreDistrito").ColumnName)
+                    Cbo_Distrito.ValueMember = Trim(_Dataset.Tables(0).Columns.Item("IDDistrito").ColumnName)
                     Cbo_Distrito.SelectedIndex = -1
                 End If
             End If

@@ -14,8 +14,8 @@ Partial Public Class Frm_Clientes
             Datos = Ws.GetTipoContribuyentesAll
 
             Cbo_TipoContribuyente.DataSource = Datos.Tables(0)
-            Cbo_TipoContribuyente.DisplayMember = Trim(Datos.Tables(0).Columns("Nombre").ColumnName.ToString)
-            Cbo_TipoContribuyente.ValueMember = Trim(Datos.Tables(0).Columns("Codigo").ColumnName.ToString)
+            Cbo_TipoContribuyente.DisplayMember = Trim(Datos.Tables(0).Columns("Nombre").ColumnName)
+            Cbo_TipoContribuyente.ValueMember = Trim(Datos.Tables(0).Columns("Codigo").ColumnName)
 
 
         Catch ex As Exception

@@ -98,8 +98,8 @@ Public Class Frm_CtaMerchant
         ' The service table must have Nombre and Codigo columns. Columns(name) returns Nothing for
         ' a missing column, and the ColumnName access then throws.
         Cbo_Banco.DataSource = TableBancos.Tables(0)
-        Cbo_Banco.DisplayMember = Trim(TableBancos.Tables(0).Columns("Nombre").ColumnName.ToString)
-        Cbo_Banco.ValueMember = Trim(TableBancos.Tables(0).Columns("Codigo").ColumnName.ToString)
+        Cbo_Banco.DisplayMember = Trim(TableBancos.Tables(0).Columns("Nombre").ColumnName)
+        Cbo_Banco.ValueMember = Trim(TableBancos.Tables(0).Columns("Codigo").ColumnName)
         ' No bank is preselected, so Save makes the user pick one.
         Cbo_Banco.SelectedIndex = -1
 
@@ -115,8 +115,8 @@ Public Class Frm_CtaMerchant
         TableMoneda.Rows.Add("EUR", "Euros")
 
         Cbo_Moneda.DataSource = TableMoneda
-        Cbo_Moneda.DisplayMember = Trim(TableMoneda.Columns("Display").ColumnName.ToString)
-        Cbo_Moneda.ValueMember = Trim(TableMoneda.Columns("Valor").ColumnName.ToString)
+        Cbo_Moneda.DisplayMember = Trim(TableMoneda.Columns("Display").ColumnName)
+        Cbo_Moneda.ValueMember = Trim(TableMoneda.Columns("Valor").ColumnName)
         Cbo_Moneda.SelectedIndex = -1
 
         Dim TableFPago As New DataSet
@@ -129,8 +129,8 @@ Public Class Frm_CtaMerchant
         If UCase(ConfigPOS.TipoERP) = UCase("SAP") AndAlso UCase(ConfigPOS.SubTipoERP) = "R3" Then
             TableFPago = Ws.GetFormaPagoAll()
             Cbo_FormaPagoERP.DataSource = TableFPago.Tables(0)
-            Cbo_FormaPagoERP.DisplayMember = Trim(TableFPago.Tables(0).Columns("Descripcion").ColumnName.ToString)
-            Cbo_FormaPagoERP.ValueMember = Trim(TableFPago.Tables(0).Columns("CodFPago").ColumnName.ToString)
+            Cbo_FormaPagoERP.DisplayMember = Trim(TableFPago.Tables(0).Columns("Descripcion").ColumnName)
+            Cbo_FormaPagoERP.ValueMember = Trim(TableFPago.Tables(0).Columns("CodFPago").ColumnName)
             Cbo_FormaPagoERP.SelectedIndex = -1
         Else
             TableFPago.Tables(0).Rows.Add("Cheque", "Cheque")
@@ -139,8 +139,8 @@ Public Class Frm_CtaMerchant
             TableFPago.Tables(0).Rows.Add("Tarjeta", "Tarjeta")
 
             Cbo_FormaPagoERP.DataSource = TableFPago.Tables(0)
-            Cbo_FormaPagoERP.DisplayMember = Trim(TableFPago.Tables(0).Columns("Descripcion").ColumnName.ToString)
-            Cbo_FormaPagoERP.ValueMember = Trim(TableFPago.Tables(0).Columns("CodFPago").ColumnName.ToString)
+            Cbo_FormaPagoERP.DisplayMember = Trim(TableFPago.Tables(0).Columns("Descripcion").ColumnName)
+            Cbo_FormaPagoERP.ValueMember = Trim(TableFPago.Tables(0).Columns("CodFPago").ColumnName)
             ' Outside R3 the first entry, Cheque, is preselected. LimpiarControles later sets it
             ' back to -1, so after a clear a PROFIT user must choose again.
             Cbo_FormaPagoERP.SelectedIndex = 0
@@ -156,8 +156,8 @@ Public Class Frm_CtaMerchant
         TableTipoTarjeta.Rows.Add("C", "Crédito")
 
         Cbo_TipoTarjeta.DataSource = TableTipoTarjeta
-        Cbo_TipoTarjeta.DisplayMember = Trim(TableTipoTarjeta.Columns("Display").ColumnName.ToString)
-        Cbo_TipoTarjeta.ValueMember = Trim(TableTipoTarjeta.Columns("Valor").ColumnName.ToString)
+        Cbo_TipoTarjeta.DisplayMember = Trim(TableTipoTarjeta.Columns("Display").ColumnName)
+        Cbo_TipoTarjeta.ValueMember = Trim(TableTipoTarjeta.Columns("Valor").ColumnName)
         Cbo_TipoTarjeta.SelectedIndex = -1
 
         Dim TableTipoFormaPagoMerchant As New DataTable
@@ -176,8 +176,8 @@ Public Class Frm_CtaMerchant
         TableTipoFormaPagoMerchant.Rows.Add("OFP", "Otro")
 
         Cbo_TipoFormaPagoMerchant.DataSource = TableTipoFormaPagoMerchant
-        Cbo_TipoFormaPagoMerchant.DisplayMember = Trim(TableTipoFormaPagoMerchant.Columns("Display").ColumnName.ToString)
-        Cbo_TipoFormaPagoMerchant.ValueMember = Trim(TableTipoFormaPagoMerchant.Columns("Valor").ColumnName.ToString)
+        Cbo_TipoFormaPagoMerchant.DisplayMember = Trim(TableTipoFormaPagoMerchant.Columns("Display").ColumnName)
+        Cbo_TipoFormaPagoMerchant.ValueMember = Trim(TableTipoFormaPagoMerchant.Columns("Valor").ColumnName)
         ' Setting -1 raises SelectedIndexChanged, which disables card type and both percentage
         ' boxes until TNAC or TINT is picked.
         Cbo_TipoFormaPagoMerchant.SelectedIndex = -1

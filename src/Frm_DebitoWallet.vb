@@ -36,8 +36,8 @@ Public Class Frm_DebitoWallet
         table.Rows.Add("Bs", "Bs")
 
         Cbo_Moneda.DataSource = table
-        Cbo_Moneda.DisplayMember = Trim(table.Columns("Display").ColumnName.ToString())
-        Cbo_Moneda.ValueMember = Trim(table.Columns("Value").ColumnName.ToString())
+        Cbo_Moneda.DisplayMember = Trim(table.Columns("Display").ColumnName)
+        Cbo_Moneda.ValueMember = Trim(table.Columns("Value").ColumnName)
 
         ' No currency is selected until a wallet is loaded, and the combo stays disabled.
         Cbo_Moneda.SelectedIndex = -1
