@@ -27,12 +27,12 @@ Module Mensajes
         End Try
     End Function
 
-    Friend Function RTSMS() As String
+    Friend Function ConsultarCreditosSMS() As String
         Dim Creditos As String = miGateway.GetCredits
         Return ""
     End Function
 
-    Friend Function RTSMS1() As String
+    Friend Function ConsultarEstatusSMS() As String
         Dim Estatus As Boolean = CStr(miGateway.GetStatus)
         Return ""
     End Function
