@@ -1038,9 +1038,9 @@ Partial Class Frm_ArqueoCaja
         Me.lnl_transf.LinkColor = System.Drawing.Color.Red
         Me.lnl_transf.Location = New System.Drawing.Point(145, 186)
         Me.lnl_transf.Name = "lnl_transf"
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
+        Me.InitializeComponentDivisasYVueltos()
+        Me.InitializeComponentPagosElectronicos()
+        Me.InitializeComponentPagosAlternativosYTotales()
 
     End Sub
 End Class

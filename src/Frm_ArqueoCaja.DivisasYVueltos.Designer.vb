@@ -5,7 +5,7 @@ Partial Class Frm_ArqueoCaja
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeComponentDivisasYVueltos()
         Me.lnl_transf.Size = New System.Drawing.Size(22, 13)
         Me.lnl_transf.TabIndex = 29
         Me.lnl_transf.TabStop = True

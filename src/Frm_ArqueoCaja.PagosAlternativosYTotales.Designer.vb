@@ -5,7 +5,7 @@ Partial Class Frm_ArqueoCaja
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeComponentPagosAlternativosYTotales()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_ArqueoCaja))
         Me.Txt_BeneficioCorporativo1.TabIndex = 1479
         Me.Txt_BeneficioCorporativo1.Tag = "A"

@@ -5,7 +5,7 @@ Partial Class Frm_ArqueoCaja
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeComponentPagosElectronicos()
         Me.Lbl_Sobrantes.Name = "Lbl_Sobrantes"
         Me.Lbl_Sobrantes.Size = New System.Drawing.Size(121, 13)
         Me.Lbl_Sobrantes.TabIndex = 1326

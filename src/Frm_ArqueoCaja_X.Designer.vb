@@ -1036,9 +1036,9 @@ Partial Class Frm_ArqueoCaja_X
         'lnk_nc
         '
         Me.lnk_nc.AutoSize = True
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
+        InitializeComponentDivisasYVueltos()
+        InitializeComponentPagosElectronicos()
+        InitializeComponentPagosAlternativosYTotales()
     End Sub
 
 End Class

@@ -5,7 +5,7 @@ Partial Class Frm_ArqueoCaja_X
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeComponentDivisasYVueltos()
 
         Me.lnk_nc.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lnk_nc.LinkColor = System.Drawing.Color.Red

@@ -2,7 +2,7 @@ Partial Class Frm_ArqueoCaja_X
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeComponentPagosAlternativosYTotales()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_ArqueoCaja_X))
         '
         'Txt_BeneficioCorporativo1

@@ -5,7 +5,7 @@ Partial Class Frm_ArqueoCaja_X
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeComponentPagosElectronicos()
         Me.Lnk_VueltoMerchant.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Lnk_VueltoMerchant.LinkColor = System.Drawing.Color.Red
         Me.Lnk_VueltoMerchant.Location = New System.Drawing.Point(165, 194)

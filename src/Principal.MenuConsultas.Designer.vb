@@ -8,7 +8,7 @@ Partial Public Class Principal
     Inherits Form
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeComponentMenuConsultas()
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.Btn_ListadoDocumentosPorIntegrar.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
         Me.Btn_ListadoDocumentosPorIntegrar.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground

@@ -5,7 +5,7 @@ Partial Class Principal
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeComponentPanelesResumen()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Principal))
         Me.grd_vista2.ReadOnly = True
         Me.grd_vista2.RowHeadersWidth = 51

@@ -753,9 +753,9 @@ Partial Class Principal
         Me.Btn_UsuariosAppMovil.Image = My.Resources.Resources.PagoMovil
         Me.Btn_UsuariosAppMovil.ImageFixedSize = New System.Drawing.Size(15, 15)
         Me.Btn_UsuariosAppMovil.Name = "Btn_UsuariosAppMovil"
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
+        InitializeComponentMenuGestion()
+        InitializeComponentMenuConsultas()
+        InitializeComponentPanelesResumen()
     End Sub
 
 End Class
