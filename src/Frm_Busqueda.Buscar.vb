@@ -182,7 +182,7 @@ Partial Public Class Frm_Busqueda
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_MAESTRO_COLORES(row)
                 Case "BUSQUEDA_MAESTRO_TIPOARTICULO"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSQUEDA_MAESTRO_TIPOARTICULO(row)
-                ' All ten additional-field searches use the single predicate crz.
+                ' All ten additional-field searches use the single predicate Filtro_ADICIONAL.
                 Case "ADICIONAL 1", "ADICIONAL 2", "ADICIONAL 3", "ADICIONAL 4", "ADICIONAL 5", "ADICIONAL 6", "ADICIONAL 7", "ADICIONAL 8", "ADICIONAL 9", "ADICIONAL 10"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_ADICIONAL(row)
                 Case "BUSCARPROMOCION"
@@ -214,7 +214,7 @@ Partial Public Class Frm_Busqueda
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_COMBO_EXISTENCIA(row)
                 Case "BUSCARSORTEO"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARSORTEO(row)
-                ' The three raffle item types share cso.
+                ' The three raffle item types share Filtro_BUSCAR_ARTICULO_SORTEO.
                 Case "BUSCAR ARTICULO SORTEO TIPO 02", "BUSCAR ARTICULO SORTEO TIPO 06", "BUSCAR ARTICULO SORTEO TIPO 07"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_SORTEO(row)
                 Case "BUSCAR_FIDELIZACIONES_SELECTOR_SORTEO"
@@ -223,7 +223,7 @@ Partial Public Class Frm_Busqueda
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_TIPO_CLIENTE_SELECTOR_SORTEO(row)
                 Case "BUSCAR_FORMAPAGO_SELECTOR_SORTEO"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_FORMAPAGO_SELECTOR_SORTEO(row)
-                ' Gift card lookup and gift card recharge filter the same way through css.
+                ' Gift card lookup and gift card recharge filter the same way through Filtro_GIFTCARD.
                 Case "GIFTCARD", "GIFTCARD_RECARGA"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_GIFTCARD(row)
                 Case "CLIENTE_GIFTCARD"
@@ -231,7 +231,7 @@ Partial Public Class Frm_Busqueda
                 Case "BUSCAR_FIDELIZACION"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_FIDELIZACION(row)
 
-                ' The three wallet modes share csv.
+                ' The three wallet modes share Filtro_WALLET.
                 Case "WALLET", "WALLET_RECARGA", "WALLET_DEBITO"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_WALLET(row)
                 Case "GRUPO_WALLET"
@@ -316,7 +316,7 @@ Partial Public Class Frm_Busqueda
                 Case "PROVEEDOR"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_PROVEEDOR(row)
 
-                ' Item search with or without a warehouse uses the same predicate, cue.
+                ' Item search with or without a warehouse uses the same predicate, Filtro_ARTICULO.
                 Case "ARTICULO", "ARTICULO_BYALMACEN"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_ARTICULO(row)
 
@@ -409,7 +409,7 @@ Partial Public Class Frm_Busqueda
                 Case "BUSCARCLIENTEFACTURA"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCARCLIENTEFACTURA(row)
 
-                ' These four customer searches all use the cvs predicate, so a change to it
+                ' These four customer searches all use the Filtro_BUSCAR_CLIENTAVENTACREDITO predicate, so a change to it
                 ' affects each of them alike.
                 Case "BUSCAR_CLIENTAVENTACREDITO"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_CLIENTAVENTACREDITO(row)
@@ -422,8 +422,8 @@ Partial Public Class Frm_Busqueda
                 Case "BUSCAR_ARTICULO_LISTA_COSTOGANANCIA"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTA_COSTOGANANCIA(row)
 
-                ' The detailed and summarised listings share cvu, just as the two movement
-                ' listings below share cvw.
+                ' The detailed and summarised listings share Filtro_BUSCAR_ARTICULO_LISTADO_VENTAS_X_PRODUCTO, just as the two movement
+                ' listings below share Filtro_BUSCAR_ARTICULO_LISTADO_MOV_X_PRODUCTO.
                 Case "BUSCAR_ARTICULO_LISTADO_VENTAS_X_PRODUCTO"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTADO_VENTAS_X_PRODUCTO(row)
                 Case "BUSCAR_ARTICULO_LISTADO_VENTAS_X_PRODUCTO_RESUMIDO"
@@ -450,11 +450,11 @@ Partial Public Class Frm_Busqueda
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_TRASLADO_RECIBIDO_REPORTE(row)
 
                 ' Sent and received transfer reports filter their items with the same predicate,
-                ' cwe.
+                ' Filtro_BUSCAR_ARTICULO_TRASLADO_REPORTE.
                 Case "BUSCAR_ARTICULO_TRASLADO_REALIZADO_REPORTE", "BUSCAR_ARTICULO_TRASLADO_RECIBIDO_REPORTE"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_TRASLADO_REPORTE(row)
 
-                ' The availability and audit serial listings share cwf.
+                ' The availability and audit serial listings share Filtro_BUSCAR_ARTICULO_LISTADO_SERIALES.
                 Case "BUSCAR_ARTICULO_LISTADO_DISPONIBILIDAD_SERIALES", "BUSCAR_ARTICULO_LISTADO_AUDITORIA_SERIALES"
                     lst = From row As DataRow In DatosBusqueda.Tables(0) Where filtro.Filtro_BUSCAR_ARTICULO_LISTADO_SERIALES(row)
 

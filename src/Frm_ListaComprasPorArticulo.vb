@@ -321,7 +321,7 @@ Public Class Frm_ListaComprasPorArticulo
     ''' </summary>
     Private Sub Totalizar()
 
-        Dim CantVentas As Decimal = 0
+        Dim CantCompras As Decimal = 0
         Dim CantDevoluciones As Decimal = 0
         Dim dt As New DataTable
         ' The grid's DataSource must be a DataTable, so this only works after a query result has
@@ -329,7 +329,7 @@ Public Class Frm_ListaComprasPorArticulo
         dt = Data_Auditoria.DataSource
         ' Field(Of Decimal) throws if a CantidadXUndMed cell is DBNull or not Decimal. A null
         ' TipoDoc compares as an empty string and is skipped.
-        CantVentas = dt.AsEnumerable().
+        CantCompras = dt.AsEnumerable().
                    Where(Function(t) t.Field(Of String)("TipoDoc") = "FA").
                    Sum(Function(t) t.Field(Of Decimal)("CantidadXUndMed"))
 
@@ -337,9 +337,9 @@ Public Class Frm_ListaComprasPorArticulo
         CantDevoluciones = dt.AsEnumerable().
                    Where(Function(t) t.Field(Of String)("TipoDoc") = "NC").
                    Sum(Function(t) t.Field(Of Decimal)("CantidadXUndMed"))
-        txt_tventas.Text = FormatNumber(CantVentas, 2)
+        txt_tventas.Text = FormatNumber(CantCompras, 2)
         Txt_tdev.Text = FormatNumber(CantDevoluciones, 2)
-        Txt_ttrans.Text = FormatNumber(CantVentas + CantDevoluciones * -1, 2)
+        Txt_ttrans.Text = FormatNumber(CantCompras + CantDevoluciones * -1, 2)
 
 
     End Sub
