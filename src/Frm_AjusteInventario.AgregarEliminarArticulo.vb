@@ -133,7 +133,7 @@ Partial Public Class Frm_AjusteInventario
 
             ' With no location, the line stays in the document without a UBICACIONES row.
             If String.IsNullOrEmpty(ubicacionEntrada) Then
-                MensajeLocal("No se ha podido asignar una ubicación para el artículo, por favor verifique", 1)
+                MensajeLocal("No se ha podido asignar una ubicación para el artículo, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -155,7 +155,7 @@ Partial Public Class Frm_AjusteInventario
 
         Catch ex As Exception
             ' Errors are shown here and not rethrown, so AgregarArticulo still returns "0".
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 

@@ -63,7 +63,7 @@ Partial Public Class Frm_AjusteInventario
                     ' Each serialized article may appear only once in the document, so a repeat is
                     ' refused before any dialog opens.
                     If ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text) Then
-                        MensajeLocal("El articulo ya se encuentra agregado", 1)
+                        MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
                         LimpiarAgregar()
                         Exit Sub
                     End If
@@ -101,7 +101,7 @@ Partial Public Class Frm_AjusteInventario
                             Frm_AjusteSerialNegativo.BringToFront()
                             Frm_AjusteSerialNegativo.ShowDialog()
                         Case Else
-                            MensajeLocal("No se ha seleccionado un tipo de movimiento válido", 1)
+                            MensajeLocal("No se ha seleccionado un tipo de movimiento válido", Globales.TipoMensaje.Advertencia)
                             LimpiarAgregar()
                             Exit Sub
                     End Select
@@ -131,7 +131,7 @@ Partial Public Class Frm_AjusteInventario
             If Not IsDBNull(ds_Articulo.Tables(0).Rows(0)("Perecedero")) Then
                 If CType(ds_Articulo.Tables(0).Rows(0)("Perecedero"), Boolean) Then
                     If ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text) Then
-                        MensajeLocal("El articulo ya se encuentra agregado", 1)
+                        MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
                         LimpiarAgregar()
                         Exit Sub
                     End If
@@ -165,7 +165,7 @@ Partial Public Class Frm_AjusteInventario
                             Frm_AjusteLotesNegativo.BringToFront()
                             Frm_AjusteLotesNegativo.ShowDialog()
                         Case Else
-                            MensajeLocal("No se ha seleccionado un tipo de movimiento válido", 1)
+                            MensajeLocal("No se ha seleccionado un tipo de movimiento válido", Globales.TipoMensaje.Advertencia)
                             LimpiarAgregar()
                             Exit Sub
                     End Select
@@ -206,18 +206,18 @@ Partial Public Class Frm_AjusteInventario
     Public Function ValidarArticuloAgregar() As String
         Dim resp As String = ""
         If Trim(Cbo_TipoDoc.Text).Length = 0 Then
-            MensajeLocal("Debe seleccionar un Tipo de Ajuste", 1)
+            MensajeLocal("Debe seleccionar un Tipo de Ajuste", Globales.TipoMensaje.Advertencia)
             Cbo_TipoDoc.Focus()
             resp = "1"
             Return resp
         End If
         If Len(Trim(Txt_CodArticulo.Text)) = 0 Then
-            MensajeLocal("Debe ingresar un Artículo", 1)
+            MensajeLocal("Debe ingresar un Artículo", Globales.TipoMensaje.Advertencia)
             resp = "1"
             Return resp
         End If
         If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-            MensajeLocal("Debe ingresar una Cantidad", 1)
+            MensajeLocal("Debe ingresar una Cantidad", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
             resp = "1"
             Return resp
@@ -225,13 +225,13 @@ Partial Public Class Frm_AjusteInventario
         ' The text must convert to a number. Anything below one millionth is rejected, including
         ' zero, negatives and 0.0000005.
         If Not IsNumeric(Txt_Cantidad.Text) OrElse (CType(Txt_Cantidad.Text, Decimal) = 0 Or CType(CType(Txt_Cantidad.Text, Decimal), Double) < 0.000001) Then
-            MensajeLocal("La cantidad a ingresar debe ser mayor a cero", 1)
+            MensajeLocal("La cantidad a ingresar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
             resp = "1"
             Return resp
         End If
         If Len(Trim(Txt_CodAlmacen.Text)) = 0 Then
-            MensajeLocal("Debe seleccionar un Almacen", 1)
+            MensajeLocal("Debe seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             resp = "1"
             Return resp
@@ -242,14 +242,14 @@ Partial Public Class Frm_AjusteInventario
                 ' units at a factor of 12 is 24, which is refused when stock is 20. This relies on
                 ' ds_Articulo holding the article from the last lookup.
                 If ds_Articulo.Tables.Count = 0 OrElse ds_Articulo.Tables(0).Rows.Count = 0 OrElse CType(Txt_Cantidad.Text, Decimal) * ds_Articulo.Tables(0).Rows(0)("FactorUMCompra") > If(IsDBNull(ds_Articulo.Tables(0).Rows(0)("Existencia")), 0D, ds_Articulo.Tables(0).Rows(0)("Existencia")) Then
-                    MensajeLocal("La cantidad es mayor a la existencia actual", 1)
+                    MensajeLocal("La cantidad es mayor a la existencia actual", Globales.TipoMensaje.Advertencia)
                     Txt_Cantidad.Focus()
                     resp = "1"
                     Return resp
                 End If
         End Select
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             resp = "1"
             Return resp
@@ -257,13 +257,13 @@ Partial Public Class Frm_AjusteInventario
         ' The exchange rate follows the same rule as the quantity: it must be at least one
         ' millionth.
         If Not IsNumeric(Txt_Tasa.Text) OrElse (CType(Txt_Tasa.Text, Decimal) = 0 Or CType(CType(Txt_Tasa.Text, Decimal), Double) < 0.000001) Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             resp = "1"
             Return resp
         End If
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             resp = "1"
             Return resp
@@ -271,7 +271,7 @@ Partial Public Class Frm_AjusteInventario
         ' The duplicate check runs last, and unlike the other checks it also clears the entry
         ' fields.
         If ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text) Then
-            MensajeLocal("El articulo ya se encuentra agregado", 1)
+            MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
             LimpiarAgregar()
             resp = "1"
             Return resp

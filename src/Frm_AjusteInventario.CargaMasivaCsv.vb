@@ -41,38 +41,38 @@ Partial Public Class Frm_AjusteInventario
         Try
             ' 1. Validaciones previas (similares a Recepción)
             If Cbo_TipoDoc.SelectedIndex = -1 OrElse String.IsNullOrEmpty(Cbo_TipoDoc.Text) Then
-                MensajeLocal("Debe seleccionar un Tipo de Ajuste antes de importar el archivo.", 1)
+                MensajeLocal("Debe seleccionar un Tipo de Ajuste antes de importar el archivo.", Globales.TipoMensaje.Advertencia)
                 Cbo_TipoDoc.Focus()
                 Exit Sub
             End If
 
             If String.IsNullOrEmpty(Txt_CodAlmacen.Text) Then
-                MensajeLocal("Debe seleccionar un Almacén de destino.", 1)
+                MensajeLocal("Debe seleccionar un Almacén de destino.", Globales.TipoMensaje.Advertencia)
                 Txt_CodAlmacen.Focus()
                 Exit Sub
             End If
 
             If String.IsNullOrEmpty(Txt_Referencia.Text) Then
-                MensajeLocal("Debe ingresar un número de Referencia para el ajuste.", 1)
+                MensajeLocal("Debe ingresar un número de Referencia para el ajuste.", Globales.TipoMensaje.Advertencia)
                 Txt_Referencia.Focus()
                 Exit Sub
             End If
 
             ' Non-numeric rate text makes CDec throw, which shows up as the import error message.
             If String.IsNullOrEmpty(Txt_Tasa.Text) OrElse CDec(Txt_Tasa.Text) <= 0 Then
-                MensajeLocal("Debe definir una tasa de cambio válida.", 1)
+                MensajeLocal("Debe definir una tasa de cambio válida.", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' Rates below 0.000001 are rejected as well as zero.
             If CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
-                MensajeLocal("La tasa de cambio no puede ser cero", 1)
+                MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
                 Txt_Tasa.Focus()
                 Exit Sub
             End If
 
             If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-                MensajeLocal("Debe definir una Moneda", 1)
+                MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
                 Cmb_Moneda.Focus()
                 Exit Sub
             End If
@@ -324,7 +324,7 @@ Partial Public Class Frm_AjusteInventario
             Call PintarCeldasEspeciales()
             Call TotalizarLineas()
             Call CerrarSplashRobusto()
-            MensajeLocal("Importación Masiva de Ajuste Completada.", 2)
+            MensajeLocal("Importación Masiva de Ajuste Completada.", Globales.TipoMensaje.Exito)
 
         Catch ex As Exception
             ' The splash is closed on the error path too, since the success path's close is never

@@ -115,7 +115,7 @@ Partial Public Class Frm_AjusteInventario
         Select Case Tipo
             ' Tipo 1 (error) stays visible for 10 seconds and Tipo 2 (success) for 5. Any other
             ' value leaves the bar unchanged.
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -124,7 +124,7 @@ Partial Public Class Frm_AjusteInventario
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Green
                 Me.Etiqueta.Text = Mensaje

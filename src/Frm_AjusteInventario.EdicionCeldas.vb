@@ -327,7 +327,7 @@ Partial Public Class Frm_AjusteInventario
                 PintarCeldasEspeciales()
 
             Case Else
-                MensajeLocal("No se ha seleccionado un tipo de movimiento válido", 1)
+                MensajeLocal("No se ha seleccionado un tipo de movimiento válido", Globales.TipoMensaje.Advertencia)
         End Select
 
 
@@ -393,7 +393,7 @@ Partial Public Class Frm_AjusteInventario
                 PintarCeldasEspeciales()
 
             Case Else
-                MensajeLocal("No se ha seleccionado un tipo de movimiento válido", 1)
+                MensajeLocal("No se ha seleccionado un tipo de movimiento válido", Globales.TipoMensaje.Advertencia)
         End Select
     End Sub
 

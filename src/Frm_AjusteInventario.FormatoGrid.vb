@@ -183,33 +183,33 @@ Partial Public Class Frm_AjusteInventario
         ' The checks run in this order: adjustment type, warehouse, rate, currency. The first one
         ' that fails shows its message, focuses its control and stops the lookup.
         If Trim(Cbo_TipoDoc.Text).Length = 0 Then
-            MensajeLocal("Debe seleccionar un Tipo de Ajuste", 1)
+            MensajeLocal("Debe seleccionar un Tipo de Ajuste", Globales.TipoMensaje.Advertencia)
             Cbo_TipoDoc.Focus()
             Exit Sub
         End If
 
         If Trim(Txt_CodAlmacen.Text).Length = 0 Then
-            MensajeLocal("Debe seleccionar un Almacen", 1)
+            MensajeLocal("Debe seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
         'dudoso
         If CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Exit Sub
         End If
@@ -234,33 +234,33 @@ Partial Public Class Frm_AjusteInventario
         ' These checks repeat the ones in BuscarArtCodBarra, and the two copies must be kept the
         ' same.
         If Trim(Cbo_TipoDoc.Text).Length = 0 Then
-            MensajeLocal("Debe seleccionar un Tipo de Ajuste", 1)
+            MensajeLocal("Debe seleccionar un Tipo de Ajuste", Globales.TipoMensaje.Advertencia)
             Cbo_TipoDoc.Focus()
             Exit Sub
         End If
 
         If Trim(Txt_CodAlmacen.Text).Length = 0 Then
-            MensajeLocal("Debe seleccionar un Almacen", 1)
+            MensajeLocal("Debe seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
         'dudoso
         If CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Exit Sub
         End If

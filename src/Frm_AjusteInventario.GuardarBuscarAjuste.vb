@@ -90,11 +90,11 @@ Partial Public Class Frm_AjusteInventario
             ' A numeric first element means success with the number in the second. Otherwise the
             ' second element is the error text.
             If IsNumeric(result(0)) Then
-                MensajeLocal($"Ajuste de Inventario Nro. {result(1)} fue generada correctamente", 2)
+                MensajeLocal($"Ajuste de Inventario Nro. {result(1)} fue generada correctamente", Globales.TipoMensaje.Exito)
                 MsgBox($"Ajuste de Inventario Nro. {result(1)} fue generada correctamente", MsgBoxStyle.Information)
                 Return result(1)
             Else
-                MensajeLocal($"Error guardando Ajuste de Inventario, contacte al personal de soporte", 1)
+                MensajeLocal($"Error guardando Ajuste de Inventario, contacte al personal de soporte", Globales.TipoMensaje.Advertencia)
                 MsgBox(result(1))
                 Return "-1"
             End If
@@ -112,7 +112,7 @@ Partial Public Class Frm_AjusteInventario
             If MessageBox.Show("Desea eliminar el documento preliminar?", "Información del Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 Dim rst As String = Ws.DeleteAjusteInventarioPreliminarById(NumDocPreliminar)
                 If rst <> "0" Then
-                    MensajeLocal(rst, 1)
+                    MensajeLocal(rst, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If

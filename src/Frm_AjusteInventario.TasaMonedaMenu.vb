@@ -18,7 +18,7 @@ Partial Public Class Frm_AjusteInventario
             Try
                 If Trim(sender.text).Length = 0 Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("Debe introducir una tasa de cambio", 1)
+                    MensajeLocal("Debe introducir una tasa de cambio", Globales.TipoMensaje.Advertencia)
                     Return
                 End If
                 ' A rate below 0.000001 is rejected as well as zero. Text that won't convert to
@@ -26,7 +26,7 @@ Partial Public Class Frm_AjusteInventario
                 ' message.
                 If CDec(sender.text) = 0 Or CDbl(CDec(sender.text)) < 0.000001 Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("La tasa de cambio debe ser mayor a cero", 1)
+                    MensajeLocal("La tasa de cambio debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Return
                 End If
                 If DatosAjuste.Tables("LINE").Rows.Count > 0 Then
@@ -67,14 +67,14 @@ Partial Public Class Frm_AjusteInventario
     Private Sub Txt_Tasa_Leave(sender As Object, e As EventArgs) Handles Txt_Tasa.Leave
         Try
             If Trim(sender.text).Length = 0 Then
-                MensajeLocal("Debe introducir una tasa de cambio", 1)
+                MensajeLocal("Debe introducir una tasa de cambio", Globales.TipoMensaje.Advertencia)
                 ' Focus is sent back to the field, so it can't be left while the rate is empty or
                 ' below the minimum.
                 sender.focus()
                 Return
             End If
             If CDec(sender.text) = 0 Or CDbl(CDec(sender.text)) < 0.000001 Then
-                MensajeLocal("La tasa de cambio debe ser mayor a cero", 1)
+                MensajeLocal("La tasa de cambio debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Return
             End If

@@ -65,13 +65,13 @@ Partial Public Class Frm_AjusteInventario
     Private Function ValidacionesGuardar(Preliminar As Boolean) As String
         Try
             If Trim(Cbo_TipoDoc.Text).Length = 0 Then
-                MensajeLocal("Debe seleccionar un Tipo de Ajuste", 1)
+                MensajeLocal("Debe seleccionar un Tipo de Ajuste", Globales.TipoMensaje.Advertencia)
                 Cbo_TipoDoc.Focus()
                 ValidacionesGuardar = "1"
                 Exit Function
             End If
             If Trim(Txt_CodAlmacen.Text).Length = 0 Then
-                MensajeLocal("Debe seleccionar un Almacen", 1)
+                MensajeLocal("Debe seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
                 Txt_CodAlmacen.Focus()
                 ValidacionesGuardar = "1"
                 Exit Function
@@ -79,7 +79,7 @@ Partial Public Class Frm_AjusteInventario
 
             If Not Preliminar Then
                 If Cbo_MotivosAj.SelectedIndex = -1 Then
-                    MensajeLocal("Debe seleccionar un Motivo de Ajuste", 1)
+                    MensajeLocal("Debe seleccionar un Motivo de Ajuste", Globales.TipoMensaje.Advertencia)
                     ' The list is opened for the user to pick a reason straight away.
                     Cbo_MotivosAj.DroppedDown = True
                     Cbo_MotivosAj.Focus()
@@ -91,7 +91,7 @@ Partial Public Class Frm_AjusteInventario
             ' Both the grid and the LINE table must have rows, because the checks below read the
             ' LINE table.
             If Grd_Articulos.Rows.Count = 0 Then
-                MensajeLocal("Debe agregar un articulo", 1)
+                MensajeLocal("Debe agregar un articulo", Globales.TipoMensaje.Advertencia)
                 Txt_CodArticulo.Focus()
                 ValidacionesGuardar = "1"
                 Exit Function
@@ -99,12 +99,12 @@ Partial Public Class Frm_AjusteInventario
             ' The LINE, SERIAL, LOTES and UBICACIONES tables are looked up by name below, so at
             ' least one table must exist.
             If Not DatosAjuste.Tables.Count >= 1 Then
-                MensajeLocal("Los datos para el Ajuste de inventario estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para el Ajuste de inventario estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
                 ValidacionesGuardar = "1"
                 Exit Function
             End If
             If DatosAjuste.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No tiene ningun articulo agregado a el Ajuste de inventario, por favor verifique", 1)
+                MensajeLocal("No tiene ningun articulo agregado a el Ajuste de inventario, por favor verifique", Globales.TipoMensaje.Advertencia)
                 ValidacionesGuardar = "1"
                 Exit Function
             End If
@@ -115,11 +115,11 @@ Partial Public Class Frm_AjusteInventario
                 Dim Salir As Boolean = False
                 For Each filax As DataRow In DatosAjuste.Tables("LINE").Rows
                     If filax("Cantidad") = 0 Then
-                        MensajeLocal(String.Format("No ha indicado la cantidad en el Articulo:{0}, Nro.Linea:{1}", filax("CodArticulo"), filax("NroLinea")), 1)
+                        MensajeLocal(String.Format("No ha indicado la cantidad en el Articulo:{0}, Nro.Linea:{1}", filax("CodArticulo"), filax("NroLinea")), Globales.TipoMensaje.Advertencia)
                         Salir = "1"
                         Exit For
                     ElseIf filax("Cantidad") < 0 Then
-                        MensajeLocal(String.Format("La cantidad no puede ser negativa en el Articulo:{0}, Nro.Linea:{1}", filax("CodArticulo"), filax("NroLinea")), 1)
+                        MensajeLocal(String.Format("La cantidad no puede ser negativa en el Articulo:{0}, Nro.Linea:{1}", filax("CodArticulo"), filax("NroLinea")), Globales.TipoMensaje.Advertencia)
                         Salir = "1"
                         Exit For
                     Else
@@ -146,7 +146,7 @@ Partial Public Class Frm_AjusteInventario
                         ' refreshed only when the service returns a row; otherwise the value
                         ' already on the line is used.
                         If fila1("Existencia") - fila1("CantidadXUndMed") < 0 Then
-                            MensajeLocal(String.Format("El inventario recae en negativo para el articulo:{0}, Nro.Linea:{1}", fila1("CodArticulo"), fila1("NroLinea")), 1)
+                            MensajeLocal(String.Format("El inventario recae en negativo para el articulo:{0}, Nro.Linea:{1}", fila1("CodArticulo"), fila1("NroLinea")), Globales.TipoMensaje.Advertencia)
                             ValidacionesGuardar = "1"
                             Exit Function
                         End If
@@ -157,7 +157,7 @@ Partial Public Class Frm_AjusteInventario
                         ' linked by NroLineaDoc must equal Cantidad exactly, so a line of 3 needs
                         ' exactly 3 serial rows, not 2 or 4.
                         If DatosAjuste.Tables("SERIAL").AsEnumerable.Where(Function(x As DataRow) x IsNot Nothing AndAlso x.Field(Of Int32)("NroLineaDoc") = fila1("NroLinea")).Count <> fila1("Cantidad") Then
-                            MensajeLocal(String.Format("No se han cargado los seriales para el articulo:{0}, Nro.Linea:{1}", fila1("CodArticulo"), fila1("NroLinea")), 1)
+                            MensajeLocal(String.Format("No se han cargado los seriales para el articulo:{0}, Nro.Linea:{1}", fila1("CodArticulo"), fila1("NroLinea")), Globales.TipoMensaje.Advertencia)
                             ValidacionesGuardar = "1"
                             Exit Function
                         End If
@@ -184,10 +184,10 @@ Partial Public Class Frm_AjusteInventario
                                         If DR.Length > 0 Then
                                             Salir2 = True
                                             If Cbo_TipoDoc.SelectedValue = "EMI" Then
-                                                MensajeLocal(String.Format("El Serial ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", DR.First.Item("CodArticulo"), DR.First.Item("Almacen")), 1)
+                                                MensajeLocal(String.Format("El Serial ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", DR.First.Item("CodArticulo"), DR.First.Item("Almacen")), Globales.TipoMensaje.Advertencia)
                                                 Exit For
                                             Else
-                                                MensajeLocal(String.Format("El Serial:{0} del Artículo:{1}, en el Almacen:{2} no se encuentra disponible", fila2("Serial"), DR.First.Item("CodArticulo"), DR.First.Item("Almacen")), 1)
+                                                MensajeLocal(String.Format("El Serial:{0} del Artículo:{1}, en el Almacen:{2} no se encuentra disponible", fila2("Serial"), DR.First.Item("CodArticulo"), DR.First.Item("Almacen")), Globales.TipoMensaje.Advertencia)
                                                 Exit For
                                             End If
                                         End If
@@ -203,7 +203,7 @@ Partial Public Class Frm_AjusteInventario
                                         ' in the document box, compared after trimming both.
                                         If Trim(ds_Serial.Tables(0).Rows(0)("NumDoc")) <> Trim(Txt_NumDocumento.Text) Then
                                             Salir2 = True
-                                            MensajeLocal("El serial ya está ingresado en el Ajuste de Inventario preliminar: " & ds_Serial.Tables(0).Rows(0)("NumDoc"), 1)
+                                            MensajeLocal("El serial ya está ingresado en el Ajuste de Inventario preliminar: " & ds_Serial.Tables(0).Rows(0)("NumDoc"), Globales.TipoMensaje.Advertencia)
                                             Exit For
                                         End If
                                     End If
@@ -229,10 +229,10 @@ Partial Public Class Frm_AjusteInventario
                                         If DR.Length > 0 Then
                                             Salir2 = True
                                             If Cbo_TipoDoc.SelectedValue = "EMI" Then
-                                                MensajeLocal(String.Format("El IMEI ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", DR.First.Item("CodArticulo"), DR.First.Item("Almacen")), 1)
+                                                MensajeLocal(String.Format("El IMEI ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", DR.First.Item("CodArticulo"), DR.First.Item("Almacen")), Globales.TipoMensaje.Advertencia)
                                                 Exit For
                                             Else
-                                                MensajeLocal(String.Format("El IMEI:{0} del Artículo:{1}, en el Almacen:{2} no se encuentra disponible", fila2("IMEI"), DR.First.Item("CodArticulo"), DR.First.Item("Almacen")), 1)
+                                                MensajeLocal(String.Format("El IMEI:{0} del Artículo:{1}, en el Almacen:{2} no se encuentra disponible", fila2("IMEI"), DR.First.Item("CodArticulo"), DR.First.Item("Almacen")), Globales.TipoMensaje.Advertencia)
                                                 Exit For
                                             End If
                                         End If
@@ -245,7 +245,7 @@ Partial Public Class Frm_AjusteInventario
                                 If ds_Serial.Tables.Count > 0 Then
                                     If ds_Serial.Tables(0).Rows.Count > 0 Then
                                         If Trim(ds_Serial.Tables(0).Rows(0)("NumDoc")) <> Trim(Txt_NumDocumento.Text) Then
-                                            MensajeLocal("El IMEI ya está ingresado en el Ajuste de Inventario preliminar: " & ds_Serial.Tables(0).Rows(0)("NumDoc"), 1)
+                                            MensajeLocal("El IMEI ya está ingresado en el Ajuste de Inventario preliminar: " & ds_Serial.Tables(0).Rows(0)("NumDoc"), Globales.TipoMensaje.Advertencia)
                                             Salir2 = True
                                             Exit For
                                         End If
@@ -266,7 +266,7 @@ Partial Public Class Frm_AjusteInventario
                         Dim CantidadAcumulada As Decimal = DatosAjuste.Tables("LOTES").AsEnumerable.Where(Function(s As DataRow) s.Field(Of Int32)("NroLineaDoc") = fila1("NroLinea")).Sum(Function(s) s.Field(Of Decimal)("Cantidad"))
 
                         If CantidadAcumulada <> fila1("Cantidad") Then
-                            MensajeLocal(String.Format("No se han cargado los Números de Lote para el articulo:{0}, Nro.Linea:{1}", fila1("CodArticulo"), fila1("NroLinea")), 1)
+                            MensajeLocal(String.Format("No se han cargado los Números de Lote para el articulo:{0}, Nro.Linea:{1}", fila1("CodArticulo"), fila1("NroLinea")), Globales.TipoMensaje.Advertencia)
                             ValidacionesGuardar = "1"
                             Exit Function
                         End If
@@ -286,12 +286,12 @@ Partial Public Class Frm_AjusteInventario
                                     If Not (DS_Lote.Tables(0).Rows(0).Item("Exist_Disponible") - fila2("CantidadXUndMed") < 0) Then
 
                                     Else
-                                        MensajeLocal(String.Format("El inventario recae en negativo para el Lote:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", fila2("Lote"), fila1("CodArticulo"), fila1("CodAlmacen"), fila1("NroLinea")), 1)
+                                        MensajeLocal(String.Format("El inventario recae en negativo para el Lote:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", fila2("Lote"), fila1("CodArticulo"), fila1("CodAlmacen"), fila1("NroLinea")), Globales.TipoMensaje.Advertencia)
                                         ValidacionesGuardar = "1"
                                         Exit Function
                                     End If
                                 Else
-                                    MensajeLocal(String.Format("El inventario recae en negativo para el Lote:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", fila2("Lote"), fila1("CodArticulo"), fila1("CodAlmacen"), fila1("NroLinea")), 1)
+                                    MensajeLocal(String.Format("El inventario recae en negativo para el Lote:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", fila2("Lote"), fila1("CodArticulo"), fila1("CodAlmacen"), fila1("NroLinea")), Globales.TipoMensaje.Advertencia)
                                     ValidacionesGuardar = "1"
                                     Exit Function
                                 End If
@@ -302,7 +302,7 @@ Partial Public Class Frm_AjusteInventario
                         Dim CantidadAcumulada As Decimal = DatosAjuste.Tables("UBICACIONES").AsEnumerable.Where(Function(s As DataRow) s.Field(Of Int32)("NroLineaDoc") = fila1("NroLinea")).Sum(Function(s) s.Field(Of Decimal)("Cantidad"))
 
                         If CantidadAcumulada <> fila1("Cantidad") Then
-                            MensajeLocal(String.Format("No se han cargado las Ubicaciones para el articulo:{0}, Nro.Linea:{1}", fila1("CodArticulo"), fila1("NroLinea")), 1)
+                            MensajeLocal(String.Format("No se han cargado las Ubicaciones para el articulo:{0}, Nro.Linea:{1}", fila1("CodArticulo"), fila1("NroLinea")), Globales.TipoMensaje.Advertencia)
                             ValidacionesGuardar = "1"
                             Exit Function
                         End If
@@ -322,12 +322,12 @@ Partial Public Class Frm_AjusteInventario
                                     If Not (DS_Ubic.Tables(0).Rows(0).Item("Exist_Disponible") - fila2("CantidadXUndMed") < 0) Then
 
                                     Else
-                                        MensajeLocal(String.Format("El inventario recae en negativo en la Ubicación:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", fila2("CodUbicacion"), fila1("CodArticulo"), fila1("CodAlmacen"), fila1("NroLinea")), 1)
+                                        MensajeLocal(String.Format("El inventario recae en negativo en la Ubicación:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", fila2("CodUbicacion"), fila1("CodArticulo"), fila1("CodAlmacen"), fila1("NroLinea")), Globales.TipoMensaje.Advertencia)
                                         ValidacionesGuardar = "1"
                                         Exit Function
                                     End If
                                 Else
-                                    MensajeLocal(String.Format("El inventario recae en negativo en la Ubicación:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", fila2("CodUbicacion"), fila1("CodArticulo"), fila1("CodAlmacen"), fila1("NroLinea")), 1)
+                                    MensajeLocal(String.Format("El inventario recae en negativo en la Ubicación:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", fila2("CodUbicacion"), fila1("CodArticulo"), fila1("CodAlmacen"), fila1("NroLinea")), Globales.TipoMensaje.Advertencia)
                                     ValidacionesGuardar = "1"
                                     Exit Function
                                 End If

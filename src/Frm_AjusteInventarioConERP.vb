@@ -203,7 +203,7 @@ Public Class Frm_AjusteInventarioConERP
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
 
         If Grd_Articulos.Rows.Count = 0 Then
-            MensajeLocal("No hay articulo para eliminar", 1)
+            MensajeLocal("No hay articulo para eliminar", Globales.TipoMensaje.Advertencia)
 
             Exit Sub
         End If
@@ -245,13 +245,13 @@ Public Class Frm_AjusteInventarioConERP
     Private Sub Btn_Agregar_Click(sender As Object, e As EventArgs) Handles Btn_Agregar.Click
 
         If String.IsNullOrWhiteSpace(Txt_Articulo.Text) Then
-            MensajeLocal("Por favor ingrese un artículo.", 1)
+            MensajeLocal("Por favor ingrese un artículo.", Globales.TipoMensaje.Advertencia)
             Exit Sub
 
         End If
 
         If String.IsNullOrWhiteSpace(Txt_Cantidad.Text) Then
-            MensajeLocal("Por favor ingrese una cantidad.", 1)
+            MensajeLocal("Por favor ingrese una cantidad.", Globales.TipoMensaje.Advertencia)
             Exit Sub
 
         End If
@@ -259,27 +259,27 @@ Public Class Frm_AjusteInventarioConERP
         ' Intenta convertir el texto de Txt_Cantidad a un número decimal cantidad
         Dim cantidad As Decimal
         If Not Decimal.TryParse(Txt_Cantidad.Text.Trim(), cantidad) Then
-            MensajeLocal("La cantidad debe ser un número válido.", 1)
+            MensajeLocal("La cantidad debe ser un número válido.", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Not cantidad > 0 Then
-            MensajeLocal("La cantidad debe ser mayor a 0", 1)
+            MensajeLocal("La cantidad debe ser mayor a 0", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If String.IsNullOrWhiteSpace(Cbo_tipo.Text) Then
-            MensajeLocal("Por favor seleccione un tipo.", 1)
+            MensajeLocal("Por favor seleccione un tipo.", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Cbo_MotivosAj.SelectedValue Is Nothing OrElse Cbo_MotivosAj.SelectedIndex = -1 Then
-            MensajeLocal("Por favor seleccione un motivo de ajuste.", 1)
+            MensajeLocal("Por favor seleccione un motivo de ajuste.", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If cmb_AlmOrigen.SelectedValue Is Nothing OrElse cmb_AlmOrigen.SelectedIndex = -1 Then
-            MensajeLocal("Por favor seleccione un almacén de origen.", 1)
+            MensajeLocal("Por favor seleccione un almacén de origen.", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -304,7 +304,7 @@ Public Class Frm_AjusteInventarioConERP
             LimpiarTxt_Botones()
 
         Else
-            MensajeLocal("El artículo seleccionado ya se encuentra en la lista", 1)
+            MensajeLocal("El artículo seleccionado ya se encuentra en la lista", Globales.TipoMensaje.Advertencia)
         End If
 
 
@@ -436,7 +436,7 @@ Public Class Frm_AjusteInventarioConERP
         ' AllowUserToAddRows is False, so there is no placeholder row and Count is the real number
         ' of lines.
         If Grd_Articulos.Rows.Count = 0 Then
-            MensajeLocal("Debe de agregar un articulo", 1)
+            MensajeLocal("Debe de agregar un articulo", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
             Exit Sub
         End If
@@ -479,7 +479,7 @@ Public Class Frm_AjusteInventarioConERP
                 CreateAuditoria(Usuario, Me.Text, "Genero Ajuste de Inv: " & Txt_Codigo.Text, DateTime.Now, "Creacion/Modificacion", Usuario)
                 '----------------------------------------------------------------------------------------------------'
 
-                MensajeLocal($"Ajuste de inventario Nro. {resultado} fue generada correctamente", 2)
+                MensajeLocal($"Ajuste de inventario Nro. {resultado} fue generada correctamente", Globales.TipoMensaje.Exito)
                 Dim message As String = "Operación exitosa ¿Desea visualizar el documento?"
                 Dim caption As String = "Información del Sistema"
                 Dim buttons As MessageBoxButtons = MessageBoxButtons.YesNo
@@ -492,7 +492,7 @@ Public Class Frm_AjusteInventarioConERP
                 ' new adjustment.
                 limpiarcontroles()
             Else
-                MensajeLocal("Error guardando ajuste de inventario, contacte al personal de soporte", 1)
+                MensajeLocal("Error guardando ajuste de inventario, contacte al personal de soporte", Globales.TipoMensaje.Advertencia)
                 MsgBox(resultado)
             End If
         Catch ex As Exception
@@ -578,7 +578,7 @@ Public Class Frm_AjusteInventarioConERP
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -586,7 +586,7 @@ Public Class Frm_AjusteInventarioConERP
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

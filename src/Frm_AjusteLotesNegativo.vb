@@ -130,7 +130,7 @@ Public Class Frm_AjusteLotesNegativo
                     Else
                         ' Any other return from AgregarArticulo is shown as the error text and the
                         ' dialog stays open.
-                        MensajeLocal(NuevoCodigoLinea, 1)
+                        MensajeLocal(NuevoCodigoLinea, Globales.TipoMensaje.Advertencia)
                         MsgBox(NuevoCodigoLinea)
                         Exit Sub
                     End If
@@ -210,7 +210,7 @@ Public Class Frm_AjusteLotesNegativo
     Private Sub Btn_Agregar_Click(sender As Object, e As EventArgs) Handles Btn_Agregar.Click
         Try
             If Len(Trim(Txt_NroLote.Text)) = 0 Then
-                MensajeLocal("Debe introducir un número de lote", 1)
+                MensajeLocal("Debe introducir un número de lote", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -218,26 +218,26 @@ Public Class Frm_AjusteLotesNegativo
             ' message is shown.
             If ComprobarLoteAgregado(Txt_NroLote.Text) = True Then
                 LimpiarControles()
-                MensajeLocal("El número de lote ya está agregado", 1)
+                MensajeLocal("El número de lote ya está agregado", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-                MensajeLocal("Debe introducir una cantidad", 1)
+                MensajeLocal("Debe introducir una cantidad", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' This rejects zero, negatives and any positive value below 0.000001. Text that CDec
             ' cannot parse throws, and the Catch below then clears the inputs.
             If CDec(Txt_Cantidad.Text) = 0 Or CDec(Txt_Cantidad.Text) < 0.000001 Then
-                MensajeLocal("La cantidad a agregar debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad a agregar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' Existencia is compared in base units, so the entered quantity is scaled by FactorUM
             ' first. For example, 3 with FactorUM 12 needs an Existencia of at least 36.
             If CDec(Txt_Existencia.Text) < (CDec(Txt_Cantidad.Text) * FactorUM) Then
-                MensajeLocal("La cantidad a agregar es mayor a la existencia actual", 1)
+                MensajeLocal("La cantidad a agregar es mayor a la existencia actual", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -311,7 +311,7 @@ Public Class Frm_AjusteLotesNegativo
                 Dim montoTotal = Aggregate i In DatosLotes.AsEnumerable Into Sum(i.Field(Of Decimal)("Cantidad"))
                 Txt_CantidadTotal.Text = FormatNumber(montoTotal, ConfigPOS.Interfaces.NumDecimalesCantidad)
             Else
-                MensajeLocal("No se encuentra ningun serial para eliminar", 1)
+                MensajeLocal("No se encuentra ningun serial para eliminar", Globales.TipoMensaje.Advertencia)
             End If
             DatosLotes.AcceptChanges()
             Txt_NroLote.Focus()
@@ -332,7 +332,7 @@ Public Class Frm_AjusteLotesNegativo
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         '1 error, 2 exito
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -340,7 +340,7 @@ Public Class Frm_AjusteLotesNegativo
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

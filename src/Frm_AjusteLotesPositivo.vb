@@ -128,7 +128,7 @@ Public Class Frm_AjusteLotesPositivo
                         Next
                         Frm_AjusteInventario.DatosAjuste.AcceptChanges()
                     Else
-                        MensajeLocal(Resul, 1)
+                        MensajeLocal(Resul, Globales.TipoMensaje.Advertencia)
                         MsgBox(Resul)
                         Exit Sub
                     End If
@@ -206,26 +206,26 @@ Public Class Frm_AjusteLotesPositivo
         Try
 
             If Len(Trim(Txt_NroLote.Text)) = 0 Then
-                MensajeLocal("Debe introducir un número de lote", 1)
+                MensajeLocal("Debe introducir un número de lote", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' The comparison is exact: case and surrounding spaces count.
             If ComprobarLoteAgregado(Txt_NroLote.Text) Then
                 LimpiarControles()
-                MensajeLocal("El número de lote ya está agregado", 1)
+                MensajeLocal("El número de lote ya está agregado", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-                MensajeLocal("Debe introducir una cantidad", 1)
+                MensajeLocal("Debe introducir una cantidad", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' A quantity of zero or below is rejected. Non-numeric text makes CDec throw, and the
             ' Catch clears the inputs.
             If CDec(Txt_Cantidad.Text) = 0 Or CDbl(CDec(Txt_Cantidad.Text)) < 0.000001 Then
-                MensajeLocal("La cantidad a agregar debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad a agregar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -297,7 +297,7 @@ Public Class Frm_AjusteLotesPositivo
                 Txt_CantidadTotal.Text = FormatNumber(dblSumaCantidad, ConfigPOS.Interfaces.NumDecimalesCantidad)
 
             Else
-                MensajeLocal("No se encuentra ningun serial para eliminar", 1)
+                MensajeLocal("No se encuentra ningun serial para eliminar", Globales.TipoMensaje.Advertencia)
             End If
 
             DatosLotes.AcceptChanges()
@@ -323,7 +323,7 @@ Public Class Frm_AjusteLotesPositivo
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -332,7 +332,7 @@ Public Class Frm_AjusteLotesPositivo
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

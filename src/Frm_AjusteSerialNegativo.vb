@@ -153,7 +153,7 @@ Public Class Frm_AjusteSerialNegativo
                         Next
                         Frm_AjusteInventario.DatosAjuste.AcceptChanges()
                     Else
-                        Call MensajeLocal(msgAlert, 1)
+                        Call MensajeLocal(msgAlert, Globales.TipoMensaje.Advertencia)
                         MsgBox(msgAlert)
                         Return
                     End If
@@ -295,7 +295,7 @@ Public Class Frm_AjusteSerialNegativo
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 ' Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -305,7 +305,7 @@ Public Class Frm_AjusteSerialNegativo
                 Timer1.Interval = 10000
                 Timer1.Start()
                 Exit Select
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 ' Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green

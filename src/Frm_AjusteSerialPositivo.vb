@@ -124,7 +124,7 @@ Public Class Frm_AjusteSerialPositivo
                         Frm_AjusteInventario.DatosAjuste.AcceptChanges()
 
                     Else
-                        MensajeLocal(Resultado, 1)
+                        MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
                         MsgBox(Resultado)
                         Exit Sub
                     End If
@@ -218,13 +218,13 @@ Public Class Frm_AjusteSerialPositivo
                     ' Local failures clear both boxes. The web service checks below leave the text
                     ' in place.
                     LimpiarControles()
-                    MensajeLocal("Debe introducir un Serial", 1)
+                    MensajeLocal("Debe introducir un Serial", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
                 If ComprobarSerialAgregado(Txt_Serial.Text) Then
                     LimpiarControles()
-                    MensajeLocal("El serial ya está agregado", 1)
+                    MensajeLocal("El serial ya está agregado", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -232,7 +232,7 @@ Public Class Frm_AjusteSerialPositivo
                 ' replaced on save.
                 If ComprobarSerialAgregadoDocumento(Txt_Serial.Text, Lbl_CodArticulo.Text) Then
                     LimpiarControles()
-                    MensajeLocal("El serial ya le pertenece a un Artículo en el documento", 1)
+                    MensajeLocal("El serial ya le pertenece a un Artículo en el documento", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -247,7 +247,7 @@ Public Class Frm_AjusteSerialPositivo
                         ' first match is reported.
                         Dim Rows As DataRow() = TablaSerial.Tables(0).Select(String.Format("Disponible ={0}", True))
                         If Rows.Length > 0 Then
-                            MensajeLocal(String.Format("El Serial ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", Rows.First()("CodArticulo"), Rows.First()("Almacen")), 1)
+                            MensajeLocal(String.Format("El Serial ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", Rows.First()("CodArticulo"), Rows.First()("Almacen")), Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         End If
                     End If
@@ -260,7 +260,7 @@ Public Class Frm_AjusteSerialPositivo
                         ' reopening this same document does not block its own serials. Only the
                         ' first returned row is compared.
                         If Trim(TablaSerialAjuste.Tables(0).Rows(0)("NumDoc")) <> Trim(Frm_AjusteInventario.Txt_NumDocumento.Text) Then
-                            MensajeLocal("El serial ya está ingresado en el Ajuste de Inventario preliminar: " & TablaSerialAjuste.Tables(0).Rows(0)("NumDoc"), 1)
+                            MensajeLocal("El serial ya está ingresado en el Ajuste de Inventario preliminar: " & TablaSerialAjuste.Tables(0).Rows(0)("NumDoc"), Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         End If
                     End If
@@ -271,19 +271,19 @@ Public Class Frm_AjusteSerialPositivo
             If Art_IMEI Then
                 If Len(Trim(Txt_IMEI.Text)) = 0 Then
                     LimpiarControles()
-                    MensajeLocal("Debe introducir un IMEI", 1)
+                    MensajeLocal("Debe introducir un IMEI", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
                 If ComprobarIMEIAgregado(Txt_IMEI.Text) Then
                     LimpiarControles()
-                    MensajeLocal("El IMEI ya está agregado", 1)
+                    MensajeLocal("El IMEI ya está agregado", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
                 If ComprobarIMEIAgregadoDocumento(Txt_IMEI.Text, Lbl_CodArticulo.Text) Then
                     LimpiarControles()
-                    MensajeLocal("El IMEI ya le pertenece a un artículo en el documento", 1)
+                    MensajeLocal("El IMEI ya le pertenece a un artículo en el documento", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -296,7 +296,7 @@ Public Class Frm_AjusteSerialPositivo
                     If TablaIMEI.Tables(0).Rows.Count > 0 Then
                         Dim Rows As DataRow() = TablaIMEI.Tables(0).Select(String.Format("Disponible ={0}", True))
                         If Rows.Length > 0 Then
-                            MensajeLocal(String.Format("El IMEI ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", Rows.First()("CodArticulo"), Rows.First()("Almacen")), 1)
+                            MensajeLocal(String.Format("El IMEI ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", Rows.First()("CodArticulo"), Rows.First()("Almacen")), Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         End If
                     End If
@@ -308,7 +308,7 @@ Public Class Frm_AjusteSerialPositivo
                         ' Both numbers are trimmed so padding does not make the same document look
                         ' different.
                         If Trim(TablaIMEIAjuste.Tables(0).Rows(0)("NumDoc")) <> Trim(Frm_AjusteInventario.Txt_NumDocumento.Text) Then
-                            MensajeLocal("El IMEI ya está ingresado en el Ajuste de Inventario preliminar: " & TablaIMEIAjuste.Tables(0).Rows(0)("NumDoc"), 1)
+                            MensajeLocal("El IMEI ya está ingresado en el Ajuste de Inventario preliminar: " & TablaIMEIAjuste.Tables(0).Rows(0)("NumDoc"), Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         End If
                     End If
@@ -415,7 +415,7 @@ Public Class Frm_AjusteSerialPositivo
                 Txt_Cantidad.Text = FormatNumber(DatosSerial.Rows.Count, 0)
 
             Else
-                MensajeLocal("No se encuentra ningun serial para eliminar", 1)
+                MensajeLocal("No se encuentra ningun serial para eliminar", Globales.TipoMensaje.Advertencia)
             End If
 
             ' Runs even when there was nothing to remove.
@@ -448,7 +448,7 @@ Public Class Frm_AjusteSerialPositivo
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 '/// error
+            Case Globales.TipoMensaje.Advertencia '/// error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Drawing.Color.Red
                 Etiqueta.Text = Mensaje
@@ -456,7 +456,7 @@ Public Class Frm_AjusteSerialPositivo
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 '/// bien
+            Case Globales.TipoMensaje.Exito '/// bien
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Drawing.Color.Green
                 Etiqueta.Text = Mensaje

@@ -130,7 +130,7 @@ Public Class Frm_AjusteUbicaciones
 
                         Case Else
 
-                            MensajeLocal(NumLineaDoc, 1)
+                            MensajeLocal(NumLineaDoc, Globales.TipoMensaje.Advertencia)
                             MsgBox(NumLineaDoc)
                             Exit Sub
 
@@ -211,7 +211,7 @@ Public Class Frm_AjusteUbicaciones
 
             If Len(Trim(Txt_CodUbicacion.Text)) = 0 Then
 
-                MensajeLocal("Debe introducir una Ubicación", 1)
+                MensajeLocal("Debe introducir una Ubicación", Globales.TipoMensaje.Advertencia)
                 Exit Sub
 
             Else
@@ -221,7 +221,7 @@ Public Class Frm_AjusteUbicaciones
                 If ComprobarUbicacionAgregado(Txt_CodUbicacion.Text) Then
 
                     LimpiarControlesEntrada()
-                    MensajeLocal("La Ubicación ya se encuntra agregada", 1)
+                    MensajeLocal("La Ubicación ya se encuntra agregada", Globales.TipoMensaje.Advertencia)
                     Exit Sub
 
                 End If
@@ -230,7 +230,7 @@ Public Class Frm_AjusteUbicaciones
 
             If Len(Trim(Txt_Cantidad.Text)) = 0 Then
 
-                MensajeLocal("Debe introducir una cantidad", 1)
+                MensajeLocal("Debe introducir una cantidad", Globales.TipoMensaje.Advertencia)
                 Exit Sub
 
             Else
@@ -238,7 +238,7 @@ Public Class Frm_AjusteUbicaciones
                 ' The accepted minimum is 0.000001, so zero and negative values are rejected.
                 If CDec(Txt_Cantidad.Text) = 0 Or CDec(Txt_Cantidad.Text) < 0.000001 Then
 
-                    MensajeLocal("La cantidad a agregar debe ser mayor a cero", 1)
+                    MensajeLocal("La cantidad a agregar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 Else
                     If TipoAjuste = "SPI" Then
@@ -247,7 +247,7 @@ Public Class Frm_AjusteUbicaciones
                         ' least 24.
                         If CDec(Txt_Existencia.Text) < CDec(Txt_Cantidad.Text) * FactorUM Then
 
-                            MensajeLocal("La cantidad a agregar es mayor a la existencia actual", 1)
+                            MensajeLocal("La cantidad a agregar es mayor a la existencia actual", Globales.TipoMensaje.Advertencia)
                             Exit Sub
 
                         End If
@@ -267,7 +267,7 @@ Public Class Frm_AjusteUbicaciones
             ' is 0 and every entry is rejected.
             If (CantidadUbicacion + CDec(Txt_Cantidad.Text)) > CantidadLinea Then
 
-                MensajeLocal("La cantidad supera a la cantidad a asignar", 1)
+                MensajeLocal("La cantidad supera a la cantidad a asignar", Globales.TipoMensaje.Advertencia)
                 Exit Sub
 
             End If
@@ -358,7 +358,7 @@ Public Class Frm_AjusteUbicaciones
 
             Else
 
-                MensajeLocal("No se encuentra ningun registro para eliminar", 1)
+                MensajeLocal("No se encuentra ningun registro para eliminar", Globales.TipoMensaje.Advertencia)
 
             End If
 
@@ -389,7 +389,7 @@ Public Class Frm_AjusteUbicaciones
 
         Select Case Tipo
 
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -399,7 +399,7 @@ Public Class Frm_AjusteUbicaciones
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green

@@ -83,14 +83,14 @@ Partial Class Frm_ArqueoCaja
     End Sub
     Friend Sub MensajeLocal(ByVal Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
                 ' Red messages (type 1) stay for 10 seconds and green ones (type 2) for 5. Any
                 ' other type leaves the banner as it is.
                 Etiqueta.ForeColor = Color.White : Me.Timer1.Enabled = True : Me.Timer1.Interval = 10000 : Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

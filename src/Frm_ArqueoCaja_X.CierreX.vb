@@ -27,7 +27,7 @@ Partial Public Class Frm_ArqueoCaja_X
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -35,7 +35,7 @@ Partial Public Class Frm_ArqueoCaja_X
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -14,7 +14,7 @@ Public Class Frm_ArqueosX_Pendientes
         If Grd_ArqueosPendientes.SelectedRows.Count > 0 Then
             EjecurarArqueo()
         Else
-            MensajeLocal("Seleccione una fila antes de continuar.", 1)
+            MensajeLocal("Seleccione una fila antes de continuar.", Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -22,7 +22,7 @@ Public Class Frm_ArqueosX_Pendientes
         If Grd_ArqueosPendientes.SelectedRows.Count > 0 Then
             EjecurarArqueo()
         Else
-            MensajeLocal("Seleccione una fila antes de continuar.", 1)
+            MensajeLocal("Seleccione una fila antes de continuar.", Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -31,7 +31,7 @@ Public Class Frm_ArqueosX_Pendientes
             If Grd_ArqueosPendientes.SelectedRows.Count > 0 Then
                 EjecurarArqueo()
             Else
-                MensajeLocal("Seleccione una fila antes de continuar.", 1)
+                MensajeLocal("Seleccione una fila antes de continuar.", Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub
@@ -76,7 +76,7 @@ Public Class Frm_ArqueosX_Pendientes
             ' RequiereArqueo hides the column but is still read here. Any exception in this method
             ' ends it and is shown by the MsgBox below.
             If Not Grd_ArqueosPendientes.CurrentRow.Cells("RequiereArqueo").Value Then
-                MensajeLocal("El turno no ha sido marcado para arquear.", 1)
+                MensajeLocal("El turno no ha sido marcado para arquear.", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -135,7 +135,7 @@ Public Class Frm_ArqueosX_Pendientes
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         ' Types other than 1 and 2 show nothing.
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -144,7 +144,7 @@ Public Class Frm_ArqueosX_Pendientes
                 ' Timer1_Tick hides the strip after 5000 ms, so each message stays for 5 seconds.
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2 'Acceso exitoso
+            Case Globales.TipoMensaje.Exito 'Acceso exitoso
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

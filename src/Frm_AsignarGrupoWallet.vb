@@ -47,7 +47,7 @@ Public Class Frm_AsignarGrupoWallet
                     Next
                 End If
             Catch ex As Exception
-                MensajeLocal("Error al cargar los accesos del usuario: " & ex.Message, 1)
+                MensajeLocal("Error al cargar los accesos del usuario: " & ex.Message, Globales.TipoMensaje.Advertencia)
             End Try
         End If
 
@@ -109,7 +109,7 @@ Public Class Frm_AsignarGrupoWallet
 
         Dim usuario = tstb_Usuario.Text.Trim()
         If String.IsNullOrEmpty(usuario) Then
-            MensajeLocal("Debe seleccionar o buscar un usuario antes de guardar los accesos.", 1)
+            MensajeLocal("Debe seleccionar o buscar un usuario antes de guardar los accesos.", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -130,10 +130,10 @@ Public Class Frm_AsignarGrupoWallet
             tstb_Usuario.Text = ""
             CargarAccesosUsuario("")
             tsb_BusquedaUsuario.Select()
-            MensajeLocal(msg_success, 2)
+            MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
 
         Catch ex As Exception
-            MensajeLocal(msg_app_save_error, 1)
+            MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 
@@ -169,7 +169,7 @@ Public Class Frm_AsignarGrupoWallet
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -177,7 +177,7 @@ Public Class Frm_AsignarGrupoWallet
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

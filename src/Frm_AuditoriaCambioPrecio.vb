@@ -179,13 +179,13 @@ Public Class Frm_AuditoriaCambioPrecio
         ' Only the date parts are compared, so the time of day on the pickers never blocks a
         ' same-day range.
         If DateDesde.Value.Date > DateHasta.Value.Date Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf String.IsNullOrWhiteSpace(Txt_CodArticulo.Text) Then
-            MensajeLocal("Debe seleccionar un articulo", 1)
+            MensajeLocal("Debe seleccionar un articulo", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf ConfigPOS.ListaPrecio.ManejaListasdePrecios AndAlso cmb_ListaPrecio.SelectedIndex <= -1 Then
-            MensajeLocal("Debe seleccionar una lista de precios", 1)
+            MensajeLocal("Debe seleccionar una lista de precios", Globales.TipoMensaje.Advertencia)
             Return "1"
         Else
             Return "0"
@@ -208,7 +208,7 @@ Public Class Frm_AuditoriaCambioPrecio
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'ERROR
+            Case Globales.TipoMensaje.Advertencia 'ERROR
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -216,7 +216,7 @@ Public Class Frm_AuditoriaCambioPrecio
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'OK
+            Case Globales.TipoMensaje.Exito 'OK
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -49,7 +49,7 @@ Public Class Frm_AuditoriaSistema
         fechadesde = fecha1
         fechahasta = fecha2
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -115,7 +115,7 @@ Public Class Frm_AuditoriaSistema
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -124,7 +124,7 @@ Public Class Frm_AuditoriaSistema
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 'Notificacion
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green

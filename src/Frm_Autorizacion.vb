@@ -31,7 +31,7 @@ Public Class Frm_Autorizacion
 
     Private Sub ValidarClave()
         If Txt_con.TextLength = 0 Then
-            MensajeLocal("Debe introducir la contraseña", 1)
+            MensajeLocal("Debe introducir la contraseña", Globales.TipoMensaje.Advertencia)
             Txt_con.Focus()
             Exit Sub
         End If
@@ -332,7 +332,7 @@ Public Class Frm_Autorizacion
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -340,7 +340,7 @@ Public Class Frm_Autorizacion
                 Me.Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

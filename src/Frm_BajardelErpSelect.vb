@@ -84,7 +84,7 @@ Partial Public Class Frm_BajardelErpSelect
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -92,7 +92,7 @@ Partial Public Class Frm_BajardelErpSelect
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -71,7 +71,7 @@ Public Class Frm_BajardelErpSelectHANA
         ' Type 1 shows red for 10 s and type 2 green for 5 s. Any other value shows nothing.
         ' Timer1_Tick hides the strip and stops the timer.
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -79,7 +79,7 @@ Public Class Frm_BajardelErpSelectHANA
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2 'Correcto
+            Case Globales.TipoMensaje.Exito 'Correcto
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

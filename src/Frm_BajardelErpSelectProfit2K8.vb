@@ -75,7 +75,7 @@ Public Class Frm_BajardelErpSelectProfit2K8
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Mensaje Rojo
+            Case Globales.TipoMensaje.Advertencia 'Mensaje Rojo
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -83,7 +83,7 @@ Public Class Frm_BajardelErpSelectProfit2K8
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Mensaje Verde
+            Case Globales.TipoMensaje.Exito 'Mensaje Verde
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -45,7 +45,7 @@ Public Class Frm_BajardelErpSelectSAP_S4
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'ERROR
+            Case Globales.TipoMensaje.Advertencia 'ERROR
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -53,7 +53,7 @@ Public Class Frm_BajardelErpSelectSAP_S4
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2 ' OK
+            Case Globales.TipoMensaje.Exito ' OK
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
@@ -146,20 +146,20 @@ Public Class Frm_BajardelErpSelectSAP_S4
             ProgressBar1.Value = 0
             Label3.Text = "0%"
             Label1.Text = "Proceso cancelado por el usuario."
-            MensajeLocal("Sincronización cancelada", 1)
+            MensajeLocal("Sincronización cancelada", Globales.TipoMensaje.Advertencia)
         ElseIf Not e.Error Is Nothing Then
             Label1.Text = "Error: " & e.Error.Message
             MsgBox("Error durante la sincronización: " & e.Error.Message, MsgBoxStyle.Critical, "Error")
-            MensajeLocal("Error en la sincronización", 1)
+            MensajeLocal("Error en la sincronización", Globales.TipoMensaje.Advertencia)
         ElseIf e.Result IsNot Nothing AndAlso e.Result.ToString() <> "0" Then
             Label1.Text = "Error: " & e.Result.ToString()
             MsgBox("Error al sincronizar inventario:" & vbCrLf & e.Result.ToString(), MsgBoxStyle.Critical, "Error de Integración")
-            MensajeLocal("Error al sincronizar inventario", 1)
+            MensajeLocal("Error al sincronizar inventario", Globales.TipoMensaje.Advertencia)
         Else
             ProgressBar1.Value = 100
             Label3.Text = "100%"
             Label1.Text = "Sincronización completada exitosamente."
-            MensajeLocal("Sincronización finalizada con éxito", 2)
+            MensajeLocal("Sincronización finalizada con éxito", Globales.TipoMensaje.Exito)
             MsgBox("Sincronización de inventario finalizada con éxito.", MsgBoxStyle.Information, "Información")
             ' The form closes only on success, so after a failure it stays open for a retry.
             Me.Close()

@@ -805,7 +805,7 @@ Partial Public Class Frm_Busqueda
                     If Frm_TrasladoMercancia.Txt_CodSucOrigen.Text = codsucmia Then
                         Frm_TrasladoMercancia.AsignarAlmacenOrigen(Trim(Me.Grd_Busqueda.Rows(fila).Cells("CodigoAlmacen").Value), Trim(Me.Grd_Busqueda.Rows(fila).Cells("NombreAlmacen").Value))
                     Else
-                        Frm_TrasladoMercancia.MensajeLocal("El Almacen seleccionado no pertenece a la Sucural de Origen", 1)
+                        Frm_TrasladoMercancia.MensajeLocal("El Almacen seleccionado no pertenece a la Sucural de Origen", Globales.TipoMensaje.Advertencia)
                         Exit Sub ' si da error no se asigna 
                     End If
                 Case "BUSCAR_SUCURSAL_DESTINO_TRASLADO_MERCANCIA"
@@ -884,7 +884,7 @@ Partial Public Class Frm_Busqueda
                     If Frm_SolicitudTrasladoMercancia.Txt_CodSucOrigen.Text = codsucmia Then
                         Frm_SolicitudTrasladoMercancia.AsignarAlmacenOrigen(Trim(Me.Grd_Busqueda.Rows(fila).Cells("CodigoAlmacen").Value), Trim(Me.Grd_Busqueda.Rows(fila).Cells("NombreAlmacen").Value))
                     Else
-                        Frm_SolicitudTrasladoMercancia.MensajeLocal("El Almacen seleccionado no pertenece a la Sucural de Origen", 1)
+                        Frm_SolicitudTrasladoMercancia.MensajeLocal("El Almacen seleccionado no pertenece a la Sucural de Origen", Globales.TipoMensaje.Advertencia)
                         Exit Sub ' si da error no se asigna 
                     End If
                 Case "BUSCAR_SUCURSAL_DESTINO_SOLICITUD_TRASLADO_MERCANCIA"

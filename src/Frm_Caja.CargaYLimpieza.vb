@@ -385,11 +385,11 @@ Partial Public Class Frm_Caja
                 ' The audit entry reads Txt_CodCaja before LimpiarControles clears it, so these
                 ' two calls must stay in this order.
                 Call CreateAuditoria(Usuario, Me.Text, "Guardo/Actualizó Caja: " & Txt_CodCaja.Text, Date.Now, "Agregar/Actualizar", Usuario)
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 Call LimpiarControles()
                 Call Correlativos()
             Else
-                MensajeLocal(msg_app_save_error, 1)
+                MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
             End If
         End If
 
@@ -410,14 +410,14 @@ Partial Public Class Frm_Caja
             If Resultado = "0" Then
                 ' As with saving, the audit text is built before the controls are cleared.
                 Call CreateAuditoria(Usuario, Me.Text, "Eliminó Caja: " & Txt_CodCaja.Text, Date.Now, "Eliminar/Anular", Usuario)
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 Call LimpiarControles()
 
                 Call Correlativos()
 
                 Txt_NomCaja.Focus()
             Else
-                MensajeLocal(msg_app_delete_error, 1)
+                MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
             End If
         End If
 

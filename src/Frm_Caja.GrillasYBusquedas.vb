@@ -76,7 +76,7 @@ Partial Public Class Frm_Caja
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -86,7 +86,7 @@ Partial Public Class Frm_Caja
                 ' its own duration.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -130,11 +130,11 @@ Partial Public Class Frm_Caja
     Private Sub Btn_Agregar_Click(sender As Object, e As EventArgs) Handles Btn_AgregarAlmacen.Click
         Try
             If txt_IdAlmacen.TextLength = 0 Then
-                MensajeLocal("Debe ingresar un  código de almacen", 1)
+                MensajeLocal("Debe ingresar un  código de almacen", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             If Existe(Grd_Almacen, txt_IdAlmacen.Text) Then
-                MensajeLocal("El almacen ya ha sido agregado", 1)
+                MensajeLocal("El almacen ya ha sido agregado", Globales.TipoMensaje.Advertencia)
                 txt_IdAlmacen.Text = ""
                 txt_DescripcionAlm.Text = ""
                 Exit Sub
@@ -205,11 +205,11 @@ Partial Public Class Frm_Caja
     Private Sub Btn_AgregarFormaPago_Click(sender As Object, e As EventArgs) Handles Btn_AgregarFormaPago.Click
         Try
             If txt_IdFPago.TextLength = 0 Then
-                MensajeLocal("Debe ingresar un  código de forma de pago", 1)
+                MensajeLocal("Debe ingresar un  código de forma de pago", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             If Existe(Grd_FormaPago, txt_IdFPago.Text) Then
-                MensajeLocal("La forma de pago ya ha sido agregada", 1)
+                MensajeLocal("La forma de pago ya ha sido agregada", Globales.TipoMensaje.Advertencia)
                 txt_IdFPago.Text = ""
                 txt_DescripcionFPago.Text = ""
                 Exit Sub
@@ -372,11 +372,11 @@ Partial Public Class Frm_Caja
         Try
             If Txt_ID_FormaReintegro.TextLength = 0 Then
                 ' The same messages as for payment methods are shown here for refund methods.
-                MensajeLocal("Debe ingresar un  código de forma de pago", 1)
+                MensajeLocal("Debe ingresar un  código de forma de pago", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             If Existe(Grd_FormaReintegro, Txt_ID_FormaReintegro.Text) Then
-                MensajeLocal("La forma de pago ya ha sido agregada", 1)
+                MensajeLocal("La forma de pago ya ha sido agregada", Globales.TipoMensaje.Advertencia)
                 Txt_ID_FormaReintegro.Text = ""
                 Txt_Nombre_FormaReintegro.Text = ""
                 Exit Sub

@@ -15,33 +15,33 @@ Partial Public Class Frm_Caja
         ' These first text fields are checked with TextLength, so a value made only of spaces
         ' passes. The later checks use Trim and reject such values.
         If Txt_NomCaja.TextLength = 0 Then
-            MensajeLocal("Debe ingresar un nombre de la caja", 1)
+            MensajeLocal("Debe ingresar un nombre de la caja", Globales.TipoMensaje.Advertencia)
             Txt_NomCaja.Focus()
             Return False
 
         ElseIf Txt_Departamento.TextLength = 0 Then
-            MensajeLocal("Debe ingresar un departamento", 1)
+            MensajeLocal("Debe ingresar un departamento", Globales.TipoMensaje.Advertencia)
             Txt_Departamento.Focus()
             Return False
         ElseIf Txt_SerieSap.TextLength = 0 Then
-            MensajeLocal("Debe ingresar una serie SAP", 1)
+            MensajeLocal("Debe ingresar una serie SAP", Globales.TipoMensaje.Advertencia)
             Txt_SerieSap.Focus()
             Return False
         ElseIf Cbo_impresora.Text = "" Then
-            MensajeLocal("Debe ingresar el submodelo de impresora", 1)
+            MensajeLocal("Debe ingresar el submodelo de impresora", Globales.TipoMensaje.Advertencia)
             Cbo_impresora.Focus()
             Return False
         ElseIf cbo_submodeloImpresora.Text = "" Then
-            MensajeLocal("Debe ingresar el submodelo de impresora", 1)
+            MensajeLocal("Debe ingresar el submodelo de impresora", Globales.TipoMensaje.Advertencia)
             cbo_submodeloImpresora.Focus()
             Return False
         ElseIf Cbo_Puerto.Text = "" Then
-            MensajeLocal("Debe ingresar el número de puerto de la impresora", 1)
+            MensajeLocal("Debe ingresar el número de puerto de la impresora", Globales.TipoMensaje.Advertencia)
             Cbo_Puerto.DroppedDown = True
             Cbo_Puerto.Focus()
             Return False
         ElseIf txt_serial.TextLength = 0 Then
-            MensajeLocal("Debe ingresar el serial de la impresora fiscal", 1)
+            MensajeLocal("Debe ingresar el serial de la impresora fiscal", Globales.TipoMensaje.Advertencia)
             txt_serial.Focus()
             Return False
         Else
@@ -53,7 +53,7 @@ Partial Public Class Frm_Caja
                 ' A ticked gateway checkbox needs a gateway type before the type-specific checks
                 ' can run.
                 If Cbo_TipoPasarela.SelectedIndex = -1 Then
-                    MensajeLocal("Debe seleccionar el tipo de pasarela de pago", 1)
+                    MensajeLocal("Debe seleccionar el tipo de pasarela de pago", Globales.TipoMensaje.Advertencia)
                     Cbo_TipoPasarela.DroppedDown = True
                     Cbo_TipoPasarela.Focus()
                     Return False
@@ -65,26 +65,26 @@ Partial Public Class Frm_Caja
 
                     ' Trimming rejects values that are only spaces.
                     If Txt_CodCajaSitef.Text.Trim.Length = 0 Then
-                        MensajeLocal("Debe ingresar el código de caja para la pasarela de pago", 1)
+                        MensajeLocal("Debe ingresar el código de caja para la pasarela de pago", Globales.TipoMensaje.Advertencia)
                         Txt_CodCajaSitef.Focus()
                         Return False
                     End If
 
                     If Txt_UsuarioSitef.Text.Trim.Length = 0 Then
-                        MensajeLocal("Debe ingresar el usuario para la pasarela de pago", 1)
+                        MensajeLocal("Debe ingresar el usuario para la pasarela de pago", Globales.TipoMensaje.Advertencia)
                         Txt_UsuarioSitef.Focus()
                         Return False
                     End If
 
                     If Txt_PasswordSitef.Text.Trim.Length = 0 Then
-                        MensajeLocal("Debe ingresar la contraseña para la pasarela de pago", 1)
+                        MensajeLocal("Debe ingresar la contraseña para la pasarela de pago", Globales.TipoMensaje.Advertencia)
                         Txt_PasswordSitef.Focus()
                         Return False
                     End If
 
                     ' SelectedIndex is -1 when no voucher print mode is selected.
                     If Cbo_ImpresionVoucherSitef.SelectedIndex = -1 Then
-                        MensajeLocal("Debe seleccionar el tipo de impresión del voucher", 1)
+                        MensajeLocal("Debe seleccionar el tipo de impresión del voucher", Globales.TipoMensaje.Advertencia)
                         Cbo_ImpresionVoucherSitef.DroppedDown = True
                         Cbo_ImpresionVoucherSitef.Focus()
                         Return False
@@ -101,11 +101,11 @@ Partial Public Class Frm_Caja
             ' code is "3" or "4". The parentheses make the path check apply to all three cases.
             If (Cbo_impresora.Text = "Ticket" Or
                 (CodImpresoraVoucher = "3" Or CodImpresoraVoucher = "4")) AndAlso Len(Trim(Txt_RutaTickera.Text)) = 0 Then
-                MensajeLocal("Debe ingresar la ruta de la impresora", 1)
+                MensajeLocal("Debe ingresar la ruta de la impresora", Globales.TipoMensaje.Advertencia)
                 Txt_RutaTickera.Focus()
                 Return False
             ElseIf Len(Trim(Txt_ImpresoraRecibos.Text)) = 0 Then
-                MensajeLocal("Debe ingresar la ruta de la impresora", 1)
+                MensajeLocal("Debe ingresar la ruta de la impresora", Globales.TipoMensaje.Advertencia)
                 Txt_ImpresoraRecibos.Focus()
                 Return False
 
@@ -114,18 +114,18 @@ Partial Public Class Frm_Caja
                 ' The scale port and model are required only while the scale checkbox is ticked.
                 If Chk_Balanza.Checked Then
                     If Len(Trim(Cbo_PuertoBalanza.Text)) = 0 Then
-                        MensajeLocal("Debe ingresar el número de puerto de la balanza", 1)
+                        MensajeLocal("Debe ingresar el número de puerto de la balanza", Globales.TipoMensaje.Advertencia)
                         Cbo_PuertoBalanza.DroppedDown = True
                         Cbo_PuertoBalanza.Focus()
                         Return False
                     ElseIf Trim(Cbo_PuertoBalanza.Text) = Trim(Cbo_Puerto.Text) And Not ListaImpresorasNF.Contains(UCase(Cbo_impresora.Text)) Then
-                        MensajeLocal("El número de puerto de la balanza y la impresora no pueden ser iguales,porfavor verifique", 1)
+                        MensajeLocal("El número de puerto de la balanza y la impresora no pueden ser iguales,porfavor verifique", Globales.TipoMensaje.Advertencia)
                         Cbo_PuertoBalanza.DroppedDown = True
                         Cbo_PuertoBalanza.Focus()
                         Return False
 
                     ElseIf Cbo_ModeloBalanza.SelectedIndex <= -1 Then
-                        MensajeLocal("Debe seleccionar un modelo de balanza", 1)
+                        MensajeLocal("Debe seleccionar un modelo de balanza", Globales.TipoMensaje.Advertencia)
                         Cbo_ModeloBalanza.DroppedDown = True
                         Cbo_ModeloBalanza.Focus()
                         Return False
@@ -137,111 +137,111 @@ Partial Public Class Frm_Caja
                 ' Nothing here compares initial, current and final values or checks that they are
                 ' numeric.
                 If cbo_factura.Text = "" Then
-                    MensajeLocal("Debe indicar si la caja emitira facturas a crédito", 1)
+                    MensajeLocal("Debe indicar si la caja emitira facturas a crédito", Globales.TipoMensaje.Advertencia)
                     cbo_factura.Focus()
                     Return False
                 ElseIf cbo_fecha.Text = "" Then
-                    MensajeLocal("Debe indicar si la caja validara la fecha de nacimiento del cliente al emitir la factura", 1)
+                    MensajeLocal("Debe indicar si la caja validara la fecha de nacimiento del cliente al emitir la factura", Globales.TipoMensaje.Advertencia)
                     cbo_fecha.Focus()
                     Return False
                 ElseIf cbo_vendedor.Text = "" Then
-                    MensajeLocal("Debe indicar si la caja solicitara el vendedor al emitir la factura", 1)
+                    MensajeLocal("Debe indicar si la caja solicitara el vendedor al emitir la factura", Globales.TipoMensaje.Advertencia)
                     cbo_vendedor.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_CorteZ.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el ticket fiscal", 1)
+                    MensajeLocal("Debe ingresar el ticket fiscal", Globales.TipoMensaje.Advertencia)
                     Txt_CorteZ.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_CierreX.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número de Cierre actual", 1)
+                    MensajeLocal("Debe ingresar el número de Cierre actual", Globales.TipoMensaje.Advertencia)
                     Txt_CierreX.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NumInicialFact.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número inicial de factura", 1)
+                    MensajeLocal("Debe ingresar el número inicial de factura", Globales.TipoMensaje.Advertencia)
                     Txt_NumInicialFact.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NumActualFact.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número actual de factura", 1)
+                    MensajeLocal("Debe ingresar el número actual de factura", Globales.TipoMensaje.Advertencia)
                     Txt_NumActualFact.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NumFinalFact.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número final de factura", 1)
+                    MensajeLocal("Debe ingresar el número final de factura", Globales.TipoMensaje.Advertencia)
                     Txt_NumFinalFact.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NroInicialNC.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número inicial de nota de crédito", 1)
+                    MensajeLocal("Debe ingresar el número inicial de nota de crédito", Globales.TipoMensaje.Advertencia)
                     Txt_NroInicialNC.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NroActualNC.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número actual de nota de crédito", 1)
+                    MensajeLocal("Debe ingresar el número actual de nota de crédito", Globales.TipoMensaje.Advertencia)
                     Txt_NroActualNC.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NroFinalNC.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número final de nota de crédito", 1)
+                    MensajeLocal("Debe ingresar el número final de nota de crédito", Globales.TipoMensaje.Advertencia)
                     Txt_NroFinalNC.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NroInicialND.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número inicial de nota de debito", 1)
+                    MensajeLocal("Debe ingresar el número inicial de nota de debito", Globales.TipoMensaje.Advertencia)
                     Txt_NroInicialND.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NroActualND.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número actual de nota de debito", 1)
+                    MensajeLocal("Debe ingresar el número actual de nota de debito", Globales.TipoMensaje.Advertencia)
                     Txt_NroActualND.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NroFinalND.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número final de nota de debito", 1)
+                    MensajeLocal("Debe ingresar el número final de nota de debito", Globales.TipoMensaje.Advertencia)
                     Txt_NroFinalND.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_CodSeriePOS.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar un código de serie", 1)
+                    MensajeLocal("Debe ingresar un código de serie", Globales.TipoMensaje.Advertencia)
                     Txt_CodSeriePOS.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NumSerieFactPOS.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número de serie de factura", 1)
+                    MensajeLocal("Debe ingresar el número de serie de factura", Globales.TipoMensaje.Advertencia)
                     Txt_NumSerieFactPOS.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NumFactPOS.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número de factura POS", 1)
+                    MensajeLocal("Debe ingresar el número de factura POS", Globales.TipoMensaje.Advertencia)
                     Txt_NumFactPOS.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NumSerieNCPOS.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número de serie de Nota de credito", 1)
+                    MensajeLocal("Debe ingresar el número de serie de Nota de credito", Globales.TipoMensaje.Advertencia)
                     Txt_NumSerieNCPOS.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NumNCPOS.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número de Nota de credito POS", 1)
+                    MensajeLocal("Debe ingresar el número de Nota de credito POS", Globales.TipoMensaje.Advertencia)
                     Txt_NumNCPOS.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NumSerieNDPOS.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número de serie de Nota de debito", 1)
+                    MensajeLocal("Debe ingresar el número de serie de Nota de debito", Globales.TipoMensaje.Advertencia)
                     Txt_NumSerieNDPOS.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NumNDPOS.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número de Nota de debito POS", 1)
+                    MensajeLocal("Debe ingresar el número de Nota de debito POS", Globales.TipoMensaje.Advertencia)
                     Txt_NumNDPOS.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NroPaseBoveda.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número traslado a boveda", 1)
+                    MensajeLocal("Debe ingresar el número traslado a boveda", Globales.TipoMensaje.Advertencia)
                     Txt_NroPaseBoveda.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NroReciboCobro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número de recibo de cobro", 1)
+                    MensajeLocal("Debe ingresar el número de recibo de cobro", Globales.TipoMensaje.Advertencia)
                     Txt_NroReciboCobro.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NroReciboAnticipo.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número de recibo de anticipo", 1)
+                    MensajeLocal("Debe ingresar el número de recibo de anticipo", Globales.TipoMensaje.Advertencia)
                     Txt_NroReciboAnticipo.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NroCotizacion.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número de cotizacion", 1)
+                    MensajeLocal("Debe ingresar el número de cotizacion", Globales.TipoMensaje.Advertencia)
                     Txt_NroCotizacion.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NroFactura_NF.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número de factura NF", 1)
+                    MensajeLocal("Debe ingresar el número de factura NF", Globales.TipoMensaje.Advertencia)
                     Txt_NroFactura_NF.Focus()
                     Return False
                 ElseIf Len(Trim(Txt_NroNC_NF.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el número de Nota de credito NF", 1)
+                    MensajeLocal("Debe ingresar el número de Nota de credito NF", Globales.TipoMensaje.Advertencia)
                     Txt_NroNC_NF.Focus()
                     Return False
                 Else

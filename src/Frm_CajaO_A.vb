@@ -138,20 +138,20 @@ Public Class Frm_CajaO_A
     Private Sub Btn_Guardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Guardar.Click
 
         If Txt_descripcioncaja.TextLength = 0 Then
-            MensajeLocal("Debe ingresar la descripción de la caja operativa", 1)
+            MensajeLocal("Debe ingresar la descripción de la caja operativa", Globales.TipoMensaje.Advertencia)
             Txt_descripcioncaja.Focus()
             Exit Sub
         End If
 
         If Txt_montoapertura.TextLength = 0 Then
-            MensajeLocal("Debe ingresar el monto de apertura de la caja operativa", 1)
+            MensajeLocal("Debe ingresar el monto de apertura de la caja operativa", Globales.TipoMensaje.Advertencia)
             Txt_montoapertura.Focus()
             Exit Sub
         End If
 
         ' Compared as numbers, so "0" and "0.00" both stop the save.
         If Txt_montoapertura.Text = 0 Then
-            MensajeLocal("El monto de apertura de la caja operativa debe ser mayor a cero", 1)
+            MensajeLocal("El monto de apertura de la caja operativa debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Txt_montoapertura.Focus()
             Exit Sub
         End If
@@ -159,7 +159,7 @@ Public Class Frm_CajaO_A
         ' Only new openings are checked. An opening loaded by search shows Abierto or Cerrado and
         ' skips this check.
         If lbl_estatus.Text = "Por Generar" And CajaAbierta(Txt_codigocaja.Text) = True Then
-            MensajeLocal("Existe una caja de este tipo abierta, debe cerrarla antes de aperturar otra caja operativa", 1)
+            MensajeLocal("Existe una caja de este tipo abierta, debe cerrarla antes de aperturar otra caja operativa", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -187,13 +187,13 @@ Public Class Frm_CajaO_A
             ' Runs only after the opening saved, and resets the box's previous balance to 0.
             Resultado = Globales.Ws.UpdateCajaSaldoAnterior(Txt_codigocaja.Text, 0)
             Call CreateAuditoria(Usuario, Me.Text, "Guardo/Actualizó Apertura de Caja Operativa: " & Txt_codigoapertura.Text, Date.Now, "Agregar/Actualizar", Usuario)
-            MensajeLocal(Globales.msg_success, 2)
+            MensajeLocal(Globales.msg_success, Globales.TipoMensaje.Exito)
             LimpiarControles()
             Correlativos()
             Txt_descripcioncaja.Focus()
             Btn_visualizar_tranf.Enabled = False
         Else
-            MensajeLocal(msg_app_save_error, 1)
+            MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End If
 
     End Sub
@@ -391,7 +391,7 @@ Public Class Frm_CajaO_A
         'tipo = 1 mensaje error 2 = mensaje ok
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -401,7 +401,7 @@ Public Class Frm_CajaO_A
                 ' message and stops the timer.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -65,7 +65,7 @@ Public Class Frm_CajaO_Compacta
                 Txt_saldo.Text = Saldo
             End If
         Catch
-            MensajeLocal("Monto no válido", 1)
+            MensajeLocal("Monto no válido", Globales.TipoMensaje.Advertencia)
         End Try
 
     End Sub
@@ -403,7 +403,7 @@ Public Class Frm_CajaO_Compacta
                 ' "0" is the value treated as success.
                 If Resultado = "0" Then
                     CreateAuditoria(Usuario, Me.Text, "Guardo/Actualizó Apertura de Caja Operativa: " & Txt_AperturaCierre.Text, Date.Now, "Agregar/Actualizar", Usuario)
-                    MensajeLocal(msg_success, 2)
+                    MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                     Txt_CajaDesc.Focus()
                     ' After a successful opening the button becomes "Aceptar", so the next click
                     ' closes the form.
@@ -420,7 +420,7 @@ Public Class Frm_CajaO_Compacta
                     Call Sumar()
 
                 Else
-                    MensajeLocal(msg_app_save_error, 1)
+                    MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
                 End If
             Case "Guardar"
                 Correlativos("Apertura")
@@ -525,14 +525,14 @@ Public Class Frm_CajaO_Compacta
                 CerrarSplashRobusto()
             Catch
             End Try
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         ' Tipo 1 shows a red message for 10 seconds and Tipo 2 a green one for 5 seconds. Any
         ' other value shows nothing.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -541,7 +541,7 @@ Public Class Frm_CajaO_Compacta
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

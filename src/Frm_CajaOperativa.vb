@@ -90,12 +90,12 @@ Public Class Frm_CajaOperativa
     Private Sub Btn_Guardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Guardar.Click
         ' Only the code and description are required. The account fields may be saved empty.
         If Txt_idcajaoperativa.TextLength = 0 Then
-            MensajeLocal("Debe ingresar el código del tipo de caja", 1)
+            MensajeLocal("Debe ingresar el código del tipo de caja", Globales.TipoMensaje.Advertencia)
             Me.Txt_idcajaoperativa.Focus()
             Exit Sub
         End If
         If Txt_descripcion.TextLength = 0 Then
-            MensajeLocal("Debe ingresar la descripción", 1)
+            MensajeLocal("Debe ingresar la descripción", Globales.TipoMensaje.Advertencia)
             Me.Txt_descripcion.Focus()
             Exit Sub
         End If
@@ -108,10 +108,10 @@ Public Class Frm_CajaOperativa
             ' The audit entry reads Txt_idcajaoperativa before LimpiarControles clears it, so this
             ' call must stay ahead of the reset.
             CreateAuditoria(Usuario, Me.Text, "Guardo/Actualizo Tipo de Caja Operativa: " + Txt_idcajaoperativa.Text, DateTime.Now, "Agregar/Actualizar", Usuario)
-            MensajeLocal("Registro guardado satisfatoriamente", 2)
+            MensajeLocal("Registro guardado satisfatoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(msg_app_save_error, 1)
+            MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -240,7 +240,7 @@ Public Class Frm_CajaOperativa
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 '--- ERROR ---
+            Case Globales.TipoMensaje.Advertencia '--- ERROR ---
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -248,7 +248,7 @@ Public Class Frm_CajaOperativa
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

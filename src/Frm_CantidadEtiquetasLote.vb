@@ -52,7 +52,7 @@ Public Class Frm_CantidadEtiquetasLote
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Mensaje de advertencia
+            Case Globales.TipoMensaje.Advertencia 'Mensaje de advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -62,7 +62,7 @@ Public Class Frm_CantidadEtiquetasLote
                 ' timer.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Mensaje de informacion
+            Case Globales.TipoMensaje.Exito 'Mensaje de informacion
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -76,18 +76,18 @@ Public Class Frm_CantidadEtiquetasLote
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
 
         If Cbo_TipoEtiqueta.SelectedIndex < 0 Then          'Validacion Tipo de Codigo
-            MensajeLocal("Debe seleccionar un tipo de etiqueta", 1)
+            MensajeLocal("Debe seleccionar un tipo de etiqueta", Globales.TipoMensaje.Advertencia)
             Return
         End If
 
         If Len(Trim(Txt_cantidad.Text)) = 0 Then          'Validacion cantidad
-            MensajeLocal("Debe introducir la cantidad", 1)
+            MensajeLocal("Debe introducir la cantidad", Globales.TipoMensaje.Advertencia)
             Return
         End If
 
         ' MaxLength 4 limits this to 9999. Input like "0000" is non-empty but still rejected here.
         If CDec(Txt_cantidad.Text) = 0 Then          'Validacion cantidad mayor a cero
-            MensajeLocal("La cantidad de ser mayor a cero", 1)
+            MensajeLocal("La cantidad de ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Return
         End If
 

@@ -41,7 +41,7 @@ Public Class Frm_CantidadHabladores
     End Sub
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Mensaje de error
+            Case Globales.TipoMensaje.Advertencia 'Mensaje de error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -51,7 +51,7 @@ Public Class Frm_CantidadHabladores
                 ' once.
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2 'Mensaje de confirmación
+            Case Globales.TipoMensaje.Exito 'Mensaje de confirmación
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
@@ -64,16 +64,16 @@ Public Class Frm_CantidadHabladores
 
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
         If Cbo_TipoEtiqueta.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar un tipo de etiqueta", 1)
+            MensajeLocal("Debe seleccionar un tipo de etiqueta", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If Len(Trim(Txt_cantidad.Text)) = 0 Then
-            MensajeLocal("Debe introducir la cantidad", 1)
+            MensajeLocal("Debe introducir la cantidad", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         ' MaxLength 4 caps the amount at 9999. Text such as "0000" is rejected here as zero.
         If CDec(Txt_cantidad.Text) = 0 Then
-            MensajeLocal("La cantidad de ser mayor a cero", 1)
+            MensajeLocal("La cantidad de ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         IdBoton = 1

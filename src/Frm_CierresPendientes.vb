@@ -34,7 +34,7 @@ Public Class Frm_CierresPendientes
         If Grd_CierresPendientes.SelectedRows.Count > 0 Then
             EjecurarArqueo()
         Else
-            MensajeLocal("Seleccione una fila antes de continuar.", 1)
+            MensajeLocal("Seleccione una fila antes de continuar.", Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -42,7 +42,7 @@ Public Class Frm_CierresPendientes
         If Grd_CierresPendientes.SelectedRows.Count > 0 Then
             EjecurarArqueo()
         Else
-            MensajeLocal("Seleccione una fila antes de continuar.", 1)
+            MensajeLocal("Seleccione una fila antes de continuar.", Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -51,7 +51,7 @@ Public Class Frm_CierresPendientes
             If Grd_CierresPendientes.SelectedRows.Count > 0 Then
                 EjecurarArqueo()
             Else
-                MensajeLocal("Seleccione una fila antes de continuar.", 1)
+                MensajeLocal("Seleccione una fila antes de continuar.", Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub
@@ -138,7 +138,7 @@ Public Class Frm_CierresPendientes
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 ' si es 1 mensaje de error color rojo,
+            Case Globales.TipoMensaje.Advertencia ' si es 1 mensaje de error color rojo,
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -147,7 +147,7 @@ Public Class Frm_CierresPendientes
                 ' The bar hides after 5000 ms, that is 5 seconds.
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2 ' si es 2, es un mensaje de confirmacion, exitoso, color verde
+            Case Globales.TipoMensaje.Exito ' si es 2, es un mensaje de confirmacion, exitoso, color verde
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

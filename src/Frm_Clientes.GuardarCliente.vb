@@ -15,39 +15,39 @@ Partial Public Class Frm_Clientes
             Dim cuentaBanco As String = ""
 
             If (String.IsNullOrWhiteSpace(Cmb_Prefijo.Text)) Then
-                Call MensajeLocal("Debe seleccionar un prefijo", 1)
+                Call MensajeLocal("Debe seleccionar un prefijo", Globales.TipoMensaje.Advertencia)
                 Cmb_Prefijo.DroppedDown = True
                 Cmb_Prefijo.Focus()
                 Exit Sub
             End If
 
             If Txt_Rif.TextLength = 0 Then
-                Call MensajeLocal("Debe ingresar la cédula o rif", 1)
+                Call MensajeLocal("Debe ingresar la cédula o rif", Globales.TipoMensaje.Advertencia)
                 Txt_Rif.Focus()
                 Exit Sub
             End If
 
             If Txt_Nombre.TextLength = 0 Then
-                Call MensajeLocal("Debe ingresar el nombre", 1)
+                Call MensajeLocal("Debe ingresar el nombre", Globales.TipoMensaje.Advertencia)
                 Txt_Nombre.Focus()
                 Exit Sub
             End If
 
             If Txt_Direccion.TextLength = 0 Then
-                Call MensajeLocal("Debe ingresar la dirección", 1)
+                Call MensajeLocal("Debe ingresar la dirección", Globales.TipoMensaje.Advertencia)
                 Txt_Direccion.Focus()
                 Exit Sub
             End If
 
             If Len(Trim(Txt_Telefono.Text)) = 0 Then
-                Call MensajeLocal("Debe ingresar un Número de telefono", 1)
+                Call MensajeLocal("Debe ingresar un Número de telefono", Globales.TipoMensaje.Advertencia)
                 Txt_Telefono.Focus()
                 Exit Sub
             End If
 
             If ConfigPOS.EmailObligatorio = True Then
                 If Len(Trim(Txt_Correo.Text)) = 0 Then
-                    Call MensajeLocal("Debe ingresar un correo electronico", 1)
+                    Call MensajeLocal("Debe ingresar un correo electronico", Globales.TipoMensaje.Advertencia)
                     Txt_Correo.Focus()
                     Exit Sub
                 End If
@@ -56,7 +56,7 @@ Partial Public Class Frm_Clientes
             Dim AgenteRetencion As String = "NO"
             If (Chk_AgenteRetencionIVA.Checked = True) Then
                 If Txt_CodigoRetencionIVA.TextLength = 0 Then
-                    Call MensajeLocal("Debe seleccionar el codigo de retención", 1)
+                    Call MensajeLocal("Debe seleccionar el codigo de retención", Globales.TipoMensaje.Advertencia)
                     Txt_CodigoRetencionIVA.Focus()
                     Exit Sub
                 End If
@@ -67,7 +67,7 @@ Partial Public Class Frm_Clientes
                 ' A number is accepted if it passes either format; it is rejected only when both
                 ' checks fail.
                 If IsValidPhoneNumber(Trim(Txt_Telefono.Text), "3") = False And IsValidPhoneNumber(Trim(Txt_Telefono.Text), "7") = False Then
-                    Call MensajeLocal("Formato de Teléfono no válido", 1)
+                    Call MensajeLocal("Formato de Teléfono no válido", Globales.TipoMensaje.Advertencia)
                     Txt_Telefono.Focus()
                     Exit Sub
                 End If
@@ -76,7 +76,7 @@ Partial Public Class Frm_Clientes
 
             If (Txt_TelefonoLocal.TextLength > 0) Then
                 If IsValidPhoneNumber(Trim(Txt_TelefonoLocal.Text), "3") = False And IsValidPhoneNumber(Trim(Txt_TelefonoLocal.Text), "7") = False Then
-                    Call MensajeLocal("Formato de Teléfono no válido", 1)
+                    Call MensajeLocal("Formato de Teléfono no válido", Globales.TipoMensaje.Advertencia)
                     Txt_TelefonoLocal.Focus()
                     Exit Sub
                 End If
@@ -84,7 +84,7 @@ Partial Public Class Frm_Clientes
 
             If (Txt_Correo.TextLength > 0) Then
                 If IsValidEmail(Trim(Txt_Correo.Text)) = False Then
-                    Call MensajeLocal("Formato de correo electronico no válido", 1)
+                    Call MensajeLocal("Formato de correo electronico no válido", Globales.TipoMensaje.Advertencia)
                     Txt_Correo.Focus()
                     Exit Sub
                 Else
@@ -93,7 +93,7 @@ Partial Public Class Frm_Clientes
                         ' text it cannot parse, and that is reported as an invalid address.
                         Dim m As MailAddress = New MailAddress(Txt_Correo.Text)
                     Catch ex As Exception
-                        Call MensajeLocal("El correo introducido no es una dirección válida", 1)
+                        Call MensajeLocal("El correo introducido no es una dirección válida", Globales.TipoMensaje.Advertencia)
                         Txt_Correo.Focus()
                         Exit Sub
                     End Try
@@ -101,7 +101,7 @@ Partial Public Class Frm_Clientes
             End If
 
             If Txt_CodListaPrecio.TextLength = 0 Then
-                Call MensajeLocal("Debe seleccionar una lista de precios", 1)
+                Call MensajeLocal("Debe seleccionar una lista de precios", Globales.TipoMensaje.Advertencia)
                 Btn_ListaPrecios.Focus()
                 Exit Sub
             End If
@@ -119,13 +119,13 @@ Partial Public Class Frm_Clientes
 
             If (Chk_RetencionISLR.Checked = True) Then
                 If IsNothing(Cbo_TipoContribuyente.SelectedValue) Then
-                    Call MensajeLocal("Debe seleccionar un tipo de contribuyente", 1)
+                    Call MensajeLocal("Debe seleccionar un tipo de contribuyente", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
                 ' A null value and an empty value both count as no taxpayer type selected.
                 If (Cbo_TipoContribuyente.SelectedValue = "") Then
-                    Call MensajeLocal("Debe seleccionar un tipo de contribuyente", 1)
+                    Call MensajeLocal("Debe seleccionar un tipo de contribuyente", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -133,7 +133,7 @@ Partial Public Class Frm_Clientes
                 Dim DatosRetencionesISLR = DatosRetencionesCliente.Tables(0).Select(String.Format("Tipo = '{0}' and TipoContribuyente = '{1}'", "ISLR", Cbo_TipoContribuyente.SelectedValue)).Count
 
                 If DatosRetencionesISLR <= 0 Then
-                    Call MensajeLocal("Debe seleccionar el codigo de retención de ISLR", 1)
+                    Call MensajeLocal("Debe seleccionar el codigo de retención de ISLR", Globales.TipoMensaje.Advertencia)
                     Btn_RetencionesISLR.Focus()
                     Exit Sub
                 Else
@@ -162,7 +162,7 @@ Partial Public Class Frm_Clientes
                 ' Municipal retentions are checked by type only, with no taxpayer-type filter.
                 Dim DatosRetencionesMUNI = DatosRetencionesCliente.Tables(0).Select(String.Format("Tipo = '{0}'", "RRMM")).Count
                 If DatosRetencionesMUNI <= 0 Then
-                    Call MensajeLocal("Debe seleccionar el codigo de retención municipal", 1)
+                    Call MensajeLocal("Debe seleccionar el codigo de retención municipal", Globales.TipoMensaje.Advertencia)
                     Btn_RetencionesMunicipales.Focus()
                     Exit Sub
                 End If
@@ -180,7 +180,7 @@ Partial Public Class Frm_Clientes
             If (ConfigPOS.SumaRetencionEnPago = True AndAlso Chk_AgenteRetencionIVA.Checked = True) Then
                 cuentaBanco = Txt_CuentaBanco.Text.Trim
                 If Len(cuentaBanco) = 0 Then
-                    Call MensajeLocal("Debe introducir una Nro. de Cuenta", 1)
+                    Call MensajeLocal("Debe introducir una Nro. de Cuenta", Globales.TipoMensaje.Advertencia)
                     Txt_CuentaBanco.Focus()
                     Exit Sub
                 End If
@@ -188,7 +188,7 @@ Partial Public Class Frm_Clientes
                 ' Only the length is checked here. The first four characters are then matched
                 ' against the bank codes returned by the service.
                 If Len(cuentaBanco) < 20 Then
-                    Call MensajeLocal("Debe completar los 20 digitos del Nro. de Cuenta", 1)
+                    Call MensajeLocal("Debe completar los 20 digitos del Nro. de Cuenta", Globales.TipoMensaje.Advertencia)
                     Txt_CuentaBanco.Focus()
                     Exit Sub
                 End If
@@ -200,12 +200,12 @@ Partial Public Class Frm_Clientes
                 If Not CuentaOperacion Is Nothing AndAlso CuentaOperacion.Tables.Count > 0 Then
                     Dim ExisteBanco As Boolean = CuentaOperacion.Tables(0).AsEnumerable().Any(Function(row) row.Field(Of String)("eCodigo") = Strings.Left(cuentaBanco, 4))
                     If ExisteBanco = False Then
-                        Call MensajeLocal("Los primeros 4 digitos del Nro. de Cuenta no corresponden a ningún banco", 1)
+                        Call MensajeLocal("Los primeros 4 digitos del Nro. de Cuenta no corresponden a ningún banco", Globales.TipoMensaje.Advertencia)
                         Txt_CuentaBanco.Focus()
                         Exit Sub
                     End If
                 Else
-                    Call MensajeLocal("No se pudo validar el Nro. de Cuenta, intente nuevamente", 1)
+                    Call MensajeLocal("No se pudo validar el Nro. de Cuenta, intente nuevamente", Globales.TipoMensaje.Advertencia)
                     Txt_CuentaBanco.Focus()
                     Exit Sub
                 End If
@@ -218,7 +218,7 @@ Partial Public Class Frm_Clientes
                 ' When the reference option is off, Referencia stays empty. Choosing "Otro"
                 ' replaces it with the free text, which must not be blank.
                 If Cbo_ReferenciaCiente.SelectedIndex = -1 OrElse Cbo_ReferenciaCiente.Text = "" Then
-                    Call MensajeLocal("Debe seleccionar una Referencia (Cómo nos conoció)", 1)
+                    Call MensajeLocal("Debe seleccionar una Referencia (Cómo nos conoció)", Globales.TipoMensaje.Advertencia)
                     Cbo_ReferenciaCiente.Focus()
                     Exit Sub
                 End If
@@ -227,7 +227,7 @@ Partial Public Class Frm_Clientes
                 If Referencia = "Otro" Then
 
                     If Txt_OtraReferencia.Text.Trim.Length = 0 Then
-                        Call MensajeLocal("Debe especificar la otra referencia", 1)
+                        Call MensajeLocal("Debe especificar la otra referencia", Globales.TipoMensaje.Advertencia)
                         Txt_OtraReferencia.Focus()
                         Exit Sub
                     End If
@@ -412,10 +412,10 @@ Partial Public Class Frm_Clientes
                 ' the entered data stays on screen for another attempt. The audit text records the
                 ' RIF without its prefix.
                 Call CreateAuditoria(Usuario, Me.Text, String.Format("Guardo/Actualizó cliente: {0}", Txt_Rif.Text), Date.Now, "Agregar/Actualizar", Usuario)
-                Call MensajeLocal(msg_success, 2)
+                Call MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 Call LimpiarControles()
             Else
-                Call MensajeLocal("Error creando cliente", 1)
+                Call MensajeLocal("Error creando cliente", Globales.TipoMensaje.Advertencia)
                 MsgBox(String.Format("Error Creando/Editando cliente:{0}{1}", vbCrLf, Resultado))
             End If
 

@@ -141,11 +141,11 @@ VerificarAcceso:
         ' A missing selection and an empty value are both rejected before the selector opens,
         ' because the selector is filtered by this type.
         If IsNothing(Cbo_TipoContribuyente.SelectedValue) Then
-            MensajeLocal("Debe seleccionar un tipo de contribuyente", 1)
+            MensajeLocal("Debe seleccionar un tipo de contribuyente", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If Cbo_TipoContribuyente.SelectedValue = "" Then
-            MensajeLocal("Debe seleccionar un tipo de contribuyente", 1)
+            MensajeLocal("Debe seleccionar un tipo de contribuyente", Globales.TipoMensaje.Advertencia)
             Exit Sub
         Else
             Dim F As New Frm_ClienteSelectorRetenciones
@@ -237,7 +237,7 @@ VerificarAcceso:
                     Txt_TipoFidelizacion.Text = rows.First().Item("Codigo")
                     Exit Sub
                 Else
-                    MensajeLocal("No se encuentran fidelizaciones de nivel 1 configuradas", 1)
+                    MensajeLocal("No se encuentran fidelizaciones de nivel 1 configuradas", Globales.TipoMensaje.Advertencia)
                     ' Unchecking raises CheckedChanged again, and that pass clears the type text
                     ' and disables the search button.
                     Chk_Fidelizacion.Checked = False
@@ -249,7 +249,7 @@ VerificarAcceso:
                 If rows.Length > 0 Then
                     Txt_TipoFidelizacion.Text = rows.First().Item("Codigo")
                 Else
-                    MensajeLocal("No se encuentran fidelizaciones configuradas", 1)
+                    MensajeLocal("No se encuentran fidelizaciones configuradas", Globales.TipoMensaje.Advertencia)
                     Chk_Fidelizacion.Checked = False
                     Exit Sub
                 End If
@@ -299,7 +299,7 @@ VerificarAcceso:
 
     Private Sub Btn_ValidarRif_Click(sender As Object, e As EventArgs) Handles Btn_ValidarRif.Click
         If Cmb_Prefijo.SelectedIndex = -1 Then
-            MensajeLocal("Seleccione un prefijo", 1)
+            MensajeLocal("Seleccione un prefijo", Globales.TipoMensaje.Advertencia)
             Cmb_Prefijo.Focus()
             Cmb_Prefijo.DroppedDown = True
             Exit Sub
@@ -367,13 +367,13 @@ VerificarAcceso:
                     Try : CerrarSplashRobusto() : Catch : End Try
                 Else
                     Try : CerrarSplashRobusto() : Catch : End Try
-                    MensajeLocal(Srp.MensageError, 1)
+                    MensajeLocal(Srp.MensageError, Globales.TipoMensaje.Advertencia)
                     Txt_Nombre.Text = ""
                     Txt_Nombre.Focus()
 
                 End If
             Else
-                MensajeLocal("Debe indicar el rif", 1)
+                MensajeLocal("Debe indicar el rif", Globales.TipoMensaje.Advertencia)
                 Txt_Rif.Focus()
             End If
         Catch ex As Exception
@@ -396,7 +396,7 @@ VerificarAcceso:
         If e.KeyCode = Keys.Enter Then
             e.Handled = True
             If Len(Trim(Cmb_Prefijo.Text)) = 0 Then
-                MensajeLocal("Debe seleccionar un prefijo", 1)
+                MensajeLocal("Debe seleccionar un prefijo", Globales.TipoMensaje.Advertencia)
                 Cmb_Prefijo.DroppedDown = True
                 Cmb_Prefijo.Focus()
                 Exit Sub
@@ -443,7 +443,7 @@ VerificarAcceso:
             ' Accepted when either validation type accepts the number. A failure only shows a
             ' warning; it neither blocks leaving the box nor moves focus back.
             If Not (IsValidPhoneNumber(Trim(CStr(sender.Text)), "3") Or IsValidPhoneNumber(Trim(CStr(sender.Text)), "7")) Then
-                MensajeLocal("Formato de Teléfono no válido", 1)
+                MensajeLocal("Formato de Teléfono no válido", Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub
@@ -457,7 +457,7 @@ VerificarAcceso:
     Private Sub Txt_TelefonoLocal_Leave(sender As Object, e As EventArgs) Handles Txt_TelefonoLocal.Leave
         If Trim(CStr(sender.text)).Length > 0 Then
             If Not (IsValidPhoneNumber(Trim(CStr(sender.Text)), "3") Or IsValidPhoneNumber(Trim(CStr(sender.Text)), "7")) Then
-                MensajeLocal("Formato de Teléfono no válido", 1)
+                MensajeLocal("Formato de Teléfono no válido", Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub
@@ -475,13 +475,13 @@ VerificarAcceso:
             ' A first format check is followed by a parse with MailAddress. Only the parse failure
             ' returns focus, and it parses the untrimmed text.
             If Not IsValidEmail(Trim(CStr(sender.text))) Then
-                MensajeLocal("Formato de correo electronico no válido", 1)
+                MensajeLocal("Formato de correo electronico no válido", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             Try
                 Dim x As New MailAddress(CStr(sender.Text))
             Catch ex As Exception
-                MensajeLocal("Formato de correo incorrecto", 1)
+                MensajeLocal("Formato de correo incorrecto", Globales.TipoMensaje.Advertencia)
                 Txt_Correo.Focus()
             End Try
         End If
@@ -535,7 +535,7 @@ VerificarAcceso:
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Saldrá en color rojo
+            Case Globales.TipoMensaje.Advertencia 'Saldrá en color rojo
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -545,7 +545,7 @@ VerificarAcceso:
                 ' Restarting the timer gives a new message its full display time, even if an
                 ' earlier message was still showing.
                 Timer1.Start()
-            Case 2 ' Saldrá en verde
+            Case Globales.TipoMensaje.Exito ' Saldrá en verde
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

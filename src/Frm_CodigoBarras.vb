@@ -84,7 +84,7 @@ Public Class Frm_CodigoBarras
             Dim Filtro As String = CodigoBarra.Replace("'", "''")
             Dim fila() As DataRow = ds_DatosBarras.Tables(0).Select($"CodBarra = '{Filtro}'")
             If fila.Length > 0 Then
-                MensajeLocal("El código de barra: " + CodigoBarra + " ya se encuentra agregado", 1)
+                MensajeLocal("El código de barra: " + CodigoBarra + " ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
             If data.Tables.Count > 0 AndAlso data.Tables(0).Rows.Count > 0 Then
@@ -94,7 +94,7 @@ Public Class Frm_CodigoBarras
                         ' A catalogue row only blocks the add when it belongs to a different item,
                         ' so a code already assigned to this same item is accepted.
                         If CodArticulo <> Celda("CodArticulo") And CodigoBarra = Celda("CodBarra") Then
-                            MensajeLocal($"El código de barra ({CodigoBarra}) ya se encuentra asignado al articulo: {Celda("CodArticulo")}", 1)
+                            MensajeLocal($"El código de barra ({CodigoBarra}) ya se encuentra asignado al articulo: {Celda("CodArticulo")}", Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
                     Next
@@ -104,7 +104,7 @@ Public Class Frm_CodigoBarras
         Catch ex As Exception
             ' Any failure, including the catalogue lookup, returns "1", so the add is refused
             ' and the error is shown in the status strip.
-            MensajeLocal("No se pudo validar el código de barra: " + ex.Message, 1)
+            MensajeLocal("No se pudo validar el código de barra: " + ex.Message, Globales.TipoMensaje.Advertencia)
             Return "1"
         End Try
     End Function
@@ -232,7 +232,7 @@ Public Class Frm_CodigoBarras
     End Sub
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1 ' Error
+            Case Globales.TipoMensaje.Advertencia ' Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -242,7 +242,7 @@ Public Class Frm_CodigoBarras
                 ' strip and stops.
                 Me.Timer2.Interval = 10000
                 Me.Timer2.Start()
-            Case 2 ' EXITOSO
+            Case Globales.TipoMensaje.Exito ' EXITOSO
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

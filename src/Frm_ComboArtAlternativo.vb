@@ -168,7 +168,7 @@ Public Class Frm_ComboArtAlternativo
             End Try
 
         Else
-            MensajeLocal("No hay articulos para eliminar.", 1)
+            MensajeLocal("No hay articulos para eliminar.", Globales.TipoMensaje.Advertencia)
         End If
 
     End Sub
@@ -203,11 +203,11 @@ Public Class Frm_ComboArtAlternativo
                         CargarDatosArticuloIncluirGrip(DatosArticulo.Tables(0).Rows(0)("CodArticulo"), DatosArticulo.Tables(0).Rows(0)("NomArticulo"))
 
                     Else
-                        MensajeLocal("Artículo no encontrado", 1)
+                        MensajeLocal("Artículo no encontrado", Globales.TipoMensaje.Advertencia)
                     End If
 
                 Else
-                    MensajeLocal("Artículo no encontrado", 1)
+                    MensajeLocal("Artículo no encontrado", Globales.TipoMensaje.Advertencia)
                 End If
 
                 Txt_CodArticulo_Incluir.Text = ""
@@ -231,7 +231,7 @@ Public Class Frm_ComboArtAlternativo
         ' ExisteCodigo also answers True when the filter fails, for example on a code containing a
         ' single quote. Such a code is reported as already added.
         If ExisteCodigo(CodArticulo, DatosArtAlt) Then
-            MensajeLocal("El articulo ya se encuentra agregado.", 1)
+            MensajeLocal("El articulo ya se encuentra agregado.", Globales.TipoMensaje.Advertencia)
             Txt_CodArticulo_Incluir.Text = ""
             Exit Sub
         End If
@@ -257,7 +257,7 @@ Public Class Frm_ComboArtAlternativo
         ' Tipo 1 shows red and Tipo 2 green; any other value shows nothing. Timer1 hides the bar
         ' after 5000 ms.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -265,7 +265,7 @@ Public Class Frm_ComboArtAlternativo
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

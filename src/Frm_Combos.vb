@@ -388,10 +388,10 @@ Public Class Frm_Combos
                         ' AgregarArticulo looks the article up again.
                         AgregarArticulo(DatosArticulos.Tables(0).Rows(0).Item("CodArticulo"))
                     Else
-                        MensajeLocal("Artículo no encontrado", 1)
+                        MensajeLocal("Artículo no encontrado", Globales.TipoMensaje.Advertencia)
                     End If
                 Else
-                    MensajeLocal("Artículo no encontrado", 1)
+                    MensajeLocal("Artículo no encontrado", Globales.TipoMensaje.Advertencia)
                 End If
 
                 Txt_Barra.Text = ""
@@ -489,7 +489,7 @@ Public Class Frm_Combos
             End If
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 
@@ -550,7 +550,7 @@ Public Class Frm_Combos
 
             Txt_Barra.Focus()
         Else
-            MensajeLocal("No existe ninguna información para eliminar", 1)
+            MensajeLocal("No existe ninguna información para eliminar", Globales.TipoMensaje.Advertencia)
             Txt_Barra.Focus()
         End If
     End Sub
@@ -562,19 +562,19 @@ Public Class Frm_Combos
     ''' </summary>
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If Txt_CodCombo.Text = "" Then
-            MensajeLocal("Debe ingresar codigo del combo", 1)
+            MensajeLocal("Debe ingresar codigo del combo", Globales.TipoMensaje.Advertencia)
             Txt_CodCombo.Focus()
             Exit Sub
         End If
 
         If Txt_NombreCombo.Text = "" Then
-            MensajeLocal("Debe ingresar nombre del combo", 1)
+            MensajeLocal("Debe ingresar nombre del combo", Globales.TipoMensaje.Advertencia)
             Txt_NombreCombo.Focus()
             Exit Sub
         End If
 
         If Grd_DataCombos.Rows.Count = 0 Then
-            MensajeLocal("Debe agregar articulos para el combo", 1)
+            MensajeLocal("Debe agregar articulos para el combo", Globales.TipoMensaje.Advertencia)
             Txt_Barra.Focus()
             Exit Sub
         End If
@@ -594,12 +594,12 @@ Public Class Frm_Combos
 
         ' Dates are compared first; times are compared only when both fall on the same day.
         If (DateHoraFin.Date < DateHoraInicio.Date) Then
-            MensajeLocal("la fecha de inicio no puede ser mayor a la fecha de fin", 1)
+            MensajeLocal("la fecha de inicio no puede ser mayor a la fecha de fin", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If (DateHoraFin.Date = DateHoraInicio.Date) Then
             If (DateHoraFin.TimeOfDay < DateHoraInicio.TimeOfDay) Then
-                MensajeLocal("la hora de inicio no puede ser mayor a la hora de fin", 1)
+                MensajeLocal("la hora de inicio no puede ser mayor a la hora de fin", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -672,11 +672,11 @@ Public Class Frm_Combos
         ' "0" is the only result treated as success.
         If result = "0" Then
             Globales.CreateAuditoria(Globales.Usuario, Me.Text, "Guardó/Actualizó codigo del combo: " & Txt_CodCombo.Text, Now, "Agregar/Actualizar", Globales.Usuario)
-            MensajeLocal(Globales.msg_success, 2)
+            MensajeLocal(Globales.msg_success, Globales.TipoMensaje.Exito)
             ' After a successful save the form resets and fetches the next combo number.
             LimpiarControles()
         Else
-            MensajeLocal(Globales.msg_app_save_error, 1)
+            MensajeLocal(Globales.msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -753,7 +753,7 @@ Public Class Frm_Combos
             ' Quantity of a serialized line is fixed at 1 unless the configuration groups
             ' serialized articles.
             If CBool(Fila.Cells("IsSerial").Value) AndAlso Not Globales.ConfigPOS.AgruparArtSerializados Then
-                MensajeLocal("No se puede cambiar la cantidad debido a que el artículo es serializado", 1)
+                MensajeLocal("No se puede cambiar la cantidad debido a que el artículo es serializado", Globales.TipoMensaje.Advertencia)
             Else
                 Dim RowArticulo() As DataRow
                 RowArticulo = DatosCombo.Tables(1).Select(String.Format("NroLinea='{0}'", Fila.Cells("NroLinea").Value))
@@ -975,7 +975,7 @@ Public Class Frm_Combos
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
 
         Select Case Tipo
-            Case 1  'Error
+            Case Globales.TipoMensaje.Advertencia  'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -983,7 +983,7 @@ Public Class Frm_Combos
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2  'Satisfactorio
+            Case Globales.TipoMensaje.Exito  'Satisfactorio
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -92,14 +92,14 @@ Public Class Frm_ComprobantesISLR
     'Validar Datos Mínimos para guardar
     Private Function ValidacionesGuardar() As String
         If Trim(Txt_CodProveedor.Text).Length = 0 Then
-            MensajeLocal("Debe de ingresar un proveedor", 1)
+            MensajeLocal("Debe de ingresar un proveedor", Globales.TipoMensaje.Advertencia)
             Txt_CodProveedor.Focus()
             Return "1"
         ElseIf DatosComprobantes.Tables.Count < 0 Then
-            MensajeLocal("Los datos para el comprobante estan incompletos, por favor verifique", 1)
+            MensajeLocal("Los datos para el comprobante estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf DatosComprobantes.Tables("LINE").Rows.Count = 0 Then
-            MensajeLocal("No tiene ningun registro agregado al comprobante, por favor verifique", 1)
+            MensajeLocal("No tiene ningun registro agregado al comprobante, por favor verifique", Globales.TipoMensaje.Advertencia)
             Return "1"
         Else
             Return "0"
@@ -209,12 +209,12 @@ Public Class Frm_ComprobantesISLR
                 ' returns nothing until something is edited again.
                 DatosComprobantes.AcceptChanges()
 
-                MensajeLocal(String.Format("Comprobante Nro. {0} fue generado correctamente", msg), 2)
+                MensajeLocal(String.Format("Comprobante Nro. {0} fue generado correctamente", msg), Globales.TipoMensaje.Exito)
                 MsgBox(String.Format("Comprobante Nro. {0} fue generado correctamente", msg), MsgBoxStyle.Information)
 
                 Return msg
             Else
-                MensajeLocal("Error al guardar comprobante.", 1)
+                MensajeLocal("Error al guardar comprobante.", Globales.TipoMensaje.Advertencia)
                 MsgBox(String.Format("Error al guardar comprobante.{0}{1}", vbCrLf, msg))
                 Return "-1"
             End If
@@ -299,7 +299,7 @@ Public Class Frm_ComprobantesISLR
         End If
 
         If Trim(Txt_MotivoAnulacion.Text).Length = 0 Then
-            MensajeLocal("Debe indicar el motivo de anulación", 1)
+            MensajeLocal("Debe indicar el motivo de anulación", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -316,9 +316,9 @@ Public Class Frm_ComprobantesISLR
 
         ' "0" means the void succeeded. Any other text is an error message from the service.
         If msg <> "0" Then
-            MensajeLocal(msg, 1)
+            MensajeLocal(msg, Globales.TipoMensaje.Advertencia)
         Else
-            MensajeLocal("Comrpobante Anulado satisfactoriamente", 2)
+            MensajeLocal("Comrpobante Anulado satisfactoriamente", Globales.TipoMensaje.Exito)
             Btn_Guardar.Enabled = True
             LimpiarControles()
         End If
@@ -483,7 +483,7 @@ Public Class Frm_ComprobantesISLR
             End If
 
         Catch ex As Exception
-            MensajeLocal(String.Format("Error al cargar comprobante. {0}", ex.Message), 1)
+            MensajeLocal(String.Format("Error al cargar comprobante. {0}", ex.Message), Globales.TipoMensaje.Advertencia)
             Try
                 LimpiarControles()
             Catch
@@ -819,7 +819,7 @@ Public Class Frm_ComprobantesISLR
             TotalizarLineas()
 
         Catch ex As Exception
-            MensajeLocal(String.Format("Error al cargar el desglose del documento. {0}", ex.Message), 1)
+            MensajeLocal(String.Format("Error al cargar el desglose del documento. {0}", ex.Message), Globales.TipoMensaje.Advertencia)
             If True.Equals(Grd_Documentos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) Then
                 Grd_Documentos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
             End If
@@ -1004,7 +1004,7 @@ Public Class Frm_ComprobantesISLR
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -1014,7 +1014,7 @@ Public Class Frm_ComprobantesISLR
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

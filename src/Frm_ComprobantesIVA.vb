@@ -92,16 +92,16 @@ Public Class Frm_ComprobantesIVA
     Private Function ValidacionesGuardar() As String
         '--Proveedor--
         If Trim(Txt_CodProveedor.Text).Length = 0 Then
-            MensajeLocal("Debe de ingresar un proveedor", 1)
+            MensajeLocal("Debe de ingresar un proveedor", Globales.TipoMensaje.Advertencia)
             Txt_CodProveedor.Focus()
             Return "1"
         End If
         If DatosComprobantes.Tables.Count < 0 Then
-            MensajeLocal("Los datos para el comprobante estan incompletos, por favor verifique", 1)
+            MensajeLocal("Los datos para el comprobante estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
         If DatosComprobantes.Tables("LINE").Rows.Count = 0 Then
-            MensajeLocal("No tiene ningun registro agregado al comprobante, por favor verifique", 1)
+            MensajeLocal("No tiene ningun registro agregado al comprobante, por favor verifique", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
@@ -207,11 +207,11 @@ Public Class Frm_ComprobantesIVA
                 ' AcceptChanges marks every row unchanged, so GetChanges reports nothing until the
                 ' next edit.
                 DatosComprobantes.AcceptChanges()
-                MensajeLocal(String.Format("Comprobante Nro. {0} fue generado correctamente", Id_Comprobante), 2)
+                MensajeLocal(String.Format("Comprobante Nro. {0} fue generado correctamente", Id_Comprobante), Globales.TipoMensaje.Exito)
                 MsgBox(String.Format("Comprobante Nro. {0} fue generado correctamente", Id_Comprobante), MsgBoxStyle.Information)
                 Return Id_Comprobante
             Else
-                MensajeLocal("Error al guardar comprobante.", 1)
+                MensajeLocal("Error al guardar comprobante.", Globales.TipoMensaje.Advertencia)
                 MsgBox(String.Format("Error al guardar comprobante.{0}{1}", vbCrLf, Id_Comprobante))
                 Return "-1"
             End If
@@ -305,9 +305,9 @@ Public Class Frm_ComprobantesIVA
         Dim Resultado As String = Ws.UpdateComprobantesRetencionIVA_AnuladoById(Id_Comprobante, Comentario, Txt_MotivoAnulacion.Text, Usuario)
         ' The service returns "0" on success. Any other text is shown as the error.
         If Resultado <> "0" Then
-            MensajeLocal(Resultado, 1)
+            MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
         Else
-            MensajeLocal("Comrpobante Anulado satisfactoriamente", 2)
+            MensajeLocal("Comrpobante Anulado satisfactoriamente", Globales.TipoMensaje.Exito)
             Btn_Guardar.Enabled = True
             LimpiarControles()
         End If
@@ -802,7 +802,7 @@ Public Class Frm_ComprobantesIVA
                 TotalizarLineas()
 
             Catch ex As Exception
-                MensajeLocal(ex.Message, 1)
+                MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
                 If True.Equals(Grd_Documentos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) Then
                     Grd_Documentos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = False
                 End If
@@ -1018,7 +1018,7 @@ Public Class Frm_ComprobantesIVA
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         'tipo1=error, tipo2=exito, tipo3=advertencia, tipo4=informacion
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -1026,7 +1026,7 @@ Public Class Frm_ComprobantesIVA
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

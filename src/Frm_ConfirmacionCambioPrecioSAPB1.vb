@@ -187,7 +187,7 @@ Public Class Frm_ConfirmacionCambioPrecioSAPB1
                 ' The service returns "0" on success. Any other string is treated as an error text
                 ' and shown to the user.
                 If resp = "0" Then
-                    MensajeLocal("Cambios realizados correctamente", 2)
+                    MensajeLocal("Cambios realizados correctamente", Globales.TipoMensaje.Exito)
                     For Each row As DataRow In ChangedData.Tables(0).Rows
                         Dim descripcion As String = String.Format("Cambio de Precio Art: '{0}',ListaPrecios:'{1}' Nuevo Precio: ${2}, precio anterior: ${3}", row.Item("CodArticulo"), row.Item("CodigoListaPrecio"), row.Item("PrecioUSD"), row.Item("PrecioActualUSD"))
                         ' Audit failures are swallowed per row, so one failed entry doesn't stop
@@ -203,7 +203,7 @@ Public Class Frm_ConfirmacionCambioPrecioSAPB1
                     ' is no longer applied until it is edited again.
                     Consultar()
                 Else
-                    MensajeLocal(String.Format("Error Actualizando registros:{0}", resp), 1)
+                    MensajeLocal(String.Format("Error Actualizando registros:{0}", resp), Globales.TipoMensaje.Advertencia)
                     MsgBox(String.Format("Error Actualizando registros:{0}", resp))
                 End If
             Else
@@ -224,7 +224,7 @@ Public Class Frm_ConfirmacionCambioPrecioSAPB1
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -232,7 +232,7 @@ Public Class Frm_ConfirmacionCambioPrecioSAPB1
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

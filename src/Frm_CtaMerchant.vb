@@ -197,7 +197,7 @@ Public Class Frm_CtaMerchant
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -205,7 +205,7 @@ Public Class Frm_CtaMerchant
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -287,19 +287,19 @@ Public Class Frm_CtaMerchant
         Dim CodTFPM As String = ""
 
         If Txt_CodAfiliacion.Text = "" Then
-            MensajeLocal("Debe ingresar un código de banco", 1)
+            MensajeLocal("Debe ingresar un código de banco", Globales.TipoMensaje.Advertencia)
             Txt_CodAfiliacion.Focus()
             Exit Sub
         End If
 
         If Txt_nombre.Text = "" Then
-            MensajeLocal("Debe ingresar un nombre de banco", 1)
+            MensajeLocal("Debe ingresar un nombre de banco", Globales.TipoMensaje.Advertencia)
             Txt_nombre.Focus()
             Exit Sub
         End If
 
         If Txt_CodCtaSAP.Text = "" Then
-            MensajeLocal("Debe ingresar una cuenta contable", 1)
+            MensajeLocal("Debe ingresar una cuenta contable", Globales.TipoMensaje.Advertencia)
             Btn_CtaSAP.Focus()
             Exit Sub
         End If
@@ -307,7 +307,7 @@ Public Class Frm_CtaMerchant
         ' CodFoPa is read only for R3 or PROFIT. Elsewhere it is sent as "".
         If (UCase(ConfigPOS.TipoERP) = UCase("SAP") AndAlso UCase(ConfigPOS.SubTipoERP) = "R3") Or (UCase(ConfigPOS.TipoERP) = "PROFIT") Then
             If Cbo_FormaPagoERP.SelectedIndex < 0 Then
-                MensajeLocal("Debe seleccionar un tipo de forma de pago", 1)
+                MensajeLocal("Debe seleccionar un tipo de forma de pago", Globales.TipoMensaje.Advertencia)
                 Cbo_FormaPagoERP.DroppedDown = True
                 Cbo_FormaPagoERP.Focus()
                 Exit Sub
@@ -319,14 +319,14 @@ Public Class Frm_CtaMerchant
         ' PROFIT also requires a bank account and a card code from the lookups.
         If UCase(ConfigPOS.TipoERP) = "PROFIT" Then
             If txt_cuentaBancaria.Text = "" Then
-                MensajeLocal("Debe ingresar una cuenta bancaria", 1)
+                MensajeLocal("Debe ingresar una cuenta bancaria", Globales.TipoMensaje.Advertencia)
                 btn_cuentaBancaria.Focus()
                 Exit Sub
             End If
 
 
             If Txt_tarjeta.Text = "" Then
-                MensajeLocal("Debe ingresar un código de tarjeta", 1)
+                MensajeLocal("Debe ingresar un código de tarjeta", Globales.TipoMensaje.Advertencia)
                 btn_tarjeta.Focus()
                 Exit Sub
             End If
@@ -334,7 +334,7 @@ Public Class Frm_CtaMerchant
 
 
         If Cbo_Banco.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar un banco afiliado", 1)
+            MensajeLocal("Debe seleccionar un banco afiliado", Globales.TipoMensaje.Advertencia)
             Cbo_Banco.DroppedDown = True
             Cbo_Banco.Focus()
             Exit Sub
@@ -343,7 +343,7 @@ Public Class Frm_CtaMerchant
         End If
 
         If Cbo_Moneda.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar una moneda", 1)
+            MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
             Cbo_Moneda.DroppedDown = True
             Cbo_Moneda.Focus()
             Exit Sub
@@ -352,7 +352,7 @@ Public Class Frm_CtaMerchant
         End If
 
         If Cbo_TipoFormaPagoMerchant.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar un tipo de forma de pago Merchant", 1)
+            MensajeLocal("Debe seleccionar un tipo de forma de pago Merchant", Globales.TipoMensaje.Advertencia)
             Cbo_TipoFormaPagoMerchant.DroppedDown = True
             Cbo_TipoFormaPagoMerchant.Focus()
             Exit Sub
@@ -361,7 +361,7 @@ Public Class Frm_CtaMerchant
             ' Card-based types need an explicit card type.
             If CodTFPM = "TNAC" OrElse CodTFPM = "TINT" Then
                 If Cbo_TipoTarjeta.SelectedIndex < 0 Then
-                    MensajeLocal("Debe seleccionar un tipo de Tarjeta", 1)
+                    MensajeLocal("Debe seleccionar un tipo de Tarjeta", Globales.TipoMensaje.Advertencia)
                     Cbo_TipoTarjeta.DroppedDown = True
                     Cbo_TipoTarjeta.Focus()
                     Exit Sub
@@ -378,13 +378,13 @@ Public Class Frm_CtaMerchant
         End If
 
         If Not IsNumeric(Txt_ISLR.Text) Then
-            MensajeLocal("Debe ingresar un porcentaje válido", 1)
+            MensajeLocal("Debe ingresar un porcentaje válido", Globales.TipoMensaje.Advertencia)
             Txt_ISLR.Focus()
             Exit Sub
         End If
 
         If Not IsNumeric(Txt_PorcDebitoBancario.Text) Then
-            MensajeLocal("Debe ingresar un porcentaje válido", 1)
+            MensajeLocal("Debe ingresar un porcentaje válido", Globales.TipoMensaje.Advertencia)
             Txt_PorcDebitoBancario.Focus()
             Exit Sub
         End If
@@ -397,14 +397,14 @@ Public Class Frm_CtaMerchant
         ' The service returns "0" on success. Any other string is shown to the user as the error
         ' code.
         If Resultado = "0" Then
-            MensajeLocal("Registro guardado satisfactoriamente", 2)
+            MensajeLocal("Registro guardado satisfactoriamente", Globales.TipoMensaje.Exito)
             ' The audit entry is written only after a successful save.
             CreateAuditoria(Usuario, Me.Text, "Registro/Actualizó Cuenta Merchant", Date.Now, "Agregar/Actualizar", Usuario)
             ' LimpiarControles also requests a number, so a save triggers two requests.
             Correlativos()
             LimpiarControles()
         Else
-            MensajeLocal("Error guardando datos", 1)
+            MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
             MsgBox("Error guardando datos. Código de error: " & Resultado, MsgBoxStyle.Critical)
             Exit Sub
         End If
@@ -420,12 +420,12 @@ Public Class Frm_CtaMerchant
         Resultado = Ws.DeleteCtaMerchant(Txt_codigo.Text)
         If Resultado = "0" Then
             CreateAuditoria(Usuario, Me.Text, "Eliminó cuenta: " & Txt_codigo.Text, Date.Now, "Eliminar/Anular", Usuario)
-            MensajeLocal(msg_success, 2)
+            MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             LimpiarControles()
             Correlativos()
             Txt_CodAfiliacion.Focus()
         Else
-            MensajeLocal(msg_app_delete_error, 1)
+            MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
