@@ -27,13 +27,13 @@ Public Class Frm_DebitoGrupoWallet
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If Trim(Txt_Codigo.Text) = "" Then
-            MensajeLocal("Debe seleccionar un grupo de Wallets", 1)
+            MensajeLocal("Debe seleccionar un grupo de Wallets", Globales.TipoMensaje.Advertencia)
             Exit Sub
         ElseIf CDec(Txt_MontoDebitar.Text) <= 0 Then
-            MensajeLocal("El monto a debitar debe ser mayor a cero", 1)
+            MensajeLocal("El monto a debitar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Exit Sub
         ElseIf Convert.ToDouble(CDec(Txt_MontoDebitar.Text)) <= 0.000001 Then
-            MensajeLocal("El monto a debitar debe ser mayor a 0,000001", 1)
+            MensajeLocal("El monto a debitar debe ser mayor a 0,000001", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -42,22 +42,22 @@ Public Class Frm_DebitoGrupoWallet
         Dim saldoDisponible As DataSet = Ws.GetGrupoWalletByCodigo(Txt_Codigo.Text)
         If saldoDisponible.Tables.Count > 0 AndAlso saldoDisponible.Tables(0).Rows.Count > 0 Then
             If CDec(Txt_MontoDebitar.Text) > saldoDisponible.Tables(0).Rows(0).Item("Saldo") Then
-                MensajeLocal("El monto a debitar es mayor al saldo disponible en el grupo de wallet", 1)
+                MensajeLocal("El monto a debitar es mayor al saldo disponible en el grupo de wallet", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         Else
-            MensajeLocal("Error comprobando saldo del grupo de wallet", 1)
+            MensajeLocal("Error comprobando saldo del grupo de wallet", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         Dim Resultado As String = Ws.InsertDebitoGrupoWallet(Txt_Codigo.Text, CDec(Txt_MontoDebitar.Text), Txt_Comentario.Text, Usuario)
         ' "0" means success. Any other returned text is shown as the error.
         If Resultado = "0" Then
-            MensajeLocal("Nota de debito del grupo de Wallet generada satisfactoriamente", 2)
+            MensajeLocal("Nota de debito del grupo de Wallet generada satisfactoriamente", Globales.TipoMensaje.Exito)
             BuscarSaldo()
             LimpiarControles()
         Else
-            MensajeLocal(Resultado, 1)
+            MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -98,7 +98,7 @@ Public Class Frm_DebitoGrupoWallet
     Friend Sub MensajeLocal(ByVal Mensaje$, ByVal Tipo As Integer)
         ' Errors stay visible for 10 seconds and successes for 5. Any other Tipo shows nothing.
         Select Case (Tipo)
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -106,7 +106,7 @@ Public Class Frm_DebitoGrupoWallet
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -84,7 +84,7 @@ Public Class Frm_DebitoWallet
             End If
 
         Else
-            MensajeLocal(String.Format("Wallet '{0}' no encontrada", Codigo), 1)
+            MensajeLocal(String.Format("Wallet '{0}' no encontrada", Codigo), Globales.TipoMensaje.Advertencia)
             LimpiarControles()
         End If
     End Sub
@@ -104,24 +104,24 @@ Public Class Frm_DebitoWallet
 
     Private Function ValidarWallet() As Boolean
         If Len(Trim(Txt_CodWallet.Text)) = 0 Then
-            MensajeLocal("Error en codigo de Wallet", 1)
+            MensajeLocal("Error en codigo de Wallet", Globales.TipoMensaje.Advertencia)
 
             Return False
         End If
 
         If Len(Trim(Txt_Cliente.Text)) = 0 Then
-            MensajeLocal("La Wallet seleccionada no se encuentra asignada", 1)
+            MensajeLocal("La Wallet seleccionada no se encuentra asignada", Globales.TipoMensaje.Advertencia)
 
             Return False
         End If
 
         ' A null Bloqueado is treated the same as a blocked wallet.
         If IsDBNull(DatosWallet.Tables(0).Rows(0).Item("Bloqueado")) Then
-            MensajeLocal("Wallet Inactiva", 1)
+            MensajeLocal("Wallet Inactiva", Globales.TipoMensaje.Advertencia)
             Return False
         Else
             If DatosWallet.Tables(0).Rows(0).Item("Bloqueado") Then
-                MensajeLocal("Wallet Inactiva", 1)
+                MensajeLocal("Wallet Inactiva", Globales.TipoMensaje.Advertencia)
                 Return False
             End If
 
@@ -159,7 +159,7 @@ Public Class Frm_DebitoWallet
         Dim MontoUsd As Decimal
 
         If Trim(Txt_CodWallet.Text) = "" Then
-            MensajeLocal("Debe ingresar el codigo de la tarjeta", 1)
+            MensajeLocal("Debe ingresar el codigo de la tarjeta", Globales.TipoMensaje.Advertencia)
 
             Exit Sub
         End If
@@ -167,7 +167,7 @@ Public Class Frm_DebitoWallet
         ' LimpiarControles clears the rows but keeps the table, so a cancelled lookup is caught by
         ' the row count.
         If DatosWallet.Tables.Count = 0 OrElse DatosWallet.Tables(0).Rows.Count = 0 Then
-            MensajeLocal("Debe buscar la Wallet antes de guardar", 1)
+            MensajeLocal("Debe buscar la Wallet antes de guardar", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -175,13 +175,13 @@ Public Class Frm_DebitoWallet
         ' here.
         Dim MontoDebitar As Decimal
         If Not Decimal.TryParse(Txt_MontoDebitar.Text, NumberStyles.Any, CultureInfo.CurrentCulture, MontoDebitar) OrElse MontoDebitar <= 0 Then
-            MensajeLocal("El monto a debitar debe ser mayor a cero", 1)
+            MensajeLocal("El monto a debitar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         ' Amounts of 0,000001 or less are refused, e.g. 0,0000005.
         If Convert.ToDouble(CDec(Txt_MontoDebitar.Text)) <= 0.000001 Then
-            MensajeLocal("El monto a debitar debe ser mayor a 0,000001", 1)
+            MensajeLocal("El monto a debitar debe ser mayor a 0,000001", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -209,10 +209,10 @@ Public Class Frm_DebitoWallet
         ' The service returns "0" on success; any other string is shown to the operator as the
         ' error text.
         If ret = "0" Then
-            MensajeLocal("Nota de debito de Wallet generada satisfactoriamente", 2)
+            MensajeLocal("Nota de debito de Wallet generada satisfactoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(ret, 1)
+            MensajeLocal(ret, Globales.TipoMensaje.Advertencia)
         End If
 
     End Sub
@@ -272,7 +272,7 @@ Public Class Frm_DebitoWallet
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         ' si tipo es 1 es un error, si es dos es exito
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -281,7 +281,7 @@ Public Class Frm_DebitoWallet
                 Timer1.Interval = 10000
                 ' Each new message restarts the countdown that hides the strip.
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -185,26 +185,26 @@ Public Class Frm_Donaciones
     Private Sub Btn_Guardar_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Guardar.Click
         Try
             If String.IsNullOrWhiteSpace(Txt_Descripcion.Text) Then
-                MensajeLocal("Debe ingresar un nombre", 1)
+                MensajeLocal("Debe ingresar un nombre", Globales.TipoMensaje.Advertencia)
                 Txt_Descripcion.Focus()
                 Exit Sub
             End If
 
             If String.IsNullOrWhiteSpace(Txt_Mensaje.Text) Then
-                MensajeLocal("Debe ingresar un mensaje", 1)
+                MensajeLocal("Debe ingresar un mensaje", Globales.TipoMensaje.Advertencia)
                 Txt_Mensaje.Focus()
                 Exit Sub
             End If
 
             If String.IsNullOrWhiteSpace(Txt_ArtServicio.Text) Then
-                MensajeLocal("Debe seleccionar un servicio", 1)
+                MensajeLocal("Debe seleccionar un servicio", Globales.TipoMensaje.Advertencia)
                 Txt_ArtServicio.Focus()
                 Exit Sub
             End If
 
             ' Equal dates are allowed, which gives a one-day campaign.
             If Dt_FechaDesde.Value > Dt_FechaHasta.Value Then
-                MensajeLocal("La fecha de inicio no puede ser mayor a la fecha fin", 1)
+                MensajeLocal("La fecha de inicio no puede ser mayor a la fecha fin", Globales.TipoMensaje.Advertencia)
                 Dt_FechaDesde.Focus()
                 Exit Sub
             End If
@@ -240,7 +240,7 @@ Public Class Frm_Donaciones
                     DatosCampania.Tables("HDR").Rows.Add(row)
                 End If
             Else
-                MensajeLocal("Error: No se ha cargado Estructura", 1)
+                MensajeLocal("Error: No se ha cargado Estructura", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -250,16 +250,16 @@ Public Class Frm_Donaciones
             ' can be retried.
             If strRetorno = "0" Then
                 CreateAuditoria(Usuario, Text, "Guardo/Actualizó Campaña de Donaciones: " & Txt_Codigo.Text, Date.Now, "Agregar/Actualizar", Usuario)
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 ' After a successful save the form is cleared and a fresh number is fetched for
                 ' the next campaign.
                 LimpiarControles()
                 Correlativos()
             Else
-                MensajeLocal(msg_app_save_error, 1)
+                MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
             End If
         Catch ex As Exception
-            MensajeLocal(msg_app_save_error, 1)
+            MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 
@@ -321,14 +321,14 @@ Public Class Frm_Donaciones
     Private Sub Btn_AgregarGrd_Click(sender As System.Object, e As System.EventArgs) Handles Btn_AgregarGrd.Click
 
         If String.IsNullOrWhiteSpace(Txt_MontoDonativo.Text) = True Then
-            MensajeLocal("Debe ingresar un monto", 1)
+            MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
             Txt_MontoDonativo.Focus()
             Txt_MontoDonativo.SelectAll()
             Exit Sub
         End If
 
         If Txt_MontoDonativo.Text.Trim().Length = 0 Then
-            MensajeLocal("Debe ingresar un monto", 1)
+            MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
             Txt_MontoDonativo.Focus()
             Txt_MontoDonativo.SelectAll()
             Exit Sub
@@ -336,7 +336,7 @@ Public Class Frm_Donaciones
 
         ' Amounts below 0.000001 are rejected, including zero, negatives and the default 0,00.
         If CDbl(CDec(Txt_MontoDonativo.Text)) < 0.000001 Then
-            MensajeLocal("Debe monto ingresado debe ser mayor o igual a 0,000001", 1)
+            MensajeLocal("Debe monto ingresado debe ser mayor o igual a 0,000001", Globales.TipoMensaje.Advertencia)
             Txt_MontoDonativo.Focus()
             Txt_MontoDonativo.SelectAll()
             Exit Sub
@@ -399,7 +399,7 @@ Public Class Frm_Donaciones
 
             End Try
         Else
-            MensajeLocal("No exiten datos para eliminar.", 1)
+            MensajeLocal("No exiten datos para eliminar.", Globales.TipoMensaje.Advertencia)
         End If
 
         DarFormato()
@@ -420,7 +420,7 @@ Public Class Frm_Donaciones
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Drawing.Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -428,7 +428,7 @@ Public Class Frm_Donaciones
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Drawing.Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -237,7 +237,7 @@ Public Class Frm_EliminaVentaEnEspera
         ' other value does nothing.
         Select Case Tipo
 
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -248,7 +248,7 @@ Public Class Frm_EliminaVentaEnEspera
 
                 Exit Sub
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -148,22 +148,22 @@ Public Class Frm_Empresa
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
 
         If txt_rif.TextLength = 0 Then
-            MensajeLocal("Debe ingresar el rif de la empresa", 1)
+            MensajeLocal("Debe ingresar el rif de la empresa", Globales.TipoMensaje.Advertencia)
             txt_rif.Focus()
             Exit Sub
         End If
         If txt_razonsocial.TextLength = 0 Then
-            MensajeLocal("Debe ingresar el nombre de la empresa", 1)
+            MensajeLocal("Debe ingresar el nombre de la empresa", Globales.TipoMensaje.Advertencia)
             txt_razonsocial.Focus()
             Exit Sub
         End If
         If txt_direccion.TextLength = 0 Then
-            MensajeLocal("Debe ingresar la dirección de la empresa", 1)
+            MensajeLocal("Debe ingresar la dirección de la empresa", Globales.TipoMensaje.Advertencia)
             txt_direccion.Focus()
             Exit Sub
         End If
         If MsTxt_Telephone.TextLength = 0 Then
-            MensajeLocal("Debe ingresar el teléfono de la empresa", 1)
+            MensajeLocal("Debe ingresar el teléfono de la empresa", Globales.TipoMensaje.Advertencia)
             MsTxt_Telephone.Focus()
             Exit Sub
         End If
@@ -173,7 +173,7 @@ Public Class Frm_Empresa
             Try
                 Dim correo As New MailAddress(txt_correo.Text)
             Catch ex As Exception
-                MensajeLocal("Formato incorrecto de correo, Por favor verifique", 1)
+                MensajeLocal("Formato incorrecto de correo, Por favor verifique", Globales.TipoMensaje.Advertencia)
                 Exit Sub
 
             End Try
@@ -195,7 +195,7 @@ Public Class Frm_Empresa
 
             ' The service reports success only as "0"; any other string counts as a failed save.
             If resultado = "0" Then  'si el proceso es exitoso mostramos mensaje 
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 CreateAuditoria(Usuario, "Detalles de la empresa", "Registro empresa: " & txt_razonsocial.Text, Date.Now(), "Agregar/Actualizar", Usuario)
                 ' Must reload before the title is rebuilt, because the title reads
                 ' ConfigEmpresa.Compañia.
@@ -205,14 +205,14 @@ Public Class Frm_Empresa
 
                 Me.Close()
             Else
-                MensajeLocal(msg_app_save_error, 1)
+                MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
                 ' Fields reopen so the user can correct and retry without pressing Modificar.
                 activar()
                 Btn_Modificar.Enabled = False
             End If
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
 
 
@@ -248,7 +248,7 @@ Public Class Frm_Empresa
         'Tipo= 2 "OK"   
         '----------------------------   
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True  'rojo  
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -256,7 +256,7 @@ Public Class Frm_Empresa
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True  'verde  
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -138,7 +138,7 @@ Partial Public Class Frm_EntradaDeMercancia
 
             ' No UBICACIONES row is added when no location could be determined.
             If String.IsNullOrEmpty(UbicacionADevolver) Then
-                MensajeLocal("No se ha podido asignar una ubicación para el artículo, por favor verifique", 1)
+                MensajeLocal("No se ha podido asignar una ubicación para el artículo, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -158,7 +158,7 @@ Partial Public Class Frm_EntradaDeMercancia
             ds_Entrada.GetChanges()
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
     Private Sub Btn_Elimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Eliminar.Click

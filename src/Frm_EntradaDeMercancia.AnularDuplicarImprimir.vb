@@ -22,13 +22,13 @@ Partial Public Class Frm_EntradaDeMercancia
         Try
             ' Guards the named-table lookups below, which would fail on a DataSet with no tables.
             If ds_Entrada.Tables.Count < 1 Then
-                MensajeLocal("Los datos para la entrada por compras estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para la entrada por compras estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
                 Exit Function
             End If
 
             If ds_Entrada.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No tiene ningun articulo agregado a la entrada, por favor verifique", 1)
+                MensajeLocal("No tiene ningun articulo agregado a la entrada, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
                 Exit Function
             End If
@@ -49,17 +49,17 @@ Partial Public Class Frm_EntradaDeMercancia
                     ' the first such row is named in the message.
                     Dim rows() As DataRow = dsResult.Tables(0).Select("ExistenciaPosAnulacion < 0")
                     If rows.Length > 0 Then
-                        MensajeLocal(String.Format("No es posible anular el documento. El articulo:{0}, Nro.Linea:{1} recae en Negativo en el almacen {2}", rows.First()("CodArticulo"), rows.First()("NroLinea"), rows.First()("NomAlmacen")), 1)
+                        MensajeLocal(String.Format("No es posible anular el documento. El articulo:{0}, Nro.Linea:{1} recae en Negativo en el almacen {2}", rows.First()("CodArticulo"), rows.First()("NroLinea"), rows.First()("NomAlmacen")), Globales.TipoMensaje.Advertencia)
                         Return "1"
                         Exit Function
                     End If
                 Else
-                    MensajeLocal("Error validando Existencias, No se obtuvo registros coincidentes con el documento", 1)
+                    MensajeLocal("Error validando Existencias, No se obtuvo registros coincidentes con el documento", Globales.TipoMensaje.Advertencia)
                     Return "1"
                     Exit Function
                 End If
             Else
-                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Existencias", 1)
+                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Existencias", Globales.TipoMensaje.Advertencia)
                 Return "1"
                 Exit Function
             End If
@@ -85,17 +85,17 @@ Partial Public Class Frm_EntradaDeMercancia
                             ' "IMEI".
                             If Serie.Length <= 0 Then Serie = rowsSerie.First()("IMEI")
 
-                            MensajeLocal(String.Format("No es posible anular el documento. El {0}: {1}  del articulo:{2}, Nro.Linea:{3} no se encuentra disponible en el Almacen {4}", If(Len(rowsSerie.First()("Serial")) > 0, "Serial", "IMEI"), Serie, rowsSerie.First()("CodArticulo"), rowsSerie.First()("NroLineaDoc"), rowsSerie.First()("NomAlmacen")), 1)
+                            MensajeLocal(String.Format("No es posible anular el documento. El {0}: {1}  del articulo:{2}, Nro.Linea:{3} no se encuentra disponible en el Almacen {4}", If(Len(rowsSerie.First()("Serial")) > 0, "Serial", "IMEI"), Serie, rowsSerie.First()("CodArticulo"), rowsSerie.First()("NroLineaDoc"), rowsSerie.First()("NomAlmacen")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                             Exit Function
                         End If
                     Else
-                        MensajeLocal("Error validando Seriales, No se obtuvo registros coincidentes con el documento", 1)
+                        MensajeLocal("Error validando Seriales, No se obtuvo registros coincidentes con el documento", Globales.TipoMensaje.Advertencia)
                         Return "1"
                         Exit Function
                     End If
                 Else
-                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando Seriales", 1)
+                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando Seriales", Globales.TipoMensaje.Advertencia)
                     Return "1"
                     Exit Function
                 End If
@@ -120,17 +120,17 @@ Partial Public Class Frm_EntradaDeMercancia
                         If rowsLote.Length > 0 Then
                             Dim Lote As String = rowsLote.First()("Lote")
 
-                            MensajeLocal(String.Format("No es posible anular el documento. El Nro. de Lote: {0} del articulo:{1}, Nro.Linea:{2} recae en Negativo en el almacen {3}", Lote, rowsLote.First()("CodArticulo"), rowsLote.First()("NroLinea"), rowsLote.First()("NomAlmacen")), 1)
+                            MensajeLocal(String.Format("No es posible anular el documento. El Nro. de Lote: {0} del articulo:{1}, Nro.Linea:{2} recae en Negativo en el almacen {3}", Lote, rowsLote.First()("CodArticulo"), rowsLote.First()("NroLinea"), rowsLote.First()("NomAlmacen")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                             Exit Function
                         End If
                     Else
-                        MensajeLocal("Error validando Lotes, No se obtuvo registros coincidentes con el documento", 1)
+                        MensajeLocal("Error validando Lotes, No se obtuvo registros coincidentes con el documento", Globales.TipoMensaje.Advertencia)
                         Return "1"
                         Exit Function
                     End If
                 Else
-                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando Lotes", 1)
+                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando Lotes", Globales.TipoMensaje.Advertencia)
                     Return "1"
                     Exit Function
                 End If
@@ -155,17 +155,17 @@ Partial Public Class Frm_EntradaDeMercancia
                         If rowsUbicacion.Length > 0 Then
                             Dim Ubicacion As String = rowsUbicacion.First()("CodUbicacion")
 
-                            MensajeLocal(String.Format("No es posible anular el documento. La existencia de la ubicación: {0} del articulo:{1}, Nro.Linea:{2} recae en Negativo en el almacen {3}", Ubicacion, rowsUbicacion.First()("CodArticulo"), rowsUbicacion.First()("NroLinea"), rowsUbicacion.First()("NomAlmacen")), 1)
+                            MensajeLocal(String.Format("No es posible anular el documento. La existencia de la ubicación: {0} del articulo:{1}, Nro.Linea:{2} recae en Negativo en el almacen {3}", Ubicacion, rowsUbicacion.First()("CodArticulo"), rowsUbicacion.First()("NroLinea"), rowsUbicacion.First()("NomAlmacen")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                             Exit Function
                         End If
                     Else
-                        MensajeLocal("Error validando existencia en ubicaciones, No se obtuvo registros coincidentes con el documento", 1)
+                        MensajeLocal("Error validando existencia en ubicaciones, No se obtuvo registros coincidentes con el documento", Globales.TipoMensaje.Advertencia)
                         Return "1"
                         Exit Function
                     End If
                 Else
-                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando existencia en ubicaciones", 1)
+                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando existencia en ubicaciones", Globales.TipoMensaje.Advertencia)
                     Return "1"
                     Exit Function
                 End If

@@ -69,7 +69,7 @@ Partial Public Class Frm_EntradaDeMercancia
                     ' An item with serial, IMEI or lot entry may appear only once in the document,
                     ' so this is checked before the dialog opens.
                     If ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text) Then
-                        MensajeLocal("El articulo ya se encuentra agregado", 1)
+                        MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
                         LimpiarAgregar()
                         Exit Sub
                     End If
@@ -118,7 +118,7 @@ Partial Public Class Frm_EntradaDeMercancia
             If Not IsDBNull(ds_Articulo.Tables(0).Rows(0).Item("Perecedero")) Then
                 If ds_Articulo.Tables(0).Rows(0).Item("Perecedero") Then
                     If ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text) Then
-                        MensajeLocal("El articulo ya se encuentra agregado", 1)
+                        MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
                         LimpiarAgregar()
                         Exit Sub
                     End If
@@ -175,12 +175,12 @@ Partial Public Class Frm_EntradaDeMercancia
     ''' </summary>
     Function ValidarArticuloAgregar() As String
         If Len(Trim(Txt_CodArticulo.Text)) = 0 Then
-            MensajeLocal("Debe ingresar un artículo", 1)
+            MensajeLocal("Debe ingresar un artículo", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
         If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-            MensajeLocal("Debe ingresar una cantidad", 1)
+            MensajeLocal("Debe ingresar una cantidad", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
             Return "1"
         End If
@@ -188,45 +188,45 @@ Partial Public Class Frm_EntradaDeMercancia
         ' Non-numeric text is rejected before CDec. Any value below 0.000001 is rejected, which includes
         ' zero and negatives.
         If Not IsNumeric(Txt_Cantidad.Text) OrElse (CDec(Txt_Cantidad.Text) = 0) OrElse (CDec(Txt_Cantidad.Text) < 0.000001) Then
-            MensajeLocal("La cantidad a ingresar debe ser mayor a cero", 1)
+            MensajeLocal("La cantidad a ingresar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
             Return "1"
         End If
 
 
         If Len(Trim(Txt_CodAlmacen.Text)) = 0 Then
-            MensajeLocal("Debe seleccionar un almacen", 1)
+            MensajeLocal("Debe seleccionar un almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             Return "1"
         End If
 
         If Len(Trim(Txt_Costo.Text)) = 0 Then
-            MensajeLocal("Debe ingresar el costo", 1)
+            MensajeLocal("Debe ingresar el costo", Globales.TipoMensaje.Advertencia)
             Txt_Costo.Focus()
             Return "1"
         End If
 
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Return "1"
         End If
 
         If Not IsNumeric(Txt_Tasa.Text) OrElse (CDec(Txt_Tasa.Text) = 0) OrElse (CDec(Txt_Tasa.Text) < 0.000001) Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Return "1"
         End If
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Return "1"
         End If
 
         If ds_Articulo.Tables.Count = 0 OrElse ds_Articulo.Tables(0).Rows.Count = 0 Then
             ' The code box can still hold an article that the last search did not load.
-            MensajeLocal("Debe ingresar un artículo", 1)
+            MensajeLocal("Debe ingresar un artículo", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
@@ -269,7 +269,7 @@ Partial Public Class Frm_EntradaDeMercancia
         ' The duplicate check runs last, after any cost authorization. It clears the entry and
         ' puts focus on the cost.
         If ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text) Then
-            MensajeLocal("El articulo ya se encuentra agregado.", 1)
+            MensajeLocal("El articulo ya se encuentra agregado.", Globales.TipoMensaje.Advertencia)
             Txt_CodArticulo.Text = ""
             txt_descripcion.Text = ""
             Txt_Cantidad.Text = FormatNumber(0, 2)

@@ -71,27 +71,27 @@ Partial Public Class Frm_EntradaDeMercancia
         Try
             '' 1. Validar elementos previos
             If Txt_CodAlmacen.TextLength = 0 Then
-                MensajeLocal("Debe seleccionar un almacén antes de importar.", 1)
+                MensajeLocal("Debe seleccionar un almacén antes de importar.", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             If BuscarSucursal() <> "1" Then
-                MensajeLocal("No se pudo obtener la información de la sucursal.", 1)
+                MensajeLocal("No se pudo obtener la información de la sucursal.", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             ' Non-numeric rate text throws in CDec and is reported by the Catch as a CSV read
             ' error.
             If String.IsNullOrEmpty(Txt_Tasa.Text) OrElse CDec(Txt_Tasa.Text) <= 0 Then
-                MensajeLocal("Debe definir una tasa de cambio válida.", 1)
+                MensajeLocal("Debe definir una tasa de cambio válida.", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             ' This also rejects positive rates below 0.000001, such as 0.0000005.
             If CDec(Txt_Tasa.Text) = 0 Or CDbl(CDec(Txt_Tasa.Text)) < 0.000001 Then
-                Call MensajeLocal("La tasa de cambio no puede ser cero", 1)
+                Call MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
                 Txt_Tasa.Focus()
                 Exit Sub
             End If
             If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-                Call MensajeLocal("Debe definir una Moneda", 1)
+                Call MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
                 Cmb_Moneda.Focus()
                 Exit Sub
             End If
@@ -344,7 +344,7 @@ Partial Public Class Frm_EntradaDeMercancia
             ' The splash is closed on both the success path and the error path.
             Globales.CerrarSplashRobusto()
 
-            MensajeLocal("Importación masiva finalizada correctamente.", 2)
+            MensajeLocal("Importación masiva finalizada correctamente.", Globales.TipoMensaje.Exito)
 
         Catch ex As Exception
             Globales.CerrarSplashRobusto()

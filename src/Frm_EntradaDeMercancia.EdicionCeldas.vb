@@ -222,7 +222,7 @@ Partial Public Class Frm_EntradaDeMercancia
 
             End If
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
 
     End Sub
@@ -406,7 +406,7 @@ Partial Public Class Frm_EntradaDeMercancia
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
 
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -415,7 +415,7 @@ Partial Public Class Frm_EntradaDeMercancia
                 Timer1.Interval = 10000
                 Timer1.Start()
                 Exit Select
-            Case 2 'Menasje operacion normal
+            Case Globales.TipoMensaje.Exito 'Menasje operacion normal
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -198,19 +198,19 @@ Partial Public Class Frm_EntradaDeMercancia
         ' The checks run in a fixed order: warehouse, then rate, then currency. Only the first
         ' missing value is reported, and its control gets the focus.
         If Trim(Txt_CodAlmacen.Text).Length = 0 Then
-            MensajeLocal("Debe seleccionar un Almacen", 1)
+            MensajeLocal("Debe seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus() : Exit Sub
         End If
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus() : Exit Sub
         ElseIf CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus() : Exit Sub
         End If
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus() : Exit Sub
         End If
 
@@ -228,19 +228,19 @@ Partial Public Class Frm_EntradaDeMercancia
     Private Sub Btn_BusquedaArticulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_BusquedaArticulo.Click
         ' The same three checks as the barcode path run before the dialog opens.
         If Trim(Txt_CodAlmacen.Text).Length = 0 Then
-            MensajeLocal("Debe seleccionar un Almacen", 1)
+            MensajeLocal("Debe seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus() : Exit Sub
         End If
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus() : Exit Sub
         ElseIf CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus() : Exit Sub
         End If
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus() : Exit Sub
         End If
 

@@ -92,13 +92,13 @@ Partial Public Class Frm_EntradaDeMercancia
         Try
 
             If Trim(Txt_CodProveedor.Text).Length = 0 Then
-                MensajeLocal("Debe seleccionar un proveedor", 1)
+                MensajeLocal("Debe seleccionar un proveedor", Globales.TipoMensaje.Advertencia)
                 Txt_CodProveedor.Focus()
                 Return "1"
             End If
 
             If Trim(Txt_CodAlmacen.Text).Length = 0 Then
-                MensajeLocal("Debe seleccionar un Almacen", 1)
+                MensajeLocal("Debe seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
                 Txt_CodAlmacen.Focus()
                 Return "1"
             End If
@@ -114,25 +114,25 @@ Partial Public Class Frm_EntradaDeMercancia
                 Dim DocReferencia As String = Ws.GetVerificarReferenciaEntradaDeMercancia(Trim(Txt_Referencia.Text), Trim(Txt_CodProveedor.Text))
 
                 If Not String.IsNullOrWhiteSpace(DocReferencia) AndAlso DocReferencia <> "" Then
-                    MensajeLocal("El Nro. de Referencia ya está asociado a la Entrada de Mercancia Nro.: " & DocReferencia, 1)
+                    MensajeLocal("El Nro. de Referencia ya está asociado a la Entrada de Mercancia Nro.: " & DocReferencia, Globales.TipoMensaje.Advertencia)
                     Txt_Referencia.Focus()
                     Return "1"
                 End If
             End If
 
             If Grd_Articulos.Rows.Count = 0 Then
-                MensajeLocal("Debe agregar un articulo", 1)
+                MensajeLocal("Debe agregar un articulo", Globales.TipoMensaje.Advertencia)
                 Txt_CodArticulo.Focus()
                 Return "1"
             End If
 
             If ds_Entrada.Tables.Count < 1 Then
-                MensajeLocal("Los datos para la entrada por compras estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para la entrada por compras estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
             If ds_Entrada.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No tiene ningun articulo agregado a la entrada, por favor verifique", 1)
+                MensajeLocal("No tiene ningun articulo agregado a la entrada, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -143,7 +143,7 @@ Partial Public Class Frm_EntradaDeMercancia
                 Dim ExisteCostoCero As Boolean = False
                 For Each LineEntrada As DataRow In ds_Entrada.Tables("LINE").Rows
                     If LineEntrada("Cantidad") = 0 Then
-                        MensajeLocal(String.Format("No ha indicado la cantidad en el Articulo:{0}, Nro.Linea:{1}", LineEntrada("CodArticulo"), LineEntrada("NroLinea")), 1)
+                        MensajeLocal(String.Format("No ha indicado la cantidad en el Articulo:{0}, Nro.Linea:{1}", LineEntrada("CodArticulo"), LineEntrada("NroLinea")), Globales.TipoMensaje.Advertencia)
                         StrMensaje = "1"
                         Exit For
                     Else
@@ -154,7 +154,7 @@ Partial Public Class Frm_EntradaDeMercancia
                     End If
 
                     If LineEntrada("CostoOM") = 0 Then
-                        MensajeLocal(String.Format("No ha indicado el costo del Articulo:{0}, Nro.Linea:{1}", LineEntrada("CodArticulo"), LineEntrada("NroLinea")), 1)
+                        MensajeLocal(String.Format("No ha indicado el costo del Articulo:{0}, Nro.Linea:{1}", LineEntrada("CodArticulo"), LineEntrada("NroLinea")), Globales.TipoMensaje.Advertencia)
                         ExisteCostoCero = True
                         Exit For
                     End If
@@ -170,7 +170,7 @@ Partial Public Class Frm_EntradaDeMercancia
                         ' Serialized and IMEI lines need exactly one SERIAL row per unit. A line
                         ' of 5 needs 5 rows linked by NroLineaDoc.
                         If ds_Entrada.Tables("SERIAL").AsEnumerable.Where(Function(s) s("NroLineaDoc") = LineEntrada("NroLinea")).Count <> LineEntrada("Cantidad") Then
-                            MensajeLocal(String.Format("No se han cargado los seriales para el articulo:{0}, Nro.Linea:{1}", LineEntrada("CodArticulo"), LineEntrada("NroLinea")), 1)
+                            MensajeLocal(String.Format("No se han cargado los seriales para el articulo:{0}, Nro.Linea:{1}", LineEntrada("CodArticulo"), LineEntrada("NroLinea")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
                         Dim dr As DataRow
@@ -191,7 +191,7 @@ Partial Public Class Frm_EntradaDeMercancia
                                             Dim SerialEnStock() As DataRow = dsDisponibilidad.Tables(0).Select(String.Format("Disponible ={0}", True))
                                             If SerialEnStock.Length > 0 Then
                                                 ExisteSerialDoc = True
-                                                MensajeLocal(String.Format("El Serial ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", SerialEnStock.First.Item("CodArticulo"), SerialEnStock.First.Item("Almacen")), 1)
+                                                MensajeLocal(String.Format("El Serial ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", SerialEnStock.First.Item("CodArticulo"), SerialEnStock.First.Item("Almacen")), Globales.TipoMensaje.Advertencia)
                                                 ' Exit For only leaves the serial loop. The Return
                                                 ' after the loop is what stops the validation.
                                                 Exit For
@@ -207,7 +207,7 @@ Partial Public Class Frm_EntradaDeMercancia
                                         ' be saved again with its own serials.
                                         If Trim(dsVerificacionSrepre.Tables(0).Rows(0).Item("NumDoc")) <> Trim(Txt_NumDocumento.Text) Then
                                             ExisteSerialDoc = True
-                                            MensajeLocal("El serial ya está ingresado en la entrada de mercancía preliminar: " & dsVerificacionSrepre.Tables(0).Rows(0).Item("NumDoc"), 1)
+                                            MensajeLocal("El serial ya está ingresado en la entrada de mercancía preliminar: " & dsVerificacionSrepre.Tables(0).Rows(0).Item("NumDoc"), Globales.TipoMensaje.Advertencia)
                                             Exit For
                                         End If
                                     End If
@@ -232,7 +232,7 @@ Partial Public Class Frm_EntradaDeMercancia
                                             Dim SerialEnStock() As DataRow = dsDisponibilidad.Tables(0).Select(String.Format("Disponible ={0}", True))
                                             If SerialEnStock.Length > 0 Then
                                                 ExisteSerialDoc = True
-                                                MensajeLocal(String.Format("El IMEI ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", SerialEnStock.First.Item("CodArticulo"), SerialEnStock.First.Item("Almacen")), 1)
+                                                MensajeLocal(String.Format("El IMEI ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", SerialEnStock.First.Item("CodArticulo"), SerialEnStock.First.Item("Almacen")), Globales.TipoMensaje.Advertencia)
                                                 Exit For
                                             End If
                                         End If
@@ -241,7 +241,7 @@ Partial Public Class Frm_EntradaDeMercancia
                                     Dim dsVerificacionSrepre As DataSet = Ws.GetVerificacionIMEI_Articulo_EntradaPreliminar(dr.Item("CodArticulo"), dr.Item("IMEI"))
                                     If dsVerificacionSrepre.Tables.Count > 0 AndAlso dsVerificacionSrepre.Tables(0).Rows.Count > 0 Then
                                         If Trim(dsVerificacionSrepre.Tables(0).Rows(0).Item("NumDoc")) <> Trim(Txt_NumDocumento.Text) Then
-                                            MensajeLocal("El IMEI ya está ingresado en la entrada de mercancía preliminar: " & dsVerificacionSrepre.Tables(0).Rows(0).Item("NumDoc"), 1)
+                                            MensajeLocal("El IMEI ya está ingresado en la entrada de mercancía preliminar: " & dsVerificacionSrepre.Tables(0).Rows(0).Item("NumDoc"), Globales.TipoMensaje.Advertencia)
                                             ExisteSerialDoc = True
                                             Exit For
                                         End If
@@ -259,7 +259,7 @@ Partial Public Class Frm_EntradaDeMercancia
                         ' Lot quantities for a line must add up to its quantity exactly. A line of
                         ' 10 passes with lots of 6 and 4 and fails with 6 alone.
                         If ds_Entrada.Tables("LOTES").AsEnumerable.Where(Function(s) s("NroLineaDoc") = LineEntrada("NroLinea")).Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> LineEntrada("Cantidad") Then
-                            MensajeLocal(String.Format("No se han cargado los Números de Lote para el articulo:{0}, Nro.Linea:{1}", LineEntrada("CodArticulo"), LineEntrada("NroLinea")), 1)
+                            MensajeLocal(String.Format("No se han cargado los Números de Lote para el articulo:{0}, Nro.Linea:{1}", LineEntrada("CodArticulo"), LineEntrada("NroLinea")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
                     End If
@@ -267,7 +267,7 @@ Partial Public Class Frm_EntradaDeMercancia
                     If LineEntrada("RequiereUbicacion") Then
                         ' Same rule for locations: their quantities must sum to the line quantity.
                         If ds_Entrada.Tables("UBICACIONES").AsEnumerable.Where(Function(s) s("NroLineaDoc") = LineEntrada("NroLinea")).Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> LineEntrada("Cantidad") Then
-                            MensajeLocal(String.Format("No se han cargado las Ubicaciones para el articulo:{0}, Nro.Linea:{1}", LineEntrada("CodArticulo"), LineEntrada("NroLinea")), 1)
+                            MensajeLocal(String.Format("No se han cargado las Ubicaciones para el articulo:{0}, Nro.Linea:{1}", LineEntrada("CodArticulo"), LineEntrada("NroLinea")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
                     End If
@@ -277,7 +277,7 @@ Partial Public Class Frm_EntradaDeMercancia
 
             'Verificar que si este definida la sucursal
             If BuscarSucursal() <> "1" Then
-                MensajeLocal("La sucursal no está definida.", 1)
+                MensajeLocal("La sucursal no está definida.", Globales.TipoMensaje.Advertencia)
                 Return "1"
 
             End If
@@ -407,13 +407,13 @@ Partial Public Class Frm_EntradaDeMercancia
             ' holds either the document number or the error text. Callers treat "-1" as failure,
             ' so only the success path returns element 1.
             If DocCreado IsNot Nothing AndAlso IsNumeric(DocCreado(0)) Then
-                MensajeLocal(String.Format("Entrada de Mercancia por compras Nro. {0} fue generada correctamente", DocCreado(1)), 2)
+                MensajeLocal(String.Format("Entrada de Mercancia por compras Nro. {0} fue generada correctamente", DocCreado(1)), Globales.TipoMensaje.Exito)
                 MsgBox(String.Format("Entrada de Mercancia por compras Nro. {0} fue generada correctamente", DocCreado(1)), MsgBoxStyle.Information)
 
                 Return DocCreado(1)
             Else
                 Dim str As String = If(DocCreado IsNot Nothing, DocCreado(1), "Respuesta nula del servidor")
-                MensajeLocal("Error guardando Entrada: " & str, 1)
+                MensajeLocal("Error guardando Entrada: " & str, Globales.TipoMensaje.Advertencia)
                 MsgBox(str)
                 Return "-1"
             End If
@@ -433,7 +433,7 @@ Partial Public Class Frm_EntradaDeMercancia
             If MessageBox.Show("Desea eliminar el documento preliminar?", "Información del Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 R = Ws.DeleteEntradaPreliminarById(NumDocPreliminar)
                 If R <> "0" Then
-                    MensajeLocal(R, 1)
+                    MensajeLocal(R, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If

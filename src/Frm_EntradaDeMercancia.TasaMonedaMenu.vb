@@ -22,7 +22,7 @@ Partial Public Class Frm_EntradaDeMercancia
             Try
                 If Trim(sender.text).Length = 0 Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("Debe introducir una tasa de cambio", 1)
+                    MensajeLocal("Debe introducir una tasa de cambio", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -30,14 +30,14 @@ Partial Public Class Frm_EntradaDeMercancia
                 ' by this rate. Text that CDec cannot convert throws and lands in the Catch below.
                 If CDec(sender.text) = 0 Or CDec(sender.text) < 0.000001 Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("La tasa de cambio debe ser mayor a cero", 1)
+                    MensajeLocal("La tasa de cambio debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
                 If ds_Entrada.Tables("LINE").Rows.Count > 0 Then
                     If ds_Entrada.Tables("LINE").Select("FactorUM = 0").Length > 0 Then
                         e.SuppressKeyPress = True
-                        MensajeLocal("El factor de unidad de medida de una línea no puede ser cero", 1)
+                        MensajeLocal("El factor de unidad de medida de una línea no puede ser cero", Globales.TipoMensaje.Advertencia)
                         Exit Sub
                     End If
                     ' In USD the foreign cost CostoOM is the source and the Bs fields are derived
@@ -76,7 +76,7 @@ Partial Public Class Frm_EntradaDeMercancia
                 ' Any conversion or calculation error swallows the Enter key and shows the error
                 ' message.
                 e.SuppressKeyPress = True
-                MensajeLocal(ex.Message, 1)
+                MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
 
             End Try
 
@@ -97,20 +97,20 @@ Partial Public Class Frm_EntradaDeMercancia
     Private Sub Txt_Tasa_Leave(sender As Object, e As EventArgs) Handles Txt_Tasa.Leave
         Try
             If Trim(sender.text).Length = 0 Then
-                MensajeLocal("Debe introducir una tasa de cambio", 1)
+                MensajeLocal("Debe introducir una tasa de cambio", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Exit Sub
             End If
 
             If CDec(sender.text) = 0 Or CDec(sender.text) < 0.000001 Then
-                MensajeLocal("La tasa de cambio debe ser mayor a cero", 1)
+                MensajeLocal("La tasa de cambio debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Exit Sub
             End If
 
             If ds_Entrada.Tables("LINE").Rows.Count > 0 Then
                 If ds_Entrada.Tables("LINE").Select("FactorUM = 0").Length > 0 Then
-                    MensajeLocal("El factor de unidad de medida de una línea no puede ser cero", 1)
+                    MensajeLocal("El factor de unidad de medida de una línea no puede ser cero", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
                 If Cmb_Moneda.Text = "USD" Then
@@ -137,7 +137,7 @@ Partial Public Class Frm_EntradaDeMercancia
 
             TotalizarLineas()
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             sender.focus()
 
         End Try

@@ -163,7 +163,7 @@ Public Class Frm_EntradaLotes
 
                         Frm_EntradaDeMercancia.ds_Entrada.AcceptChanges()
                     Else
-                        MensajeLocal(Resultado, 1)
+                        MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
                         MsgBox(Resultado)
                         Exit Sub
                     End If
@@ -244,7 +244,7 @@ Public Class Frm_EntradaLotes
         Try
             ' The emptiness test trims, but the lot is stored and compared untrimmed.
             If Len(Trim(Txt_NroLote.Text)) = 0 Then
-                MensajeLocal("Debe introducir un número de lote", 1)
+                MensajeLocal("Debe introducir un número de lote", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -252,19 +252,19 @@ Public Class Frm_EntradaLotes
             ' also clears the inputs.
             If ComprobarLoteAgregado(Txt_NroLote.Text) Then
                 LimpiarControlesEntrada()
-                MensajeLocal("El número de lote ya está agregado", 1)
+                MensajeLocal("El número de lote ya está agregado", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-                MensajeLocal("Debe introducir una cantidad", 1)
+                MensajeLocal("Debe introducir una cantidad", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' Rejects zero, negatives and anything below 0.000001. Non-numeric text makes CDec
             ' throw, and the Catch clears the inputs.
             If CDec(Txt_Cantidad.Text) = 0 Or CDec(Txt_Cantidad.Text) < 1 / 1000000 Then
-                MensajeLocal("La cantidad a agregar debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad a agregar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -338,7 +338,7 @@ Public Class Frm_EntradaLotes
                 Dim total As Decimal = DatosLotes.AsEnumerable.Sum(Function(b) b.Field(Of Decimal)("Cantidad"))
                 Txt_CantidadTotal.Text = FormatNumber(total, ConfigPOS.Interfaces.NumDecimalesCantidad)
             Else
-                MensajeLocal("No se encuentra ningun serial para eliminar", 1)
+                MensajeLocal("No se encuentra ningun serial para eliminar", Globales.TipoMensaje.Advertencia)
             End If
 
             DatosLotes.AcceptChanges()
@@ -359,7 +359,7 @@ Public Class Frm_EntradaLotes
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -367,7 +367,7 @@ Public Class Frm_EntradaLotes
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -146,7 +146,7 @@ Public Class Frm_EntradaSerial
                         Frm_EntradaDeMercancia.ds_Entrada.AcceptChanges()
                         '-----------FIN SERIALES
                     Else
-                        MensajeLocal(Resultado, 1)
+                        MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
                         MsgBox(Resultado)
                         Exit Sub
                     End If
@@ -227,7 +227,7 @@ Public Class Frm_EntradaSerial
                 'Validaciones
                 If Len(Trim(Txt_Serial.Text)) = 0 Then
                     LimpiarControlesEntrada()
-                    MensajeLocal("Debe introducir un Serial", 1)
+                    MensajeLocal("Debe introducir un Serial", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
                 ' Checks run in this order: this dialog's list, other articles in the document,
@@ -235,13 +235,13 @@ Public Class Frm_EntradaSerial
                 ' document are not matched by the document check.
                 If ComprobarSerialAgregado(Txt_Serial.Text) = True Then
                     LimpiarControlesEntrada()
-                    MensajeLocal("El serial ya está agregado", 1)
+                    MensajeLocal("El serial ya está agregado", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
                 If ComprobarSerialAgregadoDocumento(Txt_Serial.Text, Lbl_CodArticulo.Text) = True Then
                     LimpiarControlesEntrada()
-                    MensajeLocal("El serial ya le pertenece a un Artículo en el documento", 1)
+                    MensajeLocal("El serial ya le pertenece a un Artículo en el documento", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -253,7 +253,7 @@ Public Class Frm_EntradaSerial
                     ' it through.
                     Dim RowsEncontrado As DataRow() = DataSet.Tables(0).Select(String.Format("Disponible ={0}", True))
                     If RowsEncontrado.Length > 0 Then
-                        MensajeLocal(String.Format("El Serial ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", RowsEncontrado.First()("CodArticulo"), RowsEncontrado.First()("Almacen")), 1)
+                        MensajeLocal(String.Format("El Serial ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", RowsEncontrado.First()("CodArticulo"), RowsEncontrado.First()("Almacen")), Globales.TipoMensaje.Advertencia)
                         Exit Sub
                     End If
                 End If
@@ -264,7 +264,7 @@ Public Class Frm_EntradaSerial
                         ' serials already saved for this document can be entered again. Only the
                         ' first returned row is compared.
                         If Trim(DataSet2.Tables(0).Rows(0)("NumDoc")) <> Trim(Frm_EntradaDeMercancia.Txt_NumDocumento.Text) Then
-                            MensajeLocal("El serial ya está ingresado en la entrada de mercancía preliminar: " & DataSet2.Tables(0).Rows(0)("NumDoc"), 1)
+                            MensajeLocal("El serial ya está ingresado en la entrada de mercancía preliminar: " & DataSet2.Tables(0).Rows(0)("NumDoc"), Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         End If
                     End If
@@ -276,18 +276,18 @@ Public Class Frm_EntradaSerial
                 ' The designer limits Txt_IMEI to 15 characters.
                 If Len(Trim(Txt_IMEI.Text)) = 0 Then
                     LimpiarControlesEntrada()
-                    MensajeLocal("Debe introducir un IMEI", 1)
+                    MensajeLocal("Debe introducir un IMEI", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
                 If ComprobarIMEIAgregado(Txt_IMEI.Text) = True Then
                     LimpiarControlesEntrada()
-                    MensajeLocal("El IMEI ya está agregado", 1)
+                    MensajeLocal("El IMEI ya está agregado", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
                 If ComprobarIMEIAgregadoDocumento(Txt_IMEI.Text, Lbl_CodArticulo.Text) Then
                     LimpiarControlesEntrada()
-                    MensajeLocal("El IMEI ya le pertenece a un artículo en el documento", 1)
+                    MensajeLocal("El IMEI ya le pertenece a un artículo en el documento", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -298,7 +298,7 @@ Public Class Frm_EntradaSerial
                 If DataSet.Tables.Count > 0 AndAlso DataSet.Tables(0).Rows.Count > 0 Then
                     Dim RowsEncontrado As DataRow() = DataSet.Tables(0).Select(String.Format("Disponible ={0}", True))
                     If RowsEncontrado.Length > 0 Then
-                        MensajeLocal(String.Format("El IMEI ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", RowsEncontrado.First()("CodArticulo"), RowsEncontrado.First()("Almacen")), 1)
+                        MensajeLocal(String.Format("El IMEI ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", RowsEncontrado.First()("CodArticulo"), RowsEncontrado.First()("Almacen")), Globales.TipoMensaje.Advertencia)
                         Exit Sub
                     End If
                 End If
@@ -307,7 +307,7 @@ Public Class Frm_EntradaSerial
                 If DataSet2.Tables.Count > 0 Then
                     If DataSet2.Tables(0).Rows.Count > 0 Then
                         If Trim(DataSet2.Tables(0).Rows(0)("NumDoc")) <> Trim(Frm_EntradaDeMercancia.Txt_NumDocumento.Text) Then
-                            MensajeLocal("El IMEI ya está ingresado en la entrada de mercancía preliminar: " & DataSet2.Tables(0).Rows(0)("NumDoc"), 1)
+                            MensajeLocal("El IMEI ya está ingresado en la entrada de mercancía preliminar: " & DataSet2.Tables(0).Rows(0)("NumDoc"), Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         End If
                     End If
@@ -408,7 +408,7 @@ Public Class Frm_EntradaSerial
 
                 Txt_Cantidad.Text = FormatNumber(DatosSerial.Rows.Count, 0)
             Else
-                MensajeLocal("No se encuentra ningun serial para eliminar", 1)
+                MensajeLocal("No se encuentra ningun serial para eliminar", Globales.TipoMensaje.Advertencia)
             End If
             DatosSerial.AcceptChanges()
 
@@ -438,7 +438,7 @@ Public Class Frm_EntradaSerial
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -446,7 +446,7 @@ Public Class Frm_EntradaSerial
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

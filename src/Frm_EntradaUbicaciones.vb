@@ -92,7 +92,7 @@ Public Class Frm_EntradaUbicaciones
                         Frm_EntradaDeMercancia.ds_Entrada.AcceptChanges()
                     Else
                         ' Any result other than "0" is shown, and the dialog stays open.
-                        MensajeLocal(Resultado, 1)
+                        MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
                         MsgBox(Resultado)
                         Exit Sub
                     End If
@@ -148,25 +148,25 @@ Public Class Frm_EntradaUbicaciones
     Private Sub Btn_Agregar_Click(sender As Object, e As EventArgs) Handles Btn_Agregar.Click
         Try
             If Len(Trim(Txt_CodUbicacion.Text)) = 0 Then
-                MensajeLocal("Debe introducir una Ubicación", 1)
+                MensajeLocal("Debe introducir una Ubicación", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If ComprobarUbicacionAgregado(Txt_CodUbicacion.Text) Then
                 LimpiarControlesEntrada()
-                MensajeLocal("La Ubicación ya se encuntra agregada", 1)
+                MensajeLocal("La Ubicación ya se encuntra agregada", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-                MensajeLocal("Debe introducir una cantidad", 1)
+                MensajeLocal("Debe introducir una cantidad", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' This rejects zero, negative values, and values below 0.000001. Text that CDec cannot
             ' convert raises an exception, and the Catch shows it and clears the inputs.
             If CDec(Txt_Cantidad.Text) = 0 Or CDec(Txt_Cantidad.Text) < 0.000001 Then
-                MensajeLocal("La cantidad a agregar debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad a agregar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -178,7 +178,7 @@ Public Class Frm_EntradaUbicaciones
             Dim CantidadAsignada As Decimal = DatosUbicaciones.AsEnumerable.Sum(Function(a) a.Field(Of Decimal)("Cantidad"))
 
             If ModoEdicion AndAlso CantidadAsignada + CDec(Txt_Cantidad.Text) > Cantidad Then
-                MensajeLocal("La cantidad supera a la cantidad a asignar", 1)
+                MensajeLocal("La cantidad supera a la cantidad a asignar", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -244,7 +244,7 @@ Public Class Frm_EntradaUbicaciones
                 Dim CantidadTotal As Decimal = DatosUbicaciones.AsEnumerable.Sum(Function(b) b.Field(Of Decimal)("Cantidad"))
                 Txt_CantidadTotal.Text = FormatNumber(CantidadTotal, Globales.ConfigPOS.Interfaces.NumDecimalesCantidad)
             Else
-                MensajeLocal("No se encuentra ningun registro para eliminar", 1)
+                MensajeLocal("No se encuentra ningun registro para eliminar", Globales.TipoMensaje.Advertencia)
             End If
             ' Committing here keeps the renumbered NroLineaUbic values from staying as pending
             ' changes.
@@ -266,7 +266,7 @@ Public Class Frm_EntradaUbicaciones
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 ' Tipo de Mensaje Error
+            Case Globales.TipoMensaje.Advertencia ' Tipo de Mensaje Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -274,7 +274,7 @@ Public Class Frm_EntradaUbicaciones
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 ' Tipo de Mensaje Satisfactorio
+            Case Globales.TipoMensaje.Exito ' Tipo de Mensaje Satisfactorio
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -72,7 +72,7 @@ Public Class Frm_ExistenciaCombo
     Friend Sub BuscarCombo(ByVal Codigo As String)
         Dim Combo = DatosCombos.Tables(0).AsEnumerable().FirstOrDefault(Function(Row) Trim(Row.Item("CodCombo")) = Trim(Codigo))
         If Combo Is Nothing Then
-            MensajeLocal(String.Format("Combo '{0}' no encontrado", Codigo), 1)
+            MensajeLocal(String.Format("Combo '{0}' no encontrado", Codigo), Globales.TipoMensaje.Advertencia)
             LimpiarControles()
             Exit Sub
         End If
@@ -102,23 +102,23 @@ Public Class Frm_ExistenciaCombo
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If Trim(Txt_CodCombo.Text) = "" Then
-            MensajeLocal("Debe seleccionar un combo", 1)
+            MensajeLocal("Debe seleccionar un combo", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If CDec(Txt_Cantidad.Text) < 0 Then
-            MensajeLocal("La existencia no puede ser negativa", 1)
+            MensajeLocal("La existencia no puede ser negativa", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         Dim Resultado As String = Ws.InsertOrUpdateExistenciaCombo(Txt_CodCombo.Text, CDec(Txt_Cantidad.Text), Usuario)
         ' "0" means success. Any other returned text is shown as the error.
         If Resultado = "0" Then
-            MensajeLocal("Existencia del combo actualizada satisfactoriamente", 2)
+            MensajeLocal("Existencia del combo actualizada satisfactoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
             CargarCombos()
         Else
-            MensajeLocal(Resultado, 1)
+            MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -143,7 +143,7 @@ Public Class Frm_ExistenciaCombo
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -151,7 +151,7 @@ Public Class Frm_ExistenciaCombo
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2 'Exito
+            Case Globales.TipoMensaje.Exito 'Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

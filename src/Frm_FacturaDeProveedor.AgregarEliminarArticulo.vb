@@ -167,7 +167,7 @@ Partial Public Class Frm_FacturaDeProveedor
             End Select
 
             If String.IsNullOrEmpty(CodUbicacion) Then
-                MensajeLocal("No se ha podido asignar una ubicación para el artículo, por favor verifique", 1)
+                MensajeLocal("No se ha podido asignar una ubicación para el artículo, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -186,7 +186,7 @@ Partial Public Class Frm_FacturaDeProveedor
             DatosFactProveedor.Tables("UBICACIONES").Rows.Add(dr)
             DatosFactProveedor.GetChanges()
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 

@@ -122,11 +122,11 @@ Partial Public Class Frm_FacturaDeProveedor
         Try
             ' Guards the LINE lookup below, which needs the tables to exist.
             If DatosFactProveedor.Tables.Count < 1 Then
-                MensajeLocal("Los datos para la Factura de Proveedor estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para la Factura de Proveedor estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
             If DatosFactProveedor.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No tiene ningun articulo agregado a la Factura de Proveedor, por favor verifique", 1)
+                MensajeLocal("No tiene ningun articulo agregado a la Factura de Proveedor, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -137,11 +137,11 @@ Partial Public Class Frm_FacturaDeProveedor
             ' table with any row means a dependent payment exists.
             If Ds_validacionPagosRelacionados.Tables.Count > 0 Then
                 If Ds_validacionPagosRelacionados.Tables(0).Rows.Count > 0 Then
-                    MensajeLocal(String.Format("No es posible anular el documento. Existe uno o más pagos relacionados sin anular. Nro.Pago: {0}", Ds_validacionPagosRelacionados.Tables(0).Rows(0)("NroPago")), 1)
+                    MensajeLocal(String.Format("No es posible anular el documento. Existe uno o más pagos relacionados sin anular. Nro.Pago: {0}", Ds_validacionPagosRelacionados.Tables(0).Rows(0)("NroPago")), Globales.TipoMensaje.Advertencia)
                     Return "1"
                 End If
             Else
-                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Pagos Relacionados", 1)
+                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Pagos Relacionados", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -150,11 +150,11 @@ Partial Public Class Frm_FacturaDeProveedor
             Ds_validacionCompIVARelacionados = Ws.GetComprobantesIVA_RelacionadosByNroDocumentos(Txt_NumDocumento.Text, "FP")
             If Ds_validacionCompIVARelacionados.Tables.Count > 0 Then
                 If Ds_validacionCompIVARelacionados.Tables(0).Rows.Count > 0 Then
-                    MensajeLocal(String.Format("No es posible anular el documento. Existe uno o más comprobantes IVA relacionados sin anular. Nro.Comprobante: {0}", Ds_validacionCompIVARelacionados.Tables(0).Rows(0)("NroComprobante")), 1)
+                    MensajeLocal(String.Format("No es posible anular el documento. Existe uno o más comprobantes IVA relacionados sin anular. Nro.Comprobante: {0}", Ds_validacionCompIVARelacionados.Tables(0).Rows(0)("NroComprobante")), Globales.TipoMensaje.Advertencia)
                     Return "1"
                 End If
             Else
-                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Comprobantes IVA Relacionados", 1)
+                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Comprobantes IVA Relacionados", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -163,11 +163,11 @@ Partial Public Class Frm_FacturaDeProveedor
             Ds_validacionCompISLRelacionados = Ws.GetComprobantesISLR_RelacionadosByNroDocumentos(Txt_NumDocumento.Text, "FP")
             If Ds_validacionCompISLRelacionados.Tables.Count > 0 Then
                 If Ds_validacionCompISLRelacionados.Tables(0).Rows.Count > 0 Then
-                    MensajeLocal(String.Format("No es posible anular el documento. Existe uno o más comprobantes ISLR relacionados sin anular. Nro.Comprobante: {0}", Ds_validacionCompISLRelacionados.Tables(0).Rows(0)("NroComprobante")), 1)
+                    MensajeLocal(String.Format("No es posible anular el documento. Existe uno o más comprobantes ISLR relacionados sin anular. Nro.Comprobante: {0}", Ds_validacionCompISLRelacionados.Tables(0).Rows(0)("NroComprobante")), Globales.TipoMensaje.Advertencia)
                     Return "1"
                 End If
             Else
-                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Comprobantes ISLR Relacionados", 1)
+                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Comprobantes ISLR Relacionados", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -187,18 +187,18 @@ Partial Public Class Frm_FacturaDeProveedor
                     ' Only the first such row is named in the message.
                     Dim Dr_Result = Ds_validacionExistencia.Tables(0).Select("ExistenciaPosAnulacion < 0")
                     If Dr_Result.Length > 0 Then
-                        MensajeLocal(String.Format("No es posible anular el documento. El articulo:{0}, Nro.Linea:{1} recae en Negativo en el almacen {2}", Dr_Result.First.Item("CodArticulo"), Dr_Result.First.Item("NroLinea"), Dr_Result.First.Item("NomAlmacen")), 1)
+                        MensajeLocal(String.Format("No es posible anular el documento. El articulo:{0}, Nro.Linea:{1} recae en Negativo en el almacen {2}", Dr_Result.First.Item("CodArticulo"), Dr_Result.First.Item("NroLinea"), Dr_Result.First.Item("NomAlmacen")), Globales.TipoMensaje.Advertencia)
                         Return "1"
                     End If
 
                 Else
                     ' An empty result also blocks the void. Each availability check needs rows
                     ' back for this document before it can pass.
-                    MensajeLocal("Error validando Existencias, No se obtuvo registros coincidentes con el documento", 1)
+                    MensajeLocal("Error validando Existencias, No se obtuvo registros coincidentes con el documento", Globales.TipoMensaje.Advertencia)
                     Return "1"
                 End If
             Else
-                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Existencias", 1)
+                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Existencias", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -223,16 +223,16 @@ Partial Public Class Frm_FacturaDeProveedor
                             If Serial.Length <= 0 Then
                                 Serial = CStr(Dr_Result.First.Item("IMEI"))
                             End If
-                            MensajeLocal(String.Format("No es posible anular el documento. El {0}: {1}  del articulo:{2}, Nro.Linea:{3} no se encuentra disponible en el Almacen {4}", If(Len(Dr_Result.First.Item("Serial")) > 0, "Serial", "IMEI"), Serial, Dr_Result.First.Item("CodArticulo"), Dr_Result.First.Item("NroLineaDoc"), Dr_Result.First.Item("NomAlmacen")), 1)
+                            MensajeLocal(String.Format("No es posible anular el documento. El {0}: {1}  del articulo:{2}, Nro.Linea:{3} no se encuentra disponible en el Almacen {4}", If(Len(Dr_Result.First.Item("Serial")) > 0, "Serial", "IMEI"), Serial, Dr_Result.First.Item("CodArticulo"), Dr_Result.First.Item("NroLineaDoc"), Dr_Result.First.Item("NomAlmacen")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
 
                     Else
-                        MensajeLocal("Error validando Seriales, No se obtuvo registros coincidentes con el documento", 1)
+                        MensajeLocal("Error validando Seriales, No se obtuvo registros coincidentes con el documento", Globales.TipoMensaje.Advertencia)
                         Return "1"
                     End If
                 Else
-                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando Seriales", 1)
+                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando Seriales", Globales.TipoMensaje.Advertencia)
                     Return "1"
                 End If
             End If
@@ -251,16 +251,16 @@ Partial Public Class Frm_FacturaDeProveedor
                         Dim Dr_Result = Ds_validacionLotes.Tables(0).Select("ExistenciaPosAnulacion < 0")
                         If Dr_Result.Length > 0 Then
                             Dim Lote As String = CStr(Dr_Result.First.Item("Lote"))
-                            MensajeLocal(String.Format("No es posible anular el documento. El Nro. de Lote: {0} del articulo:{1}, Nro.Linea:{2} recae en Negativo en el almacen {3}", Lote, Dr_Result.First.Item("CodArticulo"), Dr_Result.First.Item("NroLinea"), Dr_Result.First.Item("NomAlmacen")), 1)
+                            MensajeLocal(String.Format("No es posible anular el documento. El Nro. de Lote: {0} del articulo:{1}, Nro.Linea:{2} recae en Negativo en el almacen {3}", Lote, Dr_Result.First.Item("CodArticulo"), Dr_Result.First.Item("NroLinea"), Dr_Result.First.Item("NomAlmacen")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
 
                     Else
-                        MensajeLocal("Error validando Lotes, No se obtuvo registros coincidentes con el documento", 1)
+                        MensajeLocal("Error validando Lotes, No se obtuvo registros coincidentes con el documento", Globales.TipoMensaje.Advertencia)
                         Return "1"
                     End If
                 Else
-                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando Lotes", 1)
+                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando Lotes", Globales.TipoMensaje.Advertencia)
                     Return "1"
                 End If
             End If
@@ -278,15 +278,15 @@ Partial Public Class Frm_FacturaDeProveedor
                         Dim Dr_Result = Ds_validacionExUbi.Tables(0).Select("ExistenciaPosAnulacion < 0")
                         If Dr_Result.Length > 0 Then
                             Dim Ubicacion As String = CStr(Dr_Result.First.Item("CodUbicacion"))
-                            MensajeLocal(String.Format("No es posible anular el documento. La existencia de la ubicación: {0} del articulo:{1}, Nro.Linea:{2} recae en Negativo en el almacen {3}", Ubicacion, Dr_Result.First.Item("CodArticulo"), Dr_Result.First.Item("NroLinea"), Dr_Result.First.Item("NomAlmacen")), 1)
+                            MensajeLocal(String.Format("No es posible anular el documento. La existencia de la ubicación: {0} del articulo:{1}, Nro.Linea:{2} recae en Negativo en el almacen {3}", Ubicacion, Dr_Result.First.Item("CodArticulo"), Dr_Result.First.Item("NroLinea"), Dr_Result.First.Item("NomAlmacen")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
                     Else
-                        MensajeLocal("Error validando existencia en ubicaciones, No se obtuvo registros coincidentes con el documento", 1)
+                        MensajeLocal("Error validando existencia en ubicaciones, No se obtuvo registros coincidentes con el documento", Globales.TipoMensaje.Advertencia)
                         Return "1"
                     End If
                 Else
-                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando existencia en ubicaciones", 1)
+                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando existencia en ubicaciones", Globales.TipoMensaje.Advertencia)
                     Return "1"
                 End If
             End If

@@ -6,26 +6,26 @@ Partial Public Class Frm_FacturaDeProveedor
     Private Sub BuscarArtCodBarra(ByVal Codigo)
         'Por Codigo de Barra
         If Trim(Txt_CodAlmacen.Text).Length = 0 Then
-            MensajeLocal("Debe seleccionar un Almacen", 1)
+            MensajeLocal("Debe seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
         ' CDec throws on text that is not numeric. Zero, negatives and anything below 0.000001 are
         ' rejected.
         If (CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001) Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Exit Sub
         End If
@@ -50,23 +50,23 @@ Partial Public Class Frm_FacturaDeProveedor
 
     Private Sub Btn_BusquedaArticulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_BusquedaArticulo.Click
         If Trim(Txt_CodAlmacen.Text).Length = 0 Then
-            MensajeLocal("Debe seleccionar un Almacen", 1)
+            MensajeLocal("Debe seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             Exit Sub
         End If
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
         If (CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001) Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Exit Sub
         End If
@@ -186,7 +186,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
                     'Validamos Que El articulo no se encuentre agregado
                     If ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text) Then
-                        MensajeLocal("El articulo ya se encuentra agregado", 1)
+                        MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
                         LimpiarAgregar()
                         Exit Sub
                     End If
@@ -244,7 +244,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
                     'Validamos Que El articulo no se encuentre agregado
                     If ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text) Then
-                        MensajeLocal("El articulo ya se encuentra agregado", 1)
+                        MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
                         LimpiarAgregar()
                         Exit Sub
                     End If
@@ -313,14 +313,14 @@ Partial Public Class Frm_FacturaDeProveedor
         'retorna cero cuando es posible seguir otro valor si no es posible colcar el articulo
 
         If Len(Trim(Txt_CodArticulo.Text)) = 0 Then
-            MensajeLocal("Debe ingresar un artículo", 1)
+            MensajeLocal("Debe ingresar un artículo", Globales.TipoMensaje.Advertencia)
 
             ValidarArticuloAgregar = "1"
             Exit Function
         End If
 
         If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-            MensajeLocal("Debe ingresar una cantidad", 1)
+            MensajeLocal("Debe ingresar una cantidad", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
 
             ValidarArticuloAgregar = "1"
@@ -329,7 +329,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
         ' The quantity must be at least 0.000001, so negatives are also rejected.
         If (CDec(Txt_Cantidad.Text) = 0 Or CDec(Txt_Cantidad.Text) < 0.000001) Then
-            MensajeLocal("La cantidad a ingresar debe ser mayor a cero", 1)
+            MensajeLocal("La cantidad a ingresar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
 
             ValidarArticuloAgregar = "1"
@@ -337,7 +337,7 @@ Partial Public Class Frm_FacturaDeProveedor
         End If
 
         If Len(Trim(Txt_CodAlmacen.Text)) = 0 Then
-            MensajeLocal("Debe seleccionar un almacen", 1)
+            MensajeLocal("Debe seleccionar un almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
 
             ValidarArticuloAgregar = "1"
@@ -345,7 +345,7 @@ Partial Public Class Frm_FacturaDeProveedor
         End If
 
         If Len(Trim(Txt_Costo.Text)) = 0 Then
-            MensajeLocal("Debe ingresar el costo", 1)
+            MensajeLocal("Debe ingresar el costo", Globales.TipoMensaje.Advertencia)
             Txt_Costo.Focus()
 
             ValidarArticuloAgregar = "1"
@@ -353,7 +353,7 @@ Partial Public Class Frm_FacturaDeProveedor
         End If
 
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
 
             ValidarArticuloAgregar = "1"
@@ -361,7 +361,7 @@ Partial Public Class Frm_FacturaDeProveedor
         End If
 
         If (CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001) Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
 
             ValidarArticuloAgregar = "1"
@@ -369,7 +369,7 @@ Partial Public Class Frm_FacturaDeProveedor
         End If
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
 
             ValidarArticuloAgregar = "1"
@@ -379,7 +379,7 @@ Partial Public Class Frm_FacturaDeProveedor
         'Verificamos si se la articulo tiene costo distinto al actual mayor al porcentaje configurado
         If ds_Articulo.Tables.Count = 0 OrElse ds_Articulo.Tables(0).Rows.Count = 0 Then
             ' The code box can still hold an article that the last search did not load.
-            MensajeLocal("Debe ingresar un artículo", 1)
+            MensajeLocal("Debe ingresar un artículo", Globales.TipoMensaje.Advertencia)
 
             ValidarArticuloAgregar = "1"
             Exit Function

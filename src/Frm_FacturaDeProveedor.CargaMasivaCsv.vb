@@ -242,7 +242,7 @@ Partial Public Class Frm_FacturaDeProveedor
             TotalizarLineas()
 
             Globales.CerrarSplashRobusto()
-            MensajeLocal("Importación de Factura completada.", 2)
+            MensajeLocal("Importación de Factura completada.", Globales.TipoMensaje.Exito)
 
         Catch ex As Exception
             Globales.CerrarSplashRobusto()

@@ -196,12 +196,12 @@ Partial Public Class Frm_FacturaDeProveedor
             ResultadoWs = Ws.CreateFacturaProveedor(DatosFactProveedor, NumDocPreliminar)
 
             If IsNumeric(ResultadoWs(0)) = True Then
-                MensajeLocal(String.Format("Factura de Proveedor Nro. {0} fue generada correctamente", ResultadoWs(1)), 2)
+                MensajeLocal(String.Format("Factura de Proveedor Nro. {0} fue generada correctamente", ResultadoWs(1)), Globales.TipoMensaje.Exito)
                 MsgBox(String.Format("Factura de Proveedor Nro. {0} fue generada correctamente", ResultadoWs(1)), vbInformation)
                 NumDocFact = ResultadoWs(1)
                 Return NumDocFact
             Else
-                MensajeLocal("Error guardando Factura de Proveedor, contacte al personal de soporte", 1)
+                MensajeLocal("Error guardando Factura de Proveedor, contacte al personal de soporte", Globales.TipoMensaje.Advertencia)
                 MsgBox(ResultadoWs(1))
                 Return "-1"
             End If
@@ -275,7 +275,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 ' If the delete fails, the form is left filled so the draft's data is not lost
                 ' from the screen.
                 If ResultWs <> "0" Then
-                    MensajeLocal(ResultWs, 1)
+                    MensajeLocal(ResultWs, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If

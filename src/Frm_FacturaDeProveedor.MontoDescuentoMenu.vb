@@ -28,7 +28,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 ' Amounts above 0 but below 0.000001 are rejected. Zero is allowed and clears the
                 ' discount.
                 If CDec(sender.text) > 0 AndAlso CDec(sender.text) < 0.000001 Then
-                    MensajeLocal($"El monto de descuento debe ser mayor o igual a {FormatNumber(0.000001, 6)}", 1)
+                    MensajeLocal($"El monto de descuento debe ser mayor o igual a {FormatNumber(0.000001, 6)}", Globales.TipoMensaje.Advertencia)
                     sender.focus()
                     Exit Sub
                 End If
@@ -87,7 +87,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 ' Any error, such as non-numeric text, is reported and the Enter key is not
                 ' passed on.
                 e.SuppressKeyPress = True
-                MensajeLocal("El monto de descuento no es válido", 1)
+                MensajeLocal("El monto de descuento no es válido", Globales.TipoMensaje.Advertencia)
             End Try
 
         End If
@@ -117,7 +117,7 @@ Partial Public Class Frm_FacturaDeProveedor
             End If
 
             If CDec(sender.text) > 0 AndAlso CDec(sender.text) < 0.000001 Then
-                MensajeLocal($"El monto de descuento debe ser mayor o igual a {FormatNumber(0.000001, 6)}", 1)
+                MensajeLocal($"El monto de descuento debe ser mayor o igual a {FormatNumber(0.000001, 6)}", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Exit Sub
             End If
@@ -159,7 +159,7 @@ Partial Public Class Frm_FacturaDeProveedor
             TotalizarLineas()
 
         Catch ex As Exception
-            MensajeLocal("El monto de descuento no es válido", 1)
+            MensajeLocal("El monto de descuento no es válido", Globales.TipoMensaje.Advertencia)
         End Try
 
     End Sub
@@ -335,25 +335,25 @@ Partial Public Class Frm_FacturaDeProveedor
             ' Importar CSV de factura de proveedor
 
             If Txt_CodAlmacen.TextLength = 0 Then
-                MensajeLocal("Debe seleccionar un almacén antes de importar.", 1)
+                MensajeLocal("Debe seleccionar un almacén antes de importar.", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' OrElse keeps CDec from running on an empty rate.
             If String.IsNullOrEmpty(Txt_Tasa.Text) OrElse CDec(Txt_Tasa.Text) <= 0 Then
-                MensajeLocal("Debe definir una tasa de cambio válida.", 1)
+                MensajeLocal("Debe definir una tasa de cambio válida.", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' This also rejects positive rates below 0.000001.
             If CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
-                MensajeLocal("La tasa de cambio no puede ser cero", 1)
+                MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
                 Txt_Tasa.Focus()
                 Exit Sub
             End If
 
             If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-                MensajeLocal("Debe definir una Moneda", 1)
+                MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
                 Cmb_Moneda.Focus()
                 Exit Sub
             End If

@@ -58,7 +58,7 @@ Partial Public Class Frm_FacturaDeProveedor
             Try
                 If Trim(sender.text).Length = 0 Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("Debe introducir una tasa de cambio", 1)
+                    MensajeLocal("Debe introducir una tasa de cambio", Globales.TipoMensaje.Advertencia)
                     Return
                 End If
 
@@ -66,7 +66,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 ' price is touched.
                 If CDec(sender.text) = 0 Or CDec(sender.text) < 0.000001 Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("La tasa de cambio debe ser mayor a cero", 1)
+                    MensajeLocal("La tasa de cambio debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Return
                 End If
 
@@ -94,7 +94,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 ' If a line fails partway, the lines already repriced keep their new values, and
                 ' the Enter key is swallowed.
                 e.SuppressKeyPress = True
-                MensajeLocal(ex.Message, 1)
+                MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             End Try
 
         End If
@@ -105,12 +105,12 @@ Partial Public Class Frm_FacturaDeProveedor
     Private Sub Txt_Tasa_Leave(sender As Object, e As System.EventArgs) Handles Txt_Tasa.Leave
         Try
             If Trim(sender.text).Length = 0 Then
-                MensajeLocal("Debe introducir una tasa de cambio", 1)
+                MensajeLocal("Debe introducir una tasa de cambio", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Return
             End If
             If CDec(sender.text) = 0 Or CDec(sender.text) < 0.000001 Then
-                MensajeLocal("La tasa de cambio debe ser mayor a cero", 1)
+                MensajeLocal("La tasa de cambio debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Return
             End If
@@ -133,7 +133,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
             TotalizarLineas()
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
     Private Sub Txt_PorcDescFin_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Txt_PorcDescFin.KeyDown
@@ -151,7 +151,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 End If
                 ' Zero is accepted, but a value between 0 and 0.000001 is rejected.
                 If CDec(sender.text) > 0 AndAlso CDec(sender.text) < 0.000001 Then
-                    MensajeLocal(String.Format("El porcentaje de descuento debe ser mayor o igual a {0}", FormatNumber(0.000001, 6)), 1)
+                    MensajeLocal(String.Format("El porcentaje de descuento debe ser mayor o igual a {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                     sender.focus()
                     Return
                 End If
@@ -184,7 +184,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
             Catch ex As Exception
                 e.SuppressKeyPress = True
-                MensajeLocal(ex.Message, 1)
+                MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             End Try
 
         End If
@@ -208,7 +208,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 Return
             End If
             If CDec(sender.text) > 0 AndAlso CDec(sender.text) < 0.000001 Then
-                MensajeLocal(String.Format("El porcentaje de descuento debe ser mayor o igual a {0}", FormatNumber(0.000001, 6)), 1)
+                MensajeLocal(String.Format("El porcentaje de descuento debe ser mayor o igual a {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Return
             End If
@@ -235,7 +235,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 

@@ -26,7 +26,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
             If Trim(Txt_CodProveedor.Text).Length = 0 Then
 
-                MensajeLocal("Debe  seleccionar un proveedor", 1)
+                MensajeLocal("Debe  seleccionar un proveedor", Globales.TipoMensaje.Advertencia)
                 Txt_CodProveedor.Focus()
 
                 Return "1"
@@ -35,7 +35,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
             If Trim(Txt_CodAlmacen.Text).Length = 0 Then
 
-                MensajeLocal("Debe  seleccionar un Almacen", 1)
+                MensajeLocal("Debe  seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
                 Txt_CodAlmacen.Focus()
 
                 Return "1"
@@ -64,7 +64,7 @@ Partial Public Class Frm_FacturaDeProveedor
                         ' Any non-blank invoice number returned means this supplier already has an
                         ' invoice with this reference.
                         If Not String.IsNullOrWhiteSpace(NumeroFactura) AndAlso NumeroFactura <> "" Then
-                            MensajeLocal($"El Nro. de Referencia ya está asociado a la Factura de Proveedor Nro.: {NumeroFactura}", 1)
+                            MensajeLocal($"El Nro. de Referencia ya está asociado a la Factura de Proveedor Nro.: {NumeroFactura}", Globales.TipoMensaje.Advertencia)
                             Txt_Referencia.Focus()
                             Return "1"
                         End If
@@ -77,7 +77,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
             If Grd_Articulos.Rows.Count = 0 Then
 
-                MensajeLocal("Debe  agregar un articulo", 1)
+                MensajeLocal("Debe  agregar un articulo", Globales.TipoMensaje.Advertencia)
                 Txt_CodArticulo.Focus()
 
                 Return "1"
@@ -87,7 +87,7 @@ Partial Public Class Frm_FacturaDeProveedor
             ' The table count is checked before the LINE table is accessed by name.
             If DatosFactProveedor.Tables.Count < 1 Then
 
-                MensajeLocal("Los datos para la Factura de Proveedor estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para la Factura de Proveedor estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
 
                 Return "1"
 
@@ -97,7 +97,7 @@ Partial Public Class Frm_FacturaDeProveedor
             ' while LINE is empty.
             If DatosFactProveedor.Tables("LINE").Rows.Count = 0 Then
 
-                MensajeLocal("No tiene ningun articulo agregado a la Factura de Proveedor, por favor verifique", 1)
+                MensajeLocal("No tiene ningun articulo agregado a la Factura de Proveedor, por favor verifique", Globales.TipoMensaje.Advertencia)
 
                 Return "1"
             End If
@@ -106,7 +106,7 @@ Partial Public Class Frm_FacturaDeProveedor
             ' passes.
             If DP_FechaRecepcion.Value.Date < DP_FechaContabilizacion.Value.Date Then
 
-                MensajeLocal("La fecha de Recepción no puede ser menor a la fecha del documento", 1)
+                MensajeLocal("La fecha de Recepción no puede ser menor a la fecha del documento", Globales.TipoMensaje.Advertencia)
 
                 Return "1"
 
@@ -114,7 +114,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
             If DP_FechaVencimeiento.Value.Date < DP_FechaContabilizacion.Value.Date Then
 
-                MensajeLocal("La fecha de vencimiento no puede ser menor a la fecha del documento", 1)
+                MensajeLocal("La fecha de vencimiento no puede ser menor a la fecha del documento", Globales.TipoMensaje.Advertencia)
 
                 Return "1"
 
@@ -129,7 +129,7 @@ Partial Public Class Frm_FacturaDeProveedor
                 For Each LINEAS As DataRow In DatosFactProveedor.Tables("LINE").Rows
                     If LINEAS("Cantidad") = 0 Then
 
-                        MensajeLocal(String.Format("No ha indicado la cantidad en el Articulo:{0}, Nro.Linea:{1}", LINEAS("CodArticulo"), LINEAS("NroLinea")), 1)
+                        MensajeLocal(String.Format("No ha indicado la cantidad en el Articulo:{0}, Nro.Linea:{1}", LINEAS("CodArticulo"), LINEAS("NroLinea")), Globales.TipoMensaje.Advertencia)
                         TieneSerial = "1"
                         Exit For
 
@@ -141,7 +141,7 @@ Partial Public Class Frm_FacturaDeProveedor
 
                     If LINEAS("PrecioUsd") = 0 Then
 
-                        MensajeLocal(String.Format("No ha indicado el costo del Articulo:{0}, Nro.Linea:{1}", LINEAS("CodArticulo"), LINEAS("NroLinea")), 1)
+                        MensajeLocal(String.Format("No ha indicado el costo del Articulo:{0}, Nro.Linea:{1}", LINEAS("CodArticulo"), LINEAS("NroLinea")), Globales.TipoMensaje.Advertencia)
                         ValidacionPrecios = True
                         Exit For
 
@@ -165,7 +165,7 @@ Partial Public Class Frm_FacturaDeProveedor
                         ' both fail.
                         If DatosFactProveedor.Tables("SERIAL").AsEnumerable().Where(Function(x) x.Field(Of String)("CodArticulo") = Linea_FacturaProveedor("CodArticulo") AndAlso x.Field(Of Integer)("NroLineaDoc") = Linea_FacturaProveedor("NroLinea")).Count() <> Linea_FacturaProveedor("Cantidad") Then
 
-                            MensajeLocal(String.Format("No se han cargado los seriales para el articulo:{0}, Nro.Linea:{1}", Linea_FacturaProveedor("CodArticulo"), Linea_FacturaProveedor("NroLinea")), 1)
+                            MensajeLocal(String.Format("No se han cargado los seriales para el articulo:{0}, Nro.Linea:{1}", Linea_FacturaProveedor("CodArticulo"), Linea_FacturaProveedor("NroLinea")), Globales.TipoMensaje.Advertencia)
 
                             Return "1"
 
@@ -198,7 +198,7 @@ Partial Public Class Frm_FacturaDeProveedor
                                         If DT_Encontrado.Length > 0 Then
 
                                             TieneSerializado_PrevioFacturaPreliminar = True
-                                            MensajeLocal($"El Serial ya le pertenece al Artículo:{DT_Encontrado.First()("CodArticulo")}, en el Almacen:{DT_Encontrado.First()("Almacen")} en la base de datos", 1)
+                                            MensajeLocal($"El Serial ya le pertenece al Artículo:{DT_Encontrado.First()("CodArticulo")}, en el Almacen:{DT_Encontrado.First()("Almacen")} en la base de datos", Globales.TipoMensaje.Advertencia)
                                             Exit For
 
                                         End If
@@ -216,7 +216,7 @@ Partial Public Class Frm_FacturaDeProveedor
                                         ' a draft does not reject its own serials.
                                         If Trim(CStr(Dts_Seriales_PrevioRecepcion.Tables(0).Rows(0)("NumDoc"))) <> Trim(Txt_NumDocumento.Text) Then
                                             TieneSerializado_PrevioFacturaPreliminar = True
-                                            MensajeLocal("El serial ya está ingresado en la Factura de Proveedor preliminar: " & Dts_Seriales_PrevioRecepcion.Tables(0).Rows(0)("NumDoc"), 1)
+                                            MensajeLocal("El serial ya está ingresado en la Factura de Proveedor preliminar: " & Dts_Seriales_PrevioRecepcion.Tables(0).Rows(0)("NumDoc"), Globales.TipoMensaje.Advertencia)
                                             Exit For
                                         End If
 
@@ -256,7 +256,7 @@ Partial Public Class Frm_FacturaDeProveedor
                                         If DT_Encontrado.Length > 0 Then
 
                                             TieneIMEI_PrevioFacturaPreliminar = True
-                                            MensajeLocal($"El IMEI ya le pertenece al Artículo:{DT_Encontrado.First()("CodArticulo")}, en el Almacen:{DT_Encontrado.First()("Almacen")} en la base de datos", 1)
+                                            MensajeLocal($"El IMEI ya le pertenece al Artículo:{DT_Encontrado.First()("CodArticulo")}, en el Almacen:{DT_Encontrado.First()("Almacen")} en la base de datos", Globales.TipoMensaje.Advertencia)
                                             Exit For
 
                                         End If
@@ -270,7 +270,7 @@ Partial Public Class Frm_FacturaDeProveedor
                                     If Dts_IMEI_PrevioRecepcion.Tables.Count > 0 AndAlso Dts_IMEI_PrevioRecepcion.Tables(0).Rows.Count > 0 Then
 
                                         If Trim(CStr(Dts_IMEI_PrevioRecepcion.Tables(0).Rows(0)("NumDoc"))) <> Trim(Txt_NumDocumento.Text) Then
-                                            MensajeLocal("El IMEI ya está ingresado en la Factura de Proveedor preliminar: " & Dts_IMEI_PrevioRecepcion.Tables(0).Rows(0)("NumDoc"), 1)
+                                            MensajeLocal("El IMEI ya está ingresado en la Factura de Proveedor preliminar: " & Dts_IMEI_PrevioRecepcion.Tables(0).Rows(0)("NumDoc"), Globales.TipoMensaje.Advertencia)
                                             TieneIMEI_PrevioFacturaPreliminar = True
                                             Exit For
                                         End If
@@ -295,7 +295,7 @@ Partial Public Class Frm_FacturaDeProveedor
                         If DatosFactProveedor.Tables("LOTES").AsEnumerable().Where(Function(s) s.Field(Of String)("CodArticulo") = Linea_FacturaProveedor("CodArticulo") AndAlso
                                                                     s.Field(Of Integer)("NroLineaDoc") = Linea_FacturaProveedor("NroLinea")).Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> Linea_FacturaProveedor("Cantidad") Then
 
-                            MensajeLocal(String.Format("No se han cargado los Números de Lote para el articulo:{0}, Nro.Linea:{1}", Linea_FacturaProveedor("CodArticulo"), Linea_FacturaProveedor("NroLinea")), 1)
+                            MensajeLocal(String.Format("No se han cargado los Números de Lote para el articulo:{0}, Nro.Linea:{1}", Linea_FacturaProveedor("CodArticulo"), Linea_FacturaProveedor("NroLinea")), Globales.TipoMensaje.Advertencia)
 
                             Return "1"
 
@@ -310,7 +310,7 @@ Partial Public Class Frm_FacturaDeProveedor
                         If DatosFactProveedor.Tables("UBICACIONES").AsEnumerable().Where(Function(s) s.Field(Of String)("CodArticulo") = Linea_FacturaProveedor("CodArticulo") AndAlso
                                                                                                                               s.Field(Of Integer)("NroLineaDoc") = Linea_FacturaProveedor("NroLinea")).Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> Linea_FacturaProveedor("Cantidad") Then
 
-                            MensajeLocal(String.Format("No se han cargado las Ubicaciones para el articulo:{0}, Nro.Linea:{1}", Linea_FacturaProveedor("CodArticulo"), Linea_FacturaProveedor("NroLinea")), 1)
+                            MensajeLocal(String.Format("No se han cargado las Ubicaciones para el articulo:{0}, Nro.Linea:{1}", Linea_FacturaProveedor("CodArticulo"), Linea_FacturaProveedor("NroLinea")), Globales.TipoMensaje.Advertencia)
 
                             Return "1"
 
@@ -326,7 +326,7 @@ Partial Public Class Frm_FacturaDeProveedor
             ' checks have passed.
             If BuscarSucursal() <> "1" Then
 
-                MensajeLocal("La sucursal no está definida en las parametrizaciones, comuniquese con soporte técnico para corregir el inconveniente", 1)
+                MensajeLocal("La sucursal no está definida en las parametrizaciones, comuniquese con soporte técnico para corregir el inconveniente", Globales.TipoMensaje.Advertencia)
 
                 Return "1"
 

@@ -340,7 +340,7 @@ Public Class Frm_FacturaDeProveedorLotes
     'Mensaje
     Friend Sub MensajeLocal(ByVal Mensaje As String, Optional ByVal Tipo As Integer = 1)
         Select Case Tipo
-            Case 1 'error message
+            Case Globales.TipoMensaje.Advertencia 'error message
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -348,7 +348,7 @@ Public Class Frm_FacturaDeProveedorLotes
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'correct message
+            Case Globales.TipoMensaje.Exito 'correct message
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -144,7 +144,7 @@ Public Class Frm_FacturaDeProveedorSerial
                     Next
                     Frm_FacturaDeProveedor.DatosFactProveedor.AcceptChanges()
                 Else
-                    MensajeLocal(Respuesta, 1)
+                    MensajeLocal(Respuesta, Globales.TipoMensaje.Advertencia)
                     MsgBox(Respuesta)
                     Exit Sub
                 End If
@@ -211,7 +211,7 @@ Public Class Frm_FacturaDeProveedorSerial
                 ' surrounding spaces make a different serial.
                 If Len(Trim(Txt_Serial.Text)) = 0 Then
                     LimpiarControlesFacturaDeProveedor()
-                    MensajeLocal("Debe introducir un Serial", 1)
+                    MensajeLocal("Debe introducir un Serial", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -220,13 +220,13 @@ Public Class Frm_FacturaDeProveedorSerial
                 ' rejections keep the typed text.
                 If ComprobarSerialAgregado(Txt_Serial.Text) Then
                     LimpiarControlesFacturaDeProveedor()
-                    MensajeLocal("El serial ya está agregado", 1)
+                    MensajeLocal("El serial ya está agregado", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
                 If ComprobarSerialAgregadoDocumento(Txt_Serial.Text, Lbl_CodArticulo.Text) Then
                     LimpiarControlesFacturaDeProveedor()
-                    MensajeLocal("El serial ya le pertenece a un Artículo en el documento", 1)
+                    MensajeLocal("El serial ya le pertenece a un Artículo en el documento", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -240,7 +240,7 @@ Public Class Frm_FacturaDeProveedorSerial
                         ' returns none, or only unavailable rows, the serial passes.
                         Dr = DtsResultadoSerialDisponible.Tables(0).Select(String.Format("Disponible ={0}", True))
                         If Dr.Length > 0 Then
-                            MensajeLocal(String.Format("El Serial ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", Dr.First.Item("CodArticulo"), Dr.First.Item("Almacen")), 1)
+                            MensajeLocal(String.Format("El Serial ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", Dr.First.Item("CodArticulo"), Dr.First.Item("Almacen")), Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         End If
                     End If
@@ -252,7 +252,7 @@ Public Class Frm_FacturaDeProveedorSerial
                         ' A match is a conflict only when it belongs to a different preliminary
                         ' invoice, so re-editing this invoice's own serials is allowed.
                         If Trim(DtsResultadoSerial.Tables(0).Rows(0).Item("NumDoc")) <> Trim(Frm_FacturaDeProveedor.Txt_NumDocumento.Text) Then
-                            MensajeLocal("El serial ya está ingresado en la FacturaDeProveedor de mercancía preliminar: " & DtsResultadoSerial.Tables(0).Rows(0).Item("NumDoc"), 1)
+                            MensajeLocal("El serial ya está ingresado en la FacturaDeProveedor de mercancía preliminar: " & DtsResultadoSerial.Tables(0).Rows(0).Item("NumDoc"), Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         End If
                     End If
@@ -262,19 +262,19 @@ Public Class Frm_FacturaDeProveedorSerial
             If Art_IMEI Then
                 If Len(Trim(Txt_IMEI.Text)) = 0 Then
                     LimpiarControlesFacturaDeProveedor()
-                    MensajeLocal("Debe introducir un IMEI", 1)
+                    MensajeLocal("Debe introducir un IMEI", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
                 If ComprobarIMEIAgregado(Txt_IMEI.Text) Then
                     LimpiarControlesFacturaDeProveedor()
-                    MensajeLocal("El IMEI ya está agregado", 1)
+                    MensajeLocal("El IMEI ya está agregado", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
                 If ComprobarIMEIAgregadoDocumento(Txt_IMEI.Text, Lbl_CodArticulo.Text) Then
                     LimpiarControlesFacturaDeProveedor()
-                    MensajeLocal("El IMEI ya le pertenece a un artículo en el documento", 1)
+                    MensajeLocal("El IMEI ya le pertenece a un artículo en el documento", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -287,7 +287,7 @@ Public Class Frm_FacturaDeProveedorSerial
                         Dim Dr() As DataRow
                         Dr = DtsResultadoIMEIDisponible.Tables(0).Select(String.Format("Disponible ={0}", True))
                         If Dr.Length > 0 Then
-                            MensajeLocal(String.Format("El IMEI ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", Dr.First.Item("CodArticulo"), Dr.First.Item("Almacen")), 1)
+                            MensajeLocal(String.Format("El IMEI ya le pertenece al Artículo:{0}, en el Almacen:{1} en la base de datos", Dr.First.Item("CodArticulo"), Dr.First.Item("Almacen")), Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         End If
                     End If
@@ -297,7 +297,7 @@ Public Class Frm_FacturaDeProveedorSerial
                 If DtsResultadoIMEI.Tables.Count > 0 Then
                     If DtsResultadoIMEI.Tables(0).Rows.Count > 0 Then
                         If Trim(DtsResultadoIMEI.Tables(0).Rows(0).Item("NumDoc")) <> Trim(Frm_FacturaDeProveedor.Txt_NumDocumento.Text) Then
-                            MensajeLocal("El IMEI ya está ingresado en la FacturaDeProveedor de mercancía preliminar: " & DtsResultadoIMEI.Tables(0).Rows(0).Item("NumDoc"), 1)
+                            MensajeLocal("El IMEI ya está ingresado en la FacturaDeProveedor de mercancía preliminar: " & DtsResultadoIMEI.Tables(0).Rows(0).Item("NumDoc"), Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         End If
                     End If
@@ -390,7 +390,7 @@ Public Class Frm_FacturaDeProveedorSerial
                 Txt_Cantidad.Text = FormatNumber(DatosSerial.Rows.Count, 0)
 
             Else
-                MensajeLocal("No se encuentra ningun serial para eliminar", 1)
+                MensajeLocal("No se encuentra ningun serial para eliminar", Globales.TipoMensaje.Advertencia)
             End If
 
             DatosSerial.AcceptChanges()
@@ -415,7 +415,7 @@ Public Class Frm_FacturaDeProveedorSerial
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -423,7 +423,7 @@ Public Class Frm_FacturaDeProveedorSerial
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Registro Guardado
+            Case Globales.TipoMensaje.Exito 'Registro Guardado
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

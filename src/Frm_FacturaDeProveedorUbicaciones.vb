@@ -89,7 +89,7 @@ Public Class Frm_FacturaDeProveedorUbicaciones
 
                         Frm_FacturaDeProveedor.DatosFactProveedor.AcceptChanges()
                     Else
-                        Call MensajeLocal(Resultado, 1)
+                        Call MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
                         MsgBox(Resultado)
                         Exit Sub
                     End If
@@ -150,21 +150,21 @@ Public Class Frm_FacturaDeProveedorUbicaciones
         Try
             ' The location box is disabled at design time, so the user cannot type a code into it.
             If Len(Trim(Txt_CodUbicacion.Text)) = 0 Then
-                Call MensajeLocal("Debe introducir una Ubicación", 1)
+                Call MensajeLocal("Debe introducir una Ubicación", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             Else
                 If ComprobarUbicacionAgregado(Txt_CodUbicacion.Text) = True Then
                     Call LimpiarControlesFacturaDeProveedor()
-                    Call MensajeLocal("La Ubicación ya se encuntra agregada", 1)
+                    Call MensajeLocal("La Ubicación ya se encuntra agregada", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If
 
             If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-                Call MensajeLocal("Debe introducir una cantidad", 1)
+                Call MensajeLocal("Debe introducir una cantidad", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             ElseIf CDec(Txt_Cantidad.Text) = 0 Or CDec(Txt_Cantidad.Text) < 0.000001 Then
-                Call MensajeLocal("La cantidad a agregar debe ser mayor a cero", 1)
+                Call MensajeLocal("La cantidad a agregar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -175,7 +175,7 @@ Public Class Frm_FacturaDeProveedorUbicaciones
             Dim TotalCantidadUbicacion As Decimal = DatosUbicaciones.AsEnumerable().Sum(Function(b) b.Field(Of [Decimal])("Cantidad"))
 
             If ModoEdicion AndAlso TotalCantidadUbicacion + CDec(Txt_Cantidad.Text) > MontoAsignado Then
-                Call MensajeLocal("La cantidad supera a la cantidad a asignar", 1)
+                Call MensajeLocal("La cantidad supera a la cantidad a asignar", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -247,7 +247,7 @@ Public Class Frm_FacturaDeProveedorUbicaciones
                 DatosUbicaciones.GetChanges()
                 Txt_CantidadTotal.Text = FormatNumber(DatosUbicaciones.AsEnumerable().Sum(Function(b) b.Field(Of [Decimal])("Cantidad")), ConfigPOS.Interfaces.NumDecimalesCantidad)
             Else
-                Call MensajeLocal("No se encuentra ningun registro para eliminar", 1)
+                Call MensajeLocal("No se encuentra ningun registro para eliminar", Globales.TipoMensaje.Advertencia)
             End If
             DatosUbicaciones.AcceptChanges()
             Txt_CodUbicacion.Focus()
@@ -267,7 +267,7 @@ Public Class Frm_FacturaDeProveedorUbicaciones
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'rojo
+            Case Globales.TipoMensaje.Advertencia 'rojo
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -275,7 +275,7 @@ Public Class Frm_FacturaDeProveedorUbicaciones
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'verde
+            Case Globales.TipoMensaje.Exito 'verde
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

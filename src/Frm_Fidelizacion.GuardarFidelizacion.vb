@@ -16,14 +16,14 @@ Partial Public Class Frm_Fidelizacion
 
         'Validacion de Campos Fidelizacion
         If Len(Trim(Txt_CodFidelizacion.Text)) = 0 Then
-            MensajeLocal("Debe ingresar un codigo de fidelización", 1)
+            MensajeLocal("Debe ingresar un codigo de fidelización", Globales.TipoMensaje.Advertencia)
             Txt_CodFidelizacion.Focus()
 
             Exit Sub
         End If
 
         If Len(Trim(Txt_NombreFidelizacion.Text)) = 0 Then
-            MensajeLocal("Debe ingresar un nombre de fidelización", 1)
+            MensajeLocal("Debe ingresar un nombre de fidelización", Globales.TipoMensaje.Advertencia)
             Txt_NombreFidelizacion.Focus()
             Exit Sub
         End If
@@ -31,17 +31,17 @@ Partial Public Class Frm_Fidelizacion
         'Validacion de Campos Descuento Adicional
         If Chk_Descuento.Checked Then
             If Len(Trim(Txt_PorcDescFidelidad.Text)) = 0 Then
-                MensajeLocal("Debe ingresar un porcenteje de descuento", 1)
+                MensajeLocal("Debe ingresar un porcenteje de descuento", Globales.TipoMensaje.Advertencia)
                 Txt_PorcDescFidelidad.Focus()
                 Exit Sub
             ElseIf Convert.ToDouble(CDec(Txt_PorcDescFidelidad.Text)) > 99.99 Then
-                MensajeLocal("El porcentaje no puede ser mayor o igual a 100", 1)
+                MensajeLocal("El porcentaje no puede ser mayor o igual a 100", Globales.TipoMensaje.Advertencia)
                 Txt_PorcDescFidelidad.Focus()
                 ' SelectAll lets the user type straight over the rejected value.
                 Txt_PorcDescFidelidad.SelectAll()
                 Exit Sub
             ElseIf Convert.ToDouble(CDec(Txt_PorcDescFidelidad.Text)) < 0.000001 Then
-                MensajeLocal("El porcentaje no puede ser menor a 0,000001", 1)
+                MensajeLocal("El porcentaje no puede ser menor a 0,000001", Globales.TipoMensaje.Advertencia)
                 Txt_PorcDescFidelidad.Focus()
                 Txt_PorcDescFidelidad.SelectAll()
                 Exit Sub
@@ -55,7 +55,7 @@ Partial Public Class Frm_Fidelizacion
             ' Only presence is checked for the per-invoice point cap, so any number, including
             ' zero, passes.
             If Len(Trim(Txt_MaxPuntosAGanar.Text)) = 0 Then
-                MensajeLocal("Debe ingresar un monto", 1)
+                MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                 Txt_MaxPuntosAGanar.Focus()
                 Exit Sub
             End If
@@ -66,32 +66,32 @@ Partial Public Class Frm_Fidelizacion
                 Case Rb_ConsumoEnFactura.Checked
 
                     If Len(Trim(Txt_MinConsumo.Text)) = 0 Then
-                        MensajeLocal("Debe ingresar un monto", 1)
+                        MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                         Txt_MinConsumo.Focus()
                         Exit Sub
                     End If
 
                     If Len(Trim(Txt_PorCadaUsdConsumo.Text)) = 0 Then
-                        MensajeLocal("Debe ingresar un monto", 1)
+                        MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                         Txt_PorCadaUsdConsumo.Focus()
                         Exit Sub
                     End If
 
                     If Len(Trim(Txt_PuntosGanarPorConsumo.Text)) = 0 Then
-                        MensajeLocal("Debe ingresar un monto", 1)
+                        MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                         Txt_PuntosGanarPorConsumo.Focus()
                         Exit Sub
                     End If
 
                     If Convert.ToDouble(CDec(Txt_PorCadaUsdConsumo.Text)) < 0.000001 Then
-                        MensajeLocal("El monto debe ser mayor a cero", 1)
+                        MensajeLocal("El monto debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                         Txt_PorCadaUsdConsumo.Focus()
                         Txt_PorCadaUsdConsumo.SelectAll()
                         Exit Sub
                     End If
 
                     If Convert.ToDouble(CDec(Txt_PuntosGanarPorConsumo.Text)) < 0.000001 Then
-                        MensajeLocal("El monto debe ser mayor a cero", 1)
+                        MensajeLocal("El monto debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                         Txt_PuntosGanarPorConsumo.Focus()
                         Txt_PuntosGanarPorConsumo.SelectAll()
                         Exit Sub
@@ -101,26 +101,26 @@ Partial Public Class Frm_Fidelizacion
                 Case Rb_ProdSeleccionado.Checked
 
                     If Len(Trim(Txt_UnidadesProductoSelecionado.Text)) = 0 Then
-                        MensajeLocal("Debe ingresar un monto", 1)
+                        MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                         Txt_UnidadesProductoSelecionado.Focus()
                         Exit Sub
                     End If
 
                     If Len(Trim(Txt_PuntosGanarProdSelecionado.Text)) = 0 Then
-                        MensajeLocal("Debe ingresar un monto", 1)
+                        MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                         Txt_PuntosGanarProdSelecionado.Focus()
                         Exit Sub
                     End If
 
                     If Convert.ToDouble(CDec(Txt_UnidadesProductoSelecionado.Text)) < 0.000001 Then
-                        MensajeLocal("El monto debe ser mayor a cero", 1)
+                        MensajeLocal("El monto debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                         Txt_UnidadesProductoSelecionado.Focus()
                         Txt_UnidadesProductoSelecionado.SelectAll()
                         Exit Sub
                     End If
 
                     If Convert.ToDouble(CDec(Txt_PuntosGanarProdSelecionado.Text)) < 0.000001 Then
-                        MensajeLocal("El monto debe ser mayor a cero", 1)
+                        MensajeLocal("El monto debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                         Txt_PuntosGanarProdSelecionado.Focus()
                         Txt_PuntosGanarProdSelecionado.SelectAll()
                         Exit Sub
@@ -128,7 +128,7 @@ Partial Public Class Frm_Fidelizacion
 
                 Case Else
 
-                    MensajeLocal("Debe Seleccionar un metodo de ganancia de puntos", 1)
+                    MensajeLocal("Debe Seleccionar un metodo de ganancia de puntos", Globales.TipoMensaje.Advertencia)
                     Exit Sub
 
             End Select
@@ -137,14 +137,14 @@ Partial Public Class Frm_Fidelizacion
             ' At least one redemption method must be chosen. Redemption by products has no fields
             ' of its own to check.
             If Not Chk_DescAdicionalPorCanje.Checked AndAlso Not Chk_PagoUsdPorCanje.Checked AndAlso Not Chk_CashBack.Checked AndAlso Not Chk_ProducctosPorPuntos.Checked Then
-                MensajeLocal("Debe Seleccionar un metodo de canje de puntos", 1)
+                MensajeLocal("Debe Seleccionar un metodo de canje de puntos", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' The minimum points to redeem is required whenever points are enabled, whichever
             ' redemption methods are chosen. Only its presence is checked.
             If Len(Trim(Txt_MinPtosCanje.Text)) = 0 Then
-                MensajeLocal("Debe ingresar un monto", 1)
+                MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                 Txt_MinPtosCanje.Focus()
                 Exit Sub
             End If
@@ -153,53 +153,53 @@ Partial Public Class Frm_Fidelizacion
             If Chk_DescAdicionalPorCanje.Checked Then
 
                 If Len(Trim(Txt_PorCadaPtoCanje.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_PorCadaPtoCanje.Focus()
                     Exit Sub
                 End If
 
                 If Len(Trim(Txt_PorcDescCanje.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_PorcDescCanje.Focus()
                     Exit Sub
                 End If
 
                 If Len(Trim(Txt_MaxPorcDescCanje.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_MaxPorcDescCanje.Focus()
                     Exit Sub
                 End If
 
                 If Convert.ToDouble(CDec(Txt_PorCadaPtoCanje.Text)) < 0.000001 Then
-                    MensajeLocal("El monto debe ser mayor a cero", 1)
+                    MensajeLocal("El monto debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Txt_PorCadaPtoCanje.Focus()
                     Txt_PorCadaPtoCanje.SelectAll()
                     Exit Sub
                 End If
 
                 If Convert.ToDouble(CDec(Txt_PorcDescCanje.Text)) > 99.99 Then
-                    MensajeLocal("El porcentaje de decuento no puede ser mayor o igual a 100", 1)
+                    MensajeLocal("El porcentaje de decuento no puede ser mayor o igual a 100", Globales.TipoMensaje.Advertencia)
                     Txt_PorcDescCanje.Focus()
                     Txt_PorcDescCanje.SelectAll()
                     Exit Sub
                 End If
 
                 If Convert.ToDouble(CDec(Txt_PorcDescCanje.Text)) < 0.000001 Then
-                    MensajeLocal("El porcentaje de decuento debe ser mayor a cero", 1)
+                    MensajeLocal("El porcentaje de decuento debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Txt_PorcDescCanje.Focus()
                     Txt_PorcDescCanje.SelectAll()
                     Exit Sub
                 End If
 
                 If Convert.ToDouble(CDec(Txt_MaxPorcDescCanje.Text)) > 99.99 Then
-                    MensajeLocal("El porcentaje de decuento no puede ser mayor o igual a 100", 1)
+                    MensajeLocal("El porcentaje de decuento no puede ser mayor o igual a 100", Globales.TipoMensaje.Advertencia)
                     Txt_MaxPorcDescCanje.Focus()
                     Txt_MaxPorcDescCanje.SelectAll()
                     Exit Sub
                 End If
 
                 If Convert.ToDouble(CDec(Txt_MaxPorcDescCanje.Text)) < 0.000001 Then
-                    MensajeLocal("El porcentaje de decuento debe ser mayor a cero", 1)
+                    MensajeLocal("El porcentaje de decuento debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Txt_MaxPorcDescCanje.Focus()
                     Txt_MaxPorcDescCanje.SelectAll()
                     Exit Sub
@@ -212,25 +212,25 @@ Partial Public Class Frm_Fidelizacion
             If Chk_PagoUsdPorCanje.Checked Then
 
                 If Len(Trim(Txt_PorCadaPtoCanjeFPUsd.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_PorCadaPtoCanjeFPUsd.Focus()
                     Exit Sub
                 End If
 
                 If Len(Trim(Txt_MontUsdCanje.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_MontUsdCanje.Focus()
                     Exit Sub
                 End If
 
                 If Len(Trim(Txt_MaxMontUsdCanje.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_MaxMontUsdCanje.Focus()
                     Exit Sub
                 End If
 
                 If Convert.ToDouble(CDec(Txt_PorCadaPtoCanjeFPUsd.Text)) < 0.000001 Then
-                    MensajeLocal("El monto debe ser mayor a cero", 1)
+                    MensajeLocal("El monto debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Txt_PorCadaPtoCanjeFPUsd.Focus()
                     Txt_PorCadaPtoCanjeFPUsd.SelectAll()
                     Exit Sub
@@ -240,14 +240,14 @@ Partial Public Class Frm_Fidelizacion
                 ' itself passes. The message shows 9999999999.99 formatted as currency through
                 ' USAFormat.
                 If Convert.ToDouble(CDec(Txt_MontUsdCanje.Text)) > 9999999999.99999 Then
-                    MensajeLocal(String.Format("El Monto ha obtener no puede ser mayor o igual a {0}", (9999999999.99).ToString("C2", USAFormat)), 1)
+                    MensajeLocal(String.Format("El Monto ha obtener no puede ser mayor o igual a {0}", (9999999999.99).ToString("C2", USAFormat)), Globales.TipoMensaje.Advertencia)
                     Txt_MontUsdCanje.Focus()
                     Txt_MontUsdCanje.SelectAll()
                     Exit Sub
                 End If
 
                 If Convert.ToDouble(CDec(Txt_MontUsdCanje.Text)) < 0.000001 Then
-                    MensajeLocal("El Monto ha obtener debe ser mayor a 0.000001", 1)
+                    MensajeLocal("El Monto ha obtener debe ser mayor a 0.000001", Globales.TipoMensaje.Advertencia)
                     Txt_MontUsdCanje.Focus()
                     Txt_MontUsdCanje.SelectAll()
                     Exit Sub
@@ -255,7 +255,7 @@ Partial Public Class Frm_Fidelizacion
 
                 ' Only the upper bound is checked for the maximum redemption amount.
                 If Convert.ToDouble(CDec(Txt_MaxMontUsdCanje.Text)) > 9999999999.99999 Then
-                    MensajeLocal(String.Format("El Monto Max. ha obtener no puede ser mayor o igual a {0}", (9999999999.99).ToString("C2", USAFormat)), 1)
+                    MensajeLocal(String.Format("El Monto Max. ha obtener no puede ser mayor o igual a {0}", (9999999999.99).ToString("C2", USAFormat)), Globales.TipoMensaje.Advertencia)
                     Txt_MaxMontUsdCanje.Focus()
                     Txt_MaxMontUsdCanje.SelectAll()
                     Exit Sub
@@ -266,40 +266,40 @@ Partial Public Class Frm_Fidelizacion
             If Chk_CashBack.Checked Then
 
                 If Len(Trim(Txt_PorCadaPtoCashBackUsd.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_PorCadaPtoCashBackUsd.Focus()
                     Exit Sub
                 End If
 
                 If Len(Trim(Txt_MontUsdCashBack.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_MontUsdCashBack.Focus()
                     Exit Sub
                 End If
 
 
                 If Len(Trim(Txt_MaxMontUsdCashBack.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_MaxMontUsdCashBack.Focus()
                     Exit Sub
                 End If
 
                 If Convert.ToDouble(CDec(Txt_PorCadaPtoCashBackUsd.Text)) < 0.000001 Then
-                    MensajeLocal("El monto debe ser mayor a cero", 1)
+                    MensajeLocal("El monto debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Txt_PorCadaPtoCashBackUsd.Focus()
                     Txt_PorCadaPtoCashBackUsd.SelectAll()
                     Exit Sub
                 End If
 
                 If Convert.ToDouble(CDec(Txt_MontUsdCashBack.Text)) > 9999999999.99999 Then
-                    MensajeLocal(String.Format("El Monto ha obtener no puede ser mayor o igual a {0}", (9999999999.99).ToString("C2", USAFormat)), 1)
+                    MensajeLocal(String.Format("El Monto ha obtener no puede ser mayor o igual a {0}", (9999999999.99).ToString("C2", USAFormat)), Globales.TipoMensaje.Advertencia)
                     Txt_MontUsdCashBack.Focus()
                     Txt_MontUsdCashBack.SelectAll()
                     Exit Sub
                 End If
 
                 If Convert.ToDouble(CDec(Txt_MontUsdCashBack.Text)) < 0.000001 Then
-                    MensajeLocal("El Monto ha obtener debe ser mayor a 0.000001", 1)
+                    MensajeLocal("El Monto ha obtener debe ser mayor a 0.000001", Globales.TipoMensaje.Advertencia)
                     Txt_MontUsdCashBack.Focus()
                     Txt_MontUsdCashBack.SelectAll()
                     Exit Sub
@@ -308,7 +308,7 @@ Partial Public Class Frm_Fidelizacion
                 ' As with the payment method, only the upper bound is checked for the maximum
                 ' cashback amount.
                 If Convert.ToDouble(CDec(Txt_MaxMontUsdCashBack.Text)) > 9999999999.99999 Then
-                    MensajeLocal(String.Format("El Monto Max. ha obtener no puede ser mayor o igual a {0}", (9999999999.99).ToString("C2", USAFormat)), 1)
+                    MensajeLocal(String.Format("El Monto Max. ha obtener no puede ser mayor o igual a {0}", (9999999999.99).ToString("C2", USAFormat)), Globales.TipoMensaje.Advertencia)
                     Txt_MaxMontUsdCashBack.Focus()
                     Txt_MaxMontUsdCashBack.SelectAll()
                     Exit Sub
@@ -330,7 +330,7 @@ Partial Public Class Frm_Fidelizacion
                 ' SelectedIndex decides the zero-points rule for the first entry. The filters
                 ' below and the saved row use SelectedValue instead.
                 If Cbo_Nivel.SelectedIndex < 0 Then
-                    MensajeLocal("Debe seleccionar un nivel", 1)
+                    MensajeLocal("Debe seleccionar un nivel", Globales.TipoMensaje.Advertencia)
                     Cbo_Nivel.Focus()
                     ' Opens the level list so the user can pick a level at once.
                     Cbo_Nivel.DroppedDown = True
@@ -340,13 +340,13 @@ Partial Public Class Frm_Fidelizacion
                 If Cbo_Nivel.SelectedIndex > 0 Then
 
                     If Len(Trim(Txt_PtosParaNivel.Text)) = 0 Then
-                        MensajeLocal("Debe ingresar un cantidad de puntos a acumular mayor a cero", 1)
+                        MensajeLocal("Debe ingresar un cantidad de puntos a acumular mayor a cero", Globales.TipoMensaje.Advertencia)
                         Txt_PtosParaNivel.Focus()
                         Txt_PtosParaNivel.SelectAll()
                         Exit Sub
 
                     ElseIf CDec(Txt_PtosParaNivel.Text) <= 0 Then
-                        MensajeLocal("Debe ingresar un cantidad de puntos mayor a cero", 1)
+                        MensajeLocal("Debe ingresar un cantidad de puntos mayor a cero", Globales.TipoMensaje.Advertencia)
                         Txt_PtosParaNivel.Focus()
                         Txt_PtosParaNivel.SelectAll()
                         Exit Sub
@@ -360,7 +360,7 @@ Partial Public Class Frm_Fidelizacion
                         Txt_PtosParaNivel.Text = FormatNumber(0, 2)
                         Exit Sub
                     ElseIf CDec(Txt_PtosParaNivel.Text) > 0 Then
-                        MensajeLocal("Los puntos a acumular para nivel uno no pueden ser mayor a cero", 1)
+                        MensajeLocal("Los puntos a acumular para nivel uno no pueden ser mayor a cero", Globales.TipoMensaje.Advertencia)
                         Txt_PtosParaNivel.Focus()
                         Txt_PtosParaNivel.SelectAll()
                         Exit Sub
@@ -372,7 +372,7 @@ Partial Public Class Frm_Fidelizacion
                 ' Rejects positive counts below 0.000001, such as 0.0000005. Zero has already been
                 ' settled above for each kind of entry.
                 If CDec(Txt_PtosParaNivel.Text) > 0 AndAlso Convert.ToDouble(CDec(Txt_PtosParaNivel.Text)) < 0.000001 Then
-                    MensajeLocal("Debe ingresar un cantidad de puntos mayor o igual a 0,000001", 1)
+                    MensajeLocal("Debe ingresar un cantidad de puntos mayor o igual a 0,000001", Globales.TipoMensaje.Advertencia)
                     Txt_PtosParaNivel.Focus()
                     Txt_PtosParaNivel.SelectAll()
                     Exit Sub
@@ -385,7 +385,7 @@ Partial Public Class Frm_Fidelizacion
 
                 'Valida si ya exista un la misma Fidelizacion con el Nivel de fidelizacion que se piensa crear
                 If Fidelizacion.Tables(0).Select(String.Format("NivelJerarquia = {0} and Bloqueado = {1} and Codigo <> '{2}'", Cbo_Nivel.SelectedValue, False, Txt_CodFidelizacion.Text.Replace("'", "''"))).Length > 0 Then
-                    MensajeLocal("Ya se encuentra una fidelizacion activa con el mismo Nivel seleccionado", 1)
+                    MensajeLocal("Ya se encuentra una fidelizacion activa con el mismo Nivel seleccionado", Globales.TipoMensaje.Advertencia)
                     Cbo_Nivel.Focus()
                     Cbo_Nivel.DroppedDown = True
                     Exit Sub
@@ -393,7 +393,7 @@ Partial Public Class Frm_Fidelizacion
 
                 'Valida si ya exista un la misma Fidelizacion con los mismos Puntos para acumular que se piensan almacenar
                 If Fidelizacion.Tables(0).Select(String.Format("PtosParaNivel = '{0}' and Bloqueado = {1} and Codigo <> '{2}'", CDec(Txt_PtosParaNivel.Text), False, Txt_CodFidelizacion.Text.Replace("'", "''"))).Length > 0 Then
-                    MensajeLocal("La cantidad de puntos a acumular para el nivel no puede ser igual al de otra una fidelizacion activa. ", 1)
+                    MensajeLocal("La cantidad de puntos a acumular para el nivel no puede ser igual al de otra una fidelizacion activa. ", Globales.TipoMensaje.Advertencia)
                     Txt_PtosParaNivel.Focus()
                     Txt_PtosParaNivel.SelectAll()
                     Exit Sub
@@ -401,7 +401,7 @@ Partial Public Class Frm_Fidelizacion
 
                 'Valida que los puntos a acumular de niveles superiores no sean menores a la nueva fidelizacion
                 If Fidelizacion.Tables(0).Select(String.Format("NivelJerarquia > {0} and Bloqueado = {1} and PtosParaNivel < '{2}' and Codigo <> '{3}'", Cbo_Nivel.SelectedValue, False, CDec(Txt_PtosParaNivel.Text), Txt_CodFidelizacion.Text.Replace("'", "''"))).Length > 0 Then
-                    MensajeLocal("Los puntos a acumalar para el nivel seleccionado no pueden ser mayor a de un nivel de fidelizacion mayor", 1)
+                    MensajeLocal("Los puntos a acumalar para el nivel seleccionado no pueden ser mayor a de un nivel de fidelizacion mayor", Globales.TipoMensaje.Advertencia)
                     Txt_PtosParaNivel.Focus()
                     Txt_PtosParaNivel.SelectAll()
                     Exit Sub
@@ -409,7 +409,7 @@ Partial Public Class Frm_Fidelizacion
 
                 'Valida que los puntos a acumular de niveles inferiores no sean mayores a la nueva fidelizacion
                 If Fidelizacion.Tables(0).Select(String.Format("NivelJerarquia < {0} and Bloqueado = {1} and PtosParaNivel > '{2}' and Codigo <> '{3}'", Cbo_Nivel.SelectedValue, False, CDec(Txt_PtosParaNivel.Text), Txt_CodFidelizacion.Text.Replace("'", "''"))).Length > 0 Then
-                    MensajeLocal("Los puntos a acumalar para el nivel seleccionado no pueden ser menor a de un nivel de fidelizacion menor", 1)
+                    MensajeLocal("Los puntos a acumalar para el nivel seleccionado no pueden ser menor a de un nivel de fidelizacion menor", Globales.TipoMensaje.Advertencia)
                     Txt_PtosParaNivel.Focus()
                     Txt_PtosParaNivel.SelectAll()
                     Exit Sub
@@ -417,7 +417,7 @@ Partial Public Class Frm_Fidelizacion
 
 
             Catch ex As Exception
-                MensajeLocal(ex.Message, 1)
+                MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End Try
 
@@ -557,11 +557,11 @@ Partial Public Class Frm_Fidelizacion
             ' The audit entry is written only after the service reports success, with the form
             ' caption as the screen name.
             CreateAuditoria(Usuario, Me.Text, "Guardo/Actualizó Fidelizacion: " + Txt_CodFidelizacion.Text, Date.Now, "Agregar/Actualizar", Usuario)
-            MensajeLocal(msg_success, 2)
+            MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             LimpiarControles()
             Correlativo()
         Else
-            MensajeLocal(Msg, 1)
+            MensajeLocal(Msg, Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
     End Sub

@@ -95,7 +95,7 @@ Partial Public Class Frm_Fidelizacion
         ' Tipo 1 shows an error on red and Tipo 2 a confirmation on green. Any other value shows
         ' nothing and leaves the timer untouched.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -104,7 +104,7 @@ Partial Public Class Frm_Fidelizacion
                 ' The message stays visible for 5000 ms, which is 5 seconds.
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -127,30 +127,30 @@ Public Class Frm_FormasPago
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         Try
             If Txt_descripcion.TextLength = 0 Then
-                MensajeLocal("Debe ingresar una descripción", 1)
+                MensajeLocal("Debe ingresar una descripción", Globales.TipoMensaje.Advertencia)
                 Txt_descripcion.Focus()
                 Exit Sub
             End If
 
             If Cbo_formapago.Text = "" Then
-                MensajeLocal("Debe ingresar una forma de pago", 1)
+                MensajeLocal("Debe ingresar una forma de pago", Globales.TipoMensaje.Advertencia)
                 Cbo_formapago.Focus()
                 Exit Sub
             End If
 
             If Txt_CodCtaSAP.TextLength = 0 Then
-                MensajeLocal("Debe ingresar una cuenta SAP", 1)
+                MensajeLocal("Debe ingresar una cuenta SAP", Globales.TipoMensaje.Advertencia)
                 Txt_CodCtaSAP.Focus()
                 Exit Sub
             End If
 
             If Txt_ISLR.TextLength = 0 Then
-                MensajeLocal("Debe ingresar el porcentaje ISLR", 1)
+                MensajeLocal("Debe ingresar el porcentaje ISLR", Globales.TipoMensaje.Advertencia)
                 Txt_ISLR.Focus()
                 Exit Sub
             End If
             If Txt_PorcDBancario.TextLength = 0 Then
-                MensajeLocal("Debe ingresar el porcentaje del débito bancario", 1)
+                MensajeLocal("Debe ingresar el porcentaje del débito bancario", Globales.TipoMensaje.Advertencia)
                 Txt_PorcDBancario.Focus()
                 Exit Sub
             End If
@@ -161,7 +161,7 @@ Public Class Frm_FormasPago
             ' lists in the selection handlers.
             If (Cbo_formapago.Text = "Efectivo OM" Or Cbo_formapago.Text = "Tarjeta OM" Or Cbo_formapago.Text = "Pago Rapido OM" Or Cbo_formapago.Text = "Transferencia OM") Then
                 If Cbo_Moneda.SelectedIndex = -1 Then
-                    MensajeLocal("Debe seleccionar una moneda", 1)
+                    MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
                     Cbo_Moneda.Focus()
                     Exit Sub
                 End If
@@ -224,15 +224,15 @@ Public Class Frm_FormasPago
             ' the form keeps its contents.
             If (Resultado = "0") Then
                 CreateAuditoria(Usuario, Me.Text, "Guardó/Actualizó Forma de pago: " + Txt_codfpago.Text, Date.Now(), "Agregar/Actualizar", Usuario)
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 LimpiarControles()
                 Correlativos()
             Else
-                MensajeLocal(msg_app_save_error, 1)
+                MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
             End If
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
@@ -289,11 +289,11 @@ Public Class Frm_FormasPago
 
         If Resultado = "0" Then
             CreateAuditoria(Usuario, Me.Text, "Elimino forma de pago: " + Txt_codfpago.Text, Date.Now(), "Eliminar/Anular", Usuario)
-            MensajeLocal(msg_success, 2)
+            MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             LimpiarControles()
             Correlativos()
         Else
-            MensajeLocal(msg_app_delete_error, 1)
+            MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -440,7 +440,7 @@ Public Class Frm_FormasPago
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1 'error
+            Case Globales.TipoMensaje.Advertencia 'error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -448,7 +448,7 @@ Public Class Frm_FormasPago
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'success
+            Case Globales.TipoMensaje.Exito 'success
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

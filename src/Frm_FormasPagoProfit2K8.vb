@@ -117,59 +117,59 @@ Public Class Frm_FormasPagoProfit2K8
 
     Private Sub Btn_Guardar_Click(sender As Object, e As System.EventArgs) Handles Btn_Guardar.Click
         If (Txt_descripcion.TextLength = 0) Then
-            Call MensajeLocal("Debe ingresar una descripción", 1)
+            Call MensajeLocal("Debe ingresar una descripción", Globales.TipoMensaje.Advertencia)
             Txt_descripcion.Focus()
             Exit Sub
         End If
 
         If (Me.Cbo_formapago.Text = "") Then
-            Call MensajeLocal("Debe ingresar una forma de pago", 1)
+            Call MensajeLocal("Debe ingresar una forma de pago", Globales.TipoMensaje.Advertencia)
             Cbo_formapago.Focus()
             Exit Sub
         End If
 
         If (Txt_CodCtaSAP.TextLength = 0) Then
-            Call MensajeLocal("Debe ingresar una cuenta SAP", 1)
+            Call MensajeLocal("Debe ingresar una cuenta SAP", Globales.TipoMensaje.Advertencia)
             Txt_CodCtaSAP.Focus()
             Exit Sub
         End If
 
         If (Txt_ISLR.TextLength = 0) Then
-            Call MensajeLocal("Debe ingresar la contraseña", 1)
+            Call MensajeLocal("Debe ingresar la contraseña", Globales.TipoMensaje.Advertencia)
             Txt_ISLR.Focus()
             Exit Sub
         End If
 
         If (Txt_PorcDBancario.TextLength = 0) Then
-            Call MensajeLocal("Debe ingresar el porcentaje del débito bancario", 1)
+            Call MensajeLocal("Debe ingresar el porcentaje del débito bancario", Globales.TipoMensaje.Advertencia)
             Txt_PorcDBancario.Focus()
             Exit Sub
         End If
 
         If (Cbo_FormaPagoERP.Text.Length = 0) Then
-            Call MensajeLocal("Debe ingresar el tipo de forma de pago ERP", 1)
+            Call MensajeLocal("Debe ingresar el tipo de forma de pago ERP", Globales.TipoMensaje.Advertencia)
             Cbo_FormaPagoERP.Focus()
             Exit Sub
         End If
         ' Each ERP type demands a different lookup: Efectivo needs a cash box; Cheque needs a cash
         ' box and a bank; Tarjeta needs a cash box and a card; Deposito needs only a bank account.
         If (RequiereCaja(Cbo_FormaPagoERP.Text) And txt_caja.Text = "") Then
-            Call MensajeLocal("Debe ingresar la caja", 1)
+            Call MensajeLocal("Debe ingresar la caja", Globales.TipoMensaje.Advertencia)
             btn_caja.Focus()
             Exit Sub
         End If
         If (RequiereBanco(Cbo_FormaPagoERP.Text) And txt_banco.Text = "") Then
-            Call MensajeLocal("Debe ingresar el banco", 1)
+            Call MensajeLocal("Debe ingresar el banco", Globales.TipoMensaje.Advertencia)
             btn_banco.Focus()
             Exit Sub
         End If
         If (RequiereCuentaBancaria(Cbo_FormaPagoERP.Text) And txt_cuentaBancaria.Text = "") Then
-            Call MensajeLocal("Debe ingresar la cuenta bancaria", 1)
+            Call MensajeLocal("Debe ingresar la cuenta bancaria", Globales.TipoMensaje.Advertencia)
             btn_cuentaBancaria.Focus()
             Exit Sub
         End If
         If (RequiereTarjeta(Cbo_FormaPagoERP.Text) And Txt_tarjeta.Text = "") Then
-            Call MensajeLocal("Debe ingresar la tarjeta", 1)
+            Call MensajeLocal("Debe ingresar la tarjeta", Globales.TipoMensaje.Advertencia)
             btn_tarjeta.Focus()
             Exit Sub
         End If
@@ -178,7 +178,7 @@ Public Class Frm_FormasPagoProfit2K8
         Dim Moneda As String = "BS"
         If (Cbo_formapago.Text = "Efectivo OM" Or Me.Cbo_formapago.Text = "Tarjeta OM" Or Me.Cbo_formapago.Text = "Pago Rapido OM" Or Me.Cbo_formapago.Text = "Transferencia OM") Then
             If (Cbo_Moneda.SelectedIndex = -1) Then
-                Call MensajeLocal("Debe seleccionar una moneda", 1)
+                Call MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
                 Cbo_Moneda.Focus()
                 Exit Sub
             End If
@@ -242,11 +242,11 @@ Public Class Frm_FormasPagoProfit2K8
         If (Resultado = "0") Then
 
             Call CreateAuditoria(Usuario, Me.Text, "Guardó/Actualizó Forma de pago: " & Txt_codfpago.Text, Date.Now, "Agregar/Actualizar", Globales.Usuario)
-            Call MensajeLocal(Globales.msg_success, 2)
+            Call MensajeLocal(Globales.msg_success, Globales.TipoMensaje.Exito)
             Call LimpiarControles()
             Call Correlativos()
         Else
-            Call MensajeLocal(Globales.msg_app_save_error, 1)
+            Call MensajeLocal(Globales.msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -313,11 +313,11 @@ Public Class Frm_FormasPagoProfit2K8
 
         If (Resultado = "0") Then
             Call CreateAuditoria(Usuario, Me.Text, "Elimino forma de pago: " & Txt_codfpago.Text, Date.Now, "Eliminar/Anular", Globales.Usuario)
-            Call MensajeLocal(Globales.msg_success, 2)
+            Call MensajeLocal(Globales.msg_success, Globales.TipoMensaje.Exito)
             Call LimpiarControles()
             Call Correlativos()
         Else
-            Call MensajeLocal(Globales.msg_app_delete_error, 1)
+            Call MensajeLocal(Globales.msg_app_delete_error, Globales.TipoMensaje.Advertencia)
         End If
 
     End Sub
@@ -467,7 +467,7 @@ Public Class Frm_FormasPagoProfit2K8
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Rojo-Error
+            Case Globales.TipoMensaje.Advertencia 'Rojo-Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -477,7 +477,7 @@ Public Class Frm_FormasPagoProfit2K8
                 ' Start after setting Interval so a new message gets its full display time even if
                 ' an earlier one is still showing.
                 Me.Timer1.Start()
-            Case 2 ' Verde-Guardado
+            Case Globales.TipoMensaje.Exito ' Verde-Guardado
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -92,32 +92,32 @@ Public Class Frm_FormasReintegro
         'Evalua cada campo
         Try
             If Txt_descripcion.TextLength = 0 Then
-                MensajeLocal("Debe ingresar una descripción", 1)
+                MensajeLocal("Debe ingresar una descripción", Globales.TipoMensaje.Advertencia)
                 Txt_descripcion.Focus()
                 Exit Sub
             End If
 
             If Cbo_formapago.Text = "" Then
-                MensajeLocal("Debe ingresar una forma de reintegro", 1)
+                MensajeLocal("Debe ingresar una forma de reintegro", Globales.TipoMensaje.Advertencia)
                 Cbo_formapago.Focus()
                 Exit Sub
             End If
 
             ' Txt_CodCtaSAP is read-only, so this only passes once code has filled it.
             If Txt_CodCtaSAP.TextLength = 0 Then
-                MensajeLocal("Debe ingresar una cuenta SAP", 1)
+                MensajeLocal("Debe ingresar una cuenta SAP", Globales.TipoMensaje.Advertencia)
                 Txt_CodCtaSAP.Focus()
                 Exit Sub
             End If
 
             If Txt_ISLR.TextLength = 0 Then
-                MensajeLocal("Debe ingresar la contraseña", 1)
+                MensajeLocal("Debe ingresar la contraseña", Globales.TipoMensaje.Advertencia)
                 Txt_ISLR.Focus()
                 Exit Sub
             End If
 
             If Txt_PorcDBancario.TextLength = 0 Then
-                MensajeLocal("Debe ingresar el porcentaje del débito bancario", 1)
+                MensajeLocal("Debe ingresar el porcentaje del débito bancario", Globales.TipoMensaje.Advertencia)
                 Txt_PorcDBancario.Focus()
                 Exit Sub
             End If
@@ -127,7 +127,7 @@ Public Class Frm_FormasReintegro
             Dim Moneda As String = "BS"
             If Cbo_formapago.Text = "Efectivo OM" Or Cbo_formapago.Text = "Tarjeta OM" Or Cbo_formapago.Text = "Pago Rapido OM" Or Cbo_formapago.Text = "Transferencia OM" Then
                 If Cbo_Moneda.SelectedIndex = -1 Then
-                    MensajeLocal("Debe seleccionar una moneda", 1)
+                    MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
                     Cbo_Moneda.Focus()
                     Exit Sub
                 End If
@@ -178,15 +178,15 @@ Public Class Frm_FormasReintegro
                 ' LimpiarControles blanks Txt_codfpago, so the entry records the code that was
                 ' saved.
                 Globales.CreateAuditoria(Globales.Usuario, Me.Text, "Guardó/Actualizó Forma de reintegro: " + Me.Txt_codfpago.Text, System.DateTime.Now(), "Agregar/Actualizar", Globales.Usuario)
-                MensajeLocal(Globales.msg_success, 2)
+                MensajeLocal(Globales.msg_success, Globales.TipoMensaje.Exito)
                 LimpiarControles()
                 Call Correlativos()
             Else
-                MensajeLocal(Globales.msg_app_save_error, 1)
+                MensajeLocal(Globales.msg_app_save_error, Globales.TipoMensaje.Advertencia)
             End If
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
@@ -227,11 +227,11 @@ Public Class Frm_FormasReintegro
             If Resultado = "0" Then
                 ' As on save, audit before clearing so the deleted code is still in the text box.
                 Call Globales.CreateAuditoria(Globales.Usuario, Me.Text, "Elimino forma de reintegro: " + Me.Txt_codfpago.Text, System.DateTime.Now(), "Eliminar/Anular", Globales.Usuario)
-                MensajeLocal(Globales.msg_success, 2)
+                MensajeLocal(Globales.msg_success, Globales.TipoMensaje.Exito)
                 Call LimpiarControles()
                 Call Correlativos()
             Else
-                MensajeLocal(Globales.msg_app_delete_error, 1)
+                MensajeLocal(Globales.msg_app_delete_error, Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub
@@ -334,7 +334,7 @@ Public Class Frm_FormasReintegro
     End Sub
     Friend Sub MensajeLocal(ByVal Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -343,7 +343,7 @@ Public Class Frm_FormasReintegro
                 ' Errors stay visible for 10 s; Timer1_Tick hides the strip and stops the timer.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

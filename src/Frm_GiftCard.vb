@@ -39,7 +39,7 @@ Public Class Frm_GiftCard
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -47,7 +47,7 @@ Public Class Frm_GiftCard
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -100,7 +100,7 @@ Public Class Frm_GiftCard
             Btn_Eliminar.Enabled = True
             Txt_Descripcion.Focus()
         Else
-            MensajeLocal(String.Format("GiftCard '{0}' no encontrada", Codigo), 1)
+            MensajeLocal(String.Format("GiftCard '{0}' no encontrada", Codigo), Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -152,22 +152,22 @@ Public Class Frm_GiftCard
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If Trim(Txt_CodTarjeta.Text) = "" Then
-            MensajeLocal("Debe ingresar el codigo de la tarjeta", 1)
+            MensajeLocal("Debe ingresar el codigo de la tarjeta", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Trim(Txt_Descripcion.Text) = "" Then
-            MensajeLocal("Debe de ingresar una descripcion", 1)
+            MensajeLocal("Debe de ingresar una descripcion", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If CDec(Txt_Saldo.Text) <= 0 Then
-            MensajeLocal("La GiftCard debe tener un saldo asignado", 1)
+            MensajeLocal("La GiftCard debe tener un saldo asignado", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Dt_FechaHasta.Value.Date < Dt_FechaDesde.Value.Date Then
-            MensajeLocal("La fecha de vencimiento no puede ser menor a la fecha de activacion", 1)
+            MensajeLocal("La fecha de vencimiento no puede ser menor a la fecha de activacion", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -187,10 +187,10 @@ Public Class Frm_GiftCard
         ' "0" means success; any other result is shown as the error text and the form keeps its
         ' data.
         If Resultado = "0" Then
-            MensajeLocal("GiftCard generada satisfactoriamente", 2)
+            MensajeLocal("GiftCard generada satisfactoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(Resultado, 1)
+            MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -203,10 +203,10 @@ Public Class Frm_GiftCard
         Dim Resultado As String = Ws.DeleteGiftCard(Txt_CodTarjeta.Text)
         If Resultado = "0" Then
             CreateAuditoria(Usuario, Me.Text, "Elimino la GiftCard: " & Txt_CodTarjeta.Text, Date.Now, "Eliminar/Anular", Usuario)
-            MensajeLocal(msg_success, 2)
+            MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(msg_app_delete_error, 1)
+            MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 

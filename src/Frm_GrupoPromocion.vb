@@ -223,7 +223,7 @@ Public Class Frm_GrupoPromocion
         Try
             'datos generales de la promocion
             If Txt_Descripcion.Text = "" Then
-                MensajeLocal("Debe ingresar un nombre", 1)
+                MensajeLocal("Debe ingresar un nombre", Globales.TipoMensaje.Advertencia)
                 Txt_Descripcion.Focus()
                 Exit Sub
             End If
@@ -237,7 +237,7 @@ Public Class Frm_GrupoPromocion
                Grd_ArticuloIncluir.RowCount = 0 And
                Grd_ArticuloExcluir.RowCount = 0 Then
 
-                MensajeLocal("Debe seleccionar un criterio de agrupación", 1)
+                MensajeLocal("Debe seleccionar un criterio de agrupación", Globales.TipoMensaje.Advertencia)
                 Cbo_GrupoArticulo.Focus()
                 Cbo_GrupoArticulo.DroppedDown = True
                 Exit Sub
@@ -246,7 +246,7 @@ Public Class Frm_GrupoPromocion
             ' "Only selected articles" makes sense only with at least one article in the include
             ' list.
             If Chk_SoloArtcSelect.Checked And Grd_ArticuloIncluir.RowCount <= 0 Then
-                MensajeLocal("Debe incluir un articulo para continuar", 1)
+                MensajeLocal("Debe incluir un articulo para continuar", Globales.TipoMensaje.Advertencia)
                 Txt_Descripcion.Focus()
                 Exit Sub
             End If
@@ -276,7 +276,7 @@ Public Class Frm_GrupoPromocion
                     Frm_Promociones.Txt_GrupoPromo.Text = Txt_Codigo.Text
                 End If
                 Globales.CreateAuditoria(Usuario, Text, "Guardo/Actualizó Grupo de Promocion: " & Txt_Codigo.Text, Date.Now, "Agregar/Actualizar", Usuario)
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 LimpiarControles()
                 ' LimpiarControles already fetched a number; this call fetches again, and
                 ' Txt_Codigo keeps the value from this last call.
@@ -287,11 +287,11 @@ Public Class Frm_GrupoPromocion
                 End If
 
             Else
-                MensajeLocal(msg_app_save_error, 1)
+                MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
             End If
 
         Catch ex As Exception
-            MensajeLocal(msg_app_save_error, 1)
+            MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -513,7 +513,7 @@ Public Class Frm_GrupoPromocion
                 End Try
             End If
         Else
-            MensajeLocal("No hay articulos para eliminar.", 1)
+            MensajeLocal("No hay articulos para eliminar.", Globales.TipoMensaje.Advertencia)
         End If
     End Sub
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -542,10 +542,10 @@ Public Class Frm_GrupoPromocion
                     If LDatos.Tables(0).Rows.Count > 0 Then
                         CargarDatosArticuloIncluirGrip(LDatos.Tables(0).Rows(0)("CodArticulo"), LDatos.Tables(0).Rows(0)("NomArticulo"))
                     Else
-                        MensajeLocal("Artículo no encontrado", 1)
+                        MensajeLocal("Artículo no encontrado", Globales.TipoMensaje.Advertencia)
                     End If
                 Else
-                    MensajeLocal("Artículo no encontrado", 1)
+                    MensajeLocal("Artículo no encontrado", Globales.TipoMensaje.Advertencia)
                 End If
                 Txt_CodArticulo_Incluir.Text = ""
                 Exit Sub
@@ -561,7 +561,7 @@ Public Class Frm_GrupoPromocion
     End Sub
     Public Sub CargarDatosArticuloIncluirGrip(CodArticulo As String, Descripcion As String)
         If ExisteCodigo(CodArticulo, DatosArtIncluir.Tables(0)) Then
-            MensajeLocal("El articulo ya se encuentra agregado.", 1)
+            MensajeLocal("El articulo ya se encuentra agregado.", Globales.TipoMensaje.Advertencia)
             Txt_CodArticulo_Incluir.Text = ""
             Exit Sub
         End If
@@ -569,7 +569,7 @@ Public Class Frm_GrupoPromocion
         ' An article cannot be both included and excluded. It is rejected if it is already in the
         ' other list.
         If ExisteCodigo(CodArticulo, DatosArtExcluir.Tables(0)) Then
-            MensajeLocal("El articulo ya se encuentra agregado en los articulos a excluir.", 1)
+            MensajeLocal("El articulo ya se encuentra agregado en los articulos a excluir.", Globales.TipoMensaje.Advertencia)
             Txt_CodArticulo_Incluir.Text = ""
             Exit Sub
         End If
@@ -623,7 +623,7 @@ Public Class Frm_GrupoPromocion
 
             End If
         Else
-            MensajeLocal("No hay articulos para eliminar.", 1)
+            MensajeLocal("No hay articulos para eliminar.", Globales.TipoMensaje.Advertencia)
         End If
     End Sub
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -651,10 +651,10 @@ Public Class Frm_GrupoPromocion
                     If LDatos.Tables(0).Rows.Count > 0 Then
                         CargarDatosArticuloExcluirGrip(LDatos.Tables(0).Rows(0)("CodArticulo"), LDatos.Tables(0).Rows(0)("NomArticulo"))
                     Else
-                        MensajeLocal("Artículo no encontrado", 1)
+                        MensajeLocal("Artículo no encontrado", Globales.TipoMensaje.Advertencia)
                     End If
                 Else
-                    MensajeLocal("Artículo no encontrado", 1)
+                    MensajeLocal("Artículo no encontrado", Globales.TipoMensaje.Advertencia)
                 End If
                 Txt_CodArticulo_Excluir.Text = ""
                 Exit Sub
@@ -668,14 +668,14 @@ Public Class Frm_GrupoPromocion
     End Sub
     Public Sub CargarDatosArticuloExcluirGrip(CodArticulo As String, Descripcion As String)
         If ExisteCodigo(CodArticulo, DatosArtExcluir.Tables(0)) Then
-            MensajeLocal("El articulo ya se encuentra agregado.", 1)
+            MensajeLocal("El articulo ya se encuentra agregado.", Globales.TipoMensaje.Advertencia)
             Txt_CodArticulo_Excluir.Text = ""
             Exit Sub
         End If
 
         ' Mirror of the include check: an article already in the include list cannot be excluded.
         If ExisteCodigo(CodArticulo, DatosArtIncluir.Tables(0)) Then
-            MensajeLocal("El articulo ya se encuentra agregado en los articulos a incluir.", 1)
+            MensajeLocal("El articulo ya se encuentra agregado en los articulos a incluir.", Globales.TipoMensaje.Advertencia)
             Txt_CodArticulo_Excluir.Text = ""
             Exit Sub
         End If
@@ -691,7 +691,7 @@ Public Class Frm_GrupoPromocion
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         ' Tipo 1 shows a red warning and 2 a green success. Any other value shows nothing.
         Select Case Tipo
-            Case Is = 1 'Advertencia
+            Case Is = Globales.TipoMensaje.Advertencia 'Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -700,7 +700,7 @@ Public Class Frm_GrupoPromocion
                 ' The status bar is hidden again after 5000 ms by Timer1_Tick.
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case Is = 2 'Correcto
+            Case Is = Globales.TipoMensaje.Exito 'Correcto
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

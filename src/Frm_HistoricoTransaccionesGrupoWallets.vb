@@ -75,7 +75,7 @@ Public Class Frm_HistoricoTransaccionesGrupoWallets
         Dim FechaInicio As Date
         Dim FechaFin As Date
         If Me.Rb_FechaEspec.Checked = False And Me.Rb_FechaTodas.Checked = False Then
-            Call MensajeLocal("Debe seleccionar un rango de fechas", 1)
+            Call MensajeLocal("Debe seleccionar un rango de fechas", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         ' With Todas checked, both dates keep Date's default value and PorFecha is passed as
@@ -85,7 +85,7 @@ Public Class Frm_HistoricoTransaccionesGrupoWallets
             FechaFin = Me.DateHasta.Value
 
             If FechaInicio > FechaFin Then
-                Call MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                Call MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -209,7 +209,7 @@ Public Class Frm_HistoricoTransaccionesGrupoWallets
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -217,7 +217,7 @@ Public Class Frm_HistoricoTransaccionesGrupoWallets
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

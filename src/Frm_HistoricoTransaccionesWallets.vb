@@ -77,7 +77,7 @@ Public Class Frm_HistoricoTransaccionesWallets
 
         If (Me.Rb_FechaEspec.Checked = False) And (Me.Rb_FechaTodas.Checked = False) Then
 
-            MensajeLocal("Debe seleccionar un rango de fechas", 1)
+            MensajeLocal("Debe seleccionar un rango de fechas", Globales.TipoMensaje.Advertencia)
             Return
 
         End If
@@ -91,7 +91,7 @@ Public Class Frm_HistoricoTransaccionesWallets
             FechaInicio = Me.DateDesde.Value
             FechaFin = Me.DateHasta.Value
             If FechaInicio > FechaFin Then
-                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                 Return
             End If
         End If
@@ -215,7 +215,7 @@ Public Class Frm_HistoricoTransaccionesWallets
 
         Select Case Tipo
 
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -225,7 +225,7 @@ Public Class Frm_HistoricoTransaccionesWallets
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green

@@ -106,7 +106,7 @@ Public Class Frm_ImprimeEtiquetas
         ' AllowUserToAddRows is False, so there is no placeholder row and the count equals the
         ' queued rows.
         If Data_Auditoria.Rows.Count = 0 Then
-            MensajeLocal("No existen productos para generarle etiquetas", 1)
+            MensajeLocal("No existen productos para generarle etiquetas", Globales.TipoMensaje.Advertencia)
             Txt_CodArticulo.Focus()
             Exit Sub
         End If
@@ -311,7 +311,7 @@ Public Class Frm_ImprimeEtiquetas
                         CadenaRep = ArrayTipoEtiqueta.First.Item("ReporteCrystalEPL")
 
                     Else
-                        MensajeLocal("Error: Formato No Encontrado", 1)
+                        MensajeLocal("Error: Formato No Encontrado", Globales.TipoMensaje.Advertencia)
                         ' Exit Sub stops the remaining rows and skips LimpiarControles, so the
                         ' list stays in the grid.
                         Exit Sub
@@ -454,7 +454,7 @@ Public Class Frm_ImprimeEtiquetas
             Cbo_TipoEtiqueta.Focus()
             Cbo_TipoEtiqueta.DroppedDown = True
         Else
-            MensajeLocal("El código de articulo ingresado no existe", 1)
+            MensajeLocal("El código de articulo ingresado no existe", Globales.TipoMensaje.Advertencia)
             _CodigoArticulo = ""
             Txt_descripcion.Text = ""
             Txt_CodBarra.Text = ""
@@ -480,18 +480,18 @@ Public Class Frm_ImprimeEtiquetas
 
     Sub Agregar()
         If String.IsNullOrWhiteSpace(Txt_descripcion.Text.Trim) Then
-            MensajeLocal("Debe seleccionar el articulo", 1)
+            MensajeLocal("Debe seleccionar el articulo", Globales.TipoMensaje.Advertencia)
             Txt_descripcion.Focus()
             Exit Sub
         End If
         If String.IsNullOrWhiteSpace(Txt_cantidad.Text.Trim) Then
-            MensajeLocal("Debe ingresar la cantidad de copias a imprimir", 1)
+            MensajeLocal("Debe ingresar la cantidad de copias a imprimir", Globales.TipoMensaje.Advertencia)
             Txt_cantidad.Focus()
             Exit Sub
         End If
 
         If Cbo_TipoEtiqueta.SelectedIndex = -1 Then
-            MensajeLocal("Debe seleccionar el tipo de código de barras a imprimir", 1)
+            MensajeLocal("Debe seleccionar el tipo de código de barras a imprimir", Globales.TipoMensaje.Advertencia)
             Cbo_TipoEtiqueta.Focus()
             Exit Sub
         End If
@@ -501,7 +501,7 @@ Public Class Frm_ImprimeEtiquetas
         ' When price lists are off, the combo is disabled and the configured list is always used.
         If ConfigPOS.ListaPrecio.ManejaListasdePrecios Then
             If Cbo_ListaPrecio.SelectedIndex = -1 Then
-                MensajeLocal("Debe seleccionar la lista de precio para el articulo a imprimir", 1)
+                MensajeLocal("Debe seleccionar la lista de precio para el articulo a imprimir", Globales.TipoMensaje.Advertencia)
                 Cbo_ListaPrecio.Focus()
                 Exit Sub
             Else
@@ -517,7 +517,7 @@ Public Class Frm_ImprimeEtiquetas
         If ArrayTipoEtiqueta.Length > 0 Then
             TipoBarra = ArrayTipoEtiqueta.First.Item("FormatoCodeBar")
         Else
-            MensajeLocal("Formato No Encontrado", 1)
+            MensajeLocal("Formato No Encontrado", Globales.TipoMensaje.Advertencia)
             Cbo_TipoEtiqueta.Focus()
             Exit Sub
         End If
@@ -526,7 +526,7 @@ Public Class Frm_ImprimeEtiquetas
         ' must be numeric.
         If UCase(Trim(TipoBarra)) = "EAN13" Or UCase(Trim(TipoBarra)) = "UPC-A" Then
             If IsNumeric(Txt_CodBarra.Text) = False Then
-                MensajeLocal("El tipo de formato seleccionado no es válido para codigo de barra no numerico", 1)
+                MensajeLocal("El tipo de formato seleccionado no es válido para codigo de barra no numerico", Globales.TipoMensaje.Advertencia)
                 Cbo_TipoEtiqueta.Focus()
                 Exit Sub
             End If
@@ -581,7 +581,7 @@ Public Class Frm_ImprimeEtiquetas
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -589,7 +589,7 @@ Public Class Frm_ImprimeEtiquetas
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -185,7 +185,7 @@ Public Class Frm_ImprimeEtiquetasPeso
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If Data_Auditoria.Rows.Count = 0 Then
-            MensajeLocal("No existen productos para generarle etiquetas", 1)
+            MensajeLocal("No existen productos para generarle etiquetas", Globales.TipoMensaje.Advertencia)
             Txt_CodArticulo.Focus()
             Exit Sub
         Else
@@ -379,7 +379,7 @@ Public Class Frm_ImprimeEtiquetasPeso
                         Dim ImprimePrecioEPL As Boolean = filas.First.Item("ImprimePrecioEPL")
                         ReporteCrystalEPL = filas.First.Item("ReporteCrystalEPL")
                     Else
-                        MensajeLocal("Error: Formato No Encontrado", 1)
+                        MensajeLocal("Error: Formato No Encontrado", Globales.TipoMensaje.Advertencia)
                         Exit Sub
                     End If
 
@@ -572,7 +572,7 @@ Public Class Frm_ImprimeEtiquetasPeso
             ' Only "NO", in any case, is rejected. Any other value, including blank, is accepted
             ' as weighable.
             If UCase(Datos.Tables(0).Rows(0).Item("Pesable")) = "NO" Then
-                MensajeLocal("El código de articulo ingresado no esta marcado para venta por peso  u otra unidad medible", 1)
+                MensajeLocal("El código de articulo ingresado no esta marcado para venta por peso  u otra unidad medible", Globales.TipoMensaje.Advertencia)
             Else
                 ' _CodigoArticulo keeps the article code for the grid row, while the text box is
                 ' changed to show the barcode.
@@ -584,7 +584,7 @@ Public Class Frm_ImprimeEtiquetasPeso
                 Cbo_TipoEtiqueta.DroppedDown = True
             End If
         Else
-            MensajeLocal("El código de articulo ingresado no existe", 1)
+            MensajeLocal("El código de articulo ingresado no existe", Globales.TipoMensaje.Advertencia)
             _CodigoArticulo = ""
             Txt_descripcion.Text = ""
             Txt_CodBarra.Text = ""
@@ -617,13 +617,13 @@ Public Class Frm_ImprimeEtiquetasPeso
         ' The description is only filled by a successful lookup, so a blank one means no valid
         ' article is selected.
         If String.IsNullOrWhiteSpace(Txt_descripcion.Text.Trim()) Then
-            MensajeLocal("Debe seleccionar el articulo", 1)
+            MensajeLocal("Debe seleccionar el articulo", Globales.TipoMensaje.Advertencia)
             Txt_descripcion.Focus()
             Exit Sub
         End If
 
         If String.IsNullOrWhiteSpace(Txt_cantidad.Text.Trim()) Then
-            MensajeLocal("Debe ingresar la cantidad de copias a imprimir", 1)
+            MensajeLocal("Debe ingresar la cantidad de copias a imprimir", Globales.TipoMensaje.Advertencia)
             Txt_cantidad.Focus()
             Exit Sub
         End If
@@ -632,7 +632,7 @@ Public Class Frm_ImprimeEtiquetasPeso
         Dim NomListaPrecio As String = ""
         If ConfigPOS.ListaPrecio.ManejaListasdePrecios = True Then
             If Cbo_ListaPrecio.SelectedIndex = -1 Then
-                MensajeLocal("Debe seleccionar la lista de precio para el articulo a imprimir", 1)
+                MensajeLocal("Debe seleccionar la lista de precio para el articulo a imprimir", Globales.TipoMensaje.Advertencia)
                 Cbo_ListaPrecio.Focus()
                 Exit Sub
             End If
@@ -648,13 +648,13 @@ Public Class Frm_ImprimeEtiquetasPeso
         ' CDec parses with the current culture and throws on non-numeric text before the
         ' validation runs.
         If ValidarPesoIngresado(ConfigBalanza, CDec(Txt_cantidad.Text), MensajeError) = False Then
-            MensajeLocal(MensajeError, 1)
+            MensajeLocal(MensajeError, Globales.TipoMensaje.Advertencia)
             Txt_cantidad.Focus()
             Exit Sub
         End If
 
         If Cbo_TipoEtiqueta.SelectedIndex = -1 Then
-            MensajeLocal("Debe seleccionar el tipo de código de barras a imprimir", 1)
+            MensajeLocal("Debe seleccionar el tipo de código de barras a imprimir", Globales.TipoMensaje.Advertencia)
             Cbo_TipoEtiqueta.Focus()
             Exit Sub
         End If
@@ -664,7 +664,7 @@ Public Class Frm_ImprimeEtiquetasPeso
         If filas.Length > 0 Then
             Formato = filas.First.Item("FormatoCodeBar")
         Else
-            MensajeLocal("Formato No Encontrado", 1)
+            MensajeLocal("Formato No Encontrado", Globales.TipoMensaje.Advertencia)
             Cbo_TipoEtiqueta.Focus()
             Exit Sub
         End If
@@ -673,7 +673,7 @@ Public Class Frm_ImprimeEtiquetasPeso
         ' BuscarProducto fills, not the text the user typed.
         If UCase(Trim(Formato)) = "EAN13" Or UCase(Trim(Formato)) = "UPC-A" Then
             If Not IsNumeric(Txt_CodBarra.Text) Then
-                MensajeLocal("El tipo de formato seleccionado no es válido para codigo de barra no numerico", 1)
+                MensajeLocal("El tipo de formato seleccionado no es válido para codigo de barra no numerico", Globales.TipoMensaje.Advertencia)
                 Cbo_TipoEtiqueta.Focus()
                 Exit Sub
             End If
@@ -776,7 +776,7 @@ Public Class Frm_ImprimeEtiquetasPeso
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -784,7 +784,7 @@ Public Class Frm_ImprimeEtiquetasPeso
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -320,7 +320,7 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                         imprimeprecio = resultados.First.Item("ImprimePrecioEPL")                   '' si imprime precio u no
                         rpt = resultados.First.Item("ReporteCrystalEPL")
                     Else
-                        MensajeLocal("Error: Formato No Encontrado", 1)
+                        MensajeLocal("Error: Formato No Encontrado", Globales.TipoMensaje.Advertencia)
                         Exit Sub
                     End If
 
@@ -434,7 +434,7 @@ Public Class Frm_ImprimeEtiquetasRecepcion
     ''' </summary>
     Private Sub Btn_Guardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Guardar.Click
         If Data_Auditoria.Rows.Count = 0 Then
-            MensajeLocal("No existen productos para generarle etiquetas", 1)
+            MensajeLocal("No existen productos para generarle etiquetas", Globales.TipoMensaje.Advertencia)
             Txt_iddepartamento.Focus()
             Exit Sub
         End If
@@ -476,7 +476,7 @@ Public Class Frm_ImprimeEtiquetasRecepcion
         '' Tipo 2 Informacion
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -485,7 +485,7 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -552,7 +552,7 @@ Public Class Frm_ImprimeEtiquetasRecepcion
             Cbo_TipoEtiqueta.Focus()
             Cbo_TipoEtiqueta.DroppedDown = True
         Else
-            MensajeLocal("No existe etiquetas a imprimir en el numero de guia", 1)
+            MensajeLocal("No existe etiquetas a imprimir en el numero de guia", Globales.TipoMensaje.Advertencia)
             Txt_iddepartamento.Text = ""
             Txt_iddepartamento.Focus()
 
@@ -582,7 +582,7 @@ Public Class Frm_ImprimeEtiquetasRecepcion
             Data_Auditoria.Select()
 
         Else
-            MensajeLocal("No existe etiquetas a imprimir en el numero de guia", 2)
+            MensajeLocal("No existe etiquetas a imprimir en el numero de guia", Globales.TipoMensaje.Exito)
             Txt_iddepartamento.Text = ""
             Txt_iddepartamento.Focus()
 

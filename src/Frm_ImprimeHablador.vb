@@ -164,7 +164,7 @@ Public Class Frm_ImprimeHablador
 
         Else
             ' A failed lookup clears the code so a stale article cannot be added.
-            MensajeLocal("El código de articulo ingresado no existe", 1)
+            MensajeLocal("El código de articulo ingresado no existe", Globales.TipoMensaje.Advertencia)
             _CodigoArticulo = ""
             Txt_descripcion.Text = ""
             Txt_CodBarra.Text = ""
@@ -193,17 +193,17 @@ Public Class Frm_ImprimeHablador
         ' Txt_descripcion is filled only by a successful lookup, so an empty value means no
         ' article is selected.
         If Txt_descripcion.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el articulo", 1)
+            MensajeLocal("Debe seleccionar el articulo", Globales.TipoMensaje.Advertencia)
             Txt_descripcion.Focus()
             Exit Sub
         End If
         If Txt_cantidad.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar la cantidad de copias a imprimir", 1)
+            MensajeLocal("Debe ingresar la cantidad de copias a imprimir", Globales.TipoMensaje.Advertencia)
             Txt_cantidad.Focus()
             Exit Sub
         End If
         If Cbo_TipoEtiqueta.SelectedIndex = -1 Then
-            MensajeLocal("Debe seleccionar el tipo de código de barras a imprimir", 1)
+            MensajeLocal("Debe seleccionar el tipo de código de barras a imprimir", Globales.TipoMensaje.Advertencia)
             Cbo_TipoEtiqueta.Focus()
             Exit Sub
         End If
@@ -213,7 +213,7 @@ Public Class Frm_ImprimeHablador
         If ConfigPOS.ListaPrecio.ManejaListasdePrecios Then
 
             If Cbo_ListaPrecio.SelectedIndex = -1 Then
-                MensajeLocal("Debe seleccionar la lista de precio para el articulo a imprimir", 1)
+                MensajeLocal("Debe seleccionar la lista de precio para el articulo a imprimir", Globales.TipoMensaje.Advertencia)
                 Cbo_ListaPrecio.Focus()
                 Exit Sub
             End If
@@ -236,7 +236,7 @@ Public Class Frm_ImprimeHablador
         If dr.Length > 0 Then
             Formato = dr.First().Item("FormatoCodeBar")
         Else
-            MensajeLocal("Formato No Encontrado", 1)
+            MensajeLocal("Formato No Encontrado", Globales.TipoMensaje.Advertencia)
             Cbo_TipoEtiqueta.Focus()
             Exit Sub
         End If
@@ -244,7 +244,7 @@ Public Class Frm_ImprimeHablador
         ' EAN13 and UPC-A formats need a numeric bar code.
         If UCase(Trim(Formato)) = "EAN13" Or UCase(Trim(Formato)) = "UPC-A" Then
             If IsNumeric(Txt_CodBarra.Text) = False Then
-                MensajeLocal("El tipo de formato seleccionado no es válido para codigo de barra no numerico", 1)
+                MensajeLocal("El tipo de formato seleccionado no es válido para codigo de barra no numerico", Globales.TipoMensaje.Advertencia)
                 Cbo_TipoEtiqueta.Focus()
                 Exit Sub
             End If
@@ -302,7 +302,7 @@ Public Class Frm_ImprimeHablador
 
         ' Printing needs at least one queued row.
         If Data_Auditoria.Rows.Count = 0 Then
-            MensajeLocal("No existen productos para generarle etiquetas", 1)
+            MensajeLocal("No existen productos para generarle etiquetas", Globales.TipoMensaje.Advertencia)
             Txt_CodArticulo.Focus()
             Exit Sub
         End If
@@ -367,7 +367,7 @@ Public Class Frm_ImprimeHablador
                 Else
                     ' Formats handled in earlier passes of this loop have already been sent to the
                     ' printer when this exit happens.
-                    MensajeLocal("Error: Formato No Encontrado", 1)
+                    MensajeLocal("Error: Formato No Encontrado", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -708,7 +708,7 @@ Public Class Frm_ImprimeHablador
         '---- Tipos: 1-Advertencia; 2-Información; 3.Permiso denegado ----'
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -716,7 +716,7 @@ Public Class Frm_ImprimeHablador
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -75,7 +75,7 @@ Public Class Frm_ImprimeRFID
     End Sub
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 ' Error
+            Case Globales.TipoMensaje.Advertencia ' Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -85,7 +85,7 @@ Public Class Frm_ImprimeRFID
                 ' so a new message restarts the countdown.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 ' Exito
+            Case Globales.TipoMensaje.Exito ' Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -116,7 +116,7 @@ Public Class Frm_ImprimeRFID
             Txt_CodBarra.Text = Dt.Tables(0).Rows(0).Item("CodBarra")
             Txt_descripcion.Text = Dt.Tables(0).Rows(0).Item("NomArticulo")
         Else
-            MensajeLocal("El código de articulo ingresado no existe", 1)
+            MensajeLocal("El código de articulo ingresado no existe", Globales.TipoMensaje.Advertencia)
             Txt_CodArticulo.Text = ""
             Txt_CodArticulo.Focus()
         End If
@@ -145,30 +145,30 @@ Public Class Frm_ImprimeRFID
         ' A blank code already fails here, because IsNumeric is False for an empty string. The
         ' length check below therefore only catches codes that are numeric but empty after Trim.
         If Not IsNumeric(Trim(Txt_CodBarra.Text)) Then
-            MensajeLocal("El código de barra debe ser solo Númerico", 1)
+            MensajeLocal("El código de barra debe ser solo Númerico", Globales.TipoMensaje.Advertencia)
             Txt_CodBarra.Focus()
             Return False
         End If
         If Trim(Txt_CodBarra.Text).Length = 0 Then
-            MensajeLocal("Debe indicar el código de barra a escribir en la etiqueta RFID", 1)
+            MensajeLocal("Debe indicar el código de barra a escribir en la etiqueta RFID", Globales.TipoMensaje.Advertencia)
             Txt_CodBarra.Focus()
             Return False
         End If
         ' After trimming, only 12 or 13 characters pass.
         If Trim(Txt_CodBarra.Text).Length < 12 Or Trim(Txt_CodBarra.Text).Length > 13 Then
             CerrarSplashRobusto()
-            MensajeLocal("Formato no válido, el codigo de barra debe tener una longitud entre  12 y 13 caracteres", 1)
+            MensajeLocal("Formato no válido, el codigo de barra debe tener una longitud entre  12 y 13 caracteres", Globales.TipoMensaje.Advertencia)
             Return False
         End If
         If Trim(Txt_Password.Text).Length = 0 Then
-            MensajeLocal("Debe indicar la contraseña", 1)
+            MensajeLocal("Debe indicar la contraseña", Globales.TipoMensaje.Advertencia)
             Txt_Password.Focus()
             Return False
         End If
         ' Together with MaxLength = 8 on the text box, this leaves exactly 8 characters as the
         ' only accepted length.
         If Trim(Txt_Password.Text).Length < 8 Then
-            MensajeLocal("La contraseña suministrada debe tener 8 digitos", 1)
+            MensajeLocal("La contraseña suministrada debe tener 8 digitos", Globales.TipoMensaje.Advertencia)
             Txt_Password.Focus()
             Return False
         End If
@@ -195,7 +195,7 @@ Public Class Frm_ImprimeRFID
         ' Returns Nothing when nothing was read, and every caller checks for Nothing before using
         ' the table.
         If RFID.ListlogBaseEpcInfo.Count = 0 Then
-            MensajeLocal("No se leyeron etiquetas RFID", 1)
+            MensajeLocal("No se leyeron etiquetas RFID", Globales.TipoMensaje.Advertencia)
             Return Nothing
         End If
 
@@ -423,12 +423,12 @@ Public Class Frm_ImprimeRFID
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         If Trim(Txt_Password.Text).Length = 0 Then
-            MensajeLocal("Debe indicar la contraseña", 1)
+            MensajeLocal("Debe indicar la contraseña", Globales.TipoMensaje.Advertencia)
             Txt_Password.Focus()
             Exit Sub
         End If
         If Trim(Txt_Password.Text).Length < 8 Then
-            MensajeLocal("La contraseña suministrada debe tener 8 digitos", 1)
+            MensajeLocal("La contraseña suministrada debe tener 8 digitos", Globales.TipoMensaje.Advertencia)
             Txt_Password.Focus()
             Exit Sub
         End If
@@ -451,12 +451,12 @@ Public Class Frm_ImprimeRFID
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         If Trim(Txt_Password.Text).Length = 0 Then
-            MensajeLocal("Debe indicar la contraseña", 1)
+            MensajeLocal("Debe indicar la contraseña", Globales.TipoMensaje.Advertencia)
             Txt_Password.Focus()
             Exit Sub
         End If
         If Trim(Txt_Password.Text).Length < 8 Then
-            MensajeLocal("La contraseña suministrada debe tener 8 digitos", 1)
+            MensajeLocal("La contraseña suministrada debe tener 8 digitos", Globales.TipoMensaje.Advertencia)
             Txt_Password.Focus()
             Exit Sub
         End If

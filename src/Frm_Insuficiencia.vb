@@ -125,7 +125,7 @@ Public Class Frm_Insuficiencia
         DateHasta.Focus()
 
         If Me.DateDesde.Value > Me.DateHasta.Value Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Return False
         Else
 
@@ -157,7 +157,7 @@ Public Class Frm_Insuficiencia
         ' Only type 1 (red, 10 s) and type 2 (green, 5 s) are handled. Any other value, 16
         ' included, shows nothing.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -166,7 +166,7 @@ Public Class Frm_Insuficiencia
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
@@ -212,7 +212,7 @@ Public Class Frm_Insuficiencia
             Return True
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             Return False
         End Try
 
