@@ -112,12 +112,12 @@ Public Class Frm_LibroDeInventarioCalendario
 
         ' A one-day range, with the same start and end date, is allowed.
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If IsNothing(Cmb_Alm.SelectedValue) Then
-            MensajeLocal("Debe seleccionar un almacen", 1)
+            MensajeLocal("Debe seleccionar un almacen", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -244,7 +244,7 @@ Public Class Frm_LibroDeInventarioCalendario
             datos.GetChanges()
         Catch ex As Exception
             Data_Auditoria.DataSource = Nothing
-            MensajeLocal("No se pudo cargar el libro de inventario: " & ex.Message, 1)
+            MensajeLocal("No se pudo cargar el libro de inventario: " & ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
         ' This runs even when reading E.Result throws, so a failed or cancelled call still frees
         ' the button.
@@ -291,7 +291,7 @@ Public Class Frm_LibroDeInventarioCalendario
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
             'Tipo 1:Significa Error, se muestra en Rojo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -300,7 +300,7 @@ Public Class Frm_LibroDeInventarioCalendario
                 Timer1.Interval = 10000
                 Timer1.Start()
                 'Tipo 2:Es sólo un mensaje de Advertencia
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -82,13 +82,13 @@ Public Class Frm_LibroVentas
 
         ' Equal dates are accepted. Only a start date after the end date is rejected.
         If Date.Compare(fechadesde, fechahasta) > 0 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If ConfigPOS.ReporteConsolidado = True Then 'Sucursales
             If Cbo_Sucursal.SelectedIndex < 0 Then
-                MensajeLocal("Debe seleccionar una sucursal", 1)
+                MensajeLocal("Debe seleccionar una sucursal", Globales.TipoMensaje.Advertencia)
                 Return
             Else
                 ' This is the BPLId of the chosen branch (ValueMember).
@@ -189,7 +189,7 @@ Public Class Frm_LibroVentas
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -197,7 +197,7 @@ Public Class Frm_LibroVentas
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -72,7 +72,7 @@ Public Class Frm_LibroVentasCalendario
         ' This compares full DateTime values, time of day included, since DateDesde has no MaxDate
         ' and can be set after DateHasta.
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
         Else
             Show_Progress("Cargando libro de ventas", 30)
             Try
@@ -155,7 +155,7 @@ Public Class Frm_LibroVentasCalendario
     End Sub
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'ERROR / SQL
+            Case Globales.TipoMensaje.Advertencia 'ERROR / SQL
                 Me.Mensaje.Visible = True 'MostrarMensajes 
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -165,7 +165,7 @@ Public Class Frm_LibroVentasCalendario
                 ' timer, so each message fires once.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'OK
+            Case Globales.TipoMensaje.Exito 'OK
                 Me.Mensaje.Visible = True 'MostrarMensajes 
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -71,10 +71,10 @@ Public Class Frm_LibroVentasDetallado
         If datos.Tables.Count > 0 Then datos.Tables.Clear()
         fechadesde = DateDesde.Value : fechahasta = DateHasta.Value
         ' Equal dates are allowed and give a single day.
-        If fechadesde > fechahasta Then MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1) : Exit Sub
+        If fechadesde > fechahasta Then MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia) : Exit Sub
 
         If ConfigPOS.ReporteConsolidado Then
-            If Cbo_Sucursal.SelectedIndex < 0 Then MensajeLocal("Debe seleccionar una sucursal", 1) : Exit Sub
+            If Cbo_Sucursal.SelectedIndex < 0 Then MensajeLocal("Debe seleccionar una sucursal", Globales.TipoMensaje.Advertencia) : Exit Sub
             ' SelectedValue is the BPLId column. Without consolidated reporting, CodSucursal keeps
             ' whatever value it already holds.
             CodSucursal = Cbo_Sucursal.SelectedValue
@@ -152,7 +152,7 @@ Public Class Frm_LibroVentasDetallado
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -160,7 +160,7 @@ Public Class Frm_LibroVentasDetallado
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

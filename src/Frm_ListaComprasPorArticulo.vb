@@ -134,11 +134,11 @@ Public Class Frm_ListaComprasPorArticulo
         fechadesde = fecha1
         fechahasta = fecha2
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If Rd_grupo.Checked = False And Rd_articulo.Checked = False Then
-            MensajeLocal("Debe seleccionar un articulo o grupo de articulos", 1)
+            MensajeLocal("Debe seleccionar un articulo o grupo de articulos", Globales.TipoMensaje.Advertencia)
             Exit Sub
 
         End If
@@ -147,13 +147,13 @@ Public Class Frm_ListaComprasPorArticulo
         ' empty until a group is picked, so this check fires.
         If Rd_grupo.Checked = True AndAlso Cbo_GrupoArt.Text = "" Then
 
-            MensajeLocal("Debe seleccionar un grupo de articulos", 1)
+            MensajeLocal("Debe seleccionar un grupo de articulos", Globales.TipoMensaje.Advertencia)
             Exit Sub
 
         End If
         If Rd_articulo.Checked = True AndAlso Txt_CodArticulo.Text = "" Then
 
-            MensajeLocal("Debe seleccionar un articulo", 1)
+            MensajeLocal("Debe seleccionar un articulo", Globales.TipoMensaje.Advertencia)
             Exit Sub
 
         End If
@@ -368,7 +368,7 @@ Public Class Frm_ListaComprasPorArticulo
 
         Select Case Tipo
 
-            Case 1 'con autocierre
+            Case Globales.TipoMensaje.Advertencia 'con autocierre
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -376,7 +376,7 @@ Public Class Frm_ListaComprasPorArticulo
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -105,12 +105,12 @@ Public Class Frm_ListaDocumentosPorIntegrar
     End Sub
     Private Function ValidarConsultar() As String
         If Cbo_TipoDoc.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar un Tipo de Documento", 1)
+            MensajeLocal("Debe seleccionar un Tipo de Documento", Globales.TipoMensaje.Advertencia)
             Cbo_TipoDoc.DroppedDown = True
             Cbo_TipoDoc.Focus()
             Return "1"
         ElseIf Cbo_Sucursal.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar una Sucursal", 1)
+            MensajeLocal("Debe seleccionar una Sucursal", Globales.TipoMensaje.Advertencia)
             Cbo_Sucursal.DroppedDown = True
             Cbo_Sucursal.Focus()
             Return "1"
@@ -161,7 +161,7 @@ Public Class Frm_ListaDocumentosPorIntegrar
     End Sub
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -171,7 +171,7 @@ Public Class Frm_ListaDocumentosPorIntegrar
                 ' and stops the timer.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

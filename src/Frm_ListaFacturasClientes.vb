@@ -337,7 +337,7 @@ Public Class Frm_ListaFacturasClientes
         Select Case Tipo
             ' Tipo values other than 1 and 2 show nothing. Type 1 stays 10 s in red, type 2 stays
             ' 5 s in green.
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -345,7 +345,7 @@ Public Class Frm_ListaFacturasClientes
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

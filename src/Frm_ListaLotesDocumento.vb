@@ -230,7 +230,7 @@ Public Class Frm_ListaLotesDocumento
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Mensaje de Falla
+            Case Globales.TipoMensaje.Advertencia 'Mensaje de Falla
 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -240,7 +240,7 @@ Public Class Frm_ListaLotesDocumento
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2 'Mensaje Informativo
+            Case Globales.TipoMensaje.Exito 'Mensaje Informativo
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -161,18 +161,18 @@ Public Class Frm_ListaMotivosMerma
         fechadesde = fecha1
         fechahasta = fecha2
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If Rd_grupo.Checked = False And Rd_articulo.Checked = False Then
-            MensajeLocal("Debe seleccionar un articulo o grupo de articulos", 1)
+            MensajeLocal("Debe seleccionar un articulo o grupo de articulos", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If Rd_grupo.Checked = True AndAlso Cbo_GrupoArt.Text = "" Then
-            MensajeLocal("Debe seleccionar un grupo de articulos", 1)
+            MensajeLocal("Debe seleccionar un grupo de articulos", Globales.TipoMensaje.Advertencia)
             Exit Sub
         ElseIf Rd_articulo.Checked = True AndAlso Txt_CodArticulo.Text = "" Then
-            MensajeLocal("Debe seleccionar un articulo", 1)
+            MensajeLocal("Debe seleccionar un articulo", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         Dim cod_arti = ""
@@ -298,7 +298,7 @@ Public Class Frm_ListaMotivosMerma
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
             'MENSAJE DE ERROR
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -307,7 +307,7 @@ Public Class Frm_ListaMotivosMerma
                 Timer1.Interval = 10000
                 Timer1.Start()
                 'MENSAJE SATISFACTORIO
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -175,7 +175,7 @@ Public Class Frm_ListaMovimientoCaja
 
     Private Sub Btn_Aceptar_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Aceptar.Click
         If Cbo_Caja.Text = "" Then
-            MensajeLocal("Debe seleccionar una caja", 1)
+            MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
             Return
         End If
         fecha1 = DateDesde.Value
@@ -184,7 +184,7 @@ Public Class Frm_ListaMovimientoCaja
         fechahasta = fecha2
 
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Return
         End If
 
@@ -334,7 +334,7 @@ Public Class Frm_ListaMovimientoCaja
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -342,7 +342,7 @@ Public Class Frm_ListaMovimientoCaja
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -158,29 +158,29 @@ Public Class Frm_ListaMovimientoProductoInventario
 
         ' Text is empty after Btn_Salir clears the combo, which forces a new register choice.
         If Cbo_Caja.Text = "" Then
-            MensajeLocal("Debe seleccionar una caja", 1) : Exit Sub
+            MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia) : Exit Sub
         End If
         fecha1 = DateDesde.Value
         fecha2 = DateHasta.Value
         fechadesde = fecha1
         fechahasta = fecha2
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1) : Exit Sub
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia) : Exit Sub
         End If
         ' One of the two modes must be chosen. Both are unchecked at start and after Btn_Salir.
         If Rd_grupo.Checked = False And Rd_articulo.Checked = False Then
-            MensajeLocal("Debe seleccionar un articulo o grupo de articulos", 1) : Exit Sub
+            MensajeLocal("Debe seleccionar un articulo o grupo de articulos", Globales.TipoMensaje.Advertencia) : Exit Sub
         End If
         If Rd_grupo.Checked Then
             ' Rd_articulo_CheckedChanged sets the group index to -1, which leaves Text empty here.
             If Cbo_GrupoArt.Text = "" Then
-                MensajeLocal("Debe seleccionar un grupo de articulos", 1) : Exit Sub
+                MensajeLocal("Debe seleccionar un grupo de articulos", Globales.TipoMensaje.Advertencia) : Exit Sub
             End If
         End If
 
         If Rd_articulo.Checked Then
             If Txt_CodArticulo.Text = "" Then
-                MensajeLocal("Debe seleccionar un articulo", 1) : Exit Sub
+                MensajeLocal("Debe seleccionar un articulo", Globales.TipoMensaje.Advertencia) : Exit Sub
             End If
         End If
 
@@ -352,7 +352,7 @@ Public Class Frm_ListaMovimientoProductoInventario
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -360,7 +360,7 @@ Public Class Frm_ListaMovimientoProductoInventario
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -161,7 +161,7 @@ Public Class Frm_ListaMovimientoProductoInventarioResumido
 
         ' Btn_Salir blanks this combo, so a caja must be picked again before querying.
         If Cbo_Caja.Text = "" Then
-            MensajeLocal("Debe seleccionar una caja", 1)
+            MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
             Return
         End If
 
@@ -170,25 +170,25 @@ Public Class Frm_ListaMovimientoProductoInventarioResumido
         fechadesde = fecha1
         fechahasta = fecha2
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Return
         End If
 
         If Rd_grupo.Checked = False And Rd_articulo.Checked = False Then
-            MensajeLocal("Debe seleccionar un articulo o grupo de articulos", 1)
+            MensajeLocal("Debe seleccionar un articulo o grupo de articulos", Globales.TipoMensaje.Advertencia)
             Return
         End If
 
         If Rd_grupo.Checked = True Then
             If Cbo_GrupoArt.Text = "" Then
-                MensajeLocal("Debe seleccionar un grupo de articulos", 1)
+                MensajeLocal("Debe seleccionar un grupo de articulos", Globales.TipoMensaje.Advertencia)
                 Return
             End If
         End If
 
         If Rd_articulo.Checked = True Then
             If Txt_CodArticulo.Text = "" Then
-                MensajeLocal("Debe seleccionar un articulo", 1)
+                MensajeLocal("Debe seleccionar un articulo", Globales.TipoMensaje.Advertencia)
                 Return
             End If
         End If
@@ -385,7 +385,7 @@ Public Class Frm_ListaMovimientoProductoInventarioResumido
         ' Only Tipo 1 (red, 10 s) and Tipo 2 (green, 5 s) show anything. Any other value leaves
         ' the status strip unchanged.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -394,7 +394,7 @@ Public Class Frm_ListaMovimientoProductoInventarioResumido
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -161,7 +161,7 @@ Public Class Frm_ListaNotasCredito
         ' cbo_caja is hidden and only changes through cbo_nombre, so this is empty until a name is
         ' picked.
         If (String.IsNullOrWhiteSpace(cbo_caja.Text)) Then
-            MensajeLocal("Debe seleccionar una caja", 1)
+            MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
             Return False
         End If
         Return True
@@ -173,7 +173,7 @@ Public Class Frm_ListaNotasCredito
         ' The full values are compared, and both start as Date.Today, so an equal start and end
         ' date passes.
         If (DateDesde.Value > DateHasta.Value) Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Return False
         Else
             sFechaDesde = DateDesde.Value.ToString("yyyy-MM-dd")
@@ -413,7 +413,7 @@ Public Class Frm_ListaNotasCredito
         Select Case Tipo
             ' Warnings stay up 1 second and successes 5 seconds, assuming the Tick handler hides
             ' the strip.
-            Case 1  '*** Advertencia
+            Case Globales.TipoMensaje.Advertencia  '*** Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -421,7 +421,7 @@ Public Class Frm_ListaNotasCredito
                 Timer1.Enabled = True
                 Timer1.Interval = 1000
                 Timer1.Start()
-            Case 2  '*** Exito
+            Case Globales.TipoMensaje.Exito  '*** Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -159,7 +159,7 @@ Public Class Frm_ListaPaseBoveda
         fechahasta = fecha2
 
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha desde no puede ser mayor que la fecha hasta", 1)
+            MensajeLocal("La fecha desde no puede ser mayor que la fecha hasta", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If cbo_EstatusPase.Text = "" Then
@@ -286,7 +286,7 @@ Public Class Frm_ListaPaseBoveda
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
 
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -295,7 +295,7 @@ Public Class Frm_ListaPaseBoveda
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2 'Informativo
+            Case Globales.TipoMensaje.Exito 'Informativo
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

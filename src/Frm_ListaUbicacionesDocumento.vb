@@ -190,7 +190,7 @@ Public Class Frm_ListaUbicacionesDocumento
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Int32)
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -198,7 +198,7 @@ Public Class Frm_ListaUbicacionesDocumento
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Mensaje cualquiera
+            Case Globales.TipoMensaje.Exito 'Mensaje cualquiera
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -312,7 +312,7 @@ Public Class Frm_ListaVentas
     Private Function ValidarCampoCaja() As Boolean
         ' This fails when no caja is selected, as after Btn_Salir_Click empties Cbo_Caja.Text.
         If String.IsNullOrWhiteSpace(Cbo_Caja.SelectedValue) Then
-            MensajeLocal("Debe seleccionar una caja", 1)
+            MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
             Return False
         End If
         Return True
@@ -325,7 +325,7 @@ Public Class Frm_ListaVentas
         ' Equal dates are accepted, giving a one-day range. The strings below keep only
         ' yyyy-MM-dd, so any time part of the pickers is dropped.
         If DateDesde.Value > DateHasta.Value Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Return False
         Else
             sFechaDesde = DateDesde.Value.ToString("yyyy-MM-dd")
@@ -659,7 +659,7 @@ Public Class Frm_ListaVentas
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -667,7 +667,7 @@ Public Class Frm_ListaVentas
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -169,15 +169,15 @@ Public Class Frm_ListaVentasComicionGrupoArticulo
         ' This check uses the values taken from the pickers, so it only applies to queries started
         ' from Btn_Aceptar_Click.
         If FechaDesde > FechaHasta Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf Me.cmb_vendedor.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar un vendedor", 1)
+            MensajeLocal("Debe seleccionar un vendedor", Globales.TipoMensaje.Advertencia)
             cmb_vendedor.DroppedDown = True
             cmb_vendedor.Focus()
             Return "1"
         ElseIf cmb_Moneda.Text = "" Then
-            MensajeLocal("Debe seleccionar una moneda", 1)
+            MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
             cmb_Moneda.DroppedDown = True
             cmb_Moneda.Focus()
             Return "1"
@@ -400,7 +400,7 @@ Public Class Frm_ListaVentasComicionGrupoArticulo
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -411,7 +411,7 @@ Public Class Frm_ListaVentasComicionGrupoArticulo
                 ' strip and stops the timer, so each message fires only once.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -254,19 +254,19 @@ Public Class Frm_ListaVentasComicionPorMarca
     Private Function ValidarConsultar() As String
 
         If FechaDesde > FechaHasta Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
         If cmb_vendedor.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar un vendedor", 1)
+            MensajeLocal("Debe seleccionar un vendedor", Globales.TipoMensaje.Advertencia)
             cmb_vendedor.DroppedDown = True
             cmb_vendedor.Focus()
             Return "1"
         End If
 
         If (cmb_Moneda.Text = "") Then
-            MensajeLocal("Debe seleccionar una moneda", 1)
+            MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
             cmb_Moneda.DroppedDown = True
             cmb_Moneda.Focus()
             Return "1"
@@ -279,7 +279,7 @@ Public Class Frm_ListaVentasComicionPorMarca
         ' Type 1 shows red for 10 seconds and type 2 shows green for 5 seconds. Any other value
         ' does nothing.
         Select Case (Tipo)
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -288,7 +288,7 @@ Public Class Frm_ListaVentasComicionPorMarca
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

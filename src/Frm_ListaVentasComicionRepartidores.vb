@@ -132,15 +132,15 @@ Public Class Frm_ListaVentasComicionRepartidores
     ''' </summary>
     Private Function ValidarConsultar() As String
         If FechaDesde > FechaHasta Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf cmb_vendedor.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar un repartidor", 1)
+            MensajeLocal("Debe seleccionar un repartidor", Globales.TipoMensaje.Advertencia)
             cmb_vendedor.DroppedDown = True
             cmb_vendedor.Focus()
             Return "1"
         ElseIf cmb_Moneda.Text = "" Then
-            MensajeLocal("Debe seleccionar una moneda", 1)
+            MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
             cmb_Moneda.DroppedDown = True
             cmb_Moneda.Focus()
             Return "1"
@@ -325,7 +325,7 @@ Public Class Frm_ListaVentasComicionRepartidores
     End Sub
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Mensaje de Error
+            Case Globales.TipoMensaje.Advertencia 'Mensaje de Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -336,7 +336,7 @@ Public Class Frm_ListaVentasComicionRepartidores
                 ' handler hides the bar and stops the timer, so each message shows once.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Mensaje Informativo
+            Case Globales.TipoMensaje.Exito 'Mensaje Informativo
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -136,15 +136,15 @@ Public Class Frm_ListaVentasComicionVendedores
     End Sub
     Private Function ValidarConsultar() As String
         If FechaDesde > FechaHasta Then
-            Me.MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            Me.MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf cmb_vendedor.SelectedIndex < 0 Then
-            Me.MensajeLocal("Debe seleccionar un vendedor", 1)
+            Me.MensajeLocal("Debe seleccionar un vendedor", Globales.TipoMensaje.Advertencia)
             cmb_vendedor.DroppedDown = True
             cmb_vendedor.Focus()
             Return "1"
         ElseIf cmb_Moneda.Text = "" Then
-            Me.MensajeLocal("Debe seleccionar una moneda", 1)
+            Me.MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
             cmb_Moneda.DroppedDown = True
             cmb_Moneda.Focus()
             Return "1"
@@ -336,7 +336,7 @@ Public Class Frm_ListaVentasComicionVendedores
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'mensaje de Error
+            Case Globales.TipoMensaje.Advertencia 'mensaje de Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -345,7 +345,7 @@ Public Class Frm_ListaVentasComicionVendedores
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'mensaje de exito
+            Case Globales.TipoMensaje.Exito 'mensaje de exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

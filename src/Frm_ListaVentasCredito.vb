@@ -167,11 +167,11 @@ Public Class Frm_ListaVentasCredito
             End If
 
             If Cbo_Caja.Text = "" Then
-                Call MensajeLocal("Debe seleccionar una caja", 1)
+                Call MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             If cmb_Moneda.Text = "" Then
-                Call MensajeLocal("Debe seleccionar una moneda", 1)
+                Call MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -184,7 +184,7 @@ Public Class Frm_ListaVentasCredito
             ' Both pickers start at today's midnight, so equal dates pass and a one-day search is
             ' allowed.
             If fecha1 > fecha2 Then
-                Call MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                Call MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -353,7 +353,7 @@ Public Class Frm_ListaVentasCredito
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Rojo Error
+            Case Globales.TipoMensaje.Advertencia 'Rojo Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -363,7 +363,7 @@ Public Class Frm_ListaVentasCredito
                 ' each message shows once.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Verde
+            Case Globales.TipoMensaje.Exito 'Verde
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

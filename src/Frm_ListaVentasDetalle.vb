@@ -132,7 +132,7 @@ Public Class Frm_ListaVentasDetalle
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
 
         If Cbo_Caja.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar una caja", 1)
+            MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -143,7 +143,7 @@ Public Class Frm_ListaVentasDetalle
         End If
 
         If DateDesde.Value > DateHasta.Value Then
-            MensajeLocal("La fecha desde no puede ser mayor que la fecha hasta", 1)
+            MensajeLocal("La fecha desde no puede ser mayor que la fecha hasta", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -316,7 +316,7 @@ Public Class Frm_ListaVentasDetalle
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer) ' 1=Error 2=Satisfactorio 3=Aviso
         Select Case Tipo
-            Case = 1
+            Case = Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -326,7 +326,7 @@ Public Class Frm_ListaVentasDetalle
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case = 2
+            Case = Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -165,7 +165,7 @@ Public Class Frm_ListaVentasPorArticulo
 
         Dim CodCaja As String
         If Cbo_Caja.Text = "" Then
-            MensajeLocal("Debe seleccionar una caja", 1)
+            MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
             Exit Sub
         Else
 
@@ -174,25 +174,25 @@ Public Class Frm_ListaVentasPorArticulo
             fechadesde = fecha1
             fechahasta = fecha2
             If fecha1 > fecha2 Then
-                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Rd_grupo.Checked = False And Rd_articulo.Checked = False Then
-                MensajeLocal("Debe seleccionar un articulo o grupo de articulos", 1)
+                MensajeLocal("Debe seleccionar un articulo o grupo de articulos", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Rd_grupo.Checked = True Then
                 If Cbo_GrupoArt.Text = "" Then
-                    MensajeLocal("Debe seleccionar un grupo de articulos", 1)
+                    MensajeLocal("Debe seleccionar un grupo de articulos", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If
 
             If Rd_articulo.Checked = True Then
                 If Txt_CodArticulo.Text = "" Then
-                    MensajeLocal("Debe seleccionar un articulo", 1)
+                    MensajeLocal("Debe seleccionar un articulo", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If
@@ -441,7 +441,7 @@ Public Class Frm_ListaVentasPorArticulo
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1  'Error
+            Case Globales.TipoMensaje.Advertencia  'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Red
                 Etiqueta.Text = Mensaje
@@ -449,7 +449,7 @@ Public Class Frm_ListaVentasPorArticulo
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2  'Informativo
+            Case Globales.TipoMensaje.Exito  'Informativo
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Green
                 Etiqueta.Text = Mensaje

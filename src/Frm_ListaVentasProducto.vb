@@ -166,7 +166,7 @@ Public Class Frm_ListaVentasProducto
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
 
         If Cbo_Caja.Text = "" Then
-            MensajeLocal("Debe seleccionar una caja", 1)
+            MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -177,18 +177,18 @@ Public Class Frm_ListaVentasProducto
         fechahasta = fecha2
 
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Rd_grupo.Checked = False And Rd_articulo.Checked = False Then
-            MensajeLocal("Debe seleccionar un articulo o grupo de articulos", 1)
+            MensajeLocal("Debe seleccionar un articulo o grupo de articulos", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Rd_grupo.Checked = True Then
             If Cbo_GrupoArt.Text = "" Then
-                MensajeLocal("Debe seleccionar un grupo de articulos", 1)
+                MensajeLocal("Debe seleccionar un grupo de articulos", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -198,7 +198,7 @@ Public Class Frm_ListaVentasProducto
 
         If Rd_articulo.Checked = True Then
             If Txt_CodArticulo.Text = "" Then
-                MensajeLocal("Debe seleccionar un articulo", 1)
+                MensajeLocal("Debe seleccionar un articulo", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -438,7 +438,7 @@ Public Class Frm_ListaVentasProducto
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Message_Critic
+            Case Globales.TipoMensaje.Advertencia 'Message_Critic
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -446,7 +446,7 @@ Public Class Frm_ListaVentasProducto
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Message_Ok   
+            Case Globales.TipoMensaje.Exito 'Message_Ok   
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -176,7 +176,7 @@ Public Class Frm_ListaVentasProductoResumido
         Dim Caja$
 
         If Cbo_Caja.Text = "" Then
-            MensajeLocal("Debe seleccionar una caja", 1)
+            MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         fecha1 = DateDesde.Value
@@ -185,12 +185,12 @@ Public Class Frm_ListaVentasProductoResumido
         fechahasta = fecha2
 
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Rd_grupo.Checked = False And Rd_articulo.Checked = False Then
-            MensajeLocal("Debe seleccionar un articulo o grupo de articulos", 1)
+            MensajeLocal("Debe seleccionar un articulo o grupo de articulos", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -198,13 +198,13 @@ Public Class Frm_ListaVentasProductoResumido
             ' Checking Rd_articulo sets the group combo to -1, and Rd_grupo does not restore it.
             ' After switching back, the user must pick a group again.
             If Cbo_GrupoArt.Text = "" Then
-                MensajeLocal("Debe seleccionar un grupo de articulos", 1)
+                MensajeLocal("Debe seleccionar un grupo de articulos", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
         If Rd_articulo.Checked = True Then
             If Txt_CodArticulo.Text = "" Then
-                MensajeLocal("Debe seleccionar un articulo", 1)
+                MensajeLocal("Debe seleccionar un articulo", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -443,7 +443,7 @@ Public Class Frm_ListaVentasProductoResumido
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -451,7 +451,7 @@ Public Class Frm_ListaVentasProductoResumido
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -167,15 +167,15 @@ Public Class Frm_ListaVentasVendedores
         ' Returns "0" only when every check passes. The caller compares against that string, so
         ' any other value stops the query.
         If FechaDesde > FechaHasta Then
-            Call MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            Call MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf cbo_vendedor.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar un vendedor", 1)
+            MensajeLocal("Debe seleccionar un vendedor", Globales.TipoMensaje.Advertencia)
             cbo_vendedor.DroppedDown = True
             cbo_vendedor.Focus()
             Return "1"
         ElseIf cmb_Moneda.Text = "" Then
-            MensajeLocal("Debe seleccionar una moneda", 1)
+            MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
             cmb_Moneda.DroppedDown = True
             cmb_Moneda.Focus()
             Return "1"
@@ -315,7 +315,7 @@ Public Class Frm_ListaVentasVendedores
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1 ' error
+            Case Globales.TipoMensaje.Advertencia ' error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -323,7 +323,7 @@ Public Class Frm_ListaVentasVendedores
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 ' info
+            Case Globales.TipoMensaje.Exito ' info
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -171,11 +171,11 @@ Public Class Frm_ListadoAbonosFactCredito
             End If
             ' Text is empty only after Btn_Salir clears it.
             If Cbo_Caja.Text = "" Then
-                MensajeLocal("Debe seleccionar una caja", 1)
+                MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             If cmb_Moneda.Text = "" Then
-                MensajeLocal("Debe seleccionar una moneda", 1)
+                MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -185,7 +185,7 @@ Public Class Frm_ListadoAbonosFactCredito
             ' These are assigned after the range check. A rejected range keeps the dates that
             ' Btn_Imprimir sends.
             If fecha1 > fecha2 Then
-                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             fechadesde = fecha1
@@ -329,7 +329,7 @@ Public Class Frm_ListadoAbonosFactCredito
         'Llamado por: Cualquier función que llame a mensaje.
         '===========================================================
         Select Case Tipo
-            Case 1    '==============================================    'Notifica fallo en pantalla
+            Case Globales.TipoMensaje.Advertencia    '==============================================    'Notifica fallo en pantalla
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -338,7 +338,7 @@ Public Class Frm_ListadoAbonosFactCredito
                 Timer1.Interval = 10000                                '10 segundos
                 Timer1.Start()                                            'Inicia la cuenta
 
-            Case 2    '==============================================    'Notifica Operación OK
+            Case Globales.TipoMensaje.Exito    '==============================================    'Notifica Operación OK
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -118,31 +118,31 @@ Public Class Frm_ListadoAnticipos
         fecha2 = DateHasta.Value
 
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial debe ser menor a la fecha final", 1)
+            MensajeLocal("La fecha inicial debe ser menor a la fecha final", Globales.TipoMensaje.Advertencia)
             DateDesde.Focus()
             Exit Sub
         End If
 
         If Rd_cliente.Checked = False And Rd_Caja.Checked = False Then
-            MensajeLocal("Debe seleccionar una opción", 1)
+            MensajeLocal("Debe seleccionar una opción", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Rd_Caja.Checked = True Then
             If cbo_caja.Text = "" Then
-                MensajeLocal("Debe seleccionar una caja", 1)
+                MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
 
         If Rd_cliente.Checked = True Then
             If Txt_RifCliente.Text = "" Then
-                MensajeLocal("Debe seleccionar un cliente", 1)
+                MensajeLocal("Debe seleccionar un cliente", Globales.TipoMensaje.Advertencia)
                 Txt_RifCliente.Focus()
                 Exit Sub
             End If
             If Cmb_Prefijo.Text = "" Then
-                MensajeLocal("Debe completar los datos del cliente", 1)
+                MensajeLocal("Debe completar los datos del cliente", Globales.TipoMensaje.Advertencia)
                 Cmb_Prefijo.Focus()
                 Cmb_Prefijo.DroppedDown = True
                 Exit Sub
@@ -282,7 +282,7 @@ Public Class Frm_ListadoAnticipos
         Select Case e.KeyCode
             Case Is = 13
                 If Cmb_Prefijo.Text = "" Then
-                    MensajeLocal("Debe completar los datos del cliente", 1)
+                    MensajeLocal("Debe completar los datos del cliente", Globales.TipoMensaje.Advertencia)
                     Cmb_Prefijo.Focus()
                     Cmb_Prefijo.DroppedDown = True
                     Exit Sub
@@ -338,7 +338,7 @@ Public Class Frm_ListadoAnticipos
                 End If
             End If
         Else
-            MensajeLocal("Cliente no existente, por favor verifique", 1)
+            MensajeLocal("Cliente no existente, por favor verifique", Globales.TipoMensaje.Advertencia)
         End If
     End Sub
     ''' <summary>
@@ -347,7 +347,7 @@ Public Class Frm_ListadoAnticipos
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -355,7 +355,7 @@ Public Class Frm_ListadoAnticipos
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -161,7 +161,7 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurno
             FechaInicio = DateDesde.Value
             FechaFinal = DateHasta.Value
             If FechaInicio > FechaFinal Then
-                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -377,7 +377,7 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurno
         'Tipo=2 Informativo
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -385,7 +385,7 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurno
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -71,7 +71,7 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurnoAgrupado
             FechaFinal = DateHasta.Value
 
             If (FechaInicio > FechaFinal) Then
-                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -225,7 +225,7 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurnoAgrupado
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -233,7 +233,7 @@ Public Class Frm_ListadoArqueoDeCajaPorCierreDeTurnoAgrupado
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -46,11 +46,11 @@ Public Class Frm_ListadoAuditoriaDeSeriales
 
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
         If Trim(Txt_CodArticulo.Text).Length = 0 And Trim(Txt_Serial.Text).Length = 0 Then
-            MensajeLocal("Debe indicar un articulo o un serial", 1)
+            MensajeLocal("Debe indicar un articulo o un serial", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If DateDesde.Value.Date > DateHasta.Value.Date Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -79,7 +79,7 @@ Public Class Frm_ListadoAuditoriaDeSeriales
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -87,7 +87,7 @@ Public Class Frm_ListadoAuditoriaDeSeriales
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2 'Exito
+            Case Globales.TipoMensaje.Exito 'Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

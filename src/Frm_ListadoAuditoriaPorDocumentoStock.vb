@@ -96,7 +96,7 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
 
         ' The query stops here and the warning stays in the status strip for the timer interval.
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha Desde no debe ser mayor que la fecha Hasta", 1)
+            MensajeLocal("La fecha Desde no debe ser mayor que la fecha Hasta", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -295,7 +295,7 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -304,7 +304,7 @@ Public Class Frm_ListadoAuditoriaPorDocumentoStock
                 ' 5000 ms, so the message stays visible for 5 seconds until Timer1_Tick hides it.
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green

@@ -91,7 +91,7 @@ Public Class Frm_ListadoAuditoriaStock
         fecha2 = DateHasta.Value
         ' The query stops when the start date is after the end date.
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha Hasta no debe ser mayor que la fecha Desde", 1)
+            MensajeLocal("La fecha Hasta no debe ser mayor que la fecha Desde", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         Show_Progress(msg_loading, 30)
@@ -347,7 +347,7 @@ Public Class Frm_ListadoAuditoriaStock
 #Region "MENSAJE LOCALES"
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1 'ERROR
+            Case Globales.TipoMensaje.Advertencia 'ERROR
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -357,7 +357,7 @@ Public Class Frm_ListadoAuditoriaStock
                 ' other than 1 and 2 show nothing.
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
-            Case 2 'MENSAJE OK
+            Case Globales.TipoMensaje.Exito 'MENSAJE OK
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -131,7 +131,7 @@ Public Class Frm_ListadoCostoGanancias
 
         Try
             If Me.Rb_FechaEspec.Checked = False And Me.Rb_FechaTodas.Checked = False Then
-                MensajeLocal("Debe seleccionar un rango de fechas", 1)
+                MensajeLocal("Debe seleccionar un rango de fechas", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -141,19 +141,19 @@ Public Class Frm_ListadoCostoGanancias
                 ' Dates are compared only for a specific range; with "Todas" the pickers are
                 ' ignored.
                 If fecha1 > fecha2 Then
-                    MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                    MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If
 
             If Me.Rd_GrupoArt.Checked = False And Me.Rd_Articulo.Checked = False Then
-                MensajeLocal("Debe seleccionar un método de busqueda", 1)
+                MensajeLocal("Debe seleccionar un método de busqueda", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             ElseIf Me.Rd_GrupoArt.Checked = True And (Me.Cbo_GrupoArt.Text = "" Or Me.Cbo_Categoria.Text = "") Then
-                MensajeLocal("Debe seleccionar una grupo de artículo", 1)
+                MensajeLocal("Debe seleccionar una grupo de artículo", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             ElseIf Me.Rd_Articulo.Checked = True And Me.Txt_CodArticulo.Text = "" Then
-                MensajeLocal("Debe seleccionar un artículo", 1)
+                MensajeLocal("Debe seleccionar un artículo", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -341,7 +341,7 @@ Public Class Frm_ListadoCostoGanancias
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -349,7 +349,7 @@ Public Class Frm_ListadoCostoGanancias
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

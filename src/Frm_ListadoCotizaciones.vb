@@ -144,13 +144,13 @@ Public Class Frm_ListadoCotizaciones
         LimpiarDataSet()
 
         If Cbo_Caja.SelectedValue Is Nothing Then
-            MensajeLocal("Debe seleccionar una caja", 1)
+            MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
             Return
         End If
 
         ' Equal dates are accepted as a single-day range.
         If Me.DateDesde.Value > Me.DateHasta.Value Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -211,7 +211,7 @@ Public Class Frm_ListadoCotizaciones
             dsListadoVentas = Globales.Ws.GetListadoCotizaciones(fechadesde, fechahasta, CodCaja)
             Return True
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             Return False
         End Try
     End Function
@@ -383,7 +383,7 @@ Public Class Frm_ListadoCotizaciones
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -392,7 +392,7 @@ Public Class Frm_ListadoCotizaciones
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -144,7 +144,7 @@ Public Class Frm_ListadoCuentasCobrar
 
             'Validaciones de componentes.
             If Rb_FechaEspec.Checked = False And Rb_FechaTodas.Checked = False Then
-                MensajeLocal("Debe seleccionar un rango de fechas", 1)
+                MensajeLocal("Debe seleccionar un rango de fechas", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -157,24 +157,24 @@ Public Class Frm_ListadoCuentasCobrar
                 fechahasta = fecha2
 
                 If fecha1 > fecha2 Then
-                    MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                    MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If
 
             If Rd_Caja.Checked = False And Rd_cliente.Checked = False Then
-                MensajeLocal("Debe seleccionar un método de busqueda", 1)
+                MensajeLocal("Debe seleccionar un método de busqueda", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             ' In client mode cbo_caja is set to index -1, so its Text is empty, and in caja mode
             ' index 0 always gives "TODAS". This check fails only if the caja list could not be
             ' filled.
             If Rd_Caja.Checked = True And cbo_caja.Text = "" Then
-                MensajeLocal("Debe seleccionar una caja", 1)
+                MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             If Rd_cliente.Checked = True And Txt_RifCliente.Text = "" Then
-                MensajeLocal("Debe seleccionar un cliente", 1)
+                MensajeLocal("Debe seleccionar un cliente", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -384,7 +384,7 @@ Public Class Frm_ListadoCuentasCobrar
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Int32)
         Select Case Tipo
 
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 '(Error)
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -393,7 +393,7 @@ Public Class Frm_ListadoCuentasCobrar
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 '(Bien)
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green

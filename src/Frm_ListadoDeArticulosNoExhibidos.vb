@@ -77,7 +77,7 @@ Public Class Frm_ListadoDeArticulosNoExhibidos
 
         ' Equal dates are allowed; only a start after the end is rejected.
         If FechaI > FechaF Then
-            Call MensajeLocal("La fecha inicial no puede ser mayor que la fecha final", 1) : Exit Sub
+            Call MensajeLocal("La fecha inicial no puede ser mayor que la fecha final", Globales.TipoMensaje.Advertencia) : Exit Sub
         End If
 
         CargarDatos(FechaI, FechaF)
@@ -186,7 +186,7 @@ Public Class Frm_ListadoDeArticulosNoExhibidos
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         ' Any Tipo other than 1 or 2 shows nothing.
         Select Case Tipo
-            Case 1 '-- ERROR
+            Case Globales.TipoMensaje.Advertencia '-- ERROR
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -194,7 +194,7 @@ Public Class Frm_ListadoDeArticulosNoExhibidos
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
-            Case 2 '-- Guardado
+            Case Globales.TipoMensaje.Exito '-- Guardado
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -296,7 +296,7 @@ Public Class Frm_ListadoDeEgresos
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1      ' Mensaje de Error
+            Case Globales.TipoMensaje.Advertencia      ' Mensaje de Error
 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -306,7 +306,7 @@ Public Class Frm_ListadoDeEgresos
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2      'Mensaje de Confirmación
+            Case Globales.TipoMensaje.Exito      'Mensaje de Confirmación
 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green

@@ -267,7 +267,7 @@ Public Class Frm_ListadoDeIngresos
         'Tipo 1 = Rojo,Advertencia 
         'Tipo 2 = Verde
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -275,7 +275,7 @@ Public Class Frm_ListadoDeIngresos
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

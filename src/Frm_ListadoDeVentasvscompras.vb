@@ -79,7 +79,7 @@ Public Class Frm_ListadoDeVentasvscompras
         Fecha2 = DateHasta.Value
         ' Only a reversed range is rejected. The same date on both sides is a one-day query.
         If Fecha2 < Fecha1 Then
-            MensajeLocal("La fecha inicial no puede ser mayor que la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor que la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         CargarDatos(Fecha1, Fecha2)
@@ -191,7 +191,7 @@ Public Class Frm_ListadoDeVentasvscompras
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, Tipo As Int32)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -201,7 +201,7 @@ Public Class Frm_ListadoDeVentasvscompras
                 ' latest message.
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -66,16 +66,16 @@ Public Class Frm_ListadoEstadoCuentaAnticipoCliente
         fecha2 = DateHasta.Value
         ' Only a start after the end is refused; equal dates give a one-day range.
         If Date.Compare(fecha1, fecha2) > 0 Then
-            MensajeLocal("La fecha inicial debe ser menor a la fecha final", 1)
+            MensajeLocal("La fecha inicial debe ser menor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If Txt_RifCliente.Text = "" Then
-            MensajeLocal("Debe seleccionar un cliente", 1)
+            MensajeLocal("Debe seleccionar un cliente", Globales.TipoMensaje.Advertencia)
             Txt_RifCliente.Focus()
             Exit Sub
         End If
         If Cmb_Prefijo.Text = "" Then
-            MensajeLocal("Debe completar los datos del cliente", 1)
+            MensajeLocal("Debe completar los datos del cliente", Globales.TipoMensaje.Advertencia)
             Cmb_Prefijo.Focus()
             Cmb_Prefijo.DroppedDown = True
             Exit Sub
@@ -186,7 +186,7 @@ Public Class Frm_ListadoEstadoCuentaAnticipoCliente
             Case Keys.Enter
                 Dim Cli As String
                 If Cmb_Prefijo.Text = "" Then
-                    MensajeLocal("Debe completar los datos del cliente", 1)
+                    MensajeLocal("Debe completar los datos del cliente", Globales.TipoMensaje.Advertencia)
                     Cmb_Prefijo.Focus()
                     Cmb_Prefijo.DroppedDown = True
                     Exit Sub
@@ -237,7 +237,7 @@ Public Class Frm_ListadoEstadoCuentaAnticipoCliente
                 End If
             End If
         Else
-            MensajeLocal("Cliente no existente, por favor verifique", 1)
+            MensajeLocal("Cliente no existente, por favor verifique", Globales.TipoMensaje.Advertencia)
         End If
     End Sub
     ''' <summary>
@@ -246,7 +246,7 @@ Public Class Frm_ListadoEstadoCuentaAnticipoCliente
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -255,7 +255,7 @@ Public Class Frm_ListadoEstadoCuentaAnticipoCliente
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

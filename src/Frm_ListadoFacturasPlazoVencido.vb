@@ -163,7 +163,7 @@ Public Class Frm_ListadoFacturasPlazoVencido
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
         Try
             If Rb_FechaEspec.Checked = False And Rb_FechaTodas.Checked = False Then
-                MensajeLocal("Debe seleccionar un rango de fechas", 1)
+                MensajeLocal("Debe seleccionar un rango de fechas", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -175,7 +175,7 @@ Public Class Frm_ListadoFacturasPlazoVencido
                 fechahasta = Me.DateHasta.Value
 
                 If fechadesde > fechahasta Then
-                    MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                    MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If
@@ -433,7 +433,7 @@ Public Class Frm_ListadoFacturasPlazoVencido
         Dim Tiempo As Integer
 
         Select Case Tipo
-            Case 1 ' Mensajes de error
+            Case Globales.TipoMensaje.Advertencia ' Mensajes de error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -442,7 +442,7 @@ Public Class Frm_ListadoFacturasPlazoVencido
                 Tiempo = 10000
                 Timer1.Interval = Tiempo
                 Timer1.Start()
-            Case 2 ' Mensajes informativos
+            Case Globales.TipoMensaje.Exito ' Mensajes informativos
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -135,7 +135,7 @@ Public Class Frm_ListadoFormaPagoOM
         fecha2 = DateHasta.Value
 
         If fecha2 < fecha1 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -353,7 +353,7 @@ Public Class Frm_ListadoFormaPagoOM
         ' Type 1 shows a red banner for 10 seconds and type 2 a green one for 5 seconds. Any other
         ' type shows nothing.
         Select Case Tipo
-            Case 1  'ERROR
+            Case Globales.TipoMensaje.Advertencia  'ERROR
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -361,7 +361,7 @@ Public Class Frm_ListadoFormaPagoOM
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'EXITO
+            Case Globales.TipoMensaje.Exito 'EXITO
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

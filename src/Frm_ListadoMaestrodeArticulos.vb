@@ -395,7 +395,7 @@ Public Class Frm_ListadoMaestrodeArticulos
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
 
         Select Case Tipo
-            Case 1 'Muestra Error
+            Case Globales.TipoMensaje.Advertencia 'Muestra Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -403,7 +403,7 @@ Public Class Frm_ListadoMaestrodeArticulos
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Muestra Informacion
+            Case Globales.TipoMensaje.Exito 'Muestra Informacion
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

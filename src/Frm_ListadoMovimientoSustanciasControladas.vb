@@ -106,12 +106,12 @@ Public Class Frm_ListadoMovimientoSustanciasControladas
         FechaFinal = DateHasta.Value
 
         If FechaInicio > FechaFinal Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If IsNothing(Cbo_GrpArticulo.SelectedValue) Then
-            MensajeLocal("Debe seleccionar un almacen", 1)
+            MensajeLocal("Debe seleccionar un almacen", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -226,7 +226,7 @@ Public Class Frm_ListadoMovimientoSustanciasControladas
             DarFormato()
             datos.GetChanges()
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
 
         End Try
 
@@ -285,7 +285,7 @@ Public Class Frm_ListadoMovimientoSustanciasControladas
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -293,7 +293,7 @@ Public Class Frm_ListadoMovimientoSustanciasControladas
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

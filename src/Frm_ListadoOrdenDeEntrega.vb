@@ -138,7 +138,7 @@ Public Class Frm_ListadoOrdenDeEntrega
         LimpiarDataSet()
 
         If DateDesde.Value > DateHasta.Value Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
         Else
             Show_Progress(msg_loading, 30)
             ConsultarListadoAsincrono(DateDesde.Value, DateHasta.Value, Cbo_Caja.SelectedValue, Cbo_Estatus.SelectedValue)
@@ -297,7 +297,7 @@ Public Class Frm_ListadoOrdenDeEntrega
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -306,7 +306,7 @@ Public Class Frm_ListadoOrdenDeEntrega
                 Timer1.Interval = 1000
                 Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -120,7 +120,7 @@ Public Class Frm_ListadoPromocionesActivas
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 'El mensaje de error permanece por 10 segundos
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -129,7 +129,7 @@ Public Class Frm_ListadoPromocionesActivas
                 Timer1.Enabled = True
                 Timer1.Interval = 1000 * 10
                 Timer1.Start()
-            Case 2 'Info
+            Case Globales.TipoMensaje.Exito 'Info
                 '5 segundos
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
@@ -165,7 +165,7 @@ Public Class Frm_ListadoPromocionesActivas
         Catch ex As Exception
             If Grd_Promos.CurrentCell IsNot Nothing Then
                 Grd_PromosDetalle.DataSource = Nothing
-                MensajeLocal("Error: " & ex.Message, 1)
+                MensajeLocal("Error: " & ex.Message, Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             Try

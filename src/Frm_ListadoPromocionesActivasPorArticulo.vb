@@ -64,7 +64,7 @@ Public Class Frm_ListadoPromocionesActivasPorArticulo
         Try
 
             If String.IsNullOrWhiteSpace(Txt_CodArticulo.Text.Trim) Then
-                MensajeLocal("Debe indicar un codigo de articulo", 1)
+                MensajeLocal("Debe indicar un codigo de articulo", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -139,7 +139,7 @@ Public Class Frm_ListadoPromocionesActivasPorArticulo
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -147,7 +147,7 @@ Public Class Frm_ListadoPromocionesActivasPorArticulo
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

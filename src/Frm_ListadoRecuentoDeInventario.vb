@@ -116,7 +116,7 @@ Public Class Frm_ListadoRecuentoDeInventario
         fechahasta = fecha2
         ' The range check uses the full picker values, including any time part they carry.
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -274,7 +274,7 @@ Public Class Frm_ListadoRecuentoDeInventario
         ' Type 1 shows a red message for 10 seconds and type 2 a green one for 5 seconds. Any
         ' other type shows nothing.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -283,7 +283,7 @@ Public Class Frm_ListadoRecuentoDeInventario
                 'This property allows us to establish the interval of time in that the timer is established, it's in milliseconds
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -104,7 +104,7 @@ Public Class Frm_ListadoReintegroRetencionIVA
 
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 
@@ -136,14 +136,14 @@ Public Class Frm_ListadoReintegroRetencionIVA
             fechahasta = DateHasta.Value
             ' Equal dates are allowed and query a single day.
             If fechadesde > fechahasta Then
-                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' With DropDownList, Text is empty only when nothing is selected, for example when the
             ' register list failed to load.
             If Cbo_Caja.Text = "" Then
-                MensajeLocal("Debe seleccionar una caja", 1)
+                MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -156,7 +156,7 @@ Public Class Frm_ListadoReintegroRetencionIVA
             Grd_Datos.DataSource = datos.Tables(0)
             DarFormato()
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             Exit Sub
         End Try
     End Sub
@@ -270,7 +270,7 @@ Public Class Frm_ListadoReintegroRetencionIVA
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -278,7 +278,7 @@ Public Class Frm_ListadoReintegroRetencionIVA
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

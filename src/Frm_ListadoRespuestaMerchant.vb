@@ -131,7 +131,7 @@ Public Class Frm_ListadoRespuestaMerchant
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
 
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -141,7 +141,7 @@ Public Class Frm_ListadoRespuestaMerchant
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2 ' Mensaje de Operación Exitosa
+            Case Globales.TipoMensaje.Exito ' Mensaje de Operación Exitosa
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -163,7 +163,7 @@ Public Class Frm_ListadoRespuestaMerchant
         Dim Resultado As String = "0"
 
         If DateDesde.Value.Date > DateHasta.Value.Date Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Resultado = "1"
             Return Resultado
         End If

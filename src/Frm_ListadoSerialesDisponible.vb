@@ -195,15 +195,15 @@ Public Class Frm_ListadoSerialesDisponible
 
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
         If Trim(Txt_CodArticulo.Text).Length = 0 And Cbo_Marca.SelectedIndex = -1 And Cbo_Departamento.SelectedIndex = -1 And Cbo_GrpArtc.SelectedIndex = -1 And Cbo_SubGrupo.SelectedIndex = -1 And Cbo_Categoria.SelectedIndex = -1 Then
-            MensajeLocal("Debe seleccionar un Criterio de Busqueda o Indicar un articulo", 1)
+            MensajeLocal("Debe seleccionar un Criterio de Busqueda o Indicar un articulo", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If Cbo_StatusSerial.SelectedIndex = -1 Then
-            MensajeLocal("Debe seleccionar un tipo de Estatus", 1)
+            MensajeLocal("Debe seleccionar un tipo de Estatus", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If Cbo_Almacen.SelectedIndex = -1 Then
-            MensajeLocal("Debe seleccionar un Almacen", 1)
+            MensajeLocal("Debe seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -356,7 +356,7 @@ Public Class Frm_ListadoSerialesDisponible
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -366,7 +366,7 @@ Public Class Frm_ListadoSerialesDisponible
                 ' and a Tipo other than 1 or 2 shows nothing.
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2 'Exito
+            Case Globales.TipoMensaje.Exito 'Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -131,7 +131,7 @@ Public Class Frm_ListadoSerialesPagosOM
         fechahasta = fecha2
 
         If fecha1 > fecha2 Then
-            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If Not datos.Tables.Count = 0 Then
@@ -142,7 +142,7 @@ Public Class Frm_ListadoSerialesPagosOM
         ' binding, so only one query runs per click.
         If Chk_denominacion.Checked = True And Chk_moneda.Checked = False Then
             If Txt_denominacion.Text.Trim.Length = 0 Then
-                MensajeLocal("Debe introducir una denominación", 1)
+                MensajeLocal("Debe introducir una denominación", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             Else
                 datos = Ws.GetConsultarSerialesCodigoFechaMonto(Txt_RifCliente.Text, fechadesde, fechahasta, Txt_denominacion.Text)
@@ -155,11 +155,11 @@ Public Class Frm_ListadoSerialesPagosOM
             ' Cbo_moneda is a DropDownList, so its text can only be one of the listed codes once
             ' an item is selected.
             If Cbo_moneda.SelectedIndex = -1 Then
-                MensajeLocal("Debe seleccionar un tipo de moneda", 1)
+                MensajeLocal("Debe seleccionar un tipo de moneda", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             If Cbo_moneda.Text.Trim.Length = 0 Then
-                MensajeLocal("Debe seleccionar un tipo de moneda", 1)
+                MensajeLocal("Debe seleccionar un tipo de moneda", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             Else
                 datos = Ws.GetConsultarSerialesCodigoFechaTipoMoneda(Txt_RifCliente.Text, fechadesde, fechahasta, Cbo_moneda.Text)
@@ -171,15 +171,15 @@ Public Class Frm_ListadoSerialesPagosOM
         End If
         If Chk_denominacion.Checked = True And Chk_moneda.Checked = True Then
             If Txt_denominacion.Text.Trim.Length = 0 Then
-                MensajeLocal("Debe introducir una denominación", 1)
+                MensajeLocal("Debe introducir una denominación", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             If Cbo_moneda.SelectedIndex = -1 Then
-                MensajeLocal("Debe seleccionar un tipo de moneda", 1)
+                MensajeLocal("Debe seleccionar un tipo de moneda", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             If Cbo_moneda.Text.Trim.Length = 0 Then
-                MensajeLocal("Debe seleccionar un tipo de moneda", 1)
+                MensajeLocal("Debe seleccionar un tipo de moneda", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             Else
                 datos = Ws.GetConsultarSerialesCodigoFechaTipoMonedaDenominacion(Txt_RifCliente.Text, fechadesde, fechahasta, Cbo_moneda.Text, Txt_denominacion.Text)
@@ -357,7 +357,7 @@ Public Class Frm_ListadoSerialesPagosOM
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -366,7 +366,7 @@ Public Class Frm_ListadoSerialesPagosOM
                 Timer1.Interval = 10000 '--> 10 segundos
                 Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -145,7 +145,7 @@ Public Class Frm_ListadoTransaccionesWallets
 
         If Not Rb_FechaEspec.Checked And Not Rb_FechaTodas.Checked Then
 
-            MensajeLocal("Debe seleccionar un rango de fechas", 1)
+            MensajeLocal("Debe seleccionar un rango de fechas", Globales.TipoMensaje.Advertencia)
             Exit Sub
 
         End If
@@ -162,7 +162,7 @@ Public Class Frm_ListadoTransaccionesWallets
             ' The compared values include the time of day from the pickers.
             If Fecha_Ini > Fecha_Fin Then
 
-                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
 
             End If
@@ -172,14 +172,14 @@ Public Class Frm_ListadoTransaccionesWallets
         ' At least one of the two filters is required. If both are given, both are sent.
         If (Trim(Txt_GrpWallet.Text).Length = 0) And (Trim(Txt_CodWallet.Text).Length = 0) Then
 
-            MensajeLocal("Debe seleccionar un Grupo de Wallets o indicar un Codigo de Wallet", 1)
+            MensajeLocal("Debe seleccionar un Grupo de Wallets o indicar un Codigo de Wallet", Globales.TipoMensaje.Advertencia)
             Exit Sub
 
         End If
 
         If Cbo_TipoTransaccion.SelectedIndex < 0 Then
 
-            MensajeLocal("Debe seleccionar un tipo de transaccion", 1)
+            MensajeLocal("Debe seleccionar un tipo de transaccion", Globales.TipoMensaje.Advertencia)
             Exit Sub
 
         End If
@@ -336,7 +336,7 @@ Public Class Frm_ListadoTransaccionesWallets
 
         ' Tipo 1 shows red for 10 s and Tipo 2 shows green for 5 s. Any other Tipo does nothing.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -345,7 +345,7 @@ Public Class Frm_ListadoTransaccionesWallets
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

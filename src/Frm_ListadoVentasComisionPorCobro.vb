@@ -162,7 +162,7 @@ Public Class Frm_ListadoVentasComisionPorCobro
             End If
 
             If cmb_Moneda.Text = "" Then
-                MensajeLocal("Debe seleccionar una moneda", 1)
+                MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -171,7 +171,7 @@ Public Class Frm_ListadoVentasComisionPorCobro
             fechahasta = DateHasta.Value
 
             If fechadesde > fechahasta Then
-                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -330,7 +330,7 @@ Public Class Frm_ListadoVentasComisionPorCobro
         ' Type 1 shows a red banner for 10 seconds and type 2 a green one for 5. Any other value
         ' shows nothing.
         Select Case Tipo
-            Case 1  ''Advertencia color rojo
+            Case Globales.TipoMensaje.Advertencia  ''Advertencia color rojo
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -338,7 +338,7 @@ Public Class Frm_ListadoVentasComisionPorCobro
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2  ''Exitoso color verde
+            Case Globales.TipoMensaje.Exito  ''Exitoso color verde
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -190,7 +190,7 @@ Public Class Frm_ListadoWallets
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -200,7 +200,7 @@ Public Class Frm_ListadoWallets
                 ' each message shows once.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Success, Ok
+            Case Globales.TipoMensaje.Exito 'Success, Ok
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

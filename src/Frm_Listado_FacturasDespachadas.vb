@@ -208,7 +208,7 @@ Public Class Frm_Listado_FacturasDespachadas
             ' Tipo 1 shows red for 10 seconds and Tipo 2 shows green for 5 seconds. Any other Tipo
             ' does nothing. Setting Interval on a running timer restarts it, so a new message gets
             ' its full time.
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -218,7 +218,7 @@ Public Class Frm_Listado_FacturasDespachadas
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2 'Correcto
+            Case Globales.TipoMensaje.Exito 'Correcto
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -240,7 +240,7 @@ Public Class Frm_Listado_FacturasDespachadas
             If DatosCabeceras.Tables.Count > 0 Then DatosCabeceras.Tables.Clear()
 
             If Rb_FechaEspec.Checked = False And Rb_FechaTodas.Checked = False Then
-                MensajeLocal("Debe seleccionar un rango de fechas", 1)
+                MensajeLocal("Debe seleccionar un rango de fechas", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -251,13 +251,13 @@ Public Class Frm_Listado_FacturasDespachadas
                 ' Only checked for specific dates. With "Todas" the pickers are disabled and reset
                 ' to today.
                 If FechaDesde > FechaHasta Then
-                    MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                    MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If
 
             If cbo_caja.SelectedIndex < 0 Then
-                MensajeLocal("Debe seleccionar una caja", 1)
+                MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -273,7 +273,7 @@ Public Class Frm_Listado_FacturasDespachadas
 
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
 
     End Sub
@@ -320,7 +320,7 @@ Public Class Frm_Listado_FacturasDespachadas
                     CerrarSplashRobusto()
                 Catch
                 End Try
-                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -332,7 +332,7 @@ Public Class Frm_Listado_FacturasDespachadas
                 CerrarSplashRobusto()
             Catch
             End Try
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             Exit Sub
         End Try
 
@@ -398,7 +398,7 @@ Public Class Frm_Listado_FacturasDespachadas
             cbo_caja.SelectedIndex = 0
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
 
 
@@ -432,7 +432,7 @@ Public Class Frm_Listado_FacturasDespachadas
             End If
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
 
     End Sub

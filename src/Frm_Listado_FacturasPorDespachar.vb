@@ -32,7 +32,7 @@ Public Class Frm_Listado_FacturasPorDespachar
         ' today, but passing False tells the service not to filter by date.
         If Rb_FechaEspec.Checked Then
             If FechaDesde > FechaHasta Then
-                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -176,7 +176,7 @@ Public Class Frm_Listado_FacturasPorDespachar
             End If
 
             If Rb_FechaEspec.Checked = False And Rb_FechaTodas.Checked = False Then
-                MensajeLocal("Debe seleccionar un rango de fechas", 1)
+                MensajeLocal("Debe seleccionar un rango de fechas", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -184,7 +184,7 @@ Public Class Frm_Listado_FacturasPorDespachar
             FechaHasta = DateHasta.Value
             If Rb_FechaEspec.Checked = True Then
                 If FechaDesde > FechaHasta Then
-                    MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", 1)
+                    MensajeLocal("La fecha inicial no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If
@@ -192,7 +192,7 @@ Public Class Frm_Listado_FacturasPorDespachar
             ' SelectedIndex is -1 only when the combo has no items, for example if LlenarCombo
             ' failed.
             If cbo_caja.SelectedIndex < 0 Then
-                MensajeLocal("Debe seleccionar una caja", 1)
+                MensajeLocal("Debe seleccionar una caja", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -208,7 +208,7 @@ Public Class Frm_Listado_FacturasPorDespachar
             Grd_Facturas.Focus()
             Grd_Facturas.Select()
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 
@@ -384,7 +384,7 @@ Public Class Frm_Listado_FacturasPorDespachar
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -392,7 +392,7 @@ Public Class Frm_Listado_FacturasPorDespachar
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

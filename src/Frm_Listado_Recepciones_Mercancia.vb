@@ -32,7 +32,7 @@ Public Class frm_Listado_Recepciones_Mercancia
             FechaH = DateHasta.Value
 
             If FechaD > FechaH Then
-                MensajeLocal("La Fecha Inicial no puede ser Mayor a la Fecha Final", 1)
+                MensajeLocal("La Fecha Inicial no puede ser Mayor a la Fecha Final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -95,13 +95,13 @@ Public Class frm_Listado_Recepciones_Mercancia
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1     ' Errores
+            Case Globales.TipoMensaje.Advertencia     ' Errores
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
                 Etiqueta.ForeColor = Color.White
                 Timer1.Enabled = True : Timer1.Interval = 10000 : Timer1.Start()
-            Case 2     ' Información
+            Case Globales.TipoMensaje.Exito     ' Información
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

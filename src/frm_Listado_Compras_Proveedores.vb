@@ -31,7 +31,7 @@ Public Class frm_Listado_Compras_Proveedores
             Dim DateHasta As Date = Me.DateHasta.Value
 
             If DateDesde > DateHasta Then
-                Call MensajeLocal("La Fecha Inicial no puede ser Mayor a la Fecha Final", 1)
+                Call MensajeLocal("La Fecha Inicial no puede ser Mayor a la Fecha Final", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -100,7 +100,7 @@ Public Class frm_Listado_Compras_Proveedores
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -109,7 +109,7 @@ Public Class frm_Listado_Compras_Proveedores
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
