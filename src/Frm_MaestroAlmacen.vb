@@ -30,7 +30,7 @@ Public Class Frm_MaestroAlmacen
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -38,7 +38,7 @@ Public Class Frm_MaestroAlmacen
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
@@ -213,19 +213,19 @@ Public Class Frm_MaestroAlmacen
     End Sub
     Private Sub Btn_Guardar_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Guardar.Click
         If Len(Trim(Me.Txt_CodAlmacen.Text)) = 0 Then
-            MensajeLocal("Debe ingresar un código de almacen", 1)
+            MensajeLocal("Debe ingresar un código de almacen", Globales.TipoMensaje.Advertencia)
             Me.Txt_CodAlmacen.Focus()
             Exit Sub
         End If
         If Len(Trim(Me.Txt_Descripcion.Text)) = 0 Then
-            MensajeLocal("Debe de ingresar el nombre del almacen", 1)
+            MensajeLocal("Debe de ingresar el nombre del almacen", Globales.TipoMensaje.Advertencia)
             Me.Txt_Descripcion.Focus()
             Exit Sub
         End If
         ' Focus goes to the name because Txt_Sucursal is disabled. The branch can only come from
         ' BuscarSucursal.
         If Len(Trim(Me.CodSucursal)) = 0 Then
-            MensajeLocal("Debe de seleccionar una sucursal para el almacen", 1)
+            MensajeLocal("Debe de seleccionar una sucursal para el almacen", Globales.TipoMensaje.Advertencia)
             Me.Txt_Descripcion.Focus()
             Exit Sub
         End If
@@ -237,7 +237,7 @@ Public Class Frm_MaestroAlmacen
         ' loading a warehouse. The duplicate check therefore blocks creation only, and an existing
         ' code is saved as an update.
         If Existe.Tables.Count > 0 AndAlso Existe.Tables(0).Rows.Count > 0 AndAlso Me.Txt_CodAlmacen.Enabled = True Then
-            MensajeLocal("El código almacen suministrado ya se encuentra creado", 1)
+            MensajeLocal("El código almacen suministrado ya se encuentra creado", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         Dim Resultado As String
@@ -246,10 +246,10 @@ Public Class Frm_MaestroAlmacen
             ' This runs only after a "0" result from CreateUpdateAlmacen. Any other result shows
             ' the save error and keeps the entries on screen.
             Ws.InsertOrUpdateTransaccionPOS("64", "U", 1, "CodigoAlmacen", Me.Txt_CodAlmacen.Text)
-            MensajeLocal("Registro agregado satisfactoriamente", 2)
+            MensajeLocal("Registro agregado satisfactoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(msg_app_save_error, 1)
+            MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End If
 
     End Sub

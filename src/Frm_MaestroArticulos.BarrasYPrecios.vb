@@ -12,15 +12,15 @@ Partial Public Class Frm_MaestroArticulos
                     ' returns "0".
                     CreateAuditoria(Usuario, Me.Text, "Eliminó articulo: " & Txt_CodArticulo.Text, Date.Now, "Eliminar/Anular", Usuario)
                     Ws.InsertOrUpdateTransaccionPOS("4", "D", 1, "CodArticulo", Txt_CodArticulo.Text)                     'Inserción de transacción
-                    MensajeLocal(msg_success, 2)
+                    MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                     LimpiarControles()
                     Txt_CodArticulo.Focus()
                 Else
-                    MensajeLocal(msg_app_delete_error, 1)
+                    MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
                 End If
             End If
         Else
-            MensajeLocal("No se puede eliminar el artículo seleccionado, el artículo ya posee transaciones", 1)
+            MensajeLocal("No se puede eliminar el artículo seleccionado, el artículo ya posee transaciones", Globales.TipoMensaje.Advertencia)
         End If
 
     End Sub
@@ -126,7 +126,7 @@ Partial Public Class Frm_MaestroArticulos
     Private Sub Btn_CodBarras_Click(sender As Object, e As EventArgs) Handles Btn_CodBarras.Click
 
         If Txt_CodArticulo.TextLength = 0 Then
-            MensajeLocal("Debe seleccionar un articulo", 1)
+            MensajeLocal("Debe seleccionar un articulo", Globales.TipoMensaje.Advertencia)
             Return
         End If
         ' Hands this form's barcode dataset to the barcode screen before it opens.
@@ -256,7 +256,7 @@ Partial Public Class Frm_MaestroArticulos
             Return "0"
         Catch ex As Exception
             ' Any service or data error is shown and ends the generate loop.
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             Return "0"
         End Try
     End Function
@@ -479,7 +479,7 @@ Partial Public Class Frm_MaestroArticulos
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -488,7 +488,7 @@ Partial Public Class Frm_MaestroArticulos
                 Timer1.Interval = 10000
                 ' Restarting resets the countdown, so a new message gets its full display time.
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

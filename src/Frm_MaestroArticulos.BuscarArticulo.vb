@@ -425,7 +425,7 @@ Partial Public Class Frm_MaestroArticulos
 
             ' A failure midway leaves some fields filled from the new item and others from before.
             ' The message is shown with code 1 and is followed by LimpiarControles.
-            MensajeLocal("Error cargando Informacion del Articulo", 1)
+            MensajeLocal("Error cargando Informacion del Articulo", Globales.TipoMensaje.Advertencia)
             LimpiarControles()
 
         End Try

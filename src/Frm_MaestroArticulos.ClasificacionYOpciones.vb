@@ -45,7 +45,7 @@ Partial Public Class Frm_MaestroArticulos
                 ' every toggle of a loaded article. ArtInv is converted to Boolean, and DBNull
                 ' there throws.
                 If Chk_ArtInventario.Checked <> DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("ArtInv") And Ws.GetVerifacaAnyTransactionArticulo(DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("CodArticulo")) Then
-                    MensajeLocal("Este articulo ya posee movimientos, esta opción no se puede cambiar", 1)
+                    MensajeLocal("Este articulo ya posee movimientos, esta opción no se puede cambiar", Globales.TipoMensaje.Advertencia)
                     Chk_ArtInventario.Checked = False
                     Exit Sub
                 End If
@@ -53,7 +53,7 @@ Partial Public Class Frm_MaestroArticulos
         Else
             If DatosArticulo.Tables.Count > 0 AndAlso DatosArticulo.Tables("MAESTRO_ART").Rows.Count > 0 Then
                 If Chk_ArtInventario.Checked <> DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("ArtInv") And Ws.GetVerifacaAnyTransactionArticulo(DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("CodArticulo")) Then
-                    MensajeLocal("Este articulo ya posee movimientos, esta opción no se puede cambiar", 1)
+                    MensajeLocal("Este articulo ya posee movimientos, esta opción no se puede cambiar", Globales.TipoMensaje.Advertencia)
                     Chk_ArtInventario.Checked = True
                     Exit Sub
                 End If
@@ -305,7 +305,7 @@ Partial Public Class Frm_MaestroArticulos
                     ' The check runs only when the box differs from the stored value. Restoring
                     ' the stored value never triggers the message.
                     If Chk_Pesable.Checked <> ValArticulo And TieneExistencia = False Then
-                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Pesable/Medible)", 1)
+                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Pesable/Medible)", Globales.TipoMensaje.Advertencia)
                         Chk_Pesable.Checked = False
                         Exit Sub
                     End If
@@ -326,7 +326,7 @@ Partial Public Class Frm_MaestroArticulos
                 Try
                     ValArticulo = If(UCase(DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("Pesable")) = "SI", True, False)
                     If Chk_Pesable.Checked <> ValArticulo And TieneExistencia = False Then
-                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Pesable/Medible)", 1)
+                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Pesable/Medible)", Globales.TipoMensaje.Advertencia)
                         Chk_Pesable.Checked = True
                         Exit Sub
                     End If
@@ -364,7 +364,7 @@ Partial Public Class Frm_MaestroArticulos
                     ' Serial is stored as text, read the same way as Pesable.
                     ValArticulo = If(UCase(DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("Serial")) = "SI", True, False)
                     If Chk_Serializado.Checked <> ValArticulo And TieneExistencia = False Then
-                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Serializado)", 1)
+                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Serializado)", Globales.TipoMensaje.Advertencia)
                         Chk_Serializado.Checked = False
                         Exit Sub
                     End If
@@ -383,7 +383,7 @@ Partial Public Class Frm_MaestroArticulos
                 Try
                     ValArticulo = If(UCase(DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("Serial")) = "SI", True, False)
                     If Chk_Serializado.Checked <> ValArticulo And TieneExistencia = False Then
-                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Serializado)", 1)
+                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Serializado)", Globales.TipoMensaje.Advertencia)
                         Chk_Serializado.Checked = True
                         Exit Sub
                     End If
@@ -411,7 +411,7 @@ Partial Public Class Frm_MaestroArticulos
                     ' Unlike Pesable and Serial, HasImei is compared directly as a Boolean, so the
                     ' column must hold a convertible value.
                     If Chk_Imei.Checked <> DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("HasImei") And TieneExistencia = False Then
-                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (IMEI)", 1)
+                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (IMEI)", Globales.TipoMensaje.Advertencia)
                         Chk_Imei.Checked = False
                         Exit Sub
                     End If
@@ -429,7 +429,7 @@ Partial Public Class Frm_MaestroArticulos
                 Try
 
                     If Chk_Imei.Checked <> DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("HasImei") And TieneExistencia = False Then
-                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (IMEI)", 1)
+                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (IMEI)", Globales.TipoMensaje.Advertencia)
                         Chk_Imei.Checked = True
                         Exit Sub
                     End If
@@ -455,7 +455,7 @@ Partial Public Class Frm_MaestroArticulos
             If DatosArticulo.Tables.Count > 0 AndAlso DatosArticulo.Tables("MAESTRO_ART").Rows.Count > 0 Then
                 Try
                     If Chk_Perecedero.Checked <> DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("Perecedero") And TieneExistencia = False Then
-                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Por Lote)", 1)
+                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Por Lote)", Globales.TipoMensaje.Advertencia)
                         Chk_Perecedero.Checked = False
                         Exit Sub
                     End If
@@ -477,7 +477,7 @@ Partial Public Class Frm_MaestroArticulos
                 Try
                     ' The comparison here reads Chk_Perecedero against the stored lot flag.
                     If Chk_Perecedero.Checked <> DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("Perecedero") And TieneExistencia = False Then
-                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Por Lote)", 1)
+                        MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Por Lote)", Globales.TipoMensaje.Advertencia)
                         Chk_Perecedero.Checked = True
                         Exit Sub
                     End If
@@ -514,7 +514,7 @@ Partial Public Class Frm_MaestroArticulos
         ' In Visual Basic a Nothing string compares equal to "", so this also covers a group never
         ' being chosen.
         If GrpUMActual = "" Then
-            MensajeLocal("Debe seleccionar un grupo de unidades de medida", 1)
+            MensajeLocal("Debe seleccionar un grupo de unidades de medida", Globales.TipoMensaje.Advertencia)
             Exit Sub
         Else
             ' Frm_Busqueda uses the Caso text to pick which lookup to run. ShowDialog blocks until

@@ -212,7 +212,7 @@ Partial Public Class Frm_MaestroArticulos
                 ' A supplier already linked is rejected by comparing Id_Proveedor as a string.
                 ' Only row 0 of the search result is ever used.
                 If DatosArticulo.Tables("ART_PROVEEDORES").AsEnumerable.Any(Function(x) x.Field(Of String)("Id_Proveedor") = ds_Proveedor.Tables(0).Rows(0).Item("Id_Proveedor").ToString()) = True Then
-                    MensajeLocal("El proveedor ya se encuentra agregado al articulo", 1)
+                    MensajeLocal("El proveedor ya se encuentra agregado al articulo", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -283,7 +283,7 @@ Partial Public Class Frm_MaestroArticulos
     Private Sub Btn_BuscarUMVenta_Click(sender As Object, e As EventArgs) Handles Btn_BuscarUMVenta.Click
         ' A group that is Nothing also stops here, because VB's = treats Nothing as equal to "".
         If GrpUMActual = "" Then
-            MensajeLocal("Debe seleccionar un grupo de unidades de medida", 1)
+            MensajeLocal("Debe seleccionar un grupo de unidades de medida", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 

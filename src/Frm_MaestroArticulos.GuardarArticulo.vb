@@ -323,11 +323,11 @@ Partial Public Class Frm_MaestroArticulos
 
                 Ws.InsertOrUpdateTransaccionPOS("4", Accion, 1, "CodArticulo", Txt_CodArticulo.Text)
 
-                MensajeLocal("Registro agregado satisfactoriamente", 2)
+                MensajeLocal("Registro agregado satisfactoriamente", Globales.TipoMensaje.Exito)
                 LimpiarControles()
             Else
                 If Accion = "A" Then DatosArticulo.Tables("MAESTRO_ART").Rows.Clear()
-                MensajeLocal("Error al guardar el artículo", 1)
+                MensajeLocal("Error al guardar el artículo", Globales.TipoMensaje.Advertencia)
             End If
 
         Catch exec As Exception
@@ -359,7 +359,7 @@ Partial Public Class Frm_MaestroArticulos
                         ' with its current barcode passes. The first row with another article is
                         ' reported, and the check stops there.
                         If Txt_CodArticulo.Text <> row("CodArticulo") And codigoBarra = row("CodBarra") Then
-                            MensajeLocal($"El código de barra ({codigoBarra}) ya se encuentra asignado al articulo: {row("CodArticulo")}", 1)
+                            MensajeLocal($"El código de barra ({codigoBarra}) ya se encuentra asignado al articulo: {row("CodArticulo")}", Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
                     Next

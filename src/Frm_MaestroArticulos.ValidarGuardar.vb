@@ -14,68 +14,68 @@ Partial Public Class Frm_MaestroArticulos
     Private Function ValidarGuardar() As String
 
         If Txt_CodArticulo.TextLength = 0 Then
-            MensajeLocal("Debe ingresar un código de articulo", 1)
+            MensajeLocal("Debe ingresar un código de articulo", Globales.TipoMensaje.Advertencia)
             Txt_CodArticulo.Focus()
             Return "1"
 
         ElseIf Txt_NomArticulo.TextLength = 0 Then
-            MensajeLocal("Debe ingresar un nombre de articulo", 1)
+            MensajeLocal("Debe ingresar un nombre de articulo", Globales.TipoMensaje.Advertencia)
             Txt_NomArticulo.Focus()
             Return "1"
 
         ElseIf Me.Txt_CodBarra.TextLength = 0 Then
-            MensajeLocal("Debe ingresar un codigo de barra", 1)
+            MensajeLocal("Debe ingresar un codigo de barra", Globales.TipoMensaje.Advertencia)
             Me.Txt_CodBarra.Focus()
             Return "1"
 
         ElseIf Me.Txt_Precio.TextLength = 0 Then
-            MensajeLocal("Debe ingresar precio del articulo", 1)
+            MensajeLocal("Debe ingresar precio del articulo", Globales.TipoMensaje.Advertencia)
             Me.Txt_Precio.Focus()
             Return "1"
 
         ElseIf Me.Txt_PrecioUsd.TextLength = 0 Then
-            MensajeLocal("Debe ingresar precio del articulo", 1)
+            MensajeLocal("Debe ingresar precio del articulo", Globales.TipoMensaje.Advertencia)
             Me.Txt_PrecioUsd.Focus()
             Return "1"
 
         ElseIf Me.Txt_Costo.TextLength = 0 Then
-            MensajeLocal("Debe ingresar Costo del articulo", 1)
+            MensajeLocal("Debe ingresar Costo del articulo", Globales.TipoMensaje.Advertencia)
             Me.Txt_Costo.Focus()
             Return "1"
 
         ElseIf Me.Txt_CostoUSD.TextLength = 0 Then
-            MensajeLocal("Debe ingresar Costo del articulo", 1)
+            MensajeLocal("Debe ingresar Costo del articulo", Globales.TipoMensaje.Advertencia)
             Me.Txt_CostoUSD.Focus()
             Return "1"
 
         ElseIf Me.Cbo_Grupo.Text = "" Then
-            MensajeLocal("Debe ingresar el grupo de artículo", 1)
+            MensajeLocal("Debe ingresar el grupo de artículo", Globales.TipoMensaje.Advertencia)
             Me.Cbo_Grupo.Focus()
             Return "1"
 
         ElseIf Me.Cbo_Impuesto.SelectedIndex < 0 Then
-            MensajeLocal("Debe ingresar el impuesto del artículo", 1)
+            MensajeLocal("Debe ingresar el impuesto del artículo", Globales.TipoMensaje.Advertencia)
             Me.Cbo_Impuesto.Focus()
             Return "1"
 
         ElseIf Me.Cbo_GrupoUM.Text = "" Then
-            MensajeLocal("Debe seleccionar el grupo de unidades de medida", 1)
+            MensajeLocal("Debe seleccionar el grupo de unidades de medida", Globales.TipoMensaje.Advertencia)
             Me.Cbo_GrupoUM.Focus()
             Return "1"
 
 
         ElseIf Me.Txt_UMCompra.Text = "" Then
-            MensajeLocal("Debe seleccionar una unidades de medida de compra", 1)
+            MensajeLocal("Debe seleccionar una unidades de medida de compra", Globales.TipoMensaje.Advertencia)
             Me.Txt_UMCompra.Focus()
             Return "1"
 
         ElseIf Me.Txt_UMVenta.Text = "" Then
-            MensajeLocal("Debe seleccionar una unidades de medida de venta", 1)
+            MensajeLocal("Debe seleccionar una unidades de medida de venta", Globales.TipoMensaje.Advertencia)
             Me.Txt_UMVenta.Focus()
             Return "1"
 
         ElseIf Me.Txt_CantMayor.Text = "" Then
-            MensajeLocal("Debe escribir una cantidad válida (solo números)", 1)
+            MensajeLocal("Debe escribir una cantidad válida (solo números)", Globales.TipoMensaje.Advertencia)
             Me.Txt_CantMayor.Focus()
             Return "1"
 
@@ -93,7 +93,7 @@ Partial Public Class Frm_MaestroArticulos
                 Dim UAArticuloBD As Boolean = If(UCase(DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("Serial")) = "SI", True, False)
                 'Verificar cambio de Serialización
                 If Not Chk_Serializado.Checked = UAArticuloBD And Not Globales.Ws.VerificaExistenciaCero(DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("CodArticulo")) Then 'Ya no es serializado
-                    MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Serializado)", 1)
+                    MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (Serializado)", Globales.TipoMensaje.Advertencia)
                     Me.Txt_UMVenta.Focus()
                     Me.Chk_Serializado.Checked = UAArticuloBD
                     Return "1"
@@ -104,7 +104,7 @@ Partial Public Class Frm_MaestroArticulos
                 ' And evaluates both operands, so the stock check call runs on every save of a
                 ' loaded product, even when the IMEI option is unchanged.
                 If Me.Chk_Imei.Checked <> DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("HasImei") And Not Globales.Ws.VerificaExistenciaCero(DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("CodArticulo")) Then
-                    MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (IMEI)", 1)
+                    MensajeLocal("La existencia de este articulo debe ser 0 para cambiar esta opción (IMEI)", Globales.TipoMensaje.Advertencia)
                     Me.Txt_UMVenta.Focus()
                     Me.Chk_Imei.Checked = CBool(DatosArticulo.Tables("MAESTRO_ART").Rows(0).Item("HasImei"))
                     Return "1"

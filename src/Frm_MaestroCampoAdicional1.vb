@@ -60,21 +60,21 @@ Public Class Frm_MaestroCampoAdicional1
             ' The service returns "0" on success; any other text is shown to the user as the
             ' error.
             If Respuesta = "0" Then
-                MensajeLocal("El registro se guardo correctamente", 2)
+                MensajeLocal("El registro se guardo correctamente", Globales.TipoMensaje.Exito)
                 LimpiarControles()
             Else
-                MensajeLocal("Error guardando datos", 1)
+                MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
                 MsgBox(Respuesta)
             End If
         End If
     End Sub
     Private Function ValidarGuardar()
         If Txt_Codigo.Text.Trim.Length = 0 Then
-            MensajeLocal("El código no puede estar vacío", 1)
+            MensajeLocal("El código no puede estar vacío", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             Return "1"
         ElseIf Txt_Descripcion.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar una descripcion o nombre", 1)
+            MensajeLocal("Debe ingresar una descripcion o nombre", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
             Return "1"
         End If
@@ -102,10 +102,10 @@ Public Class Frm_MaestroCampoAdicional1
         Dim Respuesta As String = ""
         Respuesta = Eliminar(Txt_Codigo.Text)
         If Respuesta = "0" Then
-            MensajeLocal("El registro se Eliminó correctamente", 2)
+            MensajeLocal("El registro se Eliminó correctamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal("Error Eliminando datos", 1)
+            MensajeLocal("Error Eliminando datos", Globales.TipoMensaje.Advertencia)
             MsgBox(Respuesta)
         End If
     End Sub
@@ -130,7 +130,7 @@ Public Class Frm_MaestroCampoAdicional1
 
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1  'Error
+            Case Globales.TipoMensaje.Advertencia  'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -139,7 +139,7 @@ Public Class Frm_MaestroCampoAdicional1
                 ' Errors stay 10 seconds and successes 5. A new message restarts the timer.
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2  'Mesanje de Advertencia / Guardado
+            Case Globales.TipoMensaje.Exito  'Mesanje de Advertencia / Guardado
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

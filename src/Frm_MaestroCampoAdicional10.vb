@@ -67,10 +67,10 @@ Public Class Frm_MaestroCampoAdicional10
         If ValidarGuardar() = "0" Then
             Dim Guarda = Guardar(Txt_Codigo.Text, Txt_Descripcion.Text)
             If Guarda = "0" Then
-                MensajeLocal("El registro se guardo correctamente", 2)
+                MensajeLocal("El registro se guardo correctamente", Globales.TipoMensaje.Exito)
                 LimpiarControles()
             Else
-                MensajeLocal("Error guardando datos", 1)
+                MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
                 MsgBox(Guarda)
             End If
         End If
@@ -78,9 +78,9 @@ Public Class Frm_MaestroCampoAdicional10
 
     Private Function ValidarGuardar()
         If Txt_Codigo.Text.Trim.Length = 0 Then
-            MensajeLocal("El código no puede estar vacío", 1) : Txt_Codigo.Focus() : Return "1"
+            MensajeLocal("El código no puede estar vacío", Globales.TipoMensaje.Advertencia) : Txt_Codigo.Focus() : Return "1"
         ElseIf Txt_Descripcion.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar una descripcion o nombre", 1) : Txt_Descripcion.Focus() : Return "1"
+            MensajeLocal("Debe ingresar una descripcion o nombre", Globales.TipoMensaje.Advertencia) : Txt_Descripcion.Focus() : Return "1"
         End If
         Return "0"
     End Function
@@ -111,10 +111,10 @@ Public Class Frm_MaestroCampoAdicional10
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
         Dim Res As String = Eliminar(Txt_Codigo.Text)
         If Res = "0" Then
-            MensajeLocal("El registro se Eliminó correctamente", 2)
+            MensajeLocal("El registro se Eliminó correctamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal("Error Eliminando datos", 1)
+            MensajeLocal("Error Eliminando datos", Globales.TipoMensaje.Advertencia)
             MsgBox(Res)
         End If
     End Sub
@@ -144,7 +144,7 @@ Public Class Frm_MaestroCampoAdicional10
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         ' Errors stay 10000 ms and successes 5000 ms; any other Tipo shows nothing.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -152,7 +152,7 @@ Public Class Frm_MaestroCampoAdicional10
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

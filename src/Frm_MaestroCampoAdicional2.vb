@@ -76,10 +76,10 @@ Public Class Frm_MaestroCampoAdicional2
         If ValidarGuardar() = "0" Then
             result = Guardar(Txt_Codigo.Text, Txt_Descripcion.Text)
             If result = "0" Then
-                MensajeLocal("El registro se guardo correctamente", 2)
+                MensajeLocal("El registro se guardo correctamente", Globales.TipoMensaje.Exito)
                 LimpiarControles()
             Else
-                MensajeLocal("Error guardando datos", 1)
+                MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
                 MsgBox(result)
             End If
         End If
@@ -88,11 +88,11 @@ Public Class Frm_MaestroCampoAdicional2
     Private Function ValidarGuardar()
 
         If Txt_Codigo.Text.Trim.Length = 0 Then
-            MensajeLocal("El código no puede estar vacío", 1)
+            MensajeLocal("El código no puede estar vacío", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             Return "1"
         ElseIf Txt_Descripcion.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar una descripcion o nombre", 1)
+            MensajeLocal("Debe ingresar una descripcion o nombre", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
             Return "1"
         End If
@@ -126,10 +126,10 @@ Public Class Frm_MaestroCampoAdicional2
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
         Dim TableResult As String = Eliminar(Txt_Codigo.Text)
         If TableResult = "0" Then
-            MensajeLocal("El registro se Eliminó correctamente", 2)
+            MensajeLocal("El registro se Eliminó correctamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal("Error Eliminando datos", 1)
+            MensajeLocal("Error Eliminando datos", Globales.TipoMensaje.Advertencia)
             MsgBox(TableResult)
         End If
     End Sub
@@ -161,7 +161,7 @@ Public Class Frm_MaestroCampoAdicional2
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -169,7 +169,7 @@ Public Class Frm_MaestroCampoAdicional2
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -73,10 +73,10 @@ Public Class Frm_MaestroCampoAdicional3
             ' The service returns "0" on success. Any other text is an error message and is shown
             ' as is.
             If retorno = "0" Then
-                MensajeLocal("El registro se guardo correctamente", 2)
+                MensajeLocal("El registro se guardo correctamente", Globales.TipoMensaje.Exito)
                 LimpiarControles()
             Else
-                MensajeLocal("Error guardando datos", 1)
+                MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
                 MsgBox(retorno)
             End If
 
@@ -86,11 +86,11 @@ Public Class Frm_MaestroCampoAdicional3
     Private Function ValidarGuardar()
 
         If Me.Txt_Codigo.Text.Trim.Length = 0 Then
-            MensajeLocal("El código no puede estar vacío", 1)
+            MensajeLocal("El código no puede estar vacío", Globales.TipoMensaje.Advertencia)
             Me.Txt_Codigo.Focus()
             Return "1"
         ElseIf Me.Txt_Descripcion.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar una descripcion o nombre", 1)
+            MensajeLocal("Debe ingresar una descripcion o nombre", Globales.TipoMensaje.Advertencia)
             Me.Txt_Descripcion.Focus()
             Return "1"
         Else
@@ -128,10 +128,10 @@ Public Class Frm_MaestroCampoAdicional3
         Dim Retorno As String
         Retorno = Eliminar(Me.Txt_Codigo.Text)
         If Retorno = "0" Then
-            MensajeLocal("El registro se Eliminó correctamente", 2)
+            MensajeLocal("El registro se Eliminó correctamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal("Error Eliminando datos", 1)
+            MensajeLocal("Error Eliminando datos", Globales.TipoMensaje.Advertencia)
             MsgBox(Retorno)
         End If
     End Sub
@@ -159,7 +159,7 @@ Public Class Frm_MaestroCampoAdicional3
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -169,7 +169,7 @@ Public Class Frm_MaestroCampoAdicional3
                 ' and Timer1_Tick hides the bar.
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

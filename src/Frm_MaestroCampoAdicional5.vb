@@ -71,10 +71,10 @@ Public Class Frm_MaestroCampoAdicional5
             Dim Resp As String = Guardar(Txt_Codigo.Text, Txt_Descripcion.Text)
             ' The service returns "0" on success. Any other text is shown as the error.
             If Resp = "0" Then
-                MensajeLocal("El registro se guardo correctamente", 2)
+                MensajeLocal("El registro se guardo correctamente", Globales.TipoMensaje.Exito)
                 LimpiarControles()
             Else
-                MensajeLocal("Error guardando datos", 1)
+                MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
                 MsgBox(Resp)
             End If
         End If
@@ -85,13 +85,13 @@ Public Class Frm_MaestroCampoAdicional5
     ''' </summary>
     Private Function ValidarGuardar()
         If Txt_Codigo.Text.Trim.Length = 0 Then
-            MensajeLocal("El código no puede estar vacío", 1)
+            MensajeLocal("El código no puede estar vacío", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             Return "1"
         End If
 
         If Txt_Descripcion.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar una descripcion o nombre", 1)
+            MensajeLocal("Debe ingresar una descripcion o nombre", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
             Return "1"
         End If
@@ -128,10 +128,10 @@ Public Class Frm_MaestroCampoAdicional5
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
         Dim Resp_ As String = Eliminar(Txt_Codigo.Text)
         If Resp_ = "0" Then
-            MensajeLocal("El registro se Eliminó correctamente", 2)
+            MensajeLocal("El registro se Eliminó correctamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal("Error Eliminando datos", 1)
+            MensajeLocal("Error Eliminando datos", Globales.TipoMensaje.Advertencia)
             MsgBox(Resp_)
         End If
     End Sub
@@ -161,7 +161,7 @@ Public Class Frm_MaestroCampoAdicional5
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
 
         Select Case Tipo
-            Case 1 'Este es el caso que se devuelve en caso de error
+            Case Globales.TipoMensaje.Advertencia 'Este es el caso que se devuelve en caso de error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -170,7 +170,7 @@ Public Class Frm_MaestroCampoAdicional5
                 ' Errors stay for 10 s and successes for 5 s. Each new message restarts the timer.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Este es el caso que se devuelve en caso de que se procese con exito el Proceso y se desea enviar un Mensaje Personalizado
+            Case Globales.TipoMensaje.Exito 'Este es el caso que se devuelve en caso de que se procese con exito el Proceso y se desea enviar un Mensaje Personalizado
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -68,10 +68,10 @@ Public Class Frm_MaestroCampoAdicional6
             Dim Resp As String = Guardar(Txt_Codigo.Text, Txt_Descripcion.Text)
 
             If Resp = "0" Then
-                MensajeLocal("El registro se guardo correctamente", 2)
+                MensajeLocal("El registro se guardo correctamente", Globales.TipoMensaje.Exito)
                 LimpiarControles()
             Else
-                MensajeLocal("Error guardando datos", 1)
+                MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
                 MsgBox(Resp)
             End If
 
@@ -82,7 +82,7 @@ Public Class Frm_MaestroCampoAdicional6
         ValidarGuardar = "0"
 
         If Txt_Codigo.Text.Trim.Length = 0 Then
-            MensajeLocal("El código no puede estar vacío", 1)
+            MensajeLocal("El código no puede estar vacío", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             ValidarGuardar = "1"
             Exit Function
@@ -90,7 +90,7 @@ Public Class Frm_MaestroCampoAdicional6
         End If
 
         If Txt_Descripcion.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar una descripcion o nombre", 1)
+            MensajeLocal("Debe ingresar una descripcion o nombre", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
             ValidarGuardar = "1"
             Exit Function
@@ -124,10 +124,10 @@ Public Class Frm_MaestroCampoAdicional6
         Dim Resp As String = Eliminar(Txt_Codigo.Text)
 
         If Resp = "0" Then
-            MensajeLocal("El registro se Eliminó correctamente", 2)
+            MensajeLocal("El registro se Eliminó correctamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal("Error Eliminando datos", 1)
+            MensajeLocal("Error Eliminando datos", Globales.TipoMensaje.Advertencia)
             MsgBox(Resp)
         End If
 
@@ -164,7 +164,7 @@ Public Class Frm_MaestroCampoAdicional6
         ' Errors stay 10 s, successes 5 s; other Tipo values show nothing. The Tick handler stops
         ' the timer, so each message hides once.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -172,7 +172,7 @@ Public Class Frm_MaestroCampoAdicional6
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

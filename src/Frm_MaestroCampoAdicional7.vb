@@ -62,10 +62,10 @@ Public Class Frm_MaestroCampoAdicional7
 
             ' "0" means success; any other text is an error message and is shown as is.
             If val = "0" Then
-                MensajeLocal("El registro se guardo correctamente", 2)
+                MensajeLocal("El registro se guardo correctamente", Globales.TipoMensaje.Exito)
                 LimpiarControles()
             Else
-                MensajeLocal("Error guardando datos", 1)
+                MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
                 MsgBox(val)
             End If
 
@@ -77,13 +77,13 @@ Public Class Frm_MaestroCampoAdicional7
     ''' </summary>
     Private Function ValidarGuardar()
         If Txt_Codigo.Text.Trim.Length = 0 Then
-            MensajeLocal("El código no puede estar vacío", 1)
+            MensajeLocal("El código no puede estar vacío", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             Return "1"
         End If
 
         If Txt_Descripcion.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar una descripcion o nombre", 1)
+            MensajeLocal("Debe ingresar una descripcion o nombre", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
             Return "1"
         End If
@@ -121,10 +121,10 @@ Public Class Frm_MaestroCampoAdicional7
         val = Eliminar(Txt_Codigo.Text)
 
         If val = "0" Then
-            MensajeLocal("El registro se Eliminó correctamente", 2)
+            MensajeLocal("El registro se Eliminó correctamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal("Error Eliminando datos", 1)
+            MensajeLocal("Error Eliminando datos", Globales.TipoMensaje.Advertencia)
             MsgBox(val)
         End If
 
@@ -158,7 +158,7 @@ Public Class Frm_MaestroCampoAdicional7
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Red
@@ -167,7 +167,7 @@ Public Class Frm_MaestroCampoAdicional7
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Green
                 Me.Etiqueta.Text = Mensaje

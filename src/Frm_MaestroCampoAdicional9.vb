@@ -56,10 +56,10 @@ Public Class Frm_MaestroCampoAdicional9
             ' The service returns "0" on success; any other text is shown to the user as the
             ' error.
             If retorno = "0" Then
-                MensajeLocal("El registro se guardo correctamente", 2)
+                MensajeLocal("El registro se guardo correctamente", Globales.TipoMensaje.Exito)
                 LimpiarControles()
             Else
-                MensajeLocal("Error guardando datos", 1)
+                MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
                 MsgBox(retorno)
             End If
         End If
@@ -71,11 +71,11 @@ Public Class Frm_MaestroCampoAdicional9
     ''' </summary>
     Private Function ValidarGuardar()
         If Txt_Codigo.Text.Trim.Length = 0 Then
-            MensajeLocal("El código no puede estar vacío", 1)
+            MensajeLocal("El código no puede estar vacío", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             Return "1"
         ElseIf Txt_Descripcion.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar una descripcion o nombre", 1)
+            MensajeLocal("Debe ingresar una descripcion o nombre", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
             Return "1"
         Else
@@ -108,10 +108,10 @@ Public Class Frm_MaestroCampoAdicional9
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
         Dim retorno As String = Eliminar(Txt_Codigo.Text)
         If retorno = "0" Then
-            MensajeLocal("El registro se Eliminó correctamente", 2)
+            MensajeLocal("El registro se Eliminó correctamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal("Error Eliminando datos", 1)
+            MensajeLocal("Error Eliminando datos", Globales.TipoMensaje.Advertencia)
             MsgBox(retorno)
         End If
     End Sub
@@ -138,7 +138,7 @@ Public Class Frm_MaestroCampoAdicional9
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Red
                 Etiqueta.Text = Mensaje
@@ -148,7 +148,7 @@ Public Class Frm_MaestroCampoAdicional9
                 ' new message its full time.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Green
                 Etiqueta.Text = Mensaje

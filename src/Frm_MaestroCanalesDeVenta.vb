@@ -36,11 +36,11 @@ Public Class Frm_MaestroCanalesDeVenta
         ' the string "0" (valid) or "1".
         If ValidarGuardar() = "0" Then
             If Guardar() = "0" Then
-                Me.MensajeLocal(KLKclass.msg_success, 2)
+                Me.MensajeLocal(KLKclass.msg_success, Globales.TipoMensaje.Exito)
                 ' On success the form is cleared and a new code is fetched for the next entry.
                 LimpiarCampos()
             Else
-                Me.MensajeLocal("Error guardando el Canal de Venta", 1)
+                Me.MensajeLocal("Error guardando el Canal de Venta", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -49,12 +49,12 @@ Public Class Frm_MaestroCanalesDeVenta
     Private Function ValidarGuardar()
 
         If String.IsNullOrWhiteSpace(Txt_Codigo.Text) = True Then
-            MensajeLocal("El Codigo no ha sido asignado", 1)
+            MensajeLocal("El Codigo no ha sido asignado", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
         If String.IsNullOrWhiteSpace(Txt_Descripcion.Text) = True Then
-            Me.MensajeLocal("Debe introducir la descripcion", 1)
+            Me.MensajeLocal("Debe introducir la descripcion", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
@@ -106,11 +106,11 @@ Public Class Frm_MaestroCanalesDeVenta
 
         If KLKclass.Ws.DeleteCanalDeVenta(Txt_Codigo.Text) = "0" Then
             KLKclass.CreateAuditoria(KLKclass.Usuario, Me.Text, "Elimino Canal de Venta: " + Txt_Codigo.Text, DateTime.Now, "Eliminar/Anular", KLKclass.Usuario)
-            Me.MensajeLocal("Eliminado satisfactoriamente", 2)
+            Me.MensajeLocal("Eliminado satisfactoriamente", Globales.TipoMensaje.Exito)
             Me.LimpiarCampos()
             Correlativo()
         Else
-            Me.MensajeLocal("Error al Eliminar", 1)
+            Me.MensajeLocal("Error al Eliminar", Globales.TipoMensaje.Advertencia)
         End If
 
     End Sub
@@ -175,7 +175,7 @@ Public Class Frm_MaestroCanalesDeVenta
         ' Only types 1 (red, error) and 2 (green, success) show anything. Either one is hidden by
         ' Timer1 after 5 seconds.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -183,7 +183,7 @@ Public Class Frm_MaestroCanalesDeVenta
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -37,7 +37,7 @@ Public Class Frm_MaestroDepartamento
             dsArticulo = Ws.GetListaArticuloByDepartamento(CodDepartamento)
             ' Deletion is refused if any item uses this department.
             If dsArticulo.Tables.Count > 0 AndAlso dsArticulo.Tables(0).Rows.Count > 0 Then
-                MensajeLocal("Éste departamento ya ha tenido trasacciones y no puede ser borrado", 1)
+                MensajeLocal("Éste departamento ya ha tenido trasacciones y no puede ser borrado", Globales.TipoMensaje.Advertencia)
                 Return "-1"
             End If
             Return Ws.DeleteDepartamento(CodDepartamento)
@@ -87,11 +87,11 @@ Public Class Frm_MaestroDepartamento
     End Function
     Private Function ValidarGuardar()
         If Me.Txt_Codigo.Text = "" Then
-            MensajeLocal("El codigo no puede estar vacío", 1)
+            MensajeLocal("El codigo no puede estar vacío", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             Return "0"
         ElseIf Me.Txt_Descripcion.Text = "" Then
-            MensajeLocal("Debe ingresar una descripcion o nombre del departamento", 1)
+            MensajeLocal("Debe ingresar una descripcion o nombre del departamento", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
             Return "0"
         End If
@@ -104,7 +104,7 @@ Public Class Frm_MaestroDepartamento
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         'Para mostrar noticia o error en el formualrio
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -114,7 +114,7 @@ Public Class Frm_MaestroDepartamento
                 ' bar and stops the timer.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
@@ -133,18 +133,18 @@ Public Class Frm_MaestroDepartamento
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If ValidarGuardar() = 1 Then
             If Guardar(Txt_Codigo.Text, Txt_Descripcion.Text) = "0" Then
-                MensajeLocal("El registro se guardo correctamente", 2)
+                MensajeLocal("El registro se guardo correctamente", Globales.TipoMensaje.Exito)
                 ReiniciarFormulario()
             Else
-                MensajeLocal("El registro no fue agregado debido a un inconveniente, cierre el formulario e intente de nuevo", 1)
+                MensajeLocal("El registro no fue agregado debido a un inconveniente, cierre el formulario e intente de nuevo", Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
         If Eliminar(Txt_Codigo.Text, str_Departamento) = "0" Then
-            MensajeLocal("El registro se ha eliminado correctamente", 2)
+            MensajeLocal("El registro se ha eliminado correctamente", Globales.TipoMensaje.Exito)
         Else
-            MensajeLocal("El registro no fue eliminado debido a un inconveniente, cierre el formulario e intente de nuevo", 1)
+            MensajeLocal("El registro no fue eliminado debido a un inconveniente, cierre el formulario e intente de nuevo", Globales.TipoMensaje.Advertencia)
         End If
         ' The form is reset whether or not the deletion succeeded.
         ReiniciarFormulario()

@@ -82,13 +82,13 @@ Public Class Frm_MaestroGrupoArticulo
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
 
         If Txt_Codigo.Text = "" Then
-            MensajeLocal("Debe de seleccionar un código", 1)
+            MensajeLocal("Debe de seleccionar un código", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             Exit Sub
         End If
 
         If Txt_Descrpcion.Text = "" Then
-            MensajeLocal("Debe de ingresar el nombre del grupo de articulos", 1)
+            MensajeLocal("Debe de ingresar el nombre del grupo de articulos", Globales.TipoMensaje.Advertencia)
             Txt_Descrpcion.Focus()
             Exit Sub
         End If
@@ -103,14 +103,14 @@ Public Class Frm_MaestroGrupoArticulo
         ' Accepted range is 0.000001 up to but not including 100. CDec reads the text in the
         ' current culture.
         If CDec(Txt_PorcComision.Text) >= 100 Then
-            MensajeLocal("El porcentaje de la comision no puede ser mayor o igual al 100%", 1)
+            MensajeLocal("El porcentaje de la comision no puede ser mayor o igual al 100%", Globales.TipoMensaje.Advertencia)
             Txt_Descrpcion.Focus()
             Exit Sub
         End If
 
 
         If CDec(Txt_PorcComision.Text) < 0.000001 Then
-            MensajeLocal("El porcentaje de la comision no puede ser menor a 0,000001", 1)
+            MensajeLocal("El porcentaje de la comision no puede ser menor a 0,000001", Globales.TipoMensaje.Advertencia)
             Txt_Descrpcion.Focus()
             Exit Sub
         End If
@@ -120,10 +120,10 @@ Public Class Frm_MaestroGrupoArticulo
         Resultado = Globales.Ws.CreateUpdateGrupoArticulo(Txt_Codigo.Text, Txt_Descrpcion.Text, CDec(Txt_PorcComision.Text))
 
         If Resultado = "0" Then
-            MensajeLocal("Registro agregado satisfactoriamente", 2)
+            MensajeLocal("Registro agregado satisfactoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(msg_app_save_error, 1)
+            MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -163,10 +163,10 @@ Public Class Frm_MaestroGrupoArticulo
                 ' records.
                 CreateAuditoria(Usuario, Me.Text,
                           "Elimino  tipo de articulo: " & Txt_Codigo.Text, Date.Now, "Eliminar/Anular", Usuario)
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 LimpiarControles()
             Else
-                MensajeLocal(msg_app_delete_error, 1)
+                MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
             End If
         End If
 
@@ -191,7 +191,7 @@ Public Class Frm_MaestroGrupoArticulo
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Red
@@ -200,7 +200,7 @@ Public Class Frm_MaestroGrupoArticulo
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Green
                 Me.Etiqueta.Text = Mensaje

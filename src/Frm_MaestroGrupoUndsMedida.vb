@@ -181,13 +181,13 @@ Public Class Frm_MaestroGrupoUndsMedida
             'Validando Información
 
             If String.IsNullOrWhiteSpace(Txt_CodGrpUM.Text.Trim) Then
-                MensajeLocal("Debe de seleccionar un código", 1)
+                MensajeLocal("Debe de seleccionar un código", Globales.TipoMensaje.Advertencia)
                 Txt_CodGrpUM.Focus()
                 Exit Sub
             End If
 
             If String.IsNullOrWhiteSpace(Txt_DescrpcionGrpUM.Text.Trim) Then
-                MensajeLocal("Debe de ingresar el nombre del grupo de unidades de medida", 1)
+                MensajeLocal("Debe de ingresar el nombre del grupo de unidades de medida", Globales.TipoMensaje.Advertencia)
                 Txt_DescrpcionGrpUM.Focus()
                 Exit Sub
             End If
@@ -197,14 +197,14 @@ Public Class Frm_MaestroGrupoUndsMedida
             If Chk_Bloquedo.Checked Then
                 'Validar uso de articulos
                 If (Ws.GetGrupoUndMedidaAsignado(Txt_CodGrpUM.Text)) Then
-                    MensajeLocal("No es posible bloquear el Grupo, El grupo se encuentra asignado a uno o mas artículos", 1)
+                    MensajeLocal("No es posible bloquear el Grupo, El grupo se encuentra asignado a uno o mas artículos", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If
 
 
             If Grd_GrpUM.RowCount <= 0 Then
-                MensajeLocal("No se ha agregado una unidad de medida al grupo", 1)
+                MensajeLocal("No se ha agregado una unidad de medida al grupo", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -251,14 +251,14 @@ Public Class Frm_MaestroGrupoUndsMedida
             ' The service returns "0" on success; any other value is treated as error text and
             ' shown to the user.
             If Resultado = "0" Then
-                MensajeLocal("Registro agregado satisfactoriamente", 2)
+                MensajeLocal("Registro agregado satisfactoriamente", Globales.TipoMensaje.Exito)
                 LimpiarControles()
             Else
-                MensajeLocal(msg_app_save_error, 1)
+                MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
                 MsgBox(Resultado)
             End If
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             MsgBox(ex.Message)
         End Try
 
@@ -293,10 +293,10 @@ Public Class Frm_MaestroGrupoUndsMedida
                                 Date.Now, "Eliminar/Anular", Usuario)
                         '----
 
-                        MensajeLocal(msg_success, 2)
+                        MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                         LimpiarControles()
                     Else
-                        MensajeLocal(msg_app_delete_error, 1)
+                        MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
                         MsgBox(Resultado)
                     End If
 
@@ -305,7 +305,7 @@ Public Class Frm_MaestroGrupoUndsMedida
             End Select
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             MsgBox(ex.Message)
         End Try
 
@@ -364,7 +364,7 @@ Public Class Frm_MaestroGrupoUndsMedida
 
             ' Blocked units cannot be added to a group.
             If CBool(DatosBusqueda.Tables(0).Rows(0)("Bloquedo")) Then
-                MensajeLocal("La Unidad de medida se encuentra bloqueada para su uso", 1)
+                MensajeLocal("La Unidad de medida se encuentra bloqueada para su uso", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -386,7 +386,7 @@ Public Class Frm_MaestroGrupoUndsMedida
 
 
         Else
-            MensajeLocal("No se encontro la unidad de medida, porfavor verifique", 1)
+            MensajeLocal("No se encontro la unidad de medida, porfavor verifique", Globales.TipoMensaje.Advertencia)
             Txt_CodUndM.Focus()
             Txt_CodUndM.SelectAll()
         End If
@@ -396,7 +396,7 @@ Public Class Frm_MaestroGrupoUndsMedida
         Try
 
             If String.IsNullOrWhiteSpace(Txt_CodUndM.Text.Trim) Then
-                MensajeLocal("Debe seleccionar una unidad de medida", 1)
+                MensajeLocal("Debe seleccionar una unidad de medida", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -407,7 +407,7 @@ Public Class Frm_MaestroGrupoUndsMedida
                                 .ToArray
 
             If Array.Length > 0 Then
-                MensajeLocal("La unidad de medida ya se encuentra agregada", 1)
+                MensajeLocal("La unidad de medida ya se encuentra agregada", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -455,7 +455,7 @@ Public Class Frm_MaestroGrupoUndsMedida
 
             ' Units used by articles under this group cannot be removed from it.
             If (Ws.GetUndMedGrpUMAsignadaArticulo(Txt_CodGrpUM.Text, IdUndM)) Then
-                MensajeLocal("No se puede eliminar la unidad de medida; está asignada a uno o más artículos.", 1)
+                MensajeLocal("No se puede eliminar la unidad de medida; está asignada a uno o más artículos.", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -471,7 +471,7 @@ Public Class Frm_MaestroGrupoUndsMedida
             End If
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 
@@ -601,7 +601,7 @@ Public Class Frm_MaestroGrupoUndsMedida
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -610,7 +610,7 @@ Public Class Frm_MaestroGrupoUndsMedida
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 'Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green

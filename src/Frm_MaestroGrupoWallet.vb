@@ -25,7 +25,7 @@ Public Class Frm_MaestroGrupoWallet
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case (Tipo)
-            Case 1          ' Error
+            Case Globales.TipoMensaje.Advertencia          ' Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -35,7 +35,7 @@ Public Class Frm_MaestroGrupoWallet
                 ' new message restarts that wait.
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
-            Case 2          'Correcto
+            Case Globales.TipoMensaje.Exito          'Correcto
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
@@ -151,19 +151,19 @@ Public Class Frm_MaestroGrupoWallet
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         '        ' Validador de Campos
         If Len(Trim(Txt_Codigo.Text)) = 0 Then
-            MensajeLocal("Debe de ingresar un código", 1)
+            MensajeLocal("Debe de ingresar un código", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Txt_Descripcion.Text)) = 0 Then
-            MensajeLocal("Debe de ingresar una descripcion", 1)
+            MensajeLocal("Debe de ingresar una descripcion", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
             Exit Sub
         End If
 
         If Cbo_Moneda.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar una moneda", 1)
+            MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
             Exit Sub
         End If
@@ -174,10 +174,10 @@ Public Class Frm_MaestroGrupoWallet
         Resultado = Globales.Ws.CreateUpdateGrupoWallet(Txt_Codigo.Text, Txt_Descripcion.Text, Me.Cbo_Moneda.SelectedValue, CDec(Me.Txt_Saldo.Text), Usuario)
         '        ' Analizo el resultado
         If Resultado = "0" Then
-            MensajeLocal("Registro agregado satisfactoriamente", 2)
+            MensajeLocal("Registro agregado satisfactoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(msg_app_save_error, 1)
+            MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -198,10 +198,10 @@ Public Class Frm_MaestroGrupoWallet
         If Resultado = "0" Then
             ' An audit entry is written only when the delete returns "0".
             CreateAuditoria(Usuario, Me.Text, "Elimino el Grupo de Wallet: " & Txt_Codigo.Text, Date.Now, "Eliminar/Anular", Usuario)
-            MensajeLocal(msg_success, 2)
+            MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(msg_app_delete_error, 1)
+            MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 

@@ -39,10 +39,10 @@ Public Class Frm_MaestroMediosDeEnvio
         ' message, so a failure here just returns.
         If ValidarGuardar() = "0" Then
             If Guardar() = "0" Then
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 LimpiarCampos()
             Else
-                MensajeLocal("Error guardando el Medio de Envio", 1)
+                MensajeLocal("Error guardando el Medio de Envio", Globales.TipoMensaje.Advertencia)
             End If
         Else
             Return
@@ -52,12 +52,12 @@ Public Class Frm_MaestroMediosDeEnvio
 
     Private Function ValidarGuardar()
         If String.IsNullOrWhiteSpace(Txt_Codigo.Text) Then
-            MensajeLocal("El Codigo no ha sido asignado", 1)
+            MensajeLocal("El Codigo no ha sido asignado", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
         If String.IsNullOrWhiteSpace(Txt_Descripcion.Text) Then
-            MensajeLocal("Debe introducir la descripcion", 1)
+            MensajeLocal("Debe introducir la descripcion", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
@@ -118,11 +118,11 @@ Public Class Frm_MaestroMediosDeEnvio
                                 Date.Now,
                                 "Eliminar/Anular",
                                 Usuario)
-                MensajeLocal("Eliminado satisfactoriamente", 2)
+                MensajeLocal("Eliminado satisfactoriamente", Globales.TipoMensaje.Exito)
                 LimpiarCampos()
                 Correlativo()
             Else
-                MensajeLocal("Error al Eliminar", 1)
+                MensajeLocal("Error al Eliminar", Globales.TipoMensaje.Advertencia)
             End If
         Else
             Return
@@ -187,7 +187,7 @@ Public Class Frm_MaestroMediosDeEnvio
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -195,7 +195,7 @@ Public Class Frm_MaestroMediosDeEnvio
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

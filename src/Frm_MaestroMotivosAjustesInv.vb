@@ -42,9 +42,9 @@ Public Class Frm_MaestroMotivosAjustesInv
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If ValidarGuardar() = "0" Then
             If Guardar() <> "0" Then
-                MensajeLocal("No se pudo guardar el Motivo, Contacte soporte a técnico", 1)
+                MensajeLocal("No se pudo guardar el Motivo, Contacte soporte a técnico", Globales.TipoMensaje.Advertencia)
             Else
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 LimpiarCampos()
             End If
         End If
@@ -62,11 +62,11 @@ Public Class Frm_MaestroMotivosAjustesInv
                 ' The audit entry is written only after the server confirms the delete with "0".
                 CreateAuditoria(Usuario, Me.Text, "Elimino Motivo: " & txt_Id.Text, Date.Now, "Eliminar/Anular", Usuario)
 
-                MensajeLocal("Eliminado satisfactoriamente", 2)
+                MensajeLocal("Eliminado satisfactoriamente", Globales.TipoMensaje.Exito)
                 LimpiarCampos()
                 UltimoCorrelativo()
             Else
-                MensajeLocal("Error al Eliminar", 1)
+                MensajeLocal("Error al Eliminar", Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub
@@ -235,7 +235,7 @@ Public Class Frm_MaestroMotivosAjustesInv
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -243,7 +243,7 @@ Public Class Frm_MaestroMotivosAjustesInv
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -13,9 +13,9 @@ Public Class Frm_MaestroMotivosCambioPrecios
 
       result = Guardar()
       If result <> "0" Then
-        MensajeLocal("No se pudo guardar el Motivo, Contacte soporte a técnico", 1)
+        MensajeLocal("No se pudo guardar el Motivo, Contacte soporte a técnico", Globales.TipoMensaje.Advertencia)
       Else
-        MensajeLocal(msg_success, 2)
+        MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
         LimpiarCampos()
       End If
     End If
@@ -34,11 +34,11 @@ Public Class Frm_MaestroMotivosCambioPrecios
 
       If Resultado = "0" Then
         CreateAuditoria(Usuario, Me.Text, "Elimino Motivo Cambio de Precio: " & txt_Id.Text, Date.Now, "Eliminar/Anular", Usuario)
-        MensajeLocal("Eliminado satisfactoriamente", 2)
+        MensajeLocal("Eliminado satisfactoriamente", Globales.TipoMensaje.Exito)
         LimpiarCampos()
         UltimoCorrelativo()
       Else
-        MensajeLocal("Error al Eliminar", 1)
+        MensajeLocal("Error al Eliminar", Globales.TipoMensaje.Advertencia)
       End If
     End If
   End Sub
@@ -83,13 +83,13 @@ Public Class Frm_MaestroMotivosCambioPrecios
   ''' </summary>
   Private Function ValidarGuardar()
     If txt_Id.Text = "" Then
-      MensajeLocal("Debe tener un Codigo asignado", 1)
+      MensajeLocal("Debe tener un Codigo asignado", Globales.TipoMensaje.Advertencia)
       ValidarGuardar = "1"
       Exit Function
     End If
 
     If txt_Nombre.Text = "" Then
-      MensajeLocal("La descripcion no puede estar vacía", 1)
+      MensajeLocal("La descripcion no puede estar vacía", Globales.TipoMensaje.Advertencia)
       ValidarGuardar = "1"
       Exit Function
     End If
@@ -133,7 +133,7 @@ Public Class Frm_MaestroMotivosCambioPrecios
     ' Tipo 1 shows a red error and Tipo 2 a green success. Any other value does nothing. Both
     ' start a 5000 ms timer.
     Select Case Tipo
-      Case 1
+      Case Globales.TipoMensaje.Advertencia
         Me.Mensaje.Visible = True
         Me.Mensaje.BackColor = Drawing.Color.Red
         Etiqueta.Text = Mensaje
@@ -141,7 +141,7 @@ Public Class Frm_MaestroMotivosCambioPrecios
         Timer1.Enabled = True
         Timer1.Interval = 5000
         Timer1.Start()
-      Case 2
+      Case Globales.TipoMensaje.Exito
         Me.Mensaje.Visible = True
         Me.Mensaje.BackColor = Drawing.Color.Green
         Etiqueta.Text = Mensaje

@@ -21,10 +21,10 @@ Public Class Frm_MaestroMotivosDescuentos
             Dim Resultado As String
             Resultado = Guardar()
             If Resultado = "0" Then
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 LimpiarCampos()
             Else
-                MensajeLocal("No se pudo guardar el Motivo, Contacte soporte a técnico", 1)
+                MensajeLocal("No se pudo guardar el Motivo, Contacte soporte a técnico", Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub
@@ -41,11 +41,11 @@ Public Class Frm_MaestroMotivosDescuentos
             Resultado = Ws.DeleteMotivoDescuentos(txt_Id.Text)
             If Resultado = "0" Then
                 CreateAuditoria(Usuario, Me.Text, "Elimino Motivo Cambio de Precio: " & txt_Id.Text, DateTime.Now, "Eliminar/Anular", Usuario)
-                MensajeLocal("Eliminado satisfactoriamente", 2)
+                MensajeLocal("Eliminado satisfactoriamente", Globales.TipoMensaje.Exito)
                 LimpiarCampos()
                 UltimoCorrelativo()
             Else
-                MensajeLocal("Error al Eliminar", 1)
+                MensajeLocal("Error al Eliminar", Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub
@@ -83,10 +83,10 @@ Public Class Frm_MaestroMotivosDescuentos
     ''' </summary>
     Private Function ValidarGuardar()
         If txt_Id.Text = "" Then
-            MensajeLocal("Debe tener un Codigo asignado", 1)
+            MensajeLocal("Debe tener un Codigo asignado", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf txt_Nombre.Text = "" Then
-            MensajeLocal("Debe colocar un Nombre de Motivo no vacío", 1)
+            MensajeLocal("Debe colocar un Nombre de Motivo no vacío", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
         Return "0"
@@ -124,7 +124,7 @@ Public Class Frm_MaestroMotivosDescuentos
 
         ' Only types 1 and 2 show anything; any other value leaves the status strip unchanged.
         Select Case Tipo
-            Case 1 'error
+            Case Globales.TipoMensaje.Advertencia 'error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -134,7 +134,7 @@ Public Class Frm_MaestroMotivosDescuentos
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2 'exito
+            Case Globales.TipoMensaje.Exito 'exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

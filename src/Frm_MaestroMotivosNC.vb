@@ -12,9 +12,9 @@ Public Class Frm_MaestroMotivosNC
         If ValidarGuardar() = "0" Then
             ' Guardar returns "0" on success and "1" on any failure.
             If Guardar() <> "0" Then ' si hay un error
-                MensajeLocal("No se pudo guardar el Motivo, Contacte soporte a técnico", 1)
+                MensajeLocal("No se pudo guardar el Motivo, Contacte soporte a técnico", Globales.TipoMensaje.Advertencia)
             Else
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 Call LimpiarCampos()
             End If
         End If
@@ -32,11 +32,11 @@ Public Class Frm_MaestroMotivosNC
             ' The audit entry reads txt_Id before LimpiarCampos clears it; moving it later would
             ' log the next free code instead of the deleted one.
             CreateAuditoria(Globales.Usuario, Me.Text, "Elimino Motivo: " & txt_Id.Text, Date.Now(), "Eliminar/Anular", Usuario)
-            MensajeLocal("Eliminado satisfactoriamente", 2)
+            MensajeLocal("Eliminado satisfactoriamente", Globales.TipoMensaje.Exito)
             Call LimpiarCampos()
             UltimoCorrelativo()
         Else
-            MensajeLocal("Error al Eliminar", 1)
+            MensajeLocal("Error al Eliminar", Globales.TipoMensaje.Advertencia)
         End If
     End Sub
     Private Sub Btn_Busqueda_Click(sender As Object, e As EventArgs) Handles Btn_Busqueda.Click
@@ -92,10 +92,10 @@ Public Class Frm_MaestroMotivosNC
     ''' </summary>
     Private Function ValidarGuardar()
         If txt_Id.Text = "" Then
-            Call MensajeLocal("Debe tener un Codigo asignado", 1)
+            Call MensajeLocal("Debe tener un Codigo asignado", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf txt_Nombre.Text = "" Then
-            Call MensajeLocal("Debe colocar una Descripcion no vacío", 1)
+            Call MensajeLocal("Debe colocar una Descripcion no vacío", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
         Return "0"
@@ -107,7 +107,7 @@ Public Class Frm_MaestroMotivosNC
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -115,7 +115,7 @@ Public Class Frm_MaestroMotivosNC
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2 'Satisfactorio
+            Case Globales.TipoMensaje.Exito 'Satisfactorio
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

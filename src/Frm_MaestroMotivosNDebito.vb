@@ -21,11 +21,11 @@ Public Class Frm_MaestroMotivosNDebito
 
             If respuestaguardado <> "0" Then
 
-                Call MensajeLocal("No se pudo guardar el Motivo, Contacte soporte a técnico", 1)
+                Call MensajeLocal("No se pudo guardar el Motivo, Contacte soporte a técnico", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             Else
 
-                Call MensajeLocal(msg_success, 2)
+                Call MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 Call LimpiarCampos()
                 Exit Sub
             End If
@@ -54,11 +54,11 @@ Public Class Frm_MaestroMotivosNDebito
         If Resultado = "0" Then
 
             Call CreateAuditoria(Usuario, Me.Text, ("Elimino Motivo Nota Debito: " + txt_Id.Text), Date.Now, "Eliminar/Anular", Usuario)
-            Call MensajeLocal("Eliminado satisfactoriamente", 2)
+            Call MensajeLocal("Eliminado satisfactoriamente", Globales.TipoMensaje.Exito)
             Call LimpiarCampos()
             Call UltimoCorrelativo()
         Else
-            Call MensajeLocal("Error al Eliminar", 1)
+            Call MensajeLocal("Error al Eliminar", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -98,10 +98,10 @@ Public Class Frm_MaestroMotivosNDebito
 
         ' The code box is read-only, so it is empty only when the service gave back no next code.
         If txt_Id.Text = "" Then
-            Call MensajeLocal("Debe tener un Codigo asignado", 1)
+            Call MensajeLocal("Debe tener un Codigo asignado", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf txt_Nombre.Text = "" Then
-            Call MensajeLocal("Debe colocar un Nombre de Motivo no vacío", 1)
+            Call MensajeLocal("Debe colocar un Nombre de Motivo no vacío", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
         ValidarGuardar = "0"
@@ -147,7 +147,7 @@ Public Class Frm_MaestroMotivosNDebito
 
         Select Case Tipo
 
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 'Mensaje Error/Validacion
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -158,7 +158,7 @@ Public Class Frm_MaestroMotivosNDebito
                 Timer1.Start()
 
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 'Mensaje Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green

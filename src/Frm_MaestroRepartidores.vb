@@ -94,12 +94,12 @@ Public Class Frm_MaestroRepartidores
             ' Any reply other than "0" is shown as the error text, including the exception message
             ' that Guardar builds.
             If rpta <> "0" Then
-                MensajeLocal(rpta, 1)
+                MensajeLocal(rpta, Globales.TipoMensaje.Advertencia)
             Else
                 CreateAuditoria(Usuario, Me.Text, "Registro/Actualizó Repartidor: " + Txt_Id.Text, Date.Now,
                                 "Creacion/Modificacion", Usuario)
                 LimpiarCampos()
-                MensajeLocal("Guardado Exitosamente", 2)
+                MensajeLocal("Guardado Exitosamente", Globales.TipoMensaje.Exito)
             End If
         End If
     End Sub
@@ -111,24 +111,24 @@ Public Class Frm_MaestroRepartidores
     ''' </summary>
     Private Function ValidarGuardar()
         If String.IsNullOrWhiteSpace(Txt_Id.Text) Then
-            MensajeLocal("Debe tener un id asignado", 1)
+            MensajeLocal("Debe tener un id asignado", Globales.TipoMensaje.Advertencia)
             Return "1"
         Else
             If String.IsNullOrWhiteSpace(txt_Nombre.Text) Then
-                MensajeLocal("Debe colocar un nombre no vacío", 1)
+                MensajeLocal("Debe colocar un nombre no vacío", Globales.TipoMensaje.Advertencia)
                 Return "1"
             Else
                 If String.IsNullOrWhiteSpace(txt_Comision.Text) Then
-                    MensajeLocal("La comision no puede estar vacía", 1)
+                    MensajeLocal("La comision no puede estar vacía", Globales.TipoMensaje.Advertencia)
                     Return "1"
                 Else
                     If CDec(txt_Comision.Text) > 100 Then
-                        MensajeLocal("La comision no puede ser mayor al 100%", 1)
+                        MensajeLocal("La comision no puede ser mayor al 100%", Globales.TipoMensaje.Advertencia)
                         Return "1"
                     Else
                         If CDec(txt_Comision.Text) > 0 Then
                             If CDbl(CDec(txt_Comision.Text)) < 0.000001 Then
-                                MensajeLocal("La comision no puede ser menor a 0,000001", 1)
+                                MensajeLocal("La comision no puede ser menor a 0,000001", Globales.TipoMensaje.Advertencia)
                                 Return "1"
                             Else
                                 Return "0"
@@ -192,7 +192,7 @@ Public Class Frm_MaestroRepartidores
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -200,7 +200,7 @@ Public Class Frm_MaestroRepartidores
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

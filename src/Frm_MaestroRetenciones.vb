@@ -135,11 +135,11 @@ Public Class Frm_MaestroRetenciones
             ' The accepted range is 0.000001 up to, but not including, 100. So 0 is rejected,
             ' 99.99 accepted and 100 rejected. CDec parses with the current culture.
             If CDec(sender.Text) < 0.000001D Then
-                MensajeLocal("La porcentaje a aplicar no puede ser menor a 0,000001%", 1)
+                MensajeLocal("La porcentaje a aplicar no puede ser menor a 0,000001%", Globales.TipoMensaje.Advertencia)
                 sender.Focus()
                 sender.SelectAll()
             ElseIf CDec(sender.Text) >= 100 Then
-                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", 1)
+                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 99,99%", Globales.TipoMensaje.Advertencia)
                 sender.Focus()
                 sender.SelectAll()
             Else
@@ -181,11 +181,11 @@ Public Class Frm_MaestroRetenciones
                 sender.Text = FormatNumber(100, 2)
             End If
             If CDec(sender.Text) < 0.000001D Then
-                MensajeLocal("La porcentaje a aplicar no puede ser menor a 0,000001%", 1)
+                MensajeLocal("La porcentaje a aplicar no puede ser menor a 0,000001%", Globales.TipoMensaje.Advertencia)
                 sender.Focus()
                 sender.SelectAll()
             ElseIf CDec(sender.Text) > 100 Then
-                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 100%", 1)
+                MensajeLocal("La porcentaje a aplicar no puede ser mayor a el 100%", Globales.TipoMensaje.Advertencia)
                 sender.Focus()
                 sender.SelectAll()
             End If
@@ -210,7 +210,7 @@ Public Class Frm_MaestroRetenciones
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 ' MENSAJE DE ERROR
+            Case Globales.TipoMensaje.Advertencia ' MENSAJE DE ERROR
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -218,7 +218,7 @@ Public Class Frm_MaestroRetenciones
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2 ' MENSAJE DE OK
+            Case Globales.TipoMensaje.Exito ' MENSAJE DE OK
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -278,7 +278,7 @@ Public Class Frm_MaestroRetenciones
     Private Sub Btn_Agregar_Click(sender As Object, e As EventArgs) Handles Btn_Agregar.Click
         Try
             If Trim(Me.Txt_Codigo.Text).Length = 0 Then
-                MensajeLocal("Debe ingresar un código", 1)
+                MensajeLocal("Debe ingresar un código", Globales.TipoMensaje.Advertencia)
                 Txt_Codigo.Focus()
                 Txt_Codigo.SelectAll()
                 Exit Sub
@@ -286,20 +286,20 @@ Public Class Frm_MaestroRetenciones
                 ' Doubling single quotes escapes the code inside the DataTable.Select expression.
                 ' The check covers rows added in this session and not yet saved.
                 If DatosRetenciones.Tables(0).Select(String.Format("CodRetencion = '{0}'", Trim(Me.Txt_Codigo.Text).Replace("'", "''"))).Count > 0 Then
-                    MensajeLocal("El código ya ha sido agregado", 1)
+                    MensajeLocal("El código ya ha sido agregado", Globales.TipoMensaje.Advertencia)
                     ' A duplicate clears the whole entry, not just the code box.
                     LimpiarAgregar()
                     Exit Sub
                 End If
             End If
             If Trim(Me.Txt_Descripcion.Text).Length = 0 Then
-                MensajeLocal("Debe ingresar una descripcion", 1)
+                MensajeLocal("Debe ingresar una descripcion", Globales.TipoMensaje.Advertencia)
                 Txt_Descripcion.Focus()
                 Txt_Descripcion.SelectAll()
                 Exit Sub
             End If
             If IsNothing(Me.Cbo_TipoRetencion.SelectedValue) Then
-                MensajeLocal("Debe seleccionar un tipo", 1)
+                MensajeLocal("Debe seleccionar un tipo", Globales.TipoMensaje.Advertencia)
                 Cbo_TipoRetencion.Focus()
                 Cbo_TipoRetencion.DroppedDown = True
                 Exit Sub
@@ -308,7 +308,7 @@ Public Class Frm_MaestroRetenciones
             If Me.Cbo_TipoRetencion.SelectedValue = "ISLR" Then
                 If IsNothing(Me.Cbo_TipoContribuyente.SelectedValue) OrElse Trim(Convert.ToString(Me.Cbo_TipoContribuyente.SelectedValue)).Length = 0 Then
 
-                    MensajeLocal("Debe seleccionar un tipo de contribuyente", 1)
+                    MensajeLocal("Debe seleccionar un tipo de contribuyente", Globales.TipoMensaje.Advertencia)
                     Cbo_TipoContribuyente.Focus()
                     Cbo_TipoContribuyente.DroppedDown = True
                     Exit Sub
@@ -317,19 +317,19 @@ Public Class Frm_MaestroRetenciones
             ' The rate is checked again here because Agregar can be clicked without pressing Enter
             ' in the rate box.
             If CDec(Txt_PorcRetencion.Text) <= 0 Then
-                MensajeLocal("Debe ingresar un tasa de retencion", 1)
+                MensajeLocal("Debe ingresar un tasa de retencion", Globales.TipoMensaje.Advertencia)
                 Txt_PorcRetencion.Focus()
                 Txt_PorcRetencion.SelectAll()
                 Exit Sub
             ElseIf CDec(Txt_PorcRetencion.Text) >= 100 Then
-                MensajeLocal("La tasa ingresada no puede ser mayor o igual a 100%", 1)
+                MensajeLocal("La tasa ingresada no puede ser mayor o igual a 100%", Globales.TipoMensaje.Advertencia)
                 Txt_PorcRetencion.Focus()
                 Txt_PorcRetencion.SelectAll()
                 Exit Sub
             End If
 
             If CDec(Txt_PorcBaseImponible.Text) < 0.000001D OrElse CDec(Txt_PorcBaseImponible.Text) > 100 Then
-                MensajeLocal("La porcentaje de base imponible debe estar entre 0,000001% y 100%", 1)
+                MensajeLocal("La porcentaje de base imponible debe estar entre 0,000001% y 100%", Globales.TipoMensaje.Advertencia)
                 Txt_PorcBaseImponible.Focus()
                 Txt_PorcBaseImponible.SelectAll()
                 Exit Sub
@@ -350,7 +350,7 @@ Public Class Frm_MaestroRetenciones
             LimpiarAgregar()
 
         Catch ex As Exception
-            MensajeLocal("Error al agregar", 1)
+            MensajeLocal("Error al agregar", Globales.TipoMensaje.Advertencia)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -387,7 +387,7 @@ Public Class Frm_MaestroRetenciones
             Dim CodRetencion = Me.Grd_Datos.CurrentRow.Cells("CodRetencion").Value
             ' A code still assigned elsewhere cannot be removed.
             If Ws.GetVericacionAsignasionCodRetencion(CStr(CodRetencion)) = True Then
-                MensajeLocal("No es posible eliminar el registro, el codigo de retencion se encuentra asignado", 1)
+                MensajeLocal("No es posible eliminar el registro, el codigo de retencion se encuentra asignado", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             Dim Row As DataRow = DatosRetenciones.Tables(0).Select(String.Format("CodRetencion = '{0}'", Convert.ToString(CodRetencion).Replace("'", "''"))).First
@@ -411,15 +411,15 @@ Public Class Frm_MaestroRetenciones
                 CreateAuditoria(Usuario, Me.Text, "Guardó/Actualizó codigos de Retencion:", Date.Now, "Agregar/Actualizar", Usuario)
                 '</AUDITORIA>
 
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 LimpiarControles()
                 Me.Close()
                 Me.Dispose()
             Else
-                MensajeLocal(msg_app_save_error, 1)
+                MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
             End If
         Catch ex As Exception
-            MensajeLocal("Error al guardar registros", 1)
+            MensajeLocal("Error al guardar registros", Globales.TipoMensaje.Advertencia)
             MsgBox(ex.Message)
         End Try
     End Sub

@@ -24,7 +24,7 @@ Public Class Frm_MaestroTexturas
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -32,7 +32,7 @@ Public Class Frm_MaestroTexturas
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
@@ -100,12 +100,12 @@ Public Class Frm_MaestroTexturas
 
     Private Sub Btn_Guardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Guardar.Click
         If Len(Trim(Txt_Codigo.Text)) = 0 Then
-            MensajeLocal("Debe de seleccionar un código", 1)
+            MensajeLocal("Debe de seleccionar un código", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             Exit Sub
         End If
         If Len(Trim(Txt_Descripcion.Text)) = 0 Then
-            MensajeLocal("Debe de ingresar el nombre", 1)
+            MensajeLocal("Debe de ingresar el nombre", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
             Exit Sub
         End If
@@ -113,10 +113,10 @@ Public Class Frm_MaestroTexturas
         ' "0" means success. Any other result is reported as a save error.
         Resultado = Ws.CreateUpdateTextura(Txt_Codigo.Text, Txt_Descripcion.Text, Usuario)
         If Resultado = "0" Then
-            MensajeLocal("Registro agregado satisfactoriamente", 2)
+            MensajeLocal("Registro agregado satisfactoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(msg_app_save_error, 1)
+            MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End If
 
     End Sub
@@ -140,10 +140,10 @@ Public Class Frm_MaestroTexturas
             ' Audit only after the delete succeeds. It must run before LimpiarControles, which
             ' clears the code text it records.
             CreateAuditoria(Usuario, Text, "Elimino la textura: " & Txt_Codigo.Text, Date.Now, "Eliminar/Anular", Usuario)
-            MensajeLocal(msg_success, 2)
+            MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(msg_app_delete_error, 1)
+            MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 

@@ -21,7 +21,7 @@ Public Class Frm_MaestroTipoContribuyente
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -29,7 +29,7 @@ Public Class Frm_MaestroTipoContribuyente
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -95,22 +95,22 @@ Public Class Frm_MaestroTipoContribuyente
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         ' Trim makes blank-only input count as empty, but the untrimmed text is what gets sent.
         If Len(Trim(Txt_Codigo.Text)) = 0 Then
-            MensajeLocal("Debe de ingresar un código", 1)
+            MensajeLocal("Debe de ingresar un código", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             Exit Sub
         End If
         If Len(Trim(Txt_Descripcion.Text)) = 0 Then
-            MensajeLocal("Debe de ingresar una descripcion", 1)
+            MensajeLocal("Debe de ingresar una descripcion", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
             Exit Sub
         Else
             Resultado = Globales.Ws.CreateUpdateTipoContribuyente(Txt_Codigo.Text, Txt_Descripcion.Text)
             ' "0" is the only success value; any other result is treated as a failure.
             If Resultado = "0" Then
-                MensajeLocal("Registro agregado satisfactoriamente", 2)
+                MensajeLocal("Registro agregado satisfactoriamente", Globales.TipoMensaje.Exito)
                 Me.LimpiarControles()
             Else
-                MensajeLocal(msg_app_save_error, 1)
+                MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
                 Txt_Descripcion.Focus()
             End If
         End If
@@ -132,10 +132,10 @@ Public Class Frm_MaestroTipoContribuyente
             ' The audit entry is written only when the delete returns "0", so failed deletions
             ' leave no audit record.
             CreateAuditoria(Globales.Usuario, Me.Text, "Elimino el tipo de contribuyente: " & Me.Txt_Codigo.Text, Date.Now, "Eliminar/Anular", Globales.Usuario)
-            MensajeLocal(Globales.msg_success, 2)
+            MensajeLocal(Globales.msg_success, Globales.TipoMensaje.Exito)
             Me.LimpiarControles()
         Else
-            MensajeLocal(msg_app_delete_error, 1)
+            MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
     Private Sub Btn_Cancelar_Click(sender As Object, e As EventArgs) Handles Btn_Cancelar.Click

@@ -22,7 +22,7 @@ Public Class Frm_MaestroUbicaciones
         ' Only types 1 (error, red) and 2 (success, green) show anything; other values are
         ' ignored.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -30,7 +30,7 @@ Public Class Frm_MaestroUbicaciones
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -83,7 +83,7 @@ Public Class Frm_MaestroUbicaciones
         ' Location search needs a warehouse first, since codes are composed with the warehouse
         ' prefix.
         If Txt_CodAlmacen.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar un almacen", 1)
+            MensajeLocal("Debe seleccionar un almacen", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         Dim Busqueda As Frm_Busqueda = New Frm_Busqueda
@@ -164,17 +164,17 @@ Public Class Frm_MaestroUbicaciones
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If Len(Trim(Txt_CodUbicacion.Text)) = 0 Then
-            MensajeLocal("Debe ingresar un codigo", 1)
+            MensajeLocal("Debe ingresar un codigo", Globales.TipoMensaje.Advertencia)
             Txt_CodUbicacion.Focus()
             Exit Sub
         End If
         If Len(Trim(Txt_Nombre.Text)) = 0 Then
-            MensajeLocal("Debe de ingresar el nombre a la ubicacion", 1)
+            MensajeLocal("Debe de ingresar el nombre a la ubicacion", Globales.TipoMensaje.Advertencia)
             Txt_Nombre.Focus()
             Exit Sub
         End If
         If Len(Trim(Txt_CodAlmacen.Text)) = 0 Then
-            MensajeLocal("Debe seleccionar un almacen", 1)
+            MensajeLocal("Debe seleccionar un almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             Exit Sub
         End If
@@ -185,7 +185,7 @@ Public Class Frm_MaestroUbicaciones
             ' An existing row is a duplicate only for a new entry. A loaded record has the code
             ' box disabled, so saving it updates instead.
             If Txt_CodUbicacion.Enabled = True Then
-                MensajeLocal("El código almacen suministrado ya se encuentra creado", 1)
+                MensajeLocal("El código almacen suministrado ya se encuentra creado", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -195,11 +195,11 @@ Public Class Frm_MaestroUbicaciones
         ' warehouse's default and must hold zero stock.
         If Chk_Bloqueado.Checked AndAlso ReglaBusqueda.Tables.Count > 0 AndAlso ReglaBusqueda.Tables(0).Rows.Count > 0 Then
             If ReglaBusqueda.Tables(0).Rows(0).Item("AlmacenesAsignados") > 0 Then
-                MensajeLocal("No es posible Bloquear la ubicación. La ubicación se encuentra asiganda como ubicación default.", 1)
+                MensajeLocal("No es posible Bloquear la ubicación. La ubicación se encuentra asiganda como ubicación default.", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             If CDec(ReglaBusqueda.Tables(0).Rows(0).Item("ExistenciaEnUbicacion")) <> 0 Then
-                MensajeLocal("No es posible Bloquear la ubicación.La existencia de los articulos en la ubicación debe ser igual a cero.", 1)
+                MensajeLocal("No es posible Bloquear la ubicación.La existencia de los articulos en la ubicación debe ser igual a cero.", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -209,10 +209,10 @@ Public Class Frm_MaestroUbicaciones
 
         ' The service returns "0" on success; any other value is treated as a failure.
         If Resultado = "0" Then
-            MensajeLocal("Registro agregado satisfactoriamente", 2)
+            MensajeLocal("Registro agregado satisfactoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(Globales.msg_app_save_error, 1)
+            MensajeLocal(Globales.msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 

@@ -119,11 +119,11 @@ Public Class Frm_MaestroVendedor
             ' Any reply other than "0" from the service, or the "1" from the catch, counts as a
             ' failed save.
             If Guardar() <> "0" Then
-                MensajeLocal("No se pudo guardar el vendedor, Contacte soporte a técnico", 1)
+                MensajeLocal("No se pudo guardar el vendedor, Contacte soporte a técnico", Globales.TipoMensaje.Advertencia)
             Else
                 CreateAuditoria(Usuario, Me.Text, "Registro/Actualizó Vendedor: " & Txt_IdVendedor.Text, Now, "Creacion/Modificacion", Usuario)
                 LimpiarControles()
-                MensajeLocal("Guardado Exitosamente", 2)
+                MensajeLocal("Guardado Exitosamente", Globales.TipoMensaje.Exito)
 
             End If
         End If
@@ -135,22 +135,22 @@ Public Class Frm_MaestroVendedor
     ''' </summary>
     Private Function ValidarGuardar()
         If String.IsNullOrWhiteSpace(Txt_IdVendedor.Text) Then
-            MensajeLocal("Debe tener un id asignado", 1)
+            MensajeLocal("Debe tener un id asignado", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
         If String.IsNullOrWhiteSpace(Txt_Nombre.Text) Then
-            MensajeLocal("Debe colocar un nombre no vacío", 1)
+            MensajeLocal("Debe colocar un nombre no vacío", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
         If String.IsNullOrWhiteSpace(Txt_Comision.Text) Then
-            MensajeLocal("La comision no puede estar vacía, si no le va a asignar comisión coloque 0", 1)
+            MensajeLocal("La comision no puede estar vacía, si no le va a asignar comisión coloque 0", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
         If CDec(Txt_Comision.Text) > 100 Then
-            MensajeLocal("La comision no puede ser mayor al 100%", 1)
+            MensajeLocal("La comision no puede ser mayor al 100%", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
@@ -158,7 +158,7 @@ Public Class Frm_MaestroVendedor
         ' 0,0000005 is rejected.
         If CDec(Txt_Comision.Text) > 0 Then
             If CDbl(CDec(Txt_Comision.Text)) < 0.000001 Then
-                MensajeLocal("La comision no puede ser menor a 0,000001", 1)
+                MensajeLocal("La comision no puede ser menor a 0,000001", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
         End If
@@ -480,7 +480,7 @@ Public Class Frm_MaestroVendedor
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -490,7 +490,7 @@ Public Class Frm_MaestroVendedor
                 ' the strip.
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

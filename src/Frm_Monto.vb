@@ -56,21 +56,21 @@ Public Class Frm_Monto
             '==========================RETENCIONES IVA===========================
             Case "PORC_RETENCION"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar una tasa de rentencion", 1)
+                    MensajeLocal("Debe ingresar una tasa de rentencion", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
 
                 ' The rate must lie strictly between 0 and 100. Both 0 and 100 are refused.
                 If CDec(txt_filtro.Text) <= 0 Then
-                    MensajeLocal("La tasa ingresada debe ser mayor cero", 1)
+                    MensajeLocal("La tasa ingresada debe ser mayor cero", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     txt_filtro.SelectAll()
                     Exit Sub
                 End If
 
                 If CDec(txt_filtro.Text) >= 100 Then
-                    MensajeLocal("La tasa ingresada no puede ser mayor o igual a 100%", 1)
+                    MensajeLocal("La tasa ingresada no puede ser mayor o igual a 100%", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     txt_filtro.SelectAll()
                     Exit Sub
@@ -83,7 +83,7 @@ Public Class Frm_Monto
                 '==============================RETENCION ISLR========================
             Case "BASE_MINIMA_RETENCION"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar una base minima", 1)
+                    MensajeLocal("Debe ingresar una base minima", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -92,7 +92,7 @@ Public Class Frm_Monto
 
             Case "SUSTRAENDO_RETENCION"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar un monto de sustraendo", 1)
+                    MensajeLocal("Debe ingresar un monto de sustraendo", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -101,7 +101,7 @@ Public Class Frm_Monto
 
             Case "PORC_BASE_IMPONIBLE_RETENCION"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar el porcetaje de base imponible", 1)
+                    MensajeLocal("Debe ingresar el porcetaje de base imponible", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -109,7 +109,7 @@ Public Class Frm_Monto
                 ' Only the upper limit is checked for the taxable-base percentage, and 100 itself
                 ' is accepted.
                 If CDec(txt_filtro.Text) > 100 Then
-                    MensajeLocal("La tasa ingresada no puede ser mayor al 100%", 1)
+                    MensajeLocal("La tasa ingresada no puede ser mayor al 100%", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     txt_filtro.SelectAll()
                     Exit Sub
@@ -121,7 +121,7 @@ Public Class Frm_Monto
                 '=========================DENOMINACIONES DE ARQUEO===================
             Case "CANTIDAD_MONEDAS_ARQUEO"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar una cantidad valida", 1)
+                    MensajeLocal("Debe ingresar una cantidad valida", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -136,7 +136,7 @@ Public Class Frm_Monto
                 '=========================TRANSACCIONES BANCARIAS DE ARQUEO===================
             Case "CANTIDAD_TRANSBANCARIA_ARQUEO"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar un Monto valido", 1)
+                    MensajeLocal("Debe ingresar un Monto valido", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -149,7 +149,7 @@ Public Class Frm_Monto
                 ' Text made only of spaces counts as empty here. Cases that test TextLength
                 ' instead let such text through to CDec.
                 If String.IsNullOrWhiteSpace(txt_filtro.Text) Then
-                    MensajeLocal("Debe ingresar el stock mínimo", 1)
+                    MensajeLocal("Debe ingresar el stock mínimo", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -157,7 +157,7 @@ Public Class Frm_Monto
                 ' Only values between 0 and 0.000001 are rejected here. Zero itself is allowed, so
                 ' zero can be stored as a stock limit.
                 If PermiteDecimal AndAlso CDec(txt_filtro.Text) > 0 AndAlso CDbl(CDec(txt_filtro.Text)) < 0.000001 Then
-                    MensajeLocal(String.Format("El stock mínimo debe ser mayor a {0}", FormatNumber(0.000001, 6)), 1)
+                    MensajeLocal(String.Format("El stock mínimo debe ser mayor a {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -166,7 +166,7 @@ Public Class Frm_Monto
                     ' A StockMax of zero or less means no maximum, so the comparison is skipped.
                     ' Entering zero for the minimum is always accepted.
                     If CDec(txt_filtro.Text) > 0 AndAlso .Item("StockMax") > 0 AndAlso CDec(txt_filtro.Text) > .Item("StockMax") Then
-                        MensajeLocal("El stock mínimo no puede ser mayor al stock máximo", 1)
+                        MensajeLocal("El stock mínimo no puede ser mayor al stock máximo", Globales.TipoMensaje.Advertencia)
                         txt_filtro.Focus()
                         Exit Sub
                     Else
@@ -179,13 +179,13 @@ Public Class Frm_Monto
                 '==================================MAESTRO DE ARTICULOS STOCK MAXIMO =================
             Case "STOCK_MAXIMO_MAESTRA_ART"
                 If String.IsNullOrWhiteSpace(txt_filtro.Text) Then
-                    MensajeLocal("Debe ingresar el stock máximo", 1)
+                    MensajeLocal("Debe ingresar el stock máximo", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
 
                 If PermiteDecimal AndAlso CDec(txt_filtro.Text) > 0 AndAlso CDbl(CDec(txt_filtro.Text)) < 0.000001 Then
-                    MensajeLocal(String.Format("El stock máximo debe ser mayor a {0}", FormatNumber(0.000001, 6)), 1)
+                    MensajeLocal(String.Format("El stock máximo debe ser mayor a {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -194,7 +194,7 @@ Public Class Frm_Monto
                     ' Entering zero for the maximum is always accepted, whatever the current
                     ' StockMin is. Any positive maximum must be at least the minimum.
                     If CDec(txt_filtro.Text) > 0 AndAlso CDec(txt_filtro.Text) < .Item("StockMin") Then
-                        MensajeLocal("El stock máximo debe ser mayor al stock mínimo", 1)
+                        MensajeLocal("El stock máximo debe ser mayor al stock mínimo", Globales.TipoMensaje.Advertencia)
                         txt_filtro.Focus()
                         Exit Sub
                     Else
@@ -206,7 +206,7 @@ Public Class Frm_Monto
                 '====================================================================
             Case "CANTIDAD_COMBO"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar la cantidad", 1)
+                    MensajeLocal("Debe ingresar la cantidad", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -231,7 +231,7 @@ Public Class Frm_Monto
 
             Case "PRECIO_BASE_COMBO"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -260,7 +260,7 @@ Public Class Frm_Monto
 
             Case "PRECIO_USD_BASE_COMBO"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -284,7 +284,7 @@ Public Class Frm_Monto
 
             Case "PRECIO_PVP_COMBO"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -311,7 +311,7 @@ Public Class Frm_Monto
 
             Case "PRECIO_USD_PVP_COMBO"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -336,7 +336,7 @@ Public Class Frm_Monto
 
             Case "SUBTOTAL_LINEA_COMBO"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -363,7 +363,7 @@ Public Class Frm_Monto
 
             Case "SUBTOTAL_LINEA_USD_COMBO"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -388,7 +388,7 @@ Public Class Frm_Monto
 
             Case "TOTAL_LINEA_COMBO"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -419,7 +419,7 @@ Public Class Frm_Monto
 
             Case "TOTAL_LINEA_USD_COMBO"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -444,21 +444,21 @@ Public Class Frm_Monto
                 '====================================================================
             Case "CANTIDAD_ORDEN_COMPRA_MERCANCIA"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar la cantidad", 1)
+                    MensajeLocal("Debe ingresar la cantidad", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 ' When decimals are allowed, this rejects zero, negatives and anything below
                 ' 0.000001.
                 If PermiteDecimal AndAlso CDec(txt_filtro.Text) < 0.000001 Then
-                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), 1)
+                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 ' This catches zero when PermiteDecimal is False, because the check above only
                 ' runs for decimal entry.
                 If CDec(txt_filtro.Text) = 0 Then
-                    MensajeLocal("La Cantidad del artículo debe ser mayor a cero", 1)
+                    MensajeLocal("La Cantidad del artículo debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -505,19 +505,19 @@ Public Class Frm_Monto
                 '====================================================================
             Case "COSTO_ORDEN_COMPRA_MERCANCIA"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el costo", 1)
+                    MensajeLocal("Debe ingresar el costo", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDec(txt_filtro.Text) = 0 Then
-                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", 1)
+                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 ' Together with the zero check above, this rejects negatives and any cost below
                 ' 0.000001.
                 If CDbl(CDec(txt_filtro.Text)) < 0.000001 Then
-                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", 1)
+                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -560,17 +560,17 @@ Public Class Frm_Monto
                 '====================================================================
             Case "CANTIDAD_ENTRADA_MERCANCIA"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar la cantidad", 1)
+                    MensajeLocal("Debe ingresar la cantidad", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If PermiteDecimal AndAlso CDec(txt_filtro.Text) < 0.000001 Then
-                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), 1)
+                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDec(txt_filtro.Text) = 0 Then
-                    MensajeLocal("La Cantidad del artículo debe ser mayor a cero", 1)
+                    MensajeLocal("La Cantidad del artículo debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -599,17 +599,17 @@ Public Class Frm_Monto
                 '====================================================================
             Case "COSTO_ENTRADA_MERCANCIA"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el costo", 1)
+                    MensajeLocal("Debe ingresar el costo", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDec(txt_filtro.Text) = 0 Then
-                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", 1)
+                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDbl(CDec(txt_filtro.Text)) < 0.000001 Then
-                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", 1)
+                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -653,17 +653,17 @@ Public Class Frm_Monto
                 '====================================================================
             Case "CANTIDAD_AJUSTE_INVENTARIO_MERCANCIA"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar la cantidad", 1)
+                    MensajeLocal("Debe ingresar la cantidad", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If PermiteDecimal AndAlso CDec(txt_filtro.Text) < 0.000001 Then
-                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), 1)
+                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDec(txt_filtro.Text) = 0 Then
-                    MensajeLocal("La Cantidad del artículo debe ser mayor a cero", 1)
+                    MensajeLocal("La Cantidad del artículo debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -684,12 +684,12 @@ Public Class Frm_Monto
                 '====================================================================
             Case "STOCK_FINAL_AJUSTE_INVENTARIO_MERCANCIA"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar la cantidad", 1)
+                    MensajeLocal("Debe ingresar la cantidad", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If PermiteDecimal AndAlso CDec(txt_filtro.Text) < 0.000001 Then
-                    MensajeLocal(String.Format("El Stock Final del artículo debe ser mayor a {0}", FormatNumber(0.000001, 6)), 1)
+                    MensajeLocal(String.Format("El Stock Final del artículo debe ser mayor a {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -698,7 +698,7 @@ Public Class Frm_Monto
                 ' types accept any value that passed the checks above.
                 If UCase(Frm_AjusteInventario.Cbo_TipoDoc.SelectedValue) = "SPI" Then
                     If CDec(txt_filtro.Text) > Frm_AjusteInventario.DatosAjuste.Tables("LINE").Rows(Fila)("Existencia") Then
-                        MensajeLocal("El Stock Final no puede ser mayor a la existencia en ajustes de salida de inventario", 1)
+                        MensajeLocal("El Stock Final no puede ser mayor a la existencia en ajustes de salida de inventario", Globales.TipoMensaje.Advertencia)
                         txt_filtro.Focus()
                         Exit Sub
                     End If
@@ -722,17 +722,17 @@ Public Class Frm_Monto
                 '====================================================================
             Case "COSTO_AJUSTE_INVENTARIO_MERCANCIA"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el costo", 1)
+                    MensajeLocal("Debe ingresar el costo", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDec(txt_filtro.Text) = 0 Then
-                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", 1)
+                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDbl(CDec(txt_filtro.Text)) < 0.000001 Then
-                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", 1)
+                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -758,17 +758,17 @@ Public Class Frm_Monto
                 '====================================================================
             Case "CANTIDAD_TRASLADOS_MERCANCIA"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar la cantidad", 1)
+                    MensajeLocal("Debe ingresar la cantidad", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If PermiteDecimal AndAlso CDec(txt_filtro.Text) < 0.000001 Then
-                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), 1)
+                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDec(txt_filtro.Text) = 0 Then
-                    MensajeLocal("La Cantidad del artículo debe ser mayor a cero", 1)
+                    MensajeLocal("La Cantidad del artículo debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -794,17 +794,17 @@ Public Class Frm_Monto
                 '====================================================================
             Case "COSTO_TRASLADOS_MERCANCIA"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el costo", 1)
+                    MensajeLocal("Debe ingresar el costo", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDec(txt_filtro.Text) = 0 Then
-                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", 1)
+                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDbl(CDec(txt_filtro.Text)) < 0.000001 Then
-                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", 1)
+                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -833,17 +833,17 @@ Public Class Frm_Monto
                 '====================================================================
             Case "CANTIDAD_FACTURA_PROVEEDOR"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar la cantidad", 1)
+                    MensajeLocal("Debe ingresar la cantidad", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If PermiteDecimal AndAlso CDec(txt_filtro.Text) < 0.000001 Then
-                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), 1)
+                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDec(txt_filtro.Text) = 0 Then
-                    MensajeLocal("La Cantidad del artículo debe ser mayor a cero", 1)
+                    MensajeLocal("La Cantidad del artículo debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -866,17 +866,17 @@ Public Class Frm_Monto
 
             Case "COSTO_FACTURA_PROVEEDOR"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el costo", 1)
+                    MensajeLocal("Debe ingresar el costo", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDec(txt_filtro.Text) = 0 Then
-                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", 1)
+                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDbl(CDec(txt_filtro.Text)) < 0.000001 Then
-                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", 1)
+                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -911,7 +911,7 @@ Public Class Frm_Monto
             Case "MGANANCIA_FACTURA_PROVEEDOR"
                 ' Zero and negative margins are rejected, along with anything below 0.000001.
                 If Len(Trim(txt_filtro.Text)) = 0 OrElse CDec(txt_filtro.Text) < 0.000001 Then
-                    MensajeLocal("Debe ingresar el Margen de Ganancia", 1)
+                    MensajeLocal("Debe ingresar el Margen de Ganancia", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -924,12 +924,12 @@ Public Class Frm_Monto
                 '=============================NOTA DE CREDITO PROVEEDOR================
             Case "CANTIDAD_NOTA_CREDITO_PROVEEDOR"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar la cantidad", 1)
+                    MensajeLocal("Debe ingresar la cantidad", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If PermiteDecimal AndAlso CDec(txt_filtro.Text) < 0.000001 Then
-                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), 1)
+                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -939,14 +939,14 @@ Public Class Frm_Monto
                 ' reaches the line.
                 If Frm_NotaCreditoDeProveedor.Txt_Factura.Text <> "" Then
                     If CDec(Me.txt_filtro.Text) = 0 Then
-                        MensajeLocal("La Cantidad del artículo debe ser mayor a cero", 1)
+                        MensajeLocal("La Cantidad del artículo debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                         txt_filtro.Focus()
                         Exit Sub
                     End If
 
                     ' The quantity cannot exceed what is still pending on the invoice line.
                     If CDec(txt_filtro.Text) > Frm_NotaCreditoDeProveedor.DatosNotaCreditoProveedor.Tables("LINE").Rows(Fila)("CantPendiente") Then
-                        MensajeLocal("La Cantidad ingresada sobrepasa la cantidad en la factura", 1)
+                        MensajeLocal("La Cantidad ingresada sobrepasa la cantidad en la factura", Globales.TipoMensaje.Advertencia)
                         Exit Sub
                     End If
                 End If
@@ -969,17 +969,17 @@ Public Class Frm_Monto
                 '====================================================================
             Case "COSTO_NOTA_CREDITO_PROVEEDOR"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el costo", 1)
+                    MensajeLocal("Debe ingresar el costo", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDec(txt_filtro.Text) = 0 Then
-                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", 1)
+                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDbl(CDec(txt_filtro.Text)) < 0.000001 Then
-                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", 1)
+                    MensajeLocal("El costo del artículo debe ser mayor a cero 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -1012,17 +1012,17 @@ Public Class Frm_Monto
                 '==================SOLICITUD DE TRASLADO DE MERCANCIA================
             Case "CANTIDAD_SOLICITUD_TRASLADO_MERCANCIA"
                 If String.IsNullOrWhiteSpace(txt_filtro.Text) Then
-                    MensajeLocal("Debe ingresar la cantidad", 1)
+                    MensajeLocal("Debe ingresar la cantidad", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If PermiteDecimal AndAlso CDec(txt_filtro.Text) < 0.000001 Then
-                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), 1)
+                    MensajeLocal(String.Format("La Cantidad del artículo debe ser mayor a cero {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDec(txt_filtro.Text) = 0 Then
-                    MensajeLocal("La Cantidad del artículo debe ser mayor a cero", 1)
+                    MensajeLocal("La Cantidad del artículo debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -1041,14 +1041,14 @@ Public Class Frm_Monto
                 '====================================================================
             Case "MONTO_BS_ABONADO_FACT_PROVEEDOR"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el Monto", 1)
+                    MensajeLocal("Debe ingresar el Monto", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 ' Only amounts strictly between 0 and 0.01 are rejected here. Zero passes this
                 ' check and the debt check, so a zero payment can be written to the line.
                 If CDec(txt_filtro.Text) > 0 AndAlso CDbl(CDec(txt_filtro.Text)) < 0.01 Then
-                    MensajeLocal("El Monto abonado debe ser mayor a 0.01", 1)
+                    MensajeLocal("El Monto abonado debe ser mayor a 0.01", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -1057,7 +1057,7 @@ Public Class Frm_Monto
                     ' Math.Round's default round-half-to-even. A debt of 100.004 accepts 100.00
                     ' but rejects 100.01.
                     If CDec(txt_filtro.Text) > Math.Round(CDec(.Item("MontoDeuda")), 2) Then
-                        MensajeLocal("El Monto abonado no puede ser mayor al Monto de la Deuda", 1)
+                        MensajeLocal("El Monto abonado no puede ser mayor al Monto de la Deuda", Globales.TipoMensaje.Advertencia)
                         txt_filtro.Focus()
                         Exit Sub
                     End If
@@ -1076,18 +1076,18 @@ Public Class Frm_Monto
                 '====================================================================
             Case "MONTO_USD_ABONADO_FACT_PROVEEDOR"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el Monto", 1)
+                    MensajeLocal("Debe ingresar el Monto", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDec(txt_filtro.Text) > 0 AndAlso CDbl(CDec(txt_filtro.Text)) < 0.01 Then
-                    MensajeLocal("El Monto abonado debe ser mayor a 0.01", 1)
+                    MensajeLocal("El Monto abonado debe ser mayor a 0.01", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 With Frm_PagoProveedores.DatosDocumentos.Tables("DOC").Rows(Fila)
                     If CDec(txt_filtro.Text) > Math.Round(CDec(.Item("MontoDeudaUSD")), 2) Then
-                        MensajeLocal("El Monto abonado no puede ser mayor al Monto de la Deuda", 1)
+                        MensajeLocal("El Monto abonado no puede ser mayor al Monto de la Deuda", Globales.TipoMensaje.Advertencia)
                         txt_filtro.Focus()
                         Exit Sub
                     End If
@@ -1105,13 +1105,13 @@ Public Class Frm_Monto
                 '====================================================================
             Case "PAGO_PROVEEDOR_EFECTIVO"
                 If Len(Trim(txt_filtro.Text)) = 0 Then
-                    MensajeLocal("Debe ingresar el Monto", 1)
+                    MensajeLocal("Debe ingresar el Monto", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
 
                 If CDec(txt_filtro.Text) > 0 AndAlso CDbl(CDec(txt_filtro.Text)) < 0.01 Then
-                    MensajeLocal("El Monto debe ser mayor a 0.01", 1)
+                    MensajeLocal("El Monto debe ser mayor a 0.01", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -1133,14 +1133,14 @@ Public Class Frm_Monto
                 '====================================================================
             Case "CANTIDADREPOSICION"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar la cantidad", 1)
+                    MensajeLocal("Debe ingresar la cantidad", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 ' A value of zero is rejected. Non-numeric text makes CDbl throw before this
                 ' comparison.
                 If CDbl(txt_filtro.Text) = 0 Then
-                    MensajeLocal("Debe ingresar una cantidad mayor a 0", 1)
+                    MensajeLocal("Debe ingresar una cantidad mayor a 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -1175,12 +1175,12 @@ Public Class Frm_Monto
                 '====================================================================
             Case "CANTIDADREPOSICIONEDITAR"
                 If txt_filtro.TextLength = 0 Then
-                    MensajeLocal("Debe ingresar la cantidad", 1)
+                    MensajeLocal("Debe ingresar la cantidad", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
                 If CDbl(txt_filtro.Text) = 0 Then
-                    MensajeLocal("Debe ingresar una cantidad mayor a 0", 1)
+                    MensajeLocal("Debe ingresar una cantidad mayor a 0", Globales.TipoMensaje.Advertencia)
                     txt_filtro.Focus()
                     Exit Sub
                 End If
@@ -1206,7 +1206,7 @@ Public Class Frm_Monto
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 ' Me. is needed here because the parameter named Mensaje hides the status strip
                 ' field of the same name.
                 Me.Mensaje.Visible = True
@@ -1216,7 +1216,7 @@ Public Class Frm_Monto
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

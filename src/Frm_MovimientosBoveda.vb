@@ -205,26 +205,26 @@ Public Class Frm_MovimientosBoveda
 
     Private Sub Btn_Agregar_Click(sender As Object, e As EventArgs) Handles Btn_Agregar.Click
         If Txt_monto.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar un monto", 1)
+            MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Return
         End If
 
         If Cbo_moneda.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar un tipo de moneda", 1)
+            MensajeLocal("Debe ingresar un tipo de moneda", Globales.TipoMensaje.Advertencia)
             Cbo_moneda.Focus()
             Return
         End If
 
         If IsNumeric(Txt_monto.Text) = False Then
-            MensajeLocal("Debe ingresar un monto válido", 1)
+            MensajeLocal("Debe ingresar un monto válido", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Return
         Else
             ' IsNumeric and CDec use the current culture; the "0,00" default and DecimalPointComa
             ' expect a comma as the decimal separator.
             If CDec(Txt_monto.Text) <= 0 Then
-                MensajeLocal("Debe ingresar un valor mayor a cero", 1)
+                MensajeLocal("Debe ingresar un valor mayor a cero", Globales.TipoMensaje.Advertencia)
                 Txt_monto.Focus()
                 Return
             End If
@@ -232,13 +232,13 @@ Public Class Frm_MovimientosBoveda
         End If
 
         If cbo_TipoMovimiento.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el tipo de movimiento", 1)
+            MensajeLocal("Debe seleccionar el tipo de movimiento", Globales.TipoMensaje.Advertencia)
             cbo_TipoMovimiento.Focus()
             Return
         End If
 
         If Cbo_Motivo.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el tipo de egreso", 1)
+            MensajeLocal("Debe seleccionar el tipo de egreso", Globales.TipoMensaje.Advertencia)
             Cbo_Motivo.Focus()
             Return
         End If
@@ -247,7 +247,7 @@ Public Class Frm_MovimientosBoveda
         ' The code combo is set only through the name combo's index, so an empty code means no
         ' holder was chosen.
         If Cbo_CodTenedorV.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe Seleccionar un tenedor de valor", 1)
+            MensajeLocal("Debe Seleccionar un tenedor de valor", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Return
         End If
@@ -272,25 +272,25 @@ Public Class Frm_MovimientosBoveda
         ' match those tested in Cbo_NomTenedorV_SelectedIndexChanged exactly, including the case
         ' of "Bs".
         If (CDec(Txt_monto.Text) + MontoSaldo) > CDec(Lbl_MontoDolar.Text) And Cbo_moneda1.Text = "USD" Then
-            MensajeLocal("Debe ingresar un monto menor al saldo disponible", 1)
+            MensajeLocal("Debe ingresar un monto menor al saldo disponible", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Return
         End If
 
         If (CDec(Txt_monto.Text) + MontoSaldo) > CDec(Lbl_MontoBolivar.Text) And Cbo_moneda1.Text = "Bs" Then
-            MensajeLocal("Debe ingresar un monto menor al saldo disponible", 1)
+            MensajeLocal("Debe ingresar un monto menor al saldo disponible", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Return
         End If
 
         If (CDec(Txt_monto.Text) + MontoSaldo) > CDec(Lbl_MontoEuro.Text) And Cbo_moneda1.Text = "EUR" Then
-            MensajeLocal("Debe ingresar un monto menor al saldo disponible", 1)
+            MensajeLocal("Debe ingresar un monto menor al saldo disponible", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Return
         End If
 
         If (CDec(Txt_monto.Text) + MontoSaldo) > CDec(Lbl_MontoPeso.Text) And (Cbo_moneda1.Text = "COP") Then
-            MensajeLocal("Debe ingresar un monto menor al saldo disponible", 1)
+            MensajeLocal("Debe ingresar un monto menor al saldo disponible", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Return
         End If
@@ -377,7 +377,7 @@ Public Class Frm_MovimientosBoveda
                 Cbo_NomTenedorV.Enabled = True
             End If
         Else
-            MensajeLocal("No existe ninguna información para eliminar", 1)
+            MensajeLocal("No existe ninguna información para eliminar", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
         End If
 
@@ -466,12 +466,12 @@ Public Class Frm_MovimientosBoveda
                 Btn_BusRif.Enabled = False
                 Btn_limpiarProveedor.Enabled = False
             Else
-                MensajeLocal("Documento no encontrado", 1)
+                MensajeLocal("Documento no encontrado", Globales.TipoMensaje.Advertencia)
                 LimpiarControles()
                 Correlativos()
             End If
         Else
-            MensajeLocal("Documento no encontrado", 1)
+            MensajeLocal("Documento no encontrado", Globales.TipoMensaje.Advertencia)
             LimpiarControles()
             Correlativos()
         End If
@@ -538,7 +538,7 @@ Public Class Frm_MovimientosBoveda
     Private Sub txt_cedula_KeyDown(sender As Object, e As KeyEventArgs) Handles txt_cedula.KeyDown
         SoloNumEntero(sender, e)
         If Len(Trim(Cbo_Prefijo.Text)) = 0 Then
-            MensajeLocal("Debe seleccionar un prefijo", 1)
+            MensajeLocal("Debe seleccionar un prefijo", Globales.TipoMensaje.Advertencia)
             Cbo_Prefijo.DroppedDown = True
             Cbo_Prefijo.Focus()
             Return
@@ -612,7 +612,7 @@ Public Class Frm_MovimientosBoveda
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
             'Error
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -621,7 +621,7 @@ Public Class Frm_MovimientosBoveda
                 Timer1.Interval = 5000
                 Timer1.Start()
                 'Exitoso
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -636,44 +636,44 @@ Public Class Frm_MovimientosBoveda
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If cbo_TipoMovimiento.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el topo de movimiento", 1)
+            MensajeLocal("Debe seleccionar el topo de movimiento", Globales.TipoMensaje.Advertencia)
             cbo_TipoMovimiento.Focus()
             Return
         End If
 
         If Cbo_Motivo.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el tipo de egreso", 1)
+            MensajeLocal("Debe seleccionar el tipo de egreso", Globales.TipoMensaje.Advertencia)
             Cbo_Motivo.Focus()
             Return
         End If
 
         ' The grid shows the LINE rows, so an empty grid means no amount was added.
         If Data_Auditoria.Rows.Count = 0 Then
-            MensajeLocal("Debe agregar un monto", 1)
+            MensajeLocal("Debe agregar un monto", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Return
         End If
 
         If Txt_CodProveedor.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar un Proveedor", 1)
+            MensajeLocal("Debe ingresar un Proveedor", Globales.TipoMensaje.Advertencia)
             Txt_CodProveedor.Focus()
             Return
         End If
 
         If txt_cedula.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar cédula o Rif", 1)
+            MensajeLocal("Debe ingresar cédula o Rif", Globales.TipoMensaje.Advertencia)
             txt_cedula.Focus()
             Return
         End If
 
         If txt_nombre.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar nombre del receptor", 1)
+            MensajeLocal("Debe ingresar nombre del receptor", Globales.TipoMensaje.Advertencia)
             txt_nombre.Focus()
             Return
         End If
 
         If txt_telefono.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar el teléfono", 1)
+            MensajeLocal("Debe ingresar el teléfono", Globales.TipoMensaje.Advertencia)
             txt_telefono.Focus()
             Return
         End If
@@ -750,7 +750,7 @@ Public Class Frm_MovimientosBoveda
         Dim RespuestaActProv As String = CrearActualizarProveedor(RIF)
 
         If (RespuestaActProv <> "0") Then
-            MensajeLocal("Error al actualizar proveedor", 1)
+            MensajeLocal("Error al actualizar proveedor", Globales.TipoMensaje.Advertencia)
             MsgBox(RespuestaActProv)
             Return
         End If
@@ -763,7 +763,7 @@ Public Class Frm_MovimientosBoveda
         ' otherwise respuesta(1) holds the error text.
         If respuesta(0) = "200" Then
             If Data_Auditoria.Rows.Count = 0 Then
-                MensajeLocal("No existe información para imprimir", 1)
+                MensajeLocal("No existe información para imprimir", Globales.TipoMensaje.Advertencia)
                 Return
             End If
             Txt_codigo.Text = respuesta(1)
@@ -802,9 +802,9 @@ Public Class Frm_MovimientosBoveda
 
             LimpiarControles()
             Correlativos()
-            MensajeLocal(msg_success, 2)
+            MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
         Else
-            MensajeLocal("Error guardando datos", 1)
+            MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
             MsgBox(respuesta(1))
         End If
 
@@ -964,13 +964,13 @@ Public Class Frm_MovimientosBoveda
                 DatosEgreso.AcceptChanges()
                 LimpiarControles()
                 Correlativos()
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             Else
                 DatosEgreso = Original
                 Data_Auditoria.DataSource = DatosEgreso.Tables("LINE")
                 DarFormato()
                 Txt_codigo.Text = Trim(DatosEgreso.Tables(0).Rows(0).Item("NroTransaccion"))
-                MensajeLocal("Error guardando datos", 1)
+                MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
                 MsgBox(respuesta(1))
             End If
         End If

@@ -215,13 +215,13 @@ Public Class Frm_MovimientosBovedaIngresos
     Private Sub Btn_Agregar_Click(sender As Object, e As EventArgs) Handles Btn_Agregar.Click
         'validar 
         If Txt_monto.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar un monto", 1)
+            MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Exit Sub
         Else
 
             If Cbo_moneda.Text.Trim.Length = 0 Then
-                MensajeLocal("Debe ingresar un tipo de moneda", 1)
+                MensajeLocal("Debe ingresar un tipo de moneda", Globales.TipoMensaje.Advertencia)
                 Cbo_moneda.Focus()
                 Exit Sub
             Else
@@ -229,30 +229,30 @@ Public Class Frm_MovimientosBovedaIngresos
                 ' comma decimal, as in its "0,00" default and DecimalPointComa.
                 If IsNumeric(Txt_monto.Text) Then
                     If CDec(Txt_monto.Text) <= 0 Then
-                        MensajeLocal("Debe ingresar un valor mayor a cero", 1)
+                        MensajeLocal("Debe ingresar un valor mayor a cero", Globales.TipoMensaje.Advertencia)
                         Txt_monto.Focus()
                         Exit Sub
                     End If
                 Else
-                    MensajeLocal("Debe ingresar un monto válido", 1)
+                    MensajeLocal("Debe ingresar un monto válido", Globales.TipoMensaje.Advertencia)
                     Txt_monto.Focus()
                     Exit Sub
                 End If
             End If
         End If
         If cbo_TipoMovimiento.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el tipo de movimiento", 1)
+            MensajeLocal("Debe seleccionar el tipo de movimiento", Globales.TipoMensaje.Advertencia)
             cbo_TipoMovimiento.Focus()
             Exit Sub
         Else
             If Cbo_Motivo.Text.Trim.Length = 0 Then
-                MensajeLocal("Debe seleccionar el tipo de egreso", 1)
+                MensajeLocal("Debe seleccionar el tipo de egreso", Globales.TipoMensaje.Advertencia)
                 Cbo_Motivo.Focus()
                 Exit Sub
 
             Else
                 If Cbo_CodTenedorV.Text.Trim.Length = 0 Then
-                    MensajeLocal("Debe Seleccionar un tenedor de valor", 1)
+                    MensajeLocal("Debe Seleccionar un tenedor de valor", Globales.TipoMensaje.Advertencia)
                     Txt_monto.Focus()
                     Exit Sub
                 End If
@@ -317,7 +317,7 @@ Public Class Frm_MovimientosBovedaIngresos
                         End If
                     End If
                 Catch ex As Exception
-                    MensajeLocal(ex.Message, 1)
+                    MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
                 End Try
             Next
             DatosIngreso.GetChanges()
@@ -331,7 +331,7 @@ Public Class Frm_MovimientosBovedaIngresos
             End If
 
         Else
-            MensajeLocal("No existe ninguna información para eliminar", 1)
+            MensajeLocal("No existe ninguna información para eliminar", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
 
         End If
@@ -427,12 +427,12 @@ Public Class Frm_MovimientosBovedaIngresos
                 Btn_limpiarProveedor.Enabled = False
 
             Else
-                MensajeLocal("Documento no encontrado", 1)
+                MensajeLocal("Documento no encontrado", Globales.TipoMensaje.Advertencia)
                 LimpiarControles()
                 Correlativos()
             End If
         Else
-            MensajeLocal("Documento no encontrado", 1)
+            MensajeLocal("Documento no encontrado", Globales.TipoMensaje.Advertencia)
             LimpiarControles()
             Correlativos()
         End If
@@ -499,7 +499,7 @@ Public Class Frm_MovimientosBovedaIngresos
         ' Checked on every key, after SoloNumEntero. Typing a number with no prefix chosen opens
         ' the prefix list, and Enter does not move on.
         If Len(Trim(Cbo_Prefijo.Text)) = 0 Then
-            MensajeLocal("Debe seleccionar un prefijo", 1)
+            MensajeLocal("Debe seleccionar un prefijo", Globales.TipoMensaje.Advertencia)
             Cbo_Prefijo.DroppedDown = True
             Cbo_Prefijo.Focus()
             Exit Sub
@@ -582,7 +582,7 @@ Public Class Frm_MovimientosBovedaIngresos
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 ''ERROR
+            Case Globales.TipoMensaje.Advertencia ''ERROR
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Red
                 Etiqueta.Text = Mensaje
@@ -590,7 +590,7 @@ Public Class Frm_MovimientosBovedaIngresos
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2 ''CORRECTO
+            Case Globales.TipoMensaje.Exito ''CORRECTO
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -604,41 +604,41 @@ Public Class Frm_MovimientosBovedaIngresos
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If cbo_TipoMovimiento.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el topo de movimiento", 1)
+            MensajeLocal("Debe seleccionar el topo de movimiento", Globales.TipoMensaje.Advertencia)
             cbo_TipoMovimiento.Focus()
             Exit Sub
         End If
         If Cbo_Motivo.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el tipo de egreso", 1)
+            MensajeLocal("Debe seleccionar el tipo de egreso", Globales.TipoMensaje.Advertencia)
             Cbo_Motivo.Focus()
             Exit Sub
         End If
         If Data_Auditoria.Rows.Count = 0 Then
-            MensajeLocal("Debe agregar un monto", 1)
+            MensajeLocal("Debe agregar un monto", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Exit Sub
         End If
 
         'vALIDACION DATOS DE PROVEEDOR, ACREEDOR o RECEPTOR
         If Txt_CodProveedor.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar un acreedor", 1)
+            MensajeLocal("Debe ingresar un acreedor", Globales.TipoMensaje.Advertencia)
             Txt_CodProveedor.Focus()
             Exit Sub
         End If
         If txt_cedula.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar cédula o Rif", 1)
+            MensajeLocal("Debe ingresar cédula o Rif", Globales.TipoMensaje.Advertencia)
             txt_cedula.Focus()
             Exit Sub
         End If
 
         If txt_nombre.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar nombre del receptor", 1)
+            MensajeLocal("Debe ingresar nombre del receptor", Globales.TipoMensaje.Advertencia)
             txt_nombre.Focus()
             Exit Sub
         End If
 
         If txt_telefono.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar el teléfono", 1)
+            MensajeLocal("Debe ingresar el teléfono", Globales.TipoMensaje.Advertencia)
             txt_telefono.Focus()
             Exit Sub
         End If
@@ -701,7 +701,7 @@ Public Class Frm_MovimientosBovedaIngresos
         ' at all.
         Dim RESP As String = CrearActualizarProveedor(Rifreceptor)
         If RESP <> "0" Then
-            MensajeLocal("Error al actualizar proveedor", 1)
+            MensajeLocal("Error al actualizar proveedor", Globales.TipoMensaje.Advertencia)
             MsgBox(RESP)
             Exit Sub
         End If
@@ -712,7 +712,7 @@ Public Class Frm_MovimientosBovedaIngresos
 
         If Respuesta(0) = "200" Then
             If Data_Auditoria.Rows.Count = 0 Then
-                MensajeLocal("No existe información para imprimir", 1)
+                MensajeLocal("No existe información para imprimir", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             Else
                 Me.Txt_codigo.Text = Respuesta(1)
@@ -750,10 +750,10 @@ Public Class Frm_MovimientosBovedaIngresos
                 ' template again.
                 LimpiarControles()
                 Correlativos()
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             End If
         Else
-            MensajeLocal("Error guardando datos", 1)
+            MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
             MsgBox(Respuesta(1))
         End If
     End Sub
@@ -904,13 +904,13 @@ Public Class Frm_MovimientosBovedaIngresos
 
                 LimpiarControles()
                 Correlativos()
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             Else
                 DatosIngreso = Original
                 Data_Auditoria.DataSource = DatosIngreso.Tables("LINE")
                 DarFormato()
                 Txt_codigo.Text = Trim(DatosIngreso.Tables(0).Rows(0)("NroTransaccion"))
-                MensajeLocal("Error guardando datos", 1)
+                MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
                 MsgBox(resp(1))
             End If
 

@@ -77,13 +77,13 @@ Public Class Frm_NivelesUsuarios
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
 
         If Txt_idusuario.TextLength = 0 Then
-            MensajeLocal("Debe ingresar el usuario", 1)
+            MensajeLocal("Debe ingresar el usuario", Globales.TipoMensaje.Advertencia)
             Txt_idusuario.Focus()
             Exit Sub
         End If
 
         If Cbo_nivel.Text.Length = 0 Then
-            MensajeLocal("Debe seleccionar una jerarquia", 1)
+            MensajeLocal("Debe seleccionar una jerarquia", Globales.TipoMensaje.Advertencia)
             Cbo_nivel.Focus()
             Cbo_nivel.DroppedDown = True
             Exit Sub
@@ -113,12 +113,12 @@ Public Class Frm_NivelesUsuarios
         If Resultado = "0" Then
             'Aqui va el llamado a la clase de auditoria
             Call CreateAuditoria(Usuario, Me.Text, "Guardó/Actualizó Nivel de Usuario: " & Txt_idusuario.Text, Date.Now, "Agregar/Actualizar", Usuario)
-            MensajeLocal(Globales.msg_success, 2)
+            MensajeLocal(Globales.msg_success, Globales.TipoMensaje.Exito)
 
             statusLimpiarControles = True
             Call LimpiarControles()
         Else
-            MensajeLocal(Globales.msg_app_save_error, 1)
+            MensajeLocal(Globales.msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End If
 
     End Sub
@@ -171,11 +171,11 @@ Public Class Frm_NivelesUsuarios
             Resultado = Globales.Ws.DeleteNivelUsuarios(Txt_idusuario.Text)
 
             If Resultado = "0" Then
-                MensajeLocal(Globales.msg_success, 2)
+                MensajeLocal(Globales.msg_success, Globales.TipoMensaje.Exito)
                 statusLimpiarControles = True
                 Call LimpiarControles()
             Else
-                MensajeLocal(Globales.msg_app_delete_error, 1)
+                MensajeLocal(Globales.msg_app_delete_error, Globales.TipoMensaje.Advertencia)
             End If
 
         End If
@@ -257,7 +257,7 @@ Public Class Frm_NivelesUsuarios
     End Sub
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Int32)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -267,7 +267,7 @@ Public Class Frm_NivelesUsuarios
                 ' resets the countdown, and Timer1_Tick hides the strip.
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -143,7 +143,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                 Exit Sub
             End If
             If String.IsNullOrEmpty(CodUbicacion) Then
-                MensajeLocal("No se ha podido asignar una ubicación para el artículo, por favor verifique", 1)
+                MensajeLocal("No se ha podido asignar una ubicación para el artículo, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             Else
                 NewRowUbic = DatosNotaCreditoProveedor.Tables("UBICACIONES").NewRow
@@ -161,7 +161,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                 DatosNotaCreditoProveedor.GetChanges()
             End If
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
     Private Sub Btn_Elimina_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click

@@ -16,13 +16,13 @@ Partial Public Class Frm_NotaCreditoDeProveedor
         Try
             If DatosNotaCreditoProveedor.Tables.Count < 1 Then
 
-                MensajeLocal("Los datos para la Nota de Crédito de Proveedor estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para la Nota de Crédito de Proveedor estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
 
             End If
 
             If DatosNotaCreditoProveedor.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No tiene ningun articulo agregado a la Nota de Crédito de Proveedor, por favor verifique", 1)
+                MensajeLocal("No tiene ningun articulo agregado a la Nota de Crédito de Proveedor, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -34,11 +34,11 @@ Partial Public Class Frm_NotaCreditoDeProveedor
             If datos_comprobantes_iva.Tables.Count > 0 Then
                 If datos_comprobantes_iva.Tables(0).Rows.Count > 0 Then
                     ' Only the first linked voucher number is shown, even when several exist.
-                    MensajeLocal(String.Format("No es posible anular el documento. Existe uno o más comprobantes IVA relacionados sin anular. Nro.Comprobante: {0}", datos_comprobantes_iva.Tables(0).Rows(0)("NroComprobante")), 1)
+                    MensajeLocal(String.Format("No es posible anular el documento. Existe uno o más comprobantes IVA relacionados sin anular. Nro.Comprobante: {0}", datos_comprobantes_iva.Tables(0).Rows(0)("NroComprobante")), Globales.TipoMensaje.Advertencia)
                     Return "1"
                 End If
             Else
-                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Comprobantes IVA Relacionados", 1)
+                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Comprobantes IVA Relacionados", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
             'FIN VALIDACION COMPROBANTES IVA RELACIONADOS.
@@ -48,11 +48,11 @@ Partial Public Class Frm_NotaCreditoDeProveedor
             datos_comprobantes_islr = Ws.GetComprobantesISLR_RelacionadosByNroDocumentos(Txt_NumDocumento.Text, "NCP")
             If datos_comprobantes_islr.Tables.Count > 0 Then
                 If datos_comprobantes_islr.Tables(0).Rows.Count > 0 Then
-                    MensajeLocal(String.Format("No es posible anular el documento. Existe uno o más comprobantes ISLR relacionados sin anular. Nro.Comprobante: {0}", datos_comprobantes_islr.Tables(0).Rows(0)("NroComprobante")), 1)
+                    MensajeLocal(String.Format("No es posible anular el documento. Existe uno o más comprobantes ISLR relacionados sin anular. Nro.Comprobante: {0}", datos_comprobantes_islr.Tables(0).Rows(0)("NroComprobante")), Globales.TipoMensaje.Advertencia)
                     Return "1"
                 End If
             Else
-                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Comprobantes ISLR Relacionados", 1)
+                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Comprobantes ISLR Relacionados", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
             'FIN VALIDACION COMPROBANTES ISLR RELACIONADOS.

@@ -68,7 +68,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
             If Not IsDBNull(ds_Articulo.Tables(0).Rows(0)("Serial")) And Not IsDBNull(ds_Articulo.Tables(0).Rows(0)("HasImei")) Then
                 If UCase(ds_Articulo.Tables(0).Rows(0)("Serial")) = "SI" Or ds_Articulo.Tables(0).Rows(0)("HasImei") Then
                     If ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text, NroLineaDocBase) Then
-                        MensajeLocal("El articulo ya se encuentra agregado", 1)
+                        MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
                         LimpiarAgregar()
                         Exit Sub
                     End If
@@ -121,7 +121,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
             ' A null Perecedero counts as not perishable.
             If Not IsDBNull(ds_Articulo.Tables(0).Rows(0)("Perecedero")) AndAlso ds_Articulo.Tables(0).Rows(0)("Perecedero") Then
                 If ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text, NroLineaDocBase) Then
-                    MensajeLocal("El articulo ya se encuentra agregado", 1)
+                    MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
                     LimpiarAgregar()
                     Exit Sub
                 End If
@@ -200,47 +200,47 @@ Partial Public Class Frm_NotaCreditoDeProveedor
             TipoDoc = Cbo_TipoDoc.SelectedValue
         End If
         If Len(Trim(Txt_CodArticulo.Text)) = 0 Then
-            MensajeLocal("Debe ingresar un artículo", 1)
+            MensajeLocal("Debe ingresar un artículo", Globales.TipoMensaje.Advertencia)
             Return "1"
 
         ElseIf Len(Trim(Txt_Cantidad.Text)) = 0 Then
-            MensajeLocal("Debe ingresar una cantidad", 1)
+            MensajeLocal("Debe ingresar una cantidad", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
             Return "1"
 
         ElseIf CDec(Txt_Cantidad.Text) = 0 Or CDec(Txt_Cantidad.Text) < 0.000001 Then
-            MensajeLocal("La cantidad a ingresar debe ser mayor a cero", 1)
+            MensajeLocal("La cantidad a ingresar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
             Return "1"
 
         ElseIf Len(Trim(Txt_CodAlmacen.Text)) = 0 Then
-            MensajeLocal("Debe seleccionar un almacen", 1)
+            MensajeLocal("Debe seleccionar un almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             Return "1"
 
         ElseIf ds_Articulo.Tables(0).Rows(0)("ArtInv") AndAlso CDec(Txt_Cantidad.Text) * ds_Articulo.Tables(0).Rows(0)("FactorUMCompra") > If(IsDBNull(ds_Articulo.Tables(0).Rows(0)("Existencia")), 0D, CDec(ds_Articulo.Tables(0).Rows(0)("Existencia"))) Then
 
-            MensajeLocal("La cantidad es mayor a la existencia actual", 1)
+            MensajeLocal("La cantidad es mayor a la existencia actual", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
             Return "1"
 
         ElseIf Len(Trim(Txt_Costo.Text)) = 0 Then
-            MensajeLocal("Debe ingresar el costo", 1)
+            MensajeLocal("Debe ingresar el costo", Globales.TipoMensaje.Advertencia)
             Txt_Costo.Focus()
             Return "1"
 
         ElseIf Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Return "1"
 
         ElseIf CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Return "1"
 
         ElseIf Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Return "1"
 
@@ -251,7 +251,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                     ' Checked in the units entered, with no factor applied. Only a type "A"
                     ' document tied to an invoice is limited by the invoice's pending quantity.
                     If CDec(Txt_Cantidad.Text) > ds_Articulo.Tables(0).Rows(0)("CantPendiente") Then
-                        MensajeLocal("La cantidad ingresada sobrepasa la cantidad en la factura", 1)
+                        MensajeLocal("La cantidad ingresada sobrepasa la cantidad en la factura", Globales.TipoMensaje.Advertencia)
                         Txt_Cantidad.Focus()
                         Return "1"
                     Else
@@ -263,7 +263,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
             ' The same article may appear once per base invoice line, because the key is the code
             ' plus NroLineaDocBase.
             If ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text, NroLineaDocBase) Then
-                MensajeLocal("El articulo ya se encuentra agregado.", 1)
+                MensajeLocal("El articulo ya se encuentra agregado.", Globales.TipoMensaje.Advertencia)
                 Txt_CodArticulo.Text = ""
                 txt_descripcion.Text = ""
                 Txt_Cantidad.Text = FormatNumber(0, 2)

@@ -153,13 +153,13 @@ Partial Public Class Frm_NotaCreditoDeProveedor
         Try
 
             If Trim(Txt_CodProveedor.Text).Length = 0 Then
-                MensajeLocal("Debe  seleccionar un proveedor", 1)
+                MensajeLocal("Debe  seleccionar un proveedor", Globales.TipoMensaje.Advertencia)
                 Txt_CodProveedor.Focus()
                 Return "1"
             End If
 
             If Trim(Txt_CodAlmacen.Text).Length = 0 Then
-                MensajeLocal("Debe  seleccionar un Almacen", 1)
+                MensajeLocal("Debe  seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
                 Txt_CodAlmacen.Focus()
                 Return "1"
             End If
@@ -178,7 +178,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                         Dim ExisteNumReferenciaProveedor = Ws.GetVerificarReferenciaNotaCreditoProveedor(Trim(Txt_Referencia.Text), Trim(Txt_CodProveedor.Text))
                         If Not String.IsNullOrWhiteSpace(ExisteNumReferenciaProveedor) Then
                             If ExisteNumReferenciaProveedor <> "" Then
-                                MensajeLocal($"El Nro. de Referencia ya está asociado a la Nota de Credito de Proveedor Nro.: {ExisteNumReferenciaProveedor}", 1)
+                                MensajeLocal($"El Nro. de Referencia ya está asociado a la Nota de Credito de Proveedor Nro.: {ExisteNumReferenciaProveedor}", Globales.TipoMensaje.Advertencia)
                                 Txt_Referencia.Focus()
                                 Return "1"
                             End If
@@ -188,22 +188,22 @@ Partial Public Class Frm_NotaCreditoDeProveedor
             End If
 
             If Grd_Articulos.Rows.Count = 0 Then
-                MensajeLocal("Debe  agregar un articulo", 1)
+                MensajeLocal("Debe  agregar un articulo", Globales.TipoMensaje.Advertencia)
                 Txt_CodArticulo.Focus()
                 Return "1"
             End If
 
             If DatosNotaCreditoProveedor.Tables.Count < 1 Then
-                MensajeLocal("Los datos para la Nota de Crédito de Proveedor estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para la Nota de Crédito de Proveedor estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             ElseIf DatosNotaCreditoProveedor.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No tiene ningun articulo agregado a la Nota de Crédito de Proveedor, por favor verifique", 1)
+                MensajeLocal("No tiene ningun articulo agregado a la Nota de Crédito de Proveedor, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
             ' Only the dates are compared, so reception on the same day as posting is accepted.
             If DP_FechaRecepcion.Value.Date < DP_FechaContabilizacion.Value.Date Then
-                MensajeLocal("La fecha de Recepción no puede ser menor a la fecha del documento", 1)
+                MensajeLocal("La fecha de Recepción no puede ser menor a la fecha del documento", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -213,7 +213,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                 Dim HayCantidadEnCero As Boolean = False
                 For Each bpr_line As DataRow In DatosNotaCreditoProveedor.Tables("LINE").Rows
                     If bpr_line("Cantidad") = 0 Then
-                        MensajeLocal($"No ha indicado la cantidad en el Articulo:{bpr_line("CodArticulo")}, Nro.Linea:{bpr_line("NroLinea")}", 1)
+                        MensajeLocal($"No ha indicado la cantidad en el Articulo:{bpr_line("CodArticulo")}, Nro.Linea:{bpr_line("NroLinea")}", Globales.TipoMensaje.Advertencia)
                         Msj = "1"
                         Exit For
                     Else
@@ -221,7 +221,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                     End If
 
                     If bpr_line("PrecioUsd") = 0 Then
-                        MensajeLocal($"No ha indicado el costo del Articulo:{bpr_line("CodArticulo")}, Nro.Linea:{bpr_line("NroLinea")}", 1)
+                        MensajeLocal($"No ha indicado el costo del Articulo:{bpr_line("CodArticulo")}, Nro.Linea:{bpr_line("NroLinea")}", Globales.TipoMensaje.Advertencia)
                         HayCantidadEnCero = True
                         Exit For
                     End If
@@ -246,7 +246,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
 
                         'Valido si la cantidad en el almacen es mayor o igual a la cantidad de la linea
                         If (bpr_line("Existencia") - bpr_line("CantidadXUndMed")) < 0 Then
-                            MensajeLocal($"El inventario recae en negativo para el articulo:{bpr_line("CodArticulo")}, Nro.Linea:{bpr_line("NroLinea")}", 1)
+                            MensajeLocal($"El inventario recae en negativo para el articulo:{bpr_line("CodArticulo")}, Nro.Linea:{bpr_line("NroLinea")}", Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
 
@@ -256,7 +256,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                             ' NroLinea.
                             Dim SerialPorArticulo As EnumerableRowCollection(Of DataRow) = (From Data_Serial In DatosNotaCreditoProveedor.Tables("SERIAL") Where Data_Serial.Field(Of Integer)("NroLineaDoc") = bpr_line("NroLinea") Select Data_Serial)
                             If SerialPorArticulo.Count <> bpr_line("Cantidad") Then
-                                MensajeLocal($"No se han cargado los seriales para el articulo:{bpr_line("CodArticulo")}, Nro.Linea:{bpr_line("NroLinea")}", 1)
+                                MensajeLocal($"No se han cargado los seriales para el articulo:{bpr_line("CodArticulo")}, Nro.Linea:{bpr_line("NroLinea")}", Globales.TipoMensaje.Advertencia)
                                 Return "1"
                             Else
                                 If bpr_line("Serializado") = True Then
@@ -277,7 +277,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                                                 Dim DsDisponibilidadSerial_Line = DsDisponibilidadSerial.Tables(0).Select($"Disponible ={False}")
                                                 If DsDisponibilidadSerial_Line.Length > 0 Then
                                                     GoExit = True
-                                                    MensajeLocal($"El Serial:{RowSerial("Serial")} del Artículo:{DsDisponibilidadSerial_Line.First.Item("CodArticulo")}, en el Almacen:{DsDisponibilidadSerial_Line.First.Item("Almacen")} no se encuentra disponible", 1)
+                                                    MensajeLocal($"El Serial:{RowSerial("Serial")} del Artículo:{DsDisponibilidadSerial_Line.First.Item("CodArticulo")}, en el Almacen:{DsDisponibilidadSerial_Line.First.Item("Almacen")} no se encuentra disponible", Globales.TipoMensaje.Advertencia)
                                                     Exit For
                                                 End If
                                             End If
@@ -306,7 +306,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                                             DsDisponibilidadIMEI_Line = DsDisponibilidadIMEI.Tables(0).Select($"Disponible ={False}")
                                             If DsDisponibilidadIMEI_Line.Length > 0 Then
                                                 GoExit = True
-                                                MensajeLocal($"El IMEI:{RowIMEI("IMEI")} del Artículo:{DsDisponibilidadIMEI_Line.First.Item("CodArticulo")}, en el Almacen:{DsDisponibilidadIMEI_Line.First.Item("Almacen")} no se encuentra disponible", 1)
+                                                MensajeLocal($"El IMEI:{RowIMEI("IMEI")} del Artículo:{DsDisponibilidadIMEI_Line.First.Item("CodArticulo")}, en el Almacen:{DsDisponibilidadIMEI_Line.First.Item("Almacen")} no se encuentra disponible", Globales.TipoMensaje.Advertencia)
                                                 Exit For
                                             End If
                                         End If
@@ -324,7 +324,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                         If CBool(bpr_line("ArtLote")) Then
                             Dim LotesPorArticulo As EnumerableRowCollection(Of DataRow) = (From Data_Serial In DatosNotaCreditoProveedor.Tables("LOTES") Where Data_Serial.Field(Of Integer)("NroLineaDoc") = bpr_line("NroLinea") Select Data_Serial)
                             If LotesPorArticulo.Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> bpr_line("Cantidad") Then
-                                MensajeLocal($"No se han cargado los Números de Lote para el articulo:{bpr_line("CodArticulo")}, Nro.Linea:{bpr_line("NroLinea")}", 1)
+                                MensajeLocal($"No se han cargado los Números de Lote para el articulo:{bpr_line("CodArticulo")}, Nro.Linea:{bpr_line("NroLinea")}", Globales.TipoMensaje.Advertencia)
                                 Return "1"
                             Else
 
@@ -338,14 +338,14 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                                         If (DsExistenciaLote.Tables.Count > 0) AndAlso (DsExistenciaLote.Tables(0).Rows.Count) > 0 Then
                                             'Valido si la cantidad en el almacen es mayor o igual a la cantidad de la linea
                                             If (DsExistenciaLote.Tables(0).Rows(0).Item("Exist_Disponible") - RowLote("CantidadXUndMed")) < 0 Then
-                                                MensajeLocal($"El inventario recae en negativo para el Lote:{RowLote("Lote")} del articulo:{bpr_line("CodArticulo")} en el almacen:{bpr_line("CodAlmacen")}, Nro.Linea:{bpr_line("NroLinea")}", 1)
+                                                MensajeLocal($"El inventario recae en negativo para el Lote:{RowLote("Lote")} del articulo:{bpr_line("CodArticulo")} en el almacen:{bpr_line("CodAlmacen")}, Nro.Linea:{bpr_line("NroLinea")}", Globales.TipoMensaje.Advertencia)
                                                 Return "1"
                                             End If
                                         Else
                                             ' A lot the service does not return is reported as
                                             ' negative inventory, the same as a lot with too
                                             ' little stock.
-                                            MensajeLocal($"El inventario recae en negativo para el Lote:{RowLote("Lote")} del articulo:{bpr_line("CodArticulo")} en el almacen:{bpr_line("CodAlmacen")}, Nro.Linea:{bpr_line("NroLinea")}", 1)
+                                            MensajeLocal($"El inventario recae en negativo para el Lote:{RowLote("Lote")} del articulo:{bpr_line("CodArticulo")} en el almacen:{bpr_line("CodAlmacen")}, Nro.Linea:{bpr_line("NroLinea")}", Globales.TipoMensaje.Advertencia)
                                             Return "1"
                                         End If
                                     Next
@@ -358,7 +358,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                             ' Cantidad. Each location must then cover its own CantidadXUndMed, and
                             ' a location that is not found is rejected.
                             If UbicacionesPorArticulo.Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> bpr_line("Cantidad") Then
-                                MensajeLocal($"No se han cargado las Ubicaciones para el articulo:{bpr_line("CodArticulo")}, Nro.Linea:{bpr_line("NroLinea")}", 1)
+                                MensajeLocal($"No se han cargado las Ubicaciones para el articulo:{bpr_line("CodArticulo")}, Nro.Linea:{bpr_line("NroLinea")}", Globales.TipoMensaje.Advertencia)
                                 Return "1"
                             Else
                                 Dim Ubicacion_FilterLine As DataRow()
@@ -371,11 +371,11 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                                         If (DsExistenciaUbicacion.Tables.Count > 0) AndAlso (DsExistenciaUbicacion.Tables(0).Rows.Count) > 0 Then
                                             'Valido si la cantidad en el almacen es mayor o igual a la cantidad de la linea
                                             If (DsExistenciaUbicacion.Tables(0).Rows(0).Item("Exist_Disponible") - RowUbicacion("CantidadXUndMed")) < 0 Then
-                                                MensajeLocal($"El inventario recae en negativo en la Ubicación:{RowUbicacion("CodUbicacion")} del articulo:{bpr_line("CodArticulo")} en el almacen:{bpr_line("CodAlmacen")}, Nro.Linea:{bpr_line("NroLinea")}", 1)
+                                                MensajeLocal($"El inventario recae en negativo en la Ubicación:{RowUbicacion("CodUbicacion")} del articulo:{bpr_line("CodArticulo")} en el almacen:{bpr_line("CodAlmacen")}, Nro.Linea:{bpr_line("NroLinea")}", Globales.TipoMensaje.Advertencia)
                                                 Return "1"
                                             End If
                                         Else
-                                            MensajeLocal($"El inventario recae en negativo en la Ubicación:{RowUbicacion("CodUbicacion")} del articulo:{bpr_line("CodArticulo")} en el almacen:{bpr_line("CodAlmacen")}, Nro.Linea:{bpr_line("NroLinea")}", 1)
+                                            MensajeLocal($"El inventario recae en negativo en la Ubicación:{RowUbicacion("CodUbicacion")} del articulo:{bpr_line("CodArticulo")} en el almacen:{bpr_line("CodAlmacen")}, Nro.Linea:{bpr_line("NroLinea")}", Globales.TipoMensaje.Advertencia)
                                             Return "1"
                                         End If
                                     Next

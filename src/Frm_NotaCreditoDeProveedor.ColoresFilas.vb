@@ -77,7 +77,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
 
         ' Any Tipo other than 1 or 2 leaves the status bar unchanged.
         Select Case Tipo
-            Case 1 'Mensaje de Error
+            Case Globales.TipoMensaje.Advertencia 'Mensaje de Error
 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -89,7 +89,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                 Timer1.Interval = 10 * 1000
                 Timer1.Start()
 
-            Case 2 'Mensaje de completado
+            Case Globales.TipoMensaje.Exito 'Mensaje de completado
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

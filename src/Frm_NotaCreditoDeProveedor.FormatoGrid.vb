@@ -212,26 +212,26 @@ Partial Public Class Frm_NotaCreditoDeProveedor
     ''' </summary>
     Private Sub Btn_BusquedaArticulo_Click(sender As Object, e As EventArgs) Handles Btn_BusquedaArticulo.Click
         If Trim(Txt_CodAlmacen.Text).Length = 0 Then
-            Me.MensajeLocal("Debe seleccionar un Almacen", 1)
+            Me.MensajeLocal("Debe seleccionar un Almacen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmacen.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            Me.MensajeLocal("Debe definir una tasa", 1)
+            Me.MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
         ' Rates below 0.000001, negatives included, are refused with the zero-rate message.
         If CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
-            Me.MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            Me.MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            Me.MensajeLocal("Debe definir una Moneda", 1)
+            Me.MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Exit Sub
         End If

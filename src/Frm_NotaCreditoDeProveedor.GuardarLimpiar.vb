@@ -225,11 +225,11 @@ Partial Public Class Frm_NotaCreditoDeProveedor
             ' The service returns a code in element 0 and either the document number or an error
             ' text in element 1. Only a numeric code counts as success.
             If IsNumeric(Resultado_Guardar(0)) Then
-                MensajeLocal(String.Format("Nota de Crédito de Proveedor Nro. {0} fue generada correctamente", Resultado_Guardar(1)), 2)
+                MensajeLocal(String.Format("Nota de Crédito de Proveedor Nro. {0} fue generada correctamente", Resultado_Guardar(1)), Globales.TipoMensaje.Exito)
                 MsgBox(String.Format("Nota de Crédito de Proveedor Nro. {0} fue generada correctamente", Resultado_Guardar(1)), MsgBoxStyle.Information)
                 Return Resultado_Guardar(1)
             Else
-                MensajeLocal("Error guardando Nota de Crédito de Proveedor, contacte al personal de soporte", 1)
+                MensajeLocal("Error guardando Nota de Crédito de Proveedor, contacte al personal de soporte", Globales.TipoMensaje.Advertencia)
                 MsgBox(Resultado_Guardar(1))
                 Return "-1"
             End If
@@ -250,7 +250,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
             Resu = Globales.Ws.DeleteNotaCreditoProveedorPreliminarById(NumDocPreliminar)
             ' If the deletion fails, the form is left intact so the entered data is not lost.
             If Not Resu = "0" Then
-                MensajeLocal(Resu, 1)
+                MensajeLocal(Resu, Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If

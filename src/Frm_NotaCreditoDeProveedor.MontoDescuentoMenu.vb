@@ -21,7 +21,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                 ' Zero is accepted and clears the discount. Positive amounts below 0.000001 are
                 ' rejected and focus stays in the box.
                 If CDec(sender.text) > 0 AndAlso CDec(sender.text) < 0.000001 Then
-                    MensajeLocal(String.Format("El monto de descuento debe ser mayor o igual a {0}", FormatNumber(0.000001, 6)), 1)
+                    MensajeLocal(String.Format("El monto de descuento debe ser mayor o igual a {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                     sender.focus()
                     Exit Sub
                 End If
@@ -84,7 +84,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                 sender.focus()
             End If
             If CDec(sender.text) > 0 AndAlso CDec(sender.text) < 0.000001 Then
-                MensajeLocal(String.Format("El monto de descuento debe ser mayor o igual a {0}", FormatNumber(0.000001, 6)), 1)
+                MensajeLocal(String.Format("El monto de descuento debe ser mayor o igual a {0}", FormatNumber(0.000001, 6)), Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Exit Sub
             End If

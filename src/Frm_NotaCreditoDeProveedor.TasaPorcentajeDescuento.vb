@@ -114,7 +114,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
 
                     e.SuppressKeyPress = True
 
-                    MensajeLocal("Debe introducir una tasa de cambio", 1)
+                    MensajeLocal("Debe introducir una tasa de cambio", Globales.TipoMensaje.Advertencia)
                     Exit Sub
 
                 ElseIf CDec(sender.text) = 0 Or
@@ -122,7 +122,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
 
                     e.SuppressKeyPress = True
 
-                    MensajeLocal("La tasa de cambio debe ser mayor a cero", 1)
+                    MensajeLocal("La tasa de cambio debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Exit Sub
 
                 Else
@@ -175,14 +175,14 @@ Partial Public Class Frm_NotaCreditoDeProveedor
 
             If Trim(sender.text).Length = 0 Then
 
-                MensajeLocal("Debe introducir una tasa de cambio", 1)
+                MensajeLocal("Debe introducir una tasa de cambio", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Exit Sub
 
             ElseIf CDec(sender.text) = 0 Or
                     CDec(sender.text) < 0.000001 Then
 
-                MensajeLocal("La tasa de cambio debe ser mayor a cero", 1)
+                MensajeLocal("La tasa de cambio debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Exit Sub
 
@@ -244,7 +244,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                     CDec(sender.text) > 0 AndAlso
                     CDec(sender.text) < 1 / (10 ^ 6) Then
 
-                    MensajeLocal($"El porcentaje de descuento debe ser mayor o igual a {FormatNumber(1 / (10 ^ 6), 6)}", 1)
+                    MensajeLocal($"El porcentaje de descuento debe ser mayor o igual a {FormatNumber(1 / (10 ^ 6), 6)}", Globales.TipoMensaje.Advertencia)
                     sender.focus()
                     Exit Sub
 
@@ -320,7 +320,7 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                 CDec(sender.text) > 0 AndAlso
                 CDec(sender.text) < 1 / (10 ^ 6) Then
 
-                MensajeLocal($"El porcentaje de descuento debe ser mayor o igual a {FormatNumber(1 / (10 ^ 6), 6)}", 1)
+                MensajeLocal($"El porcentaje de descuento debe ser mayor o igual a {FormatNumber(1 / (10 ^ 6), 6)}", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Exit Sub
 

@@ -154,7 +154,7 @@ Public Class Frm_NotaCreditoDeProveedorLotes
                         Frm_NotaCreditoDeProveedor.DatosNotaCreditoProveedor.AcceptChanges()
 
                     Else
-                        MensajeLocal(MensajeErrorAgr, 1)
+                        MensajeLocal(MensajeErrorAgr, Globales.TipoMensaje.Advertencia)
                         MsgBox(MensajeErrorAgr)
                         Exit Sub
                     End If
@@ -232,32 +232,32 @@ Public Class Frm_NotaCreditoDeProveedorLotes
         Try
             'numero de lote vacio
             If Len(Trim(Txt_NroLote.Text)) = 0 Then
-                MensajeLocal("Debe introducir un número de lote", 1)
+                MensajeLocal("Debe introducir un número de lote", Globales.TipoMensaje.Advertencia)
                 Return
             End If
 
             'comprobar lote no agregado  ==> error
             If ComprobarLoteAgregado(Txt_NroLote.Text) = True Then
                 LimpiarControlesNotaCreditoDeProveedor()
-                MensajeLocal("El número de lote ya está agregado", 1)
+                MensajeLocal("El número de lote ya está agregado", Globales.TipoMensaje.Advertencia)
                 Return
             End If
 
             'cantidad no definida ==> error no agregado
             If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-                MensajeLocal("Debe introducir una cantidad", 1)
+                MensajeLocal("Debe introducir una cantidad", Globales.TipoMensaje.Advertencia)
                 Return
             End If
 
             'cantidad es 0
             If CDec(Txt_Cantidad.Text) = 0 Or CDec(Txt_Cantidad.Text) < 0.000001 Then
-                MensajeLocal("La cantidad a agregar debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad a agregar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Return
             End If
 
             'cantidad mayor a existencia ==> error no agregado
             If CDec(Txt_Existencia.Text) < CDec(Txt_Cantidad.Text) * FactorUM Then
-                MensajeLocal("La cantidad a agregar es mayor a la existencia actual", 1)
+                MensajeLocal("La cantidad a agregar es mayor a la existencia actual", Globales.TipoMensaje.Advertencia)
                 Return
             End If
 
@@ -339,7 +339,7 @@ Public Class Frm_NotaCreditoDeProveedorLotes
                 Txt_CantidadTotal.Text = FormatNumber(TotalLotes, ConfigPOS.Interfaces.NumDecimalesCantidad)
 
             Else
-                MensajeLocal("No se encuentra ningun serial para eliminar", 1)
+                MensajeLocal("No se encuentra ningun serial para eliminar", Globales.TipoMensaje.Advertencia)
             End If
             DatosLotes.AcceptChanges()
             Txt_NroLote.Focus()
@@ -356,7 +356,7 @@ Public Class Frm_NotaCreditoDeProveedorLotes
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
 
         Select Case Tipo
-            Case 1 'Advertencia
+            Case Globales.TipoMensaje.Advertencia 'Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Red
                 Etiqueta.Text = Mensaje
@@ -366,7 +366,7 @@ Public Class Frm_NotaCreditoDeProveedorLotes
                 ' bar.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Mensaje OK
+            Case Globales.TipoMensaje.Exito 'Mensaje OK
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Green
                 Etiqueta.Text = Mensaje

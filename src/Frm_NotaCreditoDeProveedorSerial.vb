@@ -165,7 +165,7 @@ Public Class Frm_NotaCreditoDeProveedorSerial
                         Frm_NotaCreditoDeProveedor.DatosNotaCreditoProveedor.AcceptChanges()
 
                     Else
-                        MensajeLocal(resp, 1)
+                        MensajeLocal(resp, Globales.TipoMensaje.Advertencia)
                         MsgBox(resp)
                         Exit Sub
                     End If
@@ -365,7 +365,7 @@ Public Class Frm_NotaCreditoDeProveedorSerial
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -373,7 +373,7 @@ Public Class Frm_NotaCreditoDeProveedorSerial
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -105,7 +105,7 @@ Public Class Frm_NotaCreditoDeProveedorUbicaciones
 
                         Frm_NotaCreditoDeProveedor.DatosNotaCreditoProveedor.AcceptChanges()
                     Else
-                        MensajeLocal(sMsj, 1)
+                        MensajeLocal(sMsj, Globales.TipoMensaje.Advertencia)
                         MsgBox(sMsj)
                         Exit Sub
                     End If
@@ -160,32 +160,32 @@ Public Class Frm_NotaCreditoDeProveedorUbicaciones
     Private Sub Btn_Agregar_Click(sender As Object, e As EventArgs) Handles Btn_Agregar.Click
         Try
             If Len(Trim(Txt_CodUbicacion.Text)) = 0 Then
-                MensajeLocal("Debe introducir una Ubicación", 1)
+                MensajeLocal("Debe introducir una Ubicación", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' On a duplicate the inputs are cleared first, so the quantity typed is lost too.
             If ComprobarUbicacionAgregado(Txt_CodUbicacion.Text) = True Then
                 Call LimpiarControlesNotaCreditoDeProveedor()
-                MensajeLocal("La Ubicación ya se encuntra agregada", 1)
+                MensajeLocal("La Ubicación ya se encuntra agregada", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-                MensajeLocal("Debe introducir una cantidad", 1)
+                MensajeLocal("Debe introducir una cantidad", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' Anything below 0.000001 is rejected, including negatives. Text that isn't a number
             ' makes CDec throw, and the catch clears the inputs.
             If CDec(Txt_Cantidad.Text) = 0 Or CDec(Txt_Cantidad.Text) < 0.000001 Then
-                MensajeLocal("La cantidad a agregar debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad a agregar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             '-> Validar la existencia
             If CDec(Txt_Existencia.Text) < (CDec(Txt_Cantidad.Text) * FactorUM) Then
-                MensajeLocal("La cantidad a agregar es mayor a la existencia actual", 1)
+                MensajeLocal("La cantidad a agregar es mayor a la existencia actual", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -203,7 +203,7 @@ Public Class Frm_NotaCreditoDeProveedorUbicaciones
             ' For example, with a target of 10 and 7 already assigned, adding 4 fails and adding 3
             ' passes.
             If SumaCantidadesUbicaciones + CDec(Txt_Cantidad.Text) > SumaCantidades Then
-                MensajeLocal("La cantidad supera a la cantidad a asignar", 1)
+                MensajeLocal("La cantidad supera a la cantidad a asignar", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -275,7 +275,7 @@ Public Class Frm_NotaCreditoDeProveedorUbicaciones
                                 Select fila.Field(Of Decimal)("Cantidad")).Sum
                 Txt_CantidadTotal.Text = FormatNumber(suma, ConfigPOS.Interfaces.NumDecimalesCantidad)
             Else
-                MensajeLocal("No se encuentra ningun registro para eliminar", 1)
+                MensajeLocal("No se encuentra ningun registro para eliminar", Globales.TipoMensaje.Advertencia)
             End If
 
             Me.DatosUbicaciones.AcceptChanges()
@@ -295,7 +295,7 @@ Public Class Frm_NotaCreditoDeProveedorUbicaciones
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -303,7 +303,7 @@ Public Class Frm_NotaCreditoDeProveedorUbicaciones
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

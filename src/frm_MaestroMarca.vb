@@ -46,7 +46,7 @@ Public Class frm_MaestroMarca
             ' A brand still used by any article is refused before the delete call, with its own
             ' error message and result "1".
             If ds_Aux.Tables.Count > 0 AndAlso ds_Aux.Tables(0).Rows.Count > 0 Then
-                MensajeLocal("Ésta Marca se encuentra asiganda en uno o mas articulos y no puede ser eliminada", 1)
+                MensajeLocal("Ésta Marca se encuentra asiganda en uno o mas articulos y no puede ser eliminada", Globales.TipoMensaje.Advertencia)
 
                 Resultado = "1"
                 Return Resultado
@@ -55,7 +55,7 @@ Public Class frm_MaestroMarca
             Resultado = Ws.DeleteMarcaByCodigo(Codigo)
 
         Catch ex As Exception
-            MensajeLocal("El registro no fue eliminado debido a un inconveniente, cierre el formulario e intente de nuevo", 1)
+            MensajeLocal("El registro no fue eliminado debido a un inconveniente, cierre el formulario e intente de nuevo", Globales.TipoMensaje.Advertencia)
             Resultado = "1"
         End Try
 
@@ -117,12 +117,12 @@ Public Class frm_MaestroMarca
         ' Returns "1" only when both fields are filled. On "0" a message is already shown and
         ' focus is on the empty field.
         If Txt_Codigo.Text = "" Then
-            MensajeLocal("El código no puede estar vacío", 1)
+            MensajeLocal("El código no puede estar vacío", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
 
             Return "0"
         ElseIf Txt_Descripcion.Text = "" Then
-            MensajeLocal("Debe ingresar una descripcion o nombre de la marca", 1)
+            MensajeLocal("Debe ingresar una descripcion o nombre de la marca", Globales.TipoMensaje.Advertencia)
             Txt_Descripcion.Focus()
 
             Return "0"
@@ -142,10 +142,10 @@ Public Class frm_MaestroMarca
             Resultado = Guardar(Txt_Codigo.Text, Txt_Descripcion.Text)
 
             If Resultado = "0" Then
-                MensajeLocal("El registro se guardo correctamente", 2)
+                MensajeLocal("El registro se guardo correctamente", Globales.TipoMensaje.Exito)
                 ReiniciarFormulario()
             Else
-                MensajeLocal("El registro no fue agregado debido a un inconveniente, cierre el formulario e intente de nuevo", 1)
+                MensajeLocal("El registro no fue agregado debido a un inconveniente, cierre el formulario e intente de nuevo", Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub
@@ -157,7 +157,7 @@ Public Class frm_MaestroMarca
         Resultado = Eliminar(Txt_Codigo.Text, str_Marca)
 
         If Resultado = "0" Then
-            MensajeLocal("El registro se Eliminó correctamente", 2)
+            MensajeLocal("El registro se Eliminó correctamente", Globales.TipoMensaje.Exito)
         End If
 
     End Sub
@@ -193,7 +193,7 @@ Public Class frm_MaestroMarca
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -201,7 +201,7 @@ Public Class frm_MaestroMarca
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
