@@ -44,14 +44,14 @@ Public Class Frm_PagoEfectivoOM
         End If
 
         If String.IsNullOrWhiteSpace(Txt_monto.Text) Then
-            MensajeLocal("Debe indicar el monto", 1)
+            MensajeLocal("Debe indicar el monto", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         ' Text that is not a number, or an amount of zero or less, is caught with a message.
         Dim MontoValidado As Decimal
         If Not Decimal.TryParse(Txt_monto.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, MontoValidado) OrElse MontoValidado <= 0 Then
-            MensajeLocal("Debe indicar un monto valido", 1)
+            MensajeLocal("Debe indicar un monto valido", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -134,7 +134,7 @@ Public Class Frm_PagoEfectivoOM
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1 'Mensaje de error
+            Case Globales.TipoMensaje.Advertencia 'Mensaje de error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -142,7 +142,7 @@ Public Class Frm_PagoEfectivoOM
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Mensaje de aceptacion
+            Case Globales.TipoMensaje.Exito 'Mensaje de aceptacion
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

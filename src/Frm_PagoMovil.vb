@@ -47,57 +47,57 @@ Public Class Frm_PagoMovil
         Try
 
             If Cbo_BancoEmisor.SelectedIndex < 0 Then
-                MensajeLocal("Debe seleccionar un banco emisor", 1)
+                MensajeLocal("Debe seleccionar un banco emisor", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Cbo_Prefijo.SelectedIndex < 0 Then
-                MensajeLocal("Debe seleccionar un prefijo", 1)
+                MensajeLocal("Debe seleccionar un prefijo", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If String.IsNullOrWhiteSpace(Txt_cedula.Text) Then
-                MensajeLocal("Debe ingresar el número de cedula/rif", 1)
+                MensajeLocal("Debe ingresar el número de cedula/rif", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If String.IsNullOrWhiteSpace(Txt_telefono.Text) Then
-                MensajeLocal("Debe indicar el telefono", 1)
+                MensajeLocal("Debe indicar el telefono", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' The phone passes if either check accepts the trimmed number.
             If Not (IsValidPhoneNumber(Trim(Txt_telefono.Text), "3") Or IsValidPhoneNumber(Trim(Txt_telefono.Text), "7")) Then
-                MensajeLocal("Formato de Telefono no valido", 1)
+                MensajeLocal("Formato de Telefono no valido", Globales.TipoMensaje.Advertencia)
                 Txt_telefono.Focus()
                 Exit Sub
             End If
 
             If String.IsNullOrWhiteSpace(Txt_monto.Text) Then
-                MensajeLocal("Debe indicar el monto", 1)
+                MensajeLocal("Debe indicar el monto", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' CDec parses with the current culture. The default "0,00" gives 0 and is rejected;
             ' non-numeric text throws and is shown by the outer Catch.
             If CDec(Txt_monto.Text) <= 0 Then
-                MensajeLocal("Debe indicar un monto valido", 1)
+                MensajeLocal("Debe indicar un monto valido", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If String.IsNullOrWhiteSpace(Txt_referencia.Text) Then
-                MensajeLocal("Debe indicar la referencia", 1)
+                MensajeLocal("Debe indicar la referencia", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Txt_referencia.Text.Trim.Length < 6 Then
-                MensajeLocal("El número de transacción del pago móvil debe contener minimo 6 digitos.", 1)
+                MensajeLocal("El número de transacción del pago móvil debe contener minimo 6 digitos.", Globales.TipoMensaje.Advertencia)
                 Txt_referencia.Focus()
                 Exit Sub
             End If
 
             If Cbo_BancoDestinatario.SelectedIndex < 0 Then
-                MensajeLocal("Debe seleccionar un banco destinatario", 1)
+                MensajeLocal("Debe seleccionar un banco destinatario", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             Dim BancoEmisor As String
@@ -192,7 +192,7 @@ Public Class Frm_PagoMovil
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         ' Type 1 shows red for 10 s, type 2 green for 5 s; any other value shows nothing.
         Select Case Tipo
-            Case 1 'ERROR
+            Case Globales.TipoMensaje.Advertencia 'ERROR
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -200,7 +200,7 @@ Public Class Frm_PagoMovil
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2 'EXITO 
+            Case Globales.TipoMensaje.Exito 'EXITO 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -74,11 +74,11 @@ Partial Public Class Frm_PagoProveedores
             ' Otherwise Result(1) holds the error text to show. Callers get the number, or "-1" on
             ' any failure.
             If IsNumeric(Result(0)) Then
-                MensajeLocal(String.Format("Pago Nro. {0} fue generado correctamente", Result(1)), 2)
+                MensajeLocal(String.Format("Pago Nro. {0} fue generado correctamente", Result(1)), Globales.TipoMensaje.Exito)
                 MsgBox(String.Format("Pago Nro. {0} fue generado correctamente", Result(1)), MsgBoxStyle.Information)
                 Return Result(1)
             Else
-                MensajeLocal("Error guardando Pago.", 1)
+                MensajeLocal("Error guardando Pago.", Globales.TipoMensaje.Advertencia)
                 MsgBox(Result(1))
                 Return "-1"
             End If
@@ -186,17 +186,17 @@ Partial Public Class Frm_PagoProveedores
     Private Function ValidacionesAnular() As String
         Try
             If Me.DatosPagoProveedor.Tables.Count < 1 Then
-                MensajeLocal("Los datos para el pago estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para el pago estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
             If Me.DatosPagoProveedor.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No se ha agregado el detalle del pago, por favor verifique", 1)
+                MensajeLocal("No se ha agregado el detalle del pago, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
             If Me.DatosPagoProveedor.Tables("DOC").Rows.Count = 0 Then
-                MensajeLocal("El pago no posee documentos relacionados, por favor verifique", 1)
+                MensajeLocal("El pago no posee documentos relacionados, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
             Return "0"
@@ -214,10 +214,10 @@ Partial Public Class Frm_PagoProveedores
         Dim Comen = String.Format("Pago Anulado.{0}{1}", vbNewLine, DatosPagoProveedor.Tables("HDR").Rows(0)("Comentario"))
         Dim Resp As String = Globales.Ws.UpdateComprobantePagoProveedor_AnuladoById(NroPago, Comen, Txt_MotivoAnulacion.Text, Globales.Usuario)
         If Resp <> "0" Then
-            MensajeLocal(Resp, 1)
+            MensajeLocal(Resp, Globales.TipoMensaje.Advertencia)
             Exit Sub
         Else
-            MensajeLocal("Pago Anulado satisfactoriamente", 2)
+            MensajeLocal("Pago Anulado satisfactoriamente", Globales.TipoMensaje.Exito)
         End If
         Btn_Guardar.Enabled = True
         LimpiarControles()
@@ -469,11 +469,11 @@ Partial Public Class Frm_PagoProveedores
             Try
                 If Trim(sender.text).Length = 0 Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("Debe introducir una tasa de cambio Usd", 1)
+                    MensajeLocal("Debe introducir una tasa de cambio Usd", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 ElseIf CDec(sender.text) = 0 Or CDec(sender.text) < 0.000001 Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("La tasa de cambio Usd debe ser mayor a cero", 1)
+                    MensajeLocal("La tasa de cambio Usd debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
                 If Me.DatosDocumentos.Tables("DOC").Rows.Count > 0 Then
@@ -497,7 +497,7 @@ Partial Public Class Frm_PagoProveedores
                 TotalizarDocumentos()
             Catch EX As Exception
                 e.SuppressKeyPress = True
-                MensajeLocal(EX.Message, 1)
+                MensajeLocal(EX.Message, Globales.TipoMensaje.Advertencia)
             End Try
         End If
     End Sub

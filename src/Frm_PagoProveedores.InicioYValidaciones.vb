@@ -119,18 +119,18 @@ Partial Public Class Frm_PagoProveedores
     Private Function ValidacionesGuardar() As String
         Try
             If Trim(Txt_CodProveedor.Text).Length = 0 Then
-                MensajeLocal("Debe  seleccionar un proveedor", 1) : Txt_CodProveedor.Focus() : Return "1"
+                MensajeLocal("Debe  seleccionar un proveedor", Globales.TipoMensaje.Advertencia) : Txt_CodProveedor.Focus() : Return "1"
             End If
             If Grd_Pagos.Rows.Count = 0 Then
-                MensajeLocal("Debe agregar el detalle del pago", 1) : Cmb_FormaPago.Focus() : Return "1"
+                MensajeLocal("Debe agregar el detalle del pago", Globales.TipoMensaje.Advertencia) : Cmb_FormaPago.Focus() : Return "1"
             End If
             ' The table count is checked before the "LINE" lookup below, which needs that table to
             ' exist.
             If DatosPagoProveedor.Tables.Count < 1 Then
-                MensajeLocal("Los datos para el pago estan incompletos, por favor verifique", 1) : Return "1"
+                MensajeLocal("Los datos para el pago estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia) : Return "1"
             End If
             If DatosPagoProveedor.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No se ha agregado el detalle del pago, por favor verifique", 1) : Return "1"
+                MensajeLocal("No se ha agregado el detalle del pago, por favor verifique", Globales.TipoMensaje.Advertencia) : Return "1"
             End If
 
             ' A null "Checked" value makes Field(Of Boolean) throw. The catch below then reports
@@ -138,7 +138,7 @@ Partial Public Class Frm_PagoProveedores
             Dim RowsDoc() As DataRow = (From c In DatosDocumentos.Tables("DOC") Where c.Field(Of Boolean)("Checked") Select c).ToArray()
 
             If RowsDoc.Count = 0 Then
-                MensajeLocal("No se ha seleccionado documentos ha relacionar con el pago", 1) : Return "1"
+                MensajeLocal("No se ha seleccionado documentos ha relacionar con el pago", Globales.TipoMensaje.Advertencia) : Return "1"
             End If
 
             'Validamos que todos los documentos seleccionados tengan abono
@@ -147,7 +147,7 @@ Partial Public Class Frm_PagoProveedores
             ' reported.
             For Each item As DataRow In RowsDoc
                 If item("MontoAbonado") = 0 Then
-                    MensajeLocal(String.Format("No ha indicado el monto abonado al Documento:{0}", item("NroDoc")), 1)
+                    MensajeLocal(String.Format("No ha indicado el monto abonado al Documento:{0}", item("NroDoc")), Globales.TipoMensaje.Advertencia)
                     flag = "1"
                     Exit For
                 Else
@@ -166,14 +166,14 @@ Partial Public Class Frm_PagoProveedores
             ' and a payment of 100.00 both round to 100.00 and are accepted. Any other difference
             ' blocks the save in either direction.
             If Math.Round(xMontoAbonado, 2) > Math.Round(xMontoPago, 2) Then
-                MensajeLocal("El monto a abonar a los documentos es mayor al monto del pago registrado", 1) : Return "1"
+                MensajeLocal("El monto a abonar a los documentos es mayor al monto del pago registrado", Globales.TipoMensaje.Advertencia) : Return "1"
             ElseIf Math.Round(xMontoAbonado, 2) < Math.Round(xMontoPago, 2) Then
-                MensajeLocal("El monto del pago es mayor al total abonodo", 1) : Return "1"
+                MensajeLocal("El monto del pago es mayor al total abonodo", Globales.TipoMensaje.Advertencia) : Return "1"
             End If
 
             ' The branch check runs last, after all local checks, because it calls the service.
             If BuscarSucursal() <> "1" Then
-                MensajeLocal("La sucursal no está definida en las parametrizaciones, comuniquese con soporte técnico para corregir el inconveniente", 1)
+                MensajeLocal("La sucursal no está definida en las parametrizaciones, comuniquese con soporte técnico para corregir el inconveniente", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
             Return "0"

@@ -5,52 +5,52 @@ Partial Public Class Frm_PagoProveedores
 
 
         If String.IsNullOrWhiteSpace(Txt_CodProveedor.Text) Then
-            MensajeLocal("Debe seleccionar un proveedor", 1)
+            MensajeLocal("Debe seleccionar un proveedor", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If String.IsNullOrWhiteSpace(Txt_TasaUsd.Text) Then
-            MensajeLocal("Debe introducir una tasa de cambio Usd", 1)
+            MensajeLocal("Debe introducir una tasa de cambio Usd", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         ' Text that is not a number, and any rate below 0.000001 (zero and negative rates
         ' included), is rejected with a message. The same holds for the Eur and Cop rates below.
         If Not IsNumeric(Txt_TasaUsd.Text) OrElse CDec(Txt_TasaUsd.Text) = 0 OrElse CDec(Txt_TasaUsd.Text) < 0.000001 Then
-            MensajeLocal("La tasa de cambio Usd debe ser mayor a cero", 1)
+            MensajeLocal("La tasa de cambio Usd debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If String.IsNullOrWhiteSpace(Txt_TasaEur.Text) Then
-            MensajeLocal("Debe introducir una tasa de cambio Eur", 1)
+            MensajeLocal("Debe introducir una tasa de cambio Eur", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Not IsNumeric(Txt_TasaEur.Text) OrElse CDec(Txt_TasaEur.Text) = 0 OrElse CDec(Txt_TasaEur.Text) < 0.000001 Then
-            MensajeLocal("La tasa de cambio Eur debe ser mayor a cero", 1)
+            MensajeLocal("La tasa de cambio Eur debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If String.IsNullOrWhiteSpace(Txt_TasaCop.Text) Then
-            MensajeLocal("Debe introducir una tasa de cambio Cop", 1)
+            MensajeLocal("Debe introducir una tasa de cambio Cop", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Not IsNumeric(Txt_TasaCop.Text) OrElse CDec(Txt_TasaCop.Text) = 0 OrElse CDec(Txt_TasaCop.Text) < 0.000001 Then
-            MensajeLocal("La tasa de cambio Cop debe ser mayor a cero", 1)
+            MensajeLocal("La tasa de cambio Cop debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If String.IsNullOrWhiteSpace(Txt_CodProveedor.Text) Then
-            MensajeLocal("Debe seleccionar un proveedor", 1)
+            MensajeLocal("Debe seleccionar un proveedor", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If String.IsNullOrWhiteSpace(Txt_CodProveedor.Text) Then
-            MensajeLocal("Debe seleccionar un proveedor", 1)
+            MensajeLocal("Debe seleccionar un proveedor", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         If Cmb_FormaPago.SelectedValue Is Nothing Then
-            MensajeLocal("Debe seleccionar una forma de pago", 1)
+            MensajeLocal("Debe seleccionar una forma de pago", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         ' The selected value is both the key for the method lookup and the value the Select Case
@@ -62,11 +62,11 @@ Partial Public Class Frm_PagoProveedores
         ' A dialog opens only when the lookup returns at least one table with at least one row.
         If DatosFormaPago.Tables.Count > 0 Then
             If DatosFormaPago.Tables(0).Rows.Count <= 0 Then
-                MensajeLocal("La forma de pago seleccionada no se encuetra configurada", 1)
+                MensajeLocal("La forma de pago seleccionada no se encuetra configurada", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         Else
-            MensajeLocal("No se encontraron medios de pagos configurados", 1)
+            MensajeLocal("No se encontraron medios de pagos configurados", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -201,19 +201,19 @@ Partial Public Class Frm_PagoProveedores
             ' payments also require a bank and at least 6 characters.
             If New String() {"Transferencia", "Transferencia OM", "Pago móvil", "Tarjeta débito", "Tarjeta crédito", "Tarjeta OM"}.Contains(TipoPago) Then
                 If String.IsNullOrWhiteSpace(NroTransaccion) Then
-                    MensajeLocal("Debe colocar un número de transacción", 1)
+                    MensajeLocal("Debe colocar un número de transacción", Globales.TipoMensaje.Advertencia)
                     Return False
                 Else
                     If New String() {"Transferencia", "Transferencia OM", "Pago móvil"}.Contains(TipoPago) Then
                         '-------- Validaciones de transferencia
                         If String.IsNullOrWhiteSpace(CodigoBanco) Then
-                            MensajeLocal("Debe seleccionar un banco", 1)
+                            MensajeLocal("Debe seleccionar un banco", Globales.TipoMensaje.Advertencia)
                             Return False
                         Else
                             ' The length is counted after trimming, and any character counts
                             ' toward the 6.
                             If NroTransaccion.Trim.Length < 6 Then
-                                MensajeLocal(String.Format("El número de transacción debe contener minimo {0} digitos", 6), 1)
+                                MensajeLocal(String.Format("El número de transacción debe contener minimo {0} digitos", 6), Globales.TipoMensaje.Advertencia)
                                 Return False
                             End If
                         End If
@@ -412,7 +412,7 @@ TotalizarYDarFormato:
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1 ' Error
+            Case Globales.TipoMensaje.Advertencia ' Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -420,7 +420,7 @@ TotalizarYDarFormato:
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 ' Satisfactorios
+            Case Globales.TipoMensaje.Exito ' Satisfactorios
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -8,12 +8,12 @@ Partial Public Class Frm_PagoProveedores
     Private Sub Txt_TasaUsd_Leave(sender As Object, e As EventArgs) Handles Txt_TasaUsd.Leave
         Try
             If (Trim(sender.text).Length = 0) Then
-                MensajeLocal("Debe introducir una tasa de cambio Usd", 1)
+                MensajeLocal("Debe introducir una tasa de cambio Usd", Globales.TipoMensaje.Advertencia)
                 ' Focus goes back to the box, so the user cannot leave it until it holds a valid
                 ' rate.
                 sender.focus()
             ElseIf CDec(sender.text) = 0 Or (Convert.ToDouble(CDec(sender.text)) < 0.000001) Then
-                MensajeLocal("La tasa de cambio Usd debe ser mayor a cero", 1)
+                MensajeLocal("La tasa de cambio Usd debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 sender.focus()
             Else
                 ' All three rates are read before any row changes, so a blank or non-numeric Eur or
@@ -47,7 +47,7 @@ Partial Public Class Frm_PagoProveedores
                 TotalizarDocumentos()
             End If
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             sender.focus()
         End Try
     End Sub
@@ -60,10 +60,10 @@ Partial Public Class Frm_PagoProveedores
             Try
                 If (Trim(sender.text).Length = 0) Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("Debe introducir una tasa de cambio Eur", 1)
+                    MensajeLocal("Debe introducir una tasa de cambio Eur", Globales.TipoMensaje.Advertencia)
                 ElseIf CDec(sender.text) = 0 Or (Convert.ToDouble(CDec(sender.text)) < 0.000001) Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("La tasa de cambio Eur debe ser mayor a cero", 1)
+                    MensajeLocal("La tasa de cambio Eur debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Else
                     Dim ValorTasaUsd As Decimal = CDec(Txt_TasaUsd.Text)
                     Dim ValorTasaEur As Decimal = CDec(Txt_TasaEur.Text)
@@ -90,17 +90,17 @@ Partial Public Class Frm_PagoProveedores
             Catch ex As Exception
                 ' Any failure, including a bad conversion, swallows the Enter key.
                 e.SuppressKeyPress = True
-                MensajeLocal(ex.Message, 1)
+                MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             End Try
         End If
     End Sub
     Private Sub Txt_TasaEur_Leave(sender As Object, e As EventArgs) Handles Txt_TasaEur.Leave
         Try
             If (Trim(sender.text).Length = 0) Then
-                MensajeLocal("Debe introducir una tasa de cambio Eur", 1)
+                MensajeLocal("Debe introducir una tasa de cambio Eur", Globales.TipoMensaje.Advertencia)
                 sender.focus()
             ElseIf CDec(sender.text) = 0 Or (Convert.ToDouble(CDec(sender.text)) < 0.000001) Then
-                MensajeLocal("La tasa de cambio Eur debe ser mayor a cero", 1)
+                MensajeLocal("La tasa de cambio Eur debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 sender.focus()
             Else
                 Dim ValorTasaUsd As Decimal = CDec(Txt_TasaUsd.Text)
@@ -124,7 +124,7 @@ Partial Public Class Frm_PagoProveedores
                 TotalizarDocumentos()
             End If
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             sender.focus()
         End Try
     End Sub
@@ -136,10 +136,10 @@ Partial Public Class Frm_PagoProveedores
             Try
                 If (Trim(sender.text).Length = 0) Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("Debe introducir una tasa de cambio Cop", 1)
+                    MensajeLocal("Debe introducir una tasa de cambio Cop", Globales.TipoMensaje.Advertencia)
                 ElseIf CDec(sender.text) = 0 Or (Convert.ToDouble(CDec(sender.text)) < 0.000001) Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("La tasa de cambio Cop debe ser mayor a cero", 1)
+                    MensajeLocal("La tasa de cambio Cop debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Else
                     Dim ValorTasaUsd As Decimal = CDec(Txt_TasaUsd.Text)
                     Dim ValorTasaEur As Decimal = CDec(Txt_TasaEur.Text)
@@ -163,17 +163,17 @@ Partial Public Class Frm_PagoProveedores
                 End If
             Catch ex As Exception
                 e.SuppressKeyPress = True
-                MensajeLocal(ex.Message, 1)
+                MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             End Try
         End If
     End Sub
     Private Sub Txt_TasaCop_Leave(sender As Object, e As EventArgs) Handles Txt_TasaCop.Leave
         Try
             If (Trim(sender.text).Length = 0) Then
-                MensajeLocal("Debe introducir una tasa de cambio Cop", 1)
+                MensajeLocal("Debe introducir una tasa de cambio Cop", Globales.TipoMensaje.Advertencia)
                 sender.focus()
             ElseIf CDec(sender.text) = 0 Or (Convert.ToDouble(CDec(sender.text)) < 0.000001) Then
-                MensajeLocal("La tasa de cambio Cop debe ser mayor a cero", 1)
+                MensajeLocal("La tasa de cambio Cop debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 sender.focus()
             Else
                 Dim ValorTasaUsd As Decimal = CDec(Txt_TasaUsd.Text)
@@ -197,7 +197,7 @@ Partial Public Class Frm_PagoProveedores
                 TotalizarDocumentos()
             End If
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             sender.focus()
         End Try
     End Sub

@@ -35,22 +35,22 @@ Public Class Frm_PagoTarjeta
 
             Dim codigoFPago As String
             If Cbo_FormaPago.SelectedIndex < 0 Then
-                MensajeLocal("Debe seleccionar un Forma de Pago", 1)
+                MensajeLocal("Debe seleccionar un Forma de Pago", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If String.IsNullOrWhiteSpace(Txt_monto.Text.Trim) Then
-                MensajeLocal("Debe indicar el monto", 1)
+                MensajeLocal("Debe indicar el monto", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             ' CDec parses with the current culture, which matches the "0,00" default; text it
             ' cannot parse throws and ends in the message box below.
             If CDec(Txt_monto.Text) <= 0D Then
-                MensajeLocal("Debe indicar un monto valido", 1)
+                MensajeLocal("Debe indicar un monto valido", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             If String.IsNullOrWhiteSpace(Txt_referencia.Text.Trim) Then
-                MensajeLocal("Debe indicar la referencia", 1)
+                MensajeLocal("Debe indicar la referencia", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
             codigoFPago = Cbo_FormaPago.SelectedValue
@@ -139,7 +139,7 @@ Public Class Frm_PagoTarjeta
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -147,7 +147,7 @@ Public Class Frm_PagoTarjeta
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

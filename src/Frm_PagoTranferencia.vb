@@ -46,46 +46,46 @@ Public Class Frm_PagoTranferencia
         Try
 
             If Cbo_BancoEmisor.SelectedIndex < 0 Then
-                MensajeLocal("Debe seleccionar un banco emisor", 1)
+                MensajeLocal("Debe seleccionar un banco emisor", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Cbo_Prefijo.SelectedIndex < 0 Then
-                MensajeLocal("Debe seleccionar un prefijo", 1)
+                MensajeLocal("Debe seleccionar un prefijo", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If String.IsNullOrWhiteSpace(Txt_cedula.Text) Then
-                MensajeLocal("Debe ingresar el número de cedula/rif", 1)
+                MensajeLocal("Debe ingresar el número de cedula/rif", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If String.IsNullOrWhiteSpace(Txt_monto.Text) Then
-                MensajeLocal("Debe indicar el monto", 1)
+                MensajeLocal("Debe indicar el monto", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' CDec follows the current culture, which the "0,00" default expects. Text that does
             ' not parse throws and is shown by the outer handler.
             If CDec(Txt_monto.Text) <= 0 Then
-                MensajeLocal("Debe indicar un monto valido", 1)
+                MensajeLocal("Debe indicar un monto valido", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If String.IsNullOrWhiteSpace(Txt_referencia.Text) Then
-                MensajeLocal("Debe indicar la referencia", 1)
+                MensajeLocal("Debe indicar la referencia", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' At least 6 characters are needed after trimming.
             If Txt_referencia.Text.Trim.Length < 6 Then
-                MensajeLocal("La referencia debe contener minimo 6 digitos.", 1)
+                MensajeLocal("La referencia debe contener minimo 6 digitos.", Globales.TipoMensaje.Advertencia)
                 Txt_referencia.Focus()
                 Exit Sub
             End If
 
             If Cbo_BancoDestinatario.SelectedIndex < 0 Then
-                MensajeLocal("Debe seleccionar un banco destinatario", 1)
+                MensajeLocal("Debe seleccionar un banco destinatario", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -183,7 +183,7 @@ Public Class Frm_PagoTranferencia
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1 'Error
+            Case Globales.TipoMensaje.Advertencia 'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -191,7 +191,7 @@ Public Class Frm_PagoTranferencia
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
-            Case 2 'Informativo
+            Case Globales.TipoMensaje.Exito 'Informativo
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -41,22 +41,22 @@ Public Class Frm_PagoTransferenciaOM
         Try
             Dim BancoEmisorId As String
             If String.IsNullOrWhiteSpace(Txt_monto.Text) Then
-                MensajeLocal("Debe indicar el monto", 1) : Exit Sub
+                MensajeLocal("Debe indicar el monto", Globales.TipoMensaje.Advertencia) : Exit Sub
             End If
 
             ' CDec parses with the current culture, matching the comma-decimal "0,00" default.
             ' Non-numeric text throws and ends in the outer Catch's MsgBox.
             If CDec(Txt_monto.Text) <= 0 Then
-                MensajeLocal("Debe indicar un monto valido", 1) : Exit Sub
+                MensajeLocal("Debe indicar un monto valido", Globales.TipoMensaje.Advertencia) : Exit Sub
             End If
 
             If String.IsNullOrWhiteSpace(Txt_Referencia.Text) Then
-                MensajeLocal("Debe indicar la referencia", 1) : Exit Sub
+                MensajeLocal("Debe indicar la referencia", Globales.TipoMensaje.Advertencia) : Exit Sub
             End If
 
 
             If Cbo_BancoDestinatario.SelectedIndex < 0 Then
-                MensajeLocal("Debe seleccionar un banco destinatario", 1) : Exit Sub
+                MensajeLocal("Debe seleccionar un banco destinatario", Globales.TipoMensaje.Advertencia) : Exit Sub
             End If
             BancoEmisorId = CStr(Cbo_BancoEmisor.SelectedValue)
 
@@ -134,13 +134,13 @@ Public Class Frm_PagoTransferenciaOM
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True : Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje : Etiqueta.ForeColor = Color.White
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True : Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje : Etiqueta.ForeColor = Color.White
                 Timer1.Enabled = True

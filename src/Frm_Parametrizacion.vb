@@ -165,14 +165,14 @@ Public Class Frm_Parametrizacion
             rs = Ws.CreateUpdateParametrizaciones(Usuario, DatosParametrizacion)
 
             If rs = "0" Then
-                MensajeLocal("Datos guardados correctamente", 2)
+                MensajeLocal("Datos guardados correctamente", Globales.TipoMensaje.Exito)
                 Return True
             Else
-                MensajeLocal("Error Guardando datos", 1)
+                MensajeLocal("Error Guardando datos", Globales.TipoMensaje.Advertencia)
                 Return False
             End If
         Catch ex As Exception
-            MensajeLocal("Error Guardando datos", 1)
+            MensajeLocal("Error Guardando datos", Globales.TipoMensaje.Advertencia)
             Return False
         End Try
     End Function
@@ -300,7 +300,7 @@ Public Class Frm_Parametrizacion
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -309,7 +309,7 @@ Public Class Frm_Parametrizacion
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

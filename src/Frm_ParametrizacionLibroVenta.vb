@@ -24,7 +24,7 @@ Public Class Frm_ParametrizacionLibroVenta
         End If
 
         If FechaInicio > FechaFin Then
-            MensajeLocal("La fecha de inicio no puede ser mayor a la fecha final", 1)
+            MensajeLocal("La fecha de inicio no puede ser mayor a la fecha final", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -33,7 +33,7 @@ Public Class Frm_ParametrizacionLibroVenta
         Try
             DatosRecuperadosCalendario = Ws.GetParametrizacionCajaLibrodeVentas(FechaInicio, FechaFin)
         Catch ex As Exception
-            MensajeLocal("Error consultando datos", 1)
+            MensajeLocal("Error consultando datos", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End Try
 
@@ -209,10 +209,10 @@ Public Class Frm_ParametrizacionLibroVenta
             End Try
 
             If rs = "0" Then
-                MensajeLocal("Datos guardados correctamente", 2)
+                MensajeLocal("Datos guardados correctamente", Globales.TipoMensaje.Exito)
                 Return True
             Else
-                MensajeLocal("Error Guardando datos", 1)
+                MensajeLocal("Error Guardando datos", Globales.TipoMensaje.Advertencia)
                 Return False
             End If
         Catch ex As Exception
@@ -236,7 +236,7 @@ Public Class Frm_ParametrizacionLibroVenta
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -245,7 +245,7 @@ Public Class Frm_ParametrizacionLibroVenta
                 Timer1.Interval = 10000
                 Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

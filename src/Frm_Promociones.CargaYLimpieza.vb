@@ -175,7 +175,7 @@ Partial Public Class Frm_Promociones
 
         Select Case Tipo
 
-            Case 1
+            Case TIPO_MSJ.ALERTA
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -184,7 +184,7 @@ Partial Public Class Frm_Promociones
                 Timer1.Interval = 5000
                 Timer1.Start()
 
-            Case 2
+            Case TIPO_MSJ.EXITO
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -328,28 +328,28 @@ Public Class Frm_Proveedor
             TipoContribuyente = ""
             CodigoCondicionCredito = ""
             If Txt_CodProveedor.Text = "" Then
-                MensajeLocal("Debe de ingresar el Rif", 1)
+                MensajeLocal("Debe de ingresar el Rif", Globales.TipoMensaje.Advertencia)
                 Txt_CodProveedor.Focus()
                 Exit Sub
             End If
             If Len(Trim(Cmb_Prefijo.Text)) = 0 Then
-                MensajeLocal("Debe seleccionar un prefijo", 1)
+                MensajeLocal("Debe seleccionar un prefijo", Globales.TipoMensaje.Advertencia)
                 Cmb_Prefijo.DroppedDown = True
                 Cmb_Prefijo.Focus()
                 Exit Sub
             End If
             If Txt_Rif.Text.Trim.Length = 0 Then
-                MensajeLocal("Debe ingresar la cédula o rif", 1)
+                MensajeLocal("Debe ingresar la cédula o rif", Globales.TipoMensaje.Advertencia)
                 Txt_Rif.Focus()
                 Exit Sub
             End If
             If Txt_NombreProvedor.Text = "" Then
-                MensajeLocal("Debe de ingresar el nombre del provedor", 1)
+                MensajeLocal("Debe de ingresar el nombre del provedor", Globales.TipoMensaje.Advertencia)
                 Txt_NombreProvedor.Focus()
                 Exit Sub
             End If
             If Txt_Direccion.Text = "" Then
-                MensajeLocal("Debe de ingresar la Direccion", 1)
+                MensajeLocal("Debe de ingresar la Direccion", Globales.TipoMensaje.Advertencia)
                 Txt_Direccion.Focus()
                 Exit Sub
             End If
@@ -358,14 +358,14 @@ Public Class Frm_Proveedor
                 ' The number is accepted if either of the two formats passed to IsValidPhoneNumber
                 ' matches.
                 If Not (IsValidPhoneNumber(Trim(Txt_Telefono.Text), "3") Or IsValidPhoneNumber(Trim(Txt_Telefono.Text), "7")) Then
-                    MensajeLocal("Formato de Teléfono no válido", 1)
+                    MensajeLocal("Formato de Teléfono no válido", Globales.TipoMensaje.Advertencia)
                     Txt_Telefono.Focus()
                     Exit Sub
                 End If
             End If
             If Txt_TelefonoLocal.TextLength > 0 Then
                 If Not (IsValidPhoneNumber(Trim(Txt_TelefonoLocal.Text), "3") Or IsValidPhoneNumber(Trim(Txt_TelefonoLocal.Text), "7")) Then
-                    MensajeLocal("Formato de Teléfono no válido", 1)
+                    MensajeLocal("Formato de Teléfono no válido", Globales.TipoMensaje.Advertencia)
                     Txt_TelefonoLocal.Focus()
                     Exit Sub
                 End If
@@ -375,14 +375,14 @@ Public Class Frm_Proveedor
             ' constructor throws on malformed input.
             If Txt_Correo.TextLength > 0 Then
                 If Not IsValidEmail(Trim(Txt_Correo.Text)) Then
-                    MensajeLocal("Formato de correo electronico no válido", 1)
+                    MensajeLocal("Formato de correo electronico no válido", Globales.TipoMensaje.Advertencia)
                     Txt_Correo.Focus()
                     Exit Sub
                 Else
                     Try
                         Dim mailAddress As New MailAddress(Txt_Correo.Text)
                     Catch ex As Exception
-                        MensajeLocal("El correo introducido no es una dirección válida", 1)
+                        MensajeLocal("El correo introducido no es una dirección válida", Globales.TipoMensaje.Advertencia)
                         Txt_Correo.Focus()
                         Exit Sub
                     End Try
@@ -392,22 +392,22 @@ Public Class Frm_Proveedor
             ' Txt_CodigoRetencionIVA is read-only and can only be filled through the IVA search
             ' dialog.
             If Chk_AgenteRetencionIVA.Checked = True AndAlso String.IsNullOrEmpty(Txt_CodigoRetencionIVA.Text) Then
-                MensajeLocal("Debe seleccionar un codigo de retencion de IVA", 1)
+                MensajeLocal("Debe seleccionar un codigo de retencion de IVA", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Chk_RetencionISLR.Checked = True Then
                 If IsNothing(Cbo_TipoContribuyente.SelectedValue) Then
-                    MensajeLocal("Debe seleccionar un tipo de contribuyente", 1)
+                    MensajeLocal("Debe seleccionar un tipo de contribuyente", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 ElseIf Cbo_TipoContribuyente.SelectedValue = "" Then
-                    MensajeLocal("Debe seleccionar un tipo de contribuyente", 1)
+                    MensajeLocal("Debe seleccionar un tipo de contribuyente", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 Else
                     ' At least one ISLR row must exist for the selected contribuyente type. "Tipo
                     ' = '{"ISLR"}'" builds the filter Tipo = 'ISLR'.
                     If (From Row As DataRow In DatosRetencionesProveedor.Tables(0).Select($"Tipo = '{"ISLR"}' and TipoContribuyente = '{Cbo_TipoContribuyente.SelectedValue}'")).Count() <= 0 Then
-                        MensajeLocal("Debe seleccionar el codigo de retención de ISLR", 1)
+                        MensajeLocal("Debe seleccionar el codigo de retención de ISLR", Globales.TipoMensaje.Advertencia)
                         Btn_RetencionesISLR.Focus()
                         Exit Sub
                     End If
@@ -428,7 +428,7 @@ Public Class Frm_Proveedor
                 ' If municipal retention is ticked, at least one RRMM row is required. If it is
                 ' unticked, all RRMM rows are dropped before saving.
                 If (From Row As DataRow In DatosRetencionesProveedor.Tables(0).Select($"Tipo = '{"RRMM"}'")).Count() <= 0 Then
-                    MensajeLocal("Debe seleccionar el codigo de retención municipal", 1)
+                    MensajeLocal("Debe seleccionar el codigo de retención municipal", Globales.TipoMensaje.Advertencia)
                     Btn_RetencionesMunicipales.Focus()
                     Exit Sub
                 End If
@@ -443,14 +443,14 @@ Public Class Frm_Proveedor
             If Txt_CuentaBanco.Text.Trim.Length > 0 Then
                 Caja = Txt_CuentaBanco.Text.Trim
                 If Len(Caja) = 0 Then
-                    MensajeLocal("Debe introducir una Nro. de Cuenta", 1)
+                    MensajeLocal("Debe introducir una Nro. de Cuenta", Globales.TipoMensaje.Advertencia)
                     Txt_CuentaBanco.Focus()
                     Exit Sub
                 End If
                 ' Txt_CuentaBanco has MaxLength 20, so an account passes only at exactly 20
                 ' characters.
                 If Len(Caja) < 20 Then
-                    MensajeLocal("Debe completar los 20 digitos del Nro. de Cuenta", 1)
+                    MensajeLocal("Debe completar los 20 digitos del Nro. de Cuenta", Globales.TipoMensaje.Advertencia)
                     Txt_CuentaBanco.Focus()
                     Exit Sub
                 End If
@@ -463,14 +463,14 @@ Public Class Frm_Proveedor
                     ' bank's CodigoBanco. This is a Contains test, not equality. For example,
                     ' "01020000000000000000" needs a code containing "0102".
                     If Not DatosBanco.Tables(0).AsEnumerable().Any(Function(row) row.Field(Of String)("CodigoBanco") IsNot Nothing AndAlso row.Field(Of String)("CodigoBanco").ToLower().Contains(Mid(Caja, 1, 4))) Then
-                        MensajeLocal("Los primeros 4 digitos del Nro. de Cuenta no corresponden a ningún banco", 1)
+                        MensajeLocal("Los primeros 4 digitos del Nro. de Cuenta no corresponden a ningún banco", Globales.TipoMensaje.Advertencia)
                         Txt_CuentaBanco.Focus()
                         Exit Sub
                     End If
                 Else
                     ' If the bank list cannot be read or is empty, the save is blocked rather than
                     ' skipping the check.
-                    MensajeLocal("No se pudo validar el Nro. de Cuenta, intente nuevamente", 1)
+                    MensajeLocal("No se pudo validar el Nro. de Cuenta, intente nuevamente", Globales.TipoMensaje.Advertencia)
                     Txt_CuentaBanco.Focus()
                     Exit Sub
                 End If
@@ -585,10 +585,10 @@ Public Class Frm_Proveedor
             Resultado = Ws.CreateOrUpdate_Proveedor(DatosProveedor)
             Ws.InsertOrUpdateTransaccionPOS("2001", Accion, 1, "Id_Proveedor", Txt_CodProveedor.Text)
             If Resultado = "0" Then
-                MensajeLocal("Registro agregado satisfactoriamente", 2)
+                MensajeLocal("Registro agregado satisfactoriamente", Globales.TipoMensaje.Exito)
                 LimpiarControles()
             Else
-                MensajeLocal("Error guardando datos", 1)
+                MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
                 MsgBox(Resultado)
             End If
         Catch ex As Exception
@@ -605,7 +605,7 @@ Public Class Frm_Proveedor
         End If
         ' A False result blocks the delete before DeleteProveedor is called.
         If Ws.VerificaProveedorAEliminar(Txt_CodProveedor.Text) = False Then
-            MensajeLocal("No se puede eliminar el proveedor, existen transacciones relacionadas", 1)
+            MensajeLocal("No se puede eliminar el proveedor, existen transacciones relacionadas", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         Resultado = Ws.DeleteProveedor(Txt_CodProveedor.Text)
@@ -614,13 +614,13 @@ Public Class Frm_Proveedor
             ' The audit and the "D" log entry use Txt_CodProveedor, so they must run before
             ' LimpiarControles clears it.
             CreateAuditoria(Usuario, Me.Text, "Eliminó proveedor: " & Txt_CodProveedor.Text, Date.Now, "Eliminar/Anular", Usuario)
-            MensajeLocal(msg_success, 2)
+            MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             LimpiarControles()
             Txt_CodProveedor.ReadOnly = False
             Txt_CodProveedor.Focus()
             Txt_CodProveedor.Focus()
         Else
-            MensajeLocal(msg_app_delete_error, 1)
+            MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -701,10 +701,10 @@ Public Class Frm_Proveedor
     ''' </summary>
     Private Sub Btn_RetencionesISLR_Click(sender As Object, e As EventArgs) Handles Btn_RetencionesISLR.Click
         If IsNothing(Cbo_TipoContribuyente.SelectedValue) Then
-            MensajeLocal("Debe seleccionar un tipo de contribuyente", 1)
+            MensajeLocal("Debe seleccionar un tipo de contribuyente", Globales.TipoMensaje.Advertencia)
             Exit Sub
         ElseIf Cbo_TipoContribuyente.SelectedValue = "" Then
-            MensajeLocal("Debe seleccionar un tipo de contribuyente", 1)
+            MensajeLocal("Debe seleccionar un tipo de contribuyente", Globales.TipoMensaje.Advertencia)
             Exit Sub
         Else
             Dim BuscarRetencionISLR As New Frm_ClienteSelectorRetenciones With {
@@ -746,7 +746,7 @@ Public Class Frm_Proveedor
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -754,7 +754,7 @@ Public Class Frm_Proveedor
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -817,7 +817,7 @@ Public Class Frm_Proveedor
     Private Sub Btn_Estado_Click(sender As Object, e As EventArgs) Handles Btn_Estado.Click
         ' States are chosen per country, so a country code must be in the Tag first.
         If Txt_Pais.Tag Is Nothing OrElse Txt_Pais.Tag = "" Then
-            MensajeLocal("Debe seleccionar un país para cargar los estados/provincias", 1)
+            MensajeLocal("Debe seleccionar un país para cargar los estados/provincias", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         Dim BuscarEstado As New Frm_Busqueda With {
@@ -875,12 +875,12 @@ Public Class Frm_Proveedor
     Private Sub Txt_Correo_Leave(sender As Object, e As EventArgs) Handles Txt_Correo.Leave
         If Trim(sender.text).Length > 0 Then
             If Not IsValidEmail(Trim(sender.text)) Then
-                MensajeLocal("Formato de correo electronico no válido", 1)
+                MensajeLocal("Formato de correo electronico no válido", Globales.TipoMensaje.Advertencia)
             Else
                 Try
                     Dim mailAddress As New MailAddress(sender.Text)
                 Catch ex As Exception
-                    MensajeLocal("Formato de correo incorrecto", 1)
+                    MensajeLocal("Formato de correo incorrecto", Globales.TipoMensaje.Advertencia)
                     Txt_Correo.Focus()
                 End Try
             End If
@@ -911,7 +911,7 @@ Public Class Frm_Proveedor
     Private Sub Txt_Telefono_Leave(sender As Object, e As EventArgs) Handles Txt_Telefono.Leave
         If Trim(sender.text).Length > 0 Then
             If Not (IsValidPhoneNumber(Trim(sender.Text), "3") Or IsValidPhoneNumber(Trim(sender.Text), "7")) Then
-                MensajeLocal("Formato de Teléfono no válido", 1)
+                MensajeLocal("Formato de Teléfono no válido", Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub
@@ -927,7 +927,7 @@ Public Class Frm_Proveedor
     Private Sub Txt_TelefonoLocal_Leave(sender As Object, e As EventArgs) Handles Txt_TelefonoLocal.Leave
         If Trim(sender.text).Length > 0 Then
             If Not (IsValidPhoneNumber(Trim(sender.Text), "3") Or IsValidPhoneNumber(Trim(sender.Text), "7")) Then
-                MensajeLocal("Formato de Teléfono no válido", 1)
+                MensajeLocal("Formato de Teléfono no válido", Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub

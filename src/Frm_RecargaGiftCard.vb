@@ -19,7 +19,7 @@ Public Class Frm_RecargaGiftCard
         'TIPO: Indica el tipo de Mensaje que se va a mostrar, 1) Error, 2) Notificación
         '------------------------------------------------------------------------
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red 'Color de Error
                 Me.Etiqueta.Text = Mensaje
@@ -29,7 +29,7 @@ Public Class Frm_RecargaGiftCard
                 Me.Timer1.Interval = 10000 '10 segundos
                 Me.Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green 'Color de Notificación
                 Me.Etiqueta.Text = Mensaje
@@ -94,26 +94,26 @@ Public Class Frm_RecargaGiftCard
             End If
 
         Else
-            MensajeLocal(String.Format("GiftCard '{0}' no encontrada", Codigo), 1)
+            MensajeLocal(String.Format("GiftCard '{0}' no encontrada", Codigo), Globales.TipoMensaje.Advertencia)
             LimpiarControles()
         End If
     End Sub
 
     Private Function ValidarGiftCard() As Boolean
         If Len(Trim(Me.Txt_CodTarjeta.Text)) = 0 Then
-            MensajeLocal("Error en codigo de giftcard", 1)
+            MensajeLocal("Error en codigo de giftcard", Globales.TipoMensaje.Advertencia)
             Return False
         End If
 
         If Len(Trim(Me.Txt_Cliente.Text)) = 0 Then
-            MensajeLocal("La GiftCard seleccionada no se encuentra asignada", 1)
+            MensajeLocal("La GiftCard seleccionada no se encuentra asignada", Globales.TipoMensaje.Advertencia)
             Return False
         End If
 
         ' A maximum balance of zero means no maximum is assigned, and the card cannot be topped
         ' up.
         If CDec(Me.Txt_Saldo.Text) = 0 Then
-            MensajeLocal("La GiftCard seleccionada no posee un saldo asignado", 1)
+            MensajeLocal("La GiftCard seleccionada no posee un saldo asignado", Globales.TipoMensaje.Advertencia)
             Return False
         End If
 
@@ -122,34 +122,34 @@ Public Class Frm_RecargaGiftCard
 
         ' A card with no FechaAnulacion is treated as expired, not as one without an expiry date.
         If IsDBNull(DatosGiftCard.Tables(0).Rows(0).Item("FechaAnulacion")) = True Then
-            MensajeLocal("La GiftCard seleccionada se encuentra vencida", 1)
+            MensajeLocal("La GiftCard seleccionada se encuentra vencida", Globales.TipoMensaje.Advertencia)
             Return False
         End If
 
         ' Only the date parts are compared, against the server time, so a card whose
         ' FechaAnulacion is today still passes and is rejected from the next day on.
         If CDate(DatosGiftCard.Tables(0).Rows(0).Item("FechaAnulacion")).Date < Fecha.Date Then
-            MensajeLocal("La GiftCard seleccionada se encuentra vencida", 1)
+            MensajeLocal("La GiftCard seleccionada se encuentra vencida", Globales.TipoMensaje.Advertencia)
             Return False
         End If
 
         If IsDBNull(DatosGiftCard.Tables(0).Rows(0).Item("Asignada")) = True Then
-            MensajeLocal("La GiftCard no se encuentra asignada", 1)
+            MensajeLocal("La GiftCard no se encuentra asignada", Globales.TipoMensaje.Advertencia)
             Return False
         End If
 
         If CBool(DatosGiftCard.Tables(0).Rows(0).Item("Asignada")) = False Then
-            MensajeLocal("La GiftCard no se encuentra asignada", 1)
+            MensajeLocal("La GiftCard no se encuentra asignada", Globales.TipoMensaje.Advertencia)
             Return False
         End If
 
         If IsDBNull(DatosGiftCard.Tables(0).Rows(0).Item("Estado")) = True Then
-            MensajeLocal("GiftCard Inactiva", 1)
+            MensajeLocal("GiftCard Inactiva", Globales.TipoMensaje.Advertencia)
             Return False
         End If
 
         If CBool(DatosGiftCard.Tables(0).Rows(0).Item("Estado")) = False Then
-            MensajeLocal("GiftCard Inactiva", 1)
+            MensajeLocal("GiftCard Inactiva", Globales.TipoMensaje.Advertencia)
             Return False
         End If
 
@@ -190,24 +190,24 @@ Public Class Frm_RecargaGiftCard
 
     Private Sub Btn_Guardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Guardar.Click
         If Trim(Txt_CodTarjeta.Text) = "" Then
-            MensajeLocal("Debe ingresar el codigo de la tarjeta", 1)
+            MensajeLocal("Debe ingresar el codigo de la tarjeta", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Trim(Me.Txt_MontoRecarga.Text) = "" OrElse CDec(Me.Txt_MontoRecarga.Text) <= 0 Then
-            MensajeLocal("El monto de la recarga debe ser mayor a cero", 1)
+            MensajeLocal("El monto de la recarga debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If CDec(Me.Txt_MontoRecarga.Text) <= 0.000001 Then
-            MensajeLocal("El monto de la recarga debe ser mayor a 0,000001", 1)
+            MensajeLocal("El monto de la recarga debe ser mayor a 0,000001", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         ' The top-up alone is checked against the maximum first, so a top-up that could never fit
         ' gets its own message.
         If CDec(Me.Txt_Saldo.Text) < CDec(Me.Txt_MontoRecarga.Text) Then
-            MensajeLocal("El monto de la recarga es mayor al saldo maximo de la GiftCard", 1)
+            MensajeLocal("El monto de la recarga es mayor al saldo maximo de la GiftCard", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -215,7 +215,7 @@ Public Class Frm_RecargaGiftCard
         ' and a current balance of 70,00, a top-up of 40,00 (total 110,00) is rejected and 30,00
         ' is accepted.
         If CDec(Me.Txt_Saldo.Text) < (CDec(Me.Txt_SaldoActual.Text) + CDec(Me.Txt_MontoRecarga.Text)) Then
-            MensajeLocal("El monto de la recarga sobrepasa el saldo maximo de la GiftCard", 1)
+            MensajeLocal("El monto de la recarga sobrepasa el saldo maximo de la GiftCard", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -229,10 +229,10 @@ Public Class Frm_RecargaGiftCard
         ' The service returns "0" on success; any other text is shown to the user as the error
         ' message.
         If Resultado = "0" Then
-            MensajeLocal("GiftCard generada satisfactoriamente", 2)
+            MensajeLocal("GiftCard generada satisfactoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(Resultado, 1)
+            MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 

@@ -27,24 +27,24 @@ Public Class Frm_RecargaGrupoWallet
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If Trim(Txt_Codigo.Text) = "" Then
-            MensajeLocal("Debe seleccionar un grupo de Wallets", 1)
+            MensajeLocal("Debe seleccionar un grupo de Wallets", Globales.TipoMensaje.Advertencia)
             Exit Sub
         ElseIf Trim(Txt_MontoRecarga.Text) = "" OrElse CDec(Txt_MontoRecarga.Text) <= 0 Then
-            MensajeLocal("El monto de la recarga debe ser mayor a cero", 1)
+            MensajeLocal("El monto de la recarga debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Exit Sub
         ElseIf Convert.ToDouble(CDec(Txt_MontoRecarga.Text)) <= 0.000001 Then
-            MensajeLocal("El monto de la recarga debe ser mayor a 0,000001", 1)
+            MensajeLocal("El monto de la recarga debe ser mayor a 0,000001", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         Dim Resultado As String = Ws.InsertRecargaGrupoWallet(Txt_Codigo.Text, CDec(Txt_MontoRecarga.Text), Txt_Comentario.Text, Usuario)
         ' "0" means success. Any other returned text is shown as the error.
         If Resultado = "0" Then
-            MensajeLocal("Recarga del grupo de Wallet generada satisfactoriamente", 2)
+            MensajeLocal("Recarga del grupo de Wallet generada satisfactoriamente", Globales.TipoMensaje.Exito)
             BuscarSaldo()
             LimpiarControles()
         Else
-            MensajeLocal(Resultado, 1)
+            MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -86,7 +86,7 @@ Public Class Frm_RecargaGrupoWallet
     Friend Sub MensajeLocal(ByVal Mensaje$, ByVal Tipo As Integer)
         ' Errors stay visible for 10 seconds and successes for 5. Any other Tipo shows nothing.
         Select Case (Tipo)
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -94,7 +94,7 @@ Public Class Frm_RecargaGrupoWallet
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

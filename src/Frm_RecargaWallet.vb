@@ -65,7 +65,7 @@ Public Class Frm_RecargaWallet
                 LimpiarControles()
             End If
         Else
-            MensajeLocal(String.Format("Wallet '{0}' no encontrada", Codigo), 1)
+            MensajeLocal(String.Format("Wallet '{0}' no encontrada", Codigo), Globales.TipoMensaje.Advertencia)
             LimpiarControles()
         End If
     End Sub
@@ -84,16 +84,16 @@ Public Class Frm_RecargaWallet
     ''' </summary>
     Private Function ValidarWallet() As Boolean
         If Len(Trim(Txt_CodWallet.Text)) = 0 Then
-            MensajeLocal("Error en codigo de Wallet", 1)
+            MensajeLocal("Error en codigo de Wallet", Globales.TipoMensaje.Advertencia)
             Return False
         ElseIf Len(Trim(Txt_Cliente.Text)) = 0 Then
-            MensajeLocal("La Wallet seleccionada no se encuentra asignada", 1)
+            MensajeLocal("La Wallet seleccionada no se encuentra asignada", Globales.TipoMensaje.Advertencia)
             Return False
         ElseIf IsDBNull(DatosWallet.Tables(0).Rows(0).Item("Bloqueado")) Then
-            MensajeLocal("Wallet Inactiva", 1)
+            MensajeLocal("Wallet Inactiva", Globales.TipoMensaje.Advertencia)
             Return False
         ElseIf DatosWallet.Tables(0).Rows(0).Item("Bloqueado") Then
-            MensajeLocal("Wallet Inactiva", 1)
+            MensajeLocal("Wallet Inactiva", Globales.TipoMensaje.Advertencia)
             Return False
         End If
         Return True
@@ -121,13 +121,13 @@ Public Class Frm_RecargaWallet
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If Trim(Txt_CodWallet.Text) = "" Then
-            MensajeLocal("Debe ingresar el codigo de la tarjeta", 1)
+            MensajeLocal("Debe ingresar el codigo de la tarjeta", Globales.TipoMensaje.Advertencia)
             Exit Sub
         ElseIf Trim(Txt_MontoRecarga.Text) = "" OrElse CDec(Txt_MontoRecarga.Text) <= 0 Then
-            MensajeLocal("El monto de la recarga debe ser mayor a cero", 1)
+            MensajeLocal("El monto de la recarga debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Exit Sub
         ElseIf Convert.ToDouble(CDec(Txt_MontoRecarga.Text)) <= 0.000001 Then
-            MensajeLocal("El monto de la recarga debe ser mayor a 0,000001", 1)
+            MensajeLocal("El monto de la recarga debe ser mayor a 0,000001", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -140,11 +140,11 @@ Public Class Frm_RecargaWallet
             ' The comparison uses the amount as typed, in the wallet's currency, before any
             ' conversion.
             If CDec(Txt_MontoRecarga.Text) > saldoDisponible.Tables(0).Rows(0).Item("Saldo") Then
-                MensajeLocal("El monto de la recarga es mayor al saldo disponible en el grupo de wallet", 1)
+                MensajeLocal("El monto de la recarga es mayor al saldo disponible en el grupo de wallet", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         Else
-            MensajeLocal("Error comprobando saldo del grupo de wallet", 1)
+            MensajeLocal("Error comprobando saldo del grupo de wallet", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -167,10 +167,10 @@ Public Class Frm_RecargaWallet
         Dim Resultado As String = Ws.UpdateRecargaWallet(Txt_CodWallet.Text, Txt_Cliente.Text, MontoBs, MontoUsd, CDate(DatosWallet.Tables(0).Rows(0).Item("FechaVencimiento")).Date, Txt_Comentario.Text, Usuario)
         ' "0" means success. Any other returned text is shown as the error.
         If Resultado = "0" Then
-            MensajeLocal("Recarga de Wallet generada satisfactoriamente", 2)
+            MensajeLocal("Recarga de Wallet generada satisfactoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(Resultado, 1)
+            MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
         End If
 
     End Sub
@@ -220,7 +220,7 @@ Public Class Frm_RecargaWallet
     Friend Sub MensajeLocal(ByVal Mensaje$, ByVal Tipo As Integer)
         ' Errors stay visible for 10 seconds and successes for 5. Any other Tipo shows nothing.
         Select Case (Tipo)
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -228,7 +228,7 @@ Public Class Frm_RecargaWallet
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -93,10 +93,10 @@ Public Class Frm_RecepcionEntregaSAP
         Me.Mensaje.Visible = True
         Etiqueta.Text = Mensaje
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Etiqueta.ForeColor = Color.White
                 Me.Mensaje.BackColor = Color.Red
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Etiqueta.ForeColor = Color.White
                 Me.Mensaje.BackColor = Color.Green
             Case 3
@@ -190,7 +190,7 @@ Public Class Frm_RecepcionEntregaSAP
                     ' The document is marked received only after every line update has returned.
                     Ws.UpdateRecibidoEntregaSap(txt_document.Text)
 
-                    MensajeLocal("Procesado satisfactoriamente", 2)
+                    MensajeLocal("Procesado satisfactoriamente", Globales.TipoMensaje.Exito)
                     Reboot()
                 Else
                     MsgBox("El documento presenta diferencias en las cantidades recibidas, se generará un documento de ajuste", vbInformation)
@@ -211,7 +211,7 @@ Public Class Frm_RecepcionEntregaSAP
                         Ws.UpdateCantidadesContadasEntrega(txt_document.Text, DatosEntregaLine.Tables(0).Rows(i).Item("CodArticulo"), DatosEntregaLine.Tables(0).Rows(i).Item("NumLineas"), DatosEntregaLine.Tables(0).Rows(i).Item("Cantidad_Procesada"), DatosEntregaLine.Tables(0).Rows(i).Item("Cantidad_Devuelta"), "EMI")
                     Next
                     Ws.UpdateRecibidoEntregaSap(txt_document.Text)
-                    MensajeLocal("Procesado satisfactoriamente", 2)
+                    MensajeLocal("Procesado satisfactoriamente", Globales.TipoMensaje.Exito)
                     ' The audit entry is written only on the difference path.
                     CreateAuditoria(Usuario, Text, "Confirmada Entrada de Inv: " & txt_document.Text, Date.Now, "Creacion/Modificacion", Usuario)
 
@@ -378,10 +378,10 @@ Public Class Frm_RecepcionEntregaSAP
             For i As Integer = 0 To DatosEntregaLine.Tables(0).Rows.Count - 1
                 Ws.UpdateCantidadesContadasEntrega(txt_document.Text, DatosEntregaLine.Tables(0).Rows(i).Item("CodArticulo"), DatosEntregaLine.Tables(0).Rows(i).Item("NumLineas"), DatosEntregaLine.Tables(0).Rows(i).Item("Cantidad_Procesada"), DatosEntregaLine.Tables(0).Rows(i).Item("Cantidad_Devuelta"), "EMI")
             Next
-            MensajeLocal("Guardado satisfactoriamente", 2)
+            MensajeLocal("Guardado satisfactoriamente", Globales.TipoMensaje.Exito)
             Reboot()
         Else
-            MensajeLocal("No existen datos para guardar", 1)
+            MensajeLocal("No existen datos para guardar", Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 

@@ -113,11 +113,11 @@ Public Class Frm_RecepcionEntregasProfit
         Etiqueta.Text = Mensaje
 
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Etiqueta.ForeColor = Color.White
                 Me.Mensaje.BackColor = Color.Red
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Etiqueta.ForeColor = Color.White
                 Me.Mensaje.BackColor = Color.Green
         End Select
@@ -142,11 +142,11 @@ Public Class Frm_RecepcionEntregasProfit
                 Globales.Ws.UpdateTransaccionalEntregaProfitRecibido(txt_document.Text)
                 ' The reset runs before the message so the reload does not clear it.
                 Btn_Cancelar.PerformClick()
-                MensajeLocal("Recibido satisfactoriamente", 2)
+                MensajeLocal("Recibido satisfactoriamente", Globales.TipoMensaje.Exito)
             End If
 
         Else
-            MensajeLocal("Ingrese datos para guardar", 1)
+            MensajeLocal("Ingrese datos para guardar", Globales.TipoMensaje.Advertencia)
         End If
 
     End Sub
@@ -165,10 +165,10 @@ Public Class Frm_RecepcionEntregasProfit
         ' With no document chosen the click does nothing and shows no message.
         If (txt_document.Text <> "") Then
             If (Globales.Ws.UpdateTransaccionalEntregaProfitRechazado(txt_document.Text) = "SUCCESSFULL") Then
-                MensajeLocal("La entrada fue rechazada", 2)
+                MensajeLocal("La entrada fue rechazada", Globales.TipoMensaje.Exito)
                 Btn_Cancelar.PerformClick()
             Else
-                MensajeLocal("Ocurrio un error al rechazar la entrada", 1)
+                MensajeLocal("Ocurrio un error al rechazar la entrada", Globales.TipoMensaje.Advertencia)
             End If
         End If
     End Sub

@@ -104,19 +104,19 @@ Public Class Frm_RecepcionTrasladosMercanciaUbicaciones
     Private Sub Btn_Agregar_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Agregar.Click
         Try
             If Len(Trim(Txt_CodUbicacion.Text)) = 0 Then
-                MensajeLocal("Debe introducir una Ubicación", 1)
+                MensajeLocal("Debe introducir una Ubicación", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' A location can appear only once per split; a repeat clears the inputs.
             If ComprobarUbicacionAgregado(Txt_CodUbicacion.Text) Then
                 LimpiarControlesEntrada()
-                MensajeLocal("La Ubicación ya se encuntra agregada", 1)
+                MensajeLocal("La Ubicación ya se encuntra agregada", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-                MensajeLocal("Debe introducir una cantidad", 1)
+                MensajeLocal("Debe introducir una cantidad", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -124,7 +124,7 @@ Public Class Frm_RecepcionTrasladosMercanciaUbicaciones
             ' the inputs. The second test also rejects negative values and anything below
             ' 0.000001.
             If CDec(Txt_Cantidad.Text) = 0 Or CDec(Txt_Cantidad.Text) < 0.000001 Then
-                MensajeLocal("La cantidad a agregar debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad a agregar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -135,7 +135,7 @@ Public Class Frm_RecepcionTrasladosMercanciaUbicaciones
             Dim CantidadAsignar As Decimal = Frm_RecepcionTrasladosNORVALOR.DatosTraslados.Tables("LINE").AsEnumerable().Where(Function(b) b.Field(Of Integer)("NroLinea") = NroLineaDoc).Sum(Function(b) b.Field(Of Decimal)("Cantidad"))
             Dim CantidadAgregada As Decimal = DatosUbicaciones.AsEnumerable().Sum(Function(b) b.Field(Of Decimal)("Cantidad"))
             If CantidadAgregada + CDec(Txt_Cantidad.Text) > CantidadAsignar Then
-                MensajeLocal("La cantidad supera a la cantidad a asignar", 1)
+                MensajeLocal("La cantidad supera a la cantidad a asignar", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -196,7 +196,7 @@ Public Class Frm_RecepcionTrasladosMercanciaUbicaciones
                 DatosUbicaciones.GetChanges()
                 Txt_CantidadTotal.Text = FormatNumber(DatosUbicaciones.AsEnumerable().Sum(Function(b) b.Field(Of Decimal)("Cantidad")), ConfigPOS.Interfaces.NumDecimalesCantidad)
             Else
-                MensajeLocal("No se encuentra ningun registro para eliminar", 1)
+                MensajeLocal("No se encuentra ningun registro para eliminar", Globales.TipoMensaje.Advertencia)
             End If
             ' This runs on both branches, including when the grid is empty.
             DatosUbicaciones.AcceptChanges()
@@ -213,7 +213,7 @@ Public Class Frm_RecepcionTrasladosMercanciaUbicaciones
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1      'Error
+            Case Globales.TipoMensaje.Advertencia      'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -221,7 +221,7 @@ Public Class Frm_RecepcionTrasladosMercanciaUbicaciones
                 Timer1.Enabled = True
                 Timer1.Interval = 10000  '10 sg
                 Timer1.Start()
-            Case 2      'Info
+            Case Globales.TipoMensaje.Exito      'Info
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -72,48 +72,48 @@ Public Class Frm_RecepcionTrasladosNORVALOR
     Public Function ValidarRecepcion() As String
         Try
             If NumDocumento = "" Then
-                MensajeLocal("Debe seleccionar un Documento", 1)
+                MensajeLocal("Debe seleccionar un Documento", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
             If Trim(Me.Txt_CodSucOrigen.Text).Length = 0 Then
-                MensajeLocal("El documento seleccionado no posee una Sucursal de Origen", 1)
+                MensajeLocal("El documento seleccionado no posee una Sucursal de Origen", Globales.TipoMensaje.Advertencia)
                 Me.Txt_CodAlmOrigen.Focus()
                 Return "1"
             End If
 
             If Trim(Me.Txt_CodAlmOrigen.Text).Length = 0 Then
-                MensajeLocal("El documento seleccionado no posee un Almacen de Origen", 1)
+                MensajeLocal("El documento seleccionado no posee un Almacen de Origen", Globales.TipoMensaje.Advertencia)
                 Me.Txt_CodAlmOrigen.Focus()
                 Return "1"
             End If
 
             If Trim(Me.Txt_CodSucDestino.Text).Length = 0 Then
-                MensajeLocal("El documento seleccionado no posee una Sucursal de Destino", 1)
+                MensajeLocal("El documento seleccionado no posee una Sucursal de Destino", Globales.TipoMensaje.Advertencia)
                 Me.Txt_CodAlmOrigen.Focus()
                 Return "1"
             End If
 
             If Trim(Me.Txt_CodAlmDestino.Text).Length = 0 Then
-                MensajeLocal("El documento seleccionado no posee un Almacen de Destino", 1)
+                MensajeLocal("El documento seleccionado no posee un Almacen de Destino", Globales.TipoMensaje.Advertencia)
                 Me.Txt_CodAlmOrigen.Focus()
                 Return "1"
             End If
 
 
             If Me.Grd_Articulos.Rows.Count = 0 Then
-                MensajeLocal("El documento no posee Articulos", 1)
+                MensajeLocal("El documento no posee Articulos", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
 
             If Me.DatosTraslados.Tables.Count < 1 Then
-                MensajeLocal("Los datos para el Traslado de Mercancia estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para el Traslado de Mercancia estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
             If Me.DatosTraslados.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No tiene ningun articulo agregado a el Traslado de Mercancia, por favor verifique", 1)
+                MensajeLocal("No tiene ningun articulo agregado a el Traslado de Mercancia, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -122,7 +122,7 @@ Public Class Frm_RecepcionTrasladosNORVALOR
             ' The loop stops at the first line with a zero quantity; only that line is reported.
             For Each RowLinea As DataRow In Me.DatosTraslados.Tables("LINE").Rows
                 If RowLinea("Cantidad") = 0 Then
-                    MensajeLocal($"No se ha indicado la cantidad en el Articulo:{RowLinea("CodArticulo")}, Nro.Linea:{RowLinea("NroLinea")}", 1)
+                    MensajeLocal($"No se ha indicado la cantidad en el Articulo:{RowLinea("CodArticulo")}, Nro.Linea:{RowLinea("NroLinea")}", Globales.TipoMensaje.Advertencia)
                     HayErrores = "1"
                     Exit For
                 Else
@@ -141,7 +141,7 @@ Public Class Frm_RecepcionTrasladosNORVALOR
                     ' Cantidad 3 needs three SERIAL rows whose NroLineaDoc is that line's
                     ' NroLinea; a fractional quantity can never match a row count.
                     If Me.DatosTraslados.Tables("SERIAL").AsEnumerable.Where(Function(s) (s.Field(Of Integer)("NroLineaDoc") = Rowlinea.Item("NroLinea"))).Count <> Rowlinea("Cantidad") Then
-                        MensajeLocal($"No se han cargado los seriales para el articulo:{Rowlinea("CodArticulo")}, Nro.Linea:{Rowlinea("NroLinea")}", 1)
+                        MensajeLocal($"No se han cargado los seriales para el articulo:{Rowlinea("CodArticulo")}, Nro.Linea:{Rowlinea("NroLinea")}", Globales.TipoMensaje.Advertencia)
                         Return "1"
                     Else
                         'Validamos que el serial no se encuentre disponible en algun almacen en la sucursal
@@ -162,7 +162,7 @@ Public Class Frm_RecepcionTrasladosNORVALOR
                                         Dim RowsSer As DataRow() = DsSerial.Tables(0).Select($"Disponible ={True}")
                                         If RowsSer.Length > 0 Then
                                             ChkSeriales = True
-                                            MensajeLocal($"El Serial:{Serial("Serial")} del Artículo:{RowsSer.First()("CodArticulo")},ya se encuentra disponible en el Almacen:{RowsSer.First()("Almacen")}", 1)
+                                            MensajeLocal($"El Serial:{Serial("Serial")} del Artículo:{RowsSer.First()("CodArticulo")},ya se encuentra disponible en el Almacen:{RowsSer.First()("Almacen")}", Globales.TipoMensaje.Advertencia)
                                             Exit For
                                         End If
                                     End If
@@ -189,7 +189,7 @@ Public Class Frm_RecepcionTrasladosNORVALOR
                                         Dim RowsSer As DataRow() = DsSerial.Tables(0).Select($"Disponible ={True}")
                                         If RowsSer.Length > 0 Then
                                             ChkImeis = True
-                                            MensajeLocal($"El IMEI:{Serial("IMEI")} del Artículo:{RowsSer.First()("CodArticulo")},ya se encuentra disponible en el Almacen:{RowsSer.First()("Almacen")}", 1)
+                                            MensajeLocal($"El IMEI:{Serial("IMEI")} del Artículo:{RowsSer.First()("CodArticulo")},ya se encuentra disponible en el Almacen:{RowsSer.First()("Almacen")}", Globales.TipoMensaje.Advertencia)
                                             Exit For
                                         End If
                                     End If
@@ -209,7 +209,7 @@ Public Class Frm_RecepcionTrasladosNORVALOR
                     ' Lot quantities for a line must add up exactly to the line quantity. For a
                     ' line of 10, lots of 6 and 4 pass; lots of 6 and 3 fail.
                     If Me.DatosTraslados.Tables("LOTES").AsEnumerable.Where(Function(s) (s.Field(Of Integer)("NroLineaDoc") = Rowlinea.Item("NroLinea"))).Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> Rowlinea("Cantidad") Then
-                        MensajeLocal($"No se han cargado los Números de Lote para el articulo:{Rowlinea("CodArticulo")}, Nro.Linea:{Rowlinea("NroLinea")}", 1)
+                        MensajeLocal($"No se han cargado los Números de Lote para el articulo:{Rowlinea("CodArticulo")}, Nro.Linea:{Rowlinea("NroLinea")}", Globales.TipoMensaje.Advertencia)
                         Return "1"
                     End If
                 End If
@@ -220,7 +220,7 @@ Public Class Frm_RecepcionTrasladosNORVALOR
                     ' this sum. With automatic assignment the full line quantity is already placed
                     ' in one location.
                     If Me.DatosTraslados.Tables("UBICACIONES").AsEnumerable.Where(Function(s) (s.Field(Of Integer)("NroLineaDoc") = Rowlinea.Item("NroLinea"))).Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> Rowlinea("Cantidad") Then
-                        MensajeLocal($"No se han cargado las Ubicaciones para el articulo:{Rowlinea("CodArticulo")}, Nro.Linea:{Rowlinea("NroLinea")}", 1)
+                        MensajeLocal($"No se han cargado las Ubicaciones para el articulo:{Rowlinea("CodArticulo")}, Nro.Linea:{Rowlinea("NroLinea")}", Globales.TipoMensaje.Advertencia)
                         Return "1"
                     End If
                 End If
@@ -243,11 +243,11 @@ Public Class Frm_RecepcionTrasladosNORVALOR
 
 
             If IsNumeric(Cod) Then
-                MensajeLocal($"Traslado de Mercancia Nro. {Cod} Confirmado correctamente", 2)
+                MensajeLocal($"Traslado de Mercancia Nro. {Cod} Confirmado correctamente", Globales.TipoMensaje.Exito)
                 MsgBox($"Traslado de Mercancia Nro. {Cod} Confirmado correctamente", vbInformation)
                 Return Cod
             Else
-                MensajeLocal("Error Confirmando Traslado de Mercancia", 1)
+                MensajeLocal("Error Confirmando Traslado de Mercancia", Globales.TipoMensaje.Advertencia)
                 MsgBox(Cod)
                 Return "-1"
             End If
@@ -414,14 +414,14 @@ Public Class Frm_RecepcionTrasladosNORVALOR
                 End If
 
             Else
-                MensajeLocal($"No se encontro el documento", 1)
+                MensajeLocal($"No se encontro el documento", Globales.TipoMensaje.Advertencia)
                 LimpiarControles()
 
 
             End If
 
         Else
-            MensajeLocal($"No se encontro el documento", 1)
+            MensajeLocal($"No se encontro el documento", Globales.TipoMensaje.Advertencia)
             LimpiarControles()
         End If
 
@@ -686,7 +686,7 @@ Public Class Frm_RecepcionTrasladosNORVALOR
 EndSelect:
 
             If String.IsNullOrEmpty(CodUbicacion) Then
-                MensajeLocal("No se ha podido asignar una ubicación para el artículo, por favor verifique", 1)
+                MensajeLocal("No se ha podido asignar una ubicación para el artículo, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -710,7 +710,7 @@ EndSelect:
             DatosTraslados.GetChanges()
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
 
         End Try
 
@@ -994,7 +994,7 @@ EndSelect:
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 '  Error
+            Case Globales.TipoMensaje.Advertencia '  Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -1004,7 +1004,7 @@ EndSelect:
                 Me.Timer1.Start()
 
 
-            Case 2 ' Exito
+            Case Globales.TipoMensaje.Exito ' Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -282,19 +282,19 @@ Public Class Frm_RelacionVales
     Private Sub Btn_Imprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Imprimir.Click
         Try
             If Txt_codigo.Text = "" Then
-                MensajeLocal("El campo código no puede estar vacio", 1)
+                MensajeLocal("El campo código no puede estar vacio", Globales.TipoMensaje.Advertencia)
                 Txt_codigo.Focus()
                 Return
             End If
 
             If Txt_cedula.Text = "" Then
-                MensajeLocal("El campo cédula no puede estar vacio", 1)
+                MensajeLocal("El campo cédula no puede estar vacio", Globales.TipoMensaje.Advertencia)
                 Txt_codigo.Focus()
                 Return
             End If
             ' AllowUserToAddRows is False, so Rows.Count counts only real lines.
             If Data_Auditoria.Rows.Count = 0 Then
-                MensajeLocal("Debe agregar al menos un registro", 1)
+                MensajeLocal("Debe agregar al menos un registro", Globales.TipoMensaje.Advertencia)
                 Return
             End If
             resultado = Ws.CreateUpdate_Vales_factura(Txt_codigo.Text, _
@@ -303,9 +303,9 @@ Public Class Frm_RelacionVales
                 If MessageBox.Show("Esta opcion es irreversible y cerrará el vale seleccionado, desea continuar", "Información del Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                     resultado = Ws.Cerrar_Vale(Txt_codigo.Text, Txt_comentario.Text, True)
                     If resultado = "0" Then
-                        MensajeLocal("Vale cerrado correctamente", 2)
+                        MensajeLocal("Vale cerrado correctamente", Globales.TipoMensaje.Exito)
                     Else
-                        MensajeLocal("Error cerrando vale", 1)
+                        MensajeLocal("Error cerrando vale", Globales.TipoMensaje.Advertencia)
                     End If
 
                     LimpiarControles()
@@ -320,31 +320,31 @@ Public Class Frm_RelacionVales
     Private Sub Btn_Agregar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Agregar.Click
         Try
             If Txt_codigo.Text = "" Then
-                MensajeLocal("Debe seleccionar un vale a conciliar", 1)
+                MensajeLocal("Debe seleccionar un vale a conciliar", Globales.TipoMensaje.Advertencia)
                 Txt_codigo.Focus()
                 Txt_codigo.SelectAll()
                 Return
             End If
             If txt_factura.Text = "" Then
-                MensajeLocal("Debe ingresar un número de factura", 1)
+                MensajeLocal("Debe ingresar un número de factura", Globales.TipoMensaje.Advertencia)
                 txt_factura.Focus()
                 txt_factura.SelectAll()
                 Return
             End If
             If txt_rifproveedor.Text = "" Then
-                MensajeLocal("Debe ingresar un rif", 1)
+                MensajeLocal("Debe ingresar un rif", Globales.TipoMensaje.Advertencia)
                 txt_rifproveedor.Focus()
                 txt_rifproveedor.SelectAll()
                 Return
             End If
             If txt_proveedor.Text = "" Then
-                MensajeLocal("Debe ingresar un nombre del proveedor", 1)
+                MensajeLocal("Debe ingresar un nombre del proveedor", Globales.TipoMensaje.Advertencia)
                 txt_proveedor.Focus()
                 txt_proveedor.SelectAll()
                 Return
             End If
             If txt_MontoTotal.Text = 0 Or txt_MontoTotal.Text = "" Then
-                MensajeLocal("Debe ingresar un monto", 1)
+                MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                 txt_MontoTotal.Focus()
                 txt_MontoTotal.SelectAll()
                 Return
@@ -523,7 +523,7 @@ Public Class Frm_RelacionVales
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Int32)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -531,7 +531,7 @@ Public Class Frm_RelacionVales
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -590,18 +590,18 @@ Public Class Frm_RelacionVales
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         Try
             If Txt_codigo.Text = "" Then
-                MensajeLocal("El campo código no puede estar vacio", 1)
+                MensajeLocal("El campo código no puede estar vacio", Globales.TipoMensaje.Advertencia)
                 Txt_codigo.Focus()
                 Return
             End If
 
             If Txt_cedula.Text = "" Then
-                MensajeLocal("El campo cédula no puede estar vacio", 1)
+                MensajeLocal("El campo cédula no puede estar vacio", Globales.TipoMensaje.Advertencia)
                 Txt_codigo.Focus()
                 Return
             End If
             If Data_Auditoria.Rows.Count = 0 Then
-                MensajeLocal("Debe agregar al menos un registro", 1)
+                MensajeLocal("Debe agregar al menos un registro", Globales.TipoMensaje.Advertencia)
                 Return
             End If
             resultado = Ws.CreateUpdate_Vales_factura(Txt_codigo.Text, _
@@ -610,12 +610,12 @@ Public Class Frm_RelacionVales
                 Dim Resultado2 As String
                 Resultado2 = Ws.Cerrar_Vale(Txt_codigo.Text, Txt_comentario.Text, False)
                 If resultado = "0" And Resultado2 = "0" Then
-                    MensajeLocal("Vale actualizado correctamente", 2)
+                    MensajeLocal("Vale actualizado correctamente", Globales.TipoMensaje.Exito)
                 Else
-                    MensajeLocal("Error actualizado vale", 1)
+                    MensajeLocal("Error actualizado vale", Globales.TipoMensaje.Advertencia)
                 End If
             Else
-                MensajeLocal("Error actualizado vale", 1)
+                MensajeLocal("Error actualizado vale", Globales.TipoMensaje.Advertencia)
             End If
             ' Clear empties the old DataSet before it is replaced by the fresh load for the same
             ' voucher.

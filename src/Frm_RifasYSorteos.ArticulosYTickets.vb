@@ -247,20 +247,20 @@ Partial Public Class Frm_RifasYSorteos
         End If
 
         If CDec(Txt_CantidadSorteoTipo02.Text) <= 0 Then
-            MensajeLocal("La cantidad debe ser mayor a cero", 1)
+            MensajeLocal("La cantidad debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Txt_CantidadSorteoTipo02.Focus()
             Txt_CantidadSorteoTipo02.SelectAll()
             Exit Sub
         End If
 
         If Len(Cbo_ArtOpcionalSorteoTipo02.Text) <= 0 Then
-            MensajeLocal("Debe seleccionar una opcion", 1)
+            MensajeLocal("Debe seleccionar una opcion", Globales.TipoMensaje.Advertencia)
             Cbo_ArtOpcionalSorteoTipo02.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Txt_CodArticuloSorteoTipo02.Text)) = 0 OrElse Len(Trim(Txt_DescripcionArticuloSorteoTipo02.Text)) = 0 Then
-            MensajeLocal("Debe ingresar un articulo valido", 1)
+            MensajeLocal("Debe ingresar un articulo valido", Globales.TipoMensaje.Advertencia)
             Txt_CodArticuloSorteoTipo02.Focus()
             Exit Sub
         End If
@@ -268,7 +268,7 @@ Partial Public Class Frm_RifasYSorteos
         Dim Dt As New DataTable
         Dt = Grd_ArticulosSorteoTipo02.DataSource
         If ExisteCodigoSorteoTipo02(Txt_CodArticuloSorteoTipo02.Text, Dt) Then
-            MensajeLocal("El articulo ya se encuentra agregado.", 1)
+            MensajeLocal("El articulo ya se encuentra agregado.", Globales.TipoMensaje.Advertencia)
             Txt_CodArticuloSorteoTipo02.Text = ""
             Txt_DescripcionArticuloSorteoTipo02.Text = ""
             Txt_CantidadSorteoTipo02.Text = FormatNumber(0, 2)
@@ -354,7 +354,7 @@ Partial Public Class Frm_RifasYSorteos
             Catch
             End Try
         Else
-            MensajeLocal("No exiten datos para eliminar.", 1)
+            MensajeLocal("No exiten datos para eliminar.", Globales.TipoMensaje.Advertencia)
         End If
 
         DarFormatoArticulos()
@@ -412,10 +412,10 @@ Partial Public Class Frm_RifasYSorteos
                         Txt_CantidadSorteoTipo02.Focus()
                         Txt_CantidadSorteoTipo02.SelectAll()
                     Else
-                        MensajeLocal("Artículo no encontrado", 1)
+                        MensajeLocal("Artículo no encontrado", Globales.TipoMensaje.Advertencia)
                     End If
                 Else
-                    MensajeLocal("Artículo no encontrado", 1)
+                    MensajeLocal("Artículo no encontrado", Globales.TipoMensaje.Advertencia)
                 End If
                 If ds.Tables.Count = 0 OrElse ds.Tables(0).Rows.Count = 0 Then Txt_CodArticuloSorteoTipo02.Text = ""
 
@@ -448,14 +448,14 @@ Partial Public Class Frm_RifasYSorteos
         End If
 
         If CDec(Txt_APartirDeUsdSorteoTipo04.Text) = 0 Then
-            MensajeLocal("El monto debe ser mayor a cero", 1)
+            MensajeLocal("El monto debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Txt_APartirDeUsdSorteoTipo04.Focus()
             Txt_APartirDeUsdSorteoTipo04.SelectAll()
             Exit Sub
         End If
 
         If CDec(Txt_CantidadTicketsSorteoTipo04.Text) = 0 Then
-            MensajeLocal("La cantidad debe ser mayor a cero", 1)
+            MensajeLocal("La cantidad debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Txt_CantidadTicketsSorteoTipo04.Focus()
             Txt_CantidadTicketsSorteoTipo04.SelectAll()
             Exit Sub
@@ -464,7 +464,7 @@ Partial Public Class Frm_RifasYSorteos
         ' The two checks above reject only an exact zero. This one also rejects negative amounts
         ' and amounts too small to be meaningful.
         If Convert.ToDouble(CDec(Txt_APartirDeUsdSorteoTipo04.Text)) < 0.000001 Then
-            MensajeLocal("Debe ingresar un monto válido", 1)
+            MensajeLocal("Debe ingresar un monto válido", Globales.TipoMensaje.Advertencia)
             Txt_APartirDeUsdSorteoTipo04.Focus()
             Txt_APartirDeUsdSorteoTipo04.SelectAll()
             Exit Sub
@@ -476,7 +476,7 @@ Partial Public Class Frm_RifasYSorteos
             ' sortable. Example: after 50.00 → 1 and 100.00 → 3, the next tier needs more than
             ' 100.00 and more than 3 tickets.
             If CDec(Txt_APartirDeUsdSorteoTipo04.Text) <= CDec(Grd_TicketsSorteoTipo04.Rows(Grd_TicketsSorteoTipo04.RowCount - 1).Cells("Monto").Value) Then
-                MensajeLocal("El monto no puede ser menor o igual al anterior", 1)
+                MensajeLocal("El monto no puede ser menor o igual al anterior", Globales.TipoMensaje.Advertencia)
                 Txt_APartirDeUsdSorteoTipo04.Focus()
                 Txt_APartirDeUsdSorteoTipo04.SelectAll()
                 Exit Sub
@@ -486,7 +486,7 @@ Partial Public Class Frm_RifasYSorteos
         If CDec(Txt_CantidadTicketsSorteoTipo04.Text) > 0 Then
             If Grd_TicketsSorteoTipo04.RowCount > 0 Then
                 If CDec(Txt_CantidadTicketsSorteoTipo04.Text) <= CDec(Grd_TicketsSorteoTipo04.Rows(Grd_TicketsSorteoTipo04.RowCount - 1).Cells("CantidadTickets").Value) Then
-                    MensajeLocal("La cantidad no puede ser menor o igual al anterior", 1)
+                    MensajeLocal("La cantidad no puede ser menor o igual al anterior", Globales.TipoMensaje.Advertencia)
                     Txt_CantidadTicketsSorteoTipo04.Focus()
                     Txt_CantidadTicketsSorteoTipo04.SelectAll()
                     Exit Sub
@@ -542,7 +542,7 @@ Partial Public Class Frm_RifasYSorteos
             Catch
             End Try
         Else
-            MensajeLocal("No exiten datos para eliminar.", 1)
+            MensajeLocal("No exiten datos para eliminar.", Globales.TipoMensaje.Advertencia)
         End If
 
         DarFormatoApartirDeObtenTickets()
@@ -587,7 +587,7 @@ Partial Public Class Frm_RifasYSorteos
             If CDec(sender.Text) > 0 Then
                 If Grd_TicketsSorteoTipo04.RowCount > 0 Then
                     If CDec(sender.Text) <= CDec(Grd_TicketsSorteoTipo04.Rows(Grd_TicketsSorteoTipo04.RowCount - 1).Cells("Monto").Value) Then
-                        MensajeLocal("El monto no puede ser menor o igual al anterior", 1)
+                        MensajeLocal("El monto no puede ser menor o igual al anterior", Globales.TipoMensaje.Advertencia)
                         sender.Focus()
                         sender.SelectAll()
                         Exit Sub
@@ -613,7 +613,7 @@ Partial Public Class Frm_RifasYSorteos
             If CDec(sender.Text) > 0 Then
                 If Grd_TicketsSorteoTipo04.RowCount > 0 Then
                     If CDec(sender.Text) <= CDec(Grd_TicketsSorteoTipo04.Rows(Grd_TicketsSorteoTipo04.RowCount - 1).Cells("CantidadTickets").Value) Then
-                        MensajeLocal("La cantidad no puede ser menor o igual al anterior", 1)
+                        MensajeLocal("La cantidad no puede ser menor o igual al anterior", Globales.TipoMensaje.Advertencia)
                         sender.Focus()
                         sender.SelectAll()
                         Exit Sub

@@ -154,7 +154,7 @@ Partial Public Class Frm_RifasYSorteos
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         '----------
         Select Case Tipo
-            Case Is = 1
+            Case Is = Globales.TipoMensaje.Advertencia
                 '---- ----- ---
                 Me.Mensaje.Visible = True
                 '---- ----- ---
@@ -164,7 +164,7 @@ Partial Public Class Frm_RifasYSorteos
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case Is = 2
+            Case Is = Globales.TipoMensaje.Exito
                 '---- ----- ---
                 Me.Mensaje.Visible = True
                 '---- ----- ---

@@ -230,26 +230,26 @@ Partial Public Class Frm_RifasYSorteos
             'Validaciones para Guardar Encabezado de rifa/Sorteo
 
             If Txt_Descripcion.Text = "" Then
-                MensajeLocal("Debe ingresar un nombre", 1)
+                MensajeLocal("Debe ingresar un nombre", Globales.TipoMensaje.Advertencia)
                 Txt_Descripcion.Focus()
                 Exit Sub
             End If
 
             ' At least one weekday must be ticked.
             If Not (Chk_lunes.Checked Or Chk_martes.Checked Or Chk_miercoles.Checked Or Chk_jueves.Checked Or Chk_viernes.Checked Or Chk_sabado.Checked Or Chk_domingo.Checked) Then
-                MensajeLocal("Debe seleccionar los días del sorteo", 1)
+                MensajeLocal("Debe seleccionar los días del sorteo", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' This checks the combo's text. A text that matches no type code still reaches the
             ' final Else below and is rejected there.
             If Len(Trim(Cbo_TipoSorteo.Text)) = 0 Then
-                MensajeLocal("Debe seleccionar una modalidad de sorteo", 1)
+                MensajeLocal("Debe seleccionar una modalidad de sorteo", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Len(Txt_NumeroDeGanadores.Text) = 0 Then
-                MensajeLocal("Debe ingresar un numero de ganadores", 1)
+                MensajeLocal("Debe ingresar un numero de ganadores", Globales.TipoMensaje.Advertencia)
                 Txt_NumeroDeGanadores.Focus()
                 Exit Sub
             End If
@@ -257,7 +257,7 @@ Partial Public Class Frm_RifasYSorteos
             ' The length check above must run first, because CDec raises an InvalidCastException
             ' on an empty string.
             If CDec(Txt_NumeroDeGanadores.Text) = 0 Then
-                MensajeLocal("El numero de ganadores debe ser mayor a cero", 1)
+                MensajeLocal("El numero de ganadores debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Txt_NumeroDeGanadores.Focus()
                 Exit Sub
             End If
@@ -268,7 +268,7 @@ Partial Public Class Frm_RifasYSorteos
 
             If Cbo_TipoSorteo.SelectedValue = "01" Then
                 If Len(Txt_TotalUsdSorteoTipo01.Text) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_TotalUsdSorteoTipo01.Focus()
                     Txt_TotalUsdSorteoTipo01.SelectAll()
                     Exit Sub
@@ -276,7 +276,7 @@ Partial Public Class Frm_RifasYSorteos
                 ' A freshly shown group holds zero with two decimals, such as "0.00". That passes
                 ' the length check, and CDec turns it into 0, which is caught here.
                 If CDec(Txt_TotalUsdSorteoTipo01.Text) = 0 Then
-                    MensajeLocal("El monto debe ser mayor a cero", 1)
+                    MensajeLocal("El monto debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Txt_TotalUsdSorteoTipo01.Focus()
                     Txt_TotalUsdSorteoTipo01.SelectAll()
                     Exit Sub
@@ -287,7 +287,7 @@ Partial Public Class Frm_RifasYSorteos
 
             ElseIf Cbo_TipoSorteo.SelectedValue = "02" Then
                 If Grd_ArticulosSorteoTipo02.RowCount = 0 Then
-                    MensajeLocal("Debe seleccionar uno o mas articulos", 1)
+                    MensajeLocal("Debe seleccionar uno o mas articulos", Globales.TipoMensaje.Advertencia)
                     Txt_CodArticuloSorteoTipo02.Focus()
                     Txt_CodArticuloSorteoTipo02.SelectAll()
                     Exit Sub
@@ -297,14 +297,14 @@ Partial Public Class Frm_RifasYSorteos
 
             ElseIf Cbo_TipoSorteo.SelectedValue = "03" Then
                 If Len(Txt_PorCadaUsdSorteoTipo03.Text) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_PorCadaUsdSorteoTipo03.Focus()
                     Txt_PorCadaUsdSorteoTipo03.SelectAll()
                     Exit Sub
                 End If
                 ' The type 03 amount is not kept in a variable; save reads this text box directly.
                 If CDec(Txt_PorCadaUsdSorteoTipo03.Text) = 0 Then
-                    MensajeLocal("El monto debe ser mayor a cero", 1)
+                    MensajeLocal("El monto debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Txt_PorCadaUsdSorteoTipo03.Focus()
                     Txt_PorCadaUsdSorteoTipo03.SelectAll()
                     Exit Sub
@@ -316,7 +316,7 @@ Partial Public Class Frm_RifasYSorteos
                 ' Type 04 needs at least one ticket row. The amount and ticket-count boxes are not
                 ' checked themselves.
                 If Grd_TicketsSorteoTipo04.RowCount = 0 Then
-                    MensajeLocal("Debe ingresar un registro", 1)
+                    MensajeLocal("Debe ingresar un registro", Globales.TipoMensaje.Advertencia)
                     Txt_APartirDeUsdSorteoTipo04.Focus()
                     Txt_APartirDeUsdSorteoTipo04.SelectAll()
                     Exit Sub
@@ -326,7 +326,7 @@ Partial Public Class Frm_RifasYSorteos
 
             ElseIf Cbo_TipoSorteo.SelectedValue = "05" Then
                 If Len(Txt_FormasPagoGrpBx_SorteoTipo05.Text) = 0 Then
-                    MensajeLocal("Debe seleccionar una forma de pago", 1)
+                    MensajeLocal("Debe seleccionar una forma de pago", Globales.TipoMensaje.Advertencia)
                     Txt_FormasPagoGrpBx_SorteoTipo05.Focus()
                     Txt_FormasPagoGrpBx_SorteoTipo05.SelectAll()
                     Exit Sub
@@ -336,21 +336,21 @@ Partial Public Class Frm_RifasYSorteos
 
             ElseIf Cbo_TipoSorteo.SelectedValue = "06" Then
                 If Len(Txt_TotalUsdSorteoTipo06.Text) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_TotalUsdSorteoTipo06.Focus()
                     Txt_TotalUsdSorteoTipo06.SelectAll()
                     Exit Sub
                 End If
 
                 If CDec(Txt_TotalUsdSorteoTipo06.Text) = 0 Then
-                    MensajeLocal("El monto debe ser mayor a cero", 1)
+                    MensajeLocal("El monto debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Txt_TotalUsdSorteoTipo06.Focus()
                     Txt_TotalUsdSorteoTipo06.SelectAll()
                     Exit Sub
                 End If
 
                 If Grd_ArticulosSorteoTipo06.RowCount = 0 Then
-                    MensajeLocal("Debe seleccionar uno o mas articulos", 1)
+                    MensajeLocal("Debe seleccionar uno o mas articulos", Globales.TipoMensaje.Advertencia)
                     Txt_CodArticuloSorteoTipo06.Focus()
                     Txt_CodArticuloSorteoTipo06.SelectAll()
                     Exit Sub
@@ -363,35 +363,35 @@ Partial Public Class Frm_RifasYSorteos
                 'que debe incluir un un monto M y un conjunto de articulos N 
             ElseIf Cbo_TipoSorteo.SelectedValue = "07" Then
                 If Len(Txt_TotalUsdSorteoTipo07.Text.Trim) = 0 Then
-                    MensajeLocal("Debe ingresar un monto", 1)
+                    MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
                     Txt_TotalUsdSorteoTipo07.Focus()
                     Txt_TotalUsdSorteoTipo07.SelectAll()
                     Exit Sub
                 End If
 
                 If CDec(Txt_TotalUsdSorteoTipo07.Text.Trim) = 0 Then
-                    MensajeLocal("El monto debe ser mayor a cero", 1)
+                    MensajeLocal("El monto debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Txt_TotalUsdSorteoTipo07.Focus()
                     Txt_TotalUsdSorteoTipo07.SelectAll()
                     Exit Sub
                 End If
 
                 If Len(Txt_CantidadMinArtSorteoTipo07.Text.Trim) = 0 Then
-                    MensajeLocal("Debe ingresar una cantidad", 1)
+                    MensajeLocal("Debe ingresar una cantidad", Globales.TipoMensaje.Advertencia)
                     Txt_CantidadMinArtSorteoTipo07.Focus()
                     Txt_CantidadMinArtSorteoTipo07.SelectAll()
                     Exit Sub
                 End If
 
                 If CDec(Txt_CantidadMinArtSorteoTipo07.Text.Trim) = 0 Then
-                    MensajeLocal("La cantidad debe ser mayor a cero", 1)
+                    MensajeLocal("La cantidad debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Txt_CantidadMinArtSorteoTipo07.Focus()
                     Txt_CantidadMinArtSorteoTipo07.SelectAll()
                     Exit Sub
                 End If
 
                 If Grd_ArticulosSorteoTipo07.RowCount = 0 Then
-                    MensajeLocal("Debe seleccionar uno o mas articulos", 1)
+                    MensajeLocal("Debe seleccionar uno o mas articulos", Globales.TipoMensaje.Advertencia)
                     Txt_CodArticuloSorteoTipo07.Focus()
                     Txt_CodArticuloSorteoTipo07.SelectAll()
                     Exit Sub
@@ -400,7 +400,7 @@ Partial Public Class Frm_RifasYSorteos
                 mtMontoMinCompra = CDec(Txt_TotalUsdSorteoTipo07.Text)
                 mtCantidadMinimaArt = CDec(Txt_CantidadMinArtSorteoTipo07.Text)
             Else
-                MensajeLocal("Tipo de sorteo no encontrado", 1)
+                MensajeLocal("Tipo de sorteo no encontrado", Globales.TipoMensaje.Advertencia)
                 Cbo_TipoSorteo.Focus()
                 Exit Sub
             End If
@@ -441,11 +441,11 @@ Partial Public Class Frm_RifasYSorteos
             ' at an earlier hour on a later day, for example from 22:00 to 02:00 the next day.
             ' Equal start and end times on the same day also pass.
             If FechaHoraHasta.Date < FechaHoraDesde.Date Then
-                MensajeLocal("la fecha de inicio no puede ser mayor a la fecha de fin", 1)
+                MensajeLocal("la fecha de inicio no puede ser mayor a la fecha de fin", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             ElseIf FechaHoraHasta.Date = FechaHoraDesde.Date Then
                 If FechaHoraHasta.TimeOfDay < FechaHoraDesde.TimeOfDay Then
-                    MensajeLocal("la hora de inicio no puede ser mayor a la hora de fin", 1)
+                    MensajeLocal("la hora de inicio no puede ser mayor a la hora de fin", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If
@@ -545,7 +545,7 @@ Partial Public Class Frm_RifasYSorteos
                     DatosSorteo.Tables(0).Rows.Add(nwrowSorteo)
                 End If
             Else
-                MensajeLocal("Error: No se ha cargado Estructura", 1)
+                MensajeLocal("Error: No se ha cargado Estructura", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -555,15 +555,15 @@ Partial Public Class Frm_RifasYSorteos
                 ' The audit runs before LimpiarControles so that it still reads the draw code from
                 ' Txt_Codigo.
                 CreateAuditoria(Usuario, Me.Text, "Guardo/Actualizó Sorteo: " & Txt_Codigo.Text, Date.Now, "Agregar/Actualizar", Usuario)
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 LimpiarControles()
                 Correlativos()
             Else
-                MensajeLocal(msg_app_save_error, 1)
+                MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
             End If
 
         Catch ex As Exception
-            MensajeLocal(msg_app_save_error, 1)
+            MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
 
         End Try
     End Sub

@@ -169,7 +169,7 @@ Public Class Frm_SeguridadAppMovil
         'Tipos
         Select Case Tipo
             'Error
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -179,7 +179,7 @@ Public Class Frm_SeguridadAppMovil
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
                 'OK
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -31,7 +31,7 @@ Public Class Frm_SelectorComboBox
             Case "TIPO_CONTRIBUYENTE_RETENCION"
 
                 If Cbo_Valor.SelectedIndex <= -1 Then
-                    Call MensajeLocal("Debe seleccionar un tipo de contribuyente", 1)
+                    Call MensajeLocal("Debe seleccionar un tipo de contribuyente", Globales.TipoMensaje.Advertencia)
                     Cbo_Valor.Focus()
                     Cbo_Valor.DroppedDown = True
                     Exit Sub
@@ -44,7 +44,7 @@ Public Class Frm_SelectorComboBox
 
             Case "UNIDAD_MEDIDA_BARRA"
                 If Cbo_Valor.SelectedIndex <= -1 Then
-                    Call MensajeLocal("Debe seleccionar una unidad de medida", 1)
+                    Call MensajeLocal("Debe seleccionar una unidad de medida", Globales.TipoMensaje.Advertencia)
                     Cbo_Valor.Focus()
                     Cbo_Valor.DroppedDown = True
                     Exit Sub
@@ -59,7 +59,7 @@ Public Class Frm_SelectorComboBox
 
             Case "UNIDAD_MEDIDA_AJUSTE_INVENTARIO"
                 If Cbo_Valor.SelectedIndex <= -1 Then
-                    Call MensajeLocal("Debe seleccionar una unidad de medida", 1)
+                    Call MensajeLocal("Debe seleccionar una unidad de medida", Globales.TipoMensaje.Advertencia)
                     Cbo_Valor.Focus()
                     Cbo_Valor.DroppedDown = True
                     Exit Sub
@@ -108,7 +108,7 @@ Public Class Frm_SelectorComboBox
             Case "UNIDAD_MEDIDA_ENTRADA_MERCANCIA"
 
                 If Cbo_Valor.SelectedIndex <= -1 Then
-                    Call MensajeLocal("Debe seleccionar una unidad de medida", 1)
+                    Call MensajeLocal("Debe seleccionar una unidad de medida", Globales.TipoMensaje.Advertencia)
                     Cbo_Valor.Focus()
                     Cbo_Valor.DroppedDown = True
                     Exit Sub
@@ -146,7 +146,7 @@ Public Class Frm_SelectorComboBox
             Case "TIPO_IMPUESTO_ARTICULO_FACTURA_PROVEEDOR"
 
                 If Cbo_Valor.SelectedIndex <= -1 Then
-                    Call MensajeLocal("Debe seleccionar un tipo de Impuesto", 1)
+                    Call MensajeLocal("Debe seleccionar un tipo de Impuesto", Globales.TipoMensaje.Advertencia)
                     Cbo_Valor.Focus()
                     Cbo_Valor.DroppedDown = True
                     Exit Sub
@@ -166,7 +166,7 @@ Public Class Frm_SelectorComboBox
             Case "UNIDAD_MEDIDA_FACTURA_PROVEEDOR"
 
                 If Cbo_Valor.SelectedIndex <= -1 Then
-                    Call MensajeLocal("Debe seleccionar una unidad de medida", 1)
+                    Call MensajeLocal("Debe seleccionar una unidad de medida", Globales.TipoMensaje.Advertencia)
                     Cbo_Valor.Focus()
                     Cbo_Valor.DroppedDown = True
                     Exit Sub
@@ -204,7 +204,7 @@ Public Class Frm_SelectorComboBox
             Case "TIPO_IMPUESTO_ARTICULO_NOTA_CREDITO_PROVEEDOR"
 
                 If Cbo_Valor.SelectedIndex <= -1 Then
-                    Call MensajeLocal("Debe seleccionar un tipo de Impuesto", 1)
+                    Call MensajeLocal("Debe seleccionar un tipo de Impuesto", Globales.TipoMensaje.Advertencia)
                     Cbo_Valor.Focus()
                     Cbo_Valor.DroppedDown = True
                     Exit Sub
@@ -222,7 +222,7 @@ Public Class Frm_SelectorComboBox
             Case "UNIDAD_MEDIDA_NOTA_CREDITO_PROVEEDOR"
 
                 If Cbo_Valor.SelectedIndex <= -1 Then
-                    Call MensajeLocal("Debe seleccionar una unidad de medida", 1)
+                    Call MensajeLocal("Debe seleccionar una unidad de medida", Globales.TipoMensaje.Advertencia)
                     Cbo_Valor.Focus()
                     Cbo_Valor.DroppedDown = True
                     Exit Sub
@@ -260,7 +260,7 @@ Public Class Frm_SelectorComboBox
             Case "UNIDAD_MEDIDA_ORDEN_COMPRA_MERCANCIA"
 
                 If Cbo_Valor.SelectedIndex <= -1 Then
-                    Call MensajeLocal("Debe seleccionar una unidad de medida", 1)
+                    Call MensajeLocal("Debe seleccionar una unidad de medida", Globales.TipoMensaje.Advertencia)
                     Cbo_Valor.Focus()
                     Cbo_Valor.DroppedDown = True
                     Exit Sub
@@ -286,7 +286,7 @@ Public Class Frm_SelectorComboBox
             Case "UNIDAD_MEDIDA_TRASLADOS_MERCANCIA"
 
                 If Cbo_Valor.SelectedIndex <= -1 Then
-                    Call MensajeLocal("Debe seleccionar una unidad de medida", 1)
+                    Call MensajeLocal("Debe seleccionar una unidad de medida", Globales.TipoMensaje.Advertencia)
                     Cbo_Valor.Focus()
                     Cbo_Valor.DroppedDown = True
                     Exit Sub
@@ -324,7 +324,7 @@ Public Class Frm_SelectorComboBox
             Case "UNIDAD_MEDIDA_SOLICITUD_TRASLADOS_MERCANCIA"
 
                 If Cbo_Valor.SelectedIndex <= -1 Then
-                    Call MensajeLocal("Debe seleccionar una unidad de medida", 1)
+                    Call MensajeLocal("Debe seleccionar una unidad de medida", Globales.TipoMensaje.Advertencia)
                     Cbo_Valor.Focus()
                     Cbo_Valor.DroppedDown = True
                     Exit Sub
@@ -354,7 +354,7 @@ Public Class Frm_SelectorComboBox
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -364,7 +364,7 @@ Public Class Frm_SelectorComboBox
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

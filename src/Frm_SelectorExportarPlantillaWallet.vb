@@ -19,7 +19,7 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 Dim Moneda As String = ""
 
                 If Cbo_GrpWallet.SelectedIndex <= -1 Then
-                    MensajeLocal("Debe seleccionar un grupo de Wallet a exportar", 1)
+                    MensajeLocal("Debe seleccionar un grupo de Wallet a exportar", Globales.TipoMensaje.Advertencia)
                     Cbo_GrpWallet.Focus()
                     Cbo_GrpWallet.DroppedDown = True
                     Exit Sub
@@ -33,7 +33,7 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 End If
 
                 If Cbo_Estatus.SelectedIndex <= -1 Then
-                    MensajeLocal("Debe seleccionar un estatus de Wallet a exportar", 1)
+                    MensajeLocal("Debe seleccionar un estatus de Wallet a exportar", Globales.TipoMensaje.Advertencia)
                     Cbo_Estatus.Focus()
                     Cbo_Estatus.DroppedDown = True
                     Exit Sub
@@ -46,7 +46,7 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 Try
                     Ws_Resultado = Ws.GetWalletPlantillaExportacion(Cbo_GrpWallet.SelectedValue, Moneda, Cbo_Estatus.SelectedValue)
                 Catch ex As Exception
-                    MensajeLocal("Error al obtener la plantilla de exportación: " & ex.Message, 1)
+                    MensajeLocal("Error al obtener la plantilla de exportación: " & ex.Message, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End Try
 
@@ -60,7 +60,7 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 Dim Moneda As String = ""
 
                 If Cbo_GrpWallet.SelectedIndex <= -1 Then
-                    MensajeLocal("Debe seleccionar un grupo de Wallet a exportar", 1)
+                    MensajeLocal("Debe seleccionar un grupo de Wallet a exportar", Globales.TipoMensaje.Advertencia)
                     Cbo_GrpWallet.Focus()
                     Cbo_GrpWallet.DroppedDown = True
                     Exit Sub
@@ -74,7 +74,7 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 End If
 
                 If Cbo_Estatus.SelectedIndex <= -1 Then
-                    MensajeLocal("Debe seleccionar un estatus de Wallet a exportar", 1)
+                    MensajeLocal("Debe seleccionar un estatus de Wallet a exportar", Globales.TipoMensaje.Advertencia)
                     Cbo_Estatus.Focus()
                     Cbo_Estatus.DroppedDown = True
                     Exit Sub
@@ -85,7 +85,7 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 Try
                     Ws_Resultado = Ws.GetWalletPlantillaExportacion(Cbo_GrpWallet.SelectedValue, Moneda, Cbo_Estatus.SelectedValue)
                 Catch ex As Exception
-                    MensajeLocal("Error al obtener la plantilla de exportación: " & ex.Message, 1)
+                    MensajeLocal("Error al obtener la plantilla de exportación: " & ex.Message, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End Try
 
@@ -98,7 +98,7 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 Dim Moneda As String = ""
 
                 If Cbo_GrpWallet.SelectedIndex <= -1 Then
-                    MensajeLocal("Debe seleccionar un grupo de Wallet a exportar", 1)
+                    MensajeLocal("Debe seleccionar un grupo de Wallet a exportar", Globales.TipoMensaje.Advertencia)
                     Cbo_GrpWallet.Focus()
                     Cbo_GrpWallet.DroppedDown = True
                     Exit Sub
@@ -112,7 +112,7 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 End If
 
                 If Cbo_Estatus.SelectedIndex <= -1 Then
-                    MensajeLocal("Debe seleccionar un estatus de Wallet a exportar", 1)
+                    MensajeLocal("Debe seleccionar un estatus de Wallet a exportar", Globales.TipoMensaje.Advertencia)
                     Cbo_Estatus.Focus()
                     Cbo_Estatus.DroppedDown = True
                     Exit Sub
@@ -123,7 +123,7 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 Try
                     Ws_Resultado = Ws.GetWalletPlantillaExportacion(Cbo_GrpWallet.SelectedValue, Moneda, Cbo_Estatus.SelectedValue)
                 Catch ex As Exception
-                    MensajeLocal("Error al obtener la plantilla de exportación: " & ex.Message, 1)
+                    MensajeLocal("Error al obtener la plantilla de exportación: " & ex.Message, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End Try
 
@@ -142,7 +142,7 @@ Public Class Frm_SelectorExportarPlantillaWallet
         Select Case Tipo
 
 
-            Case 1 'Mensaje de alerta
+            Case Globales.TipoMensaje.Advertencia 'Mensaje de alerta
 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -153,7 +153,7 @@ Public Class Frm_SelectorExportarPlantillaWallet
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
 
-            Case 2 'Mensaje de aprobacion
+            Case Globales.TipoMensaje.Exito 'Mensaje de aprobacion
 
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green

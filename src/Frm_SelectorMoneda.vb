@@ -42,7 +42,7 @@ Public Class Frm_SelectorMoneda
     Private Sub Btn_Aceptar_Click(sender As Object, e As EventArgs) Handles Btn_Aceptar.Click
         ' With nothing chosen the dialog stays open and shows a red error bar.
         If Cbo_Moneda.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar una moneda", 1)
+            MensajeLocal("Debe seleccionar una moneda", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         ValorMoneda = Cbo_Moneda.SelectedValue
@@ -55,7 +55,7 @@ Public Class Frm_SelectorMoneda
 
         ' Tipo 1 shows red for 10 seconds and 2 shows green for 5. Any other value shows nothing.
         Select Case Tipo
-            Case 1 '--------- Para Errores ------------------------
+            Case Globales.TipoMensaje.Advertencia '--------- Para Errores ------------------------
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -63,7 +63,7 @@ Public Class Frm_SelectorMoneda
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 '--------- Para Advertencia ---------------------
+            Case Globales.TipoMensaje.Exito '--------- Para Advertencia ---------------------
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

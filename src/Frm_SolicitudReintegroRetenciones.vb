@@ -169,12 +169,12 @@ Public Class Frm_SolicitudReintegroRetenciones
             End If
             Resp = Ws.CrearSolicitudReintegroRetencionIVA(DtCommit, Usuario)
             If Resp = "0" Then
-                MensajeLocal("Guardado con exito", 2)
+                MensajeLocal("Guardado con exito", Globales.TipoMensaje.Exito)
                 ' Reloading from the service replaces the grid, so it shows the server's state and
                 ' drops every tick.
                 Consultar()
             Else
-                MensajeLocal(String.Format("Error Actualizando registros:{0}", Resp), 1)
+                MensajeLocal(String.Format("Error Actualizando registros:{0}", Resp), Globales.TipoMensaje.Advertencia)
                 MsgBox(String.Format("Error Actualizando registros:{0}", Resp))
                 Exit Sub
             End If
@@ -210,7 +210,7 @@ Public Class Frm_SolicitudReintegroRetenciones
     End Sub
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -220,7 +220,7 @@ Public Class Frm_SolicitudReintegroRetenciones
                 ' or 2 shows nothing.
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
@@ -293,10 +293,10 @@ Public Class Frm_SolicitudReintegroRetenciones
                     DtCommit.TableName = "Table"
                     Resp = Ws.AnularSolicitudReintegroRetencionIVA(DtCommit, Usuario)
                     If Resp = "0" Then
-                        MensajeLocal("Anulado con exito", 2)
+                        MensajeLocal("Anulado con exito", Globales.TipoMensaje.Exito)
                         Consultar()
                     Else
-                        MensajeLocal(String.Format("Error anulando registros:{0}", Resp), 1)
+                        MensajeLocal(String.Format("Error anulando registros:{0}", Resp), Globales.TipoMensaje.Advertencia)
                         MsgBox(String.Format("Error anulando registros:{0}", Resp))
                         Exit Sub
                     End If

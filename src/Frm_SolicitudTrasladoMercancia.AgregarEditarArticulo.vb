@@ -398,7 +398,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
         ' Type 1 is a red banner shown for 10 seconds and type 2 a green one shown for 5 seconds.
         ' Any other type shows nothing.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -406,7 +406,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -76,37 +76,37 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
     Private Function ValidacionesGuardar(ByVal Preliminar As Boolean) As String
         Try
             If Trim(Txt_CodSucOrigen.Text).Length = 0 Then
-                MensajeLocal("Debe de seleccionar una Sucursal  de Origen", 1)
+                MensajeLocal("Debe de seleccionar una Sucursal  de Origen", Globales.TipoMensaje.Advertencia)
                 Txt_CodAlmOrigen.Focus()
                 Return "1"
             End If
 
             If Trim(Txt_CodAlmOrigen.Text).Length = 0 Then
-                MensajeLocal("Debe de seleccionar un Almacen de Origen", 1)
+                MensajeLocal("Debe de seleccionar un Almacen de Origen", Globales.TipoMensaje.Advertencia)
                 Txt_CodAlmOrigen.Focus()
                 Return "1"
             End If
 
             If Trim(Txt_CodSucDestino.Text).Length = 0 Then
-                MensajeLocal("Debe de seleccionar una Sucursal de Destino", 1)
+                MensajeLocal("Debe de seleccionar una Sucursal de Destino", Globales.TipoMensaje.Advertencia)
                 Txt_CodSucDestino.Focus()
                 Return "1"
             End If
 
 
             If Grd_Articulos.Rows.Count = 0 Then
-                MensajeLocal("Debe agregar un articulo", 1)
+                MensajeLocal("Debe agregar un articulo", Globales.TipoMensaje.Advertencia)
                 Txt_CodArticulo.Focus()
                 Return "1"
             End If
 
             If DatosSolicitudTraslado.Tables.Count < 1 Then
-                MensajeLocal("Los datos para el Traslado de Mercancia estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para el Traslado de Mercancia estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
             If DatosSolicitudTraslado.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No tiene ningun articulo agregado a el Traslado de Mercancia, por favor verifique", 1)
+                MensajeLocal("No tiene ningun articulo agregado a el Traslado de Mercancia, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -115,7 +115,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
 
                 For Each Rowx As DataRow In DatosSolicitudTraslado.Tables("LINE").Rows
                     If Rowx("Cantidad") = 0 Then
-                        MensajeLocal(String.Format("No ha indicado la cantidad en el Articulo:{0}, Nro.Linea:{1}", Rowx("CodArticulo"), Rowx("NroLinea")), 1)
+                        MensajeLocal(String.Format("No ha indicado la cantidad en el Articulo:{0}, Nro.Linea:{1}", Rowx("CodArticulo"), Rowx("NroLinea")), Globales.TipoMensaje.Advertencia)
                         rptError = "1"
                         Exit For
                     Else

@@ -60,7 +60,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
     Private Sub Btn_BuscarAlmDestino_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_BuscarAlmDestino.Click
         ' A warehouse is searched within a branch, so a branch is required first.
         If Txt_CodSucDestino.Text = "" Then
-            MensajeLocal("Debe Seleccionar una Sucursal de Destino", 1)
+            MensajeLocal("Debe Seleccionar una Sucursal de Destino", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -98,11 +98,11 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
                 ''' validar la tasa de cambio '''
                 If Trim(sender.text).Length = 0 Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("Debe introducir una tasa de cambio", 1)
+                    MensajeLocal("Debe introducir una tasa de cambio", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 ElseIf CDec(sender.text) = 0 Or Convert.ToDouble(CDec(sender.text)) < 0.000001 Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("La tasa de cambio debe ser mayor a cero", 1)
+                    MensajeLocal("La tasa de cambio debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -153,11 +153,11 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
         Try
             ''' validar la tasa de cambio '''
             If Trim(sender.text).Length = 0 Then
-                MensajeLocal("Debe introducir una tasa de cambio", 1)
+                MensajeLocal("Debe introducir una tasa de cambio", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Exit Sub
             ElseIf CDec(sender.text) = 0 Or Convert.ToDouble(CDec(sender.text)) < 0.000001 Then
-                MensajeLocal("La tasa de cambio debe ser mayor a cero", 1)
+                MensajeLocal("La tasa de cambio debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Exit Sub
             End If
@@ -185,7 +185,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
             TotalizarLineas()
 
         Catch ex As Exception
-            MensajeLocal(String.Format("Error:{0}", ex.Message), 1)
+            MensajeLocal(String.Format("Error:{0}", ex.Message), Globales.TipoMensaje.Advertencia)
             sender.focus()
         End Try
     End Sub
@@ -289,11 +289,11 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
         Resultado = Ws.UpdateDocStatusSolicitudTraslado(Txt_NumDocumento.Text, DocStatus)
 
         If Resultado <> "0" Then
-            MensajeLocal(String.Format("Error:{0}", Resultado), 1)
+            MensajeLocal(String.Format("Error:{0}", Resultado), Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
-        MensajeLocal("Documento modificado satisfactoriamente", 2)
+        MensajeLocal("Documento modificado satisfactoriamente", Globales.TipoMensaje.Exito)
         ' After a status change the form is cleared, so the document must be loaded again to see
         ' its new status.
         LimpiarControles()

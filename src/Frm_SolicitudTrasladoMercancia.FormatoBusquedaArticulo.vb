@@ -137,26 +137,26 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
         ' These preconditions match the search button's, so a scan and a search demand the same
         ' origin warehouse, rate and currency.
         If Trim(Txt_CodAlmOrigen.Text).Length = 0 Then
-            MensajeLocal("Debe seleccionar un Almacen de Origen", 1)
+            MensajeLocal("Debe seleccionar un Almacen de Origen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmOrigen.Focus()
             Return
         End If
 
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
         ' The rate must be at least 0.000001, so negative rates fail as well. For example,
         ' 0.0000005 is rejected.
         If CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Exit Sub
         End If
@@ -178,24 +178,24 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
     End Sub
     Private Sub Btn_BusquedaArticulo_Click(sender As Object, e As EventArgs) Handles Btn_BusquedaArticulo.Click
         If Trim(Txt_CodAlmOrigen.Text).Length = 0 Then
-            MensajeLocal("Debe seleccionar un Almacen de Origen", 1)
+            MensajeLocal("Debe seleccionar un Almacen de Origen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmOrigen.Focus()
             Return
         End If
 
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
         If CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Exit Sub
         End If
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Exit Sub
         End If
@@ -274,62 +274,62 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
     End Sub
     Public Function ValidarArticuloAgregar() As String
         If Len(Trim(Txt_CodArticulo.Text)) = 0 Then
-            MensajeLocal("Debe ingresar un Artículo", 1)
+            MensajeLocal("Debe ingresar un Artículo", Globales.TipoMensaje.Advertencia)
             Return "1"
         End If
 
 
         If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-            MensajeLocal("Debe ingresar una Cantidad", 1)
+            MensajeLocal("Debe ingresar una Cantidad", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
             Return "1"
         End If
         ' The same 0.000001 floor applies to quantity, so a quantity must be positive.
         If CDec(Txt_Cantidad.Text) = 0 Or CDec(Txt_Cantidad.Text) < 0.000001 Then
-            MensajeLocal("La cantidad a ingresar debe ser mayor a cero", 1)
+            MensajeLocal("La cantidad a ingresar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Txt_Cantidad.Focus()
             Return "1"
         End If
 
         If Len(Trim(Txt_CodAlmOrigen.Text)) = 0 Then
-            MensajeLocal("Debe seleccionar un Almacen de Origen", 1)
+            MensajeLocal("Debe seleccionar un Almacen de Origen", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmOrigen.Focus()
             Return "1"
         End If
 
 
         If Len(Trim(Txt_CodSucDestino.Text)) = 0 Then
-            MensajeLocal("Debe seleccionar una Sucursal de Destino", 1)
+            MensajeLocal("Debe seleccionar una Sucursal de Destino", Globales.TipoMensaje.Advertencia)
             Txt_CodSucDestino.Focus()
             Return "1"
         End If
 
         ' The warehouse codes are compared exactly as entered, with no trimming.
         If Txt_CodAlmOrigen.Text = Txt_CodAlmDestino.Text Then
-            MensajeLocal("El almacen Origen tiene que ser distinto al Almacen Destino", 1)
+            MensajeLocal("El almacen Origen tiene que ser distinto al Almacen Destino", Globales.TipoMensaje.Advertencia)
             Txt_CodAlmDestino.Focus()
             Return "1"
         End If
 
         If Len(Trim(Txt_Tasa.Text)) = 0 Then
-            MensajeLocal("Debe definir una tasa", 1)
+            MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Return "1"
         End If
         If CDec(Txt_Tasa.Text) = 0 Or CDec(Txt_Tasa.Text) < 0.000001 Then
-            MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Txt_Tasa.Focus()
             Return "1"
         End If
 
         If Len(Trim(Cmb_Moneda.Text)) = 0 Then
-            MensajeLocal("Debe definir una Moneda", 1)
+            MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Cmb_Moneda.Focus()
             Return "1"
         End If
         ' An article already in the document is rejected, and the entry fields are cleared.
         If Me.ExisteCodigoArticuloAgregadoDocumento(Txt_CodArticulo.Text) Then
-            MensajeLocal("El articulo ya se encuentra agregado", 1)
+            MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
             Me.LimpiarAgregar()
             Return "1"
         End If

@@ -87,11 +87,11 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
             ' A numeric first element means success, and the second element is then the document
             ' number. Otherwise the second element carries the error text shown to the user.
             If IsNumeric(ArrRes(0)) Then
-                MensajeLocal("Solicitud de Traslado de Mercancia Nro. " & ArrRes(1) & " fue generada correctamente", 2)
+                MensajeLocal("Solicitud de Traslado de Mercancia Nro. " & ArrRes(1) & " fue generada correctamente", Globales.TipoMensaje.Exito)
                 MsgBox("Solicitud de Traslado de Mercancia Nro. " & ArrRes(1) & " fue generada correctamente", vbInformation)
                 Return ArrRes(1)
             Else
-                MensajeLocal("Error guardando Solicitud de Traslado de Mercancia, contacte al personal de soporte", 1)
+                MensajeLocal("Error guardando Solicitud de Traslado de Mercancia, contacte al personal de soporte", Globales.TipoMensaje.Advertencia)
                 MsgBox(ArrRes(1))
                 Return "-1"
             End If
@@ -115,7 +115,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
 
                 ' Any result other than "0" is an error message, and the form keeps its content.
                 If num <> "0" Then
-                    MensajeLocal(num, 1)
+                    MensajeLocal(num, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If
@@ -215,12 +215,12 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
         Try
             'Valida que los dts este cargados
             If DatosSolicitudTraslado.Tables.Count < 1 Then
-                MensajeLocal("Los datos para la Solicitud de Traslado de Mercancia estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para la Solicitud de Traslado de Mercancia estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
             If DatosSolicitudTraslado.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No tiene ningun articulo agregado a la Solicitud de Traslado de Mercancia, por favor verifique", 1)
+                MensajeLocal("No tiene ningun articulo agregado a la Solicitud de Traslado de Mercancia, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -241,11 +241,11 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
 
         ' "0" means voided; any other text is shown as the error.
         If num <> "0" Then
-            MensajeLocal(num, 1)
+            MensajeLocal(num, Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
-        MensajeLocal("Documento Anulado satisfactoriamente", 2)
+        MensajeLocal("Documento Anulado satisfactoriamente", Globales.TipoMensaje.Exito)
         Btn_Guardar.Enabled = True
         Btn_Agregar.Enabled = True
 
@@ -471,7 +471,7 @@ Partial Public Class Frm_SolicitudTrasladoMercancia
     Private Sub Btn_BuscarAlmOrigen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_BuscarAlmOrigen.Click
         ' The origin warehouse search requires an origin branch first.
         If Txt_CodSucOrigen.Text = "" Then
-            MensajeLocal("Debe Seleccionar una Sucursal de Origen", 1)
+            MensajeLocal("Debe Seleccionar una Sucursal de Origen", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 

@@ -107,19 +107,19 @@ Public Class Frm_SubgrupoArticulo
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
 
         If String.IsNullOrWhiteSpace(Txt_Codigo.Text) Then
-            MensajeLocal("Debe introducir un código", 1)
+            MensajeLocal("Debe introducir un código", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             Exit Sub
         End If
 
         If String.IsNullOrWhiteSpace(Txt_Descrpcion.Text) Then
-            MensajeLocal("Debe de ingresar el nombre del subgrupo", 1)
+            MensajeLocal("Debe de ingresar el nombre del subgrupo", Globales.TipoMensaje.Advertencia)
             Txt_Descrpcion.Focus()
             Exit Sub
         End If
 
         If String.IsNullOrWhiteSpace(Txt_GrupoArt.Text) Then
-            MensajeLocal("Debe de seleccionar un Código de Grupo de Artículo", 1)
+            MensajeLocal("Debe de seleccionar un Código de Grupo de Artículo", Globales.TipoMensaje.Advertencia)
             Txt_Codigo.Focus()
             Exit Sub
         End If
@@ -145,11 +145,11 @@ Public Class Frm_SubgrupoArticulo
 
         ' The service returns "0" on success; any other value is treated as failure.
         If Resultado = "0" Then
-            MensajeLocal("Registro agregado satisfactoriamente", 2)
+            MensajeLocal("Registro agregado satisfactoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
 
         Else
-            MensajeLocal(msg_app_save_error, 1)
+            MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
     End Sub
@@ -178,11 +178,11 @@ Public Class Frm_SubgrupoArticulo
             If Resultado = "0" Then
 
                 CreateAuditoria(Usuario, Me.Text, "Elimino tipo de articulo: " & Txt_Codigo.Text, Date.Now, "Eliminar/Anular", Globales.Usuario)
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 LimpiarControles()
 
             Else
-                MensajeLocal(msg_app_delete_error, 1)
+                MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
             End If
         End If
 
@@ -221,7 +221,7 @@ Public Class Frm_SubgrupoArticulo
 
         Select Case Tipo
 
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -230,7 +230,7 @@ Public Class Frm_SubgrupoArticulo
                 Timer1.Interval = 5000
                 Timer1.Start()
 
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

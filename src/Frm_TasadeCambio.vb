@@ -42,19 +42,19 @@ Public Class Frm_TasadeCambio
             ' CDec parses with the current culture, and the boxes default to "0,00". Text that is
             ' empty or not numeric throws and lands in the outer Catch, which shows ex.Message.
             If CDec(Txt_TasaUSD.Text) = 0 Then
-                MensajeLocal("La tasa de cambio (Dolares) debe ser mayor a cero", 1)
+                MensajeLocal("La tasa de cambio (Dolares) debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Txt_TasaUSD.Focus()
                 Return
             End If
 
             If CDec(Txt_TasaEuro.Text) = 0 Then
-                MensajeLocal("La tasa de cambio (Euros) debe ser mayor a cero", 1)
+                MensajeLocal("La tasa de cambio (Euros) debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Txt_TasaEuro.Focus()
                 Return
             End If
 
             If CDec(Txt_TasaCOP.Text) = 0 Then
-                MensajeLocal("La tasa de cambio (Pesos) debe ser mayor a cero", 1)
+                MensajeLocal("La tasa de cambio (Pesos) debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Txt_TasaCOP.Focus()
                 Return
             End If
@@ -63,7 +63,7 @@ Public Class Frm_TasadeCambio
             ' validated.
             If ConfigPOS.TasaCambio.ManejaTasaAlterna = True Then
                 If CDec(txt_TasaAlterna.Text) = 0 Then
-                    MensajeLocal("La tasa de cambio (Alterna) debe ser mayor a cero", 1)
+                    MensajeLocal("La tasa de cambio (Alterna) debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     txt_TasaAlterna.Focus()
                     Return
                 End If
@@ -72,26 +72,26 @@ Public Class Frm_TasadeCambio
             ' The zero checks run first so a zero gets its own message. This check then rejects
             ' negatives and anything below 0.000001.
             If CDec(Txt_TasaUSD.Text) < 0.000001 Then
-                MensajeLocal("La tasa de cambio (Dolares) sobrepasa el monto minimo permitido", 1)
+                MensajeLocal("La tasa de cambio (Dolares) sobrepasa el monto minimo permitido", Globales.TipoMensaje.Advertencia)
                 Txt_TasaUSD.Focus()
                 Return
             End If
 
             If CDec(Txt_TasaEuro.Text) < 0.000001 Then
-                MensajeLocal("La tasa de cambio (Euros) sobrepasa el monto minimo permitido", 1)
+                MensajeLocal("La tasa de cambio (Euros) sobrepasa el monto minimo permitido", Globales.TipoMensaje.Advertencia)
                 Txt_TasaEuro.Focus()
                 Return
             End If
 
             If CDec(Txt_TasaCOP.Text) < 0.000001 Then
-                MensajeLocal("La tasa de cambio (Pesos) sobrepasa el monto minimo permitido", 1)
+                MensajeLocal("La tasa de cambio (Pesos) sobrepasa el monto minimo permitido", Globales.TipoMensaje.Advertencia)
                 Txt_TasaCOP.Focus()
                 Return
             End If
 
             If ConfigPOS.TasaCambio.ManejaTasaAlterna = True Then
                 If CDec(txt_TasaAlterna.Text) < 0.000001 Then
-                    MensajeLocal("La tasa de cambio (Alterna) sobrepasa el monto minimo permitido", 1)
+                    MensajeLocal("La tasa de cambio (Alterna) sobrepasa el monto minimo permitido", Globales.TipoMensaje.Advertencia)
                     txt_TasaAlterna.Focus()
                     Return
                 End If
@@ -171,7 +171,7 @@ Public Class Frm_TasadeCambio
                     End If
                 End If
 
-                MensajeLocal(msg_success, 2)
+                MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                 ' Reload only after every comparison and audit row is built; reload errors are
                 ' swallowed so the save still finishes.
                 CargarParametrizacion()
@@ -181,11 +181,11 @@ Public Class Frm_TasadeCambio
             Else
                 ' Any result other than "0" means the rates were not saved; no prices, audit or
                 ' mail are touched.
-                MensajeLocal(msg_app_save_error, 1)
+                MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
             End If
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
     Private Sub Txt_TasaUSD_KeyDown(sender As Object, e As KeyEventArgs) Handles Txt_TasaUSD.KeyDown
@@ -216,7 +216,7 @@ Public Class Frm_TasadeCambio
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 ' Errores
+            Case Globales.TipoMensaje.Advertencia ' Errores
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -225,7 +225,7 @@ Public Class Frm_TasadeCambio
                 Me.Timer1.Interval = 10000
                 Me.Timer1.Start()
                 Exit Sub
-            Case 2 ' Mensajes
+            Case Globales.TipoMensaje.Exito ' Mensajes
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje

@@ -202,31 +202,31 @@ Public Class Frm_TrasladoBoveda
     Private Sub Btn_Agregar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_Agregar.Click
 
         If Txt_monto.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar un monto", 1)
+            MensajeLocal("Debe ingresar un monto", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Exit Sub
         ElseIf Cbo_moneda.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar un tipo de moneda", 1)
+            MensajeLocal("Debe ingresar un tipo de moneda", Globales.TipoMensaje.Advertencia)
             Cbo_moneda.Focus()
             Exit Sub
         ElseIf Not IsNumeric(Txt_monto.Text) Then
-            MensajeLocal("Debe ingresar un monto válido", 1)
+            MensajeLocal("Debe ingresar un monto válido", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Exit Sub
         ElseIf CDec(Txt_monto.Text) <= 0 Then
-            MensajeLocal("Debe ingresar un valor mayor a cero", 1)
+            MensajeLocal("Debe ingresar un valor mayor a cero", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Exit Sub
         End If
 
         If cbo_TipoMovimiento.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el tipo de movimiento", 1)
+            MensajeLocal("Debe seleccionar el tipo de movimiento", Globales.TipoMensaje.Advertencia)
             cbo_TipoMovimiento.Focus()
             Exit Sub
         End If
 
         If Cbo_Motivo.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el tipo de egreso", 1)
+            MensajeLocal("Debe seleccionar el tipo de egreso", Globales.TipoMensaje.Advertencia)
             Cbo_Motivo.Focus()
             Exit Sub
         End If
@@ -234,7 +234,7 @@ Public Class Frm_TrasladoBoveda
         ' Cbo_CodTenedorV is hidden and mirrors the name combo, so this is empty until a holder
         ' name is chosen.
         If Cbo_CodTenedorV.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe Seleccionar un tenedor de valor", 1)
+            MensajeLocal("Debe Seleccionar un tenedor de valor", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Exit Sub
         End If
@@ -256,22 +256,22 @@ Public Class Frm_TrasladoBoveda
         ' 60,00 already added, entering 50,00 gives 110,00 and is rejected. Cbo_moneda1 holds the
         ' currency code at the same index as the description in Cbo_moneda.
         If (CDec(Txt_monto.Text) + MontoDisponible) > CDec(Lbl_MontoDolar.Text) And Cbo_moneda1.Text = "USD" Then
-            MensajeLocal("Debe ingresar un monto menor al saldo disponible", 1)
+            MensajeLocal("Debe ingresar un monto menor al saldo disponible", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Exit Sub
 
         ElseIf (CDec(Txt_monto.Text) + MontoDisponible) > CDec(Lbl_MontoBolivar.Text) And Cbo_moneda1.Text = "Bs" Then
-            MensajeLocal("Debe ingresar un monto menor al saldo disponible", 1)
+            MensajeLocal("Debe ingresar un monto menor al saldo disponible", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Exit Sub
 
         ElseIf (CDec(Txt_monto.Text) + MontoDisponible) > CDec(Lbl_MontoEuro.Text) And Cbo_moneda1.Text = "EUR" Then
-            MensajeLocal("Debe ingresar un monto menor al saldo disponible", 1)
+            MensajeLocal("Debe ingresar un monto menor al saldo disponible", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Exit Sub
 
         ElseIf (CDec(Txt_monto.Text) + MontoDisponible) > CDec(Lbl_MontoPeso.Text) And Cbo_moneda1.Text = "COP" Then
-            MensajeLocal("Debe ingresar un monto menor al saldo disponible", 1)
+            MensajeLocal("Debe ingresar un monto menor al saldo disponible", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Exit Sub
         End If
@@ -350,7 +350,7 @@ Public Class Frm_TrasladoBoveda
                 Cbo_NomTenedorV.Enabled = True
             End If
         Else
-            MensajeLocal("No existe ninguna información para eliminar", 1)
+            MensajeLocal("No existe ninguna información para eliminar", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
         End If
 
@@ -455,13 +455,13 @@ Public Class Frm_TrasladoBoveda
                 Txt_comentario.Enabled = False
 
             Else
-                MensajeLocal("Documento no encontrado", 1)
+                MensajeLocal("Documento no encontrado", Globales.TipoMensaje.Advertencia)
                 LimpiarControles()
                 Correlativos()
             End If
 
         Else
-            MensajeLocal("Documento no encontrado", 1)
+            MensajeLocal("Documento no encontrado", Globales.TipoMensaje.Advertencia)
             LimpiarControles()
             Correlativos()
         End If
@@ -547,7 +547,7 @@ Public Class Frm_TrasladoBoveda
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 'error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
@@ -556,7 +556,7 @@ Public Class Frm_TrasladoBoveda
                 Timer1.Enabled = True
                 Timer1.Interval = 5000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 'Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
@@ -571,44 +571,44 @@ Public Class Frm_TrasladoBoveda
     Private Sub Btn_Guardar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_Guardar.Click
 
         If cbo_TipoMovimiento.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el topo de movimiento", 1)
+            MensajeLocal("Debe seleccionar el topo de movimiento", Globales.TipoMensaje.Advertencia)
             cbo_TipoMovimiento.Focus()
             Exit Sub
         End If
 
         If Cbo_Motivo.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el tipo de egreso", 1)
+            MensajeLocal("Debe seleccionar el tipo de egreso", Globales.TipoMensaje.Advertencia)
             Cbo_Motivo.Focus()
             Exit Sub
         End If
 
         If Data_Auditoria.Rows.Count() = 0 Then
-            MensajeLocal("Debe agregar un monto", 1)
+            MensajeLocal("Debe agregar un monto", Globales.TipoMensaje.Advertencia)
             Txt_monto.Focus()
             Exit Sub
         End If
 
         If txt_cedula.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar cédula o Rif", 1)
+            MensajeLocal("Debe ingresar cédula o Rif", Globales.TipoMensaje.Advertencia)
             txt_cedula.Focus()
             Exit Sub
         End If
 
         If txt_nombre.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar nombre del receptor", 1)
+            MensajeLocal("Debe ingresar nombre del receptor", Globales.TipoMensaje.Advertencia)
             txt_nombre.Focus()
             Exit Sub
         End If
 
         If txt_telefono.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar el teléfono", 1)
+            MensajeLocal("Debe ingresar el teléfono", Globales.TipoMensaje.Advertencia)
             txt_telefono.Focus()
             Exit Sub
         End If
 
         ' Both values come from the CodSucursal column, so branches are compared by code.
         If Cbo_SucDestino.SelectedValue = Cbo_SucOrigen.SelectedValue Then
-            MensajeLocal("La sucursal destino no puede ser igual a la sucursal origen", 1)
+            MensajeLocal("La sucursal destino no puede ser igual a la sucursal origen", Globales.TipoMensaje.Advertencia)
             Cbo_SucDestino.Enabled = True
             Cbo_SucDestino.Focus()
             Cbo_Motivo.Focus()
@@ -617,7 +617,7 @@ Public Class Frm_TrasladoBoveda
 
         ' Destination starts at -1 after every reset, so this forces an explicit choice.
         If Cbo_SucDestino.SelectedIndex < 0 Then
-            MensajeLocal("Debe seleccionar una sucursal destino", 1)
+            MensajeLocal("Debe seleccionar una sucursal destino", Globales.TipoMensaje.Advertencia)
             Cbo_SucDestino.DroppedDown = True
             Cbo_SucDestino.Focus()
             Exit Sub

@@ -139,7 +139,7 @@ Partial Public Class Frm_TrasladoMercancia
             End Select
 
             If String.IsNullOrEmpty(CodUbicacionDestino) Then
-                MensajeLocal("No se ha podido asignar una ubicación para el artículo, por favor verifique", 1)
+                MensajeLocal("No se ha podido asignar una ubicación para el artículo, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -161,7 +161,7 @@ Partial Public Class Frm_TrasladoMercancia
             DatosTraslados.GetChanges()
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 

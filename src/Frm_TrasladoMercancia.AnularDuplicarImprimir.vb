@@ -115,12 +115,12 @@ Partial Public Class Frm_TrasladoMercancia
         Try
 
             If DatosTraslados.Tables.Count < 1 Then
-                MensajeLocal("Los datos para el Traslado de Mercancia estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para el Traslado de Mercancia estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
             If DatosTraslados.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No tiene ningun articulo agregado a el Traslado de Mercancia, por favor verifique", 1)
+                MensajeLocal("No tiene ningun articulo agregado a el Traslado de Mercancia, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
             'Validar Existencia de Articulos
@@ -144,15 +144,15 @@ Partial Public Class Frm_TrasladoMercancia
                     Dim drDisponibilidadExistencia() As DataRow = resultDisponibilidadExistencia.Tables(0).Select("ExistenciaPosAnulacion < 0")
 
                     If drDisponibilidadExistencia.Length > 0 Then
-                        MensajeLocal(String.Format("No es posible anular el documento. El articulo:{0}, Nro.Linea:{1} recae en Negativo en el almacen {2}", drDisponibilidadExistencia.First()("CodArticulo"), drDisponibilidadExistencia.First()("NroLinea"), drDisponibilidadExistencia.First()("NomAlmacen")), 1)
+                        MensajeLocal(String.Format("No es posible anular el documento. El articulo:{0}, Nro.Linea:{1} recae en Negativo en el almacen {2}", drDisponibilidadExistencia.First()("CodArticulo"), drDisponibilidadExistencia.First()("NroLinea"), drDisponibilidadExistencia.First()("NomAlmacen")), Globales.TipoMensaje.Advertencia)
                         Return "1"
                     End If
                 Else
-                    MensajeLocal("Error validando Existencias, No se obtuvo registros coincidentes con el documento", 1)
+                    MensajeLocal("Error validando Existencias, No se obtuvo registros coincidentes con el documento", Globales.TipoMensaje.Advertencia)
                     Return "1"
                 End If
             Else
-                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Existencias", 1)
+                MensajeLocal("No se obtuvo respuesta del servidor, Error validando Existencias", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -179,15 +179,15 @@ Partial Public Class Frm_TrasladoMercancia
                             ' Lines tracked by IMEI have an empty Serial, so the IMEI is shown
                             ' instead.
                             If serial.Length <= 0 Then serial = drDisponibilidadSeriales.First()("IMEI")
-                            MensajeLocal(String.Format("No es posible anular el documento. El {0}: {1}  del articulo:{2}, Nro.Linea:{3} ya se encuentra disponible en el Almacen {4}", If(Len(drDisponibilidadSeriales.First()("Serial")) > 0, "Serial", "IMEI"), serial, drDisponibilidadSeriales.First()("CodArticulo"), drDisponibilidadSeriales.First()("NroLineaDoc"), drDisponibilidadSeriales.First()("NomAlmacen")), 1)
+                            MensajeLocal(String.Format("No es posible anular el documento. El {0}: {1}  del articulo:{2}, Nro.Linea:{3} ya se encuentra disponible en el Almacen {4}", If(Len(drDisponibilidadSeriales.First()("Serial")) > 0, "Serial", "IMEI"), serial, drDisponibilidadSeriales.First()("CodArticulo"), drDisponibilidadSeriales.First()("NroLineaDoc"), drDisponibilidadSeriales.First()("NomAlmacen")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
                     Else
-                        MensajeLocal("Error validando Seriales, No se obtuvo registros coincidentes con el documento", 1)
+                        MensajeLocal("Error validando Seriales, No se obtuvo registros coincidentes con el documento", Globales.TipoMensaje.Advertencia)
                         Return "1"
                     End If
                 Else
-                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando Seriales", 1)
+                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando Seriales", Globales.TipoMensaje.Advertencia)
                     Return "1"
                 End If
             End If
@@ -209,15 +209,15 @@ Partial Public Class Frm_TrasladoMercancia
 
                         If drDisponibilidadLotes.Length > 0 Then
                             Dim nlote As String = drDisponibilidadLotes.First()("Lote")
-                            MensajeLocal(String.Format("No es posible anular el documento. El Nro. de Lote: {0} del articulo:{1}, Nro.Linea:{2} recae en Negativo en el almacen {3}", nlote, drDisponibilidadLotes.First()("CodArticulo"), drDisponibilidadLotes.First()("NroLinea"), drDisponibilidadLotes.First()("NomAlmacen")), 1)
+                            MensajeLocal(String.Format("No es posible anular el documento. El Nro. de Lote: {0} del articulo:{1}, Nro.Linea:{2} recae en Negativo en el almacen {3}", nlote, drDisponibilidadLotes.First()("CodArticulo"), drDisponibilidadLotes.First()("NroLinea"), drDisponibilidadLotes.First()("NomAlmacen")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
                     Else
-                        MensajeLocal("Error validando Lotes, No se obtuvo registros coincidentes con el documento", 1)
+                        MensajeLocal("Error validando Lotes, No se obtuvo registros coincidentes con el documento", Globales.TipoMensaje.Advertencia)
                         Return "1"
                     End If
                 Else
-                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando Lotes", 1)
+                    MensajeLocal("No se obtuvo respuesta del servidor, Error validando Lotes", Globales.TipoMensaje.Advertencia)
                     Return "1"
                 End If
             End If

@@ -337,7 +337,7 @@ Partial Public Class Frm_TrasladoMercancia
     Private Sub Btn_BuscarAlmOrigen_Click(sender As Object, e As EventArgs) Handles Btn_BuscarAlmOrigen.Click
         ' A warehouse search needs the origin branch first.
         If Txt_CodSucOrigen.Text = "" Then
-            MensajeLocal("Debe Seleccionar una Sucursal de Origen", 1)
+            MensajeLocal("Debe Seleccionar una Sucursal de Origen", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -463,7 +463,7 @@ Partial Public Class Frm_TrasladoMercancia
     Private Sub Btn_BuscarAlmDestino_Click(sender As Object, e As EventArgs) Handles Btn_BuscarAlmDestino.Click
         ' A destination warehouse cannot be searched without a destination branch.
         If Txt_CodSucDestino.Text = "" Then
-            MensajeLocal("Debe Seleccionar una Sucursal de Destino", 1)
+            MensajeLocal("Debe Seleccionar una Sucursal de Destino", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 

@@ -74,7 +74,7 @@ Partial Public Class Frm_TrasladoMercancia
                             ' An item with serials or lots may appear only once per document, so
                             ' duplicates are refused before the dialog opens.
                             If Me.ExisteCodigoArticuloAgregadoDocumento(Me.Txt_CodArticulo.Text) Then
-                                Me.MensajeLocal("El articulo ya se encuentra agregado", 1)
+                                Me.MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
                                 LimpiarAgregar()
                                 Exit Sub
                             End If
@@ -131,7 +131,7 @@ Partial Public Class Frm_TrasladoMercancia
                         If Me.ds_Articulo.Tables(0).Rows(0).Item("Perecedero") Then
 
                             If Me.ExisteCodigoArticuloAgregadoDocumento(Me.Txt_CodArticulo.Text) Then
-                                Me.MensajeLocal("El articulo ya se encuentra agregado", 1)
+                                Me.MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
                                 LimpiarAgregar()
                                 Exit Sub
                             End If
@@ -198,50 +198,50 @@ Partial Public Class Frm_TrasladoMercancia
     ''' </summary>
     Public Function ValidarArticuloAgregar() As String
         If Len(Trim(Me.Txt_CodArticulo.Text)) = 0 Then
-            Me.MensajeLocal("Debe ingresar un Artículo", 1)
+            Me.MensajeLocal("Debe ingresar un Artículo", Globales.TipoMensaje.Advertencia)
             Return "1"
         ElseIf Len(Trim(Me.Txt_Cantidad.Text)) = 0 Then
-            Me.MensajeLocal("Debe ingresar una Cantidad", 1)
+            Me.MensajeLocal("Debe ingresar una Cantidad", Globales.TipoMensaje.Advertencia)
             Me.Txt_Cantidad.Focus()
             Return "1"
         ElseIf CDec(Me.Txt_Cantidad.Text) = 0 Or CDec(Me.Txt_Cantidad.Text) < 0.000001 Then
-            Me.MensajeLocal("La cantidad a ingresar debe ser mayor a cero", 1)
+            Me.MensajeLocal("La cantidad a ingresar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Me.Txt_Cantidad.Focus()
             Return "1"
         ElseIf Len(Trim(Me.Txt_CodAlmOrigen.Text)) = 0 Then
-            Me.MensajeLocal("Debe seleccionar un Almacen de Origen", 1)
+            Me.MensajeLocal("Debe seleccionar un Almacen de Origen", Globales.TipoMensaje.Advertencia)
             Me.Txt_CodAlmOrigen.Focus()
             Return "1"
         ElseIf Len(Trim(Me.Txt_CodSucDestino.Text)) = 0 Then
-            Me.MensajeLocal("Debe seleccionar una Sucursal de Destino", 1)
+            Me.MensajeLocal("Debe seleccionar una Sucursal de Destino", Globales.TipoMensaje.Advertencia)
             Me.Txt_CodSucDestino.Focus()
             Return "1"
         ElseIf Len(Trim(Me.Txt_CodAlmDestino.Text)) = 0 Then
-            Me.MensajeLocal("Debe seleccionar una Sucursal de Destino", 1)
+            Me.MensajeLocal("Debe seleccionar una Sucursal de Destino", Globales.TipoMensaje.Advertencia)
             Me.Txt_CodSucDestino.Focus()
             Return "1"
         ElseIf Me.Txt_CodAlmOrigen.Text = Me.Txt_CodAlmDestino.Text Then
-            Me.MensajeLocal("El almacen Origen tiene que ser distinto al Almacen Destino", 1)
+            Me.MensajeLocal("El almacen Origen tiene que ser distinto al Almacen Destino", Globales.TipoMensaje.Advertencia)
             Me.Txt_CodAlmDestino.Focus()
             Return "1"
         ElseIf CDec(Me.Txt_Cantidad.Text) * Me.ds_Articulo.Tables(0).Rows(0).Item("FactorUMCompra") > Me.ds_Articulo.Tables(0).Rows(0).Item("Existencia") Then
-            Me.MensajeLocal("La cantidad es mayor a la existencia actual", 1)
+            Me.MensajeLocal("La cantidad es mayor a la existencia actual", Globales.TipoMensaje.Advertencia)
             Me.Txt_Cantidad.Focus()
             Return "1"
         ElseIf Len(Trim(Me.Txt_Tasa.Text)) = 0 Then
-            Me.MensajeLocal("Debe definir una tasa", 1)
+            Me.MensajeLocal("Debe definir una tasa", Globales.TipoMensaje.Advertencia)
             Me.Txt_Tasa.Focus()
             Return "1"
         ElseIf CDec(Me.Txt_Tasa.Text) = 0 Or CDec(Me.Txt_Tasa.Text) < 0.000001 Then
-            Me.MensajeLocal("La tasa de cambio no puede ser cero", 1)
+            Me.MensajeLocal("La tasa de cambio no puede ser cero", Globales.TipoMensaje.Advertencia)
             Me.Txt_Tasa.Focus()
             Return "1"
         ElseIf Len(Trim(Me.Cmb_Moneda.Text)) = 0 Then
-            Me.MensajeLocal("Debe definir una Moneda", 1)
+            Me.MensajeLocal("Debe definir una Moneda", Globales.TipoMensaje.Advertencia)
             Me.Cmb_Moneda.Focus()
             Return "1"
         ElseIf Me.ExisteCodigoArticuloAgregadoDocumento(Me.Txt_CodArticulo.Text) Then
-            Me.MensajeLocal("El articulo ya se encuentra agregado", 1)
+            Me.MensajeLocal("El articulo ya se encuentra agregado", Globales.TipoMensaje.Advertencia)
             LimpiarAgregar()
             Return "1"
         Else

@@ -242,7 +242,7 @@ Partial Public Class Frm_TrasladoMercancia
                 End If
 
             Catch ex As Exception
-                MensajeLocal(ex.Message, 1)
+                MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             End Try
         End If
     End Sub
@@ -435,7 +435,7 @@ Partial Public Class Frm_TrasladoMercancia
         ' Tipo 1 shows a red alert for 10 seconds and Tipo 2 a green notice for 5 seconds. Any
         ' other value changes nothing.
         Select Case Tipo
-            Case 1 'Tipo de mensaje alerta
+            Case Globales.TipoMensaje.Advertencia 'Tipo de mensaje alerta
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -443,7 +443,7 @@ Partial Public Class Frm_TrasladoMercancia
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Tipo de mensaje informativo
+            Case Globales.TipoMensaje.Exito 'Tipo de mensaje informativo
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

@@ -56,31 +56,31 @@ Partial Public Class Frm_TrasladoMercancia
     Private Function ValidacionesGuardar(ByVal Preliminar As Boolean) As String
         Try
             If Trim(Txt_CodSucOrigen.Text).Length = 0 Then
-                MensajeLocal("Debe de seleccionar una Sucursal  de Origen", 1)
+                MensajeLocal("Debe de seleccionar una Sucursal  de Origen", Globales.TipoMensaje.Advertencia)
                 Txt_CodAlmOrigen.Focus()
                 Return "1"
             End If
 
             If Trim(Txt_CodAlmOrigen.Text).Length = 0 Then
-                MensajeLocal("Debe de seleccionar un Almacen de Origen", 1)
+                MensajeLocal("Debe de seleccionar un Almacen de Origen", Globales.TipoMensaje.Advertencia)
                 Txt_CodAlmOrigen.Focus()
                 Return "1"
             End If
 
             If Trim(Txt_CodSucDestino.Text).Length = 0 Then
-                MensajeLocal("Debe de seleccionar una Sucursal de Destino", 1)
+                MensajeLocal("Debe de seleccionar una Sucursal de Destino", Globales.TipoMensaje.Advertencia)
                 Txt_CodSucDestino.Focus()
                 Return "1"
             End If
 
             If Trim(Txt_CodAlmDestino.Text).Length = 0 Then
-                MensajeLocal("Debe de seleccionar un Almacen de Destino", 1)
+                MensajeLocal("Debe de seleccionar un Almacen de Destino", Globales.TipoMensaje.Advertencia)
                 Txt_CodAlmDestino.Focus()
                 Return "1"
             End If
 
             If Grd_Articulos.Rows.Count = 0 Then
-                MensajeLocal("Debe agregar un articulo", 1)
+                MensajeLocal("Debe agregar un articulo", Globales.TipoMensaje.Advertencia)
                 Txt_CodArticulo.Focus()
                 Return "1"
             End If
@@ -89,12 +89,12 @@ Partial Public Class Frm_TrasladoMercancia
             ' Checked before Tables("LINE") is indexed. A missing LINE table still raises an
             ' exception, which the Catch turns into "1".
             If DatosTraslados.Tables.Count < 1 Then
-                MensajeLocal("Los datos para el Traslado de Mercancia estan incompletos, por favor verifique", 1)
+                MensajeLocal("Los datos para el Traslado de Mercancia estan incompletos, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
             If DatosTraslados.Tables("LINE").Rows.Count = 0 Then
-                MensajeLocal("No tiene ningun articulo agregado a el Traslado de Mercancia, por favor verifique", 1)
+                MensajeLocal("No tiene ningun articulo agregado a el Traslado de Mercancia, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Return "1"
             End If
 
@@ -105,7 +105,7 @@ Partial Public Class Frm_TrasladoMercancia
                 Dim EvaluaCantidad_cero As Boolean = False
                 For Each row As DataRow In DatosTraslados.Tables("LINE").Rows
                     If row("Cantidad") = 0 Then
-                        MensajeLocal(String.Format("No ha indicado la cantidad en el Articulo:{0}, Nro.Linea:{1}", row("CodArticulo"), row("NroLinea")), 1)
+                        MensajeLocal(String.Format("No ha indicado la cantidad en el Articulo:{0}, Nro.Linea:{1}", row("CodArticulo"), row("NroLinea")), Globales.TipoMensaje.Advertencia)
                         EvaluaCantidad_cero = "1"
                         Exit For
                     Else
@@ -134,7 +134,7 @@ Partial Public Class Frm_TrasladoMercancia
                     ' Example: Existencia 10 and CantidadXUndMed 12 give -2, so the save stops at
                     ' this line.
                     If Linea("Existencia") - Linea("CantidadXUndMed") < 0 Then
-                        MensajeLocal(String.Format("El inventario recae en negativo para el articulo:{0}, Nro.Linea:{1}", Linea("CodArticulo"), Linea("NroLinea")), 1)
+                        MensajeLocal(String.Format("El inventario recae en negativo para el articulo:{0}, Nro.Linea:{1}", Linea("CodArticulo"), Linea("NroLinea")), Globales.TipoMensaje.Advertencia)
                         Return "1"
                     End If
 
@@ -146,7 +146,7 @@ Partial Public Class Frm_TrasladoMercancia
                         ' Cantidad 3 needs three rows with NroLineaDoc equal to this NroLinea.
                         ' IMEI lines are counted from the same table.
                         If cont.Count <> Linea("Cantidad") Then
-                            MensajeLocal(String.Format("No se han cargado los seriales para el articulo:{0}, Nro.Linea:{1}", Linea("CodArticulo"), Linea("NroLinea")), 1)
+                            MensajeLocal(String.Format("No se han cargado los seriales para el articulo:{0}, Nro.Linea:{1}", Linea("CodArticulo"), Linea("NroLinea")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
 
@@ -167,7 +167,7 @@ Partial Public Class Frm_TrasladoMercancia
                                         Dim arreglo = Ds_SerialArt.Tables(0).Select(String.Format("Disponible ={0}", False))
                                         If arreglo.Length > 0 Then
                                             Continuar = True
-                                            MensajeLocal(String.Format("El Serial:{0} del Artículo:{1}, en el Almacen:{2} no se encuentra disponible", row("Serial"), arreglo.First.Item("CodArticulo"), arreglo.First.Item("Almacen")), 1)
+                                            MensajeLocal(String.Format("El Serial:{0} del Artículo:{1}, en el Almacen:{2} no se encuentra disponible", row("Serial"), arreglo.First.Item("CodArticulo"), arreglo.First.Item("Almacen")), Globales.TipoMensaje.Advertencia)
                                             Exit For
                                         End If
                                     End If
@@ -180,7 +180,7 @@ Partial Public Class Frm_TrasladoMercancia
                                         ' passes while another draft's serial blocks.
                                         If Trim(DsSerial_articulo.Tables(0).Rows(0)("NumDoc")) <> Trim(Txt_NumDocumento.Text) Then
                                             Continuar = True
-                                            MensajeLocal("El serial ya está ingresado en el Ajuste de Inventario preliminar: " & DsSerial_articulo.Tables(0).Rows(0)("NumDoc"), 1)
+                                            MensajeLocal("El serial ya está ingresado en el Ajuste de Inventario preliminar: " & DsSerial_articulo.Tables(0).Rows(0)("NumDoc"), Globales.TipoMensaje.Advertencia)
                                             Exit For
                                         End If
                                     End If
@@ -206,7 +206,7 @@ Partial Public Class Frm_TrasladoMercancia
                                         Dim arreglo = Ds_IMEIArt.Tables(0).Select(String.Format("Disponible ={0}", False))
                                         If arreglo.Length > 0 Then
                                             Continuar = True
-                                            MensajeLocal(String.Format("El IMEI:{0} del Artículo:{1}, en el Almacen:{2} no se encuentra disponible", row("IMEI"), arreglo.First.Item("CodArticulo"), arreglo.First.Item("Almacen")), 1)
+                                            MensajeLocal(String.Format("El IMEI:{0} del Artículo:{1}, en el Almacen:{2} no se encuentra disponible", row("IMEI"), arreglo.First.Item("CodArticulo"), arreglo.First.Item("Almacen")), Globales.TipoMensaje.Advertencia)
                                             Exit For
                                         End If
                                     End If
@@ -218,7 +218,7 @@ Partial Public Class Frm_TrasladoMercancia
                                         ' draft blocks saving, while the current document's own
                                         ' draft is accepted.
                                         If Trim(DsIMEI_Articulo.Tables(0).Rows(0)("NumDoc")) <> Trim(Txt_NumDocumento.Text) Then
-                                            MensajeLocal("El IMEI ya está ingresado en el Ajuste de Inventario preliminar: " & DsIMEI_Articulo.Tables(0).Rows(0)("NumDoc"), 1)
+                                            MensajeLocal("El IMEI ya está ingresado en el Ajuste de Inventario preliminar: " & DsIMEI_Articulo.Tables(0).Rows(0)("NumDoc"), Globales.TipoMensaje.Advertencia)
                                             Continuar = True
                                             Exit For
                                         End If
@@ -237,7 +237,7 @@ Partial Public Class Frm_TrasladoMercancia
                         ' Lot quantities must add up to the line quantity, e.g. Cantidad 5 split
                         ' as lots of 2 and 3.
                         If Rows_Lotes.Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> Linea("Cantidad") Then
-                            MensajeLocal(String.Format("No se han cargado los Números de Lote para el articulo:{0}, Nro.Linea:{1}", Linea("CodArticulo"), Linea("NroLinea")), 1)
+                            MensajeLocal(String.Format("No se han cargado los Números de Lote para el articulo:{0}, Nro.Linea:{1}", Linea("CodArticulo"), Linea("NroLinea")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
 
@@ -253,12 +253,12 @@ Partial Public Class Frm_TrasladoMercancia
                                 ' the same as one whose Exist_Disponible is below CantidadXUndMed.
                                 If Ds_LoteArt.Tables.Count > 0 AndAlso Ds_LoteArt.Tables(0).Rows.Count > 0 Then
                                     If Ds_LoteArt.Tables(0).Rows(0)("Exist_Disponible") - row("CantidadXUndMed") < 0 Then
-                                        MensajeLocal(String.Format("El inventario recae en negativo para el Lote:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("Lote"), Linea("CodArticulo"), Linea("CodAlmOrigen"), Linea("NroLinea")), 1)
+                                        MensajeLocal(String.Format("El inventario recae en negativo para el Lote:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("Lote"), Linea("CodArticulo"), Linea("CodAlmOrigen"), Linea("NroLinea")), Globales.TipoMensaje.Advertencia)
                                         Return "1"
                                     End If
 
                                 Else
-                                    MensajeLocal(String.Format("El inventario recae en negativo para el Lote:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("Lote"), Linea("CodArticulo"), Linea("CodAlmOrigen"), Linea("NroLinea")), 1)
+                                    MensajeLocal(String.Format("El inventario recae en negativo para el Lote:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("Lote"), Linea("CodArticulo"), Linea("CodAlmOrigen"), Linea("NroLinea")), Globales.TipoMensaje.Advertencia)
                                     Return "1"
                                 End If
 
@@ -273,7 +273,7 @@ Partial Public Class Frm_TrasladoMercancia
                         ' Location quantities must add up to Cantidad. A location with no stock
                         ' record is rejected like one with too little stock.
                         If Rows_Ubicaciones.Sum(Function(s) s.Field(Of Decimal)("Cantidad")) <> Linea("Cantidad") Then
-                            MensajeLocal(String.Format("No se han cargado las Ubicaciones para el articulo:{0}, Nro.Linea:{1}", Linea("CodArticulo"), Linea("NroLinea")), 1)
+                            MensajeLocal(String.Format("No se han cargado las Ubicaciones para el articulo:{0}, Nro.Linea:{1}", Linea("CodArticulo"), Linea("NroLinea")), Globales.TipoMensaje.Advertencia)
                             Return "1"
                         End If
 
@@ -287,11 +287,11 @@ Partial Public Class Frm_TrasladoMercancia
 
                                 If Ds_UbicacionesArt.Tables.Count > 0 AndAlso Ds_UbicacionesArt.Tables(0).Rows.Count > 0 Then
                                     If Ds_UbicacionesArt.Tables(0).Rows(0)("Exist_Disponible") - row("CantidadXUndMed") < 0 Then
-                                        MensajeLocal(String.Format("El inventario recae en negativo en la Ubicación:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("CodUbicacion"), Linea("CodArticulo"), Linea("CodAlmOrigen"), Linea("NroLinea")), 1)
+                                        MensajeLocal(String.Format("El inventario recae en negativo en la Ubicación:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("CodUbicacion"), Linea("CodArticulo"), Linea("CodAlmOrigen"), Linea("NroLinea")), Globales.TipoMensaje.Advertencia)
                                         Return "1"
                                     End If
                                 Else
-                                    MensajeLocal(String.Format("El inventario recae en negativo en la Ubicación:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("CodUbicacion"), Linea("CodArticulo"), Linea("CodAlmOrigen"), Linea("NroLinea")), 1)
+                                    MensajeLocal(String.Format("El inventario recae en negativo en la Ubicación:{0} del articulo:{1} en el almacen:{2}, Nro.Linea:{3}", row("CodUbicacion"), Linea("CodArticulo"), Linea("CodAlmOrigen"), Linea("NroLinea")), Globales.TipoMensaje.Advertencia)
                                     Return "1"
                                 End If
 
@@ -419,13 +419,13 @@ Partial Public Class Frm_TrasladoMercancia
             ' user.
             If IsNumeric(Respuesta(0)) = True Then
 
-                MensajeLocal(String.Format("Traslado de Mercancia Nro. {0} fue generada correctamente", Respuesta(1)), 2)
+                MensajeLocal(String.Format("Traslado de Mercancia Nro. {0} fue generada correctamente", Respuesta(1)), Globales.TipoMensaje.Exito)
                 MsgBox(String.Format("Traslado de Mercancia Nro. {0} fue generada correctamente", Respuesta(1)), MsgBoxStyle.Information)
                 Guardar = Respuesta(1)
 
             Else
 
-                MensajeLocal("Error guardando Traslado de Mercancia, contacte al personal de soporte", 1)
+                MensajeLocal("Error guardando Traslado de Mercancia, contacte al personal de soporte", Globales.TipoMensaje.Advertencia)
                 MsgBox(Respuesta(1))
                 Guardar = "-1"
 
@@ -452,7 +452,7 @@ Partial Public Class Frm_TrasladoMercancia
             If MessageBox.Show("Desea eliminar el documento preliminar?", "Información del Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 Respuesta = Ws.DeleteTrasladoPreliminarById(NumDocPreliminar)
                 If Respuesta <> "0" Then
-                    MensajeLocal(Respuesta, 1)
+                    MensajeLocal(Respuesta, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If

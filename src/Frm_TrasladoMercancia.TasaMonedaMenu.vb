@@ -16,11 +16,11 @@ Partial Public Class Frm_TrasladoMercancia
 
                 If Trim(sender.text).Length = 0 Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("Debe introducir una tasa de cambio", 1)
+                    MensajeLocal("Debe introducir una tasa de cambio", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 ElseIf CDec(sender.text) = 0 Or CDec(sender.text) < 0.000001 Then
                     e.SuppressKeyPress = True
-                    MensajeLocal("La tasa de cambio debe ser mayor a cero", 1)
+                    MensajeLocal("La tasa de cambio debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
 
@@ -62,7 +62,7 @@ Partial Public Class Frm_TrasladoMercancia
 
             Catch ex As Exception
                 e.SuppressKeyPress = True
-                MensajeLocal(ex.Message, 1)
+                MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
                 Try
                     TotalizarLineas()
                 Catch
@@ -80,11 +80,11 @@ Partial Public Class Frm_TrasladoMercancia
         ' returns focus to the box. Exceptions are reported and the lines are totalled again.
         Try
             If Trim(sender.text).Length = 0 Then
-                MensajeLocal("Debe introducir una tasa de cambio", 1)
+                MensajeLocal("Debe introducir una tasa de cambio", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Exit Sub
             ElseIf CDec(sender.text) = 0 Or CDec(sender.text) < 0.000001 Then
-                MensajeLocal("La tasa de cambio debe ser mayor a cero", 1)
+                MensajeLocal("La tasa de cambio debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 sender.focus()
                 Exit Sub
             End If
@@ -120,7 +120,7 @@ Partial Public Class Frm_TrasladoMercancia
             TotalizarLineas()
 
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             Try
                 TotalizarLineas()
             Catch

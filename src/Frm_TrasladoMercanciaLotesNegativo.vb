@@ -130,7 +130,7 @@ Public Class Frm_TrasladoMercanciaLotesNegativo
                         Next
                         Frm_TrasladoMercancia.DatosTraslados.AcceptChanges()
                     Else
-                        MensajeLocal(RespuestaSQl, 1)
+                        MensajeLocal(RespuestaSQl, Globales.TipoMensaje.Advertencia)
                         MsgBox(RespuestaSQl)
                         ' Both failure paths end at this label and leave without closing, so
                         ' ContinuaAgregarSeriales is not changed.
@@ -201,20 +201,20 @@ SalirGuardarExit:
             ' Checks run in order: empty lot, duplicate, empty quantity, non-positive quantity,
             ' then stock. A duplicate also clears the inputs.
             If Len(Trim(Txt_NroLote.Text)) = 0 Then
-                MensajeLocal("Debe introducir un número de lote", 1)
+                MensajeLocal("Debe introducir un número de lote", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             ElseIf ComprobarLoteAgregado(Txt_NroLote.Text) = True Then
                 LimpiarControles()
-                MensajeLocal("El número de lote ya está agregado", 1)
+                MensajeLocal("El número de lote ya está agregado", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             ElseIf Len(Trim(Txt_Cantidad.Text)) = 0 Then
-                MensajeLocal("Debe introducir una cantidad", 1)
+                MensajeLocal("Debe introducir una cantidad", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             ElseIf CDec(Txt_Cantidad.Text) = 0 Or CDec(Txt_Cantidad.Text) < 0.000001 Then
-                MensajeLocal("La cantidad a agregar debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad a agregar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             ElseIf CDec(Txt_Existencia.Text) < (CDec(Txt_Cantidad.Text) * FactorUM) Then
-                MensajeLocal("La cantidad a agregar es mayor a la existencia actual", 1)
+                MensajeLocal("La cantidad a agregar es mayor a la existencia actual", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -290,7 +290,7 @@ SalirGuardarExit:
                 Dim CantidadTotal As Decimal = DatosLotes.AsEnumerable().Sum(Function(T) T.Field(Of Decimal)("Cantidad"))
                 Txt_CantidadTotal.Text = FormatNumber(CantidadTotal, ConfigPOS.Interfaces.NumDecimalesCantidad)
             Else
-                MensajeLocal("No se encuentra ningun serial para eliminar", 1)
+                MensajeLocal("No se encuentra ningun serial para eliminar", Globales.TipoMensaje.Advertencia)
             End If
             DatosLotes.AcceptChanges()
             Txt_NroLote.Focus()
@@ -310,7 +310,7 @@ SalirGuardarExit:
     ''' </summary>
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer) 'Tipo 1 Error, 2 Satisfactorio
         Select Case Tipo
-            Case 1  'Error
+            Case Globales.TipoMensaje.Advertencia  'Error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -318,7 +318,7 @@ SalirGuardarExit:
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2  'Satisfactorio
+            Case Globales.TipoMensaje.Exito  'Satisfactorio
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

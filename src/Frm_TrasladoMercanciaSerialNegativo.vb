@@ -151,7 +151,7 @@ Public Class Frm_TrasladoMercanciaSerialNegativo
                         Next
                         Frm_TrasladoMercancia.DatosTraslados.AcceptChanges()
                     Else
-                        MensajeLocal(msg, 1)
+                        MensajeLocal(msg, Globales.TipoMensaje.Advertencia)
                         MsgBox(msg)
                         Exit Sub
                     End If
@@ -299,7 +299,7 @@ Public Class Frm_TrasladoMercanciaSerialNegativo
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 'Tiempo de Ejecucion del mensaje: 10 segundo
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Red
@@ -308,7 +308,7 @@ Public Class Frm_TrasladoMercanciaSerialNegativo
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 'Tiempo de Ejecucion del mensaje: 5 segundo
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Green

@@ -98,7 +98,7 @@ Public Class Frm_TrasladoMercanciaUbicaciones
                         Frm_TrasladoMercancia.DatosTraslados.AcceptChanges()
 
                     Else
-                        MensajeLocal(Mensaje, 1)
+                        MensajeLocal(Mensaje, Globales.TipoMensaje.Advertencia)
                         MsgBox(Mensaje)
                         Exit Sub
                     End If
@@ -163,7 +163,7 @@ Public Class Frm_TrasladoMercanciaUbicaciones
     Private Sub Btn_Agregar_Click(sender As Object, e As EventArgs) Handles Btn_Agregar.Click
         Try
             If Len(Trim(Txt_CodUbicacion.Text)) = 0 Then
-                MensajeLocal("Debe introducir una Ubicación", 1)
+                MensajeLocal("Debe introducir una Ubicación", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -171,25 +171,25 @@ Public Class Frm_TrasladoMercanciaUbicaciones
             ' the user picks another.
             If ComprobarUbicacionAgregado(Txt_CodUbicacion.Text) = True Then
                 LimpiarControlesEntrada()
-                MensajeLocal("La Ubicación ya se encuntra agregada", 1)
+                MensajeLocal("La Ubicación ya se encuntra agregada", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             If Len(Trim(Txt_Cantidad.Text)) = 0 Then
-                MensajeLocal("Debe introducir una cantidad", 1)
+                MensajeLocal("Debe introducir una cantidad", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' Rejects zero, negatives and amounts under 0.000001.
             If CDec(Txt_Cantidad.Text) = 0 Or CDbl(CDec(Txt_Cantidad.Text)) < 0.000001 Then
-                MensajeLocal("La cantidad a agregar debe ser mayor a cero", 1)
+                MensajeLocal("La cantidad a agregar debe ser mayor a cero", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
             ' Stock is compared in stock units. With FactorUM 12, adding 3 needs an existence of
             ' at least 36.
             If CDec(Txt_Existencia.Text) < CDec(Txt_Cantidad.Text) * FactorUM Then
-                MensajeLocal("La cantidad a agregar es mayor a la existencia actual", 1)
+                MensajeLocal("La cantidad a agregar es mayor a la existencia actual", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -201,7 +201,7 @@ Public Class Frm_TrasladoMercanciaUbicaciones
             ' Equal is allowed. With a line of 10 and 6 already assigned, 4 is accepted and 5 is
             ' rejected.
             If CantidadUbicacionesAsignadas + CDec(Txt_Cantidad.Text) > Cantidad Then
-                MensajeLocal("La cantidad supera a la cantidad a asignar", 1)
+                MensajeLocal("La cantidad supera a la cantidad a asignar", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
 
@@ -270,7 +270,7 @@ Public Class Frm_TrasladoMercanciaUbicaciones
                 Dim TotalUbicaciones As Decimal = (From data In DatosUbicaciones Select data.Field(Of Decimal)("Cantidad")).Sum
                 Txt_CantidadTotal.Text = FormatNumber(TotalUbicaciones, ConfigPOS.Interfaces.NumDecimalesCantidad)
             Else
-                MensajeLocal("No se encuentra ningun registro para eliminar", 1)
+                MensajeLocal("No se encuentra ningun registro para eliminar", Globales.TipoMensaje.Advertencia)
             End If
             ' Runs even when nothing was removed.
             DatosUbicaciones.AcceptChanges()
@@ -286,7 +286,7 @@ Public Class Frm_TrasladoMercanciaUbicaciones
     End Sub
     Friend Sub MensajeLocal(Mensaje As String, Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Red
                 Etiqueta.Text = Mensaje
@@ -295,7 +295,7 @@ Public Class Frm_TrasladoMercanciaUbicaciones
                 ' Errors stay 10 seconds and confirmations 5. The timer then hides the bar.
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = System.Drawing.Color.Green
                 Etiqueta.Text = Mensaje

@@ -109,7 +109,7 @@ Public Class Frm_TrasladosRealizados
         ' 1 is an error banner (red, 10 s) and 2 a success banner (green, 5 s). Any other value
         ' shows nothing.
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -117,7 +117,7 @@ Public Class Frm_TrasladosRealizados
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje

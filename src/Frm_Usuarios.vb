@@ -91,7 +91,7 @@ Public Class Frm_Usuarios
 
     Private Sub Btn_Guardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Guardar.Click
         If Txt_idusuario.TextLength = 0 Then
-            MensajeLocal("Debe ingresar el usuario", 1)
+            MensajeLocal("Debe ingresar el usuario", Globales.TipoMensaje.Advertencia)
             Txt_idusuario.Focus()
             Exit Sub
         Else
@@ -100,7 +100,7 @@ Public Class Frm_Usuarios
             For i = 0 To datosconceptos.Tables(0).Rows.Count - 1 Step +1
                 ID = datosconceptos.Tables(0).Rows(i).Item(0)
                 If Trim(Txt_idusuario.Text.ToUpper) = ID Then
-                    MensajeLocal("Id Usuario reservada por el sistema", 1)
+                    MensajeLocal("Id Usuario reservada por el sistema", Globales.TipoMensaje.Advertencia)
                     Txt_idusuario.Focus()
                     Exit Sub
                 End If
@@ -108,24 +108,24 @@ Public Class Frm_Usuarios
         End If
 
         If Txt_nombre.TextLength = 0 Then
-            MensajeLocal("Debe ingresar el nombre", 1)
+            MensajeLocal("Debe ingresar el nombre", Globales.TipoMensaje.Advertencia)
             Txt_nombre.Focus()
             Exit Sub
         ElseIf Txt_password1.TextLength = 0 Then
-            MensajeLocal("Debe ingresar la contraseña", 1)
+            MensajeLocal("Debe ingresar la contraseña", Globales.TipoMensaje.Advertencia)
             Txt_password1.Focus()
             Exit Sub
         ElseIf Txt_correo.TextLength > 0 Then
             Try
                 Dim Addr = New MailAddress(Txt_correo.Text)
             Catch ex As Exception
-                MensajeLocal("Formato de correo incorrecto", 1)
+                MensajeLocal("Formato de correo incorrecto", Globales.TipoMensaje.Advertencia)
                 Txt_correo.Focus()
                 Exit Sub
             End Try
         End If
         If Cbo_nivel.Text.Trim = "" Then
-            MensajeLocal("Debe seleccionar un nivel de usuario", 1)
+            MensajeLocal("Debe seleccionar un nivel de usuario", Globales.TipoMensaje.Advertencia)
             Cbo_nivel.Focus()
             Cbo_nivel.DroppedDown = True
             Exit Sub
@@ -151,7 +151,7 @@ GrabarUsuario:
         datosClave = Ws.ValidaClave(Encripta(Txt_password1.Text), Trim(Txt_idusuario.Text))
         If datosClave.Tables.Count > 0 Then
             If datosClave.Tables(0).Rows.Count > 0 Then
-                MensajeLocal("La contraseña ya ha sido utilizada, por favor verifique", 1)
+                MensajeLocal("La contraseña ya ha sido utilizada, por favor verifique", Globales.TipoMensaje.Advertencia)
                 Txt_password1.Focus()
                 Txt_password1.SelectAll()
                 Exit Sub
@@ -162,7 +162,7 @@ GrabarUsuario:
         If DatosUsuario.Tables.Count > 0 Then
             If DatosUsuario.Tables(0).Rows.Count > 0 Then
                 If DatosUsuario.Tables(0).Rows(0).Item(6) <> "ADMINISTRADOR" And Cbo_nivel.Text = "ADMINISTRADOR" Then
-                    MensajeLocal("No posee privilegios para crear un usuario Administrador", 1)
+                    MensajeLocal("No posee privilegios para crear un usuario Administrador", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             End If
@@ -203,7 +203,7 @@ GrabarUsuario:
                 If IsNumeric(Resultado2) = True Then
                     CreateAuditoria(Usuario, Me.Text, "Guardo/Actualizo Autorización " & Me.Txt_idusuario.Text, Date.Now, "Agregar/Actualizar", Usuario)
                 Else
-                    MensajeLocal(msg_app_save_error, 1)
+                    MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             ElseIf UsuarioExistente = False Then
@@ -221,11 +221,11 @@ GrabarUsuario:
                 Ws.SaveUserSecurityFRONT(RegistrosFront)
                 Ws.SaveUserSecurityBACKOFFICE(RegistrosBackOffice)
             End If
-            MensajeLocal(msg_success, 2)
+            MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             statusLimpiarControles = True
             LimpiarControles()
         Else
-            MensajeLocal(msg_app_save_error, 1)
+            MensajeLocal(msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
     Private Sub LimpiarControles()
@@ -279,7 +279,7 @@ GrabarUsuario:
 
     Private Sub Btn_Eliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Eliminar.Click
         If Txt_idusuario.Text.ToUpper = Usuario.ToUpper Then
-            MensajeLocal("No se puede eliminar el usuario, el usuario se encuentra conectado", 1)
+            MensajeLocal("No se puede eliminar el usuario, el usuario se encuentra conectado", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
         Dim i As Integer
@@ -287,7 +287,7 @@ GrabarUsuario:
         For i = 0 To datosconceptos.Tables(0).Rows.Count - 1 Step +1
             ID = datosconceptos.Tables(0).Rows(i).Item(0)
             If Txt_idusuario.Text.ToUpper = ID.ToUpper Then
-                MensajeLocal("No se puede eliminar el usuario, Id Usuario reservada por el sistema", 1)
+                MensajeLocal("No se puede eliminar el usuario, Id Usuario reservada por el sistema", Globales.TipoMensaje.Advertencia)
                 Txt_idusuario.Focus()
                 Exit Sub
             End If
@@ -295,11 +295,11 @@ GrabarUsuario:
         If Not (Jerarquia_Usuario <= CDbl(Cbo_Jerarquia.Text) And Jerarquia_Usuario <= 1) Then
             If ModificaPermisos = True Then
                 If CDbl(Cbo_Jerarquia.Text) <= Jerarquia_Usuario Then
-                    MensajeLocal("No posee privilegios para eliminar ususarios: " + Cbo_nivel.Text, 1)
+                    MensajeLocal("No posee privilegios para eliminar ususarios: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             Else
-                MensajeLocal("No posee privilegios para eliminar ususarios: " + Cbo_nivel.Text, 1)
+                MensajeLocal("No posee privilegios para eliminar ususarios: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -308,11 +308,11 @@ GrabarUsuario:
 
         Resultado = Ws.DeleteUsuarios(Txt_idusuario.Text)
         If Resultado = "0" Then
-            MensajeLocal(msg_success, 2)
+            MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             statusLimpiarControles = True
             LimpiarControles()
         Else
-            MensajeLocal(msg_app_delete_error, 1)
+            MensajeLocal(msg_app_delete_error, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
@@ -469,7 +469,7 @@ GrabarUsuario:
 
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -477,7 +477,7 @@ GrabarUsuario:
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -506,27 +506,27 @@ GrabarUsuario:
         Try
             If Txt_idusuario.Text <> "" Then
                 If ModificaPermisos = False AndAlso (Jerarquia_Usuario >= CDbl(Cbo_Jerarquia.Text) And Not Jerarquia_Usuario <= 1) Then
-                    MensajeLocal("No posee privilegios para cambiar permisos de ususarios: " + Cbo_nivel.Text, 1)
+                    MensajeLocal("No posee privilegios para cambiar permisos de ususarios: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
                 If CDbl(Cbo_Jerarquia.Text) = 0 And Jerarquia_Usuario > 0 Then
-                    MensajeLocal("No posee privilegios para cambiar permisos de ususarios: " + Cbo_nivel.Text, 1)
+                    MensajeLocal("No posee privilegios para cambiar permisos de ususarios: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
                 If Jerarquia_Usuario > 1 Then
                     If ModificaPermisos = True Then
                         If CDbl(Cbo_Jerarquia.Text) <= Jerarquia_Usuario Then
-                            MensajeLocal("No posee privilegios para cambiar permisos de ususarios: " + Cbo_nivel.Text, 1)
+                            MensajeLocal("No posee privilegios para cambiar permisos de ususarios: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         ElseIf Txt_idusuario.Text.ToUpper = Usuario.ToUpper And Jerarquia_Usuario > 1 Then
-                            MensajeLocal("No posee privilegios para cambiar permisos de ususario", 1)
+                            MensajeLocal("No posee privilegios para cambiar permisos de ususario", Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         End If
 
                         existenteFront = Ws.GetUserLevelBoolFRONT(Txt_idusuario.Text)
                         existenteBackOffice = Ws.GetUserlevelboolBackOffice(Txt_idusuario.Text)
                         If UsuarioExistente = False And (existenteFront = True Or existenteBackOffice = True) Then
-                            MensajeLocal("El Id de ususario ya pertenece a un usuario creado", 1)
+                            MensajeLocal("El Id de ususario ya pertenece a un usuario creado", Globales.TipoMensaje.Advertencia)
                         ElseIf Frm_SeguridadFront.Created = False Then
                             Frm_SeguridadFront.StartPosition = FormStartPosition.CenterScreen
                             Frm_SeguridadFront.Txt_id.Text = Txt_idusuario.Text
@@ -536,7 +536,7 @@ GrabarUsuario:
                             Frm_SeguridadFront.BringToFront()
                         End If
                     Else
-                        MensajeLocal("No posee privilegios para cambiar permisos de ususarios", 1)
+                        MensajeLocal("No posee privilegios para cambiar permisos de ususarios", Globales.TipoMensaje.Advertencia)
                         Exit Sub
                     End If
                 Else
@@ -551,7 +551,7 @@ GrabarUsuario:
                 End If
             End If
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 
@@ -568,17 +568,17 @@ GrabarUsuario:
                 If Jerarquia_Usuario >= CDbl(Cbo_Jerarquia.Text) Then
                     If JerarquiaOriginal <> CDbl(Cbo_Jerarquia.Text) Then
                         If CDbl(Cbo_Jerarquia.Text) > Jerarquia_Usuario Then
-                            MensajeLocal("No posee privilegios para cambiar el nivel de seguridad a: " + Cbo_nivel.Text, 1)
+                            MensajeLocal("No posee privilegios para cambiar el nivel de seguridad a: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                             Cbo_Jerarquia.Text = Jerarquia
                             Cbo_nivel.Text = Nivel
                             Exit Sub
                         ElseIf Jerarquia_Usuario >= CDbl(Cbo_Jerarquia.Text) And Jerarquia_Usuario > 1 Then
-                            MensajeLocal("No posee privilegios para cambiar el nivel de seguridad a: " + Cbo_nivel.Text, 1)
+                            MensajeLocal("No posee privilegios para cambiar el nivel de seguridad a: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                             Cbo_Jerarquia.Text = Jerarquia
                             Cbo_nivel.Text = Nivel
                             Exit Sub
                         ElseIf CDbl(Cbo_Jerarquia.Text) = 0 And Jerarquia_Usuario > 0 Then
-                            MensajeLocal("No posee privilegios para cambiar el nivel de seguridad a: " + Cbo_nivel.Text, 1)
+                            MensajeLocal("No posee privilegios para cambiar el nivel de seguridad a: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                             Cbo_Jerarquia.Text = Jerarquia
                             Cbo_nivel.Text = Nivel
                             Exit Sub
@@ -588,17 +588,17 @@ GrabarUsuario:
                 End If
             Else
                 If Jerarquia_Usuario > CDbl(Cbo_Jerarquia.Text) Then
-                    MensajeLocal("No posee privilegios para cambiar el nivel de seguridad a: " + Cbo_nivel.Text, 1)
+                    MensajeLocal("No posee privilegios para cambiar el nivel de seguridad a: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                     Cbo_Jerarquia.Text = Jerarquia
                     Cbo_nivel.SelectedIndex = -1
                     Exit Sub
                 ElseIf Jerarquia_Usuario >= CDbl(Cbo_Jerarquia.Text) And Jerarquia_Usuario > 1 Then
-                    MensajeLocal("No posee privilegios para cambiar el nivel de seguridad a: " + Cbo_nivel.Text, 1)
+                    MensajeLocal("No posee privilegios para cambiar el nivel de seguridad a: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                     Cbo_Jerarquia.Text = Jerarquia
                     Cbo_nivel.SelectedIndex = -1
                     Exit Sub
                 ElseIf CDbl(Cbo_Jerarquia.Text) = 0 And Jerarquia_Usuario > 0 Then
-                    MensajeLocal("No posee privilegios para cambiar el nivel de seguridad a: " + Cbo_nivel.Text, 1)
+                    MensajeLocal("No posee privilegios para cambiar el nivel de seguridad a: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                     Cbo_Jerarquia.Text = Jerarquia
                     Cbo_nivel.SelectedIndex = -1
                     Exit Sub
@@ -650,25 +650,25 @@ GrabarUsuario:
         Try
             If Txt_idusuario.Text <> "" Then
                 If Jerarquia_Usuario >= CDbl(Cbo_Jerarquia.Text) And Not Jerarquia_Usuario <= 1 Then
-                    MensajeLocal("No posee privilegios para imprimir claves de usuarios: " + Cbo_nivel.Text, 1)
+                    MensajeLocal("No posee privilegios para imprimir claves de usuarios: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
                 If CDbl(Cbo_Jerarquia.Text) = 0 And Jerarquia_Usuario > 0 Then
-                    MensajeLocal("No posee privilegios para imprimir claves de usuarios: " + Cbo_nivel.Text, 1)
+                    MensajeLocal("No posee privilegios para imprimir claves de usuarios: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
                 If Jerarquia_Usuario > 1 Then
                     If ModificaPermisos = True Then
                         If CDbl(Cbo_Jerarquia.Text) <= Jerarquia_Usuario Then
-                            MensajeLocal("No posee privilegios para imprimir claves de usuarios: " + Cbo_nivel.Text, 1)
+                            MensajeLocal("No posee privilegios para imprimir claves de usuarios: " + Cbo_nivel.Text, Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         ElseIf Txt_idusuario.Text.ToUpper = Usuario.ToUpper And Jerarquia_Usuario > 1 Then
-                            MensajeLocal("No posee privilegios para imprimir claves de usuarios", 1)
+                            MensajeLocal("No posee privilegios para imprimir claves de usuarios", Globales.TipoMensaje.Advertencia)
                             Exit Sub
                         End If
                         ImprimirEtiqueta()
                     Else
-                        MensajeLocal("No posee privilegios para imprimir claves de usuarios", 1)
+                        MensajeLocal("No posee privilegios para imprimir claves de usuarios", Globales.TipoMensaje.Advertencia)
                         Exit Sub
                     End If
                 Else
@@ -676,7 +676,7 @@ GrabarUsuario:
                 End If
             End If
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 
@@ -703,7 +703,7 @@ GrabarUsuario:
                 Reporte = "ETIQUETA"
                 FEtiquetas.Show()
             Catch ex As Exception
-                MensajeLocal(ex.Message, 1)
+                MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
             End Try
         End If
     End Sub

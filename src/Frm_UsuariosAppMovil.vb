@@ -64,37 +64,37 @@ Public Class Frm_UsuariosAppMovil
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
 
         If Txt_idusuario.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar el usuario", 1)
+            MensajeLocal("Debe ingresar el usuario", Globales.TipoMensaje.Advertencia)
             Txt_idusuario.Focus()
             Exit Sub
         End If
 
         If String.IsNullOrWhiteSpace(Txt_idusuario.Text.Trim) Then
-            MensajeLocal("Debe ingresar el usuario", 1)
+            MensajeLocal("Debe ingresar el usuario", Globales.TipoMensaje.Advertencia)
             Txt_idusuario.Focus()
             Exit Sub
         End If
 
         If Trim(Txt_idusuario.Text.ToUpper) = "KLKPOS" Then
-            MensajeLocal("Id Usuario reservada por el sistema", 1)
+            MensajeLocal("Id Usuario reservada por el sistema", Globales.TipoMensaje.Advertencia)
             Txt_idusuario.Focus()
             Exit Sub
         End If
 
         If Txt_nombre.TextLength = 0 Then
-            MensajeLocal("Debe ingresar el nombre", 1)
+            MensajeLocal("Debe ingresar el nombre", Globales.TipoMensaje.Advertencia)
             Txt_nombre.Focus()
             Exit Sub
         End If
 
         If Txt_Password.TextLength = 0 Then
-            MensajeLocal("Debe ingresar la contraseña", 1)
+            MensajeLocal("Debe ingresar la contraseña", Globales.TipoMensaje.Advertencia)
             Txt_Password.Focus()
             Exit Sub
         End If
 
         If String.IsNullOrWhiteSpace(Txt_VenSap.Tag.ToString.Trim) OrElse Txt_VenSap.Tag.ToString.Trim = "-1" Then
-            MensajeLocal("Debe seleccionar un vendedor", 1)
+            MensajeLocal("Debe seleccionar un vendedor", Globales.TipoMensaje.Advertencia)
             Txt_VenSap.Focus()
             Exit Sub
         End If
@@ -104,7 +104,7 @@ Public Class Frm_UsuariosAppMovil
                 'Create the MailAddress.
                 Dim m As New System.Net.Mail.MailAddress(Txt_correo.Text)
             Catch ex As Exception
-                MensajeLocal("Formato de correo incorrecto", 1)
+                MensajeLocal("Formato de correo incorrecto", Globales.TipoMensaje.Advertencia)
                 Txt_correo.Focus()
                 Exit Sub
             End Try
@@ -184,7 +184,7 @@ Public Class Frm_UsuariosAppMovil
                 If IsNumeric(res_app_mobile_permisos) = True Then
                     Globales.CreateAuditoria(Globales.Usuario, Me.Text, "Guardo/Actualizo Autorización " & Txt_idusuario.Text, Date.Now, "Agregar/Actualizar", Globales.Usuario)
                 Else
-                    MensajeLocal(Globales.msg_app_save_error, 1)
+                    MensajeLocal(Globales.msg_app_save_error, Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             Else
@@ -201,12 +201,12 @@ Public Class Frm_UsuariosAppMovil
                 End If
             End If
 
-            MensajeLocal(Globales.msg_success, 2)
+            MensajeLocal(Globales.msg_success, Globales.TipoMensaje.Exito)
 
             statusLimpiarControles = True
             LimpiarControles()
         Else
-            MensajeLocal(Globales.msg_app_save_error, 1)
+            MensajeLocal(Globales.msg_app_save_error, Globales.TipoMensaje.Advertencia)
         End If
 
 
@@ -251,7 +251,7 @@ Public Class Frm_UsuariosAppMovil
 
     Private Sub Btn_Eliminar_Click(sender As Object, e As EventArgs) Handles Btn_Eliminar.Click
         If Txt_idusuario.Text.ToUpper = Globales.Usuario.ToUpper Then
-            MensajeLocal("No se puede eliminar el usuario, el usuario se encuentra conectado", 1)
+            MensajeLocal("No se puede eliminar el usuario, el usuario se encuentra conectado", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
@@ -261,12 +261,12 @@ Public Class Frm_UsuariosAppMovil
             Resultado = Globales.Ws.DeleteUsuariosAppMovil(Txt_idusuario.Text)
             If Resultado = "0" Then
                 Globales.CreateAuditoria(Globales.Usuario, Me.Text, "Elimino Usuario app Movil: " & Txt_idusuario.Text, Date.Now, "Eliminar/Anular", Globales.Usuario)
-                MensajeLocal(Globales.msg_success, 2)
+                MensajeLocal(Globales.msg_success, Globales.TipoMensaje.Exito)
 
                 statusLimpiarControles = True
                 LimpiarControles()
             Else
-                MensajeLocal(Globales.msg_app_delete_error, 1)
+                MensajeLocal(Globales.msg_app_delete_error, Globales.TipoMensaje.Advertencia)
 
             End If
 
@@ -354,7 +354,7 @@ Public Class Frm_UsuariosAppMovil
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         'Tipo mensaje 1 =Error/2 =Guardar
         Select Case Tipo
-            Case 1 'Mensajes de error
+            Case Globales.TipoMensaje.Advertencia 'Mensajes de error
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -362,7 +362,7 @@ Public Class Frm_UsuariosAppMovil
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2 'Mensajes de Guardar
+            Case Globales.TipoMensaje.Exito 'Mensajes de Guardar
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -395,14 +395,14 @@ Public Class Frm_UsuariosAppMovil
                 If Globales.Jerarquia_Usuario > 1 Then
                     If Globales.ModificaPermisos = True Then
                         If Txt_idusuario.Text.ToUpper() = Globales.Usuario.ToUpper() And Globales.Jerarquia_Usuario > 1 Then
-                            MensajeLocal("No posee privilegios para cambiar permisos de ususario", 1)
+                            MensajeLocal("No posee privilegios para cambiar permisos de ususario", Globales.TipoMensaje.Advertencia)
 
                             Return
                         End If
 
                         ExistenteRegistros = Globales.Ws.GetUserLevelBoolAppMovil(Txt_idusuario.Text)
                         If UsuarioExistente = False And ExistenteRegistros = True Then
-                            MensajeLocal("El Id de ususario ya pertenece a un usuario creado", 1)
+                            MensajeLocal("El Id de ususario ya pertenece a un usuario creado", Globales.TipoMensaje.Advertencia)
                         Else
 
                             If Frm_SeguridadAppMovil.Created = False Then
@@ -415,7 +415,7 @@ Public Class Frm_UsuariosAppMovil
                             End If
                         End If
                     Else
-                        MensajeLocal("No posee privilegios para cambiar permisos de ususarios", 1)
+                        MensajeLocal("No posee privilegios para cambiar permisos de ususarios", Globales.TipoMensaje.Advertencia)
                         Return
                     End If
                 Else
@@ -430,7 +430,7 @@ Public Class Frm_UsuariosAppMovil
                 End If
             End If
         Catch ex As Exception
-            MensajeLocal(ex.Message, 1)
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 

@@ -123,7 +123,7 @@ Public Class Frm_Vales
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1 'SEVERIDAD - ERROR
+            Case Globales.TipoMensaje.Advertencia 'SEVERIDAD - ERROR
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Me.Etiqueta.Text = Mensaje
@@ -131,7 +131,7 @@ Public Class Frm_Vales
                 Me.Timer1.Enabled = True
                 Me.Timer1.Interval = 5000
                 Me.Timer1.Start()
-            Case 2 'SEVERIDAD - INFORMACION
+            Case Globales.TipoMensaje.Exito 'SEVERIDAD - INFORMACION
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Me.Etiqueta.Text = Mensaje
@@ -180,19 +180,19 @@ Public Class Frm_Vales
 
     Private Sub Btn_Agregar_Click(sender As Object, e As EventArgs) Handles Btn_Agregar.Click
         If Me.Cbo_moneda.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe seleccionar el tipo de moneda", 1)
+            MensajeLocal("Debe seleccionar el tipo de moneda", Globales.TipoMensaje.Advertencia)
             Me.Cbo_moneda.Focus()
             Exit Sub
         End If
 
         If Me.Txt_monto.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar el monto", 1)
+            MensajeLocal("Debe ingresar el monto", Globales.TipoMensaje.Advertencia)
             Me.Txt_monto.Focus()
             Exit Sub
         End If
 
         If IsNumeric(Me.Txt_monto.Text) = False Then
-            MensajeLocal("Debe ingresar un monto válido", 1)
+            MensajeLocal("Debe ingresar un monto válido", Globales.TipoMensaje.Advertencia)
             Me.Txt_monto.Focus()
             Exit Sub
         End If
@@ -201,26 +201,26 @@ Public Class Frm_Vales
         ' The limit comes from parsing the balance label text back, so the label must stay in a
         ' format that Decimal parsing accepts under the current culture.
         If CType(Me.Txt_monto.Text, Decimal) > CType(Me.Lbl_MontoDolar.Text, Decimal) And Me.Cbo_moneda1.Text = "USD" Then
-            MensajeLocal("Debe ingresar un monto menor", 1)
+            MensajeLocal("Debe ingresar un monto menor", Globales.TipoMensaje.Advertencia)
             Me.Txt_monto.Focus()
             Exit Sub
         End If
 
 
         If CType(Me.Txt_monto.Text, Decimal) > CType(Me.Lbl_MontoBolivar.Text, Decimal) And Me.Cbo_moneda1.Text = "Bs" Then
-            MensajeLocal("Debe ingresar un monto menor", 1)
+            MensajeLocal("Debe ingresar un monto menor", Globales.TipoMensaje.Advertencia)
             Me.Txt_monto.Focus()
             Exit Sub
         End If
 
         If CType(Me.Txt_monto.Text, Decimal) > CType(Me.Lbl_MontoEuro.Text, Decimal) And Me.Cbo_moneda1.Text = "EUR" Then
-            MensajeLocal("Debe ingresar un monto menor", 1)
+            MensajeLocal("Debe ingresar un monto menor", Globales.TipoMensaje.Advertencia)
             Me.Txt_monto.Focus()
             Exit Sub
         End If
 
         If CType(Me.Txt_monto.Text, Decimal) > CType(Me.Lbl_MontoPeso.Text, Decimal) And Me.Cbo_moneda1.Text = "COP" Then
-            MensajeLocal("Debe ingresar un monto menor", 1)
+            MensajeLocal("Debe ingresar un monto menor", Globales.TipoMensaje.Advertencia)
             Me.Txt_monto.Focus()
             Exit Sub
         End If
@@ -247,7 +247,7 @@ Public Class Frm_Vales
                    (Me.Cbo_moneda1.Text = "Bs" AndAlso NuevoMonto > CType(Me.Lbl_MontoBolivar.Text, Decimal)) OrElse
                    (Me.Cbo_moneda1.Text = "EUR" AndAlso NuevoMonto > CType(Me.Lbl_MontoEuro.Text, Decimal)) OrElse
                    (Me.Cbo_moneda1.Text = "COP" AndAlso NuevoMonto > CType(Me.Lbl_MontoPeso.Text, Decimal)) Then
-                    MensajeLocal("Debe ingresar un monto menor", 1)
+                    MensajeLocal("Debe ingresar un monto menor", Globales.TipoMensaje.Advertencia)
                     Me.Txt_monto.Focus()
                     Exit Sub
                 End If
@@ -299,7 +299,7 @@ Public Class Frm_Vales
             Me.Datos.GetChanges()
             Me.Data_Auditoria.DataSource = Lineas
         Else
-            MensajeLocal("No existe información para eliminar", 1)
+            MensajeLocal("No existe información para eliminar", Globales.TipoMensaje.Advertencia)
             Me.Txt_monto.Focus()
             Exit Sub
         End If
@@ -428,30 +428,30 @@ Public Class Frm_Vales
     End Sub
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If Me.Txt_codigo.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar un código", 1)
+            MensajeLocal("Debe ingresar un código", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Me.txt_cedula.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar una cédula o Rif", 1)
+            MensajeLocal("Debe ingresar una cédula o Rif", Globales.TipoMensaje.Advertencia)
             Me.txt_cedula.Focus()
             Exit Sub
         End If
 
         If Me.txt_nombre.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar un beneficiario", 1)
+            MensajeLocal("Debe ingresar un beneficiario", Globales.TipoMensaje.Advertencia)
             Me.txt_nombre.Focus()
             Exit Sub
         End If
         If Me.txt_telefono.Text.Trim.Length = 0 Then
-            MensajeLocal("Debe ingresar un telefono", 1)
+            MensajeLocal("Debe ingresar un telefono", Globales.TipoMensaje.Advertencia)
             Me.txt_telefono.Focus()
             Exit Sub
         End If
         ' AllowUserToAddRows is False, so the grid has no placeholder row and Count equals the
         ' number of voucher lines.
         If Me.Data_Auditoria.Rows.Count = 0 Then
-            MensajeLocal("Debe ingresar un monto para el vale", 1)
+            MensajeLocal("Debe ingresar un monto para el vale", Globales.TipoMensaje.Advertencia)
             Me.Txt_monto.Focus()
             Exit Sub
         End If
@@ -500,11 +500,11 @@ Public Class Frm_Vales
                 ReportsLaunch.TopMost = True
             End If
 
-            MensajeLocal(msg_success, 2)
+            MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
             Call LimpiarControles()
             Correlativos()
         Else
-            MensajeLocal("Error guardando datos", 1)
+            MensajeLocal("Error guardando datos", Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 

@@ -50,7 +50,7 @@ Public Class Frm_Wallet
     ''' </summary>
     Friend Sub MensajeLocal(ByVal Mensaje As String, ByVal Tipo As Integer)
         Select Case Tipo
-            Case 1
+            Case Globales.TipoMensaje.Advertencia
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Red
                 Etiqueta.Text = Mensaje
@@ -58,7 +58,7 @@ Public Class Frm_Wallet
                 Timer1.Enabled = True
                 Timer1.Interval = 10000
                 Timer1.Start()
-            Case 2
+            Case Globales.TipoMensaje.Exito
                 Me.Mensaje.Visible = True
                 Me.Mensaje.BackColor = Color.Green
                 Etiqueta.Text = Mensaje
@@ -117,7 +117,7 @@ Public Class Frm_Wallet
 
             Btn_HistoricoTransacciones.Enabled = True
         Else
-            MensajeLocal($"Wallet '{Codigo}' no encontrada", 1)
+            MensajeLocal($"Wallet '{Codigo}' no encontrada", Globales.TipoMensaje.Advertencia)
 
         End If
 
@@ -153,29 +153,29 @@ Public Class Frm_Wallet
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
         If Trim(Txt_CodWallet.Text) = "" Then
-            MensajeLocal("Debe ingresar el codigo de la tarjeta", 1)
+            MensajeLocal("Debe ingresar el codigo de la tarjeta", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Trim(Txt_GrpWallet.Text) = "" Then
-            MensajeLocal("Debe seleccionar un grupo de Wallets", 1)
+            MensajeLocal("Debe seleccionar un grupo de Wallets", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Cbo_Moneda.SelectedIndex <= -1 Then
-            MensajeLocal("Debe una Moneda", 1)
+            MensajeLocal("Debe una Moneda", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         If Trim(Txt_Cliente.Text) = "" Then
-            MensajeLocal("Debe asignar un cliente", 1)
+            MensajeLocal("Debe asignar un cliente", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
 
         'Validación para que no pueda haber dos wallets con el mismo tipo de moneda del mismo cliente
         If Not Recuperada Then
             If Ws.GetWalletVerificaTipoMonedaExists(Txt_Cliente.Text, Cbo_Moneda.SelectedValue) Then
-                MensajeLocal($"Ya existe una wallet con el tipo de moneda seleccionada para este cliente", 1)
+                MensajeLocal($"Ya existe una wallet con el tipo de moneda seleccionada para este cliente", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -190,13 +190,13 @@ Public Class Frm_Wallet
                 ' Compares the local-currency Saldo, not SaldoUsd, against the group's available
                 ' Saldo.
                 If CDec(Txt_Saldo.Text) > Data.Tables(0).Rows(0).Item("Saldo") Then
-                    MensajeLocal("El saldo a asignar es mayor al saldo disponible en el grupo de wallet", 1)
+                    MensajeLocal("El saldo a asignar es mayor al saldo disponible en el grupo de wallet", Globales.TipoMensaje.Advertencia)
                     Exit Sub
                 End If
             Else
                 ' An empty or missing result stops the save rather than assigning a balance that
                 ' was never checked.
-                MensajeLocal("Error comprobando saldo del grupo de wallet", 1)
+                MensajeLocal("Error comprobando saldo del grupo de wallet", Globales.TipoMensaje.Advertencia)
                 Exit Sub
             End If
         End If
@@ -237,10 +237,10 @@ Public Class Frm_Wallet
         ' "0" means success; any other result is shown as the error text and the form keeps its
         ' data.
         If Resultado = "0" Then
-            MensajeLocal("Wallet generada satisfactoriamente", 2)
+            MensajeLocal("Wallet generada satisfactoriamente", Globales.TipoMensaje.Exito)
             LimpiarControles()
         Else
-            MensajeLocal(Resultado, 1)
+            MensajeLocal(Resultado, Globales.TipoMensaje.Advertencia)
         End If
     End Sub
 
