@@ -349,7 +349,7 @@ Public Class Frm_BusquedaArtHabladores
         If Chk_SeleccionLote.Checked = True Then
             ' Only a return of 1 sends the checked rows. Any other value resets the shared batch
             ' settings below and leaves this window open.
-            If Frm_CantidadEtiquetasLote.Show() = 1 Then
+            If Frm_CantidadEtiquetasLote.Show() = DialogResult.OK Then
 
                 Dim Checked As DataGridViewRow() = (From Row As DataGridViewRow In Grd_Busqueda.Rows Where Row.Cells("Checked").Value = True Select Row).ToArray
 

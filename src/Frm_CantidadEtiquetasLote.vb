@@ -1,8 +1,8 @@
 Public Class Frm_CantidadEtiquetasLote
 
     ''' <summary>
-    ''' Shared so it keeps its value after the form is disposed. 1 means accepted and 2 means
-    ''' cancelled.
+    ''' Shared so it keeps its value after the form is disposed. DialogResult.OK (1) means accepted
+    ''' and DialogResult.Cancel (2) means cancelled.
     ''' </summary>
     Shared IdBoton As Integer
     Shared NewFrm As Frm_CantidadEtiquetasLote
@@ -10,7 +10,7 @@ Public Class Frm_CantidadEtiquetasLote
 
     Public Function Show() As Integer
 
-        IdBoton = 2
+        IdBoton = DialogResult.Cancel
         NewFrm = New Frm_CantidadEtiquetasLote
         NewFrm.StartPosition = FormStartPosition.CenterScreen
         NewFrm.ShowDialog()
@@ -91,7 +91,7 @@ Public Class Frm_CantidadEtiquetasLote
             Return
         End If
 
-        IdBoton = 1
+        IdBoton = DialogResult.OK
         Frm_BusquedaArtEtiquetas.CantidadEtiquetasLote = CDec(Txt_cantidad.Text)
         ' This is the position in the list without weight-based labels, not the Codigo value, so
         ' it depends on the combo's filtering and order.
@@ -100,7 +100,7 @@ Public Class Frm_CantidadEtiquetasLote
     End Sub
 
     Private Sub Btn_Cancelar_Click(sender As Object, e As EventArgs) Handles Btn_Cancelar.Click
-        IdBoton = 2
+        IdBoton = DialogResult.Cancel
         NewFrm.Dispose()
     End Sub
 

@@ -3,11 +3,11 @@ Public Class Frm_CantidadHabladores
     Private Shared NewFrm As Frm_CantidadHabladores
     Private DatosEtiquetas As DataSet
     ''' <summary>
-    ''' Opens a new instance as a modal dialog and returns 1 if the user accepted or 2 if the user
-    ''' cancelled. The result is read from the Shared IdBoton once the dialog closes.
+    ''' Opens a new instance as a modal dialog and returns DialogResult.OK (1) if the user accepted
+    ''' or DialogResult.Cancel (2) if the user cancelled. The result is read from the Shared IdBoton once the dialog closes.
     ''' </summary>
     Public Function Show() As Integer
-        IdBoton = 2
+        IdBoton = DialogResult.Cancel
         NewFrm = New Frm_CantidadHabladores
         NewFrm.StartPosition = FormStartPosition.CenterScreen
         NewFrm.ShowDialog()
@@ -76,7 +76,7 @@ Public Class Frm_CantidadHabladores
             MensajeLocal("La cantidad de ser mayor a cero", Globales.TipoMensaje.Advertencia)
             Exit Sub
         End If
-        IdBoton = 1
+        IdBoton = DialogResult.OK
         Frm_BusquedaArtHabladores.CantidadEtiquetasLote = CDec(Txt_cantidad.Text)
         ' This passes the row position in the server list, not the Codigo value, so reordering the
         ' list changes which template is used.
@@ -86,7 +86,7 @@ Public Class Frm_CantidadHabladores
     End Sub
 
     Private Sub Btn_Cancelar_Click(sender As Object, e As EventArgs) Handles Btn_Cancelar.Click
-        IdBoton = 2
+        IdBoton = DialogResult.Cancel
         NewFrm.Dispose()
     End Sub
 End Class
