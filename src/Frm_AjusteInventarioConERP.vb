@@ -786,7 +786,7 @@ Public Class Frm_AjusteInventarioConERP
     ''' </summary>
     Private Sub Txt_Cantidad_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Txt_Cantidad.KeyPress
         'Verifica que el caracter pulsado sea numerico con este metodo
-        If Not Char.IsDigit(e.KeyChar) AndAlso e.KeyChar <> Chr(8) Then ' Chr(8) es el código ASCII para Retroceso
+        If Not Char.IsDigit(e.KeyChar) AndAlso e.KeyChar <> ControlChars.Back Then
             e.Handled = True ' Caracter ignorado
         End If
     End Sub
