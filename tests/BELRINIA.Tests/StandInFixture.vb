@@ -12,6 +12,11 @@ Public Class StandInFixture
     Private ReadOnly Almacen As String = Path.Combine(Path.GetTempPath(), "standin-" & Guid.NewGuid().ToString("N") & ".xml")
 
     Public Sub New()
+        ' Principal's price-change notice plays a sound; with no sound device, Mono's player loops on it forever on a
+        ' pool thread, and a few such loops starve the host's requests to the stand-in. ALSA's null device takes it.
+        Dim Sonido = Path.Combine(Path.GetTempPath(), "alsa-null.conf")
+        File.WriteAllText(Sonido, "pcm.!default { type null }")
+        Environment.SetEnvironmentVariable("ALSA_CONFIG_PATH", Sonido)
         Dim Sonda As New TcpListener(IPAddress.Loopback, 0)
         Sonda.Start()
         Dim Puerto = CType(Sonda.LocalEndpoint, IPEndPoint).Port
