@@ -17,6 +17,10 @@ Public Class StandInFixture
         Dim Sonido = Path.Combine(Path.GetTempPath(), "alsa-null.conf")
         File.WriteAllText(Sonido, "pcm.!default { type null }")
         Environment.SetEnvironmentVariable("ALSA_CONFIG_PATH", Sonido)
+        ' Principal's dashboard sends eight async calls from the UI thread, then the login's audit call waits there.
+        ' Mono's request code resumes some async steps on the UI thread, so a call waiting for one of the two
+        ' connections a host gets by default can wait forever: each fixture's server gets as many as those calls.
+        ServicePointManager.DefaultConnectionLimit = 10
         Dim Sonda As New TcpListener(IPAddress.Loopback, 0)
         Sonda.Start()
         Dim Puerto = CType(Sonda.LocalEndpoint, IPEndPoint).Port
