@@ -35,8 +35,17 @@ Public Class StandInFixture
         Url = "http://localhost:" & Puerto & "/KLKPOS/BACKOFFICEWS.asmx"
     End Sub
 
+    ' Principal, once a test has opened it (it stays, hidden: its Disposed handler ends the process), refreshes its
+    ' dashboard through Globales.Ws every 15 s, also in later classes that have no stand-in or log in first: the
+    ' server that Globales.Ws names stays up after its class, until another one is named.
+    Private Shared ReadOnly Abiertos As New List(Of StandInFixture)
+
     Public Sub Dispose() Implements IDisposable.Dispose
-        Server.Stop()
-        File.Delete(Almacen)
+        Abiertos.Add(Me)
+        For Each Fixture In Abiertos.Where(Function(f) f.Url <> Globales.Ws.Url).ToList()
+            Fixture.Server.Stop()
+            File.Delete(Fixture.Almacen)
+            Abiertos.Remove(Fixture)
+        Next
     End Sub
 End Class
