@@ -162,8 +162,8 @@ Public Class Frm_Vales
                 TotalBs = TotalBs + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro)
                 TotalUsd = TotalUsd + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro) / (Globales.ConfigPOS.TasaCambio.TasaUsd)
             ElseIf Me.Data_Auditoria.Rows(i).Cells("TipoMoneda").Value = "PESOS" Then
-                TotalBs = TotalBs + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro)
-                TotalUsd = TotalUsd + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaEuro) / (Globales.ConfigPOS.TasaCambio.TasaUsd)
+                TotalBs = TotalBs + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value * Globales.ConfigPOS.TasaCambio.TasaUsd / Globales.ConfigPOS.TasaCambio.TasaPesos)
+                TotalUsd = TotalUsd + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value / Globales.ConfigPOS.TasaCambio.TasaPesos)
             Else
                 TotalBs = TotalBs + Me.Data_Auditoria.Rows(i).Cells("Monto").Value
                 TotalUsd = TotalUsd + (Me.Data_Auditoria.Rows(i).Cells("Monto").Value / (Globales.ConfigPOS.TasaCambio.TasaUsd))

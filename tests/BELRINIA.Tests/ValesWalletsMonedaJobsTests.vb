@@ -1,7 +1,7 @@
 Imports System.Globalization
 Imports BELRINIA
 
-' A voucher the program issues, reconciled and closed; a voucher line's total at its quantity; a wallet group's history after its wallets' top-ups; a wallet
+' A voucher the program issues, reconciled and closed; a voucher in pesos at the peso's rate; a voucher line's total at its quantity; a wallet group's history after its wallets' top-ups; a wallet
 ' in bolívares in its history and the transactions listing, each run through its forms against the stand-in's seed.
 ' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
 <Collection("Globales.Ws")>
@@ -144,6 +144,25 @@ Public Class ValesWalletsMonedaJobsTests
             f.Btn_Guardar.PerformClick()
         End Using
         Assert.Equal("DOLARES", Globales.Ws.GetValesAll(Vale, Date.Today).Tables("LINE").Rows.Cast(Of DataRow)().Single()("TipoMoneda"))
+    End Sub
+
+    ' A voucher in pesos counts at the peso's rate: 39000 COP at 3900 a dollar are 10 USD, and 365 Bs at 36.5.
+    <Fact>
+    Public Sub ValeEnPesosSeTotalizaALaTasaDelPeso()
+        Dim Vale As String
+        Using f As New Frm_Vales
+            f.Show()
+            Vale = f.Txt_codigo.Text
+            f.Cbo_NomTenedorV.SelectedIndex = 0
+            f.Cbo_moneda.SelectedIndex = 2
+            f.Txt_monto.Text = "39000"
+            f.Btn_Agregar.PerformClick()
+            f.txt_cedula.Text = "11222777" : f.txt_nombre.Text = "PEDRO DIAZ" : f.txt_telefono.Text = "0412-1112277"
+            f.Btn_Guardar.PerformClick()
+        End Using
+        Dim Cabecera = Globales.Ws.GetValesAll(Vale, Date.Today).Tables("HDR").Rows(0)
+        Assert.Equal(365D, CDec(Cabecera("Monto")))
+        Assert.Equal(10D, CDec(Cabecera("MontoUSD")))
     End Sub
 
 End Class
