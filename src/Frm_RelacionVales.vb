@@ -302,14 +302,16 @@ Public Class Frm_RelacionVales
             If resultado = "0" Then
                 If MessageBox.Show("Esta opcion es irreversible y cerrará el vale seleccionado, desea continuar", "Información del Sistema", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                     resultado = Ws.Cerrar_Vale(Txt_codigo.Text, Txt_comentario.Text, True)
+                    ' The form is cleared before the outcome is shown, since LimpiarControles
+                    ' hides any message already on screen.
+                    LimpiarControles()
+                    LimpiarControlesAgregar()
+
                     If resultado = "0" Then
                         MensajeLocal("Vale cerrado correctamente", Globales.TipoMensaje.Exito)
                     Else
                         MensajeLocal("Error cerrando vale", Globales.TipoMensaje.Advertencia)
                     End If
-
-                    LimpiarControles()
-                    LimpiarControlesAgregar()
                 End If
             End If
         Catch ex As Exception
