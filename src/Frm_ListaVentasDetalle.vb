@@ -136,15 +136,15 @@ Public Class Frm_ListaVentasDetalle
             Exit Sub
         End If
 
-        ' This runs before the date check, so after a rejected range DatosListado holds no tables
-        ' until the next Consultar.
-        If DatosListado.Tables.Count > 0 Then
-            DatosListado.Tables.Clear()
-        End If
-
         If DateDesde.Value > DateHasta.Value Then
             MensajeLocal("La fecha desde no puede ser mayor que la fecha hasta", Globales.TipoMensaje.Advertencia)
             Exit Sub
+        End If
+
+        ' Cleared only once the dates pass, so a rejected range leaves DatosListado matching the
+        ' grid, and printing still copies what is shown.
+        If DatosListado.Tables.Count > 0 Then
+            DatosListado.Tables.Clear()
         End If
 
         FechaInicio = DateDesde.Value

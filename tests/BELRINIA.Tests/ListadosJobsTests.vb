@@ -95,6 +95,19 @@ Public Class ListadosJobsTests
         End Using
     End Sub
 
+    ' A rejected range (start after end) leaves the last query's lines on screen, and Imprimir prints them.
+    <Fact>
+    Public Sub VentasDetalladasSeImprimenTrasUnRangoRechazado()
+        Using f As New Frm_ListaVentasDetalle
+            f.Show()
+            f.Btn_Aceptar.PerformClick()
+            f.DateHasta.Value = Date.Today.AddDays(-1)
+            f.Btn_Aceptar.PerformClick()
+            Assert.True(Imprimir(f.Btn_Imprimir))
+            Assert.Equal(f.Grd_Reporte.Rows.Count, Globales.Data_Reporte.Tables(0).Rows.Count)
+        End Using
+    End Sub
+
     ' The printout lists the till of the last query, not a till picked afterwards without querying.
     <Fact>
     Public Sub CotizacionesSeImprimenDeLaCajaConsultada()
