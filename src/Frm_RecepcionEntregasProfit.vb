@@ -1,6 +1,6 @@
 ''' <summary>
-''' Pending delivery lines screen: confirming sends every loaded line to the service, then marks the
-''' document in txt_document as received; rejecting only marks it.
+''' Pending delivery lines screen: confirming the document chosen in txt_document sends its loaded lines
+''' to the service, then marks it as received; rejecting only marks it.
 ''' </summary>
 Public Class Frm_RecepcionEntregasProfit
     Public DatosEntregaLine As New DataSet
@@ -134,10 +134,10 @@ Public Class Frm_RecepcionEntregasProfit
     End Sub
 
     Private Sub Btn_Guardar_Click(sender As Object, e As EventArgs) Handles Btn_Guardar.Click
-        If (Me.grd_lineas.RowCount > 0) Then
-            ' The whole DataSet is sent, not just the selected document. The document is marked
-            ' received only when the reply is exactly "SUCCESSFULL"; any other reply shows no
-            ' message.
+        If (Me.grd_lineas.RowCount > 0 AndAlso txt_document.Text <> "") Then
+            ' The whole DataSet is sent: once a document is chosen it holds only that document's
+            ' lines. The document is marked received only when the reply is exactly "SUCCESSFULL";
+            ' any other reply shows no message.
             If (Globales.Ws.CreateTrasladoDestinoProfit2K8(DatosEntregaLine) = "SUCCESSFULL") Then
                 Globales.Ws.UpdateTransaccionalEntregaProfitRecibido(txt_document.Text)
                 ' The reset runs before the message so the reload does not clear it.
