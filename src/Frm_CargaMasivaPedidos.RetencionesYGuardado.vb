@@ -88,11 +88,11 @@ Partial Public Class Frm_CargaMasivaPedidos
                             Dim MontoRetencion As Decimal = 0
                             Dim baseIVA As Decimal
 
-                            ' The base is the sum, over lines with this code, of price (4
-                            ' decimals) times quantity (3 decimals) minus all three discounts,
-                            ' scaled by PorcBaseImponible. For example, lines netting 1000 with
-                            ' PorcBaseImponible 90 give a base of 900.
-                            baseIVA = DsPedido.Tables("LINE").AsEnumerable().Where(Function(c) c.Field(Of String)("CodRetISLR") = xnumRetencion).Sum(Function(c) ((Math.Round(c.Field(Of Decimal)("Precio"), 4) * Math.Round(c.Field(Of Decimal)("Cantidad"), 3)) - (Math.Round(c.Field(Of Decimal)("MontoDescuento"), 2) + Math.Round(c.Field(Of Decimal)("MontoDescuentoFidel") + c.Field(Of Decimal)("MontoDescuentoFormPago"), 2)))) * (xDataRetencion.Tables(0).Rows(0).Item("PorcBaseImponible") / 100)
+                            ' The base is the sum, over lines flagged AplicaISLR with this code, of
+                            ' price (4 decimals) times quantity (3 decimals) minus all three
+                            ' discounts, scaled by PorcBaseImponible. For example, lines netting 1000
+                            ' with PorcBaseImponible 90 give a base of 900.
+                            baseIVA = DsPedido.Tables("LINE").AsEnumerable().Where(Function(c) c.Field(Of Boolean)("AplicaISLR") = True AndAlso c.Field(Of String)("CodRetISLR") = xnumRetencion).Sum(Function(c) ((Math.Round(c.Field(Of Decimal)("Precio"), 4) * Math.Round(c.Field(Of Decimal)("Cantidad"), 3)) - (Math.Round(c.Field(Of Decimal)("MontoDescuento"), 2) + Math.Round(c.Field(Of Decimal)("MontoDescuentoFidel") + c.Field(Of Decimal)("MontoDescuentoFormPago"), 2)))) * (xDataRetencion.Tables(0).Rows(0).Item("PorcBaseImponible") / 100)
 
                             MontoRetencion = baseIVA * (xDataRetencion.Tables(0).Rows(0).Item("Porcentaje") / 100)
 
@@ -134,7 +134,7 @@ Partial Public Class Frm_CargaMasivaPedidos
                             Dim baseIgv As Decimal = 0
                             ' Unlike ISLR, the municipal amount applies only Porcentaje to the
                             ' full net base, with no base scaling and no Sustraendo.
-                            baseIgv = DsPedido.Tables("LINE").AsEnumerable.Where(Function(c) c.Field(Of String)("CodRetRRMM") = xnumRetencion).Sum(Function(c) ((Math.Round(c.Field(Of Decimal)("Precio"), 4) * Math.Round(c.Field(Of Decimal)("Cantidad"), 3)) - (Math.Round(c.Field(Of Decimal)("MontoDescuento"), 2) + Math.Round(c.Field(Of Decimal)("MontoDescuentoFidel") + c.Field(Of Decimal)("MontoDescuentoFormPago"), 2))))
+                            baseIgv = DsPedido.Tables("LINE").AsEnumerable.Where(Function(c) c.Field(Of Boolean)("AplicaRRMM") = True AndAlso c.Field(Of String)("CodRetRRMM") = xnumRetencion).Sum(Function(c) ((Math.Round(c.Field(Of Decimal)("Precio"), 4) * Math.Round(c.Field(Of Decimal)("Cantidad"), 3)) - (Math.Round(c.Field(Of Decimal)("MontoDescuento"), 2) + Math.Round(c.Field(Of Decimal)("MontoDescuentoFidel") + c.Field(Of Decimal)("MontoDescuentoFormPago"), 2))))
 
                             pedido.MontoRetencionRRMM += FormatNumber(baseIgv * (xDataRetencion.Tables(0).Rows(0).Item("Porcentaje") / 100), 2)
                         End If

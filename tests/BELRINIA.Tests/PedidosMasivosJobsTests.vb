@@ -53,6 +53,39 @@ Public Class PedidosMasivosJobsTests
         End Try
     End Sub
 
+    ' A line that carries an ISLR code but is not subject to ISLR adds nothing to the order's ISLR withholding: the
+    ' amount is the same as with no code on that line.
+    <Fact>
+    Public Sub LineaSinISLRNoSumaASuBaseDeRetencion()
+        Dim Carpeta = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Carpeta)
+        Dim Ruta = Path.Combine(Carpeta, "pedidos.csv")
+        File.WriteAllLines(Ruta, {
+            "NumOrden;CodCliente;NombreCliente;Direccion;FechaOrden;Comentario;CodigoArticulo;CantidadOrdenada;UnidadMedida;CodigoAlmacen",
+            "1001;V-10000001;CLIENTE CONTADO;CARACAS;2026-12-15;PEDIDO UNO;A001;2;UND;01",
+            "1001;V-10000001;CLIENTE CONTADO;CARACAS;2026-12-15;PEDIDO UNO;A002;1;UND;01"})
+        Try
+            Using f As New Frm_CargaMasivaPedidos
+                f.Show()
+                f.OpenFileDialog1.FileName = Ruta
+                f.Txt_RutaData.Text = Ruta
+                f.Btn_LeerData.PerformClick()
+                Dim Lineas = CType(GetType(Frm_CargaMasivaPedidos).GetField("DsPedido", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), DataSet).Tables("LINE")
+                Lineas.Rows(0)("Precio") = 100D : Lineas.Rows(0)("AplicaISLR") = True : Lineas.Rows(0)("CodRetISLR") = "ISLR01"
+                Lineas.Rows(1)("Precio") = 100D : Lineas.Rows(1)("AplicaISLR") = False : Lineas.Rows(1)("CodRetISLR") = "ISLR01"
+                Dim ConCodigo As New Frm_CargaMasivaPedidos.CabeceraPedido With {.AgenteRetencionISLR = True}
+                InventarioComprasJobsTests.Llamar(f, "CalcularRetenciones", ConCodigo, 0D)
+                Lineas.Rows(1)("CodRetISLR") = ""
+                Dim SinCodigo As New Frm_CargaMasivaPedidos.CabeceraPedido With {.AgenteRetencionISLR = True}
+                InventarioComprasJobsTests.Llamar(f, "CalcularRetenciones", SinCodigo, 0D)
+                Assert.True(SinCodigo.MontoRetencionISLR > 0)
+                Assert.Equal(SinCodigo.MontoRetencionISLR, ConCodigo.MontoRetencionISLR)
+            End Using
+        Finally
+            Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
     ' A line's net price and its tax are rounded on their third decimal, in the program's es-VE culture: 10,3421
     ' keeps 10,34 and 10,3451 goes up to 10,35.
     <Fact>
