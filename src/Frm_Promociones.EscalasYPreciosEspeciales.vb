@@ -296,7 +296,9 @@ Partial Public Class Frm_Promociones
                 sender.SelectAll()
                 Exit Sub
             End If
-            Btn_AgregarSegunUndsPorcDesc.PerformClick()
+            ' The payment discount has no add button; Enter moves on to picking the payment
+            ' methods, as the save does when none is chosen.
+            Btn_BurcarFormaPago.Focus()
         End If
     End Sub
     Private Sub Txt_PorcDescFormaPago_LostFocus(sender As Object, e As EventArgs) Handles Txt_PorcDescFormaPago.LostFocus

@@ -54,6 +54,21 @@ Public Class PromocionesCombosJobsTests
         End Using
     End Sub
 
+    ' Enter on a payment-method promotion's discount adds no volume tier, even with the tier boxes still filled from
+    ' the type chosen before.
+    <Fact>
+    Public Sub EnterEnElDescuentoPorFormaDePagoNoAgregaUnaEscala()
+        Using f As New Frm_Promociones
+            f.Show()
+            f.Cbo_TipoPromo.SelectedValue = "04" : InventarioComprasJobsTests.Llamar(f, "AsignaGruBxVisiblePromo")
+            f.Txt_SegunUnds.Text = "3" : f.Txt_SegunUndsPorcDesc.Text = "10"
+            f.Cbo_TipoPromo.SelectedValue = "08" : InventarioComprasJobsTests.Llamar(f, "AsignaGruBxVisiblePromo")
+            f.Txt_PorcDescFormaPago.Text = "5"
+            InventarioComprasJobsTests.Llamar(f, "Txt_PorcDescFormaPago_KeyDown", f.Txt_PorcDescFormaPago, New KeyEventArgs(Keys.Enter))
+            Assert.Equal(0, f.Grd_SegunUndPorcDesc.RowCount)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ComboConDosArticulosYUnAlternativoSeRecarga()
         ' The alternatives' dialog writes into the combo form's default instance, as the program opens them.
