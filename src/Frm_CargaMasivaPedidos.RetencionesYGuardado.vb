@@ -101,6 +101,8 @@ Partial Public Class Frm_CargaMasivaPedidos
                             ' amount is 27 − 10 = 17.
                             If baseIVA > xDataRetencion.Tables(0).Rows(0).Item("BaseMinima") Then
                                 MontoRetencion = MontoRetencion - xDataRetencion.Tables(0).Rows(0).Item("Sustraendo")
+                            Else
+                                MontoRetencion = 0
                             End If
 
                             ' Each code is rounded to 2 decimals before it is added, so the ISLR

@@ -69,9 +69,11 @@ Partial Public Class Frm_FacturaDeProveedor
                             Dim BaseImp As Decimal = GetTotalLineas * (ReteRenta.Tables(0).Rows(0).Item("PorcBaseImponible") / 100)
                             montoRenta = BaseImp * (ReteRenta.Tables(0).Rows(0).Item("Porcentaje") / 100)
                             ' The Sustraendo is taken off only when the base is strictly above
-                            ' BaseMinima. A base equal to the minimum keeps the full amount.
+                            ' BaseMinima. A base at or below the minimum withholds nothing.
                             If BaseImp > ReteRenta.Tables(0).Rows(0).Item("BaseMinima") Then
                                 montoRenta = montoRenta - ReteRenta.Tables(0).Rows(0).Item("Sustraendo")
+                            Else
+                                montoRenta = 0
                             End If
                             MontoRetencionISLR += FormatNumber(montoRenta, 2)
                             ' The dollar figure is recomputed from the running bolivar total on

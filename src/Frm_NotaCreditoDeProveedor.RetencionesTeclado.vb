@@ -65,9 +65,11 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                             MontoRet = MontoBaseImp * (DataRetencion.Tables(0).Rows(0)("Porcentaje") / 100)
 
                             ' The subtrahend applies only when the base is strictly above
-                            ' BaseMinima. A base equal to the minimum keeps the full amount.
+                            ' BaseMinima. A base at or below the minimum withholds nothing.
                             If MontoBaseImp > DataRetencion.Tables(0).Rows(0)("BaseMinima") Then
                                 MontoRet = MontoRet - DataRetencion.Tables(0).Rows(0)("Sustraendo")
+                            Else
+                                MontoRet = 0
                             End If
 
                             MontoRetencionISLR += FormatNumber(MontoRet, 2)

@@ -86,6 +86,30 @@ Public Class PedidosMasivosJobsTests
         End Try
     End Sub
 
+    ' A base at or below the code's minimum (ISLR03: 1000) withholds nothing; 300 at 5 % was withheld in full.
+    <Fact>
+    Public Sub BaseBajoElMinimoNoRetieneISLR()
+        Dim Ruta = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
+        File.WriteAllLines(Ruta, {
+            "NumOrden;CodCliente;NombreCliente;Direccion;FechaOrden;Comentario;CodigoArticulo;CantidadOrdenada;UnidadMedida;CodigoAlmacen",
+            "1001;V-10000001;CLIENTE CONTADO;CARACAS;2026-12-15;PEDIDO UNO;A001;3;UND;01"})
+        Try
+            Using f As New Frm_CargaMasivaPedidos
+                f.Show()
+                f.OpenFileDialog1.FileName = Ruta
+                f.Txt_RutaData.Text = Ruta
+                f.Btn_LeerData.PerformClick()
+                Dim Lineas = CType(GetType(Frm_CargaMasivaPedidos).GetField("DsPedido", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), DataSet).Tables("LINE")
+                Lineas.Rows(0)("Precio") = 100D : Lineas.Rows(0)("AplicaISLR") = True : Lineas.Rows(0)("CodRetISLR") = "ISLR03"
+                Dim Pedido As New Frm_CargaMasivaPedidos.CabeceraPedido With {.AgenteRetencionISLR = True}
+                InventarioComprasJobsTests.Llamar(f, "CalcularRetenciones", Pedido, 0D)
+                Assert.Equal(0D, Pedido.MontoRetencionISLR)
+            End Using
+        Finally
+            File.Delete(Ruta)
+        End Try
+    End Sub
+
     ' A line's net price and its tax are rounded on their third decimal, in the program's es-VE culture: 10,3421
     ' keeps 10,34 and 10,3451 goes up to 10,35.
     <Fact>
