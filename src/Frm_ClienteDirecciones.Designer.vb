@@ -204,12 +204,11 @@ Partial Class Frm_ClienteDirecciones
         Me.Txt_PersonaContacto.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.Txt_PersonaContacto.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Txt_PersonaContacto.Location = New System.Drawing.Point(196, 209)
-        Me.Txt_PersonaContacto.MaxLength = 15
+        Me.Txt_PersonaContacto.MaxLength = 100
         Me.Txt_PersonaContacto.Name = "Txt_PersonaContacto"
         Me.Txt_PersonaContacto.ShortcutsEnabled = False
         Me.Txt_PersonaContacto.Size = New System.Drawing.Size(218, 26)
         Me.Txt_PersonaContacto.TabIndex = 1197
-        Me.Txt_PersonaContacto.Tag = "TELF"
         '
         'Txt_CodPostal
         '

@@ -35,6 +35,20 @@ Public Class EsperaDireccionesTituloJobsTests
         End Using
     End Sub
 
+    ' The contact person's full name, typed, is kept whole.
+    <Fact>
+    Public Sub PersonaDeContactoAdmiteElNombreCompleto()
+        Frm_ClienteDirecciones.DatosDireccionesCliente = Globales.Ws.GetDireccionesClienteByCodCliente("V-10000001")
+        Using f As New Frm_ClienteDirecciones
+            f.Show()
+            ' Each letter reaches the box as a typed character (WM_CHAR), as the keyboard sends it.
+            For Each Letra In "MARIA FERNANDA GONZALEZ"
+                GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.Txt_PersonaContacto, {Message.Create(f.Txt_PersonaContacto.Handle, &H102, New IntPtr(AscW(Letra)), IntPtr.Zero)})
+            Next
+            Assert.Equal("MARIA FERNANDA GONZALEZ", f.Txt_PersonaContacto.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub DireccionGuardadaSeEligeEnLaBusquedaDeLaLibreta()
         Dim Libreta = Function() Global.BELRINIA.My.MyProject.Forms.Frm_ClienteDirecciones
