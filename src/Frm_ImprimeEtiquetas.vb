@@ -291,6 +291,9 @@ Public Class Frm_ImprimeEtiquetas
 
                         TotalSinFormCop = TotalSinFormUsd * ConfigPOS.TasaCambio.TasaPesos
                         TotalSinFormCop = Picardecimales(TotalSinFormCop, 2)
+                        PrecioSinFormCop = Picardecimales(PrecioUsd * ConfigPOS.TasaCambio.TasaPesos, 2)
+                        DescuentSinFormCop = Picardecimales(DescuentoSinFormUsd * ConfigPOS.TasaCambio.TasaPesos, 2)
+                        IvaSinFormCop = Picardecimales(IvaSinFormUsd * ConfigPOS.TasaCambio.TasaPesos, 2)
 
                     End If
                     PLANTILLA = Ws.GetEtiquetaZPLByCodigo(r("CodigoFormato"))

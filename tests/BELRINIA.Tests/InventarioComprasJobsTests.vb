@@ -458,6 +458,31 @@ Public Class InventarioComprasJobsTests
         End Try
     End Sub
 
+    ' A label format that shows the peso amounts prints the price, tax and total in COP (TasaCOP 3900), not 0,00.
+    <Fact>
+    Public Sub EtiquetaEnPesosLlevaPrecioEIvaEnCOP()
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Dim Spool = Path.Combine(Path.GetTempPath(), "walk2-spool-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("BELRINIA_SPOOL", Spool)
+        Try
+            Globales.SetCultureInfo()
+            Threading.Thread.CurrentThread.CurrentCulture = CultureInfo.DefaultThreadCurrentCulture
+            Using f As New Frm_ImprimeEtiquetas
+                f.Show()
+                Llamar(f, "BuscarProducto", "A001")
+                f.Cbo_TipoEtiqueta.SelectedValue = "03"
+                f.Agregar()
+                f.Btn_Guardar.PerformClick()
+            End Using
+            Assert.Contains("^FDCOP 3.900,00 DESC 0,00 IVA 624,00 TOTAL 4.524,00^FS", File.ReadAllText(Path.Combine(Spool, "ZEBRA.prn")))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+            CultureInfo.DefaultThreadCurrentCulture = Nothing
+            CultureInfo.DefaultThreadCurrentUICulture = Nothing
+            Environment.SetEnvironmentVariable("BELRINIA_SPOOL", Nothing)
+        End Try
+    End Sub
+
     ' The shelf-talker article search (Frm_ImprimeHablador's): ticking and unticking "Seleccionar por Lote"
     ' before any Consultar leaves the search open with its grid still empty.
     <Fact>
