@@ -157,6 +157,7 @@ Public Class Frm_ListaMovimientoProductoInventarioResumido
 
         If datos.Tables.Count > 0 Then
             datos.Tables.Clear()
+            Data_Auditoria.DataSource = Nothing
         End If
 
         ' Btn_Salir blanks this combo, so a caja must be picked again before querying.

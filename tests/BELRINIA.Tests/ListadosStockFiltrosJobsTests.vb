@@ -64,6 +64,22 @@ Public Class ListadosStockFiltrosJobsTests
         End Using
     End Sub
 
+    ' A range refused (start after end) after a query leaves no rows shown, as it empties their data, so Imprimir
+    ' says there is nothing to print instead of opening an empty report.
+    <Fact>
+    Public Sub MovimientosResumidosRechazadosNoImprimenUnReporteVacio()
+        Using f As New Frm_ListaMovimientoProductoInventarioResumido
+            f.Show()
+            f.Rd_articulo.Checked = True
+            f.Txt_CodArticulo.Text = "A001"
+            f.Btn_Aceptar.PerformClick()
+            f.DateHasta.Value = Date.Today.AddDays(-1)
+            f.Btn_Aceptar.PerformClick()
+            Assert.Equal(0, f.Data_Auditoria.Rows.Count)
+            Assert.Single(AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_Imprimir.PerformClick()))
+        End Using
+    End Sub
+
     ' A range that is refused (start after end) keeps the rows shown, and Imprimir hands those rows to the report.
     <Fact>
     Public Sub RecuentoRechazadoImprimeLoQueLaGrillaMuestra()
