@@ -361,6 +361,9 @@ Public Class Frm_ImprimeEtiquetasPeso
                         End If
                         TotalCOP = TotalUSD * ConfigPOS.TasaCambio.TasaPesos
                         TotalCOP = Picardecimales(TotalCOP, 2)
+                        PrecioCOP = Picardecimales(PrecioUsd * ConfigPOS.TasaCambio.TasaPesos, 2)
+                        DescuentoCOP = Picardecimales(DescuentoUSD * ConfigPOS.TasaCambio.TasaPesos, 2)
+                        IvaCOP = Picardecimales(IvaUSD * ConfigPOS.TasaCambio.TasaPesos, 2)
                     End If
                     Formato = Ws.GetEtiquetaZPLByCodigo(Row_Articulo!CodigoFormato)
 

@@ -291,6 +291,9 @@ Public Class Frm_ImprimeEtiquetasRecepcion
 
                         precio_pesos = total_usd * Globales.ConfigPOS.TasaCambio.TasaPesos
                         precio_pesos = Picardecimales(precio_pesos, 2)
+                        preciocop = Picardecimales(precio_base_usd * Globales.ConfigPOS.TasaCambio.TasaPesos, 2)
+                        descuento_cop = Picardecimales(descuento_usd * Globales.ConfigPOS.TasaCambio.TasaPesos, 2)
+                        precio_iva_cop = Picardecimales(precio_iva_usd * Globales.ConfigPOS.TasaCambio.TasaPesos, 2)
                     End If
 
                     ' The template is used as a String.Format pattern with the row's ItemArray, so
@@ -370,7 +373,7 @@ Public Class Frm_ImprimeEtiquetasRecepcion
                     DatosEtiqueta.Tables(0).Rows(0).Item("PrecioCOP") = FormatNumber(preciocop, 2)
 
                     DatosEtiqueta.Tables(0).Rows(0).Item("DescuentoCOP") = FormatNumber(descuento_cop, 2)
-                    DatosEtiqueta.Tables(0).Rows(0).Item("IvaCOP") = FormatNumber(descuento_iva_usd, 2)
+                    DatosEtiqueta.Tables(0).Rows(0).Item("IvaCOP") = FormatNumber(precio_iva_cop, 2)
                     DatosEtiqueta.Tables(0).Rows(0).Item("TotalCOP") = FormatNumber(precio_pesos, 2)
 
                     ' Pads one-digit month and day, e.g. 7 becomes "07".

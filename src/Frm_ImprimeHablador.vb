@@ -535,6 +535,9 @@ Public Class Frm_ImprimeHablador
                             ' 4000 = 46440.00.
                             PrecioTotalPesos = PrecioTotalUSD * ConfigPOS.TasaCambio.TasaPesos
                             PrecioTotalPesos = Picardecimales(PrecioTotalPesos, 2)
+                            PrecioPesos = Picardecimales(PrecioUSD * ConfigPOS.TasaCambio.TasaPesos, 2)
+                            DctoPesos = Picardecimales(DctoUSD * ConfigPOS.TasaCambio.TasaPesos, 2)
+                            IvaPesos = Picardecimales(IvaUSD * ConfigPOS.TasaCambio.TasaPesos, 2)
 
                             Dim MagnificacionQR As Integer = 7
                             'Variacion del Tamaño del Codigo QR

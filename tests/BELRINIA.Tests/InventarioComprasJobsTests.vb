@@ -458,7 +458,8 @@ Public Class InventarioComprasJobsTests
         End Try
     End Sub
 
-    ' A label format that shows the peso amounts prints the price, tax and total in COP (TasaCOP 3900), not 0,00.
+    ' A label format that shows the peso amounts prints the price, tax and total in COP (TasaCOP 3900), not 0,00,
+    ' on the shelf label and on the weighed article's label.
     <Fact>
     Public Sub EtiquetaEnPesosLlevaPrecioEIvaEnCOP()
         Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
@@ -475,6 +476,17 @@ Public Class InventarioComprasJobsTests
                 f.Btn_Guardar.PerformClick()
             End Using
             Assert.Contains("^FDCOP 3.900,00 DESC 0,00 IVA 624,00 TOTAL 4.524,00^FS", File.ReadAllText(Path.Combine(Spool, "ZEBRA.prn")))
+            ' The weighed label's own copy of the amounts: 1 kg at USD 6,00 is COP 23.400,00.
+            File.Delete(Path.Combine(Spool, "ZEBRA.prn"))
+            Using f As New Frm_ImprimeEtiquetasPeso
+                f.Show()
+                Llamar(f, "BuscarProducto", "10050")
+                f.Cbo_TipoEtiqueta.SelectedValue = "04"
+                f.Txt_cantidad.Text = "1"
+                f.Agregar()
+                f.Btn_Guardar.PerformClick()
+            End Using
+            Assert.Contains("^FD1,000 KG  COP 23.400,00 IVA 0,00 TOTAL 23.400,00^FS", File.ReadAllText(Path.Combine(Spool, "ZEBRA.prn")))
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = Cultura
             CultureInfo.DefaultThreadCurrentCulture = Nothing
