@@ -397,11 +397,15 @@ Public Class Frm_CajaO_Compacta
         ' match these literals exactly.
         Select Case Btn_Procesar.Text
             Case "Abrir caja"
-                ' The transaction strip is shown before the result check, so it appears even when
-                ' saving fails.
-                ActivarControlesCajaPrincipal(True)
+                ' The opening is saved as in Frm_CajaO_A, with this form's balance and debits.
+                Resultado = Ws.CreateUpdateAperturaCajaEgreso(Txt_AperturaCierre.Text, Txt_CajaDesc.Text, Txt_fecha.Text,
+                                                              Txt_montoapertura.Text, Txt_saldoanterior.Text, Txt_totalapertura.Text, False,
+                                                              CodigoCajaOperativa, Date.Now, Date.Now, Usuario,
+                                                              Txt_saldo.Text, Txt_debitos.Text, False, txt_transferencia.Text, txt_transferido.Text)
                 ' "0" is the value treated as success.
                 If Resultado = "0" Then
+                    ' The transaction strip is shown only once the opening is saved.
+                    ActivarControlesCajaPrincipal(True)
                     CreateAuditoria(Usuario, Me.Text, "Guardo/Actualizó Apertura de Caja Operativa: " & Txt_AperturaCierre.Text, Date.Now, "Agregar/Actualizar", Usuario)
                     MensajeLocal(msg_success, Globales.TipoMensaje.Exito)
                     Txt_CajaDesc.Focus()

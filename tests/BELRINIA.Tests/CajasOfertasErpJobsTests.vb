@@ -89,6 +89,18 @@ Public Class CajasOfertasErpJobsTests
         End Using
     End Sub
 
+    ' Opening a box on the compact operating-box screen (Frm_CajaO_Compacta) saves the opening and reports it done.
+    <Fact>
+    Public Sub AperturaEnCajaOperativaCompactaSeGuarda()
+        Using f As New Frm_CajaO_Compacta
+            f.Show()
+            f.CodigoCajaOperativa = "01" : f.Txt_CajaDesc.Text = "CAJA CHICA PRINCIPAL" : f.Txt_montoapertura.Text = "500"
+            f.Btn_Procesar.Text = "Abrir caja"
+            f.Btn_Procesar.PerformClick()
+            Assert.Equal("Aceptar", f.Btn_Procesar.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CambioDePrecioConfirmadoSaleDeLosPendientes()
         Dim Antes = Globales.Ws.GetNotificacionCambiosDePreciosPorConfirmar()
