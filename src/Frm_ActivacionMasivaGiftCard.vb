@@ -164,6 +164,7 @@ Public Class Frm_ActivacionMasivaGiftCard
                 FormatearGrid(grd_Datos)
                 DarFormato()
                 Btn_LeerData.Enabled = False
+                Btn_BuscArchivo.Enabled = False
 
                 Try
                     CerrarSplashRobusto()

@@ -235,6 +235,7 @@ Public Class Frm_CargaMasivaWallet
             DarFormatoCreacion()
 
             Btn_LeerData.Enabled = False
+            Btn_BuscArchivo.Enabled = False
 
             Try
                 CerrarSplashRobusto()

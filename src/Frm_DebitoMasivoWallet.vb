@@ -209,6 +209,7 @@ Public Class Frm_DebitoMasivoWallet
                 ' Leer stays off until Cancelar or a reset, so the same batch cannot be read twice
                 ' into the grid. Recargar is enabled only after validation passes.
                 Btn_LeerData.Enabled = False
+                Btn_BuscArchivo.Enabled = False
                 Try
                     CerrarSplashRobusto()
                 Catch ex As Exception

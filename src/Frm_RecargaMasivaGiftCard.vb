@@ -162,6 +162,7 @@ Public Class Frm_RecargaMasivaGiftCard
                 ' Runs after binding because the grid columns exist only once DataSource is set.
                 DarFormato()
                 Btn_LeerData.Enabled = False
+                Btn_BuscArchivo.Enabled = False
 
                 Try
                     CerrarSplashRobusto()

@@ -1,9 +1,9 @@
 Imports System.IO
 Imports BELRINIA
 
-' A supplier's IVA withholding, a bulk gift-card top-up, the seed's promotions and a deleted group of units of
-' measure, each run through its forms against the stand-in's seed (withholding 01 at 75 %, card GC0000000001 of
-' J-30000002 with 20 of 50, promotions P001 and P002).
+' A supplier's IVA withholding, a bulk gift-card top-up and activation, the seed's promotions and a deleted group
+' of units of measure, each run through its forms against the stand-in's seed (withholding 01 at 75 %, card
+' GC0000000001 of J-30000002 with 20 of 50, promotions P001 and P002).
 ' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
 <Collection("Globales.Ws")>
 Public Class ProveedoresPromocionesUnidadesJobsTests
@@ -77,6 +77,47 @@ Public Class ProveedoresPromocionesUnidadesJobsTests
             Directory.Delete(Carpeta, True)
         End Try
     End Sub
+
+    ' A bulk activation file is read, then a second file is picked (through the open dialog) but not read: sending
+    ' renames the file whose rows were sent, and leaves the unread one as it was.
+    <Fact>
+    Public Sub ActivacionMasivaRenombraElArchivoLeidoYNoOtroElegidoDespues()
+        Dim Carpeta = Path.Combine(Path.GetTempPath(), "Activaciones-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Carpeta)
+        Dim Leido = Path.Combine(Carpeta, "leido.csv")
+        Dim Otro = Path.Combine(Carpeta, "otro.csv")
+        File.WriteAllText(Leido, "CodGiftCard;Activo" & vbCrLf & "GC0000000001;SI" & vbCrLf)
+        File.WriteAllText(Otro, "CodGiftCard;Activo" & vbCrLf & "GC0000000001;NO" & vbCrLf)
+        Dim Dialogo As New Timer With {.Interval = 50}
+        AddHandler Dialogo.Tick,
+            Sub()
+                Dim Abierto = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Assembly Is GetType(Form).Assembly)
+                If Abierto Is Nothing Then Exit Sub
+                Dim Controles = Descendientes(Abierto).ToList()
+                Controles.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Otro
+                Controles.OfType(Of Button)().First(Function(b) b.Text.Contains("Open")).PerformClick()
+            End Sub
+        Try
+            Using f As New Frm_ActivacionMasivaGiftCard
+                f.Show()
+                f.OpenFileDialog1.FileName = Leido : f.Txt_RutaData.Text = Leido
+                Assert.Empty(AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_LeerData.PerformClick(), True))
+                Dialogo.Start()
+                f.Btn_BuscArchivo.PerformClick()
+                Dialogo.Stop()
+                Assert.Equal({"Archivo procesado Correctamente"}, AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_uploadPOS.PerformClick(), True))
+            End Using
+            Assert.True(File.Exists(Otro))
+            Assert.False(File.Exists(Leido))
+        Finally
+            Dialogo.Dispose()
+            Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
+    Private Shared Function Descendientes(c As Control) As IEnumerable(Of Control)
+        Return {c}.Concat(c.Controls.Cast(Of Control)().SelectMany(Function(h) Descendientes(h)))
+    End Function
 
     <Fact>
     Public Sub PromocionDelSeedAbreActivaYSeListaEntreLasActivas()
