@@ -254,6 +254,7 @@ Public Class Frm_CargaMasivaWallet
                 CerrarSplashRobusto()
             Catch
             End Try
+            ReiniciarCarga()
         End Try
     End Sub
 

@@ -227,6 +227,7 @@ Public Class Frm_DebitoMasivoWallet
                 CerrarSplashRobusto()
             Catch
             End Try
+            ReiniciarCarga()
         End Try
     End Sub
 

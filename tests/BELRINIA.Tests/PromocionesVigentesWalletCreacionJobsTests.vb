@@ -1,7 +1,8 @@
 Imports BELRINIA
 
-' The active-promotion listings keep only the promotions whose range holds today, and a wallet made in Wallets
-' logs its creation, each through its forms against the stand-in's seed.
+' The active-promotion listings keep only the promotions whose range holds today, a wallet made in Wallets
+' logs its creation, and a bulk wallet file read again holds each row once, each through its forms against the
+' stand-in's seed.
 ' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
 <Collection("Globales.Ws")>
 Public Class PromocionesVigentesWalletCreacionJobsTests
@@ -60,6 +61,30 @@ Public Class PromocionesVigentesWalletCreacionJobsTests
             Assert.Equal("$0.00", f.Txt_SaldoInicial.Text)
             Assert.Equal("$5.00", f.Txt_Balance.Text)
         End Using
+    End Sub
+
+    ' A bulk file whose second amount is not a number is refused when read; read again once corrected, the grid
+    ' holds the file's two wallets, not the first one of the refused read besides.
+    <Fact>
+    Public Sub CargaMasivaLeidaDeNuevoTrasUnMontoInvalidoNoRepiteWallets()
+        Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "Wallets-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Carpeta)
+        Dim Archivo = IO.Path.Combine(Carpeta, "wallets.csv")
+        Dim Encabezado = "GrpWallet;Saldo;CodCliente;Nombre;Direccion;Telefono1;Correo" & vbCrLf
+        Dim Linea = "GW01;{0};V-20000003;ANA PEREZ;CARACAS;04141234567;ana@correo.com" & vbCrLf
+        IO.File.WriteAllText(Archivo, Encabezado & String.Format(Linea, "5") & String.Format(Linea, "abc"))
+        Try
+            Using f As New Frm_CargaMasivaWallet
+                f.Show()
+                f.OpenFileDialog1.FileName = Archivo : f.Txt_RutaData.Text = Archivo
+                AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_LeerData.PerformClick())
+                IO.File.WriteAllText(Archivo, Encabezado & String.Format(Linea, "5") & String.Format(Linea, "3"))
+                AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_LeerData.PerformClick())
+                Assert.Equal(2, f.grd_Datos.Rows.Count)
+            End Using
+        Finally
+            IO.Directory.Delete(Carpeta, True)
+        End Try
     End Sub
 
 End Class
