@@ -491,11 +491,13 @@ Public Class Frm_DebitoMasivoWallet
 
 
             ' Rows are posted one by one, and the first failure ends the handler. Rows before it
-            ' are already debited, and the grid, file and buttons are left as they are.
+            ' are already debited and marked as sent, so pressing again posts only the rest; the
+            ' grid, file and buttons are left as they are.
             For Each Dr As DataRow In DatosWallet.Tables(0).Rows
-                If GuardarWallet(Dr) <> "0" Then
+                If Dr.RowState = DataRowState.Added AndAlso GuardarWallet(Dr) <> "0" Then
                     Exit Sub
                 End If
+                Dr.AcceptChanges()
             Next
             ' The template file is overwritten with every column of the Wallet table, and it is
             ' only renamed if that write succeeded.

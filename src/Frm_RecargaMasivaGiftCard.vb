@@ -476,12 +476,13 @@ Public Class Frm_RecargaMasivaGiftCard
             Exit Sub
         End If
 
-        ' Top-ups go one row at a time and stop at the first failure. Rows already sent stay
-        ' applied, the file is not renamed and the grid stays loaded.
-        For Each DrGif As DataRow In DatosGiftCard.Tables(0).Rows
+        ' Top-ups go one row at a time and stop at the first failure. Each row leaves the grid once
+        ' sent, so pressing again sends only the rows not yet applied; the file is not renamed.
+        For Each DrGif As DataRow In DatosGiftCard.Tables(0).Select()
             If GuardarGiftCard(DrGif) <> "0" Then
                 Exit Sub
             End If
+            DatosGiftCard.Tables(0).Rows.Remove(DrGif)
         Next
         ' The rename happens only after every row was sent without error.
         RenombraArchivoCSV(Txt_RutaData.Text)
