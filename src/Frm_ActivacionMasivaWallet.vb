@@ -200,6 +200,7 @@ Public Class Frm_ActivacionMasivaWallet
                 ' duplicate rows. Only LimpiarControles and ReiniciarCarga re-enable this button,
                 ' and both clear the table.
                 Btn_LeerData.Enabled = False
+                Btn_BuscArchivo.Enabled = False
 
                 Try
                     Globales.CerrarSplashRobusto()
@@ -220,6 +221,7 @@ Public Class Frm_ActivacionMasivaWallet
                 Globales.CerrarSplashRobusto()
             Catch
             End Try
+            ReiniciarCarga()
         End Try
 
     End Sub

@@ -190,6 +190,7 @@ Public Class Frm_RecargaMasivaWallet
                     ' reading stays disabled until Cancelar; a second read would add the same
                     ' wallets again.
                     Btn_LeerData.Enabled = False
+                    Btn_BuscArchivo.Enabled = False
                     Try
                         Globales.CerrarSplashRobusto()
                     Catch ex As Exception
@@ -215,6 +216,7 @@ Public Class Frm_RecargaMasivaWallet
                 Globales.CerrarSplashRobusto()
             Catch
             End Try
+            ReiniciarCarga()
         End Try
 
     End Sub
@@ -564,14 +566,17 @@ Public Class Frm_RecargaMasivaWallet
     End Function
 
     ''' <summary>
-    ''' Posting stops at the first wallet that fails. Wallets already posted stay posted, the file
-    ''' is neither rewritten nor renamed, and the form keeps its data.
+    ''' Posting stops at the first wallet that fails. Wallets already posted stay posted and are
+    ''' marked as sent, so pressing again posts only the rest; the file is neither rewritten nor
+    ''' renamed, and the form keeps its data.
     ''' </summary>
     Private Sub Btn_uploadPOS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_uploadPOS.Click
         Try
             For Each dr As DataRow In DatosWallet.Tables(0).Rows
+                If dr.RowState <> DataRowState.Added Then Continue For
                 Dim res As String = GuardarWallet(dr)
                 If res <> "0" Then Return
+                dr.AcceptChanges()
             Next
 
             ' The source file is overwritten with the validated table, which has all fifteen
