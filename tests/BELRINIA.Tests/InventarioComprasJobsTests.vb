@@ -450,24 +450,9 @@ Public Class InventarioComprasJobsTests
             Assert.Contains("^FDHARINA DE MAIZ 1KG^FS", Zpl)
             Assert.Contains("^FD7591001000011^FS", Zpl)
             Assert.Contains("^FDUSD 1,16^FS^PQ2^XZ", Zpl)
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = Cultura
-            CultureInfo.DefaultThreadCurrentCulture = Nothing
-            CultureInfo.DefaultThreadCurrentUICulture = Nothing
-            Environment.SetEnvironmentVariable("BELRINIA_SPOOL", Nothing)
-        End Try
-    End Sub
-
-    ' A label format that shows the peso amounts prints the price, tax and total in COP (TasaCOP 3900), not 0,00,
-    ' on the shelf label and on the weighed article's label.
-    <Fact>
-    Public Sub EtiquetaEnPesosLlevaPrecioEIvaEnCOP()
-        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
-        Dim Spool = Path.Combine(Path.GetTempPath(), "walk2-spool-" & Guid.NewGuid().ToString("N"))
-        Environment.SetEnvironmentVariable("BELRINIA_SPOOL", Spool)
-        Try
-            Globales.SetCultureInfo()
-            Threading.Thread.CurrentThread.CurrentCulture = CultureInfo.DefaultThreadCurrentCulture
+            ' A format that shows the peso amounts prints the price, tax and total in COP (TasaCOP 3900), not 0,00,
+            ' on the shelf label and on the weighed article's label.
+            File.Delete(Path.Combine(Spool, "ZEBRA.prn"))
             Using f As New Frm_ImprimeEtiquetas
                 f.Show()
                 Llamar(f, "BuscarProducto", "A001")

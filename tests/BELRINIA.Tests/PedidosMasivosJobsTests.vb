@@ -54,7 +54,7 @@ Public Class PedidosMasivosJobsTests
     End Sub
 
     ' A line that carries an ISLR code but is not subject to ISLR adds nothing to the order's ISLR withholding: the
-    ' amount is the same as with no code on that line.
+    ' amount is the same as with no code on that line; and a base at or below the code's minimum withholds nothing.
     <Fact>
     Public Sub LineaSinISLRNoSumaASuBaseDeRetencion()
         Dim Carpeta = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
@@ -80,33 +80,14 @@ Public Class PedidosMasivosJobsTests
                 InventarioComprasJobsTests.Llamar(f, "CalcularRetenciones", SinCodigo, 0D)
                 Assert.True(SinCodigo.MontoRetencionISLR > 0)
                 Assert.Equal(SinCodigo.MontoRetencionISLR, ConCodigo.MontoRetencionISLR)
+                ' A base at or below the code's minimum (ISLR03: 1000) withholds nothing; 200 at 5 % was withheld in full.
+                Lineas.Rows(0)("CodRetISLR") = "ISLR03"
+                Dim BajoElMinimo As New Frm_CargaMasivaPedidos.CabeceraPedido With {.AgenteRetencionISLR = True}
+                InventarioComprasJobsTests.Llamar(f, "CalcularRetenciones", BajoElMinimo, 0D)
+                Assert.Equal(0D, BajoElMinimo.MontoRetencionISLR)
             End Using
         Finally
             Directory.Delete(Carpeta, True)
-        End Try
-    End Sub
-
-    ' A base at or below the code's minimum (ISLR03: 1000) withholds nothing; 300 at 5 % was withheld in full.
-    <Fact>
-    Public Sub BaseBajoElMinimoNoRetieneISLR()
-        Dim Ruta = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
-        File.WriteAllLines(Ruta, {
-            "NumOrden;CodCliente;NombreCliente;Direccion;FechaOrden;Comentario;CodigoArticulo;CantidadOrdenada;UnidadMedida;CodigoAlmacen",
-            "1001;V-10000001;CLIENTE CONTADO;CARACAS;2026-12-15;PEDIDO UNO;A001;3;UND;01"})
-        Try
-            Using f As New Frm_CargaMasivaPedidos
-                f.Show()
-                f.OpenFileDialog1.FileName = Ruta
-                f.Txt_RutaData.Text = Ruta
-                f.Btn_LeerData.PerformClick()
-                Dim Lineas = CType(GetType(Frm_CargaMasivaPedidos).GetField("DsPedido", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), DataSet).Tables("LINE")
-                Lineas.Rows(0)("Precio") = 100D : Lineas.Rows(0)("AplicaISLR") = True : Lineas.Rows(0)("CodRetISLR") = "ISLR03"
-                Dim Pedido As New Frm_CargaMasivaPedidos.CabeceraPedido With {.AgenteRetencionISLR = True}
-                InventarioComprasJobsTests.Llamar(f, "CalcularRetenciones", Pedido, 0D)
-                Assert.Equal(0D, Pedido.MontoRetencionISLR)
-            End Using
-        Finally
-            File.Delete(Ruta)
         End Try
     End Sub
 

@@ -1,8 +1,7 @@
 Imports BELRINIA
 
 ' A voucher's saved invoice line is deleted only through the supervisor's prompt and stays deleted once
-' saved, and a voucher closed there still shows that it was closed, through the reconciliation form against the
-' stand-in's seed.
+' saved, through the reconciliation form against the stand-in's seed.
 <Collection("Globales.Ws")>
 Public Class ValesConciliacionJobsTests
     Implements IClassFixture(Of StandInFixture)
@@ -46,39 +45,6 @@ Public Class ValesConciliacionJobsTests
             Assert.True(Pedida)
             f.Btn_Guardar.PerformClick()
             Assert.Equal({"F-111-1"}, Recargar(f, Busqueda))
-        End Using
-    End Sub
-
-    ' Closing a voucher leaves its outcome on screen after the form is cleared.
-    <Fact>
-    Public Sub ValeCerradoDejaVerQueSeCerro()
-        Dim Vale As String
-        Using f As New Frm_Vales
-            f.Show()
-            Vale = f.Txt_codigo.Text
-            f.Cbo_NomTenedorV.SelectedIndex = 0
-            f.Cbo_moneda.SelectedIndex = 1
-            f.Txt_monto.Text = "5"
-            f.Btn_Agregar.PerformClick()
-            f.txt_cedula.Text = "11222666" : f.txt_nombre.Text = "ROSA DIAZ" : f.txt_telefono.Text = "0412-1112266"
-            f.Btn_Guardar.PerformClick()
-        End Using
-        Using f As New Frm_RelacionVales
-            f.Show()
-            Dim Busqueda As New DataGridView With {.DataSource = Globales.Ws.GetValesAConciliarAll().Tables(0)}
-            f.Controls.Add(Busqueda)
-            f.AgregarInfoControles(Busqueda.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = Vale))
-            f.txt_rifproveedor.Text = "J-40000001" : f.txt_proveedor.Text = "FERRETERIA CENTRAL" : f.txt_factura.Text = "F-5003"
-            f.Txt_CodArticulo.Text = "A003" : f.Txt_NomArticulo.Text = "JABON DE TOCADOR" : f.Txt_Cantidad.Text = "1" : f.Txt_Precio.Text = "29,20" : f.Txt_Iva.Text = "4,67"
-            InventarioComprasJobsTests.Llamar(f, "VerificarFacturaPorAgregar", Nothing, Nothing)
-            f.Btn_Agregar.PerformClick()
-            AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_Imprimir.PerformClick(), Si:=True)
-            Dim Hasta = Date.Now.AddSeconds(1)
-            While Date.Now < Hasta
-                Application.DoEvents()
-            End While
-            Assert.True(f.Mensaje.Visible)
-            Assert.Equal("Vale cerrado correctamente", f.Etiqueta.Text)
         End Using
     End Sub
 End Class

@@ -41,6 +41,13 @@ Public Class ValesWalletsMonedaJobsTests
             InventarioComprasJobsTests.Llamar(f, "VerificarFacturaPorAgregar", Nothing, Nothing)
             f.Btn_Agregar.PerformClick()
             AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_Imprimir.PerformClick(), Si:=True)
+            ' The outcome stays on screen after the form is cleared.
+            Dim Hasta = Date.Now.AddSeconds(1)
+            While Date.Now < Hasta
+                Application.DoEvents()
+            End While
+            Assert.True(f.Mensaje.Visible)
+            Assert.Equal("Vale cerrado correctamente", f.Etiqueta.Text)
         End Using
         Assert.Equal(1, Globales.Ws.GetValesfacturasAll(Vale).Tables(0).Rows.Count)
         Assert.Equal(True, Cerrado(Vale))
