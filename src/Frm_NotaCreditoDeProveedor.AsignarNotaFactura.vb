@@ -365,6 +365,10 @@ Partial Public Class Frm_NotaCreditoDeProveedor
                 Me.lbl_NombreProveedor.Text = DatosFactProveedor.Tables("HDR").Rows(0)("NombreProvedor")
             End If
 
+            ' The supplier's withholdings come from its record, as when a note is loaded; its own
+            ' button stays off on this path.
+            AsignarProveedor(Globales.Ws.GetProveedorByCodigo(Txt_CodProveedor.Text))
+
             If IsDBNull(DatosFactProveedor.Tables("HDR").Rows(0)("CodAlmacen")) Then
                 Txt_CodAlmacen.Text = ""
             Else

@@ -581,6 +581,18 @@ Public Class InventarioComprasJobsTests
         End Using
     End Sub
 
+    ' A supplier credit note made from an invoice of P001 (IVA withheld at 75 %) withholds its IVA too.
+    <Fact>
+    Public Sub NotaDeCreditoDesdeFacturaRetieneComoElProveedor()
+        Dim Num = GuardarFactura("5602", "A001", "2")
+        Using f As New Frm_NotaCreditoDeProveedor
+            f.Show()
+            Fijar(f, "DatosFactProveedor", Globales.Ws.GetNotaCreditoProveedorFromFacturaProveedorById(Num))
+            AutorizacionCargasJobsTests.Mensajes(Sub() Llamar(f, "AsignarFacturaProveedor"), Si:=True)
+            Assert.NotEqual(0D, CDec(f.GetType().GetField("TotalRetencion", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+        End Using
+    End Sub
+
     ' Clearing the final discount percentage of a supplier credit note (Enter on the blank box) takes it off the lines.
     <Fact>
     Public Sub NotaDeCreditoSinDescuentoFinalLoQuitaDeLasLineas()
