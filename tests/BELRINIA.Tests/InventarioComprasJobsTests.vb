@@ -1,4 +1,4 @@
-Imports System.Globalization
+﻿Imports System.Globalization
 Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
@@ -588,7 +588,8 @@ Public Class InventarioComprasJobsTests
         Using f As New Frm_NotaCreditoDeProveedor
             f.Show()
             Fijar(f, "DatosFactProveedor", Globales.Ws.GetNotaCreditoProveedorFromFacturaProveedorById(Num))
-            AutorizacionCargasJobsTests.Mensajes(Sub() Llamar(f, "AsignarFacturaProveedor"), Si:=True)
+            ' Not through Llamar: its timer would close the "import all" question before Mensajes answers Yes.
+            AutorizacionCargasJobsTests.Mensajes(Sub() f.GetType().GetMethod("AsignarFacturaProveedor", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing), Si:=True)
             Assert.NotEqual(0D, CDec(f.GetType().GetField("TotalRetencion", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
         End Using
     End Sub
