@@ -214,7 +214,8 @@ Public Class Frm_ListaNotasCredito
     Private Sub CargarListado(ByVal sender As Object, ByVal E As Servicio.ConsultarNotasCreditoGeneralesCompletedEventArgs)
         Try
             ' E.Result rethrows a failed or cancelled call. The Catch then skips everything below,
-            ' including closing the splash, and dsListadoNC keeps its previous contents.
+            ' closes the splash and shows the call's error, and dsListadoNC keeps its previous
+            ' contents.
             dsListadoNC = E.Result
             Try
                 CerrarSplashRobusto()
@@ -225,6 +226,10 @@ Public Class Frm_ListaNotasCredito
             CalcularNumeroOperaciones()
             PosicionarCursorEnGrilla()
         Catch ex As Exception
+            Try : CerrarSplashRobusto() : Catch : End Try
+            If E.Error IsNot Nothing Then
+                MsgBox(E.Error.Message, MsgBoxStyle.Critical)
+            End If
         End Try
         ' This is outside the Try, so the handler is always detached, even when loading the result
         ' fails.

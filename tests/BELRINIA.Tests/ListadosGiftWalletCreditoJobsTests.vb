@@ -89,4 +89,33 @@ Public Class ListadosGiftWalletCreditoJobsTests
             Assert.Equal({"A001"}, ListadosCobrosLibrosJobsTests.Columna(f.GrdLineasNC, "CodArticulo"))
         End Using
     End Sub
+
+    ' A credit-note query that fails (no server answers) shows its error instead of nothing.
+    <Fact>
+    Public Sub NotasDeCreditoConConsultaFallidaMuestranElError()
+        Using f As New Frm_ListaNotasCredito
+            f.Show()
+            Dim Url = Globales.Ws.Url
+            Dim Hecho = False
+            Dim Listo As Servicio.ConsultarNotasCreditoGeneralesCompletedEventHandler = Sub(s, e) Hecho = True
+            Dim Mostrados As List(Of String)
+            Try
+                Mostrados = AutorizacionCargasJobsTests.Mensajes(
+                    Sub()
+                        Globales.Ws.Url = "http://127.0.0.1:1/BackOfficeWS.asmx"
+                        GetType(Frm_ListaNotasCredito).GetMethod("ConsultarListadoAsincrono", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {Date.Today, Date.Today, "", "Bs"})
+                        AddHandler Globales.Ws.ConsultarNotasCreditoGeneralesCompleted, Listo
+                        Dim limite = Date.Now.AddSeconds(20)
+                        While Not Hecho AndAlso Date.Now < limite
+                            Application.DoEvents()
+                        End While
+                    End Sub)
+            Finally
+                RemoveHandler Globales.Ws.ConsultarNotasCreditoGeneralesCompleted, Listo
+                Globales.Ws.Url = Url
+            End Try
+            Assert.True(Hecho)
+            Assert.Equal({"BELRINIA"}, Mostrados)
+        End Using
+    End Sub
 End Class
