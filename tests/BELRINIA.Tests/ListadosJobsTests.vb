@@ -108,6 +108,21 @@ Public Class ListadosJobsTests
         End Using
     End Sub
 
+    ' A search refused for want of a client keeps the last client's advances on screen, and Imprimir prints them.
+    <Fact>
+    Public Sub EstadoDeCuentaDeAnticiposSeImprimeTrasUnaBusquedaRechazada()
+        Using f As New Frm_ListadoEstadoCuentaAnticipoCliente
+            f.Show()
+            f.Cmb_Prefijo.Text = "J" : f.Txt_RifCliente.Text = "30000002"
+            f.Btn_Aceptar.PerformClick()
+            f.Txt_RifCliente.Text = ""
+            f.Btn_Aceptar.PerformClick()
+            Assert.True(Imprimir(f.Btn_Imprimir))
+            Assert.Equal(2, f.Data_Auditoria.Rows.Count)
+            Assert.Equal(2, Globales.Data_Reporte.Tables(0).Rows.Count)
+        End Using
+    End Sub
+
     ' The printout lists the till of the last query, not a till picked afterwards without querying.
     <Fact>
     Public Sub CotizacionesSeImprimenDeLaCajaConsultada()
