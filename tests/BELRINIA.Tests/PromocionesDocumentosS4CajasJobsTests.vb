@@ -84,6 +84,36 @@ Public Class PromocionesDocumentosS4CajasJobsTests
         Next
     End Sub
 
+    ' A Profit 2K12 import whose price-list lookup fails (no server answers) shows the error and stays open for a
+    ' new choice, instead of saying the sync finished and closing.
+    <Fact>
+    Public Sub ImportacionProfit2K12FallidaMuestraElErrorYNoSeCierra()
+        Dim Url = Globales.Ws.Url
+        Using f As New Frm_BajardelERPSelectProfit2K12
+            f.Show()
+            f.Chk_Bancos.Checked = True
+            Dim Hecho = False
+            AddHandler f.BackgroundWorker1.RunWorkerCompleted, Sub(s, e) Hecho = True
+            Dim Mostrados As List(Of String)
+            Try
+                Globales.Ws.Url = "http://127.0.0.1:1/BackOfficeWS.asmx"
+                Mostrados = AutorizacionCargasJobsTests.Mensajes(
+                    Sub()
+                        f.Btn_Guardar.PerformClick()
+                        Dim limite = Date.Now.AddSeconds(20)
+                        While Not Hecho AndAlso Date.Now < limite
+                            Application.DoEvents()
+                        End While
+                    End Sub)
+            Finally
+                Globales.Ws.Url = Url
+            End Try
+            Assert.Equal({"BELRINIA"}, Mostrados)
+            Assert.False(f.IsDisposed)
+            Assert.True(f.Chk_Bancos.Enabled)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CajaNuevaSeBuscaActiva()
         ' The register's search picks into the form's default instance, as the program opens them.
