@@ -167,6 +167,7 @@ Public Class Frm_MaestroRepartidores
         txt_Nombre.Text = ""
         Txt_Telefono.Text = ""
         txt_Comision.Text = FormatNumber(0, 3)
+        Chk_Bloqueado.Checked = False
     End Sub
 
     Private Sub Txt_Telefono_KeyDown(sender As Object, e As KeyEventArgs) Handles Txt_Telefono.KeyDown

@@ -219,6 +219,7 @@ Public Class Frm_MaestroVendedor
         Correlativo()
         Txt_Nombre.Text = ""
         Txt_Comision.Text = FormatNumber(0, 3)
+        Chk_Bloqueado.Checked = False
         Txt_PathImages.Text = ""
         PictBox_Vendedor.Image = My.Resources.Vendedores
     End Sub

@@ -139,6 +139,30 @@ Public Class MaestrosJobsTests
         End Using
     End Sub
 
+    ' A blocked driver shown, then cleared with Cancel: the next driver entered is saved unblocked. The same
+    ' for a seller.
+    <Fact>
+    Public Sub RepartidorYVendedorNuevosTrasUnoBloqueadoNoSeGuardanBloqueados()
+        Using f As New Frm_MaestroRepartidores
+            f.Show()
+            f.Chk_Bloqueado.Checked = True
+            f.Btn_Cancelar.PerformClick()
+            Dim Codigo = f.Txt_Id.Text
+            f.txt_Nombre.Text = "PEDRO ROJAS"
+            f.Btn_Guardar.PerformClick()
+            Assert.False(CBool(Globales.Ws.GetRepartidorById(Codigo).Tables(0).Rows(0)("Bloqueado")))
+        End Using
+        Using f As New Frm_MaestroVendedor
+            f.Show()
+            f.Chk_Bloqueado.Checked = True
+            f.Btn_Cancelar.PerformClick()
+            Dim Codigo = f.Txt_IdVendedor.Text
+            f.Txt_Nombre.Text = "ANA TORRES"
+            f.Btn_Guardar.PerformClick()
+            Assert.True(CBool(Globales.Ws.GetSapVendedoresById(Codigo).Tables(0).Rows(0)("Activo")))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ClienteNuevoSeGuardaConSuDireccionFiscal()
         Using f As New Frm_Clientes
