@@ -392,7 +392,11 @@ Public Class Frm_CargaMasivaClientes
         Dim dsDatos As New DataSet()
         Dim dtDatos As New DataTable()
 
-        Using reader As New StreamReader(rutaArchivo)
+        ' A file saved by a spreadsheet as CSV is in ANSI (Windows-1252), which is not valid UTF-8,
+        ' so such a file is read as ANSI and its accented letters are kept. Any other file is read
+        ' as UTF-8, and a file starting with a byte order mark by its mark.
+        Dim Ansi As Boolean = System.Text.Encoding.UTF8.GetString(File.ReadAllBytes(rutaArchivo)).Contains(ChrW(&HFFFD))
+        Using reader As New StreamReader(rutaArchivo, If(Ansi, System.Text.Encoding.GetEncoding(1252), System.Text.Encoding.UTF8))
             Dim isFirstLine As Boolean = True
             While Not reader.EndOfStream
                 Dim line As String = reader.ReadLine()

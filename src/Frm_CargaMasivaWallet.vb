@@ -304,9 +304,11 @@ Public Class Frm_CargaMasivaWallet
     Public Function CargarDatosDesdeCSV(ByVal rutaArchivo As String, ByVal NomTabla As String) As DataSet
         Dim ds As New DataSet
         Dim Dt As New DataTable
-        ' With no encoding given, the reader decodes as UTF-8 unless the file starts with a byte
-        ' order mark.
-        Using writer As New StreamReader(rutaArchivo)
+        ' A template saved by a spreadsheet as CSV is in ANSI (Windows-1252), which is not valid
+        ' UTF-8, so such a file is read as ANSI and its accented names keep their letters. Any
+        ' other file is read as UTF-8, and a file starting with a byte order mark by its mark.
+        Dim Ansi As Boolean = System.Text.Encoding.UTF8.GetString(File.ReadAllBytes(rutaArchivo)).Contains(ChrW(&HFFFD))
+        Using writer As New StreamReader(rutaArchivo, If(Ansi, System.Text.Encoding.GetEncoding(1252), System.Text.Encoding.UTF8))
             Dim escribirEncabezados As Boolean = True
 
             ' The first line, whatever it holds, becomes the header. An empty file yields a table
@@ -697,9 +699,12 @@ Public Class Frm_CargaMasivaWallet
 
 
         ' The source file is overwritten with the uploaded rows, generated CodWallet included. It
-        ' is renamed only if that write succeeded.
+        ' is renamed only if that write succeeded; a failed write is reported instead of success.
         If EscribirDatosCSV(Txt_RutaData.Text, DatosWallet.Tables(0)) Then
             RenombraArchivoCSV(Txt_RutaData.Text)
+        Else
+            MsgBox("Error al escribir el archivo: las wallets se cargaron, pero no se pudieron guardar sus códigos en el archivo", vbCritical)
+            Exit Sub
         End If
 
         LimpiarControles()

@@ -297,7 +297,11 @@ Public Class Frm_DebitoMasivoWallet
         Dim dsResultado As New DataSet()
         Dim dtResultado As New DataTable()
 
-        Using reader As New StreamReader(rutaArchivo)
+        ' A file saved by a spreadsheet as CSV is in ANSI (Windows-1252), which is not valid UTF-8,
+        ' so such a file is read as ANSI and its accented letters are kept. Any other file is read
+        ' as UTF-8, and a file starting with a byte order mark by its mark.
+        Dim Ansi As Boolean = System.Text.Encoding.UTF8.GetString(File.ReadAllBytes(rutaArchivo)).Contains(ChrW(&HFFFD))
+        Using reader As New StreamReader(rutaArchivo, If(Ansi, System.Text.Encoding.GetEncoding(1252), System.Text.Encoding.UTF8))
             ' Leer las columnas de encabezado desde la primera línea del archivo CSV
             Dim esPrimeraLinea As Boolean = True
 
@@ -500,9 +504,12 @@ Public Class Frm_DebitoMasivoWallet
                 Dr.AcceptChanges()
             Next
             ' The template file is overwritten with every column of the Wallet table, and it is
-            ' only renamed if that write succeeded.
+            ' only renamed if that write succeeded; a failed write is reported instead of success.
             If EscribirDatosCSV(Txt_RutaData.Text, DatosWallet.Tables(0)) = True Then
                 RenombraArchivoCSV(Txt_RutaData.Text)
+            Else
+                MsgBox("Error al escribir el archivo: los débitos se procesaron, pero el archivo no se pudo marcar como procesado", vbCritical)
+                Exit Sub
             End If
 
         Catch ex As Exception

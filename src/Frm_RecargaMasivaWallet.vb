@@ -289,7 +289,11 @@ Public Class Frm_RecargaMasivaWallet
         Dim ds As New DataSet()
         Dim dt As New DataTable()
 
-        Using sr As New StreamReader(rutaArchivo)
+        ' A file saved by a spreadsheet as CSV is in ANSI (Windows-1252), which is not valid UTF-8,
+        ' so such a file is read as ANSI and its accented letters are kept. Any other file is read
+        ' as UTF-8, and a file starting with a byte order mark by its mark.
+        Dim Ansi As Boolean = System.Text.Encoding.UTF8.GetString(File.ReadAllBytes(rutaArchivo)).Contains(ChrW(&HFFFD))
+        Using sr As New StreamReader(rutaArchivo, If(Ansi, System.Text.Encoding.GetEncoding(1252), System.Text.Encoding.UTF8))
             Dim esPrimeraLinea As Boolean = True
             While Not sr.EndOfStream
                 ' Fields are split on every semicolon, with no quoting, so a value cannot contain
@@ -581,9 +585,12 @@ Public Class Frm_RecargaMasivaWallet
 
             ' The source file is overwritten with the validated table, which has all fifteen
             ' columns including looked-up names and converted amounts. It is renamed only if that
-            ' write succeeded.
+            ' write succeeded; a failed write is reported instead of success.
             If EscribirDatosCSV(Txt_RutaData.Text, DatosWallet.Tables(0)) Then
                 RenombraArchivoCSV(Txt_RutaData.Text)
+            Else
+                MsgBox("Error al escribir el archivo: las recargas se procesaron, pero el archivo no se pudo marcar como procesado", vbCritical)
+                Exit Sub
             End If
 
         Catch ex As Exception

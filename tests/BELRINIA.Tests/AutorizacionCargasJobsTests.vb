@@ -84,13 +84,16 @@ Public Class AutorizacionCargasJobsTests
         Directory.CreateDirectory(Carpeta)
         Dim Archivo = Path.Combine(Carpeta, "clientes.csv")
         File.WriteAllText(Archivo, "CodCliente;RazonSocial;Direccion;Telefono1;Telefono2;Correo;AgenteDeRetencion;CodListaDePreciosDefault;VentasACredito;LimiteDeCreditoUSD;DiasDeCredito;Bloqueado;Fidelizado;CodFidelizacion;CodTipoCliente;FechaNacimiento" & vbCrLf &
-                                  "V-20300400;CLIENTE MASIVO;Maracay;0424-1234567;;masivo@correo.com;NO;1;NO;" & FormatNumber(0, 2) & ";0;NO;NO;;1;" & New Date(1990, 1, 1).ToShortDateString() & vbCrLf)
+                                  "V-20300400;CLIENTE MASIVO;Maracay;0424-1234567;;masivo@correo.com;NO;1;NO;" & FormatNumber(0, 2) & ";0;NO;NO;;1;" & New Date(1990, 1, 1).ToShortDateString() & vbCrLf &
+                                  "V-20300402;JOSÉ NÚÑEZ;Mérida;0424-1234567;;jose@correo.com;NO;1;NO;" & FormatNumber(0, 2) & ";0;NO;NO;;1;" & New Date(1990, 1, 1).ToShortDateString() & vbCrLf,
+                          Text.Encoding.GetEncoding(1252))
         Try
             Using f As New Frm_CargaMasivaClientes
                 f.Show()
                 f.OpenFileDialog1.FileName = Archivo : f.Txt_RutaData.Text = Archivo
                 Assert.Empty(Mensajes(Sub() f.Btn_LeerData.PerformClick()))
-                Assert.Equal(1, f.grd_Datos.Rows.Count)
+                Assert.Equal(2, f.grd_Datos.Rows.Count)
+                Assert.Equal("JOSÉ NÚÑEZ", f.grd_Datos.Rows(1).Cells("RazonSocial").Value)
                 Assert.Equal({"Datos cargados Correctamente"}, Mensajes(Sub() f.Btn_uploadPOS.PerformClick()))
             End Using
             Assert.Equal({Path.Combine(Carpeta, "CLIENTES-Procesado.csv")}, Directory.GetFiles(Carpeta))
@@ -113,6 +116,27 @@ Public Class AutorizacionCargasJobsTests
                 f.OpenFileDialog1.FileName = Archivo : f.Txt_RutaData.Text = Archivo
                 Assert.Empty(Mensajes(Sub() f.Btn_LeerData.PerformClick()))
                 Assert.Equal(1, f.grd_Datos.Rows.Count)
+            End Using
+        Finally
+            Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
+    ' The gift cards' bulk load of a file saved by a spreadsheet in ANSI keeps the accents of its names.
+    <Fact>
+    Public Sub GiftCardsDeUnArchivoAnsiConservanSusAcentos()
+        Dim Carpeta = Path.Combine(Path.GetTempPath(), "Cargas-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Carpeta)
+        Dim Archivo = Path.Combine(Carpeta, "giftcards.csv")
+        File.WriteAllText(Archivo, "Descripcion;Saldo;FechaActivacion;FechaVencimiento;CodCliente;RazonSocial;Direccion;Telefono1;Correo" & vbCrLf &
+                                  "REGALO DE NAVIDAD ÑANDÚ;5;" & Date.Today.ToShortDateString() & ";" & Date.Today.AddDays(30).ToShortDateString() & ";V-20300403;JOSÉ NÚÑEZ;Mérida;04141234567;jose@correo.com" & vbCrLf,
+                          Text.Encoding.GetEncoding(1252))
+        Try
+            Using f As New Frm_CargaMasivaGiftCard
+                f.Show()
+                f.OpenFileDialog1.FileName = Archivo : f.Txt_RutaData.Text = Archivo
+                Mensajes(Sub() f.Btn_LeerData.PerformClick())
+                Assert.Equal({"REGALO DE NAVIDAD ÑANDÚ", "JOSÉ NÚÑEZ"}, {f.grd_Datos.Rows(0).Cells("Descripcion").Value, f.grd_Datos.Rows(0).Cells("RazonSocial").Value})
             End Using
         Finally
             Directory.Delete(Carpeta, True)

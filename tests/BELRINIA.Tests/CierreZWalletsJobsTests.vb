@@ -67,4 +67,37 @@ Public Class CierreZWalletsJobsTests
         End Try
     End Sub
 
+    ' A bulk top-up and a bulk debit file saved by a spreadsheet in ANSI keep the accents of their comments;
+    ' posted while the file is held open elsewhere, the failed rewrite is reported, not success.
+    <Fact>
+    Public Sub RecargaYDebitoMasivosAnsiConservanAcentosYNoDanExitoSiNoReescribenElArchivo()
+        Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "Recargas-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Carpeta)
+        Dim Archivo = IO.Path.Combine(Carpeta, "recargas.csv")
+        Try
+            IO.File.WriteAllText(Archivo, "CodWallet;CodCliente;MontoRecarga;Comentario" & vbCrLf & "W0001;V-10000001;5;BONIFICACIÓN" & vbCrLf, Text.Encoding.GetEncoding(1252))
+            Using f As New Frm_RecargaMasivaWallet
+                f.Show()
+                f.OpenFileDialog1.FileName = Archivo : f.Txt_RutaData.Text = Archivo
+                AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_LeerData.PerformClick(), True)
+                Assert.Equal("BONIFICACIÓN", f.grd_Datos.Rows(0).Cells("Comentario").Value)
+                Using Abierto As New IO.FileStream(Archivo, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.None)
+                    Assert.DoesNotContain("Recargas procesadas Correctamente", AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_uploadPOS.PerformClick(), True))
+                End Using
+            End Using
+            IO.File.WriteAllText(Archivo, "CodWallet;Moneda;CodCliente;MontoDebitar;Comentario" & vbCrLf & "W0001;USD;V-10000001;1;DEVOLUCIÓN" & vbCrLf, Text.Encoding.GetEncoding(1252))
+            Using f As New Frm_DebitoMasivoWallet
+                f.Show()
+                f.OpenFileDialog1.FileName = Archivo : f.Txt_RutaData.Text = Archivo
+                AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_LeerData.PerformClick(), True)
+                Assert.Equal("DEVOLUCIÓN", f.grd_Datos.Rows(0).Cells("Comentario").Value)
+                Using Abierto As New IO.FileStream(Archivo, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.None)
+                    Assert.DoesNotContain("Notas de Debito procesadas Correctamente", AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_uploadPOS.PerformClick(), True))
+                End Using
+            End Using
+        Finally
+            IO.Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
 End Class

@@ -87,4 +87,29 @@ Public Class PromocionesVigentesWalletCreacionJobsTests
         End Try
     End Sub
 
+    ' A bulk file saved by a spreadsheet in ANSI keeps its accented names, for the wallet and the customer it
+    ' creates; uploaded while the file is held open elsewhere, the failed rewrite is reported, not success.
+    <Fact>
+    Public Sub CargaMasivaAnsiConservaAcentosYNoDaExitoSiNoReescribeElArchivo()
+        Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "Wallets-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Carpeta)
+        Dim Archivo = IO.Path.Combine(Carpeta, "wallets.csv")
+        IO.File.WriteAllText(Archivo, "GrpWallet;Saldo;CodCliente;Nombre;Direccion;Telefono1;Correo" & vbCrLf &
+                             "GW01;5;V-20000004;JOSÉ NÚÑEZ;MÉRIDA;04141234567;jose@correo.com" & vbCrLf, Text.Encoding.GetEncoding(1252))
+        Try
+            Using f As New Frm_CargaMasivaWallet
+                f.Show()
+                f.OpenFileDialog1.FileName = Archivo : f.Txt_RutaData.Text = Archivo
+                AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_LeerData.PerformClick())
+                Assert.Equal("JOSÉ NÚÑEZ", f.grd_Datos.Rows(0).Cells("RazonSocial").Value)
+                Using Abierto As New IO.FileStream(Archivo, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.None)
+                    Assert.DoesNotContain("Wallets Cargadas Correctamente", AutorizacionCargasJobsTests.Mensajes(Sub() f.Btn_uploadPOS.PerformClick()))
+                End Using
+            End Using
+            Assert.Equal("JOSÉ NÚÑEZ", Globales.Ws.GetClienteEstructura("V-20000004").Tables("GENERAL").Rows(0)("NomCliente"))
+        Finally
+            IO.Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
+
 End Class
