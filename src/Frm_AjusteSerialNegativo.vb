@@ -72,7 +72,7 @@ Public Class Frm_AjusteSerialNegativo
                 For Each r As DataRow In DatosSerial.Tables(0).Select(String.Format("Checked = {0}", True))
                     SeriaAdd += 1
                     Dim NewRow As DataRow = Frm_AjusteInventario.DatosAjuste.Tables("SERIAL").NewRow
-                    NewRow("NumDoc") = Frm_EntradaDeMercancia.Txt_NumDocumento.Text
+                    NewRow("NumDoc") = Frm_AjusteInventario.Txt_NumDocumento.Text
                     NewRow("NroLinea") = 0
                     NewRow("NroLineaDoc") = Me.NroLineaDoc
                     NewRow("NroLineaSerial") = SeriaAdd
@@ -135,7 +135,7 @@ Public Class Frm_AjusteSerialNegativo
                         For Each r As DataRow In DatosSerial.Tables(0).Select(String.Format("Checked = {0}", True))
                             SeriaAdd += 1
                             Dim NewRow As DataRow = Frm_AjusteInventario.DatosAjuste.Tables("SERIAL").NewRow
-                            NewRow("NumDoc") = Frm_EntradaDeMercancia.Txt_NumDocumento.Text
+                            NewRow("NumDoc") = Frm_AjusteInventario.Txt_NumDocumento.Text
                             NewRow("NroLinea") = 0
                             NewRow("NroLineaDoc") = Me.NroLineaDoc
                             NewRow("NroLineaSerial") = SeriaAdd

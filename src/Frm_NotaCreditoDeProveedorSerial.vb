@@ -85,7 +85,7 @@ Public Class Frm_NotaCreditoDeProveedorSerial
                 For Each Row As DataRow In RowsAdd
                     NroLineaSerial += 1
                     Dim rowNew As DataRow = Frm_NotaCreditoDeProveedor.DatosNotaCreditoProveedor.Tables("SERIAL").NewRow
-                    rowNew("NumDoc") = Frm_EntradaDeMercancia.Txt_NumDocumento.Text
+                    rowNew("NumDoc") = Frm_NotaCreditoDeProveedor.Txt_NumDocumento.Text
                     ' This is a placeholder. The pass below renumbers NroLinea across every SERIAL
                     ' row in table order, e.g. 1 to 7 when seven rows exist.
                     rowNew("NroLinea") = 0
@@ -145,7 +145,7 @@ Public Class Frm_NotaCreditoDeProveedorSerial
                         For Each Row As DataRow In RowsAdd
                             NroLineaSerial += 1
                             Dim rowNew As DataRow = Frm_NotaCreditoDeProveedor.DatosNotaCreditoProveedor.Tables("SERIAL").NewRow
-                            rowNew("NumDoc") = Frm_EntradaDeMercancia.Txt_NumDocumento.Text
+                            rowNew("NumDoc") = Frm_NotaCreditoDeProveedor.Txt_NumDocumento.Text
                             rowNew("NroLinea") = 0
                             rowNew("NroLineaDoc") = NroLineaDoc
                             rowNew("NroLineaSerial") = NroLineaSerial

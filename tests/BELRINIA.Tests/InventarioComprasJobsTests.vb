@@ -615,4 +615,64 @@ Public Class InventarioComprasJobsTests
         End Using
     End Sub
 
+    ' One ticked serial (edit mode) as the serial pickers' grids hold them.
+    Friend Shared Function SerialMarcado() As DataSet
+        Dim Seriales As New DataSet
+        Dim Tabla = Seriales.Tables.Add()
+        Tabla.Columns.Add("Checked", GetType(Boolean))
+        Tabla.Columns.Add("Serial", GetType(String))
+        Tabla.Columns.Add("IMEI", GetType(String))
+        Tabla.Rows.Add(True, "SN-1", "")
+        Return Seriales
+    End Function
+
+    ' The serials ticked for an exit adjustment's line carry the adjustment's number (as a loaded draft shows it), not
+    ' the goods receipt form's (empty when that form is not open).
+    <Fact>
+    Public Sub SerialDeAjusteDeSalidaLlevaElNumeroDelAjuste()
+        Dim f = Global.BELRINIA.My.MyProject.Forms.Frm_AjusteInventario
+        Try
+            f.Show()
+            f.Cbo_TipoDoc.SelectedValue = "SPI"
+            f.Cbo_MotivosAj.SelectedValue = "02"
+            Fijar(f, "ds_Almacen", Globales.Ws.GetAlmacenByCodigo("01"))
+            Llamar(f, "AsignarAlmacen")
+            f.BuscarArticulo("A002", "01")
+            f.Txt_Cantidad.Text = "1"
+            f.AgregarArticulo()
+            f.Txt_NumDocumento.Text = "77"
+            Dim s As New Frm_AjusteSerialNegativo With {.ModoEdicion = True, .NroLineaDoc = 1}
+            s.Lbl_CodArticulo.Text = "A002"
+            s.Txt_Cantidad.Text = "1"
+            Fijar(s, "DatosSerial", SerialMarcado())
+            Assert.Empty(AutorizacionCargasJobsTests.Mensajes(Sub() s.GetType().GetMethod("Btn_Guardar_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(s, {Nothing, EventArgs.Empty})))
+            Assert.Equal("77", f.DatosAjuste.Tables("SERIAL").Rows(0)("NumDoc"))
+        Finally
+            f.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' The serials ticked for a line of a supplier credit note made from an invoice carry the credit note's number, not
+    ' the goods receipt form's.
+    <Fact>
+    Public Sub SerialDeNotaDeCreditoLlevaElNumeroDeLaNota()
+        Dim Num = GuardarFactura("5603", "A001", "1")
+        Dim f = Global.BELRINIA.My.MyProject.Forms.Frm_NotaCreditoDeProveedor
+        Try
+            f.Show()
+            Fijar(f, "DatosFactProveedor", Globales.Ws.GetNotaCreditoProveedorFromFacturaProveedorById(Num))
+            AutorizacionCargasJobsTests.Mensajes(Sub() f.GetType().GetMethod("AsignarFacturaProveedor", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing), Si:=True)
+            f.Txt_NumDocumento.Text = "88"
+            Dim s As New Frm_NotaCreditoDeProveedorSerial With {.ModoEdicion = True, .NroLineaDoc = 1, .DatosSerial = SerialMarcado()}
+            s.Lbl_CodArticulo.Text = "A001"
+            s.Txt_Cantidad.Text = "1"
+            Assert.Empty(AutorizacionCargasJobsTests.Mensajes(Sub() s.GetType().GetMethod("Btn_Guardar_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(s, {Nothing, EventArgs.Empty})))
+            Assert.Equal("88", f.DatosNotaCreditoProveedor.Tables("SERIAL").Rows(0)("NumDoc"))
+        Finally
+            f.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class
