@@ -26,7 +26,7 @@ Partial Public Class Frm_ArqueoCaja
 
         Txt_SubTotalArqueoT.Text = FormatNumber(CDec(Txt_Efectivo.Text) + CDec(Txt_Dolares.Text) + CDec(Txt_Euros.Text) + CDec(Txt_Pesos.Text) +
                                     CDec(Txt_TarjDebito.Text) + CDec(Txt_TarjCredito.Text) + CDec(Txt_TarjetaUSD.Text) + CDec(Txt_Transferencia.Text) +
-                                    CDec(Txt_TransferenciaUSD.Text) + CDec(Txt_transEUROS1.Text) + CDec(Txt_transPESOS1.Text) - CDec(Txt_Egresos.Text) -
+                                    CDec(Txt_TransferenciaUSD.Text) + CDec(Txt_transEUROS.Text) + CDec(Txt_transPESOS.Text) - CDec(Txt_Egresos.Text) -
                                     CDec(Txt_Reintegros.Text) + CDec(Txt_IGTF.Text) + CDec(Txt_Merchant.Text) + CDec(Txt_Megasoft.Text) +
                                     CDec(Txt_PagoMovil.Text) + CDec(Txt_BioPago.Text) + CDec(Txt_Cashea.Text), 2)
 

@@ -71,4 +71,21 @@ Public Class ArqueoTests
         End Try
     End Sub
 
+    ' The Z count's expected subtotal adds the shift's euro and peso transfers (the expected column), not the ones the
+    ' cashier counted.
+    <Fact>
+    Public Sub ArqueoZSumaLasTransferenciasEnEurosYPesosDelTurno()
+        Using Arqueo As New Frm_ArqueoCaja With {.CodApertura = "2", .CodCaja = "01", .CodigoVendedorPOS = "1", .NroTurno = 1}
+            Arqueo.Show()
+            Dim Caja = Function(Nombre As String) Arqueo.Controls.Find(Nombre, True)(0)
+            Dim Sumar = Sub() GetType(Frm_ArqueoCaja).GetMethod("SumaArqueoTeorico", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Arqueo, Nothing)
+            Sumar()
+            Dim Antes = CDec(Caja("Txt_SubTotalArqueoT").Text)
+            Caja("Txt_transEUROS").Text = FormatNumber(CDec(Caja("Txt_transEUROS").Text) + 7D, 2)
+            Caja("Txt_transPESOS").Text = FormatNumber(CDec(Caja("Txt_transPESOS").Text) + 5D, 2)
+            Sumar()
+            Assert.Equal(FormatNumber(Antes + 12D, 2), Caja("Txt_SubTotalArqueoT").Text)
+        End Using
+    End Sub
+
 End Class
