@@ -85,6 +85,16 @@ Public Class PedidosMasivosJobsTests
                 Dim BajoElMinimo As New Frm_CargaMasivaPedidos.CabeceraPedido With {.AgenteRetencionISLR = True}
                 InventarioComprasJobsTests.Llamar(f, "CalcularRetenciones", BajoElMinimo, 0D)
                 Assert.Equal(0D, BajoElMinimo.MontoRetencionISLR)
+                ' The same for the municipal withholding: a line with a code but not subject to it adds nothing.
+                Lineas.Rows(0)("AplicaRRMM") = True : Lineas.Rows(0)("CodRetRRMM") = "RRMM01"
+                Lineas.Rows(1)("AplicaRRMM") = False : Lineas.Rows(1)("CodRetRRMM") = "RRMM01"
+                Dim ConCodigoRRMM As New Frm_CargaMasivaPedidos.CabeceraPedido With {.AgenteRetencionMunicipal = True}
+                InventarioComprasJobsTests.Llamar(f, "CalcularRetenciones", ConCodigoRRMM, 0D)
+                Lineas.Rows(1)("CodRetRRMM") = ""
+                Dim SinCodigoRRMM As New Frm_CargaMasivaPedidos.CabeceraPedido With {.AgenteRetencionMunicipal = True}
+                InventarioComprasJobsTests.Llamar(f, "CalcularRetenciones", SinCodigoRRMM, 0D)
+                Assert.True(SinCodigoRRMM.MontoRetencionRRMM > 0)
+                Assert.Equal(SinCodigoRRMM.MontoRetencionRRMM, ConCodigoRRMM.MontoRetencionRRMM)
             End Using
         Finally
             Directory.Delete(Carpeta, True)
