@@ -133,13 +133,14 @@ Partial Public Class Frm_ArqueoCaja
         ' set before the call.
         Txt_ReiPagoNC.Text = FormatNumber(CalculoMontosOM(MontoReintegroDifNotaCredito), 2)
 
-        ' The euro and peso transfers fill only a base box and a "1" box. No "2" column is read
-        ' for them.
+        ' The euro and peso transfers fill a base box, a "1" box and a "2" box, as the others do.
         Txt_transEUROS.Text = FormatNumber(CalculoMontosOM(DataArqueo.Tables("CIERRE").Rows(0).Item("TransferenciaEuros")), 2)
         Txt_transEUROS1.Text = FormatNumber(CalculoMontosOM(DataArqueo.Tables("CIERRE").Rows(0).Item("TransferenciaEuros1")), 2)
+        Txt_transEUROS2.Text = FormatNumber(CalculoMontosOM(DataArqueo.Tables("CIERRE").Rows(0).Item("TransferenciaEuros2")), 2)
 
         Txt_transPESOS.Text = FormatNumber(CalculoMontosOM(DataArqueo.Tables("CIERRE").Rows(0).Item("TransferenciaPesos")), 2)
         Txt_transPESOS1.Text = FormatNumber(CalculoMontosOM(DataArqueo.Tables("CIERRE").Rows(0).Item("TransferenciaPesos1")), 2)
+        Txt_transPESOS2.Text = FormatNumber(CalculoMontosOM(DataArqueo.Tables("CIERRE").Rows(0).Item("TransferenciaPesos2")), 2)
 
         Txt_Anticipo.Text = FormatNumber(CalculoMontosOM(DataArqueo.Tables("CIERRE").Rows(0).Item("TotalAnticipos")), 2)
         Txt_Anticipo1.Text = FormatNumber(CalculoMontosOM(DataArqueo.Tables("CIERRE").Rows(0).Item("TotalAnticipos1")), 2)

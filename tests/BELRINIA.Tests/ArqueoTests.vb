@@ -85,6 +85,15 @@ Public Class ArqueoTests
             Caja("Txt_transPESOS").Text = FormatNumber(CDec(Caja("Txt_transPESOS").Text) + 5D, 2)
             Sumar()
             Assert.Equal(FormatNumber(Antes + 12D, 2), Caja("Txt_SubTotalArqueoT").Text)
+            ' Shown in another currency, the counted euro transfer's difference (10.00 Bs over none expected) is converted
+            ' as the counted amount is, not left in Bs.
+            Dim Cierre = DirectCast(GetType(Frm_ArqueoCaja).GetField("DataArqueo", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Arqueo), DataSet).Tables("CIERRE").Rows(0)
+            Cierre("TransferenciaEuros") = 0D : Cierre("TransferenciaEuros1") = 10D : Cierre("TransferenciaEuros2") = 10D
+            Dim Moneda = DirectCast(Caja("cmb_Moneda"), ComboBox)
+            Moneda.SelectedIndex = 1
+            GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Moneda, {EventArgs.Empty})
+            Assert.NotEqual(FormatNumber(10D, 2), Caja("Txt_transEUROS1").Text)
+            Assert.Equal(Caja("Txt_transEUROS1").Text, Caja("Txt_transEUROS2").Text)
         End Using
     End Sub
 
