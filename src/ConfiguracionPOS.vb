@@ -797,8 +797,9 @@ Public Class ConfiguracionPOS
     ''' Loads every setting from the configuration service at start-up. The dataset must contain a
     ''' table named "Principal"; only its first row is read. The email block runs first, then the
     ''' main fields, then the nested settings, the warehouses, the branch and the extra fields. Any
-    ''' exception in the outer Try ends the load at that point. Properties not yet reached keep
-    ''' their previous values, which before the first load are the field initialisers above.
+    ''' exception in the outer Try ends the load at that point, and a message says so. Properties
+    ''' not yet reached keep their previous values, which before the first load are the field
+    ''' initialisers above.
     ''' </summary>
     Sub CargarParametrizacion()
         Try
@@ -1114,6 +1115,7 @@ Public Class ConfiguracionPOS
             End If
 
         Catch ex As Exception
+            MsgBox("No se pudo cargar la parametrización: " & ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
         ' Runs whether or not the load above succeeded or threw. Its own Try keeps an exception
         ' here from leaving this method.
@@ -1329,6 +1331,7 @@ Public Class ConfiguracionPOS
             End If
 
         Catch ex As Exception
+            MsgBox("No se pudo recargar la parametrización: " & ex.Message, MsgBoxStyle.Critical, msg_app_error)
         End Try
         ' Runs even when the reload threw part way through, so printer data is refreshed
         ' regardless.

@@ -23,4 +23,21 @@ Public Class ParametrizacionTests
         Assert.Equal("15", Config.Interfaces.TimeLocked)
     End Sub
 
+    ' A settings row the load can't read (GrupoArtFiltroAjuste null) stops the load and the reload part way: each
+    ' says so in a message instead of leaving the old values in place unseen.
+    <Fact>
+    Public Sub ParametrizacionIlegibleSeAvisa()
+        Dim Ds = Globales.Ws.GetParametrizacionSelectAll()
+        Ds.Tables("Principal").Rows(0)("GrupoArtFiltroAjuste") = DBNull.Value
+        Globales.Ws.CreateUpdateParametrizaciones("1", Ds)
+        Try
+            Dim Config As New ConfiguracionPOS
+            Assert.Equal({Globales.msg_app_error}, AutorizacionCargasJobsTests.Mensajes(Sub() Config.CargarParametrizacion()).ToArray())
+            Assert.Equal({Globales.msg_app_error}, AutorizacionCargasJobsTests.Mensajes(Sub() Config.RecargarParametrizacion()).ToArray())
+        Finally
+            Ds.Tables("Principal").Rows(0)("GrupoArtFiltroAjuste") = ""
+            Globales.Ws.CreateUpdateParametrizaciones("1", Ds)
+        End Try
+    End Sub
+
 End Class
