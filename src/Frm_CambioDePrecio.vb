@@ -689,11 +689,11 @@ Public Class Frm_CambioDePrecio
                 Row.Cells("PrecioUSDNuevo").Value = NuevoPrecioUSD
                 Row.Cells("PMVP_USD").Value = PrecioUSDMasImpuesto
                 Row.Cells("PMVP").Value = PrecioUSDMasImpuesto * ConfigPOS.TasaCambio.TasaUsd
-                ' MargendeGanancia is stored as a fraction of the new net USD price, not as a
-                ' percentage. For example, price 10.00 and cost 8.00 give 0.2. When the new price
-                ' is 0 the divisor becomes 1, so the value is minus the cost instead of a division
-                ' by zero.
-                Row.Cells("MargendeGanancia").Value = (Row.Cells("PrecioUSDNuevo").Value - Row.Cells("CostoUSD").Value) / IIf(Row.Cells("PrecioUSDNuevo").Value = 0, 1, Row.Cells("PrecioUSDNuevo").Value)
+                ' MargendeGanancia is stored as a percentage of the new net USD price, as the
+                ' margin paths and Frm_CargaMasivaPrecios store it. For example, price 10.00 and
+                ' cost 8.00 give 20. When the new price is 0 the divisor becomes 1, so the value is
+                ' minus the cost (times 100) instead of a division by zero.
+                Row.Cells("MargendeGanancia").Value = (Row.Cells("PrecioUSDNuevo").Value - Row.Cells("CostoUSD").Value) / IIf(Row.Cells("PrecioUSDNuevo").Value = 0, 1, Row.Cells("PrecioUSDNuevo").Value) * 100
                 Row.Cells("Modified").Value = True
                 ' Each processed row is unmarked and flagged Modified. Only Modified rows are
                 ' copied to ds_Datos on save or preview.
@@ -743,7 +743,7 @@ Public Class Frm_CambioDePrecio
                 Row.Cells("PrecioUSDNuevo").Value = NuevoPrecioUSD
                 Row.Cells("PMVP_USD").Value = NuevoPrecio
                 Row.Cells("PMVP").Value = NuevoPrecio * ConfigPOS.TasaCambio.TasaUsd
-                Row.Cells("MargendeGanancia").Value = (Row.Cells("PrecioUSDNuevo").Value - Row.Cells("CostoUSD").Value) / IIf(Row.Cells("PrecioUSDNuevo").Value = 0, 1, Row.Cells("PrecioUSDNuevo").Value)
+                Row.Cells("MargendeGanancia").Value = (Row.Cells("PrecioUSDNuevo").Value - Row.Cells("CostoUSD").Value) / IIf(Row.Cells("PrecioUSDNuevo").Value = 0, 1, Row.Cells("PrecioUSDNuevo").Value) * 100
                 Row.Cells("Modified").Value = True
                 Row.Cells("Checked").Value = False
             Next
@@ -788,8 +788,8 @@ Public Class Frm_CambioDePrecio
                 Row.Cells("PrecioUSDNuevo").Value = NuevoPrecioUSD
                 Row.Cells("PMVP_USD").Value = PrecioUSDMasImpuesto
                 Row.Cells("PMVP").Value = PrecioUSDMasImpuesto * ConfigPOS.TasaCambio.TasaUsd
-                ' This path stores the margin as typed (for example 20), while the other price
-                ' paths store the computed fraction (for example 0.2).
+                ' This path stores the margin as typed (for example 20), the same percentage the
+                ' other price paths compute.
                 Row.Cells("MargendeGanancia").Value = CDec(Txt_MargenGanancia.Text)
                 Row.Cells("Modified").Value = True
                 Row.Cells("Checked").Value = False
@@ -1109,7 +1109,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value) * 100
                     End If
 
                     If UCase(str) = UCase("PrecioUSDNuevo") Then
@@ -1128,7 +1128,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value) * 100
 
                     End If
 
@@ -1146,7 +1146,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value) * 100
 
                     End If
 
@@ -1164,7 +1164,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value) * 100
 
                     End If
 
@@ -1325,7 +1325,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value) * 100
                     End If
 
                     If UCase(str) = UCase("PrecioUSDNuevo") Then
@@ -1344,7 +1344,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value) * 100
 
                     End If
 
@@ -1364,7 +1364,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value) * 100
 
                     End If
 
@@ -1382,7 +1382,7 @@ Public Class Frm_CambioDePrecio
                         grd_Datos.Item("PrecioUSDNuevo", Row).Value = PrecioUSD
                         grd_Datos.Item("PMVP_USD", Row).Value = NuevoMontoRedondeado
                         grd_Datos.Item("PMVP", Row).Value = NuevoMontoRedondeado * ConfigPOS.TasaCambio.TasaUsd
-                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value)
+                        grd_Datos.Item("MargendeGanancia", Row).Value = (grd_Datos.Item("PrecioUSDNuevo", Row).Value - grd_Datos.Item("CostoUSD", Row).Value) / IIf(grd_Datos.Item("PrecioUSDNuevo", Row).Value = 0, 1, grd_Datos.Item("PrecioUSDNuevo", Row).Value) * 100
                     End If
 
                     If UCase(str) = UCase("MargendeGanancia") Then

@@ -61,6 +61,18 @@ Public Class CambioPreciosJobsTests
         Assert.Equal(1.15D, Math.Round(CDec(Precio("PrecioUSDActual")), 2))
     End Sub
 
+    ' The margin a typed price gives is a percentage, as the column's header, a typed margin and the bulk load
+    ' have it: A001's net 2,00 on its cost 0,70 is 65, not 0,65.
+    <Fact>
+    Public Sub MargenDeUnPrecioTecleadoEsPorcentaje()
+        Dim Margen As Decimal
+        EnCambioDePrecio(Sub(f)
+                             Teclea(f, "A001", "PrecioUSDNuevo", "2")
+                             Margen = CDec(f.grd_Datos.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("CodArticulo").Value) = "A001").Cells("MargendeGanancia").Value)
+                         End Sub, Sub(d) d.Close())
+        Assert.Equal(65D, Math.Round(Margen, 2))
+    End Sub
+
     <Fact>
     Public Sub PreliminarListaSoloLosArticulosCambiados()
         Dim Listados As String() = Nothing
