@@ -352,9 +352,9 @@ Public Class Frm_RelacionVales
                 Return
             End If
             ' Txt_totalUSD still holds the total from before this line, because totalizar runs
-            ' only after the row is added. The test compares formatted text, so "120,00" matches
-            ' only "120,00".
-            If txt_montoUSDvale.Text = Txt_totalUSD.Text Then
+            ' only after the row is added, so this line's amount is added to Txt_TotalBs here. The
+            ' test compares formatted text, so "120,00" matches only "120,00".
+            If txt_montoUSDvale.Text = FormatNumber((CDec(Txt_TotalBs.Text) + CDec(txt_MontoTotal.Text)) / ConfigPOS.TasaCambio.TasaUsd, 2) Then
                 Estatus = True
             Else
                 Estatus = False

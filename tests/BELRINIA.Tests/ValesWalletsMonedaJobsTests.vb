@@ -1,7 +1,7 @@
 Imports System.Globalization
 Imports BELRINIA
 
-' A voucher the program issues, reconciled and closed; a voucher in pesos at the peso's rate; a voucher line's total at its quantity; a wallet group's history after its wallets' top-ups; a wallet
+' A voucher the program issues, reconciled and closed; a voucher in pesos at the peso's rate; a voucher line's total at its quantity, and a line that completes its voucher; a wallet group's history after its wallets' top-ups; a wallet
 ' in bolívares in its history and the transactions listing, each run through its forms against the stand-in's seed.
 ' One collection: these classes point the program's one shared proxy (Globales.Ws) at their own stand-in.
 <Collection("Globales.Ws")>
@@ -65,6 +65,24 @@ Public Class ValesWalletsMonedaJobsTests
             InventarioComprasJobsTests.Llamar(f, "VerificarFacturaPorAgregar", Nothing, Nothing)
             f.Btn_Agregar.PerformClick()
             Assert.Equal(84.68D, CDec(f.Txt_TotalBs.Text))
+        End Using
+    End Sub
+
+    ' The line that brings the invoices to the voucher's amount is stored as the one completing it.
+    <Fact>
+    Public Sub LineaQueAlcanzaElMontoDelValeLoCompleta()
+        Using f As New Frm_RelacionVales
+            f.Show()
+            Dim Busqueda As New DataGridView With {.DataSource = Globales.Ws.GetValesAConciliarAll().Tables(0)}
+            f.Controls.Add(Busqueda)
+            f.AgregarInfoControles(Busqueda.Rows(0))
+            Dim Total = CDec(f.txt_montoUSDvale.Text) * Globales.ConfigPOS.TasaCambio.TasaUsd
+            f.txt_rifproveedor.Text = "J-40000001" : f.txt_proveedor.Text = "FERRETERIA CENTRAL" : f.txt_factura.Text = "F-5003"
+            f.Txt_CodArticulo.Text = "A001" : f.Txt_NomArticulo.Text = "ARROZ" : f.Txt_Cantidad.Text = "1" : f.Txt_Precio.Text = CStr(Total - 1D) : f.Txt_Iva.Text = "1"
+            InventarioComprasJobsTests.Llamar(f, "VerificarFacturaPorAgregar", Nothing, Nothing)
+            f.Btn_Agregar.PerformClick()
+            Assert.Equal(0D, CDec(f.Txt_diferencia.Text))
+            Assert.Equal(True, f.Data_Auditoria.Rows(0).Cells("Estatus").Value)
         End Using
     End Sub
 
