@@ -550,7 +550,7 @@ Public Class Frm_RelacionVales
     ''' </summary>
     Private Sub VerificarFacturaPorAgregar(sender As Object, e As KeyEventArgs) Handles Txt_CodArticulo.KeyUp, Txt_NomArticulo.KeyUp, Txt_Cantidad.KeyUp, Txt_Precio.KeyDown, Txt_Iva.KeyUp
         If Txt_CodArticulo.Text <> "" And Txt_NomArticulo.Text <> "" And Txt_Cantidad.Text <> "" And Txt_Precio.Text <> "" And Txt_Iva.Text <> "" Then
-            If IsNumeric(Txt_Cantidad.Text) And CDec(Txt_Cantidad.Text) > 0 And IsNumeric(Txt_Precio.Text) And CDec(Txt_Precio.Text) > 0 And IsNumeric(Txt_Iva.Text) And CDec(Txt_Iva.Text) > 0 Then
+            If IsNumeric(Txt_Cantidad.Text) AndAlso CDec(Txt_Cantidad.Text) > 0 AndAlso IsNumeric(Txt_Precio.Text) AndAlso CDec(Txt_Precio.Text) > 0 AndAlso IsNumeric(Txt_Iva.Text) AndAlso CDec(Txt_Iva.Text) > 0 Then
                 txt_MontoTotal.Text = Trim(CDec(Txt_Precio.Text) * CDec(Txt_Cantidad.Text) + CDec(Txt_Iva.Text) * CDec(Txt_Cantidad.Text))
                 Btn_Agregar.Enabled = True
             Else

@@ -65,6 +65,10 @@ Public Class ValesWalletsMonedaJobsTests
             InventarioComprasJobsTests.Llamar(f, "VerificarFacturaPorAgregar", Nothing, Nothing)
             f.Btn_Agregar.PerformClick()
             Assert.Equal(84.68D, CDec(f.Txt_TotalBs.Text))
+            ' A lone separator typed in the quantity leaves the line not addable.
+            f.Txt_CodArticulo.Text = "A001" : f.Txt_NomArticulo.Text = "ARROZ" : f.Txt_Cantidad.Text = "," : f.Txt_Precio.Text = CStr(36.5D) : f.Txt_Iva.Text = CStr(5.84D)
+            InventarioComprasJobsTests.Llamar(f, "VerificarFacturaPorAgregar", Nothing, Nothing)
+            Assert.False(f.Btn_Agregar.Enabled)
         End Using
     End Sub
 
