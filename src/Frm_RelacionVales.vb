@@ -315,7 +315,7 @@ Public Class Frm_RelacionVales
                 End If
             End If
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 
@@ -628,7 +628,7 @@ Public Class Frm_RelacionVales
 
             LimpiarControlesAgregar()
         Catch ex As Exception
-
+            MensajeLocal(ex.Message, Globales.TipoMensaje.Advertencia)
         End Try
     End Sub
 
