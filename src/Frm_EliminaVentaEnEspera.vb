@@ -37,7 +37,8 @@ Public Class Frm_EliminaVentaEnEspera
             Next
 
         Catch ex As Exception
-
+            CerrarSplashRobusto()
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, msg_app_error)
         End Try
 
         ' Re-querying with the current dates refreshes the grid after the deletes. This also
