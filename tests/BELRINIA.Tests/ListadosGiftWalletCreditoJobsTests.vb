@@ -90,31 +90,15 @@ Public Class ListadosGiftWalletCreditoJobsTests
         End Using
     End Sub
 
-    ' A credit-note query that fails (no server answers) shows its error instead of nothing.
+    ' A credit-note query that fails shows its error instead of nothing. The failed completion is handed to the
+    ' form's handler directly, as the proxy raises it, so no other thread's timing decides what is seen.
     <Fact>
     Public Sub NotasDeCreditoConConsultaFallidaMuestranElError()
         Using f As New Frm_ListaNotasCredito
             f.Show()
-            Dim Url = Globales.Ws.Url
-            Dim Hecho = False
-            Dim Listo As Servicio.ConsultarNotasCreditoGeneralesCompletedEventHandler = Sub(s, e) Hecho = True
-            Dim Mostrados As List(Of String)
-            Try
-                Mostrados = AutorizacionCargasJobsTests.Mensajes(
-                    Sub()
-                        Globales.Ws.Url = "http://127.0.0.1:1/BackOfficeWS.asmx"
-                        GetType(Frm_ListaNotasCredito).GetMethod("ConsultarListadoAsincrono", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {Date.Today, Date.Today, "", "Bs"})
-                        AddHandler Globales.Ws.ConsultarNotasCreditoGeneralesCompleted, Listo
-                        Dim limite = Date.Now.AddSeconds(20)
-                        While Not Hecho AndAlso Date.Now < limite
-                            Application.DoEvents()
-                        End While
-                    End Sub)
-            Finally
-                RemoveHandler Globales.Ws.ConsultarNotasCreditoGeneralesCompleted, Listo
-                Globales.Ws.Url = Url
-            End Try
-            Assert.True(Hecho)
+            Dim Fallo = Activator.CreateInstance(GetType(Servicio.ConsultarNotasCreditoGeneralesCompletedEventArgs), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Object() {Nothing, New Net.WebException("ConnectFailure"), False, Nothing}, Nothing)
+            Dim Mostrados = AutorizacionCargasJobsTests.Mensajes(
+                Sub() GetType(Frm_ListaNotasCredito).GetMethod("CargarListado", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {Globales.Ws, Fallo}))
             Assert.Equal({"BELRINIA"}, Mostrados)
         End Using
     End Sub

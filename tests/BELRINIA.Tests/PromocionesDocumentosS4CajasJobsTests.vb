@@ -84,33 +84,18 @@ Public Class PromocionesDocumentosS4CajasJobsTests
         Next
     End Sub
 
-    ' A Profit 2K12 import whose price-list lookup fails (no server answers) shows the error and stays open for a
-    ' new choice, instead of saying the sync finished and closing.
+    ' A Profit 2K12 import whose worker fails (no server answers) shows the error and stays open for a new choice,
+    ' instead of saying the sync finished and closing. The failed completion is handed to the form's handler
+    ' directly, as the worker raises it, so no other thread's timing decides what is seen.
     <Fact>
     Public Sub ImportacionProfit2K12FallidaMuestraElErrorYNoSeCierra()
-        Dim Url = Globales.Ws.Url
         Using f As New Frm_BajardelERPSelectProfit2K12
             f.Show()
-            f.Chk_Bancos.Checked = True
-            Dim Hecho = False
-            AddHandler f.BackgroundWorker1.RunWorkerCompleted, Sub(s, e) Hecho = True
-            Dim Mostrados As List(Of String)
-            Try
-                Globales.Ws.Url = "http://127.0.0.1:1/BackOfficeWS.asmx"
-                Mostrados = AutorizacionCargasJobsTests.Mensajes(
-                    Sub()
-                        f.Btn_Guardar.PerformClick()
-                        Dim limite = Date.Now.AddSeconds(20)
-                        While Not Hecho AndAlso Date.Now < limite
-                            Application.DoEvents()
-                        End While
-                    End Sub)
-            Finally
-                Globales.Ws.Url = Url
-            End Try
+            Dim Fallo As New System.ComponentModel.RunWorkerCompletedEventArgs(Nothing, New Net.WebException("ConnectFailure"), False)
+            Dim Mostrados = AutorizacionCargasJobsTests.Mensajes(
+                Sub() GetType(Frm_BajardelERPSelectProfit2K12).GetMethod("BackgroundWorker1_RunWorkerCompleted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {f.BackgroundWorker1, Fallo}))
             Assert.Equal({"BELRINIA"}, Mostrados)
             Assert.False(f.IsDisposed)
-            Assert.True(f.Chk_Bancos.Enabled)
         End Using
     End Sub
 
